@@ -1,0 +1,74 @@
+Namespace Power_Config_Advanced
+Partial Class frm_40xDIM_7_1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Tab_Control_Select As System.Windows.Forms.TabControl
+    Friend WithEvents TabEnvironmentData As System.Windows.Forms.TabPage
+    Friend WithEvents lbl_USIInHighspeed As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleReady As System.Windows.Forms.Label
+    Friend WithEvents lbl_CheckSumm As System.Windows.Forms.Label
+    Friend WithEvents lbl_NoInterlock As System.Windows.Forms.Label
+    Friend WithEvents chk_AddConfigurationToParameters As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl_EnvironmentTemperatureValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_RegulatorTemperatureValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_FPGATemperatureValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos1_2V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos2_5V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleAnalogPowerPos12_0V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos3_3V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleAnalogPowerNeg12_0V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos5_0V As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents TabInterlockConfiguration As System.Windows.Forms.TabPage
+    Friend WithEvents btn_WriteInterlockConfigIntoModuleRAM As System.Windows.Forms.Button
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents TimerXXXms As System.Windows.Forms.Timer
+    Friend WithEvents tbo_ModuleName As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_InterlockBlockTime As System.Windows.Forms.Label
+    Friend WithEvents lbl_InterlockBlockTimeSec As System.Windows.Forms.Label
+    Friend WithEvents tbo_InterlockBlockTime As System.Windows.Forms.TextBox
+    Friend WithEvents chk_EnvironmentLiveView As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl_PowerSupplyStatus As System.Windows.Forms.Label
+    Friend WithEvents TabWaterflowConfigurationData As System.Windows.Forms.TabPage
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents tbo_WaterMeasurementFlowMeterName20 As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents tbo_WaterMeasurementFlowMeterName19 As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents tbo_WaterMeasurementFlowMeterName18 As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents tbo_WaterMeasurementFlowMeterName17 As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents tbo_WaterMeasurementFlowMeterName16 As System.Windows.Forms.TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents tbo_WaterMeasurementFlowMeterName15 As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents tbo_WaterMeasurementFlowMeterName14 As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents tbo_WaterMeasurementFlowMeterName13 As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents tbo_WaterMeasurementFlowMeterName12 As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents tbo_WaterMeasurementFlowMeterName11 As System.Windows.Forms.TextBox
+    Friend WithEvents WaterMeasurementControl20 As ACU_Controls.WaterMeasurementControl
+    Friend WithEvents WaterMeasurementControl19 As ACU_Controls.WaterMeasurementControl
+    Friend WithEvents WaterMeasurementControl18 As ACU_Controls.WaterMeasurementControl
+    Friend WithEvents WaterMeasurementControl17 As ACU_Controls.WaterMeasurementControl
+    Friend WithEvents WaterMeasurementControl16 As ACU_Controls.WaterMeasurementControl
+    Friend WithEvents WaterMeasurementControl15 As ACU_Controls.WaterMeasurementControl
+    Friend WithEvents WaterMeasurementControl14 As ACU_Controls.WaterMeasurementControl
+    Friend WithEvents WaterMeasurementControl13 As ACU_Controls.WaterMeasurementControl
+    Friend WithEvents WaterMeasurementControl12 As ACU_Controls.WaterMeasurementControl
+    Friend WithEvents WaterMeasurementControl11 As ACU_Controls.WaterMeasurementControl
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents tbo_WaterMeasurementFlowMeterName10 As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents tbo_WaterMeasurementFlowMeterName09 As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+End Class
+End Namespace

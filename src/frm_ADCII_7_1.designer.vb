@@ -1,0 +1,71 @@
+Namespace Power_Config_Advanced
+Partial Class frm_ADCII_7_1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TimerXXXms As System.Windows.Forms.Timer
+    Friend WithEvents TabInterlockConfiguration As System.Windows.Forms.TabPage
+    Friend WithEvents TabTemperatureControl As System.Windows.Forms.TabPage
+    Friend WithEvents zgc As ZedGraph.ZedGraphControl
+    Friend WithEvents TabCalibration As System.Windows.Forms.TabPage
+    Friend WithEvents TabEnvironmentData As System.Windows.Forms.TabPage
+    Friend WithEvents lbl_MeasuredADCValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_ActualValueADC As System.Windows.Forms.Label
+    Friend WithEvents lbl_ThresholdPosUnfiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos1_2V_Value As System.Windows.Forms.Label
+    Friend WithEvents lbl_EnvironmentTemperatureValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleAnalogPowerPos5_0V_Value As System.Windows.Forms.Label
+    Friend WithEvents lbl_InputVoltagePosUnfiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_ThresholdPosFiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos2_5V_Value As System.Windows.Forms.Label
+    Friend WithEvents lbl_DigitalRegulatorTemperatureValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleAnalogPowerPos12_0V_Value As System.Windows.Forms.Label
+    Friend WithEvents lbl_InputValuePosFiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_ThresholdNegUnfiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos3_3V_Value As System.Windows.Forms.Label
+    Friend WithEvents lbl_AnalogRegulatorTemperatureValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCTemperatureValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleAnalogPowerNeg12_0V_Value As System.Windows.Forms.Label
+    Friend WithEvents lbl_InputValueNegUnfiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_ThresholdNegFiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos5_0V_Value As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleAnalogPowerPos2_75V_Value As System.Windows.Forms.Label
+    Friend WithEvents lbl_InputValueNegFiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorInputVoltage As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos1_2V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos2_5V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos3_3V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos5_0V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleAnalogPowerPos5_0V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleAnalogPowerPos12_0V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleAnalogPowerNeg12_0V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleAnalogPowerPos2_75V As System.Windows.Forms.Label
+    Friend WithEvents lbl_SuppliesAnalog As System.Windows.Forms.Label
+    Friend WithEvents lbl_SuppliesDigital As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorThreshold As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ADCTabControl As System.Windows.Forms.TabControl
+    Friend WithEvents chk_AddConfigurationToParameters As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_TemperaturesLiveView As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_EnvironmentLiveView As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl_ModuleName As System.Windows.Forms.Label
+    Friend WithEvents tbo_ModuleName As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_CompPosUnfiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_CompNegFiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_CompPosFiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_CompNegUnfiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleSerialNumber As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleSerialNumberHeadline As System.Windows.Forms.Label
+    Friend WithEvents TabDatalogger As System.Windows.Forms.TabPage
+    Friend WithEvents lbl_Comparators As System.Windows.Forms.Label
+    Friend WithEvents InterlocklistControl As ACU_Controls.InterlocklistControlVII
+    Friend WithEvents btn_WriteInterlockSettingsIntoModuleRAM As System.Windows.Forms.Button
+    Friend WithEvents lbl_Environment_ADCValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_Comparator As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_DigitalSupplies As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_AnalogSupplies As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_ModuleName As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_ModuleSerialNumber As System.Windows.Forms.Label
+    Friend WithEvents lbl_USIInHighspeed As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleReady As System.Windows.Forms.Label
+End Class
+End Namespace

@@ -1,0 +1,73 @@
+Namespace Power_Config_Advanced
+Partial Class frm_ADC_24Bits_Class2_7_1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TimerXXXms As System.Windows.Forms.Timer
+    Friend WithEvents TabInterlockConfiguration As System.Windows.Forms.TabPage
+    Friend WithEvents TabTemperatureControl As System.Windows.Forms.TabPage
+    Friend WithEvents zgc As ZedGraph.ZedGraphControl
+    Friend WithEvents lbl_Display_PI_Controller_PI_Part As System.Windows.Forms.Label
+    Friend WithEvents lbl_Display_PI_Controller_I_Part As System.Windows.Forms.Label
+    Friend WithEvents lbl_Display_PI_Controller_P_Part As System.Windows.Forms.Label
+    Friend WithEvents lbl_DisplayDifferenceInV As System.Windows.Forms.Label
+    Friend WithEvents lbl_DisplayDifferenceInC As System.Windows.Forms.Label
+    Friend WithEvents lbl_Display_Set_Value As System.Windows.Forms.Label
+    Friend WithEvents lbl_Display_Actual_Value As System.Windows.Forms.Label
+    Friend WithEvents tbo_SetValue_A As System.Windows.Forms.TextBox
+    Friend WithEvents PiControllerControl As ACU_Controls.PIControllerControl
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents btn_ReadTempContrConfig As System.Windows.Forms.Button
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents btn_SendTempContrConfig As System.Windows.Forms.Button
+    Friend WithEvents lbl_SetValueA_C As System.Windows.Forms.Label
+    Friend WithEvents btn_SendSetValueA As System.Windows.Forms.Button
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents TabCalibration As System.Windows.Forms.TabPage
+    Friend WithEvents TabEnvironmentData As System.Windows.Forms.TabPage
+    Friend WithEvents lbl_MeasuredADCValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_ActualValueADC As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_ThresholdPosUnfiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_InputVoltagePosUnfiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_ThresholdPosFiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_InputValuePosFiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_ThresholdNegUnfiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_TabEnvironmentADCTemperatureValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_InputValueNegUnfiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_ThresholdNegFiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_InputValueNegFiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorInputVoltage As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorThreshold As System.Windows.Forms.Label
+    Friend WithEvents ADCTabControl As System.Windows.Forms.TabControl
+    Friend WithEvents chk_AddConfigurationToParameters As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_TemperaturesLiveView As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_EnvironmentLiveView As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl_ModuleName As System.Windows.Forms.Label
+    Friend WithEvents tbo_ModuleName As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_CompPosUnfiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_CompNegFiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_CompPosFiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_CompNegUnfiltered As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleSerialNumber As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleSerialNumberHeadline As System.Windows.Forms.Label
+    Friend WithEvents TabDatalogger As System.Windows.Forms.TabPage
+    Friend WithEvents lbl_Comparators As System.Windows.Forms.Label
+    Friend WithEvents btn_WriteInterlockSettingsIntoModuleRAM As System.Windows.Forms.Button
+    Friend WithEvents lbl_Environment_ADCValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_Comparator As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_ModuleName As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_ModuleSerialNumber As System.Windows.Forms.Label
+    Friend WithEvents lbl_USIInHighspeed As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleReady As System.Windows.Forms.Label
+    Friend WithEvents lbl_CheckSum As System.Windows.Forms.Label
+    Friend WithEvents lbl_Interlocks As System.Windows.Forms.Label
+    Friend WithEvents lbl_Status As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_Status As System.Windows.Forms.Label
+    Friend WithEvents lbl_Errors As System.Windows.Forms.Label
+    Friend WithEvents lbl_Warnings As System.Windows.Forms.Label
+End Class
+End Namespace

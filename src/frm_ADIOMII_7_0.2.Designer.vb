@@ -1,0 +1,71 @@
+Namespace Power_Config_Advanced
+Partial Class frm_ADIOMII_7_0
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_ModuleAnalogPowerNeg12_0V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleAnalogPowerPos2_75V As System.Windows.Forms.Label
+    Friend WithEvents lbl_SupplyAnalog As System.Windows.Forms.Label
+    Friend WithEvents lbl_SuppliesDigital As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCValueChannel4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCValueChannel3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCValueChannel2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCValueChannel1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_MuxedADCValueChannel4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_MuxedADCValueChannel2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_MuxedADCValueChannel3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_MuxedADCValueChannel1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_MuxedADCValues As System.Windows.Forms.Label
+    Friend WithEvents lbl_AnalogInputValues As System.Windows.Forms.Label
+    Friend WithEvents lbl_Comparator As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorNegative As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorPositive As System.Windows.Forms.Label
+    Friend WithEvents lbl_AnalogInputD As System.Windows.Forms.Label
+    Friend WithEvents lbl_AnalogInputC As System.Windows.Forms.Label
+    Friend WithEvents lbl_AnalogInputValueD As System.Windows.Forms.Label
+    Friend WithEvents lbl_AnalogInputValueC As System.Windows.Forms.Label
+    Friend WithEvents lbl_AnalogInputValueB As System.Windows.Forms.Label
+    Friend WithEvents lbl_AnalogInputValueA As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_ActualValueADC As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorThresholdPositive As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorInputPositive As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorThresholdNegative As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorInputNegative As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorMeassuredInputalue As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorThreshold As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleSerialNumberHeadline As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleSerialNumber As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleName As System.Windows.Forms.Label
+    Friend WithEvents lbl_USIInHighspeed As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleReady As System.Windows.Forms.Label
+    Friend WithEvents lbl_PSSActive As System.Windows.Forms.Label
+    Friend WithEvents lbl_ExtControllerLock As System.Windows.Forms.Label
+    Friend WithEvents lbl_MainContactorClosed As System.Windows.Forms.Label
+    Friend WithEvents lbl_ControllerEnable As System.Windows.Forms.Label
+    Friend WithEvents lbl_CheckSum As System.Windows.Forms.Label
+    Friend WithEvents lbl_Interlocks As System.Windows.Forms.Label
+    Friend WithEvents lbl_PSUStatus As System.Windows.Forms.Label
+    Friend WithEvents lbl_Status As System.Windows.Forms.Label
+    Friend WithEvents tbo_ModuleName As System.Windows.Forms.TextBox
+    Friend WithEvents chk_EnvironmentLiveView As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_AddConfigurationToParameters As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl_EnvironmentTemperatureValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_DigitalRegulatorTemperatureValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_AnalogRegulatorTemperatureValue As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents lbl_Environment_ADCValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_MultiplexedADCValues As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_Comparator As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_AnalogInputValues As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_DigitalSupplies As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_ModuleSerialNumber As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_Status As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_ModuleName As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment_AnalogSupplies As System.Windows.Forms.Label
+    Friend WithEvents tabctl_ADIOMII As System.Windows.Forms.TabControl
+    Friend WithEvents UserControl_intFunctionGenerator As uc_intFunctionGenerator
+    Friend WithEvents UserControl_ADCCalibration As uc_ADCCalibration
+    Friend WithEvents btn_WriteDACConfigurationIntoModuleRAM As System.Windows.Forms.Button
+    Friend WithEvents lbl_DAC4Configuration As System.Windows.Forms.Label
+End Class
+End Namespace

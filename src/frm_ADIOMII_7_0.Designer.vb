@@ -1,0 +1,83 @@
+Namespace Power_Config_Advanced
+Partial Class frm_ADIOMII_7_0
+
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Timer500ms As System.Windows.Forms.Timer
+    Friend WithEvents btn_Send_USI_HighSpeed_config As System.Windows.Forms.Button
+    Friend WithEvents TabModule_Parameter As System.Windows.Forms.TabPage
+    Friend WithEvents TabFunctiongenerator As System.Windows.Forms.TabPage
+    Friend WithEvents TabUSI_Highspeed_Configuration As System.Windows.Forms.TabPage
+    Friend WithEvents btn_SendUSIHighSpeedConfigurationIntoModuleRAM As System.Windows.Forms.Button
+    Friend WithEvents Label99 As System.Windows.Forms.Label
+    Friend WithEvents Label97 As System.Windows.Forms.Label
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents HighspeedOutputMuxControl6 As ACU_Controls.MuxControl
+    Friend WithEvents HighspeedOutputMuxControl5 As ACU_Controls.MuxControl
+    Friend WithEvents Label90 As System.Windows.Forms.Label
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Label93 As System.Windows.Forms.Label
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Friend WithEvents Label95 As System.Windows.Forms.Label
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents HighspeedOutputMuxControl4 As ACU_Controls.MuxControl
+    Friend WithEvents HighSpeedReturnChannelPreMuxOut4 As ACU_Controls.MuxControl
+    Friend WithEvents HighSpeedReturnChannelPreMuxOut3 As ACU_Controls.MuxControl
+    Friend WithEvents HighspeedOutputMuxControl3 As ACU_Controls.MuxControl
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label98 As System.Windows.Forms.Label
+    Friend WithEvents Label91 As System.Windows.Forms.Label
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents Label100 As System.Windows.Forms.Label
+    Friend WithEvents Label140 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents HighspeedOutputMuxControl2 As ACU_Controls.MuxControl
+    Friend WithEvents HighSpeedReturnChannelPreMuxOut2 As ACU_Controls.MuxControl
+    Friend WithEvents HighSpeedReturnChannelPreMuxOut1 As ACU_Controls.MuxControl
+    Friend WithEvents HighspeedOutputMuxControl1 As ACU_Controls.MuxControl
+    Friend WithEvents Label166 As System.Windows.Forms.Label
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents TabController_Configuration As System.Windows.Forms.TabPage
+    Friend WithEvents chk_ControllerLiveView As System.Windows.Forms.CheckBox
+    Friend WithEvents btn_ReadControllerConfigurationFromModule As System.Windows.Forms.Button
+    Friend WithEvents lbl_SetValues As System.Windows.Forms.Label
+    Friend WithEvents lbl_TimerSettings As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValueD As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValueC As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValueB As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValueA As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValueC_V As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValueA_V As System.Windows.Forms.Label
+End Class
+End Namespace

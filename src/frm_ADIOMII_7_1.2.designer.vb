@@ -1,0 +1,73 @@
+Namespace Power_Config_Advanced
+Partial Class frm_ADIOMII_7_1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Timer500ms As System.Windows.Forms.Timer
+    Friend WithEvents btn_Send_USI_HighSpeed_config As System.Windows.Forms.Button
+    Friend WithEvents TabController_Configuration As System.Windows.Forms.TabPage
+    Friend WithEvents lbl_DACGain As System.Windows.Forms.Label
+    Friend WithEvents lbl_DACOffset As System.Windows.Forms.Label
+    Friend WithEvents tbo_DACGain_4 As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_DACGain_3 As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_DACGain_1 As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_DACGain_2 As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_DACOffset_4 As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_DACOffset_3 As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_DACOffset_1 As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_DACOffset_2 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_DAC_2_Offset_V As System.Windows.Forms.Label
+    Friend WithEvents lbl_DAC_3_Offset_V As System.Windows.Forms.Label
+    Friend WithEvents lbl_DAC_4_Offset_V As System.Windows.Forms.Label
+    Friend WithEvents lbl_DAC_1_Offset_V As System.Windows.Forms.Label
+    Friend WithEvents TabFunctiongenerator As System.Windows.Forms.TabPage
+    Friend WithEvents TabUSI_Highspeed_Configuration As System.Windows.Forms.TabPage
+    Friend WithEvents btn_DefineHS_DummyModuleUSI_CH_C As System.Windows.Forms.Button
+    Friend WithEvents lbl_HS_DataConnectionSetting As System.Windows.Forms.Label
+    Friend WithEvents btn_DefineHS_DummyModuleUSI_CH_B As System.Windows.Forms.Button
+    Friend WithEvents btn_SendUSIHighSpeedConfigurationIntoModuleRAM As System.Windows.Forms.Button
+    Friend WithEvents Label97 As System.Windows.Forms.Label
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents HighspeedOutputMuxControl6 As ACU_Controls.MuxControl
+    Friend WithEvents HighspeedOutputMuxControl5 As ACU_Controls.MuxControl
+    Friend WithEvents Label90 As System.Windows.Forms.Label
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Label93 As System.Windows.Forms.Label
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Friend WithEvents Label95 As System.Windows.Forms.Label
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents HighspeedOutputMuxControl4 As ACU_Controls.MuxControl
+    Friend WithEvents HighSpeedReturnChannelPreMuxOut4 As ACU_Controls.MuxControl
+    Friend WithEvents HighSpeedReturnChannelPreMuxOut3 As ACU_Controls.MuxControl
+    Friend WithEvents HighspeedOutputMuxControl3 As ACU_Controls.MuxControl
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label98 As System.Windows.Forms.Label
+    Friend WithEvents Label91 As System.Windows.Forms.Label
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents Label100 As System.Windows.Forms.Label
+    Friend WithEvents Label140 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents HighspeedOutputMuxControl2 As ACU_Controls.MuxControl
+    Friend WithEvents HighSpeedReturnChannelPreMuxOut2 As ACU_Controls.MuxControl
+End Class
+End Namespace

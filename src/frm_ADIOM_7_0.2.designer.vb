@@ -1,0 +1,74 @@
+Namespace Power_Config_Advanced
+Partial Class frm_ADIOM_7_0
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TimerXXXms As System.Windows.Forms.Timer
+    Friend WithEvents TabInterlock_Configuration As System.Windows.Forms.TabPage
+    Friend WithEvents TabIC_HAUS_Configuration As System.Windows.Forms.TabPage
+    Friend WithEvents TabCalibrate As System.Windows.Forms.TabPage
+    Friend WithEvents tabctl_ADCDACIOModule As System.Windows.Forms.TabControl
+    Friend WithEvents TabController_Configuration As System.Windows.Forms.TabPage
+    Friend WithEvents chk_ControllerLiveView As System.Windows.Forms.CheckBox
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValueA_V As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValueD_V As System.Windows.Forms.Label
+    Friend WithEvents lbl_BlockingTimeForReclosing As System.Windows.Forms.Label
+    Friend WithEvents lbl_BlockingTimeBeforeControllerEnables As System.Windows.Forms.Label
+    Friend WithEvents lbl_ChargingTimeForTheCapacitorBank As System.Windows.Forms.Label
+    Friend WithEvents lbl_BlockingTimeForReclosingSec As System.Windows.Forms.Label
+    Friend WithEvents lbl_BlockingTimeBeforeControllerEnablesSec As System.Windows.Forms.Label
+    Friend WithEvents lbl_ChargingTimeForTheCapacitorBankSec As System.Windows.Forms.Label
+    Friend WithEvents btn_WriteSetValueB As System.Windows.Forms.Button
+    Friend WithEvents btn_WriteSetValueA As System.Windows.Forms.Button
+    Friend WithEvents tbo_SetValueA As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_SetValueB As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_BlockingTimeForReclosing As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_BlockingTimeBeforeControllerEnables As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_ChargingTimeForTheCapacitorBank As System.Windows.Forms.TextBox
+    Friend WithEvents btn_WriteConfigurationIntoModuleRAM As System.Windows.Forms.Button
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents AdderControl1 As ACU_Controls.MinMaxControl
+    Friend WithEvents MuxControlSetValue1 As ACU_Controls.MuxControl
+    Friend WithEvents MuxControlActualValue1 As ACU_Controls.MuxControl
+    Friend WithEvents MuxControlSetValue2 As ACU_Controls.MuxControl
+    Friend WithEvents MuxControlActualValue2 As ACU_Controls.MuxControl
+    Friend WithEvents MuxControlAdder1 As ACU_Controls.MuxControl
+    Friend WithEvents MuxControlAdder2 As ACU_Controls.MuxControl
+    Friend WithEvents MuxControlPWM As ACU_Controls.MuxControl
+    Friend WithEvents DifferenceMultiplierControl2 As ACU_Controls.DifferenceMultiplierControl
+    Friend WithEvents DifferenceMultiplierControl1 As ACU_Controls.DifferenceMultiplierControl
+    Friend WithEvents PwmControl1 As ACU_Controls.PWMControl
+    Friend WithEvents PiControllerControl1 As ACU_Controls.PIControllerControl
+    Friend WithEvents PiControllerControl2 As ACU_Controls.PIControllerControl
+    Friend WithEvents lbl_SetValueC_V As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValueB_V As System.Windows.Forms.Label
+    Friend WithEvents btn_WriteSetValueD As System.Windows.Forms.Button
+    Friend WithEvents btn_WriteSetValueC As System.Windows.Forms.Button
+    Friend WithEvents tbo_SetValueC As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_SetValueD As System.Windows.Forms.TextBox
+    Friend WithEvents TabUSI_Highspeed_Configuration As System.Windows.Forms.TabPage
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents btn_USIHighSpeedTransferChannel As System.Windows.Forms.Button
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+End Class
+End Namespace

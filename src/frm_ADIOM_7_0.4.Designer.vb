@@ -1,0 +1,76 @@
+Namespace Power_Config_Advanced
+Partial Class frm_ADIOM_7_0
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_ICJXIOConfiguration As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValueD As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValueC As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValueB As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValueA As System.Windows.Forms.Label
+    Friend WithEvents lbl_Nibble3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Nibble3Bits As System.Windows.Forms.Label
+    Friend WithEvents lbl_Nibble3LEDs As System.Windows.Forms.Label
+    Friend WithEvents lbl_Nibble0 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Nibble1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Nibble2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Nibble0LEDs As System.Windows.Forms.Label
+    Friend WithEvents lbl_Nibble1LEDs As System.Windows.Forms.Label
+    Friend WithEvents lbl_Nibble2LEDs As System.Windows.Forms.Label
+    Friend WithEvents lbl_Nibble0Bits As System.Windows.Forms.Label
+    Friend WithEvents lbl_Nibble1Bits As System.Windows.Forms.Label
+    Friend WithEvents lbl_Nibble2Bits As System.Windows.Forms.Label
+    Friend WithEvents lbl_frequenzy As System.Windows.Forms.Label
+    Friend WithEvents lbl_HintHeadline As System.Windows.Forms.Label
+    Friend WithEvents lbl_HintContent As System.Windows.Forms.Label
+    Friend WithEvents lbl_HighSpeedReturnChannelPreMux1Out As System.Windows.Forms.Label
+    Friend WithEvents lbl_HighSpeedReturnChannelPreMux2Out As System.Windows.Forms.Label
+    Friend WithEvents btn_WriteInterlockMasksConfigurationIntoModuleRAM As System.Windows.Forms.Button
+    Friend WithEvents lbl_SetValues As System.Windows.Forms.Label
+    Friend WithEvents lbl_TimerSettings As System.Windows.Forms.Label
+    Friend WithEvents btn_ReadControllerConfigurationFromModule As System.Windows.Forms.Button
+    Friend WithEvents lbl_NmbOfIgnoredADCResultOutputs As System.Windows.Forms.Label
+    Friend WithEvents TabEnvironment_data As System.Windows.Forms.TabPage
+    Friend WithEvents lbl_AnalogInputB As System.Windows.Forms.Label
+    Friend WithEvents lbl_AnalogInputA As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleSerialNumberHeadline As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleSerialNumber As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleName As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCValueChannel4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCValueChannel3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCValueChannel2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCValueChannel1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_MuxedADCValueChannel4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_MuxedADCValueChannel2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_MuxedADCValueChannel3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_MuxedADCValueChannel1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_MuxedADCValues As System.Windows.Forms.Label
+    Friend WithEvents lbl_AnalogInputValues As System.Windows.Forms.Label
+    Friend WithEvents lbl_Comparator As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorNegative As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorPositive As System.Windows.Forms.Label
+    Friend WithEvents lbl_AnalogInputD As System.Windows.Forms.Label
+    Friend WithEvents lbl_AnalogInputC As System.Windows.Forms.Label
+    Friend WithEvents lbl_AnalogInputValueD As System.Windows.Forms.Label
+    Friend WithEvents lbl_AnalogInputValueC As System.Windows.Forms.Label
+    Friend WithEvents lbl_AnalogInputValueB As System.Windows.Forms.Label
+    Friend WithEvents lbl_AnalogInputValueA As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_ActualValueADC As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorThresholdPositive As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorInputPositive As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorThresholdNegative As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorInputNegative As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorMeassuredInputalue As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorThreshold As System.Windows.Forms.Label
+    Friend WithEvents lbl_USIInHighspeed As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleReady As System.Windows.Forms.Label
+    Friend WithEvents lbl_PSSActive As System.Windows.Forms.Label
+    Friend WithEvents lbl_ExtControllerLock As System.Windows.Forms.Label
+    Friend WithEvents lbl_MainContactorClosed As System.Windows.Forms.Label
+    Friend WithEvents lbl_ControllerEnable As System.Windows.Forms.Label
+    Friend WithEvents lbl_CheckSum As System.Windows.Forms.Label
+    Friend WithEvents lbl_Interlocks As System.Windows.Forms.Label
+    Friend WithEvents lbl_PSUStatus As System.Windows.Forms.Label
+    Friend WithEvents lbl_Status As System.Windows.Forms.Label
+End Class
+End Namespace

@@ -1,0 +1,72 @@
+Namespace Power_Config_Advanced
+Partial Class frm_AIM_7_0
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_DACMultiplexer As System.Windows.Forms.Label
+    Friend WithEvents lbl_InfoComparator5To10 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Comparator5To10 As System.Windows.Forms.Label
+    Friend WithEvents MuxControlDAC4 As ACU_Controls.MuxControl
+    Friend WithEvents MuxControlDAC3 As ACU_Controls.MuxControl
+    Friend WithEvents MuxControlDAC2 As ACU_Controls.MuxControl
+    Friend WithEvents MuxControlDAC1 As ACU_Controls.MuxControl
+    Friend WithEvents lbl_TemperaturesThresholdAnalogRegulatorActualValue As System.Windows.Forms.Label
+    Friend WithEvents tbo_TemperaturesThresholdAnalogRegulatorSetValue As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_TemperaturesThresholds As System.Windows.Forms.Label
+    Friend WithEvents tbo_TemperaturesThresholdEnvironmentSetValue As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_TemperaturesThresholdEnvironmentActualValue As System.Windows.Forms.Label
+    Friend WithEvents tbo_TemperaturesThresholdFPGASetValue As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_TemperaturesThresholdFPGAActualValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_Regulators As System.Windows.Forms.Label
+    Friend WithEvents lbl_Environment As System.Windows.Forms.Label
+    Friend WithEvents lbl_FPGA As System.Windows.Forms.Label
+    Friend WithEvents btn_WriteTemperaturesThresholdSetValue As System.Windows.Forms.Button
+    Friend WithEvents btn_WriteInterlockMasksConfigurationIntoModuleRAM As System.Windows.Forms.Button
+    Friend WithEvents lbl_ModuleName As System.Windows.Forms.Label
+    Friend WithEvents lbl_TemperaturesThresholdsRect As System.Windows.Forms.Label
+    Friend WithEvents lbl_AnalogSupplyRect As System.Windows.Forms.Label
+    Friend WithEvents lbl_DigitalSupplyRect As System.Windows.Forms.Label
+    Friend WithEvents lbl_StatusRect As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleNameRect As System.Windows.Forms.Label
+    Friend WithEvents lbl_Comparator5To10Rect As System.Windows.Forms.Label
+    Friend WithEvents lbl_DACSettingsRect As System.Windows.Forms.Label
+    Friend WithEvents tbo_ComparatorToleranceBand As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ToleranceLine1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ToleranceLine5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ToleranceLine2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Info As System.Windows.Forms.Label
+    Friend WithEvents lbl_Name2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Name1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_measRCfiltered2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_measRCfiltered1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_VoltagesHeadline2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_VoltagesHeadline1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_measRAW2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_measRAW1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_OffThresMeas As System.Windows.Forms.Label
+    Friend WithEvents lbl_OffThresSet As System.Windows.Forms.Label
+    Friend WithEvents lbl_negSet As System.Windows.Forms.Label
+    Friend WithEvents lbl_OnThresMeas As System.Windows.Forms.Label
+    Friend WithEvents lbl_OnThresSet As System.Windows.Forms.Label
+    Friend WithEvents lbl_posSet As System.Windows.Forms.Label
+    Friend WithEvents lbl_negMeas As System.Windows.Forms.Label
+    Friend WithEvents lbl_posMeas As System.Windows.Forms.Label
+    Friend WithEvents lbl_ThresholdHeadline2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ThresholdHeadline1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_InfoComparatorPCAEqualModule As System.Windows.Forms.Label
+    Friend WithEvents lbl_InfoComparatorPCAUnequalModule As System.Windows.Forms.Label
+    Friend WithEvents lbl_InfoComparatorDisabled As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorOFFThresholdSetValue10 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorFilteredInputValue10 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorOFFThresholdMeasured10 As System.Windows.Forms.Label
+    Friend WithEvents lbl_InterlockNameComp10 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorUnfilteredInputValue09 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorONThresholdSetValue09 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorONThresholdMeasured10 As System.Windows.Forms.Label
+End Class
+End Namespace

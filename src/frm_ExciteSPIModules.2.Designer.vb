@@ -1,0 +1,70 @@
+Namespace Power_Config_Advanced
+Partial Class frm_ExciteSPIModules
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cbo_USINr As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_USINrDesc As System.Windows.Forms.Label
+    Friend WithEvents btn_Read As System.Windows.Forms.Button
+    Friend WithEvents btn_Write As System.Windows.Forms.Button
+    Friend WithEvents lbl_ModuleNrDesc As System.Windows.Forms.Label
+    Friend WithEvents cbo_ModuleNr As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_SPIPortDesc As System.Windows.Forms.Label
+    Friend WithEvents cbo_SPIPort As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_SerialNumber As System.Windows.Forms.Label
+    Friend WithEvents lbl_SerialNumberDesc As System.Windows.Forms.Label
+    Friend WithEvents lbl_DesiredModuleIDDesc As System.Windows.Forms.Label
+    Friend WithEvents cbo_DesiredModuleID As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_DesiredModuleVersionDesc As System.Windows.Forms.Label
+    Friend WithEvents tbo_DesiredModuleVersion As System.Windows.Forms.TextBox
+    Friend WithEvents btn_Calibrate As System.Windows.Forms.Button
+    Friend WithEvents lbl_DesiredConnectedModule As System.Windows.Forms.Label
+    Friend WithEvents lbl_StatusDesc As System.Windows.Forms.Label
+    Friend WithEvents rdo_EEPROMWriteInProgress As System.Windows.Forms.RadioButton
+    Friend WithEvents rdo_SPIPortBusy As System.Windows.Forms.RadioButton
+    Friend WithEvents rdo_SlaveConnected As System.Windows.Forms.RadioButton
+    Friend WithEvents cbo_EEPROMWriteAddress As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_EEPROMWriteAddressDesc As System.Windows.Forms.Label
+    Friend WithEvents tbo_EEPROMDataToWrite As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_EEPROMDataToWriteDesc As System.Windows.Forms.Label
+    Friend WithEvents rdo_IncommingTripLineFromSPI As System.Windows.Forms.RadioButton
+    Friend WithEvents Timer_500ms As System.Windows.Forms.Timer
+    Friend WithEvents lbl_CurrentModuleIDDesc As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentModuleID As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentModuleVersionDesc As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentModuleVersion As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentlyConnectedModule As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentRect As System.Windows.Forms.Label
+    Friend WithEvents lbl_DesiredRect As System.Windows.Forms.Label
+    Friend WithEvents lbl_DesiredHeadline As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentHeadline As System.Windows.Forms.Label
+    Friend WithEvents lbl_Offset_ADC1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Gain_ADC1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ReferenceVoltage As System.Windows.Forms.Label
+    Friend WithEvents lbl_ReferenceVoltageV As System.Windows.Forms.Label
+    Friend WithEvents tbo_ReferenceVoltage As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_CalibrationRect As System.Windows.Forms.Label
+    Friend WithEvents lbl_CalibartionHeadline As System.Windows.Forms.Label
+    Friend WithEvents lbl_Offset_ADCx As System.Windows.Forms.Label
+    Friend WithEvents lbl_Gains_ADCx As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADC1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADC2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADC3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADC4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_LiveView_ADCx As System.Windows.Forms.Label
+    Friend WithEvents lbl_LiveView_RawADC1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_LiveView_RawADC2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_LiveView_RawADC3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_LiveView_RawADC4 As System.Windows.Forms.Label
+    Friend WithEvents chk_LiveView_ADCx As System.Windows.Forms.CheckBox
+    Friend WithEvents btn_ReadOffsetsGains As System.Windows.Forms.Button
+    Friend WithEvents chk_16xAverage_ADC As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl_16xAverage_ADCx As System.Windows.Forms.Label
+    Friend WithEvents lbl_Gain_ADC4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Gain_ADC3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Gain_ADC2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Offset_ADC4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Offset_ADC3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Offset_ADC2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Offset_ADCs_Programmed As System.Windows.Forms.Label
+End Class
+End Namespace

@@ -1,0 +1,72 @@
+Imports System.Collections.Generic
+
+
+Imports System.Windows.forms
+
+
+Imports Power_Config_Advanced.clsText
+Imports Power_Config_Advanced.clsQRCode
+
+Namespace Power_Config_Advanced
+Partial Public Class frm_ExciteSPIModules
+    Inherits System.Windows.Forms.Form
+
+    Private bFormCompletelyLoaded As Boolean = False
+    Private sFSP017_DataStorageStatus_Data As String = String.Empty
+    Private sFSP018_DataStorageCfg_Data As String = String.Empty
+    Private sFSP095_ExtSPIEEPROMCfg_Data As String = String.Empty
+    Private bFSP096_ExtSPI_ID_Read As Boolean = False
+    Private sMFU_FSP242_CPUStatus_Data As String = String.Empty
+    Private sMFU_FSP225_SWHighSpeedStreamSynchronized_Data As String = String.Empty
+
+    Private bEEPROMProgrammingAbborted As Boolean = False
+    Private lst_sEEPROMWriteAddress As New List(Of String)
+    Private lst_sEEPROMWriteData As New List(Of String)
+    Private uiExpectedDataFromDataStorageModul As UInteger = 0
+
+    Private iListIndex As Integer = 0
+    Private lst_lADCOffsets As New List(Of Long)
+    Private lst_lADCGains As New List(Of Long)
+    Private dNiosSWVersion As Double = 0
+    Private iSomethingWentWrongTimer As Integer = 0
+
+    Private iProgramEEPROMState As Integer = 0
+    Private iProgramEEPROMNextState As Integer = 0  'for the state machine
+
+    Private iADCCalibrationState As Integer = 0
+    Private iADCCalibrationNextState As Integer = 0  'for the state machine
+    Private iADCCalibrationDecodeState As Integer = 0
+
+    Private iEEPROMContentToProgramm As Integer = 0
+    Private iSomethingWentWrongInEEPROMContentToProgrammState As Integer = 0
+    Private iSomethingWentWrongInProgramEEPROMState As Integer = 0
+    Private iSomethingWentWrongInADCCalibrationState As Integer = 0
+
+    ''' <summary>
+    ''' InitializeComponent must run before any control on the form is used.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        ' The Finally block makes sure the base form's own cleanup still runs even if disposing
+        ' the component container throws.
+        Try
+            ' Owned components are released only on an explicit Dispose call, not from the
+            ' finalizer, where they may already be collected; the Nothing check skips a container
+            ' that was never created.
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+
+End Class
+End Namespace

@@ -1,0 +1,74 @@
+Namespace Power_Config_Advanced
+Partial Class frm_ICMIII_7_1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btn_WriteSetValueA As System.Windows.Forms.Button
+    Friend WithEvents tbo_SetValueA As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_SetValueB As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents lbl_USIInHighspeed As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleReady As System.Windows.Forms.Label
+    Friend WithEvents lbl_PSSActive As System.Windows.Forms.Label
+    Friend WithEvents lbl_ExtControllerLock As System.Windows.Forms.Label
+    Friend WithEvents lbl_MainContactorClosed As System.Windows.Forms.Label
+    Friend WithEvents lbl_ControllerEnable As System.Windows.Forms.Label
+    Friend WithEvents lbl_CheckSumm As System.Windows.Forms.Label
+    Friend WithEvents lbl_NoInterlock As System.Windows.Forms.Label
+    Friend WithEvents lbl_PowerSupplyStatus As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents tbo_ModuleName As System.Windows.Forms.TextBox
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleNegThresholdValue4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleFilterValue4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdValue4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleNegThresholdValue3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleFilterValue3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdValue3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleNegThresholdValue2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleFilterValue2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdValue2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleNegThresholdValue1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleFilterValue1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdValue1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleFilterValue5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdValue5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleReadSN4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleReadSN2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleReadSN3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleReadSN1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleReadSN5 As System.Windows.Forms.Label
+    Friend WithEvents muxc_UdCorrection_0_CtrlValue As ACU_Controls.MuxControl
+    Friend WithEvents muxc_UdCorrection_0_ActualValue As ACU_Controls.MuxControl
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents dmc_DifferenceMultiplierControl2 As ACU_Controls.DifferenceMultiplierControl
+    Friend WithEvents dmc_DifferenceMultiplierControl1 As ACU_Controls.DifferenceMultiplierControl
+    Friend WithEvents udcc_UdCorrectionControl0 As ACU_Controls.UdCorrectionControl
+    Friend WithEvents chk_ControllerLiveView As System.Windows.Forms.CheckBox
+    Friend WithEvents TabUSIHighspeedConfiguration As System.Windows.Forms.TabPage
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents btn_SendingHS_USI As System.Windows.Forms.Button
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents MuxControlUSIHighSpeedTransferChannelLower14Bits As ACU_Controls.MuxControl
+    Friend WithEvents MuxControlUSIHighSpeedTransferChannelUpper14Bits As ACU_Controls.MuxControl
+    Friend WithEvents chk_EnvironmentLiveView As System.Windows.Forms.CheckBox
+    Friend WithEvents TabWaterFlowConfiguration As System.Windows.Forms.TabPage
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents tbo_WaterMeasurementFlowMeterName02 As System.Windows.Forms.TextBox
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents tbo_WaterMeasurementFlowMeterName01 As System.Windows.Forms.TextBox
+End Class
+End Namespace

@@ -1,0 +1,80 @@
+Namespace Power_Config_Advanced
+Partial Class frm_ICMIII_7_3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TimerXXXms As System.Windows.Forms.Timer
+    Friend WithEvents TabInterlockConfiguration As System.Windows.Forms.TabPage
+    Friend WithEvents TabEnvironmentData As System.Windows.Forms.TabPage
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Tab_Control_Select As System.Windows.Forms.TabControl
+    Friend WithEvents lbl_ModuleDigitalPowerPos1_2V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos2_5V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleAnalogPowerPos12_0V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos3_3V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleAnalogPowerNeg12_0V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos5_0V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleAnalogPowerPos2_75V As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_EnvironmentTemperatureValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_RegulatorTemperatureValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_FPGATemperatureValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleDirectValue4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleDirectValue3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleDirectValue2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleDirectValue1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleDirectValue5 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TabControllerConfiguration As System.Windows.Forms.TabPage
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents mmc_Adder1 As ACU_Controls.MinMaxControl
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents picc_PIController1 As ACU_Controls.PIControllerControl
+    Friend WithEvents picc_PIController2 As ACU_Controls.PIControllerControl
+    Friend WithEvents muxc_ActualValueC1 As ACU_Controls.MuxControl
+    Friend WithEvents muxc_Adder1Summand2 As ACU_Controls.MuxControl
+    Friend WithEvents muxc_Adder1Summand1 As ACU_Controls.MuxControl
+    Friend WithEvents muxc_ActualValueC2 As ACU_Controls.MuxControl
+    Friend WithEvents muxc_SetValueC1 As ACU_Controls.MuxControl
+    Friend WithEvents muxc_SetValueC2 As ACU_Controls.MuxControl
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents chk_AddConfigurationToParameters As System.Windows.Forms.CheckBox
+    Friend WithEvents muxc_PWMSetValue_0 As ACU_Controls.MuxControl
+    Friend WithEvents muxc_WaterValve As ACU_Controls.MuxControl
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents wvc_WaterValveControl As ACU_Controls.WaterValveControl
+    Friend WithEvents btn_WriteConfigurationIntoRAM As System.Windows.Forms.Button
+    Friend WithEvents tbo_BlockingTimeForReclosing As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_BlockingTimeBeforeControllerEnables As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_ChargingTimeForTheCapacitorBank As System.Windows.Forms.TextBox
+    Friend WithEvents btn_WriteSetValueB As System.Windows.Forms.Button
+
+End Class
+End Namespace

@@ -1,0 +1,70 @@
+Namespace Power_Config_Advanced
+Partial Class frm_ICMIII_7_3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btn_WriteSetValueA As System.Windows.Forms.Button
+    Friend WithEvents tbo_SetValueA As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_SetValueB As System.Windows.Forms.TextBox
+    Friend WithEvents lvl_SetValue_B_V As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValue_A_V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ChargingTimeForTheCapacitorBank As System.Windows.Forms.Label
+    Friend WithEvents lcl_ChargingTimeForTheCapacitorBankSec As System.Windows.Forms.Label
+    Friend WithEvents lbl_BlockingTimeForReclosing As System.Windows.Forms.Label
+    Friend WithEvents lbl_BlockingTimeBeforeControllerEnables As System.Windows.Forms.Label
+    Friend WithEvents lbl_BlockingTimeForReclosingSec As System.Windows.Forms.Label
+    Friend WithEvents lbl_BlockingTimeBeforeControllerEnablesSec As System.Windows.Forms.Label
+    Friend WithEvents lbl_USIInHighspeed As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleReady As System.Windows.Forms.Label
+    Friend WithEvents lbl_PSSActive As System.Windows.Forms.Label
+    Friend WithEvents lbl_ExtControllerLock As System.Windows.Forms.Label
+    Friend WithEvents lbl_MainContactorClosed As System.Windows.Forms.Label
+    Friend WithEvents lbl_ControllerEnable As System.Windows.Forms.Label
+    Friend WithEvents lbl_CheckSum As System.Windows.Forms.Label
+    Friend WithEvents lbl_NoInterlock As System.Windows.Forms.Label
+    Friend WithEvents lbl_PowerSupplyStatus As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents tbo_ModuleName As System.Windows.Forms.TextBox
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleNegThresholdValue4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleFilterValue4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdValue4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleNegThresholdValue3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleFilterValue3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdValue3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleNegThresholdValue2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleFilterValue2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdValue2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleNegThresholdValue1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleFilterValue1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdValue1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleFilterValue5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdValue5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleReadSN4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleReadSN2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleReadSN3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleReadSN1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleReadSN5 As System.Windows.Forms.Label
+    Friend WithEvents muxc_UdCorrection_0_CtrlValue As ACU_Controls.MuxControl
+    Friend WithEvents muxc_UdCorrection_0_ActualValue As ACU_Controls.MuxControl
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents dmc_DifferenceMultiplierControl2 As ACU_Controls.DifferenceMultiplierControl
+    Friend WithEvents dmc_DifferenceMultiplierControl1 As ACU_Controls.DifferenceMultiplierControl
+    Friend WithEvents udcc_UdCorrectionControl0 As ACU_Controls.UdCorrectionControl
+    Friend WithEvents chk_ControllerLiveView As System.Windows.Forms.CheckBox
+    Friend WithEvents TabUSIHighspeedConfiguration As System.Windows.Forms.TabPage
+    Friend WithEvents chk_EnvironmentLiveView As System.Windows.Forms.CheckBox
+    Friend WithEvents TabWaterFlowConfiguration As System.Windows.Forms.TabPage
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents tbo_WaterMeasurementFlowMeterName02 As System.Windows.Forms.TextBox
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents tbo_WaterMeasurementFlowMeterName01 As System.Windows.Forms.TextBox
+    Friend WithEvents chk_WaterFlowLiveView As System.Windows.Forms.CheckBox
+    Friend WithEvents btn_WriteWaterflowConfiguration As System.Windows.Forms.Button
+    Friend WithEvents WaterMeasurementControl02 As ACU_Controls.WaterMeasurementControl
+    Friend WithEvents WaterMeasurementControl01 As ACU_Controls.WaterMeasurementControl
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+End Class
+End Namespace

@@ -1,0 +1,8 @@
+Namespace Power_Config_Advanced
+Partial Class frm_ICMIII_7_3
+	Inherits System.Windows.Forms.Form
+	Implements Ichk_AddConfigurationToParameters, IpsModuleName, IInterlockNotPending, Iplst_AllCurrentlyPendingOrMemorizedInterlocks, Iplst_AllInterlockTexts, ISendModuleConfiguration, IInterlockNotMemorized
+
+
+End Class
+End Namespace

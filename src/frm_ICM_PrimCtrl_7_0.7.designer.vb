@@ -1,0 +1,69 @@
+Namespace Power_Config_Advanced
+Partial Class frm_ICM_PrimCtrl_7_0
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chk_WaterFlowLiveView As CheckBox
+    Friend WithEvents btn_WriteWaterflowConfigurationIntoModuleRAM As Button
+    Friend WithEvents Label57 As Label
+    Friend WithEvents Label64 As Label
+    Friend WithEvents lbl_ComparatorModuleNegThresholdSetValue4 As Label
+    Friend WithEvents lbl_ComparatorModuleNegThresholdSetValue3 As Label
+    Friend WithEvents lbl_ComparatorModuleNegThresholdSetValue2 As Label
+    Friend WithEvents lbl_ComparatorModuleNegThresholdSetValue1 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdSetValue4 As Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdSetValue3 As Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdSetValue2 As Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdSetValue1 As Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdSetValue5 As Label
+    Friend WithEvents lbl_SerialNumbersExpected As Label
+    Friend WithEvents lbl_ToleranceHeadline As Label
+    Friend WithEvents tbo_FieldToleranceBand As TextBox
+    Friend WithEvents Label58 As Label
+    Friend WithEvents Label67 As Label
+    Friend WithEvents Label66 As Label
+    Friend WithEvents Label65 As Label
+    Friend WithEvents Label62 As Label
+    Friend WithEvents Label61 As Label
+    Friend WithEvents lbl_ComparatorNameCH5 As Label
+    Friend WithEvents lbl_ComparatorNameCH4 As Label
+    Friend WithEvents lbl_ComparatorNameCH3 As Label
+    Friend WithEvents lbl_ComparatorNameCH2 As Label
+    Friend WithEvents lbl_ComparatorNameCH1 As Label
+    Friend WithEvents btn_MigrateReadModuleSNIntoExpectedModuleSN As Button
+    Friend WithEvents tbo_ExpectedICM_SN As TextBox
+    Friend WithEvents tbo_ExpectedExtensionModuleSN As TextBox
+    Friend WithEvents lbl_ExtensionModuleSN_Desc As Label
+    Friend WithEvents lbl_ExtensionModuleReadSN As Label
+    Friend WithEvents lbl_ICM_SN_Desc As Label
+    Friend WithEvents lbl_ICMReadSN As Label
+    Friend WithEvents tabpg_Datalogger As TabPage
+    Friend WithEvents Label84 As Label
+    Friend WithEvents Label83 As Label
+    Friend WithEvents Label82 As Label
+    Friend WithEvents Label81 As Label
+    Friend WithEvents Label80 As Label
+    Friend WithEvents muxc_ICM_D63_OptSigSel As ACU_Controls.MuxControl
+    Friend WithEvents muxc_OptExtD14_OptSigSel As ACU_Controls.MuxControl
+    Friend WithEvents ToolTip_ICMIII As ToolTip
+    Friend WithEvents lbl_OptExtD14_OptSigSel As Label
+    Friend WithEvents lbl_ICM_D63_OptSigSel As Label
+    Friend WithEvents InterlocklistControl As ACU_Controls.InterlocklistControlVII_7_1
+    Friend WithEvents btn_USIHighSpeedReturnChannel_USI2 As Button
+    Friend WithEvents lbl_HS_DataConnectionSetting As Label
+    Friend WithEvents lbl_USIHSLine2 As Label
+    Friend WithEvents btn_DefineHS_DummyModuleUSI2 As Button
+    Friend WithEvents lbl_USIHS_Line1 As Label
+    Friend WithEvents lbl_HighSpeedTransferChannels As Label
+    Friend WithEvents lbl_USIHighSpeedChCfg As Label
+    Friend WithEvents btn_USIHighSpeedReturnChannel_USI1 As Button
+    Friend WithEvents lbl_USIHighSpeedReturnChannel_USI1 As Label
+    Friend WithEvents btn_WriteUSIHighSpeedConfigurationIntoModuleRAM As Button
+    Friend WithEvents lbl_Adder1Desc As Label
+    Friend WithEvents tabpg_SPIHubCH1 As TabPage
+    Friend WithEvents tabpg_SPIHubCH2 As TabPage
+    Friend WithEvents tabpg_SPIHubCH3 As TabPage
+    Friend WithEvents tabpg_SPIHubCH4 As TabPage
+    Friend WithEvents lbl_ComparatorsHeadline As Label
+End Class
+End Namespace

@@ -1,0 +1,73 @@
+Namespace Power_Config_Advanced
+Partial Class frm_ICM_PrimCtrl_7_0
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_DiffC3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_DiffC2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurValC3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurValC2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValC3_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValC3_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_InputC2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValC2_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValC2_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ToFSP079_71_48_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_DiffC1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_InputC1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValC1_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurValC1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValC1_1 As System.Windows.Forms.Label
+    Friend WithEvents dmc_DifferenceMultiplierControl3 As ACU_Controls.DifferenceMultiplierControl
+    Friend WithEvents dmc_DifferenceMultiplierControl1 As ACU_Controls.DifferenceMultiplierControl
+    Friend WithEvents dmc_DifferenceMultiplierControl2 As ACU_Controls.DifferenceMultiplierControl
+    Friend WithEvents lbl_ADCSelectActualValueC1_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCSelectActualValueC1_1 As System.Windows.Forms.Label
+    Friend WithEvents muxc_ADCSelectActualValueC3 As ACU_Controls.MuxControl
+    Friend WithEvents muxc_ADCSelectActualValueC2 As ACU_Controls.MuxControl
+    Friend WithEvents muxc_ADCSelectActualValueC1 As ACU_Controls.MuxControl
+    Friend WithEvents lbl_ADCSelectActualValueC3_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCSelectActualValueC3_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCSelectActualValueC2_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCSelectActualValueC2_1 As System.Windows.Forms.Label
+    Friend WithEvents picc_PIController3 As ACU_Controls.PIControllerControl
+    Friend WithEvents lbl_OutputC3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_OutputC2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_OutputC1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Adder2Summand2_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Adder1Summand2_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Adder2Summand2_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Adder1Summand2_2 As System.Windows.Forms.Label
+    Friend WithEvents muxc_Adder2Summand2 As ACU_Controls.MuxControl
+    Friend WithEvents lbl_GreekSumSignAdder2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Adder2Summand1_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Adder2Summand1_2 As System.Windows.Forms.Label
+    Friend WithEvents mmc_Adder2 As ACU_Controls.MinMaxControl
+    Friend WithEvents muxc_Adder2Summand1 As ACU_Controls.MuxControl
+    Friend WithEvents lbl_Adder2Desc As System.Windows.Forms.Label
+    Friend WithEvents lbl_Adder2SumOut As System.Windows.Forms.Label
+    Friend WithEvents bl_UdCorrection_0_OutDesc As System.Windows.Forms.Label
+    Friend WithEvents bl_UdCorrection_0_Out As System.Windows.Forms.Label
+    Friend WithEvents lbl_PWMOutDesc As System.Windows.Forms.Label
+    Friend WithEvents lbl_PWMOut As System.Windows.Forms.Label
+    Friend WithEvents lbl_TimeSettingsHeadline As Label
+    Friend WithEvents lbl_TimeSettingsRect As Label
+    Friend WithEvents lbl_Misc As Label
+    Friend WithEvents lbl_ControllerConfiguration_Misc As Label
+    Friend WithEvents lbl_FlowMeterSettingsHeadline As Label
+    Friend WithEvents lbl_USIHighSpeedReturnChannel_Line_USI2 As Label
+    Friend WithEvents lbl_USIHighSpeedReturnChannel_Line_USI1 As Label
+    Friend WithEvents lbl_HighSpeedTransferChannel_Frame As Label
+    Friend WithEvents muxc_USIHighSpeedReturnChannel_USI2 As ACU_Controls.MuxControl
+    Friend WithEvents muxc_USIHighSpeedReturnChannel_USI1 As ACU_Controls.MuxControl
+    Friend WithEvents lbl_USIHighSpeedReturnChannel_USI2 As Label
+    Friend WithEvents lbl_User As Label
+    Friend WithEvents Label94 As Label
+    Friend WithEvents lbl_OnBoardADC_UserOffsetGainCH4 As Label
+    Friend WithEvents lbl_OnBoardADC_UserOffsetGainCH3 As Label
+    Friend WithEvents Label88lbl_OnBoardADC_UserOffsetGainCH2 As Label
+    Friend WithEvents lbl_OnBoardADC_UserOffsetGainCH1 As Label
+    Friend WithEvents tbo_OnBoardADC_UserOffsetCH4 As TextBox
+    Friend WithEvents tbo_OnBoardADC_UserOffsetCH3 As TextBox
+    Friend WithEvents tbo_OnBoardADC_UserOffsetCH2 As TextBox
+End Class
+End Namespace

@@ -1,0 +1,77 @@
+Namespace Power_Config_Advanced
+Partial Class frm_ICM_SR_7_2
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_ExtensionModulesRect As System.Windows.Forms.Label
+    Friend WithEvents WaterMeasurementControl02 As ACU_Controls.WaterMeasurementControl_7_0
+    Friend WithEvents WaterMeasurementControl01 As ACU_Controls.WaterMeasurementControl_7_0
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents lbl_GreekSumSignAdder1 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents lbl_MinMaxAdderSettingsJunction_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_MinMaxAdderSettings_3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_MinMaxAdderSettings_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_DeltaC1 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents MuxControlAdder1_2 As ACU_Controls.MuxControl
+    Friend WithEvents MuxControlAdder1_1 As ACU_Controls.MuxControl
+    Friend WithEvents MuxControlAdder2_1 As ACU_Controls.MuxControl
+    Friend WithEvents MuxControlAdder2_2 As ACU_Controls.MuxControl
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents MinMaxCtrlAdder As ACU_Controls.MinMaxControl
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents lbl_V5_H_V6_L As System.Windows.Forms.Label
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents tbo_SlopeActTime As System.Windows.Forms.TextBox
+    Friend WithEvents SlopeLimiterControl_C1 As ACU_Controls.SlopeLimiterControl_7_1
+    Friend WithEvents lbl_USI2HighSpeedRcvdAddr1 As System.Windows.Forms.Label
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents chk_SourceThreePhaseSyncIsInternal As System.Windows.Forms.CheckBox
+    Friend WithEvents SR_Control_PWM_Gen As ACU_Controls.StaticConverterControl
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents lbl_balanceAdder1_out As System.Windows.Forms.Label
+    Friend WithEvents lbl_balanceAdder2_out As System.Windows.Forms.Label
+    Friend WithEvents lbl_Adder2SumOut As System.Windows.Forms.Label
+    Friend WithEvents lbl_Adder1SumOut As System.Windows.Forms.Label
+    Friend WithEvents lbl_OnBoardADC_UserOffsetGainCH4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_OnBoardADC_UserOffsetGainCH3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_OnBoardADC_UserOffsetGainCH2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_OnBoardADC_UserOffsetGainCH1 As System.Windows.Forms.Label
+    Friend WithEvents tbo_OnBoardADC_UserOffsetCH4 As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_OnBoardADC_UserOffsetCH3 As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_OnBoardADC_UserOffsetCH2 As System.Windows.Forms.TextBox
+End Class
+End Namespace

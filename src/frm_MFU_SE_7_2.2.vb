@@ -1,0 +1,40 @@
+Namespace Power_Config_Advanced
+Partial Friend Class frm_MFU_SE_7_2
+    Inherits System.Windows.Forms.Form
+    Implements ISendModuleConfiguration
+    Implements Ichk_AddConfigurationToParameters
+
+    'Required by the Windows Form Designer
+
+    ''' <summary>
+    ''' One shared handler forwards every control's content or index change to the common module
+    ''' routine, passing this form along.
+    ''' </summary>
+    Private _handler As EventHandler = Sub(sender As Object, e As EventArgs)
+                                           mod_Functions.mod_Functions_ControlContentOrIndexChanged(sender, e, Me)
+                                       End Sub
+
+    Private iTimerExtensionCounter As Integer = 10
+    Private iMFUCommandNOPTimer As Integer = 0
+    Private bFormCompletelyLoaded As Boolean = False
+    Private iUSIRescanTimer As Integer = 0
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            ' In Finally so the base form is disposed even when disposing the components throws.
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+End Class
+End Namespace

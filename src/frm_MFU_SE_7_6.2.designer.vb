@@ -1,0 +1,80 @@
+Namespace Power_Config_Advanced
+Partial Class frm_MFU_SE_7_6
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MuxControl1 As ACU_Controls.MuxControl
+    Friend WithEvents TimerXXXms As System.Windows.Forms.Timer
+    Friend WithEvents TabPSUData As System.Windows.Forms.TabPage
+    Friend WithEvents TabControllerConfiguration As System.Windows.Forms.TabPage
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents lbl_V5V6ComparatorOutput1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValue3 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents V5V6ComparatorControl As ACU_Controls.ComparatorControl
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents ERLControl As ACU_Controls.ComparatorControl
+    Friend WithEvents lbl_Adder1OutLine_4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Adder1OutLine_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Adder1OutLine_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Adder_2_Summand_2_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Adder_1_Summand_1_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Adder_1_Summand_1_2 As System.Windows.Forms.Label
+    Friend WithEvents mmc_Adder1_2 As ACU_Controls.MinMaxControl
+    Friend WithEvents lbl_JunctionDeltaC2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_JunctionDeltaC1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_DegaussingComparatorOutput1 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_SetValue2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_RemoteSetValue As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Adder1OutLine_5 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents lbl_JunctionSetValue As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Adder1OutLine_3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_PIController_2_Out_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_PIController_1_Out_1 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents SlopeLimiterControl_C1 As ACU_Controls.SlopeLimiterControl_7_1
+    Friend WithEvents PiControllerControl1 As ACU_Controls.PIControllerControl_7_1
+    Friend WithEvents PiControllerControl2 As ACU_Controls.PIControllerControl_7_1
+    Friend WithEvents MuxControlActualValue1 As ACU_Controls.MuxControl
+    Friend WithEvents muxc_Adder1Summand2 As ACU_Controls.MuxControl
+    Friend WithEvents muxc_Adder1Summand1 As ACU_Controls.MuxControl
+    Friend WithEvents MuxControlActualValue2 As ACU_Controls.MuxControl
+    Friend WithEvents UStaticValueControl As ACU_Controls.ValueControl
+    Friend WithEvents DifferenceMultiplierControl2 As ACU_Controls.DifferenceMultiplierControl
+    Friend WithEvents MuxControlSetValue1 As ACU_Controls.MuxControl
+    Friend WithEvents MuxControlSetValue2 As ACU_Controls.MuxControl
+    Friend WithEvents DifferenceMultiplierControl1 As ACU_Controls.DifferenceMultiplierControl
+    Friend WithEvents TabControl As System.Windows.Forms.TabControl
+
+    Friend WithEvents TabInternalScope As TabPage
+    Friend WithEvents TabEnvironmentData As TabPage
+    Friend WithEvents TabLogBook As TabPage
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents lbl_ModuleDigitalPowerPos1_2V As Label
+    Friend WithEvents lbl_EnvironmentTemperatureValue As Label
+    Friend WithEvents ModulePowerPad1 As Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos2_5V As Label
+    Friend WithEvents lbl_RegulatorTemperatureValue As Label
+    Friend WithEvents lbl_ModuleAnalogPowerPos12_0V As Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos3_3V As Label
+    Friend WithEvents lbl_DCDCConverterTemperatureValue As Label
+    Friend WithEvents lbl_ModuleAnalogPowerNeg12_0V As Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos5_0V As Label
+    Friend WithEvents ModulePowerPad2 As Label
+    Friend WithEvents Label12 As Label
+    Friend WithEvents Label29 As Label
+    Friend WithEvents Label52 As Label
+End Class
+End Namespace

@@ -1,0 +1,887 @@
+Imports System.ComponentModel
+Imports System.Runtime.InteropServices
+
+Namespace Power_Config_Advanced
+Partial Class frm_SCMIIPortA
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponentPart2()
+
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_SCMIIPortA))
+        Me.lbl_ComparatorModuleFilterValue8.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModuleFilterValue6.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModuleFilterValue6.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModuleFilterValue6.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModuleFilterValue6.Location = New System.Drawing.Point(993, 255)
+        Me.lbl_ComparatorModuleFilterValue6.Name = "lbl_ComparatorModuleFilterValue6"
+        Me.lbl_ComparatorModuleFilterValue6.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModuleFilterValue6.TabIndex = 95
+        Me.lbl_ComparatorModuleFilterValue6.Text = " - - - "
+        Me.lbl_ComparatorModuleFilterValue6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModulePosThresholdValue8.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModulePosThresholdValue8.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModulePosThresholdValue8.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModulePosThresholdValue8.Location = New System.Drawing.Point(1057, 195)
+        Me.lbl_ComparatorModulePosThresholdValue8.Name = "lbl_ComparatorModulePosThresholdValue8"
+        Me.lbl_ComparatorModulePosThresholdValue8.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModulePosThresholdValue8.TabIndex = 94
+        Me.lbl_ComparatorModulePosThresholdValue8.Text = " - - - "
+        Me.lbl_ComparatorModulePosThresholdValue8.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModulePosThresholdValue6.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModulePosThresholdValue6.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModulePosThresholdValue6.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModulePosThresholdValue6.Location = New System.Drawing.Point(993, 194)
+        Me.lbl_ComparatorModulePosThresholdValue6.Name = "lbl_ComparatorModulePosThresholdValue6"
+        Me.lbl_ComparatorModulePosThresholdValue6.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModulePosThresholdValue6.TabIndex = 94
+        Me.lbl_ComparatorModulePosThresholdValue6.Text = " - - - "
+        Me.lbl_ComparatorModulePosThresholdValue6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.chk_AddConfigurationToParameters.Appearance = System.Windows.Forms.Appearance.Button
+        Me.chk_AddConfigurationToParameters.Location = New System.Drawing.Point(18, 446)
+        Me.chk_AddConfigurationToParameters.Name = "chk_AddConfigurationToParameters"
+        Me.chk_AddConfigurationToParameters.Size = New System.Drawing.Size(131, 66)
+        Me.chk_AddConfigurationToParameters.TabIndex = 93
+        Me.chk_AddConfigurationToParameters.Text = "Add configuration undefined"
+        Me.chk_AddConfigurationToParameters.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.chk_AddConfigurationToParameters.UseVisualStyleBackColor = True
+        Me.Label7.Location = New System.Drawing.Point(1117, 256)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(80, 13)
+        Me.Label7.TabIndex = 92
+        Me.Label7.Text = "Filter Value"
+        Me.Label8.Location = New System.Drawing.Point(1117, 235)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(80, 13)
+        Me.Label8.TabIndex = 91
+        Me.Label8.Text = "Direct Value"
+        Me.Label9.Location = New System.Drawing.Point(1117, 215)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(80, 13)
+        Me.Label9.TabIndex = 90
+        Me.Label9.Text = "Neg Threshold"
+        Me.Label10.Location = New System.Drawing.Point(1117, 195)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(80, 13)
+        Me.Label10.TabIndex = 89
+        Me.Label10.Text = "Pos Threshold"
+        Me.Label5.Location = New System.Drawing.Point(1117, 144)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(80, 13)
+        Me.Label5.TabIndex = 88
+        Me.Label5.Text = "Filter Value"
+        Me.Label4.Location = New System.Drawing.Point(1117, 122)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(80, 13)
+        Me.Label4.TabIndex = 87
+        Me.Label4.Text = "Direct Value"
+        Me.Label2.Location = New System.Drawing.Point(1117, 103)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(80, 13)
+        Me.Label2.TabIndex = 86
+        Me.Label2.Text = "Neg Threshold"
+        Me.Label1.Location = New System.Drawing.Point(1117, 83)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(80, 13)
+        Me.Label1.TabIndex = 85
+        Me.Label1.Text = "Pos Threshold"
+        Me.lbl_ComparatorModuleNegThresholdValue4.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModuleNegThresholdValue4.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModuleNegThresholdValue4.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModuleNegThresholdValue4.Location = New System.Drawing.Point(929, 214)
+        Me.lbl_ComparatorModuleNegThresholdValue4.Name = "lbl_ComparatorModuleNegThresholdValue4"
+        Me.lbl_ComparatorModuleNegThresholdValue4.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModuleNegThresholdValue4.TabIndex = 84
+        Me.lbl_ComparatorModuleNegThresholdValue4.Text = " - - - "
+        Me.lbl_ComparatorModuleNegThresholdValue4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModuleDirectValue4.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModuleDirectValue4.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModuleDirectValue4.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModuleDirectValue4.Location = New System.Drawing.Point(929, 234)
+        Me.lbl_ComparatorModuleDirectValue4.Name = "lbl_ComparatorModuleDirectValue4"
+        Me.lbl_ComparatorModuleDirectValue4.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModuleDirectValue4.TabIndex = 83
+        Me.lbl_ComparatorModuleDirectValue4.Text = " - - - "
+        Me.lbl_ComparatorModuleDirectValue4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModuleFilterValue4.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModuleFilterValue4.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModuleFilterValue4.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModuleFilterValue4.Location = New System.Drawing.Point(929, 255)
+        Me.lbl_ComparatorModuleFilterValue4.Name = "lbl_ComparatorModuleFilterValue4"
+        Me.lbl_ComparatorModuleFilterValue4.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModuleFilterValue4.TabIndex = 82
+        Me.lbl_ComparatorModuleFilterValue4.Text = " - - - "
+        Me.lbl_ComparatorModuleFilterValue4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModulePosThresholdValue4.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModulePosThresholdValue4.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModulePosThresholdValue4.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModulePosThresholdValue4.Location = New System.Drawing.Point(929, 194)
+        Me.lbl_ComparatorModulePosThresholdValue4.Name = "lbl_ComparatorModulePosThresholdValue4"
+        Me.lbl_ComparatorModulePosThresholdValue4.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModulePosThresholdValue4.TabIndex = 81
+        Me.lbl_ComparatorModulePosThresholdValue4.Text = " - - - "
+        Me.lbl_ComparatorModulePosThresholdValue4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModuleNegThresholdValue3.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModuleNegThresholdValue3.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModuleNegThresholdValue3.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModuleNegThresholdValue3.Location = New System.Drawing.Point(929, 103)
+        Me.lbl_ComparatorModuleNegThresholdValue3.Name = "lbl_ComparatorModuleNegThresholdValue3"
+        Me.lbl_ComparatorModuleNegThresholdValue3.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModuleNegThresholdValue3.TabIndex = 80
+        Me.lbl_ComparatorModuleNegThresholdValue3.Text = " - - - "
+        Me.lbl_ComparatorModuleNegThresholdValue3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModuleDirectValue3.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModuleDirectValue3.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModuleDirectValue3.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModuleDirectValue3.Location = New System.Drawing.Point(929, 123)
+        Me.lbl_ComparatorModuleDirectValue3.Name = "lbl_ComparatorModuleDirectValue3"
+        Me.lbl_ComparatorModuleDirectValue3.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModuleDirectValue3.TabIndex = 79
+        Me.lbl_ComparatorModuleDirectValue3.Text = " - - - "
+        Me.lbl_ComparatorModuleDirectValue3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModuleFilterValue3.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModuleFilterValue3.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModuleFilterValue3.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModuleFilterValue3.Location = New System.Drawing.Point(929, 144)
+        Me.lbl_ComparatorModuleFilterValue3.Name = "lbl_ComparatorModuleFilterValue3"
+        Me.lbl_ComparatorModuleFilterValue3.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModuleFilterValue3.TabIndex = 78
+        Me.lbl_ComparatorModuleFilterValue3.Text = " - - - "
+        Me.lbl_ComparatorModuleFilterValue3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModulePosThresholdValue3.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModulePosThresholdValue3.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModulePosThresholdValue3.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModulePosThresholdValue3.Location = New System.Drawing.Point(929, 83)
+        Me.lbl_ComparatorModulePosThresholdValue3.Name = "lbl_ComparatorModulePosThresholdValue3"
+        Me.lbl_ComparatorModulePosThresholdValue3.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModulePosThresholdValue3.TabIndex = 77
+        Me.lbl_ComparatorModulePosThresholdValue3.Text = " - - - "
+        Me.lbl_ComparatorModulePosThresholdValue3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModuleNegThresholdValue2.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModuleNegThresholdValue2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModuleNegThresholdValue2.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModuleNegThresholdValue2.Location = New System.Drawing.Point(865, 214)
+        Me.lbl_ComparatorModuleNegThresholdValue2.Name = "lbl_ComparatorModuleNegThresholdValue2"
+        Me.lbl_ComparatorModuleNegThresholdValue2.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModuleNegThresholdValue2.TabIndex = 76
+        Me.lbl_ComparatorModuleNegThresholdValue2.Text = " - - - "
+        Me.lbl_ComparatorModuleNegThresholdValue2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModuleDirectValue2.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModuleDirectValue2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModuleDirectValue2.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModuleDirectValue2.Location = New System.Drawing.Point(865, 234)
+        Me.lbl_ComparatorModuleDirectValue2.Name = "lbl_ComparatorModuleDirectValue2"
+        Me.lbl_ComparatorModuleDirectValue2.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModuleDirectValue2.TabIndex = 75
+        Me.lbl_ComparatorModuleDirectValue2.Text = " - - - "
+        Me.lbl_ComparatorModuleDirectValue2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModuleFilterValue2.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModuleFilterValue2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModuleFilterValue2.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModuleFilterValue2.Location = New System.Drawing.Point(865, 255)
+        Me.lbl_ComparatorModuleFilterValue2.Name = "lbl_ComparatorModuleFilterValue2"
+        Me.lbl_ComparatorModuleFilterValue2.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModuleFilterValue2.TabIndex = 74
+        Me.lbl_ComparatorModuleFilterValue2.Text = " - - - "
+        Me.lbl_ComparatorModuleFilterValue2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModulePosThresholdValue2.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModulePosThresholdValue2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModulePosThresholdValue2.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModulePosThresholdValue2.Location = New System.Drawing.Point(865, 194)
+        Me.lbl_ComparatorModulePosThresholdValue2.Name = "lbl_ComparatorModulePosThresholdValue2"
+        Me.lbl_ComparatorModulePosThresholdValue2.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModulePosThresholdValue2.TabIndex = 73
+        Me.lbl_ComparatorModulePosThresholdValue2.Text = " - - - "
+        Me.lbl_ComparatorModulePosThresholdValue2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModuleNegThresholdValue1.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModuleNegThresholdValue1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModuleNegThresholdValue1.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModuleNegThresholdValue1.Location = New System.Drawing.Point(865, 103)
+        Me.lbl_ComparatorModuleNegThresholdValue1.Name = "lbl_ComparatorModuleNegThresholdValue1"
+        Me.lbl_ComparatorModuleNegThresholdValue1.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModuleNegThresholdValue1.TabIndex = 72
+        Me.lbl_ComparatorModuleNegThresholdValue1.Text = " - - - "
+        Me.lbl_ComparatorModuleNegThresholdValue1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModuleDirectValue1.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModuleDirectValue1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModuleDirectValue1.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModuleDirectValue1.Location = New System.Drawing.Point(865, 123)
+        Me.lbl_ComparatorModuleDirectValue1.Name = "lbl_ComparatorModuleDirectValue1"
+        Me.lbl_ComparatorModuleDirectValue1.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModuleDirectValue1.TabIndex = 71
+        Me.lbl_ComparatorModuleDirectValue1.Text = " - - - "
+        Me.lbl_ComparatorModuleDirectValue1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModuleFilterValue1.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModuleFilterValue1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModuleFilterValue1.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModuleFilterValue1.Location = New System.Drawing.Point(865, 144)
+        Me.lbl_ComparatorModuleFilterValue1.Name = "lbl_ComparatorModuleFilterValue1"
+        Me.lbl_ComparatorModuleFilterValue1.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModuleFilterValue1.TabIndex = 70
+        Me.lbl_ComparatorModuleFilterValue1.Text = " - - - "
+        Me.lbl_ComparatorModuleFilterValue1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModulePosThresholdValue1.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModulePosThresholdValue1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModulePosThresholdValue1.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModulePosThresholdValue1.Location = New System.Drawing.Point(865, 83)
+        Me.lbl_ComparatorModulePosThresholdValue1.Name = "lbl_ComparatorModulePosThresholdValue1"
+        Me.lbl_ComparatorModulePosThresholdValue1.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModulePosThresholdValue1.TabIndex = 69
+        Me.lbl_ComparatorModulePosThresholdValue1.Text = " - - - "
+        Me.lbl_ComparatorModulePosThresholdValue1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModuleNegThresholdValue7.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModuleNegThresholdValue7.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModuleNegThresholdValue7.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModuleNegThresholdValue7.Location = New System.Drawing.Point(1057, 104)
+        Me.lbl_ComparatorModuleNegThresholdValue7.Name = "lbl_ComparatorModuleNegThresholdValue7"
+        Me.lbl_ComparatorModuleNegThresholdValue7.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModuleNegThresholdValue7.TabIndex = 68
+        Me.lbl_ComparatorModuleNegThresholdValue7.Text = " - - - "
+        Me.lbl_ComparatorModuleNegThresholdValue7.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModuleNegThresholdValue5.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModuleNegThresholdValue5.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModuleNegThresholdValue5.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModuleNegThresholdValue5.Location = New System.Drawing.Point(993, 103)
+        Me.lbl_ComparatorModuleNegThresholdValue5.Name = "lbl_ComparatorModuleNegThresholdValue5"
+        Me.lbl_ComparatorModuleNegThresholdValue5.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModuleNegThresholdValue5.TabIndex = 68
+        Me.lbl_ComparatorModuleNegThresholdValue5.Text = " - - - "
+        Me.lbl_ComparatorModuleNegThresholdValue5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModuleDirectValue7.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModuleDirectValue7.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModuleDirectValue7.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModuleDirectValue7.Location = New System.Drawing.Point(1057, 124)
+        Me.lbl_ComparatorModuleDirectValue7.Name = "lbl_ComparatorModuleDirectValue7"
+        Me.lbl_ComparatorModuleDirectValue7.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModuleDirectValue7.TabIndex = 67
+        Me.lbl_ComparatorModuleDirectValue7.Text = " - - - "
+        Me.lbl_ComparatorModuleDirectValue7.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModuleDirectValue5.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModuleDirectValue5.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModuleDirectValue5.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModuleDirectValue5.Location = New System.Drawing.Point(993, 123)
+        Me.lbl_ComparatorModuleDirectValue5.Name = "lbl_ComparatorModuleDirectValue5"
+        Me.lbl_ComparatorModuleDirectValue5.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModuleDirectValue5.TabIndex = 67
+        Me.lbl_ComparatorModuleDirectValue5.Text = " - - - "
+        Me.lbl_ComparatorModuleDirectValue5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModuleFilterValue7.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModuleFilterValue7.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModuleFilterValue7.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModuleFilterValue7.Location = New System.Drawing.Point(1057, 145)
+        Me.lbl_ComparatorModuleFilterValue7.Name = "lbl_ComparatorModuleFilterValue7"
+        Me.lbl_ComparatorModuleFilterValue7.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModuleFilterValue7.TabIndex = 66
+        Me.lbl_ComparatorModuleFilterValue7.Text = " - - - "
+        Me.lbl_ComparatorModuleFilterValue7.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModulePosThresholdValue7.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModulePosThresholdValue7.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModulePosThresholdValue7.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModulePosThresholdValue7.Location = New System.Drawing.Point(1057, 84)
+        Me.lbl_ComparatorModulePosThresholdValue7.Name = "lbl_ComparatorModulePosThresholdValue7"
+        Me.lbl_ComparatorModulePosThresholdValue7.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModulePosThresholdValue7.TabIndex = 65
+        Me.lbl_ComparatorModulePosThresholdValue7.Text = " - - - "
+        Me.lbl_ComparatorModulePosThresholdValue7.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModuleFilterValue5.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModuleFilterValue5.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModuleFilterValue5.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModuleFilterValue5.Location = New System.Drawing.Point(993, 144)
+        Me.lbl_ComparatorModuleFilterValue5.Name = "lbl_ComparatorModuleFilterValue5"
+        Me.lbl_ComparatorModuleFilterValue5.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModuleFilterValue5.TabIndex = 66
+        Me.lbl_ComparatorModuleFilterValue5.Text = " - - - "
+        Me.lbl_ComparatorModuleFilterValue5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ComparatorModulePosThresholdValue5.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_ComparatorModulePosThresholdValue5.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ComparatorModulePosThresholdValue5.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!)
+        Me.lbl_ComparatorModulePosThresholdValue5.Location = New System.Drawing.Point(993, 83)
+        Me.lbl_ComparatorModulePosThresholdValue5.Name = "lbl_ComparatorModulePosThresholdValue5"
+        Me.lbl_ComparatorModulePosThresholdValue5.Size = New System.Drawing.Size(50, 16)
+        Me.lbl_ComparatorModulePosThresholdValue5.TabIndex = 65
+        Me.lbl_ComparatorModulePosThresholdValue5.Text = " - - - "
+        Me.lbl_ComparatorModulePosThresholdValue5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_EnvironmentTemperatureValue.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_EnvironmentTemperatureValue.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_EnvironmentTemperatureValue.Location = New System.Drawing.Point(712, 288)
+        Me.lbl_EnvironmentTemperatureValue.Name = "lbl_EnvironmentTemperatureValue"
+        Me.lbl_EnvironmentTemperatureValue.Size = New System.Drawing.Size(43, 17)
+        Me.lbl_EnvironmentTemperatureValue.TabIndex = 64
+        Me.lbl_EnvironmentTemperatureValue.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_RegulatorTemperatureValue.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_RegulatorTemperatureValue.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_RegulatorTemperatureValue.Location = New System.Drawing.Point(128, 163)
+        Me.lbl_RegulatorTemperatureValue.Name = "lbl_RegulatorTemperatureValue"
+        Me.lbl_RegulatorTemperatureValue.Size = New System.Drawing.Size(43, 17)
+        Me.lbl_RegulatorTemperatureValue.TabIndex = 63
+        Me.lbl_RegulatorTemperatureValue.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_FPGATemperatureValue.BackColor = System.Drawing.Color.Salmon
+        Me.lbl_FPGATemperatureValue.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_FPGATemperatureValue.Location = New System.Drawing.Point(622, 197)
+        Me.lbl_FPGATemperatureValue.Name = "lbl_FPGATemperatureValue"
+        Me.lbl_FPGATemperatureValue.Size = New System.Drawing.Size(43, 17)
+        Me.lbl_FPGATemperatureValue.TabIndex = 62
+        Me.lbl_FPGATemperatureValue.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ModuleDigitalPowerPos1_2V.BackColor = System.Drawing.Color.White
+        Me.lbl_ModuleDigitalPowerPos1_2V.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ModuleDigitalPowerPos1_2V.Location = New System.Drawing.Point(56, 369)
+        Me.lbl_ModuleDigitalPowerPos1_2V.Name = "lbl_ModuleDigitalPowerPos1_2V"
+        Me.lbl_ModuleDigitalPowerPos1_2V.Size = New System.Drawing.Size(58, 20)
+        Me.lbl_ModuleDigitalPowerPos1_2V.TabIndex = 49
+        Me.lbl_ModuleDigitalPowerPos1_2V.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ModuleDigitalPowerPos2_5V.BackColor = System.Drawing.Color.White
+        Me.lbl_ModuleDigitalPowerPos2_5V.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ModuleDigitalPowerPos2_5V.Location = New System.Drawing.Point(56, 395)
+        Me.lbl_ModuleDigitalPowerPos2_5V.Name = "lbl_ModuleDigitalPowerPos2_5V"
+        Me.lbl_ModuleDigitalPowerPos2_5V.Size = New System.Drawing.Size(58, 20)
+        Me.lbl_ModuleDigitalPowerPos2_5V.TabIndex = 51
+        Me.lbl_ModuleDigitalPowerPos2_5V.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ModuleAnalogPowerPos12_0V.BackColor = System.Drawing.Color.White
+        Me.lbl_ModuleAnalogPowerPos12_0V.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ModuleAnalogPowerPos12_0V.Location = New System.Drawing.Point(361, 395)
+        Me.lbl_ModuleAnalogPowerPos12_0V.Name = "lbl_ModuleAnalogPowerPos12_0V"
+        Me.lbl_ModuleAnalogPowerPos12_0V.Size = New System.Drawing.Size(58, 20)
+        Me.lbl_ModuleAnalogPowerPos12_0V.TabIndex = 50
+        Me.lbl_ModuleAnalogPowerPos12_0V.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ModuleDigitalPowerPos3_3V.BackColor = System.Drawing.Color.White
+        Me.lbl_ModuleDigitalPowerPos3_3V.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ModuleDigitalPowerPos3_3V.Location = New System.Drawing.Point(166, 369)
+        Me.lbl_ModuleDigitalPowerPos3_3V.Name = "lbl_ModuleDigitalPowerPos3_3V"
+        Me.lbl_ModuleDigitalPowerPos3_3V.Size = New System.Drawing.Size(58, 20)
+        Me.lbl_ModuleDigitalPowerPos3_3V.TabIndex = 45
+        Me.lbl_ModuleDigitalPowerPos3_3V.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ModuleAnalogPowerNeg12_0V.BackColor = System.Drawing.Color.White
+        Me.lbl_ModuleAnalogPowerNeg12_0V.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ModuleAnalogPowerNeg12_0V.Location = New System.Drawing.Point(469, 369)
+        Me.lbl_ModuleAnalogPowerNeg12_0V.Name = "lbl_ModuleAnalogPowerNeg12_0V"
+        Me.lbl_ModuleAnalogPowerNeg12_0V.Size = New System.Drawing.Size(58, 20)
+        Me.lbl_ModuleAnalogPowerNeg12_0V.TabIndex = 44
+        Me.lbl_ModuleAnalogPowerNeg12_0V.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ModuleDigitalPowerPos5_0V.BackColor = System.Drawing.Color.White
+        Me.lbl_ModuleDigitalPowerPos5_0V.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ModuleDigitalPowerPos5_0V.Location = New System.Drawing.Point(166, 398)
+        Me.lbl_ModuleDigitalPowerPos5_0V.Name = "lbl_ModuleDigitalPowerPos5_0V"
+        Me.lbl_ModuleDigitalPowerPos5_0V.Size = New System.Drawing.Size(58, 20)
+        Me.lbl_ModuleDigitalPowerPos5_0V.TabIndex = 47
+        Me.lbl_ModuleDigitalPowerPos5_0V.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_ModuleAnalogPowerPos2_75V.BackColor = System.Drawing.Color.White
+        Me.lbl_ModuleAnalogPowerPos2_75V.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_ModuleAnalogPowerPos2_75V.Location = New System.Drawing.Point(469, 395)
+        Me.lbl_ModuleAnalogPowerPos2_75V.Name = "lbl_ModuleAnalogPowerPos2_75V"
+        Me.lbl_ModuleAnalogPowerPos2_75V.Size = New System.Drawing.Size(58, 20)
+        Me.lbl_ModuleAnalogPowerPos2_75V.TabIndex = 46
+        Me.lbl_ModuleAnalogPowerPos2_75V.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label22.AutoSize = True
+        Me.Label22.Location = New System.Drawing.Point(15, 372)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Size = New System.Drawing.Size(35, 13)
+        Me.Label22.TabIndex = 58
+        Me.Label22.Text = "+1,2V"
+        Me.Label23.AutoSize = True
+        Me.Label23.Location = New System.Drawing.Point(15, 398)
+        Me.Label23.Name = "Label23"
+        Me.Label23.Size = New System.Drawing.Size(35, 13)
+        Me.Label23.TabIndex = 57
+        Me.Label23.Text = "+2,5V"
+        Me.Label24.AutoSize = True
+        Me.Label24.Location = New System.Drawing.Point(125, 372)
+        Me.Label24.Name = "Label24"
+        Me.Label24.Size = New System.Drawing.Size(35, 13)
+        Me.Label24.TabIndex = 59
+        Me.Label24.Text = "+3,3V"
+        Me.Label25.AutoSize = True
+        Me.Label25.Location = New System.Drawing.Point(125, 398)
+        Me.Label25.Name = "Label25"
+        Me.Label25.Size = New System.Drawing.Size(35, 13)
+        Me.Label25.TabIndex = 61
+        Me.Label25.Text = "+5,0V"
+        Me.Label27.AutoSize = True
+        Me.Label27.Location = New System.Drawing.Point(314, 398)
+        Me.Label27.Name = "Label27"
+        Me.Label27.Size = New System.Drawing.Size(41, 13)
+        Me.Label27.TabIndex = 53
+        Me.Label27.Text = "+15,0V"
+        Me.Label28.AutoSize = True
+        Me.Label28.Location = New System.Drawing.Point(425, 372)
+        Me.Label28.Name = "Label28"
+        Me.Label28.Size = New System.Drawing.Size(38, 13)
+        Me.Label28.TabIndex = 52
+        Me.Label28.Text = "-15,0V"
+        Me.Label29.AutoSize = True
+        Me.Label29.Location = New System.Drawing.Point(422, 398)
+        Me.Label29.Name = "Label29"
+        Me.Label29.Size = New System.Drawing.Size(41, 13)
+        Me.Label29.TabIndex = 54
+        Me.Label29.Text = "+2,75V"
+        Me.Label6.AutoSize = True
+        Me.Label6.Location = New System.Drawing.Point(371, 349)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(75, 13)
+        Me.Label6.TabIndex = 56
+        Me.Label6.Text = "Supply Analog"
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(53, 349)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(71, 13)
+        Me.Label3.TabIndex = 55
+        Me.Label3.Text = "Supply Digital"
+        Me.PictureBox1.BackColor = System.Drawing.Color.FromArgb(CType(CType(211, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(250, Byte), Integer))
+        Me.PictureBox1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.PictureBox1.InitialImage = Nothing
+        Me.PictureBox1.Location = New System.Drawing.Point(18, 13)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(1108, 333)
+        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.PictureBox1.TabIndex = 2
+        Me.PictureBox1.TabStop = False
+        Me.TabInterlockConfiguration.BackColor = System.Drawing.Color.FromArgb(CType(CType(211, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(250, Byte), Integer))
+        Me.TabInterlockConfiguration.Controls.Add(Me.InterlocklistControl)
+        Me.TabInterlockConfiguration.Location = New System.Drawing.Point(4, 22)
+        Me.TabInterlockConfiguration.Name = "TabInterlockConfiguration"
+        Me.TabInterlockConfiguration.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabInterlockConfiguration.Size = New System.Drawing.Size(1205, 601)
+        Me.TabInterlockConfiguration.TabIndex = 1
+        Me.TabInterlockConfiguration.Text = "Interlock Configuration"
+        Me.InterlocklistControl.BackColor = System.Drawing.Color.Transparent
+        Me.InterlocklistControl.Location = New System.Drawing.Point(6, 6)
+        Me.InterlocklistControl.Name = "InterlocklistControl"
+        Me.InterlocklistControl.pbCaptureMemorizedInterlock = False
+        Me.InterlocklistControl.pbCapturePendingInterlock = False
+        Me.InterlocklistControl.pbcbo_ExternalControllerLockInterlockBit_Visible = False
+        Me.InterlocklistControl.pbcbo_MainContactorInterlockBit_Visible = False
+        Me.InterlocklistControl.pbcbo_ModuleControllerLockInterlockBit_Visible = False
+        Me.InterlocklistControl.pbcbo_PSSInterlockBit_Visible = False
+        Me.InterlocklistControl.pbchk_InterlockConnectableToTripline1_Visible = False
+        Me.InterlocklistControl.pbchk_InterlockConnectableToTripline2_Visible = False
+        Me.InterlocklistControl.pbchk_InterlockConnectableToTripline3_Visible = False
+        Me.InterlocklistControl.pbchk_InterlockConnectableToTripline4_Visible = False
+        Me.InterlocklistControl.pbchk_LiveView_Checked = False
+        Me.InterlocklistControl.pbInterlockArmedByHWJumperActualValue = False
+        Me.InterlocklistControl.pbInterlockArmedByHWJumperSetValue = False
+        Me.InterlocklistControl.pbInterlockBitIsInUse = False
+        Me.InterlocklistControl.pbInterlockConnectedToTripline1 = False
+        Me.InterlocklistControl.pbInterlockConnectedToTripline2 = False
+        Me.InterlocklistControl.pbInterlockConnectedToTripline3 = False
+        Me.InterlocklistControl.pbInterlockConnectedToTripline4 = False
+        Me.InterlocklistControl.pbInterlockNotMemorized = False
+        Me.InterlocklistControl.pbInterlockNotPending = False
+        Me.InterlocklistControl.pdInterlockComparatorMeasuredActualValue = 0R
+        Me.InterlocklistControl.pdInterlockComparatorThresholdSetValue = 0R
+        Me.InterlocklistControl.pdInterlockFilterCValue = 0R
+        Me.InterlocklistControl.pdInterlockFilterRValue = 0R
+        Me.InterlocklistControl.piInterlockBitIndex = 0
+        Me.InterlocklistControl.piInterlockBitNumberForExternalControllerLock = -1
+        Me.InterlocklistControl.piInterlockBitNumberForMainContactor = -1
+        Me.InterlocklistControl.piInterlockBitNumberForModuleControllerLock = -1
+        Me.InterlocklistControl.piInterlockBitNumberForPSS = -1
+        Me.InterlocklistControl.piInterlockType = 0
+        Me.InterlocklistControl.piNumberOfInterlockListEntries = 0
+        Me.InterlocklistControl.plInterlockComparatorFilterModuleID = 0L
+        Me.InterlocklistControl.psInterlockName = Nothing
+        Me.InterlocklistControl.psInterlockTFTDisplayedName = Nothing
+        Me.InterlocklistControl.Size = New System.Drawing.Size(757, 571)
+        Me.InterlocklistControl.TabIndex = 0
+        Me.TabPControllerConfiguration.BackColor = System.Drawing.Color.FromArgb(CType(CType(211, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(250, Byte), Integer))
+        Me.TabPControllerConfiguration.Controls.Add(Me.MuxControlController1SetValue)
+        Me.TabPControllerConfiguration.Controls.Add(Me.MuxControlController1ActualValue)
+        Me.TabPControllerConfiguration.Controls.Add(Me.MuxControlController2SetValue)
+        Me.TabPControllerConfiguration.Controls.Add(Me.MuxControlController2ActualValue)
+        Me.TabPControllerConfiguration.Controls.Add(Me.MuxControlController1Adder2Mux2)
+        Me.TabPControllerConfiguration.Controls.Add(Me.MuxControlController1Adder2Mux1)
+        Me.TabPControllerConfiguration.Controls.Add(Me.MuxControlController1Adder1Mux2)
+        Me.TabPControllerConfiguration.Controls.Add(Me.MuxControlController1Adder1Mux1)
+        Me.TabPControllerConfiguration.Controls.Add(Me.MuxControlController2Adder2Mux2)
+        Me.TabPControllerConfiguration.Controls.Add(Me.MuxControlController2Adder2Mux1)
+        Me.TabPControllerConfiguration.Controls.Add(Me.MuxControlController2Adder1Mux2)
+        Me.TabPControllerConfiguration.Controls.Add(Me.MuxControlController2Adder1Mux1)
+        Me.TabPControllerConfiguration.Controls.Add(Me.MuxControlDAC4)
+        Me.TabPControllerConfiguration.Controls.Add(Me.MuxControlDAC1)
+        Me.TabPControllerConfiguration.Controls.Add(Me.MuxControlDAC2)
+        Me.TabPControllerConfiguration.Controls.Add(Me.MuxControlDAC3)
+        Me.TabPControllerConfiguration.Controls.Add(Me.chk_ControllerLiveView)
+        Me.TabPControllerConfiguration.Controls.Add(Me.btn_Controller1Adder2Out)
+        Me.TabPControllerConfiguration.Controls.Add(Me.btn_Controller1Adder1Out)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label119)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label120)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label121)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label122)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label124)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label125)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label126)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label127)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label128)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label129)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label130)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label131)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label132)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label133)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label134)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label135)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label136)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label146)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label147)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label148)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label149)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label150)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label151)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label18)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label21)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label26)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label30)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label31)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label36)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label118)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label117)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label116)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label115)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label114)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label113)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label112)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label110)
+        Me.TabPControllerConfiguration.Controls.Add(Me.lbl_BlockingTimeForReclosing)
+        Me.TabPControllerConfiguration.Controls.Add(Me.lbl_BlockingTimeBeforeControllerEnables)
+        Me.TabPControllerConfiguration.Controls.Add(Me.lbl_ChargingTimeForTheCapacitorBank)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label44)
+        Me.TabPControllerConfiguration.Controls.Add(Me.chk_SourceThreePhaseSync)
+        Me.TabPControllerConfiguration.Controls.Add(Me.tbo_BlockingTimeForReclosing)
+        Me.TabPControllerConfiguration.Controls.Add(Me.tbo_BlockingTimeBeforeControllerEnables)
+        Me.TabPControllerConfiguration.Controls.Add(Me.tbo_ChargingTimeForTheCapacitorBank)
+        Me.TabPControllerConfiguration.Controls.Add(Me.tbo_WaitTime2Value)
+        Me.TabPControllerConfiguration.Controls.Add(Me.btn_WriteConfigurationIntoModuelRAM)
+        Me.TabPControllerConfiguration.Controls.Add(Me.btn_WriteDACConfigurationIntoModuelRAM)
+        Me.TabPControllerConfiguration.Controls.Add(Me.btn_SendSetValueD)
+        Me.TabPControllerConfiguration.Controls.Add(Me.tbo_SetValueD)
+        Me.TabPControllerConfiguration.Controls.Add(Me.btn_SendSetValueC)
+        Me.TabPControllerConfiguration.Controls.Add(Me.tbo_SetValueC)
+        Me.TabPControllerConfiguration.Controls.Add(Me.btn_SendSetValueB)
+        Me.TabPControllerConfiguration.Controls.Add(Me.btn_SendSetValueA)
+        Me.TabPControllerConfiguration.Controls.Add(Me.tbo_SetValueA)
+        Me.TabPControllerConfiguration.Controls.Add(Me.tbo_SetValueB)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label123)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label43)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label42)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label41)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label40)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label39)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label20)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label19)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label17)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label11)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label14)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label12)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label13)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label38)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label35)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label37)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label32)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label33)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label34)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label15)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label16)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Label63)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Adder2Controller2Control)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Adder1Controller2Control)
+        Me.TabPControllerConfiguration.Controls.Add(Me.StaticConverterControl1)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Adder2Controller1Control)
+        Me.TabPControllerConfiguration.Controls.Add(Me.Adder1Controller1Control)
+        Me.TabPControllerConfiguration.Controls.Add(Me.DifferenceMultiplierController2)
+        Me.TabPControllerConfiguration.Controls.Add(Me.PiController2Control)
+        Me.TabPControllerConfiguration.Controls.Add(Me.DifferenceMultiplierController1)
+        Me.TabPControllerConfiguration.Controls.Add(Me.PiController1Control)
+        Me.TabPControllerConfiguration.Location = New System.Drawing.Point(4, 22)
+        Me.TabPControllerConfiguration.Name = "TabPControllerConfiguration"
+        Me.TabPControllerConfiguration.Size = New System.Drawing.Size(1205, 601)
+        Me.TabPControllerConfiguration.TabIndex = 2
+        Me.TabPControllerConfiguration.Text = "Controller Configuration"
+        Me.chk_ControllerLiveView.Appearance = System.Windows.Forms.Appearance.Button
+        Me.chk_ControllerLiveView.Location = New System.Drawing.Point(540, 549)
+        Me.chk_ControllerLiveView.Name = "chk_ControllerLiveView"
+        Me.chk_ControllerLiveView.Size = New System.Drawing.Size(103, 44)
+        Me.chk_ControllerLiveView.TabIndex = 393
+        Me.chk_ControllerLiveView.Text = "Live View"
+        Me.chk_ControllerLiveView.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.chk_ControllerLiveView.UseVisualStyleBackColor = True
+        Me.btn_Controller1Adder2Out.Enabled = False
+        Me.btn_Controller1Adder2Out.Location = New System.Drawing.Point(910, 192)
+        Me.btn_Controller1Adder2Out.Name = "btn_Controller1Adder2Out"
+        Me.btn_Controller1Adder2Out.Size = New System.Drawing.Size(130, 25)
+        Me.btn_Controller1Adder2Out.TabIndex = 392
+        Me.btn_Controller1Adder2Out.Text = "Controller 1 Adder 2 Out"
+        Me.btn_Controller1Adder2Out.UseVisualStyleBackColor = True
+        Me.btn_Controller1Adder1Out.Enabled = False
+        Me.btn_Controller1Adder1Out.Location = New System.Drawing.Point(910, 108)
+        Me.btn_Controller1Adder1Out.Name = "btn_Controller1Adder1Out"
+        Me.btn_Controller1Adder1Out.Size = New System.Drawing.Size(130, 25)
+        Me.btn_Controller1Adder1Out.TabIndex = 391
+        Me.btn_Controller1Adder1Out.Text = "Controller 1 Adder 1 Out"
+        Me.btn_Controller1Adder1Out.UseVisualStyleBackColor = True
+        Me.Label119.BackColor = System.Drawing.Color.Black
+        Me.Label119.Enabled = False
+        Me.Label119.Location = New System.Drawing.Point(741, 386)
+        Me.Label119.Name = "Label119"
+        Me.Label119.Size = New System.Drawing.Size(2, 12)
+        Me.Label119.TabIndex = 318
+        Me.Label119.Text = "Label119"
+        Me.Label120.BackColor = System.Drawing.Color.Black
+        Me.Label120.Enabled = False
+        Me.Label120.Location = New System.Drawing.Point(732, 396)
+        Me.Label120.Name = "Label120"
+        Me.Label120.Size = New System.Drawing.Size(10, 2)
+        Me.Label120.TabIndex = 317
+        Me.Label120.Text = "Label120"
+        Me.Label121.BackColor = System.Drawing.Color.Black
+        Me.Label121.Enabled = False
+        Me.Label121.Location = New System.Drawing.Point(741, 384)
+        Me.Label121.Name = "Label121"
+        Me.Label121.Size = New System.Drawing.Size(20, 2)
+        Me.Label121.TabIndex = 316
+        Me.Label121.Text = "Label121"
+        Me.Label122.BackColor = System.Drawing.Color.Black
+        Me.Label122.Enabled = False
+        Me.Label122.Location = New System.Drawing.Point(733, 359)
+        Me.Label122.Name = "Label122"
+        Me.Label122.Size = New System.Drawing.Size(10, 2)
+        Me.Label122.TabIndex = 315
+        Me.Label122.Text = "Label122"
+        Me.Label124.BackColor = System.Drawing.Color.Black
+        Me.Label124.Enabled = False
+        Me.Label124.Location = New System.Drawing.Point(741, 361)
+        Me.Label124.Name = "Label124"
+        Me.Label124.Size = New System.Drawing.Size(2, 17)
+        Me.Label124.TabIndex = 314
+        Me.Label124.Text = "Label124"
+        Me.Label125.BackColor = System.Drawing.Color.Black
+        Me.Label125.Enabled = False
+        Me.Label125.Location = New System.Drawing.Point(741, 376)
+        Me.Label125.Name = "Label125"
+        Me.Label125.Size = New System.Drawing.Size(20, 2)
+        Me.Label125.TabIndex = 313
+        Me.Label125.Text = "Label125"
+        Me.Label126.BackColor = System.Drawing.Color.Black
+        Me.Label126.Enabled = False
+        Me.Label126.Location = New System.Drawing.Point(580, 275)
+        Me.Label126.Name = "Label126"
+        Me.Label126.Size = New System.Drawing.Size(6, 6)
+        Me.Label126.TabIndex = 312
+        Me.Label126.Text = "Label126"
+        Me.Label127.BackColor = System.Drawing.Color.Black
+        Me.Label127.Enabled = False
+        Me.Label127.Location = New System.Drawing.Point(582, 359)
+        Me.Label127.Name = "Label127"
+        Me.Label127.Size = New System.Drawing.Size(23, 2)
+        Me.Label127.TabIndex = 311
+        Me.Label127.Text = "Label127"
+        Me.Label128.BackColor = System.Drawing.Color.Black
+        Me.Label128.Enabled = False
+        Me.Label128.Location = New System.Drawing.Point(890, 205)
+        Me.Label128.Name = "Label128"
+        Me.Label128.Size = New System.Drawing.Size(20, 2)
+        Me.Label128.TabIndex = 310
+        Me.Label128.Text = "Label128"
+        Me.Label129.BackColor = System.Drawing.Color.Black
+        Me.Label129.Enabled = False
+        Me.Label129.Location = New System.Drawing.Point(741, 302)
+        Me.Label129.Name = "Label129"
+        Me.Label129.Size = New System.Drawing.Size(2, 12)
+        Me.Label129.TabIndex = 306
+        Me.Label129.Text = "Label129"
+        Me.Label130.BackColor = System.Drawing.Color.Black
+        Me.Label130.Enabled = False
+        Me.Label130.Location = New System.Drawing.Point(145, 215)
+        Me.Label130.Name = "Label130"
+        Me.Label130.Size = New System.Drawing.Size(37, 2)
+        Me.Label130.TabIndex = 305
+        Me.Label130.Text = "Label130"
+        Me.Label131.BackColor = System.Drawing.Color.Black
+        Me.Label131.Enabled = False
+        Me.Label131.Location = New System.Drawing.Point(582, 279)
+        Me.Label131.Name = "Label131"
+        Me.Label131.Size = New System.Drawing.Size(2, 82)
+        Me.Label131.TabIndex = 304
+        Me.Label131.Text = "Label12"
+        Me.Label132.BackColor = System.Drawing.Color.Black
+        Me.Label132.Enabled = False
+        Me.Label132.Location = New System.Drawing.Point(181, 215)
+        Me.Label132.Name = "Label132"
+        Me.Label132.Size = New System.Drawing.Size(2, 57)
+        Me.Label132.TabIndex = 303
+        Me.Label132.Text = "Label132"
+        Me.Label133.BackColor = System.Drawing.Color.Black
+        Me.Label133.Enabled = False
+        Me.Label133.Location = New System.Drawing.Point(181, 271)
+        Me.Label133.Name = "Label133"
+        Me.Label133.Size = New System.Drawing.Size(23, 2)
+        Me.Label133.TabIndex = 302
+        Me.Label133.Text = "Label133"
+        Me.Label134.BackColor = System.Drawing.Color.Black
+        Me.Label134.Enabled = False
+        Me.Label134.Location = New System.Drawing.Point(890, 120)
+        Me.Label134.Name = "Label134"
+        Me.Label134.Size = New System.Drawing.Size(20, 2)
+        Me.Label134.TabIndex = 299
+        Me.Label134.Text = "Label134"
+        Me.Label135.BackColor = System.Drawing.Color.Black
+        Me.Label135.Enabled = False
+        Me.Label135.Location = New System.Drawing.Point(732, 312)
+        Me.Label135.Name = "Label135"
+        Me.Label135.Size = New System.Drawing.Size(10, 2)
+        Me.Label135.TabIndex = 298
+        Me.Label135.Text = "Label135"
+        Me.Label136.BackColor = System.Drawing.Color.Black
+        Me.Label136.Enabled = False
+        Me.Label136.Location = New System.Drawing.Point(741, 300)
+        Me.Label136.Name = "Label136"
+        Me.Label136.Size = New System.Drawing.Size(20, 2)
+        Me.Label136.TabIndex = 297
+        Me.Label136.Text = "Label136"
+        Me.Label146.BackColor = System.Drawing.Color.Black
+        Me.Label146.Enabled = False
+        Me.Label146.Location = New System.Drawing.Point(733, 275)
+        Me.Label146.Name = "Label146"
+        Me.Label146.Size = New System.Drawing.Size(10, 2)
+        Me.Label146.TabIndex = 296
+        Me.Label146.Text = "Label146"
+        Me.Label147.BackColor = System.Drawing.Color.Black
+        Me.Label147.Enabled = False
+        Me.Label147.Location = New System.Drawing.Point(741, 277)
+        Me.Label147.Name = "Label147"
+        Me.Label147.Size = New System.Drawing.Size(2, 17)
+        Me.Label147.TabIndex = 295
+        Me.Label147.Text = "Label147"
+        Me.Label148.BackColor = System.Drawing.Color.Black
+        Me.Label148.Enabled = False
+        Me.Label148.Location = New System.Drawing.Point(741, 292)
+        Me.Label148.Name = "Label148"
+        Me.Label148.Size = New System.Drawing.Size(20, 2)
+        Me.Label148.TabIndex = 294
+        Me.Label148.Text = "Label148"
+        Me.Label149.BackColor = System.Drawing.Color.Black
+        Me.Label149.Enabled = False
+        Me.Label149.Location = New System.Drawing.Point(321, 277)
+        Me.Label149.Name = "Label149"
+        Me.Label149.Size = New System.Drawing.Size(27, 2)
+        Me.Label149.TabIndex = 289
+        Me.Label149.Text = "Label149"
+        Me.Label150.BackColor = System.Drawing.Color.Black
+        Me.Label150.Enabled = False
+        Me.Label150.Location = New System.Drawing.Point(146, 277)
+        Me.Label150.Name = "Label150"
+        Me.Label150.Size = New System.Drawing.Size(58, 2)
+        Me.Label150.TabIndex = 288
+        Me.Label150.Text = "Label150"
+        Me.Label151.BackColor = System.Drawing.Color.Black
+        Me.Label151.Enabled = False
+        Me.Label151.Location = New System.Drawing.Point(525, 277)
+        Me.Label151.Name = "Label151"
+        Me.Label151.Size = New System.Drawing.Size(80, 2)
+        Me.Label151.TabIndex = 292
+        Me.Label151.Text = "Label151"
+        Me.Label18.BackColor = System.Drawing.Color.Black
+        Me.Label18.Enabled = False
+        Me.Label18.Location = New System.Drawing.Point(741, 210)
+        Me.Label18.Name = "Label18"
+        Me.Label18.Size = New System.Drawing.Size(2, 12)
+        Me.Label18.TabIndex = 285
+        Me.Label18.Text = "Label18"
+        Me.Label21.BackColor = System.Drawing.Color.Black
+        Me.Label21.Enabled = False
+        Me.Label21.Location = New System.Drawing.Point(732, 220)
+        Me.Label21.Name = "Label21"
+        Me.Label21.Size = New System.Drawing.Size(10, 2)
+        Me.Label21.TabIndex = 284
+        Me.Label21.Text = "Label21"
+        Me.Label26.BackColor = System.Drawing.Color.Black
+        Me.Label26.Enabled = False
+        Me.Label26.Location = New System.Drawing.Point(741, 208)
+        Me.Label26.Name = "Label26"
+        Me.Label26.Size = New System.Drawing.Size(20, 2)
+        Me.Label26.TabIndex = 283
+        Me.Label26.Text = "Label26"
+        Me.Label30.BackColor = System.Drawing.Color.Black
+        Me.Label30.Enabled = False
+        Me.Label30.Location = New System.Drawing.Point(733, 183)
+        Me.Label30.Name = "Label30"
+        Me.Label30.Size = New System.Drawing.Size(10, 2)
+        Me.Label30.TabIndex = 282
+        Me.Label30.Text = "Label30"
+        Me.Label31.BackColor = System.Drawing.Color.Black
+        Me.Label31.Enabled = False
+        Me.Label31.Location = New System.Drawing.Point(741, 185)
+        Me.Label31.Name = "Label31"
+        Me.Label31.Size = New System.Drawing.Size(2, 17)
+        Me.Label31.TabIndex = 281
+        Me.Label31.Text = "Label31"
+        Me.Label36.BackColor = System.Drawing.Color.Black
+        Me.Label36.Enabled = False
+        Me.Label36.Location = New System.Drawing.Point(741, 200)
+        Me.Label36.Name = "Label36"
+        Me.Label36.Size = New System.Drawing.Size(20, 2)
+        Me.Label36.TabIndex = 280
+        Me.Label36.Text = "Label36"
+        Me.Label118.AutoSize = True
+        Me.Label118.Location = New System.Drawing.Point(646, 474)
+        Me.Label118.Name = "Label118"
+        Me.Label118.Size = New System.Drawing.Size(14, 13)
+        Me.Label118.TabIndex = 279
+        Me.Label118.Text = "V"
+        Me.Label117.AutoSize = True
+        Me.Label117.Location = New System.Drawing.Point(646, 499)
+        Me.Label117.Name = "Label117"
+        Me.Label117.Size = New System.Drawing.Size(14, 13)
+        Me.Label117.TabIndex = 278
+        Me.Label117.Text = "V"
+        Me.Label116.AutoSize = True
+        Me.Label116.Location = New System.Drawing.Point(646, 524)
+        Me.Label116.Name = "Label116"
+        Me.Label116.Size = New System.Drawing.Size(14, 13)
+        Me.Label116.TabIndex = 277
+        Me.Label116.Text = "V"
+        Me.Label115.AutoSize = True
+        Me.Label115.Location = New System.Drawing.Point(646, 450)
+        Me.Label115.Name = "Label115"
+        Me.Label115.Size = New System.Drawing.Size(14, 13)
+        Me.Label115.TabIndex = 276
+        Me.Label115.Text = "V"
+        Me.Label114.AutoSize = True
+        Me.Label114.Location = New System.Drawing.Point(509, 524)
+        Me.Label114.Name = "Label114"
+        Me.Label114.Size = New System.Drawing.Size(29, 13)
+        Me.Label114.TabIndex = 275
+        Me.Label114.Text = "Sec."
+        Me.Label113.AutoSize = True
+        Me.Label113.Location = New System.Drawing.Point(509, 499)
+        Me.Label113.Name = "Label113"
+        Me.Label113.Size = New System.Drawing.Size(29, 13)
+        Me.Label113.TabIndex = 274
+        Me.Label113.Text = "Sec."
+        Me.Label112.AutoSize = True
+        Me.Label112.Location = New System.Drawing.Point(509, 475)
+        Me.Label112.Name = "Label112"
+        Me.Label112.Size = New System.Drawing.Size(29, 13)
+        Me.Label112.TabIndex = 273
+        Me.Label112.Text = "Sec."
+        Me.Label110.AutoSize = True
+        Me.Label110.Location = New System.Drawing.Point(509, 451)
+        Me.Label110.Name = "Label110"
+        Me.Label110.Size = New System.Drawing.Size(29, 13)
+        Me.Label110.TabIndex = 272
+        Me.Label110.Text = "Sec."
+        Me.lbl_BlockingTimeForReclosing.AutoSize = True
+        Me.lbl_BlockingTimeForReclosing.Location = New System.Drawing.Point(254, 523)
+        Me.lbl_BlockingTimeForReclosing.Name = "lbl_BlockingTimeForReclosing"
+        Me.lbl_BlockingTimeForReclosing.Size = New System.Drawing.Size(133, 13)
+        Me.lbl_BlockingTimeForReclosing.TabIndex = 271
+        Me.lbl_BlockingTimeForReclosing.Text = "BlockingTimeForReclosing"
+        Me.lbl_BlockingTimeBeforeControllerEnables.AutoSize = True
+        Me.lbl_BlockingTimeBeforeControllerEnables.Location = New System.Drawing.Point(255, 499)
+        Me.lbl_BlockingTimeBeforeControllerEnables.Name = "lbl_BlockingTimeBeforeControllerEnables"
+        Me.lbl_BlockingTimeBeforeControllerEnables.Size = New System.Drawing.Size(184, 13)
+        Me.lbl_BlockingTimeBeforeControllerEnables.TabIndex = 270
+        Me.lbl_BlockingTimeBeforeControllerEnables.Text = "BlockingTimeBeforeControllerEnables"
+        Me.lbl_ChargingTimeForTheCapacitorBank.AutoSize = True
+
+    End Sub
+
+End Class
+End Namespace

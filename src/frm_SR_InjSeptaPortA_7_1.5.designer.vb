@@ -1,0 +1,73 @@
+Namespace Power_Config_Advanced
+Partial Class frm_SR_InjSeptaPortA_7_1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabControl As System.Windows.Forms.TabControl
+    Friend WithEvents TabEnvironmentData As System.Windows.Forms.TabPage
+    Friend WithEvents chk_AddConfigurationToParameters As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl_EnvirementTemperatureValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_RegulatorTemperatureValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_FPGATemperatureValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos1_2V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos2_5V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleAnalogPowerPos12_0V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos3_3V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleAnalogPowerNeg12_0V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleDigitalPowerPos5_0V As System.Windows.Forms.Label
+    Friend WithEvents lbl_ModuleAnalogPowerPos2_75V As System.Windows.Forms.Label
+    Friend WithEvents lbl_1_2V As System.Windows.Forms.Label
+    Friend WithEvents lbl_2_5V As System.Windows.Forms.Label
+    Friend WithEvents lbl_3_3V As System.Windows.Forms.Label
+    Friend WithEvents lbl_5V As System.Windows.Forms.Label
+    Friend WithEvents lbl_12V_a As System.Windows.Forms.Label
+    Friend WithEvents lbl_n12V As System.Windows.Forms.Label
+    Friend WithEvents lbl_2_75V As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents pbx_CardLayout As System.Windows.Forms.PictureBox
+    Friend WithEvents TabInterlockConfiguration As System.Windows.Forms.TabPage
+    Friend WithEvents TabControllerConfiguration As System.Windows.Forms.TabPage
+    Friend WithEvents MuxControlADC_SetVal_C1 As ACU_Controls.MuxControl
+    Friend WithEvents DifferenceMultiplierC1 As ACU_Controls.DifferenceMultiplierControl
+    Friend WithEvents Timer100ms As System.Windows.Forms.Timer
+    Friend WithEvents btn_SendSetValueD As System.Windows.Forms.Button
+    Friend WithEvents tbo_SetValueD As System.Windows.Forms.TextBox
+    Friend WithEvents btn_SendSetValueC As System.Windows.Forms.Button
+    Friend WithEvents tbo_SetValueC As System.Windows.Forms.TextBox
+    Friend WithEvents btn_SendSetValueB As System.Windows.Forms.Button
+    Friend WithEvents btn_SendSetValueA As System.Windows.Forms.Button
+    Friend WithEvents tbo_SetValueA As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_SetValueB As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_BlockingTimeForReclosing As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_BlockingTimeBeforeControllerEnables As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_ChargingTimeForTheCapacitorBank As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_WaitTime2Value As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_X41 As System.Windows.Forms.Label
+    Friend WithEvents lbl_X42 As System.Windows.Forms.Label
+    Friend WithEvents lbl_X43 As System.Windows.Forms.Label
+    Friend WithEvents lbl_X9 As System.Windows.Forms.Label
+    Friend WithEvents lbl_X8 As System.Windows.Forms.Label
+    Friend WithEvents lbl_X7 As System.Windows.Forms.Label
+    Friend WithEvents chk_EnvironmentLiveView As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl_BlockingTimeForReclosing As System.Windows.Forms.Label
+    Friend WithEvents lbl_BlockingTimeBeforeControllerEnables As System.Windows.Forms.Label
+    Friend WithEvents lbl_ChargingTimeForTheCapacitorBank As System.Windows.Forms.Label
+    Friend WithEvents TabHighspeedConfiguartion As System.Windows.Forms.TabPage
+    Friend WithEvents Label110 As System.Windows.Forms.Label
+    Friend WithEvents Label115 As System.Windows.Forms.Label
+    Friend WithEvents Label114 As System.Windows.Forms.Label
+    Friend WithEvents Label113 As System.Windows.Forms.Label
+    Friend WithEvents Label112 As System.Windows.Forms.Label
+    Friend WithEvents Label118 As System.Windows.Forms.Label
+    Friend WithEvents Label117 As System.Windows.Forms.Label
+    Friend WithEvents Label116 As System.Windows.Forms.Label
+    Friend WithEvents btn_SendingHS_USI1 As System.Windows.Forms.Button
+    Friend WithEvents Label98 As System.Windows.Forms.Label
+    Friend WithEvents Label91 As System.Windows.Forms.Label
+    Friend WithEvents Label90 As System.Windows.Forms.Label
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+End Class
+End Namespace

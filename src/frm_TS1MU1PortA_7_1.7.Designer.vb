@@ -1,0 +1,73 @@
+Namespace Power_Config_Advanced
+Partial Class frm_TS1MU1PortA_7_1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_ExtModID_X25 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ExtesnionModuleSN_X25 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ExtModID_X28 As System.Windows.Forms.Label
+    Friend WithEvents btn_MigrateReadModuleSNIntoExpectedModuleSN As System.Windows.Forms.Button
+    Friend WithEvents lbl_ExtesnionModuleSN_X28 As System.Windows.Forms.Label
+    Friend WithEvents lbl_LabelChannel5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_LabelChannel4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_LabelChannel3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_LabelChannel2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_LabelChannel1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CompCh5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CompCh4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CompCh3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CompCh2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CompCh1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ExpectedNegThr As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleSetNegThresholdValue4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleSetNegThresholdValue3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleSetNegThresholdValue2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleSetNegThresholdValue1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ExpectedPosThr As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleSetPosThresholdValue4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleSetPosThresholdValue3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleSetPosThresholdValue2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleSetPosThresholdValue1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleSetPosThresholdValue5 As System.Windows.Forms.Label
+    Friend WithEvents tbo_ExpectedComparatorModuleSN5 As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_ExpectedComparatorModuleSN4 As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_ExpectedComparatorModuleSN3 As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_ExpectedComparatorModuleSN2 As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_ExpectedComparatorModuleSN1 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_ExpSerialNumbers As System.Windows.Forms.Label
+    Friend WithEvents lbl_ReadSerialNumbers As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleSN4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleSN2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleSN3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleSN1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleSN5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_FilteredVoltage As System.Windows.Forms.Label
+    Friend WithEvents lbl_MeasVoltage As System.Windows.Forms.Label
+    Friend WithEvents lbl_MeasNegThr As System.Windows.Forms.Label
+    Friend WithEvents lbl_MeasPosThr As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleNegThresholdValue4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleDirectValue4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleFilterValue4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdValue4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleNegThresholdValue3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleDirectValue3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleFilterValue3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdValue3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleNegThresholdValue2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleDirectValue2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleFilterValue2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdValue2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleNegThresholdValue1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleDirectValue1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleFilterValue1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdValue1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleDirectValue5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModuleFilterValue5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdValue5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CompCh4onLyOut As System.Windows.Forms.Label
+    Friend WithEvents lbl_CompCh2onLyOut As System.Windows.Forms.Label
+    Friend WithEvents lbl_HS_Ch4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CompCh7onLyOut As System.Windows.Forms.Label
+    Friend WithEvents lbl_CompCh6onLyOut As System.Windows.Forms.Label
+    Friend WithEvents lbl_CompCh1onLyOut As System.Windows.Forms.Label
+End Class
+End Namespace

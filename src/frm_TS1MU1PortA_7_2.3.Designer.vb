@@ -1,0 +1,73 @@
+Namespace Power_Config_Advanced
+Partial Class frm_TS1MU1PortA_7_2
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_ExtModID_X28 As Label
+    Friend WithEvents btn_MigrateReadModuleSNIntoExpectedModuleSN As Button
+    Friend WithEvents lbl_ExtesnionModuleSN_X28 As Label
+    Friend WithEvents lbl_LabelChannel5 As Label
+    Friend WithEvents lbl_LabelChannel4 As Label
+    Friend WithEvents lbl_LabelChannel3 As Label
+    Friend WithEvents lbl_LabelChannel2 As Label
+    Friend WithEvents lbl_LabelChannel1 As Label
+    Friend WithEvents lbl_CompCh5 As Label
+    Friend WithEvents lbl_CompCh4 As Label
+    Friend WithEvents lbl_CompCh3 As Label
+    Friend WithEvents lbl_CompCh2 As Label
+    Friend WithEvents lbl_CompCh1 As Label
+    Friend WithEvents lbl_ExpectedNegThr As Label
+    Friend WithEvents lbl_ComparatorModuleSetNegThresholdValue4 As Label
+    Friend WithEvents lbl_ComparatorModuleSetNegThresholdValue3 As Label
+    Friend WithEvents lbl_ComparatorModuleSetNegThresholdValue2 As Label
+    Friend WithEvents lbl_ComparatorModuleSetNegThresholdValue1 As Label
+    Friend WithEvents lbl_ExpectedPosThr As Label
+    Friend WithEvents lbl_ComparatorModuleSetPosThresholdValue4 As Label
+    Friend WithEvents lbl_ComparatorModuleSetPosThresholdValue3 As Label
+    Friend WithEvents lbl_ComparatorModuleSetPosThresholdValue2 As Label
+    Friend WithEvents lbl_ComparatorModuleSetPosThresholdValue1 As Label
+    Friend WithEvents lbl_ComparatorModuleSetPosThresholdValue5 As Label
+    Friend WithEvents tbo_ExpectedComparatorModuleSN5 As TextBox
+    Friend WithEvents tbo_ExpectedComparatorModuleSN4 As TextBox
+    Friend WithEvents tbo_ExpectedComparatorModuleSN3 As TextBox
+    Friend WithEvents tbo_ExpectedComparatorModuleSN2 As TextBox
+    Friend WithEvents tbo_ExpectedComparatorModuleSN1 As TextBox
+    Friend WithEvents lbl_ExpSerialNumbers As Label
+    Friend WithEvents lbl_ReadSerialNumbers As Label
+    Friend WithEvents lbl_ComparatorModuleSN4 As Label
+    Friend WithEvents lbl_ComparatorModuleSN2 As Label
+    Friend WithEvents lbl_ComparatorModuleSN3 As Label
+    Friend WithEvents lbl_ComparatorModuleSN1 As Label
+    Friend WithEvents lbl_ComparatorModuleSN5 As Label
+    Friend WithEvents lbl_FilteredVoltage As Label
+    Friend WithEvents lbl_MeasVoltage As Label
+    Friend WithEvents lbl_MeasNegThr As Label
+    Friend WithEvents lbl_MeasPosThr As Label
+    Friend WithEvents lbl_ComparatorModuleNegThresholdValue4 As Label
+    Friend WithEvents lbl_ComparatorModuleDirectValue4 As Label
+    Friend WithEvents lbl_ComparatorModuleFilterValue4 As Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdValue4 As Label
+    Friend WithEvents lbl_ComparatorModuleNegThresholdValue3 As Label
+    Friend WithEvents lbl_ComparatorModuleDirectValue3 As Label
+    Friend WithEvents lbl_ComparatorModuleFilterValue3 As Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdValue3 As Label
+    Friend WithEvents lbl_ComparatorModuleNegThresholdValue2 As Label
+    Friend WithEvents lbl_ComparatorModuleDirectValue2 As Label
+    Friend WithEvents lbl_ComparatorModuleFilterValue2 As Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdValue2 As Label
+    Friend WithEvents lbl_ComparatorModuleNegThresholdValue1 As Label
+    Friend WithEvents lbl_ComparatorModuleDirectValue1 As Label
+    Friend WithEvents lbl_ComparatorModuleFilterValue1 As Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdValue1 As Label
+    Friend WithEvents lbl_ComparatorModuleDirectValue5 As Label
+    Friend WithEvents lbl_ComparatorModuleFilterValue5 As Label
+    Friend WithEvents lbl_ComparatorModulePosThresholdValue5 As Label
+    Friend WithEvents lbl_CompCh4onLyOut As Label
+    Friend WithEvents lbl_CompCh2onLyOut As Label
+    Friend WithEvents lbl_HS_Ch4 As Label
+    Friend WithEvents lbl_CompCh7onLyOut As Label
+    Friend WithEvents lbl_CompCh6onLyOut As Label
+    Friend WithEvents lbl_CompCh1onLyOut As Label
+    Friend WithEvents lbl_CompCh3onLyOut As Label
+    Friend WithEvents lbl_CompCh5onLyOut As Label
+End Class
+End Namespace

@@ -1,0 +1,170 @@
+Imports ACU_Controls.MyConst
+
+Namespace Power_Config_Advanced
+Partial Module mod_Functions
+
+#Region "DLL Imports Win32"
+
+    'Load and release dlls
+    Friend Declare Function LoadLibrary Lib "kernel32" Alias "LoadLibraryA" (ByVal lpLibFileName As String) As Long
+    Friend Declare Function FreeLibrary Lib "kernel32" (ByVal hLibModule As Long) As Long
+    'Find the address of their functions
+    Friend Declare Function GetProcAddress Lib "kernel32" (ByVal hModule As Long, ByVal lpProcName As String) As Long
+
+#End Region
+
+#Region "Events"
+
+    Friend Event evt_modFunctions_To_frmMain_FillToolStripForModuleDirectAccessWithButtons()
+    Friend Event evt_modFunctions_To_frmMain_mnuToolsAcceptanceTest_Click()
+
+#End Region
+
+#Region "Little helpers, frequently used"
+
+    Public Function mod_Functions_StringRight(ByVal sString As String, ByVal iLength As Integer) As String
+
+        ' Throws if iLength is negative or longer than sString. Zero returns an empty string.
+        ' Example: "ABCDEF" with 2 gives "EF".
+        mod_Functions_StringRight = sString.Substring(sString.Length - iLength)
+
+    End Function
+
+
+   
+#End Region
+
+#Region "mod_Functions Data Logger"
+
+    Friend Sub mod_Functions_InitDataLoggerArray()
+
+        ' Only slots 1 to 20 are reset, so any slot 0 keeps its old content.
+        For i As Integer = 1 To 20
+            'Reset generic array
+            FriendGlobal_strctDataLogger(i).bDLChannelInUse = False
+            FriendGlobal_strctDataLogger(i).sDLChannelInUseByThisForm = String.Empty
+            FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = 0
+            FriendGlobal_strctDataLogger(i).sDLCurrentChannelName = String.Empty
+            FriendGlobal_strctDataLogger(i).sDLChannelUnit = String.Empty
+            FriendGlobal_strctDataLogger(i).sDLChannelInUseByThisForm = String.Empty
+        Next i
+
+    End Sub
+
+
+#End Region
+
+#Region "Dll handle"
+
+    Friend Function IsDLLAvailable(ByVal sFile As String) As enum_DLLType
+
+        ' Only the Windows system directory is checked, so a DLL found beside the application or
+        ' on the PATH still reports NoDLL.
+        If System.IO.File.Exists(System.Environment.SystemDirectory & "\" & sFile) Then
+            'Standard DLL
+            Return enum_DLLType.StandardDLL
+        Else
+            'Dll not found!!!
+            Return enum_DLLType.NoDLL
+        End If
+
+    End Function
+
+#End Region
+
+#Region "mod_Functions Module Migration"
+
+    Friend Function mod_Functions_MigrateModule(ByVal iUSINr As Integer, ByVal iModuleNr As Integer, _
+                                                ByVal frmProgressBar As frm_ProgressBar, _
+                                                ByRef sReturnMsg As String) As Boolean
+        Dim bReturnValue As Boolean
+        Dim ctlControl As Control
+        Dim sHelp As String = ""
+        Dim tabMaster As New Form
+        Dim tabSlave As New Form
+        Dim controlHost As Control
+        Dim controlDescendant As Control
+
+        bReturnValue = False
+
+        tabSlave = mod_Functions_FormSelect(iUSINr, iModuleNr)
+
+        ' The form returned for 99, 99 is the master template, and it serves as the source of the
+        ' SPI channel boxes.
+        tabMaster = mod_Functions_FormSelect(99, 99)
+
+        'Reset progress bar val
+        frmProgressBar.psElementNameOrText = "Migrating module elements..."
+
+        'SPI CH 
+        'Fill list with all SPI channnel comboboxes (variants of active AES module) out of master
+        Dim ModuleListWhichMustBeTreatedSeperately As New List(Of myControlDescription)
+        'Fill list with all standard controls
+        Dim ModuleListWhichMustBeTreatedNormally As New List(Of myControlDescription)
+
+        ' Only direct children of each tab page are collected, so controls inside nested
+        ' containers are not migrated.
+        For Each ctlControl In tabMaster.Controls
+            If TypeOf (ctlControl) Is TabControl Then
+                For Each controlHost In ctlControl.Controls 'tab
+                    For Each controlDescendant In controlHost.Controls
+                        'Only treat control wanted by this migration process
+                        If Not TypeOf (controlDescendant) Is Label And Not _
+                           TypeOf (controlDescendant) Is PictureBox And Not _
+                           TypeOf (controlDescendant) Is Button Then
+                            If controlDescendant.Name.Contains("cbo_SelectConnectedModule_SPI_CH") Or
+                               controlDescendant.Name.Contains("cbo_ModuleVersion_SPI_CH") Then
+                                'Copy values
+                                ModuleListWhichMustBeTreatedSeperately.Add(New myControlDescription(controlDescendant.Name, controlDescendant, controlHost.Name, tabMaster))
+                            End If
+                        End If
+                    Next
+                Next
+            End If
+        Next
+
+        ' OrderBy on a Boolean puts False first, so SelectConnectedModule boxes are migrated
+        ' before ModuleVersion boxes. Example: [ModuleVersion_SPI_CH1,
+        ' SelectConnectedModule_SPI_CH1] becomes [SelectConnectedModule_SPI_CH1,
+        ' ModuleVersion_SPI_CH1].
+        If ModuleListWhichMustBeTreatedSeperately.Count > 0 Then
+            'We have elements inside
+            'Fix order
+            ModuleListWhichMustBeTreatedSeperately = ModuleListWhichMustBeTreatedSeperately.OrderBy(Function(s) s.sControlName.Contains("cbo_ModuleVersion_SPI_CH")) _
+                                                                                           .ThenBy(Function(s) s.sControlName.Contains("cbo_SelectConnectedModule_SPI_CH")).ToList
+            'Migrate the module
+            bReturnValue = mod_Functions_PerformTheActualModuleMigration(ModuleListWhichMustBeTreatedSeperately, tabMaster, tabSlave, frmProgressBar, sReturnMsg)
+        End If
+
+
+        ' Unlike the SPI pass, this list is built from the slave form's own controls and records
+        ' tabSlave as their form.
+        For Each ctlControl In tabSlave.Controls
+            If TypeOf (ctlControl) Is TabControl Then
+                For Each controlHost In ctlControl.Controls 'tab
+                    For Each controlDescendant In controlHost.Controls
+                        'Only treat control wanted by this migration process
+                        If Not TypeOf (controlDescendant) Is Label And Not _
+                           TypeOf (controlDescendant) Is PictureBox And Not _
+                           TypeOf (controlDescendant) Is Button Then
+                            If Not controlDescendant.Name.Contains("cbo_SelectConnectedModule_SPI_CH") And
+                               Not controlDescendant.Name.Contains("cbo_ModuleVersion_SPI_CH") Then
+                                'Copy values
+                                ModuleListWhichMustBeTreatedNormally.Add(New myControlDescription(controlDescendant.Name, controlDescendant, controlHost.Name, tabSlave))
+                            End If
+                        End If
+                    Next
+                Next
+            End If
+        Next
+        ' The returned value comes from this call alone. The SPI pass result is overwritten, and
+        ' this call still runs when the SPI list is empty.
+        bReturnValue = mod_Functions_PerformTheActualModuleMigration(ModuleListWhichMustBeTreatedNormally, tabMaster, tabSlave, frmProgressBar, sReturnMsg)
+
+        Return bReturnValue
+    End Function
+
+#End Region
+
+End Module
+End Namespace

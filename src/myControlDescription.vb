@@ -1,0 +1,22 @@
+Namespace Power_Config_Advanced
+Friend Class myControlDescription
+    Public sControlName As String
+    ''' <summary>
+    ''' Holds a Control instance, not a System.Type.
+    ''' </summary>
+    Public tControlType As Control
+    Public sTabPageName As String
+    Public frmForm As Form
+    Public ctlRef As Control
+
+    Public Sub New(ByVal scControlName As String, ByVal tcControlType As Control, ByVal scTabPageName As String, ByVal frmcForm As Form, ByRef ctlcRef As Control)
+        Me.sControlName = scControlName
+        Me.tControlType = tcControlType
+        Me.sTabPageName = scTabPageName
+        Me.frmForm = frmcForm
+        ' Stores the reference once; reassigning the caller's ByRef variable later won't update
+        ' ctlRef.
+        Me.ctlRef = ctlcRef
+    End Sub
+End Class
+End Namespace

@@ -1,0 +1,76 @@
+Namespace Power_Config_Advanced
+Partial Class uc_MFUPSUData
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents tbo_ImaxNegative As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_PSUManufacturerNumber As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_PSUSerialNumber As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_PSUDrawingNumber As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_MaxRampDown As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_PSUName As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_MaxRampUp As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_ImaxPositive As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_UdOpenCircuit As System.Windows.Forms.Label
+    Friend WithEvents lbl_Ud10VValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_UdOpenCircuit_V As System.Windows.Forms.Label
+    Friend WithEvents lbl_Ud10VValue_V As System.Windows.Forms.Label
+    Friend WithEvents lbl_IminNegative As System.Windows.Forms.Label
+    Friend WithEvents lbl_IminPositive As System.Windows.Forms.Label
+    Friend WithEvents lbl_IminNegative_A As System.Windows.Forms.Label
+    Friend WithEvents lbl_IminPositive_A As System.Windows.Forms.Label
+    Friend WithEvents lbl_MaxControllerDeviationValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_ActualValueAFactorValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_MaxControllerDeviation As System.Windows.Forms.Label
+    Friend WithEvents lbl_ActualValueAFactor As System.Windows.Forms.Label
+    Friend WithEvents lbl_DCCT10Volts As System.Windows.Forms.Label
+    Friend WithEvents lbl_H2OFlow As System.Windows.Forms.Label
+    Friend WithEvents lbl_IEarthBurden As System.Windows.Forms.Label
+    Friend WithEvents lbl_IPBurden As System.Windows.Forms.Label
+    Friend WithEvents lbl_TransducerRatio As System.Windows.Forms.Label
+    Friend WithEvents lbl_Ip10VValue As System.Windows.Forms.Label
+    Friend WithEvents lbl_LoadResistor As System.Windows.Forms.Label
+    Friend WithEvents lbl_LoadName As System.Windows.Forms.Label
+    Friend WithEvents lbl_LoadInductance As System.Windows.Forms.Label
+    Friend WithEvents lbl_MaxRepetitionRate_Hz As System.Windows.Forms.Label
+    Friend WithEvents lbl_MaxFlattop_ms As System.Windows.Forms.Label
+    Friend WithEvents lbl_MaxRampDown_ms As System.Windows.Forms.Label
+    Friend WithEvents lbl_MaxRampUp_ms As System.Windows.Forms.Label
+    Friend WithEvents lbl_LoadResistor_mOhm As System.Windows.Forms.Label
+    Friend WithEvents lbl_LoadInductance_mH As System.Windows.Forms.Label
+    Friend WithEvents lbl_Accuracy As System.Windows.Forms.Label
+    Friend WithEvents lbl_PSUData_UnitParameters As System.Windows.Forms.Label
+    Friend WithEvents lbl_PSUData_Timing As System.Windows.Forms.Label
+    Friend WithEvents lbl_PSUData_LoadData As System.Windows.Forms.Label
+    Friend WithEvents lbl_PSUData_Measurement As System.Windows.Forms.Label
+    Friend WithEvents lbl_InominalNegative As System.Windows.Forms.Label
+    Friend WithEvents lbl_DCCT10Volts_A As System.Windows.Forms.Label
+    Friend WithEvents lbl_InominalPositive As System.Windows.Forms.Label
+    Friend WithEvents lbl_H2OFlow_LperMin As System.Windows.Forms.Label
+    Friend WithEvents lbl_IEarthBurden_Ohm As System.Windows.Forms.Label
+    Friend WithEvents lbl_ImaxPositive_A As System.Windows.Forms.Label
+    Friend WithEvents lbl_IPBurden_Ohm As System.Windows.Forms.Label
+    Friend WithEvents lbl_Ip10VValue_A As System.Windows.Forms.Label
+    Friend WithEvents lbl_InominalNegative_A As System.Windows.Forms.Label
+    Friend WithEvents lbl_InominalPositive_A As System.Windows.Forms.Label
+    Friend WithEvents lbl_ImaxNegative As System.Windows.Forms.Label
+    Friend WithEvents lbl_MaxRepetitionRate As System.Windows.Forms.Label
+    Friend WithEvents lbl_MaxFlattop As System.Windows.Forms.Label
+    Friend WithEvents lbl_MaxRampDown As System.Windows.Forms.Label
+    Friend WithEvents lbl_ManufacturerNumber As System.Windows.Forms.Label
+    Friend WithEvents lbl_PSUSerialNumber As System.Windows.Forms.Label
+    Friend WithEvents lbl_PSUDrawingNumber As System.Windows.Forms.Label
+    Friend WithEvents lbl_PSUName As System.Windows.Forms.Label
+    Friend WithEvents lbl_MaxRampUp As System.Windows.Forms.Label
+    Friend WithEvents lbl_PSUIsFieldControlled As System.Windows.Forms.Label
+    Friend WithEvents lbl_ImaxPositive As System.Windows.Forms.Label
+    Friend WithEvents lbl_ImaxNegative_A As System.Windows.Forms.Label
+    Friend WithEvents cbo_AccuracyCalculation As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_AccuracyBasex10 As System.Windows.Forms.Label
+    Friend WithEvents lbl_line1b As System.Windows.Forms.Label
+    Friend WithEvents lbl_line1c As System.Windows.Forms.Label
+    Friend WithEvents lbl_line1a As System.Windows.Forms.Label
+    Friend WithEvents lbl_line1d As System.Windows.Forms.Label
+    Friend WithEvents lbl_line2b As System.Windows.Forms.Label
+    Friend WithEvents lbl_line2c As System.Windows.Forms.Label
+End Class
+End Namespace

@@ -1,0 +1,75 @@
+Namespace Power_Config_Advanced
+Partial Class uc_SPI_ADC_Module_03_00
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents lbl_SPIModuleID As System.Windows.Forms.Label
+    Friend WithEvents lbl_SPIModuleID_HeadLine As System.Windows.Forms.Label
+    Friend WithEvents lbl_SPIModuleSerialNumber_HeadLine As System.Windows.Forms.Label
+    Friend WithEvents lbl_SPIModuleSerialNumber As System.Windows.Forms.Label
+    Friend WithEvents pb_ModuleImage As System.Windows.Forms.PictureBox
+    Friend WithEvents lbl_ADCInputsDesc As System.Windows.Forms.Label
+    Friend WithEvents lbl_InputsActualValuesDesc As System.Windows.Forms.Label
+    Friend WithEvents Timer750ms As System.Windows.Forms.Timer
+    Friend WithEvents chk_LiveView As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl_SPIModuleVersion_HeadLine As System.Windows.Forms.Label
+    Friend WithEvents lbl_SPIModuleVersion As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCActInDescCH1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCActInDescCH2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCActInDescCH3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCActInDescCH4 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents lbl_ADCsOffset As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADC1to4OffsetDesc As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADC1to4GainDesc As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCsGain As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCDescOGT_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCDescOGT_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCDescOGT_3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCDescOGT_4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADC1to4NegThresDesc As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADC1to4PosThresDesc As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCNegTrsh_CH1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCPosTrsh_CH1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCNegTrsh_CH2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCPosTrsh_CH2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCNegTrsh_CH3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCPosTrsh_CH3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCNegTrsh_CH4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCPosTrsh_CH4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCActInCH1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCActInCH2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCActInCH3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCActInCH4 As System.Windows.Forms.Label
+    Friend WithEvents tbo_ADCSignalNameCH1 As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_ADCSignalNameCH2 As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_ADCSignalNameCH3 As System.Windows.Forms.TextBox
+    Friend WithEvents tbo_ADCSignalNameCH4 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_ADCPosCompPend_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCPosCompPend_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCPosCompPend_3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCPosCompPend_4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_PosPend As System.Windows.Forms.Label
+    Friend WithEvents lbl_NegPend As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCNegCompPend_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCNegCompPend_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCNegCompPend_3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCNegCompPend_4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_PosMemorized As System.Windows.Forms.Label
+    Friend WithEvents lbl_NegMemorized As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCPosCompLat_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCPosCompLat_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCPosCompLat_3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCPosCompLat_4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCNegCompLat_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCNegCompLat_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCNegCompLat_3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCNegCompLat_4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Names As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCOffsetsGainsThresholdsRect As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCOffsetGainThresholds_Headline As System.Windows.Forms.Label
+    Friend WithEvents lbl_InterlocksRect As System.Windows.Forms.Label
+    Friend WithEvents lbl_InterlocksHeadline As System.Windows.Forms.Label
+    Friend WithEvents lbl_ADCDescInterlocks_1 As Label
+    Friend WithEvents lbl_ADCDescInterlocks_2 As Label
+End Class
+End Namespace
