@@ -47,7 +47,9 @@ Namespace ACU_Controls
             Controls.Add(lbl_LiveValue)
             lbl_LiveValue.BringToFront()
             AddHandler chk_ExpandControl.CheckedChanged, Sub() ShowExpandState()
-            Size = New Size(piControlSizeWidthWhenControlExpanded, ciHeaderHeight)
+            ' The control starts folded to its header.
+            MyBase.pbchk_ExpandControl = False
+            Height = ciHeaderHeight
         End Sub
 #End Region
 
@@ -210,6 +212,7 @@ Namespace ACU_Controls
                 dicNumbers(tbo) = dValue
                 tbo.BackColor = cColorChangedField
                 OnUserChangedControlSettings()
+                OnFieldChangedByUser()
             Else
                 tbo.BackColor = cColorInvalidField
             End If
@@ -219,6 +222,11 @@ Namespace ACU_Controls
             If iSettingByCode > 0 Then Return
             If TypeOf sender Is ComboBox Then DirectCast(sender, Control).BackColor = cColorChangedField
             OnUserChangedControlSettings()
+            OnFieldChangedByUser()
+        End Sub
+
+        ''' <summary>Called after each change the user makes to a field.</summary>
+        Protected Overridable Sub OnFieldChangedByUser()
         End Sub
 #End Region
 

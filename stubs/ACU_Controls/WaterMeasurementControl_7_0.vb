@@ -19,6 +19,9 @@ Namespace ACU_Controls
         Private ReadOnly tbo_FlowRate_LitersPerMin_MaxVal As TextBox
         Private ReadOnly tbo_FlowRate_LitersPerMin_MinVal As TextBox
 
+        ''' <summary>Raised at each change the user makes, also when the control already counts as changed.</summary>
+        Public Event UserChangedControlSettingsRepetitive(ByVal sender As Object, ByVal e As EventArgs)
+
         Public Property pdValueToBeShownInLiveView As Double
         ''' <summary>The value of one bit of the module's measured values, as the designer sets it.</summary>
         Public Property pdLSBValue As Double
@@ -68,6 +71,10 @@ Namespace ACU_Controls
             End Set
         End Property
 #End Region
+
+        Protected Overrides Sub OnFieldChangedByUser()
+            RaiseEvent UserChangedControlSettingsRepetitive(Me, EventArgs.Empty)
+        End Sub
 
 #Region "Conversions"
         ''' <summary>
