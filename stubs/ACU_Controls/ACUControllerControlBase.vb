@@ -93,6 +93,24 @@ Namespace ACU_Controls
             End Set
         End Property
 
+        ''' <summary>
+        ''' Refreshes the control after the forms set its live values: the live value beside the name and the frame
+        ''' colour of live view (1 active, 2 inactive, 0 none), then the expand state as the common part does it.
+        ''' </summary>
+        Public Shadows Sub chk_ExpandControl_DoWork()
+            MyBase.chk_ExpandControl_DoWork()
+            lbl_LiveValue.Visible = pbLiveViewEnabled
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If Not pbLiveViewEnabled OrElse piControlFrameColorForLiveView = 0 Then Return
+            Using penFrame As New Pen(If(piControlFrameColorForLiveView = 1, Color.LimeGreen, Color.LightCoral), 3)
+                e.Graphics.DrawRectangle(penFrame, 1, 1, ClientSize.Width - 3, ClientSize.Height - 3)
+            End Using
+        End Sub
+
         Private Sub ExpandControlChanged(sender As Object, e As EventArgs)
             ApplyHeight()
             If pbchk_ExpandControl Then BringToFront()

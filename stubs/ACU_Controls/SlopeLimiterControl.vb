@@ -28,7 +28,7 @@ Namespace ACU_Controls
                 fld_RampRiseTime(i) = AddNumberField("Rise time " & "ABCDE".Chars(i), "0.000", False)
                 fld_RampRiseTime(i).dMin = 0
                 fld_RampRiseTime(i).dMax = 10000
-                cbo_RiseTimeUnit(i) = AddChoiceField("Time range " & "ABCDE".Chars(i), "x1", "x1000")
+                cbo_RiseTimeUnit(i) = AddChoiceField("Time unit " & "ABCDE".Chars(i), "ms", "s")
                 SetChoice(cbo_RiseTimeUnit(i), 0)
                 If i < 4 Then fld_Threshold(i) = AddNumberField("Threshold " & "ABCD".Chars(i) & " [V]", "0.000")
             Next
