@@ -71,7 +71,7 @@ Namespace ACU_Controls
 #End Region
 
 #Region "Expand and live view"
-        ''' <summary>May the user expand the control at all (the expand button is shown only then).</summary>
+        ''' <summary>May the user expand the control at all (the expand button is enabled only then).</summary>
         Public Property pbExpandControlPossible As Boolean
             Get
                 Return chk_ExpandControl.Enabled
