@@ -465,7 +465,7 @@ Friend Module mod_PDFGenerator
 
         Dim GSILOGO As Image 'iTextSharp.text.Image
 
-        GSILOGO = Image.GetInstance(My.Resources.IXTADORLogo, System.Drawing.Imaging.ImageFormat.Jpeg)
+        GSILOGO = SystemDrawingImage.GetInstance(My.Resources.IXTADORLogo, System.Drawing.Imaging.ImageFormat.Jpeg)
 
         'now the GSILOGO Image needs to be scaled to 70 percent of its original size
         GSILOGO.ScalePercent(70)
