@@ -160,11 +160,5 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_0
     Private dEnvironmentTemperatureValue As Double
     Private dADCTemperatureValue As Double
 
-    ''' <summary>
-    ''' Returns the handle of the active window attached to the calling thread's message queue, or a
-    ''' zero handle when that thread has none.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

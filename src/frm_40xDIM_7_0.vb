@@ -65,12 +65,6 @@ Friend Class frm_40xDIM_7_0
     Const cdMinRegulatorTemperatureValue As Double = 10.0
     Const cdMinEnvironmentTemperatureValue As Double = 10.0
 
-    ''' <summary>
-    ''' GetActiveWindow returns the active window of the calling thread. Polling therefore stops
-    ''' whenever another window of this application, including a dialog, is active.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 
     '===============================================================================
     '=============================== Interfaces ====================================

@@ -162,11 +162,6 @@ Partial Friend Class frm_40xDIM_7_1
     Private Const cdMinEnvironmentTemperatureValue As Double = 10.0
 
 
-    'Get handle functionality -> we will use this function to get the handle of Form1
-    <DllImport("user32", ExactSpelling:=True, CharSet:=CharSet.Ansi, SetLastError:=True)> Private Shared Function GetActiveWindow() As IntPtr
-    End Function
-    'Get handle functionality
-
 #End Region
 
 

@@ -174,12 +174,5 @@ Partial Friend Class frm_ADCII_7_0
 
 #End Region
 
-    ''' <summary>
-    ''' Win32 GetActiveWindow returns the active window attached to the calling thread's message
-    ''' queue. If the calling thread has no active window, it returns IntPtr.Zero, so callers must
-    ''' handle a zero handle.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

@@ -178,7 +178,6 @@ Partial Friend Class frm_ADCII_7_1
     Private dADCTemperatureValue As Double
 
     'functions
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
 
 End Class
 End Namespace

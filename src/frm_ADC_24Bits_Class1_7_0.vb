@@ -193,10 +193,5 @@ Partial Class frm_ADC_24Bits_Class1_7_0
 
 #End Region
 
-    ''' <summary>
-    ''' Returns the handle of the active window attached to the calling thread's message queue, or
-    ''' IntPtr.Zero when there is none. It only gives a useful answer when called on the UI thread.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As System.IntPtr
 End Class
 End Namespace

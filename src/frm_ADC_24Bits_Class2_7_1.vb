@@ -107,12 +107,5 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_1
 #Region "Probe controller interface"
 #End Region
 
-    ''' <summary>
-    ''' Win32 GetActiveWindow returns the active window attached to the calling thread's message
-    ''' queue, and IntPtr.Zero when that thread has none, so the result must be checked before it is
-    ''' used as a window handle.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

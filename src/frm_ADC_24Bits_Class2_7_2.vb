@@ -119,12 +119,5 @@ Partial Class frm_ADC_24Bits_Class2_7_2
 
 #End Region
 
-    ''' <summary>
-    ''' Declare statements are implicitly Shared. This call returns the active window attached to
-    ''' the calling thread's message queue, and IntPtr.Zero when that thread has none. Callers must
-    ''' therefore be prepared for a zero handle.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

@@ -11,8 +11,6 @@ Partial Class frm_ADIOMII_7_0
         Ichk_AddConfigurationToParameters,
         ISendModuleConfiguration
 
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 #Region " Timer events "
 
     Private Sub Timerxxxms_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer500ms.Tick

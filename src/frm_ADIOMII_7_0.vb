@@ -298,12 +298,5 @@ Partial Class frm_ADIOMII_7_0
 #End Region
 
 
-    ''' <summary>
-    ''' The user32 GetActiveWindow returns the active window attached to the calling thread's
-    ''' message queue, or IntPtr.Zero when that thread has none. It must be called on the UI thread
-    ''' to see this form.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

@@ -111,13 +111,6 @@ Partial Class frm_ADIOMII_7_1
     ''' </summary>
     Private strctModulePosition As mod_Structs.strct_USIModuleNbrModuleActive
 
-    ''' <summary>
-    ''' user32 GetActiveWindow returns the handle of the active window attached to the calling
-    ''' thread's message queue. It returns IntPtr.Zero when that thread has no active window, so
-    ''' callers must allow for a zero handle.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 #End Region
 
 #Region "Private constants"

@@ -181,12 +181,6 @@ Partial Friend Class frm_ADIOMII_7_2
     ''' </summary>
     Private dMainADCValue As Double
 
-    ''' <summary>
-    ''' GetActiveWindow returns the active window attached to the calling thread's message queue, or
-    ''' IntPtr.Zero when there is none. Its result is therefore only meaningful when called on the
-    ''' UI thread.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
 #End Region
 
 End Class

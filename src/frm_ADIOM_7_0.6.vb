@@ -13,12 +13,6 @@ Partial Friend Class frm_ADIOM_7_0
     Implements ISendModuleConfiguration
 
     ''' <summary>
-    ''' Returns the active window of the calling thread. Polling needs this form to be that window,
-    ''' so an open dialog pauses it.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
-    ''' <summary>
     ''' Polls only while the device is open, no flash programming is running and parameters are not
     ''' being written into the send buffer. Otherwise nothing is queued and the skip counter stays
     ''' as it is. The Calibrate tab queues nothing.

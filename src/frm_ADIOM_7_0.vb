@@ -69,12 +69,6 @@ Partial Friend Class frm_ADIOM_7_0
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
 
-    ''' <summary>
-    ''' GetActiveWindow returns the active window attached to the calling thread's message queue,
-    ''' and IntPtr.Zero when that thread has none. Callers must handle the zero handle.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
     '****************************************************************************************************
     'variables needed to make an module start possible 
 

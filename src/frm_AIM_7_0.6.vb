@@ -13,8 +13,6 @@ Partial Friend Class frm_AIM_7_0
     Implements ISendModuleConfiguration
 
 
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
     Friend Function GetSetTresholdValue(ByVal BitNr As Integer) As Double
         ' The bit index must be set before the read so that the threshold returned belongs to
         ' BitNr.

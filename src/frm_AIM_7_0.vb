@@ -116,12 +116,6 @@ Partial Friend Class frm_AIM_7_0
     ' Digital supply
     ' Analog supply
 
-    ''' <summary>
-    ''' Win32 call into user32 that returns the handle of the active window attached to the calling
-    ''' thread's message queue, or IntPtr.Zero if that thread has none. Call it from the UI thread.
-    ''' From a worker thread it reports that thread's queue, not this form's.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
 #End Region
 
 End Class

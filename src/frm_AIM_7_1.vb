@@ -281,12 +281,5 @@ Partial Friend Class frm_AIM_7_1
 
 #End Region
 
-    ''' <summary>
-    ''' Win32 GetActiveWindow only sees windows attached to the calling thread's message queue. It
-    ''' returns IntPtr.Zero when that thread has no active window, so call it from the UI thread and
-    ''' treat zero as "no window" before using the handle.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

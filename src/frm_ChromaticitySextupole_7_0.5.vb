@@ -14,8 +14,6 @@ Namespace Power_Config_Advanced
         Inherits System.Windows.Forms.Form
         Implements Iplst_AllCurrentlyPendingOrMemorizedInterlocks, IInterlockNotPending, IInterlockNotMemorized, Iplst_AllInterlockTexts, IpsModuleName, Ichk_AddConfigurationToParameters, ISendModuleConfiguration
 
-        Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
         ''' <summary>
         ''' Evaluates the MODULE and DIAGNOSE read responses for the device.
         ''' </summary>

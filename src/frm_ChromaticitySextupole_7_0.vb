@@ -71,14 +71,6 @@ Partial Friend Class frm_ChromaticitySextupole_7_0
     Friend WithEvents lbl_HideButtons As System.Windows.Forms.Label
     Friend WithEvents lbl_FSP061_OffsetCorrectionPowerStages_Rect As System.Windows.Forms.Label
 
-    ''' <summary>
-    ''' Win32 GetActiveWindow returns the active window attached to the calling thread's message
-    ''' queue, or IntPtr.Zero when that thread has none. A call from a worker thread sees that
-    ''' thread's queue, not the form's, so compare the result with this form's Handle only on the UI
-    ''' thread.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 #Region "public variables"
 
     ''' <summary>

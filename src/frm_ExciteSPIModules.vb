@@ -34,9 +34,6 @@ Partial Public Class frm_ExciteSPIModules
     Friend WithEvents lbl_NumberOfMeasuredValues As System.Windows.Forms.Label
     Friend WithEvents lbl_NumberOfValues As System.Windows.Forms.Label
 
-    ' Handle to the active window 
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 
     ''' <summary>
     ''' RaiseEvent on this event does nothing when no handler is attached, so data sent through it

@@ -228,13 +228,5 @@ Partial Friend Class frm_FPGA_QuD_7_0
     Private _StreamWriter As StreamWriter
 #End Region
 
-    ''' <summary>
-    ''' GetActiveWindow takes no arguments, so the Ansi modifier changes nothing here. It returns
-    ''' the handle of the active window attached to the calling thread's message queue, or
-    ''' IntPtr.Zero when that thread has no active window, so calls made off the UI thread get
-    ''' IntPtr.Zero.
-    ''' </summary>
-    Private Declare Ansi Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

@@ -9,8 +9,6 @@ Imports ShowMessage.ShowMessage
 Namespace Power_Config_Advanced
 Public Class frm_FirmwareUpdate
 
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 #Region " Global variables "
 
     ''' <summary>

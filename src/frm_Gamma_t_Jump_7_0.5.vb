@@ -16,13 +16,6 @@ Namespace Power_Config_Advanced
         Implements ISendModuleConfiguration
 
         ''' <summary>
-        ''' Win32 GetActiveWindow returns the active window attached to the calling thread's message
-        ''' queue, or zero if there is none. Polling therefore stops as soon as another window of
-        ''' this thread is active.
-        ''' </summary>
-        Private Declare Function GetActiveWindow Lib "user32" () As IntPtr  'Needed in TimerXXXms_Tick when updating the tab page in focus
-
-        ''' <summary>
         ''' Incoming USB Data Event: Filter for received data and write evaluated data into module information
         ''' The data structure from usb contains the information which FSP has to be assigned to the stored module information.
         ''' </summary>

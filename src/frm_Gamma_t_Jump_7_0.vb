@@ -86,11 +86,5 @@ Partial Friend Class frm_Gamma_t_Jump_7_0
     Dim strctModulePosition As mod_Structs.strct_USIModuleNbrModuleActive    'limit of sub module number
 #End Region
 
-    ''' <summary>
-    ''' GetActiveWindow only reports the active window attached to the calling thread's message
-    ''' queue. It returns IntPtr.Zero when that thread has no active window, so calling it from any
-    ''' thread other than the UI thread gives zero rather than this form's handle.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
 End Class
 End Namespace

@@ -17,12 +17,6 @@ Partial Class frm_ICMIII_7_0
     Implements Ichk_AddConfigurationToParameters
     Implements ISendModuleConfiguration
 
-#Region "Form-Window & Modul Variablen"
-    ''' <summary> Used to get the current window handle </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
-#End Region
-
 #Region "Hilfsfunktionen"
     ''' <summary>
     ''' The tolerance is relative to dInput. For 50000 and 0.1, True gives 49950. For a negative

@@ -106,12 +106,5 @@ Partial Friend Class frm_ICMIII_7_0
     Const cdMinRegulatorTemperatureValue As Double = 10
     Const cdMinEnvironmentTemperatureValue As Double = 10
 
-    ''' <summary>
-    ''' This is the Win32 call that returns the handle of the active window attached to the calling
-    ''' thread's message queue. It returns zero when that thread has none, so it gives a useful
-    ''' result only when called on the UI thread.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

@@ -96,12 +96,5 @@ Partial Friend Class frm_ICMIII_7_1
 
 #End Region
 
-    ''' <summary>
-    ''' GetActiveWindow returns the handle of the active window attached to the calling thread's
-    ''' message queue, or IntPtr.Zero when that thread has none. The result therefore only describes
-    ''' this form when the call is made on the UI thread.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

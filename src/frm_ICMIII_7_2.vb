@@ -309,14 +309,6 @@ Partial Friend Class frm_ICMIII_7_2
     Private Const cdMinEnvironmentTemperatureValue As Double = 10.0
 #End Region
 
-#Region "API declarations"
-    ''' <summary>
-    ''' This Win32 call returns the handle of the active window attached to the calling thread's
-    ''' message queue. It returns IntPtr.Zero when that thread has no active window.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-#End Region
-
 End Class
 
 End Namespace

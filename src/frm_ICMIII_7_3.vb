@@ -129,15 +129,6 @@ Partial Friend Class frm_ICMIII_7_3
     Friend WithEvents lbl_HighSpeedTransferChannel_Frame As System.Windows.Forms.Label
     Friend WithEvents UserControl_DataLogger As uc_DataLogger
 
-#Region "Move child form without usable TitleBar"
-    ''' <summary>
-    ''' This Win32 call returns the handle of the active window on the calling thread's message
-    ''' queue. It returns IntPtr.Zero when none of that thread's windows is active, so callers must
-    ''' handle a zero handle.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-#End Region
-
     ''' <summary>
     ''' As a Const, this value is substituted wherever it is used when the code is compiled, so
     ''' changing it means rebuilding this class.

@@ -257,11 +257,5 @@ Partial Class frm_ICMIII_7_4
 
     'SPI information
 
-    ''' <summary>
-    ''' Returns the active window attached to the calling thread's message queue, or IntPtr.Zero
-    ''' when that thread has none. IntPtr keeps the handle at pointer width in both 32-bit and
-    ''' 64-bit processes.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" Alias "GetActiveWindow" () As IntPtr      '32bit compatible, not found in framework in namespace system.windows.forms
 End Class
 End Namespace

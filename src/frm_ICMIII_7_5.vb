@@ -193,14 +193,6 @@ Namespace Power_Config_Advanced
 
 #End Region
 
-        ''' <summary>
-        ''' GetActiveWindow returns the active window attached to the calling thread's message
-        ''' queue. It returns IntPtr.Zero when that thread has none, for example when another
-        ''' application has focus or when it is called from a worker thread. Ansi has no effect here
-        ''' because no string is passed.
-        ''' </summary>
-        Private Declare Ansi Function GetActiveWindow Lib "user32" () As IntPtr
-
 #Region "Form_Methods"
 
 #End Region

@@ -146,12 +146,5 @@ Partial Friend Class frm_ICMIII_7_6
 
 #End Region
 
-    ''' <summary>
-    ''' This is the Win32 GetActiveWindow call. It returns the handle of the active window attached
-    ''' to the calling thread's message queue, or IntPtr.Zero when that thread has none. Calling it
-    ''' from a worker thread therefore usually yields IntPtr.Zero.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

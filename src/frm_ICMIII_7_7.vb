@@ -93,13 +93,6 @@ Partial Friend Class frm_ICMIII_7_7
     Private dRegulatorTemperatureValue As Double
     Private dEnvironmentTemperatureValue As Double
 
-    ''' <summary>
-    ''' Win32 GetActiveWindow returns the active window attached to the calling thread's message
-    ''' queue. It returns IntPtr.Zero when that thread has no active window, so the result must be
-    ''' checked before use.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 #Region "GUI Design"
 
     Private components As System.ComponentModel.IContainer

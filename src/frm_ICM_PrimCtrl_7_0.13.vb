@@ -10,8 +10,6 @@ Partial Friend Class frm_ICM_PrimCtrl_7_0
                Ichk_AddConfigurationToParameters,
                ISendModuleConfiguration
 
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 #Region "Control User variables"
 
 

@@ -53,13 +53,6 @@ Partial Friend Class frm_ICM_PrimCtrl_7_0
     Friend WithEvents tabpg_DataStorage As System.Windows.Forms.TabPage
     Friend WithEvents UserControl_DataStorage As uc_DataStorage
 
-    ''' <summary>
-    ''' Returns the handle of the active window attached to the calling thread's message queue, or
-    ''' IntPtr.Zero if that thread has none. Called from a thread other than the UI thread, it can
-    ''' therefore return zero while this form is active.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As System.IntPtr
-
 
 #Region "Declarations constants and variables"
     ''' <summary>

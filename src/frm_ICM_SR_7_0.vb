@@ -246,11 +246,5 @@ Partial Friend Class frm_ICM_SR_7_0
 #End Region
 
 
-  ''' <summary>
-  ''' GetActiveWindow returns the handle of the active window attached to the calling thread's
-  ''' message queue. It returns IntPtr.Zero when that thread has no active window, so call it from
-  ''' the UI thread.
-  ''' </summary>
-  Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
 End Class
 End Namespace

@@ -86,12 +86,5 @@ Partial Friend Class frm_ICM_SR_7_1
 
 #End Region
 
-    ''' <summary>
-    ''' Win32 call through user32.dll. It returns the handle of the active window attached to the
-    ''' calling thread's message queue, or IntPtr.Zero when that thread has none. A call from a
-    ''' worker thread therefore usually yields IntPtr.Zero rather than this form's handle.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

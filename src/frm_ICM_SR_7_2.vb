@@ -118,12 +118,5 @@ Partial Friend Class frm_ICM_SR_7_2
 
 #End Region ' Form: Variables
 
-    ''' <summary>
-    ''' The user32 GetActiveWindow returns the active window attached to the calling thread's
-    ''' message queue. It returns IntPtr.Zero when that thread has no active window, so a result
-    ''' from a non-UI thread is normally zero.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

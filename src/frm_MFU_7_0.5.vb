@@ -19,13 +19,6 @@ Partial Friend Class frm_MFU_7_0
 #End Region
 
     ''' <summary>
-    ''' Win32 GetActiveWindow returns the active window attached to the calling thread's message
-    ''' queue, or zero when there is none. The comparison with Me.Handle therefore fails whenever
-    ''' another program has focus.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
-    ''' <summary>
     ''' Runs on each tick of Timer100ms. It always advances the NOP countdown, but reads the module
     ''' and updates the open page only on every 11th tick, and only while this form is the active,
     ''' non-minimized window.

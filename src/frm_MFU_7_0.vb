@@ -180,12 +180,5 @@ Partial Friend Class frm_MFU_7_0
     Private Const cdMaxDACOffsetValue As Double = 10
     Private Const cdMinDACOffsetValue As Double = -10
 
-    ''' <summary>
-    ''' Win32 GetActiveWindow returns only the active window attached to the calling thread's
-    ''' message queue, and it returns IntPtr.Zero when that thread has none. Called from a thread
-    ''' other than the UI thread, it will normally return zero.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" Alias "GetActiveWindow" () As IntPtr
-
 End Class
 End Namespace

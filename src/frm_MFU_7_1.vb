@@ -212,12 +212,5 @@ Partial Friend Class frm_MFU_7_1
     ''' </summary>
     Private Const cdMinDACOffsetValue As Double = -10.0
 
-    ''' <summary>
-    ''' The Win32 call returns the handle of the active window attached to the calling thread's
-    ''' message queue. It returns IntPtr.Zero when that thread has no active window. It has no
-    ''' string parameters, so Ansi does not affect marshalling here.
-    ''' </summary>
-    Private Declare Ansi Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

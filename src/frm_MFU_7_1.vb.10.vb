@@ -2,19 +2,6 @@ Namespace Power_Config_Advanced
 Partial Friend Class frm_MFU_7_1
     Inherits System.Windows.Forms.Form
 
-#Region "Global Variables and Constants"
-
-
-
-#Region "GetActiveWindow"
-    ''' <summary>
-    ''' Win32 call returning the active window of the calling thread. It is compared with Me.Handle
-    ''' to pause polling whenever the form is not that window.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" Alias "GetActiveWindow" () As IntPtr
-#End Region
-#End Region
-
 #Region "Events"
     ''' <summary>
     ''' Runs two schedules: the NOP countdown on every tick, and polling and display for the

@@ -5,13 +5,6 @@ Partial Friend Class frm_MFU_7_2
     Implements Ichk_AddConfigurationToParameters
 
     ''' <summary>
-    ''' Returns the active window attached to the calling thread's message queue, or zero when that
-    ''' thread has none. So updates stop while another window of this program or another program is
-    ''' in front.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
-    ''' <summary>
     ''' Each tick first runs the NOP countdown. Every eleventh tick it then refreshes the selected
     ''' tab only. Tabs that are not selected get no reads, so switching tabs changes what is sent
     ''' over USB.

@@ -288,12 +288,5 @@ Partial Friend Class frm_MFU_7_2
     Private Const cdMinDACOffsetValue As Double = -10
 
 
-    ''' <summary>
-    ''' GetActiveWindow returns the active window attached to the calling thread's message queue, or
-    ''' IntPtr.Zero when that thread has none. Call it from the UI thread, or the result does not
-    ''' refer to this application's windows.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

@@ -4,11 +4,6 @@ Partial Class frm_MFU_LWL_7_0
     Implements ISendModuleConfiguration
     Implements Ichk_AddConfigurationToParameters
 
-    ''' <summary>
-    ''' Returns the active window of the calling thread only, not of other processes.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 #Region "TimerXXXms"
     ''' <summary>
     ''' Timer handler. It counts down the pending module command on every tick, and every 11th tick

@@ -138,14 +138,5 @@ Namespace Power_Config_Advanced
         Private Const cdMinDACOffsetValue As Double = -10.0
 #End Region
 
-#Disable Warning BC40001 ' Gemeinsam genutzte Member sind nicht CLS-kompatibel.
-        ''' <summary>
-        ''' A Declare inside a class is implicitly Shared. GetActiveWindow returns the active window
-        ''' attached to the calling thread's message queue, or IntPtr.Zero when that thread owns
-        ''' none, so callers must allow for a zero handle.
-        ''' </summary>
-        Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-#Enable Warning BC40001 ' Gemeinsam genutzte Member sind nicht CLS-kompatibel.
-
     End Class
 End Namespace

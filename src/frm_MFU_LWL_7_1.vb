@@ -137,8 +137,6 @@ Partial Friend Class frm_MFU_LWL_7_1
 
     'This piece of code is needed to get the information about the active window
 
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 #End Region
 
 End Class

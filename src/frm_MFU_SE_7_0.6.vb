@@ -4,13 +4,6 @@ Partial Class frm_MFU_SE_7_0
     Implements ISendModuleConfiguration
     Implements Ichk_AddConfigurationToParameters
 
-    ''' <summary>
-    ''' GetActiveWindow returns the active window attached to the calling thread's message queue.
-    ''' Compared with Me.Handle, the test fails whenever any other window is active, including
-    ''' another form of this program or a dialog.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr 'used for live view
-
 #Region "Friend Class Variables"
 
     'Friend Class Variables: used to transfer received values to UserControls Livebars

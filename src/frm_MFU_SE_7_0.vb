@@ -192,17 +192,5 @@ Partial Friend Class frm_MFU_SE_7_0
 
 #End Region
 
-#Region "DLL definitions"
-
-    '*************************************************************************
-    ' name: GetActiveWindow 
-    ' type: external method
-    ' role: The GetActiveWindow function retrieves the window handle to the 
-    '       active window attached to the calling thread's message queue.
-    '*************************************************************************
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
-#End Region
-
 End Class
 End Namespace

@@ -17,12 +17,6 @@ Partial Friend Class frm_MFU_SE_7_1
 
 #End Region
 
-    ''' <summary>
-    ''' This returns the active window of the calling thread only. Comparing it with Me.Handle stops
-    ''' the refresh while a dialog or another window of this thread is active.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 
 #Region "Timer100ms_Tick"
     ''' <summary>

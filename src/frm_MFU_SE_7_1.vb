@@ -382,14 +382,5 @@ Partial Friend Class frm_MFU_SE_7_1
 
 #End Region
 
-#Region " get window handle"
-    ''' <summary>
-    ''' GetActiveWindow only looks at windows attached to the calling thread's message queue and
-    ''' returns IntPtr.Zero when that thread has no active window, so a caller has to allow for a
-    ''' zero handle. A returned handle stays valid only while that window exists.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-#End Region
-
 End Class
 End Namespace

@@ -4,15 +4,6 @@ Partial Friend Class frm_MFU_SE_7_2
     Implements ISendModuleConfiguration, Ichk_AddConfigurationToParameters
 
     ''' <summary>
-    ''' GetActiveWindow only reports the active window attached to the calling thread's message
-    ''' queue. It returns IntPtr.Zero when that thread has no active window, and then the comparison
-    ''' with Me.Handle fails.
-    ''' </summary>
-    <System.Runtime.InteropServices.DllImport("user32", CharSet:=System.Runtime.InteropServices.CharSet.Ansi, EntryPoint:="GetActiveWindow", ExactSpelling:=True, SetLastError:=True)> _
-    Private Shared Function GetActiveWindow() As IntPtr
-    End Function
-
-    ''' <summary>
     ''' Runs every 100 ms. It handles the pending zero module command on every tick. About once a
     ''' second it then queues USB reads and refreshes the live displays, but only for the open tab.
     ''' </summary>

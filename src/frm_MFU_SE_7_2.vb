@@ -46,12 +46,6 @@ Partial Class frm_MFU_SE_7_2
 
 #Region "Private Declarations"
     ''' <summary>
-    ''' GetActiveWindow returns the handle of the active window attached to the calling thread's
-    ''' message queue, or IntPtr.Zero if that thread has none. Called from a worker thread it does
-    ''' not see this form's window.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-    ''' <summary>
     ''' Declared Friend, so other classes in the assembly can read or set it. It holds Date.MinValue
     ''' until first assigned.
     ''' </summary>

@@ -10,12 +10,6 @@ Partial Friend Class frm_MFU_SE_7_3
 
 #Region "General related attributes"
 
-    ''' <summary>
-    ''' Returns the active window attached to the calling thread's message queue. It is compared
-    ''' with this form's handle so that polling runs only while this form is the active window.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
     'Position in global variable FriendGlobal_strctModuleInfo
 
 #End Region

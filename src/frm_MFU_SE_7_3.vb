@@ -177,12 +177,5 @@ Partial Friend Class frm_MFU_SE_7_3
     Private Const cdMaxDACOffsetValue As Double = 10.0
     Private Const cdMinDACOffsetValue As Double = -10.0
 
-    ''' <summary>
-    ''' The Win32 GetActiveWindow returns the active window only if that window belongs to the
-    ''' calling thread's message queue, and IntPtr.Zero otherwise. Call it from the UI thread that
-    ''' owns these forms, or it reports no active window.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

@@ -6,12 +6,6 @@ Partial Friend Class frm_MFU_SE_7_4
     Implements ISendModuleConfiguration, Ichk_AddConfigurationToParameters
 
     ''' <summary>
-    ''' Returns the active window attached to this thread's message queue. It is compared with
-    ''' Me.Handle so that polling pauses while another window has focus.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As System.IntPtr
-
-    ''' <summary>
     ''' Every tick advances the command countdown. Every eleventh tick, if the window is active, the
     ''' tab that is open gets its reads queued and its displays refreshed.
     ''' </summary>

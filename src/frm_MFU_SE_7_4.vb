@@ -86,12 +86,5 @@ Namespace Power_Config_Advanced
     Private Const cdMaxDACOffsetValue As Double = 10
     Private Const cdMinDACOffsetValue As Double = -10
 
-    ''' <summary>
-    ''' GetActiveWindow from user32 returns the handle of the active window attached to the calling
-    ''' thread's message queue. It returns IntPtr.Zero when that thread has none, so the result
-    ''' depends on which thread makes the call.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

@@ -12,17 +12,6 @@ Partial Friend Class frm_MFU_SE_7_5
     Implements ISendModuleConfiguration
     Implements Ichk_AddConfigurationToParameters
 
-#Region "....::::: D E C L A R A T I O N S   S E C T I O N   : : : : :..."
-
-    ''' <summary>
-    ''' GetActiveWindow reports the active window of the calling thread. The check only works
-    ''' because the tick runs on the form's UI thread. If another window of this thread, such as a
-    ''' dialog, is active, polling pauses.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
-#End Region
-
     '###############################################################################################################################################################
     '### UP_TMR Timer ##############################################################################################################################################
     '###############################################################################################################################################################

@@ -227,12 +227,5 @@ Partial Class frm_MFU_SE_7_5
 
 #End Region
 
-    ''' <summary>
-    ''' This Win32 call returns the handle of the active window attached to the calling thread's
-    ''' message queue. It returns IntPtr.Zero when that thread has no active window. Call it from
-    ''' the UI thread to get this application's window.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

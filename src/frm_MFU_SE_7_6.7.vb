@@ -6,13 +6,6 @@ Partial Class frm_MFU_SE_7_6
     Implements ISendModuleConfiguration
     Implements Ichk_AddConfigurationToParameters
 
-#Region "Multi Purpose values, used in frm where required"
-    ''' <summary>
-    ''' Used to poll only while this form is the active window.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-#End Region
-
     ''' <summary>
     ''' Runs on every timer tick. The command countdown advances on every tick, regardless of
     ''' connection or window state. Live polling runs only on one tick in eleven, and only while the

@@ -113,13 +113,6 @@ Partial Friend Class frm_MFU_SE_7_6
     Friend WithEvents UserControl_MFUSwitchingOperations As uc_MFUSwitchingOperations
 
     ''' <summary>
-    ''' GetActiveWindow returns the active window attached to the calling thread's message queue. It
-    ''' returns IntPtr.Zero when that thread owns no active window, so the result must be tested
-    ''' before it is used as a handle.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" Alias "GetActiveWindow" () As IntPtr
-
-    ''' <summary>
     ''' Until it is assigned, this holds DateTime.MinValue, not a time read from the module.
     ''' </summary>
     Private dateMFURealtimeClock As DateTime

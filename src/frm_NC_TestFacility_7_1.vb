@@ -407,12 +407,5 @@ Partial Class frm_NC_TestFacility_7_1
 
 #End Region
 
-    ''' <summary>
-    ''' Win32 GetActiveWindow returns the active window of the calling thread's message queue, and
-    ''' IntPtr.Zero when that thread has none. A call from a worker thread normally yields zero, so
-    ''' callers must handle a zero handle.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

@@ -479,13 +479,5 @@ Partial Friend Class frm_PSMIIPortA_7_0
 
 #End Region
 
-    ''' <summary>
-    ''' GetActiveWindow from user32 returns the handle of the active window attached to the calling
-    ''' thread's message queue, or IntPtr.Zero when that thread has none. Called from a worker
-    ''' thread it normally gives IntPtr.Zero, so compare its result with this form's Handle only
-    ''' when calling it on the UI thread.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

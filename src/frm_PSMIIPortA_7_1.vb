@@ -488,8 +488,6 @@ Partial Friend Class frm_PSMIIPortA_7_1
     ''' </summary>
     Friend FriendClass_strctInterlockData() As mod_Structs.strct_Interlock
 
-    'API declaration for Single Instance for windows32
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
 #End Region
 End Class
 End Namespace

@@ -494,8 +494,6 @@ Partial Friend Class frm_PSMIIPortA_7_2
     Friend FriendClass_strctInterlockData() As mod_Structs.strct_Interlock
 #End Region
 
-    ' Declare Function that MUST Be added to successfully show wizard as modaldialog
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
 
 End Class
 End Namespace

@@ -81,11 +81,5 @@ Partial Friend Class frm_ResonanceSextupole_7_0
 
     Dim strctModulePosition As mod_Structs.strct_USIModuleNbrModuleActive
 
-    ''' <summary>
-    ''' Win32 call returning the handle of the active window attached to the calling thread's
-    ''' message queue, or IntPtr.Zero when that thread has none. The result is a raw handle, so it
-    ''' can only be compared with other handles such as a form's Handle property.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
 End Class
 End Namespace

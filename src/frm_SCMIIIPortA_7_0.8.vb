@@ -9,12 +9,6 @@ Partial Friend Class frm_SCMIIIPortA_7_0
 
     'Declarations
 
-    ''' <summary>
-    ''' Win32 GetActiveWindow returns the active window of the calling thread. It is compared with
-    ''' Me.Handle so polling stops when another window is active.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 #Region " Timer function to poll the FSP001, 011, 052, 053, 054 to show ActualValues"
     ''' <summary>
     ''' On each tick, queues read requests for the selected tab's module data and updates the labels

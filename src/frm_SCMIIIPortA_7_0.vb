@@ -109,13 +109,6 @@ Partial Friend Class frm_SCMIIIPortA_7_0
     Friend WithEvents tbo_DACOffset_1 As System.Windows.Forms.TextBox
     Friend WithEvents tbo_DACOffset_2 As System.Windows.Forms.TextBox
 
-    ''' <summary>
-    ''' Win32 GetActiveWindow returns the active window attached to the calling thread's message
-    ''' queue, and IntPtr.Zero when that thread has none. Its result therefore only relates to this
-    ''' application's windows when it is called from the UI thread that owns them.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
     Private strctModulePosition As strct_USIModuleNbrModuleActive
     ''' <summary>
     ''' Starts at 0. With the default integer overflow checks, incrementing past 2,147,483,647

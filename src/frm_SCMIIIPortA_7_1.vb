@@ -358,13 +358,6 @@ Partial Friend Class frm_SCMIIIPortA_7_1
     Friend WithEvents tbo_DACOffset_1 As System.Windows.Forms.TextBox
     Friend WithEvents tbo_DACOffset_2 As System.Windows.Forms.TextBox
 
-    ''' <summary>
-    ''' Win32 GetActiveWindow only reports a window attached to the calling thread's message queue.
-    ''' A call from any thread other than the UI thread gets IntPtr.Zero. IntPtr.Zero also comes
-    ''' back when this thread has no active window, so test for it before using the handle.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 #Region "   ----- Local variables -----"
 
     ''' <summary>

@@ -15,15 +15,6 @@ Partial Friend Class frm_SCMIIIPortA_7_2
     Implements ISendModuleConfiguration
     Implements Ichk_AddConfigurationToParameters
 
-    ''' <summary>
-    ''' GetActiveWindow returns the active window attached to the calling thread's message queue.
-    ''' Polling compares it with this form's handle so that only the focused form polls. It takes no
-    ''' strings, so the character set has no effect.
-    ''' </summary>
-    <DllImport("user32", CharSet:=CharSet.Ansi, SetLastError:=True, ExactSpelling:=True)>
-    Private Shared Function GetActiveWindow() As IntPtr
-    End Function
-
     Private WithEvents lbl_HsADC2Value2 As Label
     Private WithEvents lbl_HsADC2Value1 As Label
     Private WithEvents lbl_HsADC1Value1 As Label

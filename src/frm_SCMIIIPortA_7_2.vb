@@ -15,13 +15,6 @@ Partial Friend Class frm_SCMIIIPortA_7_2
     Implements Ichk_AddConfigurationToParameters
 
 
-    ''' <summary>
-    ''' GetActiveWindow takes no arguments. It returns the active window attached to the calling
-    ''' thread's message queue, or IntPtr.Zero if that thread has none, so a call from a worker
-    ''' thread does not report this form.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
     Private strctModulePosition As mod_Structs.strct_USIModuleNbrModuleActive
     ''' <summary>
     ''' Visual Basic checks Integer overflow by default. If this counter is only ever incremented,

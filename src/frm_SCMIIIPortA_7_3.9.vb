@@ -16,12 +16,6 @@ Partial Friend Class frm_SCMIIIPortA_7_3
 
 #End Region
 
-    ''' <summary>
-    ''' Returns the active window of the calling thread. It is compared with Me.Handle so that
-    ''' polling happens only while this form is the active window.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 #Region "Designer"
 
 #End Region

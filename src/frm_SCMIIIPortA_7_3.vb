@@ -309,12 +309,5 @@ Partial Friend Class frm_SCMIIIPortA_7_3
     Friend FriendClass_dEnvironmentTemperatureValue As Double
     Friend FriendClass_strctInterlockData As mod_Structs.strct_Interlock()
 
-    ''' <summary>
-    ''' GetActiveWindow returns the active window attached to the calling thread's message queue, or
-    ''' IntPtr.Zero when that thread has none. Called from a thread without a message queue, such as
-    ''' a worker thread, it gives IntPtr.Zero. Ansi only affects string marshalling, and this
-    ''' signature passes no strings.
-    ''' </summary>
-    Private Declare Ansi Function GetActiveWindow Lib "user32" () As IntPtr
 End Class
 End Namespace

@@ -296,14 +296,5 @@ Partial Friend Class frm_SR_InjSeptaPortA_7_0
     ''' </summary>
     Friend FriendClass_strctInterlockData() As mod_Structs.strct_Interlock
 
-    ''' <summary>
-    ''' Declares the Win32 GetActiveWindow function from user32. It returns the handle of the active
-    ''' window attached to the calling thread's message queue, or IntPtr.Zero when that thread has
-    ''' no active window, so a caller on any thread other than the UI thread can get zero even while
-    ''' this form is on screen. The function takes no string parameters, so Ansi has no effect on
-    ''' marshalling here.
-    ''' </summary>
-    Private Declare Ansi Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

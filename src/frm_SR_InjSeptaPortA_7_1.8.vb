@@ -7,11 +7,6 @@ Partial Friend Class frm_SR_InjSeptaPortA_7_1
     Inherits System.Windows.Forms.Form
     Implements ISendModuleConfiguration, Ichk_AddConfigurationToParameters
 
-    ''' <summary>
-    ''' Win32 call. It returns the active window attached to the calling thread's message queue.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 #Region "Mandantory Interface"
 #Region "Timer Execution"
 

@@ -35,14 +35,6 @@ Partial Class frm_SR_InjSeptaPortA_7_1
     Friend WithEvents lbl_Delta2 As System.Windows.Forms.Label
     Friend WithEvents lbl_Delta1 As System.Windows.Forms.Label
 
-    ''' <summary>
-    ''' Win32 GetActiveWindow returns the active window attached to the calling thread's message
-    ''' queue, so it has to be called from the UI thread to see this form. It returns IntPtr.Zero
-    ''' when that thread has no active window. IntPtr keeps the handle at the right width in both
-    ''' 32- and 64-bit processes.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
     Private strctModulePosition As strct_USIModuleNbrModuleActive
     Private iSkipTimerExecutionCounter As Integer
 

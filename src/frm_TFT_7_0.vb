@@ -78,12 +78,6 @@ Friend Class frm_TFT_7_0
 
 
  ''' <summary>
- ''' Returns the active window of the calling thread. The timer ticks on the UI thread, so comparing
- ''' it with Me.Handle tells whether this form has focus.
- ''' </summary>
- Private Declare Function GetActiveWindow Lib "user32" Alias "GetActiveWindow" () As IntPtr ' " new maintained API !!
-
- ''' <summary>
  ''' Passed to mod_Functions_CheckValueSetColor as max and min. For example, the +1.2V rail is
  ''' checked against 1.0 to 1.5. These are Friend fields, so other code in the assembly can change
  ''' the limits at run time.

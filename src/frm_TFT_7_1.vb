@@ -50,12 +50,6 @@ Friend Class frm_TFT_7_1
     Private sMFU_DAC_Offset3 As String = String.Empty
     Private sMFU_DAC_Offset4 As String = String.Empty
 
-    ''' <summary>
-    ''' GetActiveWindow reports the active window attached to the calling thread's message queue. It
-    ''' is compared with Me.Handle to detect whether this form has focus.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 #Region " Define if parameters of this form are used for device configuration ---------------------------------------"
 
     ReadOnly Property pbchk_AddConfigurationToParameters() As Boolean _

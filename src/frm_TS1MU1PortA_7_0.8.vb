@@ -18,12 +18,6 @@ Partial Class frm_TS1MU1PortA_7_0
     'Var: DAC temp
     '-------------------------------------------------------------------------------------------------------------------------------
 
-    ''' <summary>
-    ''' GetActiveWindow only returns the active window of the calling thread. Polling therefore
-    ''' stops while any other window, including a dialog of this program, is active.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" Alias "GetActiveWindow" () As IntPtr
-
     Private Sub chk_ControllerLiveView_CheckedChanged() Handles chk_ControllerLiveView.CheckedChanged
         If chk_ControllerLiveView.Checked = True Then
             chk_ControllerLiveView.BackColor = ProjectWideConstants.cColorLightGreen

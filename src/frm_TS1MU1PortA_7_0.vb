@@ -224,12 +224,5 @@ Partial Friend Class frm_TS1MU1PortA_7_0
 
     'Min/max values fom DAC
 
-    ''' <summary>
-    ''' GetActiveWindow returns a window only if it belongs to the calling thread's message queue,
-    ''' and IntPtr.Zero otherwise, so the result is zero whenever another application holds the
-    ''' focus.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

@@ -5,9 +5,6 @@ Partial Friend Class frm_TS1MU1PortA_7_1
 
 #Region "Variables & Constants & Enums declaration"
 #End Region
-#Region "Form related Subs and Functions"
-    Private Declare Function GetActiveWindow Lib "user32" Alias "GetActiveWindow" () As IntPtr
-#End Region
 
     ''' <summary>
     ''' change color of LiveView checkbox

@@ -68,18 +68,6 @@ Partial Friend Class frm_TS1MU1PortA_7_1
     Friend WithEvents lbl_DeltaCh2 As System.Windows.Forms.Label
     Friend WithEvents lbl_DeltaCh1 As System.Windows.Forms.Label
 
-#Region "Window Forces back to foreground"
-
-    ''' <summary>
-    ''' Win32 GetActiveWindow only reports the active window attached to the calling thread's
-    ''' message queue, and returns IntPtr.Zero when there is none. It gives a useful handle only
-    ''' when called from the UI thread that owns this form. IntPtr keeps the handle pointer-sized in
-    ''' both 32-bit and 64-bit processes.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
-#End Region
-
 #Region "Subfunction Readback Data"
     ''' <summary>
     ''' Holding Form specific position data

@@ -390,11 +390,5 @@ Partial Friend Class frm_TS1MU1PortA_7_2 : Inherits System.Windows.Forms.Form : 
     '------------------------------
     Friend FriendClass_strctInterlockData() As strct_Interlock
 
-    '-------------------------------------------------------------------------------------------
-    '--- DllImport Section
-    '-------------------------------------------------------------------------------------------
-    <System.Runtime.InteropServices.DllImport("user32", EntryPoint:="GetActiveWindow", CharSet:=System.Runtime.InteropServices.CharSet.Ansi, SetLastError:=True, ExactSpelling:=True)> _
-    Private Shared Function GetActiveWindow() As IntPtr
-    End Function
 End Class
 End Namespace

@@ -176,11 +176,5 @@ Partial Friend Class frm_WICM_7_0
 
 #End Region
 
-  ''' <summary>
-  ''' GetActiveWindow only reports the active window attached to the calling thread's message queue,
-  ''' and returns IntPtr.Zero when that thread has none, so call it from the UI thread.
-  ''' </summary>
-  Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

@@ -227,12 +227,5 @@ Partial Friend Class frm_ZFCPortA_7_0
     Private sModuleSerialNumber As String
 #End Region
 
-    ''' <summary>
-    ''' GetActiveWindow returns the handle of the active window attached to the calling thread's
-    ''' message queue, or IntPtr.Zero when that thread has none. It only gives a meaningful result
-    ''' when called from the UI thread.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

@@ -17,12 +17,6 @@ Partial Friend Class frm_ZFCPortA_7_1
     Implements Ichk_AddConfigurationToParameters
     Implements ISendModuleConfiguration
 
-    ''' <summary>
-    ''' Returns the active window of the calling thread. The tick compares it with this form's
-    ''' handle, so only the focused form configures or polls.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 
     Private Sub TimerXXXms_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerXXXms.Tick
 

@@ -206,12 +206,5 @@ Partial Friend Class frm_ZFCPortA_7_1
 
 #End Region
 
-    ''' <summary>
-    ''' GetActiveWindow returns the handle of the active window attached to the calling thread's
-    ''' message queue. It returns IntPtr.Zero when that thread has none, so it must be called on the
-    ''' UI thread and a zero result has to be handled.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

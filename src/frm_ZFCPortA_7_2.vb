@@ -203,12 +203,5 @@ Partial Friend Class frm_ZFCPortA_7_2
     ''' </summary>
     Private sModuleSerialNumber As String
 
-    ''' <summary>
-    ''' GetActiveWindow returns the handle of the active window attached to the calling thread's
-    ''' message queue. It returns IntPtr.Zero when that thread has none, so a call from a thread
-    ''' without a window gets zero.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 End Class
 End Namespace

@@ -12,13 +12,6 @@ Partial Class frm_ZFCPortA_7_4
 
 
 
-#Disable Warning SYSLIB1054 ' Verwenden Sie "LibraryImportAttribute", anstelle von "DllImportAttribute", um die verwaltete Framework zur Laufzeit einen Marshal-Code "generieren Sie DLL-Aufruf" können P/Aufruf bei kompilieren zu erstellen.
-    ''' <summary>
-    ''' Returns the active window of the calling thread, compared against this form's handle.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-#Enable Warning SYSLIB1054 ' Verwenden Sie "LibraryImportAttribute", anstelle von "DllImportAttribute", um die verwaltete Framework zur Laufzeit einen Marshal-Code "generieren Sie DLL-Aufruf" können P/Aufruf bei kompilieren zu erstellen.
-
 
     Private Sub TimerXXXms_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerXXXms.Tick
 

@@ -272,14 +272,6 @@ Partial Friend Class frm_ZFCPortA_7_4
     Private bMultiLoadMainPC As Boolean
 
 
-    ''' <summary>
-    ''' Win32 GetActiveWindow returns the active window attached to the calling thread's message
-    ''' queue, or IntPtr.Zero when that thread has none. It only gives a useful handle when called
-    ''' on the thread that owns this form. The declaration has no string parameters, so the default
-    ''' Ansi character set of Declare has no effect here.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 #End Region
 
 

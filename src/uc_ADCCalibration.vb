@@ -8,9 +8,6 @@ Namespace Power_Config_Advanced
 Friend Class uc_ADCCalibration
     Inherits System.Windows.Forms.UserControl
 
-    'In order to receive a handle to the active window
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
     ''' <summary>
     ''' Calibation sate machine
     ''' </summary>

@@ -204,8 +204,6 @@ Partial Friend Class uc_ADCCalibration_16Bits
     ' #8620: disable Controls of cal window during Cal time
 
 
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 
     ''' <summary>
     ''' InitializeComponent creates every WithEvents control and attaches the Handles clauses. No

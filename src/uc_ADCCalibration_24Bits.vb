@@ -61,12 +61,6 @@ Partial Class uc_ADCCalibration_24Bits
     Private dMainADCValue As Double
     Private bFSPxxx_FSPImageStatus_Bit0_FSPImgReady As Boolean      ' True = stopped
 
-    ''' <summary>
-    ''' Returns the handle of the active window attached to the calling thread's message queue, or
-    ''' IntPtr.Zero when that thread has none.
-    ''' </summary>
-    Private Declare Ansi Function GetActiveWindow Lib "user32" () As IntPtr
-
 #End Region
 
 End Class

@@ -871,12 +871,6 @@ Friend Class uc_DataStorage
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Win32 GetActiveWindow returns the active window of the calling thread. It returns something
-    ''' other than the parent form while a dialog is open or the application is in the background,
-    ''' and the check above uses this.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
 #End Region
 
 End Class

@@ -15,10 +15,6 @@ Public Class uc_MFUConfigurationDiagnosis
 
 #Region "Declarations"
 
-    ''' <summary>
-    ''' Used to handle device responses only while this application's window is the active one.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" Alias "GetActiveWindow" () As IntPtr
     Private iParentUSINr As Integer = -1
     Private iParentModuleNr As Integer = -1
     Private sParentName As String = String.Empty

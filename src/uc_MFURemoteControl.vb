@@ -32,12 +32,6 @@ Partial Friend Class uc_MFURemoteControl
     Friend WithEvents lbl_TimerNotRuning As Label
 
     ''' <summary>
-    ''' Returns the active window of the calling thread's message queue, or zero when that thread
-    ''' owns no active window.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
-    ''' <summary>
     ''' Sending goes through whoever handles this event. If nothing is attached, RaiseEvent does
     ''' nothing and no data is queued.
     ''' </summary>

@@ -62,17 +62,6 @@ Partial Public Class uc_MFUintScope
 
 #End Region
 
-#Region "     Windows 'Active'       "
-
-    ''' <summary>
-    ''' Declared without an explicit charset and bound to user32, this returns the handle of the
-    ''' active window attached to the calling thread's message queue, or zero when that thread owns
-    ''' none. The IntPtr return keeps the handle pointer-sized in both 32-bit and 64-bit processes.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
-#End Region
-
 #Region "     Private DECLARATIONS       "
 
     ' TraceData

@@ -15,8 +15,6 @@ Partial Public Class uc_MFUintScope_4ch
 
 #Region "Attributes"
 
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
     'Scope relevant variables
 
 #End Region '######################################################################################################################################

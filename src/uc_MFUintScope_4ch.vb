@@ -53,16 +53,6 @@ Partial Public Class uc_MFUintScope_4ch
     ''' </summary>
     Private bAtLeastOneDigitalChannelIsActive As Boolean
 
-#Region "Form GetActiveWindow (recognises which window has the focus)"
-
-    ''' <summary>
-    ''' Win32 returns the active window only for the calling thread's message queue, and IntPtr.Zero
-    ''' when that thread has none, so call it from the UI thread.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
-#End Region
-
 #Region "GetActiveWindow -Form"
 
 #End Region

@@ -69,9 +69,6 @@ Partial Public Class uc_SPI_ADC_Module_03_00
 
 #Region "Declarations"
 
-    'see   http://www.pinvoke.net/default.aspx/user32.GetActiveWindow
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
     Private _handler As System.EventHandler
 
     Public Event evt_uc_WritesIntoUSBSendBuffer As evt_uc_WritesIntoUSBSendBufferEventHandler

@@ -75,13 +75,6 @@ Partial Public Class uc_SPI_IO_Extension_Module_00_00
 
     Public Event evt_uc_SPI_IO_Extension_UpdateInterlockSettings As evt_uc_SPI_IO_Extension_UpdateInterlockSettingsEventHandler
 
-    ''' <summary>
-    ''' Win32 call that returns the handle of the active window attached to the calling thread's
-    ''' message queue, or IntPtr.Zero if that thread has no active window. So a result of zero can
-    ''' simply mean another application has the focus.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 #End Region
 
 #Region "Properties"

@@ -4,8 +4,6 @@ Namespace Power_Config_Advanced
 Public Class uc_SPI_MainsSync_Module_02_00
     Implements IMyTabPageWasSelected
 
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
     Friend bFSP101InitializationDone As Boolean = False
     ''' <summary>
     ''' ID and version are compared as two-character text, so the leading zero is required.

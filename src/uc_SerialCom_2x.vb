@@ -1,13 +1,6 @@
 Namespace Power_Config_Advanced
 Public Class uc_SerialCom_2x
 
-#Region ": Import and global variables for saving windowposition (bring window to front if already loaded"
-
-    ' ----- Import and global variables for saving windowposition (called from function GetActiveWindow) -----
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
-#End Region ': Import and global variables for saving windowposition (bring window to front if already loaded)
-
 #Region ": Events for forwarding to USI sending buffer USB_USI_DataSendBuffer or up to the main form etc."
 
     Public Event evt_WriteIntoUSBSendBuffer(ByVal sender As Object, ByVal e As ACU_Controls.USICommunication)

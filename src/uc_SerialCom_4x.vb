@@ -31,12 +31,6 @@ Public Class uc_SerialCom_4x
     ''' </summary>
     Private iSkipTimerExecutionCounter As Integer
 
-    ''' <summary>
-    ''' Returns the active window of the calling thread. It is compared with the parent form's
-    ''' handle so polling stops while another window is active.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
     <Description("USI-Nummer des Parent-Moduls"), DefaultValue("-1")> Friend Property piParentUSINr() As Integer
         Get
             piParentUSINr = iParentUSINr
