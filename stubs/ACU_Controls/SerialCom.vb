@@ -192,6 +192,13 @@ Namespace ACU_Controls
             RaiseEvent evt_WriteIntoUSBSendBuffer(Me, New USICommunication("WR", piParentUSINr, piParentModuleNr, psFSPXXX_SerialCom_X_ErrorGenCfg,
                                                                             If(chk_ErrGenCfg.Checked, "1", "0") & iBitLength.ToString("X2")))
         End Sub
+
+        ''' <summary>Marks the link's fields, its multiplexers' too, as unchanged.</summary>
+        Public Shadows Sub ChangeAllFieldBackColorsToUnchangedFieldContent()
+            MyBase.ChangeAllFieldBackColorsToUnchangedFieldContent()
+            mco_SerialComSendMux.ChangeAllFieldBackColorsToUnchangedFieldContent()
+            mco_SerialComRcvdMux.ChangeAllFieldBackColorsToUnchangedFieldContent()
+        End Sub
 #End Region
 
 #Region "Private"
