@@ -891,6 +891,7 @@ Namespace ACU_Controls
             Dim iRow As Integer = SelectedRow()
             Dim oEntry As InterlockEntry = EntryAt(iRow)
             If oEntry Is Nothing Then Return
+            Dim sBefore As String = UserSettingsOf(oEntry)
             oEntry.sTFTDisplayedName = tbo_TFTDisplayedName.Text
             Dim dThreshold As Double
             If Double.TryParse(tbo_ThresholdSetValue.Text.Replace(",", "."), Globalization.NumberStyles.Float,
@@ -905,10 +906,18 @@ Namespace ACU_Controls
             For iLine As Integer = 0 To ciMaxTriplines - 1
                 oEntry.abConnectedToTripline(iLine) = chk_ConnectedToTripline(iLine).Checked
             Next
+            If UserSettingsOf(oEntry) = sBefore Then Return
             ShowRow(iRow)
             OnUserChangedControlSettings()
             RaiseEvent UpdateInterlockList(Me, EventArgs.Empty)
         End Sub
+
+        ''' <summary>The settings of an entry that the user may change, as one text to compare.</summary>
+        Private Shared Function UserSettingsOf(ByVal oEntry As InterlockEntry) As String
+            Return String.Join("|", oEntry.sTFTDisplayedName, oEntry.dComparatorThresholdSetValue, oEntry.bCapturePending,
+                               oEntry.bCaptureMemorized, oEntry.bConditionallyEnabled, oEntry.bArmedByHWJumperSetValue,
+                               oEntry.bDigitalFilterIsEnabled, String.Join(",", oEntry.abConnectedToTripline))
+        End Function
 
         Private Sub SpecialComboBox_SelectionChangeCommitted(sender As Object, e As EventArgs)
             Dim iList As Integer = Array.IndexOf(cbo_Special, sender)
