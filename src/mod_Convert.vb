@@ -383,5 +383,27 @@ Module mod_Convert
   End Function
 #End Region
 
+#Region "Short names, as the decoders and forms of the older module versions call these functions"
+  Friend Function FSPStringIntoInteger(ByVal FSPNumberAsString As String) As Integer
+    Return mod_Convert_FSPStringIntoInteger(FSPNumberAsString)
+  End Function
+
+  Friend Function IntegerToDouble32BitScale(ByVal iInput As Integer) As Double
+    Return mod_Convert_IntegerToDouble32BitScale(iInput)
+  End Function
+
+  Friend Function LongToHexString(ByVal l As Long, ByVal iLengthOfStringInNibbles As Integer) As String
+    Return mod_Convert_LongToHexString(l, iLengthOfStringInNibbles)
+  End Function
+
+  Friend Function DoubleToHexString(ByVal dDoubleValue As Double, ByVal iLengthOfHexStringInNibble As Integer, Optional ByVal dMaxValue As Double = 11, Optional ByVal dMinValue As Double = -11, Optional ByVal iNmbOfBitsForBitSignificance As Integer = 32, Optional ByVal dBitSignificance As Double = 5.122274161577754E-09) As String
+    Return mod_Convert_DoubleToHexString(dDoubleValue, iLengthOfHexStringInNibble, dMaxValue, dMinValue, iNmbOfBitsForBitSignificance, dBitSignificance)
+  End Function
+
+  Friend Function StringToDouble(ByVal sStringValue As String) As Double
+    Return mod_Convert_StringToDouble(sStringValue)
+  End Function
+#End Region
+
 End Module
 End Namespace

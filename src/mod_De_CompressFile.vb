@@ -161,8 +161,8 @@ Module mod_De_CompressFile
                 sFT_Request_Array_CheckSum_Field = "0" + sFT_Request_Array_CheckSum_Field
             End If
 
-            If ((sFT_Request_Array_CheckSum_Field(1) = FT_Request_Array(iNumBytesRead - 2)) And _
-                (sFT_Request_Array_CheckSum_Field(0) = FT_Request_Array(iNumBytesRead - 3))) Then
+            If ((AscW(sFT_Request_Array_CheckSum_Field(1)) = FT_Request_Array(iNumBytesRead - 2)) And _
+                (AscW(sFT_Request_Array_CheckSum_Field(0)) = FT_Request_Array(iNumBytesRead - 3))) Then
                 If Not System.IO.Directory.Exists(sPathAndName + "\ReadBackCfg") Then
                     My.Computer.FileSystem.CreateDirectory(sPathAndName + "\ReadBackCfg")
                 End If

@@ -95,5 +95,18 @@ Module mod_Events
     Friend Sub mod_Events_frmSetup_To_frmFirmwareUpdate_USIScanDone(ByVal sender As System.Object, ByVal e As System.EventArgs)
         RaiseEvent evt_modEvents_frmSetup_To_frmFirmwareUpdate_USIScanDone(sender, e)
     End Sub
+    '' Short names, as the decoders and forms of the older module versions call these ----------------------
+    Friend Function WriteIntoUSBSendBuffer(ByVal sRDWR As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal sFSPNr As String, Optional ByVal sFSPData As String = "") As Boolean
+        Return mod_Events_WriteIntoUSBSendBuffer(sRDWR, iUSINr, iModuleNr, sFSPNr, sFSPData)
+    End Function
+    Friend Sub ForwardReadFSPData(ByVal sDataToBeDecoded As String)
+        mod_Events_ForwardReadFSPData(sDataToBeDecoded)
+    End Sub
+    Friend Sub Send_ucDataLoggerMuxControlSelectionChanged_To_frmDataLogger(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        mod_Events_Send_ucDataLoggerMuxControlSelectionChanged_To_frmDataLogger(sender, e)
+    End Sub
+    Friend Sub ModuleCallToEnableDummyModuleUSIConnectionOnFrmSetup(ByVal sfrmName As String)
+        mod_Events_ModuleCallToEnableDummyModuleUSIConnectionOnFrmSetup(sfrmName)
+    End Sub
 End Module
 End Namespace

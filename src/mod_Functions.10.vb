@@ -214,7 +214,7 @@ Partial Module mod_Functions
     ''' <param name="colNeg">Color of label text if dValue < 0</param>
     ''' <param name="sFormatString">Format string for string value</param>
     ''' <remarks></remarks>
-    Friend Sub mod_Functions_FormatAndColorLabel(ByVal lblObjekt As Label, _
+    Friend Sub mod_Functions_FormatAndColorLabel(ByVal lblObjekt As Windows.Forms.Label, _
                                                       ByVal dValue As Double, _
                                                       ByVal colPos As Color, _
                                                       ByVal colNeg As Color, _
@@ -522,7 +522,7 @@ Partial Module mod_Functions
         ' a module type other than nothing.
         For i As Integer = 1 To 10
             For iChecks As Integer = 1 To 8
-                If FriendGlobal_strctModuleInfo(i, iChecks).MinRequirementsForPCA.iPCAModuleTypeNumber <> ModuleTypeACUMDDRC.nothing Then
+                If FriendGlobal_strctModuleInfo(i, iChecks).MinRequirementsForPCA.iPCAModuleTypeNumber <> enum_PCAModuleTypeNumber.cPCAModuleType_Disabled Then
                     bModuleExists = True
                     Exit For
                 End If
@@ -553,7 +553,7 @@ Partial Module mod_Functions
     ''' Check, if a string is wider than a label and shorten it, if necessary.
     ''' </summary>
     ''' <remarks></remarks>
-    Friend Function mod_Functions_ShortenLabelText(ByVal lbl As Label, Optional ByVal slt As String = "") As String
+    Friend Function mod_Functions_ShortenLabelText(ByVal lbl As Windows.Forms.Label, Optional ByVal slt As String = "") As String
         'slt is the word to shorten, used for testing. The testing value has to be adapted to the label value.
         'e.g. label.text = sLabelTextX yields in testing value slt instead of sLabelTextX
 

@@ -15,8 +15,8 @@ Partial Module mod_Functions
 
 #Region "Events"
 
-    Friend Event evt_modFunctions_To_frmMain_FillToolStripForModuleDirectAccessWithButtons()
-    Friend Event evt_modFunctions_To_frmMain_mnuToolsAcceptanceTest_Click()
+    Friend Event evt_modFunctions_To_frmMain_FillToolStripForModuleDirectAccessWithButtons As evt_modFunctions_To_frmMain_FillToolStripForModuleDirectAccessWithButtonsEventHandler
+    Friend Event evt_modFunctions_To_frmMain_mnuToolsAcceptanceTest_Click As evt_modFunctions_To_frmMain_mnuToolsAcceptanceTest_ClickEventHandler
 
 #End Region
 
@@ -28,6 +28,44 @@ Partial Module mod_Functions
         ' Example: "ABCDEF" with 2 gives "EF".
         mod_Functions_StringRight = sString.Substring(sString.Length - iLength)
 
+    End Function
+
+    ' Short names, as the decoders and forms of the older module versions call these functions
+    Friend Function StringRight(ByVal sString As String, ByVal iLength As Integer) As String
+        Return mod_Functions_StringRight(sString, iLength)
+    End Function
+
+    Friend Function CheckSmallerZero(ByVal Value As Integer) As Integer
+        Return mod_Functions_CheckSmallerZero(Value)
+    End Function
+
+    Friend Function CheckValueSetColor(ByVal dValue As Double, ByVal dMaxValue As Double, ByVal dMinValue As Double, _
+                                       ByVal ColorValueOutOfBoundary As Color, ByVal ColorValueInsideBoundary As Color) As Color
+        Return mod_Functions_CheckValueSetColor(dValue, dMaxValue, dMinValue, ColorValueOutOfBoundary, ColorValueInsideBoundary)
+    End Function
+
+    Friend Function ChooseColorDependantOnBooleanValue(ByVal bValue As Boolean, ByVal ColorValueTrue As Color, ByVal ColorValueFalse As Color) As Color
+        Return mod_Functions_ChooseColorDependantOnBooleanValue(bValue, ColorValueTrue, ColorValueFalse)
+    End Function
+
+    Friend Function CheckIfSpecificBitIsSet(ByVal ulNumValue As ULong, ByVal bBitPosition As Integer) As Boolean
+        Return mod_Functions_CheckIfSpecificBitIsSet(ulNumValue, bBitPosition)
+    End Function
+
+    Friend Function CheckIfSpecificBitIsSet(ByVal uiNumValue As UInteger, ByVal bBitPosition As Integer) As Boolean
+        Return mod_Functions_CheckIfSpecificBitIsSet(uiNumValue, bBitPosition)
+    End Function
+
+    Friend Function GenerateBitValue(ByVal sBitPosition As Integer, ByVal bBitValue As Boolean) As Long
+        Return mod_Functions_GenerateBitValue(sBitPosition, bBitValue)
+    End Function
+
+    Friend Function ExtractNibbleAndGetItsValueAsInteger(ByVal ulInputValue As ULong, ByVal iPosOfFirstNibbleBit As Integer) As Integer
+        Return mod_Functions_ExtractNibbleAndGetItsValueAsInteger(ulInputValue, iPosOfFirstNibbleBit)
+    End Function
+
+    Friend Function FormSelect(ByVal iUSINr As Integer, ByVal iModuleNr As Integer) As Form
+        Return mod_Functions_FormSelect(iUSINr, iModuleNr)
     End Function
 
 

@@ -100,6 +100,15 @@ Module mod_General
         ' If any step throws, the path is returned as it stands at that point.
         Return sPath
     End Function
+
+    ''' <summary>
+    ''' Appends a text (UTF-8) to an open file stream.
+    ''' </summary>
+    Friend Sub AddTextToFile(ByVal fs As FileStream, ByVal sText As String)
+        Dim byteInfo As Byte() = New System.Text.UTF8Encoding(True).GetBytes(sText)
+        fs.Write(byteInfo, 0, byteInfo.Length)
+    End Sub
+
     'Needs shlwapi.dll
     <System.Runtime.InteropServices.DllImport("shlwapi.dll", SetLastError:=True, _
             CharSet:=System.Runtime.InteropServices.CharSet.Auto)> _

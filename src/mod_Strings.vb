@@ -120,5 +120,16 @@ Module mod_Strings
         sInput = sInput.Replace("ä", "ae").Replace("Ä", "Ae").Replace("ö", "oe").Replace("Ö", "Oe").Replace("ü", "ue").Replace("Ü", "Ue").Replace("ß", "ss")
         Return sInput
     End Function
+#Region "Short names, as the forms of the older module versions call these functions"
+    Friend Function CheckAndFormatValue(ByVal sText As String,
+                                        ByVal dMaxValue As Double, ByVal dMinValue As Double,
+                                        Optional ByVal sErrorText As String = "The value must not",
+                                        Optional ByVal sUnit As String = "V", Optional ByVal sNumberFormat As String = "0,00",
+                                        Optional ByVal sControlName As String = "Value check failed",
+                                        Optional ByVal bSuppressShowMsg As Boolean = False) As String
+        Return mod_Strings_CheckAndFormatValue(sText, dMaxValue, dMinValue, sErrorText, sUnit, sNumberFormat, sControlName, bSuppressShowMsg)
+    End Function
+#End Region
+
 End Module
 End Namespace

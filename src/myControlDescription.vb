@@ -9,7 +9,7 @@ Friend Class myControlDescription
     Public frmForm As Form
     Public ctlRef As Control
 
-    Public Sub New(ByVal scControlName As String, ByVal tcControlType As Control, ByVal scTabPageName As String, ByVal frmcForm As Form, ByRef ctlcRef As Control)
+    Public Sub New(ByVal scControlName As String, ByVal tcControlType As Control, ByVal scTabPageName As String, ByVal frmcForm As Form, Optional ByRef ctlcRef As Control = Nothing)
         Me.sControlName = scControlName
         Me.tControlType = tcControlType
         Me.sTabPageName = scTabPageName
