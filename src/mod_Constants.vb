@@ -93,6 +93,38 @@ Module mod_Constants
     End Enum
 
     ''' <summary>
+    ''' Bit positions in the status nibble of FSP017_DataStorageStatus (4th character of the reply).
+    ''' </summary>
+    Friend Enum enum_FSP017_DataStorageStatus
+        WriteComplete = 0
+        ReadComplete = 1
+        TriggerCondDetected = 2
+        maskWriteCompleted = WriteComplete
+        maskReadCompleted = ReadComplete
+        maskTriggerConditionDetected = TriggerCondDetected
+    End Enum
+
+    ''' <summary>
+    ''' Bit positions of the fields in FSP018_DataStorageCfg (12 hex digits, 48 bits): the data source
+    ''' multiplexer in bits 47..44, the number of pre-trigger values in bits 43..28 and the number of
+    ''' skipped values in bits 27..12.
+    ''' </summary>
+    Friend Enum enum_FSP018_DataStorageCfg
+        NumSkippedValues = 12
+        PreTriggerVal = 28
+        DS_Source = 44
+    End Enum
+
+    ''' <summary>
+    ''' Bit positions in FSP001_ModuleStatus of the MFU: bit 21 set means the MFU is not in local mode,
+    ''' the nibble starting at bit 16 holds the unit status (2 = unit off).
+    ''' </summary>
+    Friend Enum enum_FSP001_ModuleStatus
+        GFChainOut = 16
+        LockRequired = 21
+    End Enum
+
+    ''' <summary>
     ''' The module types PCA knows. The number is what .xpc7 files store as iPCAModuleTypeNumber and
     ''' the index into FriendGlobal_strctAvailableModulesDefinition. The values run from 0 without a gap
     ''' (frm_Setup walks them by index); a retired type keeps its number and gets "_Formerly_" in its name.

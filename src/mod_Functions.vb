@@ -202,6 +202,99 @@ Partial Module mod_Functions
         Return bReturnValue
     End Function
 
+    ''' <summary>
+    ''' Copies the content of every control in lstControls from the old form (tabMaster, slot 99/99)
+    ''' into the control of the same name in the new form (tabSlave). A control found in one form only
+    ''' is reported in sReturnMsg (by mod_Functions_SearchInsideActiveFormForControl), as are combo box
+    ''' entries that had to move or could not be taken over.
+    ''' Returns False if one of the forms is missing or the user closed the progress bar.
+    ''' </summary>
+    Private Function mod_Functions_PerformTheActualModuleMigration(ByVal lstControls As List(Of myControlDescription), _
+                                                                   ByVal tabMaster As Form, _
+                                                                   ByVal tabSlave As Form, _
+                                                                   ByVal frmProgressBar As frm_ProgressBar, _
+                                                                   ByRef sReturnMsg As String) As Boolean
+        Dim ctlOld As Control
+        Dim ctlNew As Control
+        Dim sTabPage As String
+        Dim sWarnings As String = String.Empty
+        Dim bDoNotContinueToDisplayMessagesOfTheSameType_ComboBox As Boolean = False
+        Dim iIndex As Integer = 0
+
+        If tabMaster Is Nothing Or tabSlave Is Nothing Then Return False
+
+        frmProgressBar.piMaxValue = lstControls.Count
+        For Each ctlDescription As myControlDescription In lstControls
+            ' The progress bar is disposed when the user closed it: stop migrating
+            If frmProgressBar.IsDisposed Then Return False
+
+            iIndex += 1
+            frmProgressBar.piCurrentValue = iIndex
+            sTabPage = ctlDescription.sTabPageName
+
+            ' The description holds the control of one form; its counterpart is searched by name in the other one
+            If ctlDescription.frmForm Is tabMaster Then
+                ctlOld = ctlDescription.tControlType
+                ctlNew = mod_Functions_SearchInsideActiveFormForControl("", ctlDescription.sControlName, "", tabSlave, sReturnMsg, sTabPage)
+            Else
+                ctlNew = ctlDescription.tControlType
+                ctlOld = mod_Functions_SearchInsideActiveFormForControl("", ctlDescription.sControlName, "", tabMaster, sReturnMsg, sTabPage)
+            End If
+
+            If ctlOld IsNot Nothing And ctlNew IsNot Nothing Then
+                mod_Functions_MigrateControlContent(ctlOld, ctlNew, tabMaster, tabSlave, sTabPage, sWarnings, bDoNotContinueToDisplayMessagesOfTheSameType_ComboBox)
+            End If
+        Next
+
+        sReturnMsg &= sWarnings
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Copies the content of one control of the old form into the control of the new form: text,
+    ''' check state, selected entry, value. Container controls (user controls, group boxes, panels)
+    ''' hand on to their child controls of the same name.
+    ''' </summary>
+    Private Sub mod_Functions_MigrateControlContent(ByVal ctlOld As Control, ByVal ctlNew As Control, _
+                                                    ByVal tabMaster As Form, ByVal tabSlave As Form, _
+                                                    ByVal sTabPage As String, ByRef sWarnings As String, _
+                                                    ByRef bDoNotContinueToDisplayMessagesOfTheSameType_ComboBox As Boolean)
+        Try
+            If TypeOf ctlOld Is ComboBox And TypeOf ctlNew Is ComboBox Then
+                Dim cboOld As ComboBox = DirectCast(ctlOld, ComboBox)
+                Dim cboNew As ComboBox = DirectCast(ctlNew, ComboBox)
+                If cboOld.Items.Count > 0 And cboNew.Items.Count > 0 And cboOld.SelectedIndex >= 0 Then
+                    cboNew.SelectedIndex = mod_Functions_MigrateMuxControlComboBoxItemsAndChangeIndexIfNeeded(cboOld.Items, cboOld.SelectedIndex, cboNew.Items, cboNew.Name, sWarnings, _
+                                                                                                                bDoNotContinueToDisplayMessagesOfTheSameType_ComboBox, _
+                                                                                                                tabMaster.Name, tabSlave.Name, cboOld.Name, cboNew.Name, sTabPage)
+                ElseIf cboOld.DropDownStyle <> ComboBoxStyle.DropDownList Then
+                    cboNew.Text = cboOld.Text
+                End If
+            ElseIf TypeOf ctlOld Is CheckBox And TypeOf ctlNew Is CheckBox Then
+                DirectCast(ctlNew, CheckBox).Checked = DirectCast(ctlOld, CheckBox).Checked
+            ElseIf TypeOf ctlOld Is RadioButton And TypeOf ctlNew Is RadioButton Then
+                DirectCast(ctlNew, RadioButton).Checked = DirectCast(ctlOld, RadioButton).Checked
+            ElseIf TypeOf ctlOld Is NumericUpDown And TypeOf ctlNew Is NumericUpDown Then
+                DirectCast(ctlNew, NumericUpDown).Value = Math.Min(Math.Max(DirectCast(ctlOld, NumericUpDown).Value, DirectCast(ctlNew, NumericUpDown).Minimum), DirectCast(ctlNew, NumericUpDown).Maximum)
+            ElseIf TypeOf ctlOld Is TrackBar And TypeOf ctlNew Is TrackBar Then
+                DirectCast(ctlNew, TrackBar).Value = Math.Min(Math.Max(DirectCast(ctlOld, TrackBar).Value, DirectCast(ctlNew, TrackBar).Minimum), DirectCast(ctlNew, TrackBar).Maximum)
+            ElseIf TypeOf ctlOld Is TextBoxBase And TypeOf ctlNew Is TextBoxBase Then
+                ctlNew.Text = ctlOld.Text
+            ElseIf ctlOld.HasChildren And ctlNew.HasChildren Then
+                ' User controls, group boxes and panels: migrate the child controls that have the same name
+                For Each ctlOldChild As Control In ctlOld.Controls
+                    If Not TypeOf ctlOldChild Is Label And Not TypeOf ctlOldChild Is Button And ctlOldChild.Name <> String.Empty Then
+                        If ctlNew.Controls.ContainsKey(ctlOldChild.Name) Then
+                            mod_Functions_MigrateControlContent(ctlOldChild, ctlNew.Controls(ctlOldChild.Name), tabMaster, tabSlave, sTabPage, sWarnings, bDoNotContinueToDisplayMessagesOfTheSameType_ComboBox)
+                        End If
+                    End If
+                Next
+            End If
+        Catch ex As Exception
+            sWarnings &= "WARNING: The control {" & ctlOld.Name & "} on TabPage {" & sTabPage & "} could not be migrated: " & ex.Message & vbNewLine & "---------------" & vbNewLine & vbNewLine
+        End Try
+    End Sub
+
 #End Region
 
 End Module

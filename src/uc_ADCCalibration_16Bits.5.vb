@@ -74,6 +74,59 @@ Partial Class uc_ADCCalibration_16Bits
         Aborted
         Done
 
+        ' States of the calibration state machine (Timer tick): in the order of its Case blocks, so that the
+        ' numbers the buttons set (2 start calibration, 42 measure values, 45 stopped manually) fit.
+        ' 0 is idle, where the live view runs.
+        mADCCableration_LiveView = 0
+        mADCCalibration_Start = 1
+        mADCCalibration_CheckNiosVersionStart = 2
+        mADCCalibration_CheckNiosVersionWait = 3
+        mADCCalibration_Measure = 4
+        mADCCalibration_Measure_CheckMFUModuleStatusLocalStart = 5
+        mADCCalibration_PSURequestSWCPUStatusStart = 6
+        mADCCalibration_PSURequestSWCPUStatusWait = 7
+        mADCCalibration_Measure_TriggerOff_Start = 8
+        mDataStorageStatus_Wait = 9
+        mADCCalibration_MeasurementRequestModuleStatusStartRead = 10
+        mDataStorageCfg_Wait = 11
+        mDataStorageCfg_SetDataSource = 12
+        mDataStorageCfg_Reset_Set = 13
+        mDataStorageCfg_Reset_Clear = 14
+        mDataStorageStatus_CheckCleared = 15
+        mDataStorageCfg_Trigger_Set = 16
+        mDataStorageStatus_CheckTriggerDetected = 17
+        mDataStorageCfg_Trigger_Clear = 18
+        mDataStorageStatus_CheckWriteComplete = 19
+        mDataStorageCfg_Read_Set = 20
+        mHighSpeedStream_Request = 21
+        mHighSpeedStream_Read = 22
+        mHighSpeedStream_Wait = 23
+        mADCCalibration_ReadADCResults_NotUsed_Done = 24
+        mADCCalibration_ClearLists = 25
+        mADCCalibration_ResetOffsetAndGain = 26
+        mADCCalibration_OffsetMeasurement_Prompt = 27
+        mADCCalibration_OffsetMeasurement_Decode = 28
+        mADCCalibration_OffsetMeasurement_Show = 29
+        mADCCalibration_OffsetMeasurement_Write = 30
+        mADCCalibration_OffsetMeasurement_Graph = 31
+        mADCCalibration_GainMeasurement_Prompt = 32
+        mADCCalibration_GainMeasurement_Decode = 33
+        mADCCalibration_GainMeasurement_Show = 34
+        mADCCalibration_GainMeasurement_Write = 35
+        mADCCalibration_GainMeasurement_Graph = 36
+        mADCCalibration_SecondOffsetMeasurement_Prompt = 37
+        mADCCalibration_SecondOffsetMeasurement_Wait = 38
+        mADCCalibration_SecondGainMeasurement_Prompt = 39
+        mADCCalibration_SecondGainMeasurement_Wait = 40
+        mADCCalibration_CheckTolerances = 41
+        mDataMeasurement_Start = 42
+        mExtractingDataAndDoingAction = 43
+        mEnd_SomethingWentWrong = 44
+        mEnd_StoppedManually = 45
+        mEnd_ResetDataStorageCfg = 46
+        mEndX = 47
+        mADCCalibration_Idle = 0
+
     End Enum
 
     ' index of Histogram series...
@@ -87,6 +140,12 @@ Partial Class uc_ADCCalibration_16Bits
         OffsetAFTERCalibration
         GainAFTERCalibration
         MeasuredValues
+        ' The same indexes under the names the histogram display uses
+        Offset_BEFORE_calibration = OffsetBEFORECalibration
+        Gain_BEFORE_calibration = GainBEFORECalibration
+        Offset_AFTER_calibration = OffsetAFTERCalibration
+        Gain_AFTER_calibration = GainAFTERCalibration
+        Measured_Values = MeasuredValues
     End Enum
 
     ''' <summary>
