@@ -5,6 +5,11 @@ Option Strict On
 Namespace Power_Config_Advanced
 Public Class GenericPCAClass
 
+   ''' <summary>
+   ''' USI number of the form that describes the whole device (PSU data, load): the MFU at USI 0, module 0
+   ''' </summary>
+   Friend Const DeviceDescriptionMDIForm As Integer = 0
+
 
    ''' <summary>
    ''' Bring a form to front
