@@ -154,7 +154,12 @@ Public Class MyOwnProgressBar
 
       ' First paint the borders and background of the progress bar. For this  
       ' we are using the ProgressBarRenderer class. 
-      System.Windows.Forms.ProgressBarRenderer.DrawHorizontalBar(e.Graphics, DisplayRectangle)
+      ' Without visual styles (Mono) the renderer throws, so a plain border is drawn there.
+      If System.Windows.Forms.ProgressBarRenderer.IsSupported Then
+         System.Windows.Forms.ProgressBarRenderer.DrawHorizontalBar(e.Graphics, DisplayRectangle)
+      Else
+         ControlPaint.DrawBorder(e.Graphics, DisplayRectangle, SystemColors.ControlDark, ButtonBorderStyle.Solid)
+      End If
 
       ' Now, we need to paint the interior. 
       ' To paint in our style, we use a linear  
