@@ -43,11 +43,6 @@ Partial Friend Class frm_DataLogger
 
     Dim lst_clsDataTableForDataLoggerDataNormalization As New List(Of cls_DataTableForDataLoggerDataNormalization)
 
-    ''' <summary>
-    ''' Because of As New, each logger window creates its own normalize tool form when it is
-    ''' constructed, before the constructor body runs.
-    ''' </summary>
-    Private Property frm_DataLoggerNormalizeTool_evts As New frm_DataLoggerNormalizeTool
 
     Private iSynchonizeTimer As Integer = 0
     Private iSynchonizeTimerMax As Integer = 0

@@ -45,6 +45,80 @@ Partial Public Class frm_ExciteSPIModules
     ''' <summary>
     ''' InitializeComponent must run before any control on the form is used.
     ''' </summary>
+    ''' <summary>
+    ''' States of the EEPROM programming machine in Timer_500ms_Tick (Idle = 0: no write running).
+    ''' </summary>
+    Public Enum enum_ProgEEPROMState
+        Idle
+        ButtonProgEECfg__Click
+        CheckIfModuleIDIsCorrect
+        WaitingForFSPAnswer
+        SPIEEPROMCfgRegRequest
+        CheckCfgEEPROMBitState
+        CheckSPIModulBusyState
+        WaitForFSP106ExtSPSIDDReadCycleFinished
+        SPIEEPROMCfgModifClearIt
+        SPIEEPROMCfgEEPROMSelect
+        SPIEEPROMCfgEEPROMData
+        SPIEEPROMCfgEEPROMDataTrig
+        SPIEEPROMCfgClearBitField
+        SPIEEPROMCfgLaunchIt
+        ProgrammationAborted
+        AllDoneRstForNxtCycle
+    End Enum
+
+    ''' <summary>
+    ''' States of the ADC calibration machine in Timer_500ms_Tick (Idle = 0: no calibration running).
+    ''' </summary>
+    Public Enum enum_ADCCalibrationState
+        Idle
+        AbortSuccess
+        StartsCalibration
+        ModuleStatusRequestWaitAnswer
+        SysPwRSTCheck
+        SysPwRSTCheckWaitAnswer
+        DataStorageRequestStatus
+        DataStorageRequestStatusWaitAnswer
+        DataStorageRequestConfig
+        DataStorageRequestConfigComplete
+        DataStorageRequestConfigProcessing
+        DataStorageForcedTrigger1
+        DataStorageSetForcedTrigger1
+        DataStorageClearForcedTrigger1
+        DataStorageStatusCheckForcedTrigger1
+        DataStorageStartFirstMeasureCycle
+        DataStorageCheckStatusAfterStartFirstMeasureCycle
+        DataStorageStartDataTransfer
+        DataStorageCheckStatusAfterDataTransfer
+        DataStorageSetWriteFinished
+        DataStorageStartTransferData
+        DataStorageTransferDataToHost
+        DataStorageWaitAnswer
+        DataForFactoryBinnedOffsetSetupMeasurement
+        ADCOffsetStartMeasurement
+        ADCOffsetConnect50OhmLoad
+        DecodeADCOffset
+        SetupRawADCAverageOffsetGainReady
+        ADCGainStartMeasurement
+        DecodeADCGain
+        SetupADCGainReady
+        SetupEndOk
+        WaitWriteEndOrTimeout
+        SomethingWentWrong
+        MeasurementAborted
+        CalibrationFailed
+        CalibrationSucess
+    End Enum
+
+    ''' <summary>
+    ''' Which EEPROM content the next Write puts into the module; each write moves on to the next one.
+    ''' </summary>
+    Public Enum enum_EEPROMContentToProgrammState
+        OrginalCalibration
+        RoundRobinMeasurement_dBmThreshNoOffset
+        RoundRobinMeasurement_FixedThreshWithOffset
+    End Enum
+
     Public Sub New()
         InitializeComponent()
     End Sub

@@ -40,15 +40,10 @@ Partial Public Class frm_ExciteSPIModules
     ''' is silently dropped until a subscriber exists.
     ''' </summary>
     Public Event evt_WriteIntoUSBSendBuffer As evt_WriteIntoUSBSendBufferEventHandler
+    Public Delegate Sub evt_WriteIntoUSBSendBufferEventHandler(ByVal sender As Object, ByVal e As ACU_Controls.USICommunication)
 
     'Constants
-    'ADC step vlaues
-    Private Const cdADS8584SLSB_16Bits20V As Double = 305.17578125 / 1000000
-    ''' <summary>
-    ''' The same for a 22 V span: 22 / 65536 = 335.693359375 µV. Use the constant that matches the
-    ''' configured input range, or every reading is scaled by 20/22 or 22/20 (about 10 %).
-    ''' </summary>
-    Private Const cdADS8584SLSB_16Bits22V As Double = 335.693359375 / 1000000
+    'ADC step vlaues (cdADS8584SLSB_16Bits20V and cdADS8584SLSB_16Bits22V, with the live view decoder)
 
     'Variables
     'Global flags
@@ -78,4 +73,46 @@ Partial Public Class frm_ExciteSPIModules
 
 
 End Class
+''' <summary>
+''' Sub modules an SPI port can carry, by the module ID their EEPROM holds (the ID shown in
+''' lbl_CurrentModuleID; Set_lbl_x_ConnectedModule names it by value + 1).
+''' </summary>
+Friend Enum enumSubModuls
+    ''' <summary>The SPI ADC module (FG662_10x), the one whose EEPROM takes the ADC calibration.</summary>
+    spi_spi_eeprom = 3
+End Enum
+
+''' <summary>
+''' Bits of the MFU module status (FSP001).
+''' </summary>
+Friend Enum enumUnitStatusBitDef
+    ''' <summary>Set while the MFU is not in local mode (the same bit as enum_FSP001_ModuleStatus.LockRequired).</summary>
+    Mask_UnitOperatingMode = 21
+End Enum
+
+''' <summary>
+''' Values of the power supply state nibble of FSP001 (bit 16 on).
+''' </summary>
+Friend Enum enumUnitStatus
+    ''' <summary>"Unit Off": the state in which a calibration may overrule the unit.</summary>
+    UnitOperModeOverruleBit = 2
+End Enum
+
+''' <summary>
+''' Bits of the MFU CPU status (FSP242).
+''' </summary>
+Friend Enum enumCpuStatusBitDef
+    ''' <summary>Set while the power supply is switched on.</summary>
+    posMaskPwSupplyState = 0
+End Enum
+
+''' <summary>
+''' Axes of the four ADC channels: the index into lst_lADCOffsets and lst_lADCGains (ADC1 = X ... ADC4 = V).
+''' </summary>
+Friend Enum enum_Axis
+    X = 0
+    Y = 1
+    Z = 2
+    V = 3
+End Enum
 End Namespace

@@ -457,5 +457,279 @@ Partial Friend Class frm_Setup
 
 
 #End Region
+#Region " Setup state machine (TimerXXXms) "
+    ''' <summary>
+    ''' Runs the setup steps one tick at a time (see enum_Setup): states 2 to 6 read which modules the MFU
+    ''' found (FSP234), fetch their module descriptors (FSP000), fill in the connected module infos and open
+    ''' the forms; states 7 to 9 let the MFU rescan its USIs and then read the descriptors again. Each wait
+    ''' gives up after ciProgressBarType_ReadingMDSTimerMax (USI rescan: ciProgressBarType_USIRescanTimerMax)
+    ''' ticks. iStatusFlags_ReadingMDS bit 2 is set while the descriptors are read; it goes back to 0 at the end.
+    ''' </summary>
+    Private Sub TimerXXXms_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerXXXms.Tick
+        Select Case iSetupState
+            Case enum_Setup.Idle
+                ' Nothing to do.
+
+            Case enum_Setup.ReturnToIdle
+                iSetupState = enum_Setup.Idle
+
+            Case enum_Setup.MDS_ReadMFUFSP234
+                ProjectWideVariables.iStatusFlags_ReadingMDS = ProjectWideVariables.iStatusFlags_ReadingMDS Or 2
+                Call mod_Functions_Form_EnableTrue_DisableFalse(False)
+                sReceivedMFUFSP234Data = String.Empty
+                iSomethingWentWrongTimer = 0
+                Call ShowSetupProgressBar("Reading the module descriptors", ciProgressBarType_ReadingMDSTimerMax, "Asking the MFU for the connected modules...")
+                mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP234_SW_MDS", "")
+                iSetupState = enum_Setup.MDS_WaitingForResponseWithMFUFSP234Content
+
+            Case enum_Setup.MDS_WaitingForResponseWithMFUFSP234Content
+                If sReceivedMFUFSP234Data <> String.Empty Then
+                    iSetupState = enum_Setup.MDS_DecodeMFUFSP234Content
+                Else
+                    Call CountTicksUntilSomethingWentWrong(ciProgressBarType_ReadingMDSTimerMax)
+                End If
+
+            Case enum_Setup.MDS_DecodeMFUFSP234Content
+                ' FSP234 holds two hex digits for each USI 0 to 11; bit n-1 of them is set if module n answered
+                ' the MFU's last USI scan. Module 0 of USI 0 is the MFU itself, which is answering.
+                Call mod_Functions_ClearModuleInfosForALLModules_ConnectedAndMDS()
+                For iUSINumber As Integer = 0 To 11
+                    Dim iConnectedModules As Integer = 0
+                    If sReceivedMFUFSP234Data.Length >= (iUSINumber + 1) * 2 Then
+                        iConnectedModules = Convert.ToInt32(sReceivedMFUFSP234Data.Substring(iUSINumber * 2, 2), 16)
+                    End If
+                    For iModuleNumber As Integer = 0 To 8
+                        ' Bit 0 (module connected) is set again from this scan only.
+                        FriendGlobal_strctModuleInfo(iUSINumber, iModuleNumber).iAttributes = FriendGlobal_strctModuleInfo(iUSINumber, iModuleNumber).iAttributes And Not 1
+                        If (iUSINumber = 0 And iModuleNumber = 0) OrElse (iModuleNumber > 0 AndAlso Convert.ToBoolean(iConnectedModules And (1 << (iModuleNumber - 1)))) Then
+                            FriendGlobal_strctModuleInfo(iUSINumber, iModuleNumber).iAttributes = FriendGlobal_strctModuleInfo(iUSINumber, iModuleNumber).iAttributes Or 1
+                            ' The answer is stored into FriendGlobal_strctModuleInfo(...).MDS by DecodeUSIString.
+                            mod_Events_WriteIntoUSBSendBuffer("RD", iUSINumber, iModuleNumber, "FSP000_ModulDescriptorStructure", "")
+                        End If
+                    Next
+                Next
+                iSomethingWentWrongTimer = 0
+                If frm_SetupProgressBar_evts IsNot Nothing Then frm_SetupProgressBar_evts.psElementNameOrText = "Reading the module descriptors (FSP000)..."
+                iSetupState = enum_Setup.MDS_LoadForms
+
+            Case enum_Setup.MDS_LoadForms
+                ' Waits until every connected module has sent its descriptor.
+                If Not AllModuleDescriptorsOfTheConnectedModulesReceived() Then
+                    Call CountTicksUntilSomethingWentWrong(ciProgressBarType_ReadingMDSTimerMax)
+                    Exit Sub
+                End If
+                FriendGlobal_sGenerateAutomaticConfigurationErrorMsg = ""
+                For iUSINumber As Integer = 0 To 11
+                    For iModuleNumber As Integer = 0 To 8
+                        If mod_Functions_CheckIfARealModuleIsConnected(iUSINumber, iModuleNumber) Then
+                            If mod_Functions_ConvertMDSStringsAndFillModuleInfoConnected(iUSINumber, iModuleNumber) Then
+                                ' An automatic configuration defines every connected module it knows.
+                                If Convert.ToBoolean(ProjectWideVariables.iStatusFlags_ReadingMDS And 64) Then
+                                    FriendGlobal_strctModuleInfo(iUSINumber, iModuleNumber).iAttributes = FriendGlobal_strctModuleInfo(iUSINumber, iModuleNumber).iAttributes Or 16
+                                End If
+                            End If
+                        End If
+                    Next
+                Next
+                If Convert.ToBoolean(ProjectWideVariables.iStatusFlags_ReadingMDS And 64) Then
+                    Call mod_Functions_CopyModuleInfo_MinRequirementsForPCA_RelatedTo_Connected()
+                End If
+                ' The buttons show the result and the forms of all defined modules are opened.
+                Call frm_Setup_UpdateUSIConnection(True)
+                iSetupState = enum_Setup.MDS_UpdateEverythingThatIsDisplayedForTheUser
+
+            Case enum_Setup.MDS_UpdateEverythingThatIsDisplayedForTheUser
+                Call CloseSetupProgressBar()
+                RaiseEvent evt_frmSetup_To_frmMain_FillToolStripForModuleDirectAccessWithButtons(Me, System.EventArgs.Empty)
+                If Convert.ToBoolean(ProjectWideVariables.iStatusFlags_ReadingMDS And 64) Then
+                    ' A new automatic configuration is not saved yet.
+                    ProjectWideVariables.iUnsavedChanges = ProjectWideVariables.iUnsavedChanges Or 2
+                    Call mod_Functions_SetAsteriskInFormTitelText(Me, True)
+                End If
+                If FriendGlobal_sGenerateAutomaticConfigurationErrorMsg <> "" Then
+                    ShowMessage.ShowMessage.ShowMsg(FriendGlobal_sGenerateAutomaticConfigurationErrorMsg,
+                                                    ShowMessage.ShowMsgImage.Warning,
+                                                    "Module descriptors")
+                End If
+                iSetupState = enum_Setup.Done
+
+            Case enum_Setup.USI_WriteMFUFSP234
+                Call mod_Functions_Form_EnableTrue_DisableFalse(False)
+                iUSIRescanTimer = 0
+                iSomethingWentWrongTimer = 0
+                Call ShowSetupProgressBar("USI (re)scan", ciProgressBarType_USIRescanTimerMax, "The MFU rescans its USIs...")
+                ' An empty write of FSP234 starts the USI rescan in the MFU.
+                mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP234_SW_MDS", "")
+                sMFU_FSP242_CPUStatus_Data = String.Empty
+                ProjectWideVariables.bFSP242_CPUStatus_Received = False
+                iSetupState = enum_Setup.USI_WaitingForMFUFSP242Response
+
+            Case enum_Setup.USI_WaitingForMFUFSP242Response
+                ' The MFU answers the CPU status again once the rescan lets it transfer data.
+                iUSIRescanTimer += 1
+                If frm_SetupProgressBar_evts IsNot Nothing Then frm_SetupProgressBar_evts.piCurrentValue = Math.Min(iUSIRescanTimer, ciProgressBarType_USIRescanTimerMax)
+                If ProjectWideVariables.bFSP242_CPUStatus_Received Then
+                    If Not ProjectWideVariables.bFSP242_CPUStatus_MFU_CannotTransferAnyDataRightNow Then
+                        iSetupState = enum_Setup.USI_UpdateEverythingThatIsDisplayedForTheUser
+                        Exit Sub
+                    End If
+                    ProjectWideVariables.bFSP242_CPUStatus_Received = False
+                End If
+                If iUSIRescanTimer Mod ciTimerExtensionCounterMax = 1 Then
+                    mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP242_SW_CPU_Status", "")
+                End If
+                Call CountTicksUntilSomethingWentWrong(ciProgressBarType_USIRescanTimerMax)
+
+            Case enum_Setup.USI_UpdateEverythingThatIsDisplayedForTheUser
+                Call CloseSetupProgressBar()
+                Call mod_Events_frmSetup_To_frmFirmwareUpdate_USIScanDone(Me, System.EventArgs.Empty)
+                ' After the (re)scan the descriptors of the modules are read again.
+                Call ReadModuleMDSs()
+
+            Case enum_Setup.SomethingWentWrong
+                Call CloseSetupProgressBar()
+                ShowMessage.ShowMessage.ShowMsg("The MFU did not answer in time." & vbCrLf &
+                                                "Setup step: {" & [Enum].GetName(GetType(enum_Setup), iSomethingWentWrongInSetupState) & "}",
+                                                ShowMessage.ShowMsgImage.Warning,
+                                                "Something went wrong")
+                iSetupState = enum_Setup.Aborted
+
+            Case enum_Setup.SetupWasStoppedManually
+                Call CloseSetupProgressBar()
+                ShowMessage.ShowMessage.ShowMsg("The setup was stopped manually." & vbCrLf &
+                                                "Setup step: {" & [Enum].GetName(GetType(enum_Setup), iSomethingWentWrongInSetupState) & "}",
+                                                ShowMessage.ShowMsgImage.Information,
+                                                "Stopped manually")
+                iSetupState = enum_Setup.Aborted
+
+            Case enum_Setup.Aborted
+                ProjectWideVariables.iStatusFlags_ReadingMDS = 0
+                Call frm_Setup_UpdateUSIConnection(False)
+                Call mod_Functions_Form_EnableTrue_DisableFalse(True)
+                iSetupState = enum_Setup.ReturnToIdle
+
+            Case enum_Setup.Done
+                ProjectWideVariables.iStatusFlags_ReadingMDS = 0
+                Call mod_Functions_Form_EnableTrue_DisableFalse(True)
+                iSetupState = enum_Setup.ReturnToIdle
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Counts one tick of a wait; after iMax ticks the step that waited is kept and the setup goes to SomethingWentWrong.
+    ''' </summary>
+    Private Sub CountTicksUntilSomethingWentWrong(ByVal iMax As Integer)
+        iSomethingWentWrongTimer += 1
+        If iSomethingWentWrongTimer > iMax Then
+            iSomethingWentWrongInSetupState = iSetupState
+            iSetupState = enum_Setup.SomethingWentWrong
+        End If
+    End Sub
+
+    Private Function AllModuleDescriptorsOfTheConnectedModulesReceived() As Boolean
+        For iUSINumber As Integer = 0 To 11
+            For iModuleNumber As Integer = 0 To 8
+                If mod_Functions_CheckIfARealModuleIsConnected(iUSINumber, iModuleNumber) And String.IsNullOrEmpty(FriendGlobal_strctModuleInfo(iUSINumber, iModuleNumber).MDS.s_wModuleClass) Then
+                    Return False
+                End If
+            Next
+        Next
+        Return True
+    End Function
+
+    Private Sub ShowSetupProgressBar(ByVal sText As String, ByVal iMax As Integer, ByVal sElementNameOrText As String)
+        Call CloseSetupProgressBar()
+        ' Closing it by hand stops the setup (frm_SetupProgressBar_evts_evt_frm_ProgressBar_Closed).
+        frm_SetupProgressBar_evts = New frm_ProgressBar(New ProgressBarEventArgs(6, sText, iMax, 0, sElementNameOrText, True, True), 0, 0)
+    End Sub
+
+    Private Sub CloseSetupProgressBar()
+        ' Let go of the events first: a progress bar closed by the program does not stop the setup.
+        Dim frmProgressBar As frm_ProgressBar = frm_SetupProgressBar_evts
+        frm_SetupProgressBar_evts = Nothing
+        If frmProgressBar IsNot Nothing Then
+            frmProgressBar.Close()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the answers the setup waits for: the connected modules (FSP234) and the CPU status (FSP242) of the MFU.
+    ''' </summary>
+    Private Sub EvaluateResponseOfReadFSPxx_Event(ByVal sender As Object, ByVal e As MyUSIDataEventArgs)
+        If e.iUSINr = 0 And e.iModuleNr = 0 Then
+            Select Case e.iFSP
+                Case mod_Convert_FSPStringIntoInteger("FSP234_SW_MDS")
+                    sReceivedMFUFSP234Data = e.sData
+                Case mod_Convert_FSPStringIntoInteger("FSP242_SW_CPU_Status")
+                    sMFU_FSP242_CPUStatus_Data = e.sData
+            End Select
+        End If
+    End Sub
+#End Region
+
+#Region " USI connection tab "
+    ''' <summary>
+    ''' Shows on every USI button the module defined for the slot (or, if none is, the one connected), coloured:
+    ''' green = defined and connected module match, coral = defined but not connected, yellow = connected but not defined.
+    ''' With bLoadActiveUSIModules the forms of all defined modules are opened as well.
+    ''' </summary>
+    Friend Sub frm_Setup_UpdateUSIConnection(ByVal bLoadActiveUSIModules As Boolean)
+        Dim iUSINumber, iModuleNumber As Integer
+        For Each objControl As Control In tp_USIConnections.Controls
+            If TypeOf objControl Is Button AndAlso objControl.Name.StartsWith("USI_") AndAlso objControl.Name.Length = 9 Then
+                iUSINumber = Integer.Parse(objControl.Name.Substring(4, 2))
+                iModuleNumber = Integer.Parse(objControl.Name.Substring(7, 2))
+                With FriendGlobal_strctModuleInfo(iUSINumber, iModuleNumber)
+                    Dim bConnected As Boolean = Convert.ToBoolean(.iAttributes And 1)
+                    If .MinRequirementsForPCA.iPCAModuleTypeNumber <> 0 Then
+                        objControl.Text = .MinRequirementsForPCA.sPCADescriptionShort
+                        If Not bConnected Then
+                            objControl.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+                        ElseIf Convert.ToBoolean(.iAttributes And 65536) Then
+                            objControl.BackColor = mod_Constants.ProjectWideConstants.cColorLightGreen
+                        Else
+                            objControl.BackColor = mod_Constants.ProjectWideConstants.cColorLightYellow
+                        End If
+                    ElseIf bConnected Then
+                        objControl.Text = .Connected.sPCADescriptionShort
+                        objControl.BackColor = mod_Constants.ProjectWideConstants.cColorLightYellow
+                    Else
+                        objControl.Text = " "
+                        objControl.BackColor = SystemColors.Control
+                    End If
+                End With
+            End If
+        Next
+        Call CustomizeAppearanceRelatedToUSIGap()
+        If bLoadActiveUSIModules Then
+            Call frm_Setup_LoadActiveUSIModules()
+        End If
+        Call mod_Events_frmSetup_to_frmMFU_UpdateUSIToSystemComboBoxes(Me, System.EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' A left click puts the module type chosen in the list into a slot only while the setup is enabled.
+    ''' </summary>
+    Private Sub chk_EnableUSIConnectionSetup_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_EnableUSIConnectionSetup.CheckedChanged
+        lb_ModuleTypeSelection.Enabled = chk_EnableUSIConnectionSetup.Checked
+        If chk_EnableUSIConnectionSetup.Checked Then
+            chk_EnableUSIConnectionSetup.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+        Else
+            chk_EnableUSIConnectionSetup.BackColor = SystemColors.Control
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A module form asks for a dummy module's USI connection (high speed transfer): the setup is brought up with the
+    ''' USI connection setup enabled, so that the dummy module can be put into its slot.
+    ''' </summary>
+    Private Sub ManageDummyHSForms(ByVal sender As Object, ByVal e As MyGenericEventArgs)
+        tc_TabControl.SelectedTab = tp_USIConnections
+        chk_EnableUSIConnectionSetup.Checked = True
+        rtf_ModuleInfoAndMDSContent.Text = "USI connection of the dummy module asked for by " & e.sStringArg & ":" & vbNewLine &
+                                           "choose the module type in the list and left click its USI slot."
+        RaiseEvent evt_frmSetup_To_frmMain_BringToFront(Me, System.EventArgs.Empty)
+    End Sub
+#End Region
 End Class
 End Namespace
