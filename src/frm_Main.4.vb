@@ -305,6 +305,221 @@ Partial Class frm_Main
         mdi.Invalidate()
     End Sub
 
+    ''' <summary>
+    ''' PCA writes and reads all values with a decimal point, whatever the culture of the PC; the status bar shows
+    ''' the culture in use.
+    ''' </summary>
+    Private Sub ChangeCulture()
+        System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
+        System.Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo("en-US")
+        lbl_SystemCulture.Text = "Culture: " & System.Threading.Thread.CurrentThread.CurrentCulture.Name
+    End Sub
+
+    Private Sub mnuWindows_MinimizeAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWindows_MinimizeAll.Click
+        For Each frmChild As Form In Me.MdiChildren
+            frmChild.WindowState = FormWindowState.Minimized
+        Next
+    End Sub
+
+    Private Sub mnuWindows_NormalizeAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWindows_NormalizeAll.Click
+        For Each frmChild As Form In Me.MdiChildren
+            frmChild.WindowState = FormWindowState.Normal
+        Next
+    End Sub
+
+    Private Sub mnuWindows_RearrangeAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWindows_RearrangeAll.Click
+        Me.LayoutMdi(MdiLayout.Cascade)
+    End Sub
+#End Region
+
+#Region " Help "
+
+    ''' <summary>
+    ''' The version of PCA is the one in the title that Load sets.
+    ''' </summary>
+    Private Sub mnu_HelpInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_HelpInfo.Click
+        ShowMessage.ShowMessage.ShowMsg(Me.Text, ShowMessage.ShowMsgImage.Info, "Info", "Microsoft Sans Serif", 8)
+    End Sub
+
+    ''' <summary>
+    ''' The module types of the module definition table (mod_Constants_SetModulDefinition), entry 0 is no module.
+    ''' </summary>
+    Private Sub mnuHelp_SupportedModules_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelp_SupportedModules.Click
+        Dim sModules As String = String.Empty
+
+        For iIndex As Integer = 1 To FriendGlobal_strctAvailableModulesDefinition.GetUpperBound(0)
+            sModules &= FriendGlobal_strctAvailableModulesDefinition(iIndex).sPCADescriptionLong & vbCrLf
+        Next
+        ShowMessage.ShowMessage.ShowMsg("PCA supports the following modules:", sModules, ShowMessage.ShowMsgImage.Info, ShowMessage.ShowMsgButtons.OK, ShowMessage.ShowMsgDefaultButton.Button1, "Supported Modules")
+    End Sub
+
+    Private Sub mnuHelp_AskForHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelp_AskForHelp.Click
+        ShowMessage.ShowMessage.ShowMsg("When asking for help, please give the PCA version (" & Me.Text & "), the configuration file and, for USB problems, a USB diagnostic log file (USB>Enable/disable USB diagnostic log file).", ShowMessage.ShowMsgImage.Info, "Ask For Help", "Microsoft Sans Serif", 8)
+    End Sub
+
+    Private Sub mnuHelp_CheckForUpdates_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelp_CheckForUpdates.Click
+        ShowMessage.ShowMessage.ShowMsg("This is " & Me.Text & "." & vbCrLf & "PCA does not look for updates itself: compare this version with the latest release you were given.", ShowMessage.ShowMsgImage.Info, "Check For Updates", "Microsoft Sans Serif", 8)
+    End Sub
+
+#End Region
+
+#Region " Module direct access and parameters "
+
+    ''' <summary>
+    ''' One button for each open module form; a click brings the form to the front. The button's colour shows
+    ''' whether the form's configuration is added to the parameters (frm_Main_ChangeToolStripForModuleDirectAccessItemBackColor).
+    ''' </summary>
+    Private Sub frm_Main_FillToolStripForModuleDirectAccessWithButtons(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim frmModule As Form
+        Dim btnModule As ToolStripButton
+
+        ToolStripForModuleDirectAccess.Items.Clear()
+        For iUSINr As Integer = 0 To 11
+            For iModuleNr As Integer = 0 To 8
+                frmModule = mod_Functions.mod_Functions_FormSelect(iUSINr, iModuleNr)
+                If frmModule IsNot Nothing Then
+                    btnModule = New ToolStripButton With {.Name = "btn_ModuleDirectAccess_" & iUSINr.ToString("00") & "_" & iModuleNr.ToString("00"),
+                                                          .Text = FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MinRequirementsForPCA.sPCADescriptionShort & " " & iUSINr.ToString("X") & iModuleNr.ToString("X"),
+                                                          .ToolTipText = frmModule.Name,
+                                                          .Tag = New Point(iUSINr, iModuleNr)}
+                    AddHandler btnModule.Click, AddressOf ToolStripForModuleDirectAccessButton_Click
+                    ToolStripForModuleDirectAccess.Items.Add(btnModule)
+                    If TypeOf frmModule Is Ichk_AddConfigurationToParameters Then
+                        frm_Main_ChangeToolStripForModuleDirectAccessItemBackColor(iUSINr, iModuleNr, CType(frmModule, Ichk_AddConfigurationToParameters).pbchk_AddConfigurationToParameters)
+                    End If
+                End If
+            Next
+        Next
+    End Sub
+
+    Private Sub ToolStripForModuleDirectAccessButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim ptModule As Point = CType(CType(sender, ToolStripButton).Tag, Point)
+        mod_Functions.mod_Functions_OpenSlaveModuleForm(ptModule.X, ptModule.Y, True)
+    End Sub
+
+    ''' <summary>
+    ''' Called by the module forms when their "add configuration to parameters" check box changes.
+    ''' </summary>
+    Friend Sub frm_Main_ChangeToolStripForModuleDirectAccessItemBackColor(ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal bAddConfigurationToParameters As Boolean)
+        Dim sButtonName As String = "btn_ModuleDirectAccess_" & iUSINr.ToString("00") & "_" & iModuleNr.ToString("00")
+
+        If ToolStripForModuleDirectAccess.Items.ContainsKey(sButtonName) Then
+            If bAddConfigurationToParameters Then
+                ToolStripForModuleDirectAccess.Items(sButtonName).BackColor = mod_Constants.ProjectWideConstants.cColorLightGreen
+            Else
+                ToolStripForModuleDirectAccess.Items(sButtonName).BackColor = mod_Constants.ProjectWideConstants.cColorLightYellow
+            End If
+        End If
+    End Sub
+
+    Private Sub btn_WriteToRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteToRAM.Click
+        SendParameters(False)
+    End Sub
+
+    ''' <summary>
+    ''' The parameters go into the FLASH, with the interlock texts when the settings say so, and the
+    ''' configuration file too when the MFU's Nios software can keep it (FSP251).
+    ''' </summary>
+    Private Sub btn_WriteToFlash_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteToFlash.Click
+        If SendParameters(True) Then
+            If FriendGlobal_bProgrammInterlockTextsAutomaticallyTogetherWithParameters Then
+                mod_Functions.mod_Functions_WriteInterlockTextsIntoMFUFlash(False)
+            End If
+            If ProjectWideVariables.bMFUFSP251IsAvailable Then
+                WriteXPC7FileIntoMFUFlash()
+            End If
+        End If
+    End Sub
+
+    Private Sub btn_WR_IntTxt_ToFlash_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WR_IntTxt_ToFlash.Click
+        mod_Functions.mod_Functions_WriteInterlockTextsIntoMFUFlash(True)
+    End Sub
+
+    ''' <summary>
+    ''' Reads the configuration from the MFU flash, or opens the forms of the connected modules (frm_Setup).
+    ''' </summary>
+    Private Sub btn_AutoConf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_AutoConf.Click
+        OpenfrmSetup()
+        frm_Setup_evts.CreateAnAutomaticConfigurationNoMatterHow()
+    End Sub
+
+    ''' <summary>
+    ''' Each open module form that implements ISendModuleConfiguration, and adds its configuration to the
+    ''' parameters, sends them into RAM or FLASH; while bGeneratingPARATextFile is set they go into the ACU_PARA
+    ''' text file instead. The power converter must be off (FSP242) unless the settings allow sending while it is
+    ''' on. Returns False when nothing was sent.
+    ''' </summary>
+    Private Function SendParameters(ByVal bSendParametersToFlash As Boolean) As Boolean
+        Const ciWaitForFSP242ResponseTicks As Integer = 3000  'tm_DeadManTimeOutTimer ticks every millisecond
+        Dim lstModuleForms As New List(Of Form)
+        Dim frmModule As Form
+
+        If Not ProjectWideVariables.bGeneratingPARATextFile Then
+            If Not ProjectWideVariables.bFT_DeviceOpen Then
+                ShowMessage.ShowMessage.ShowMsg("There is no USB connection to an MFU.", ShowMessage.ShowMsgImage.Info, "No USB connection", "Microsoft Sans Serif", 8)
+                Return False
+            End If
+
+            If Not bEnableParameterSendingEvenThoughDeviceIsSwitchedOn Then
+                ProjectWideVariables.bFSP242_CPUStatus_Received = False
+                bWaitForResponse = True
+                mod_Events.mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP242_CPU_Status", "")
+                iDeadManCounter = 0
+                tm_DeadManTimeOutTimer.Enabled = True
+                Do While bWaitForResponse And iDeadManCounter < ciWaitForFSP242ResponseTicks
+                    Application.DoEvents()
+                Loop
+                tm_DeadManTimeOutTimer.Enabled = False
+
+                If bWaitForResponse Then
+                    bWaitForResponse = False
+                    ShowMessage.ShowMessage.ShowMsg("The MFU did not answer the request for its CPU status (FSP242). No parameters were sent.", ShowMessage.ShowMsgImage.Warning, "No answer from the MFU", "Microsoft Sans Serif", 8)
+                    Return False
+                End If
+                If ProjectWideVariables.bFSP242_CPUStatus_PSU_IsOn Then
+                    ShowMessage.ShowMessage.ShowMsg("The power converter is switched on, therefore no parameters can be sent at the moment." & vbCrLf &
+                                                    "Turn off the power converter and send the parameters again.",
+                                                    ShowMessage.ShowMsgImage.Warning, "PSU is switched ON", "Microsoft Sans Serif", 8)
+                    Return False
+                End If
+            End If
+        End If
+
+        For iUSINr As Integer = 0 To 11
+            For iModuleNr As Integer = 0 To 8
+                frmModule = mod_Functions.mod_Functions_FormSelect(iUSINr, iModuleNr)
+                If TypeOf frmModule Is ISendModuleConfiguration Then
+                    If Not TypeOf frmModule Is Ichk_AddConfigurationToParameters OrElse CType(frmModule, Ichk_AddConfigurationToParameters).pbchk_AddConfigurationToParameters Then
+                        lstModuleForms.Add(frmModule)
+                    End If
+                End If
+            Next
+        Next
+
+        bProgressBarClosedManually = False
+        frm_MainProgressBar_evts = New frm_ProgressBar(New ProgressBarEventArgs(ProgressBarType:=frm_ProgressBar.ProgressBarType.Percentage,
+                                                                                sText:="Please wait: sending the parameters",
+                                                                                iMax:=lstModuleForms.Count,
+                                                                                iCurrentValue:=0,
+                                                                                sElementNameOrText:="",
+                                                                                bShowWarningBeforeClose:=True,
+                                                                                bSuppressBringToFront:=False),
+                                                       iTop:=0,
+                                                       iLeft:=0)
+
+        ProjectWideVariables.bCurrentlyWritingParametersIntoUSBSendBuffer = True
+        FriendGlobal_bMFUFlashProgrammingActive = bSendParametersToFlash And Not ProjectWideVariables.bGeneratingPARATextFile
+        For iFormIndex As Integer = 0 To lstModuleForms.Count - 1
+            If bProgressBarClosedManually Or frm_MainProgressBar_evts Is Nothing Then Exit For
+            frm_MainProgressBar_evts.psElementNameOrText = lstModuleForms(iFormIndex).Text
+            CType(lstModuleForms(iFormIndex), ISendModuleConfiguration).SendModuleParameters(bSendParametersToFlash)
+            If frm_MainProgressBar_evts IsNot Nothing Then frm_MainProgressBar_evts.piCurrentValue = iFormIndex + 1
+        Next
+        ProjectWideVariables.bCurrentlyWritingParametersIntoUSBSendBuffer = False
+
+        Return Not bProgressBarClosedManually
+    End Function
+
 #End Region
 
     Private Sub CloseThisForm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

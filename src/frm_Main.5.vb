@@ -74,7 +74,7 @@ Partial Friend Class frm_Main
 
         Return bSuccess
     End Function
-    Private Sub menuFileSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFileSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFile_Save.Click, btn_ToolStripForMenuShortcutsSaveFile.Click
 
         ' With no file open at all, Save behaves like Save As.
         If ProjectWideVariables.sXPC7File_PathAndName = String.Empty And ProjectWideVariables.sXREPFile_PathAndName = String.Empty Then
@@ -128,7 +128,7 @@ Partial Friend Class frm_Main
         End If
 
     End Sub
-    Friend Sub mnuFileSaveAs_Click()
+    Friend Sub mnuFileSaveAs_Click() Handles mnuFile_SaveAs.Click
         mnuFileSaveAsFkt()
     End Sub
 
@@ -164,7 +164,7 @@ Partial Friend Class frm_Main
         ' False when the dialog is cancelled, so callers skip the recent-list update.
         Return bOperationIsSuccessful
     End Function
-    Private Sub mnuFileNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFile_New.Click
+    Private Sub mnuFileNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFile_New.Click, btn_ToolStripForMenuShortcutsFileNew.Click
         Dim MBReturnValue As System.Windows.Forms.DialogResult
         Dim bReturnValue As Boolean = True
 
@@ -222,7 +222,7 @@ Partial Friend Class frm_Main
         End If
     End Sub
 
-    Private Sub mnuFileSettingsItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuFileSettingsItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFile_Settings.Click
 
 
         If mod_Functions_FormIsOpened("frm_Settings") = False Then
@@ -431,7 +431,7 @@ Partial Friend Class frm_Main
         End Try
     End Sub
 
-    Private Sub mnuFile_ClosePCA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuFile_ClosePCA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFile_ClosePCA.Click
         'Close the aplication
         Me.Close()
 
@@ -463,7 +463,7 @@ Partial Friend Class frm_Main
     ''' Also called after an acceptance-test .xrep is loaded, so opening the form here is part of
     ''' loading such a report.
     ''' </summary>
-    Private Sub mnuTools_StartPowerConverterAcceptanceTest_Click(sender As Object, e As EventArgs)
+    Private Sub mnuTools_StartPowerConverterAcceptanceTest_Click(sender As Object, e As EventArgs) Handles mnuTools_StartPowerConverterAcceptanceTest.Click
 
         If mod_Functions_FormIsOpened(0, 0) = False Then
             ShowMessage.ShowMessage.ShowMsg("The minimum requirement to start a system test, is a loaded MFU module form.", ShowMessage.ShowMsgImage.Warning, "Accaptance Test")
@@ -601,7 +601,7 @@ Partial Friend Class frm_Main
 
     End Sub
 
-    Private Sub mnuTools_DataLogger_Click(sender As Object, e As EventArgs)
+    Private Sub mnuTools_DataLogger_Click(sender As Object, e As EventArgs) Handles mnuTools_DataLogger.Click
 
 
         If frm_DataLogger_evts Is Nothing Then
@@ -620,6 +620,82 @@ Partial Friend Class frm_Main
         frm_DataLogger_evts = Nothing
     End Sub
 
+    ''' <summary>
+    ''' File>Load and the toolbar's Open: the same file types as the command line and drag and drop, loaded through
+    ''' FileLoad_DoWork once the current configuration is saved or given up.
+    ''' </summary>
+    Private Sub mnuFile_Load_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFile_Load.Click, btn_ToolStripForMenuShortcutsOpenFile.Click
+        Dim mnuFileLoad As New OpenFileDialog
+        Dim sDirectory As String
+
+        If EventuallyDisplayTheSaveDialogBeforeOpenNewFile() = False Then Exit Sub
+
+        ' Like Save As: next to the current file, else the folder under Documents.
+        If ProjectWideVariables.sXPC7File_PathAndName = String.Empty Then
+            sDirectory = Path.Combine(System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal), "PowerConfigAdvanced\ConfigurationFiles")
+            If System.IO.Directory.Exists(sDirectory) = False Then System.IO.Directory.CreateDirectory(sDirectory)
+        Else
+            sDirectory = Path.GetDirectoryName(ProjectWideVariables.sXPC7File_PathAndName)
+        End If
+        mnuFileLoad.InitialDirectory = sDirectory
+        mnuFileLoad.Filter = "PCA Files (*.xpc7;*.xpc3;*.xbak;*.xrep)|*.xpc7;*.xpc3;*.xbak;*.xrep|All Files (*.*)|*.*"
+
+        If mnuFileLoad.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+            FileLoad_DoWork(mnuFileLoad.FileName)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Before the open configuration is replaced: with unsaved changes the user is asked to save them first.
+    ''' Returns False when the user cancels, so the caller leaves the open configuration as it is.
+    ''' </summary>
+    Friend Function EventuallyDisplayTheSaveDialogBeforeOpenNewFile() As Boolean
+        Dim ans As DialogResult
+
+        If ProjectWideVariables.iUnsavedChanges <> 0 Then
+            ans = ShowMessage.ShowMessage.ShowMsg("Do you want to save the configuration file before opening another one?", _
+                                                  "", _
+                                                  ShowMessage.ShowMsgImage.Question, _
+                                                  ShowMessage.ShowMsgButtons.YesNoCancel, _
+                                                  ShowMessage.ShowMsgDefaultButton.Button3, _
+                                                  "Save before opening", _
+                                                  "Microsoft Sans Serif", _
+                                                  8)
+            If ans = DialogResult.Cancel Then
+                Return False
+            ElseIf ans = DialogResult.Yes Then
+                menuFileSave_Click(Me, EventArgs.Empty)
+            End If
+        End If
+
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Closes every module form (named "... - USI No.:xx - Module No.:yy ...") for good, clears the module
+    ''' information of all slots and empties the tool strip of the direct module access.
+    ''' </summary>
+    Private Sub CloseAndRemoveAllOpenedModuleForms(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim lstModuleForms As New List(Of Form)
+
+        ' Collected first: closing changes OpenForms.
+        For Each frmOpened As Form In My.Application.OpenForms
+            If frmOpened.Name.Contains("USI No.:") And frmOpened.Name.Contains("Module No.:") Then
+                lstModuleForms.Add(frmOpened)
+            End If
+        Next
+
+        For Each frmModule As Form In lstModuleForms
+            ' Module forms only minimize on a user close unless this flag is set; they clear it again.
+            FriendGlobal_bReallyCloseTheFormDontMinimizeIt = True
+            frmModule.Close()
+        Next
+        FriendGlobal_bReallyCloseTheFormDontMinimizeIt = False
+
+        mod_Functions.mod_Functions_ClearAllModuleInfosForALLModules()
+
+        frm_Main_FillToolStripForModuleDirectAccessWithButtons(Me, EventArgs.Empty)
+    End Sub
 
 End Class
 End Namespace

@@ -312,7 +312,7 @@ Partial Class frm_Main
     ''' Writes the parameters of the open forms into a text file chosen by the user, using
     ''' SendParameters(False) while the PARA flag is set.
     ''' </summary>
-    Private Sub mnuTools_ACU_PARATextFileGenerator_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuTools_ACU_PARATextFileGenerator_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTools_ACU_PARATextFileGenerator.Click
         Dim saveFileDialog As New SaveFileDialog
 
         ' Parameter export needs form (0, 0) to be open; otherwise only a message is shown.
@@ -379,7 +379,7 @@ Partial Class frm_Main
     Private Sub frm_QR_CodeGen_evts_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles frm_QR_CodeGen_evts.FormClosed
         frm_QR_CodeGen_evts = Nothing
     End Sub
-    Private Sub mnuTools_GPIBInterface_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuTools_GPIBInterface_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTools_GPIBInterface.Click
         If frm_GPIBInterface_evts Is Nothing Then
             Cursor.Current = Cursors.WaitCursor
             ' Create a new instance of the form if it does not exist.
@@ -393,7 +393,7 @@ Partial Class frm_Main
     Private Sub frm_GPIBInterface_evts_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles frm_GPIBInterface_evts.FormClosed
         frm_GPIBInterface_evts = Nothing
     End Sub
-    Private Sub mnuTools_FieldCalibration_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuTools_FieldCalibration_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTools_FieldCalibration.Click
         If frm_FieldCalibration_evts Is Nothing Then
             ' Create a new instance of the form if it does not exist.
             frm_FieldCalibration_evts = New frm_FieldCalibration()
@@ -403,7 +403,7 @@ Partial Class frm_Main
         End If
         GenericPCAClass.Class_Forms_BringFormToFront("frm_FieldCalibration")
     End Sub
-    Private Sub frm_DecryptXREPFile_evts_FormClosed_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles frm_DecryptXREPFile_evts.FormClosed
+    Private Sub frm_DecryptXREPFile_evts_FormClosed_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles frm_FieldCalibration_evts.FormClosed
         frm_FieldCalibration_evts = Nothing
     End Sub
     Private Sub mnuTools_DecryptXREPFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTools_DecryptXREPFile.Click
@@ -470,7 +470,7 @@ Partial Class frm_Main
     ''' Lists each device as "description &lt;-&gt; serial" in the combo box and clears the selected
     ''' device first, so a stale selection is never kept.
     ''' </summary>
-    Private Sub mnuUSBSearchForUSBDevicesItem_Click(sender As Object, e As EventArgs)
+    Private Sub mnuUSBSearchForUSBDevicesItem_Click(sender As Object, e As EventArgs) Handles mnuUSB_SearchForUSBDevices.Click
         Dim ftCE As Integer
         Dim strDescription As String = New String(" "c, 64)
         Dim strSerialNumber As String = New String(" "c, 64)
@@ -519,7 +519,7 @@ Partial Class frm_Main
             End If
         End If
     End Sub
-    Private Sub mnu_cboUSBFoundDevicesList_Click(sender As Object, e As EventArgs)
+    Private Sub mnu_cboUSBFoundDevicesList_Click(sender As Object, e As EventArgs) Handles mnuUSBcbo_USBFoundDevicesList.SelectedIndexChanged
         ' The placeholder text must match exactly the text added when no device is found, or it
         ' would be parsed as a device.
         If Not mnuUSBcbo_USBFoundDevicesList.Text = "" And Not mnuUSBcbo_USBFoundDevicesList.Text = "No USB devices available" Then
@@ -537,10 +537,10 @@ Partial Class frm_Main
             FT_Device_ID = 0
         End If
     End Sub
-    Private Sub mnuUSBAutoConnect_Click(sender As Object, e As EventArgs)
+    Private Sub mnuUSBAutoConnect_Click(sender As Object, e As EventArgs) Handles mnuUSB_AutoConnect.Click
         USBAutoConnect()
     End Sub
-    Private Sub mnuUSBConnectUSBDeviceItem_Click(sender As Object, e As EventArgs)
+    Private Sub mnuUSBConnectUSBDeviceItem_Click(sender As Object, e As EventArgs) Handles mnuUSB_ConnectUSBDevice.Click
         If mnuUSB_ConnectUSBDevice.CheckState = Windows.Forms.CheckState.Checked Then
             ' A connect is only started when the worker is idle, so a second click cannot start a
             ' parallel connection.
@@ -593,7 +593,7 @@ Partial Class frm_Main
     ''' Ticking asks for a log file and starts collecting. Unticking writes all collected entries
     ''' into that file.
     ''' </summary>
-    Private Sub mnuUSBEnableDisableUSBDiagnosticLogFileItem_Click(sender As Object, e As EventArgs)
+    Private Sub mnuUSBEnableDisableUSBDiagnosticLogFileItem_Click(sender As Object, e As EventArgs) Handles mnuUSB_EnableDisableUSBDiagnosticLogFile.Click
         If mnuUSB_EnableDisableUSBDiagnosticLogFile.CheckState = Windows.Forms.CheckState.Checked Then
             Dim saveFileDialog As New SaveFileDialog
             Dim strRPTFilePath As String = String.Empty
@@ -682,6 +682,252 @@ Partial Class frm_Main
                 fsGlobal.Close()
                 ShowMessage.ShowMessage.ShowMsg("USB diagnostic log file has been saved succesfully.", ShowMessage.ShowMsgImage.Info, "File saved.", "Microsoft Sans Serif", 8)
             End If
+        End If
+    End Sub
+    ''' <summary>
+    ''' With USB>AutoConnect ticked and no device open: searches the devices and connects to the first one found.
+    ''' </summary>
+    Private Sub USBAutoConnect()
+        If mnuUSB_AutoConnect.Checked And Not bFT_DeviceOpen And Not BackGroundWorker.IsBusy Then
+            mnuUSBSearchForUSBDevicesItem_Click(Me, EventArgs.Empty)
+            If mnuUSBcbo_USBFoundDevicesList.Items.Count > 0 AndAlso mnuUSBcbo_USBFoundDevicesList.Items(0).ToString <> "No USB devices available" Then
+                ' Selecting the entry fills FT_Description, FT_Serial_Number and FT_Device_ID.
+                mnuUSBcbo_USBFoundDevicesList.SelectedIndex = 0
+                mnu_cboUSBFoundDevicesList_Click(Me, EventArgs.Empty)
+                mnuUSB_ConnectUSBDevice.Checked = USBTryToConnect()
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Opens the device chosen in the USB menu (FT_Device_ID), empties the sending buffer and starts the USB
+    ''' background worker, which sets bFT_DeviceOpen. Returns False when the device cannot be opened.
+    ''' </summary>
+    Private Function USBTryToConnect() As Boolean
+        If FT_Description = "" Then
+            ShowMessage.ShowMessage.ShowMsg("No USB device is selected. Search for USB devices and select one in the list first.", ShowMessage.ShowMsgImage.Info, "No USB device selected", "Microsoft Sans Serif", 8)
+            Return False
+        End If
+
+        FT_Status = FT_Open(FT_Device_ID, FT_Handle)
+        If FT_Status <> FT_OK Then
+            bFT_Error = True
+            sFT_Message = "Unable to open the USB device " & FT_Description & " <-> " & FT_Serial_Number
+            ShowMessage.ShowMessage.ShowMsg(sFT_Message & vbCrLf & "FT error code: " & FT_Status.ToString("00"), ShowMessage.ShowMsgImage.Error, "USB connection problem", "Microsoft Sans Serif", 8)
+            Return False
+        End If
+
+        ' Read and write return after 100 ms at the latest, so the background worker never hangs in the driver.
+        FT_Status = FT_SetTimeouts(FT_Handle, 100, 100)
+        bFT_Error = False
+        sFT_Message = "USB device " & FT_Description & " <-> " & FT_Serial_Number & " opened"
+
+        mnuUSB_ClearUSBSendingBuffer_Click(Me, EventArgs.Empty)
+        BackGroundWorker.RunWorkerAsync()
+
+        mnuUSBcbo_USBFoundDevicesList.Enabled = False
+        mnuUSB_ConnectUSBDevice.Text = "USB Device connected: " & FT_Description & " <-> " & FT_Serial_Number & " (click to disconnect)"
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Handler of mod_Events' send event: puts the request as one frame into the USB sending buffer
+    ''' (STX, RD/WR, USI and module as one hex digit each, the FSP number as two hex digits, the data and, when
+    ''' there is data, its checksum, ETX). While the ACU_PARA text file is generated, the frame goes as one line
+    ''' into that file instead, without STX and ETX.
+    ''' </summary>
+    Private Sub frm_Main_WriteIntoUSBSendBuffer(ByVal sender As Object, ByVal e As ACU_Controls.USICommunication)
+        Dim sFrame As String
+
+        sFrame = e.sRDWR & mod_Convert_LongToHexString(e.iUSINr, 1) & mod_Convert_LongToHexString(e.iModuleNr, 1) & _
+                 mod_Convert_LongToHexString(mod_Convert_FSPStringIntoInteger(e.sFSPNr), 2) & e.sOptFSPData
+        If e.sOptFSPData <> "" Then
+            sFrame &= mod_General_GenerateChecksum(e.sOptFSPData)
+        End If
+
+        ' Between Start_ and StopAndWrite_BuildChecksumOverAllWRParameterData of the MFU forms every written
+        ' parameter counts into the checksum that goes to FSP058: the sum of its data characters, 24 bits wide.
+        If FriendGlobal_bBuildChecksum And e.sRDWR = "WR" Then
+            For Each cData As Char In e.sOptFSPData
+                FriendGlobal_lBuildChecksumOverAllWRParameterData = (FriendGlobal_lBuildChecksumOverAllWRParameterData + AscW(cData)) And &HFFFFFF
+            Next
+        End If
+
+        If bGeneratingPARATextFile Then
+            AddTextToFile(FriendClass_fsGlobal_PARA, sFrame & vbCrLf)
+            Exit Sub
+        End If
+
+        ' A full buffer is waited for: the background worker empties it meanwhile.
+        While (FriendGlobal_iUSBSendingBufferWriteInIndex + 1) Mod ciUSBSendingBufferMaxEntries = FriendGlobal_iUSBSendingBufferReadOutIndex And bFT_DeviceOpen
+            Application.DoEvents()
+        End While
+
+        sUSBSendingDataStringArray(FriendGlobal_iUSBSendingBufferWriteInIndex) = ChrW(2) & sFrame & ChrW(3)
+        FriendGlobal_iUSBSendingBufferWriteInIndex = (FriendGlobal_iUSBSendingBufferWriteInIndex + 1) Mod ciUSBSendingBufferMaxEntries
+        CalculateUSBSendingBufferFilledInPercent()
+    End Sub
+
+    ''' <summary>
+    ''' USB>Clear USB sending buffer: what was not sent yet is dropped.
+    ''' </summary>
+    Private Sub mnuUSB_ClearUSBSendingBuffer_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuUSB_ClearUSBSendingBuffer.Click
+        SyncLock BlockLock
+            FriendGlobal_iUSBSendingBufferReadOutIndex = FriendGlobal_iUSBSendingBufferWriteInIndex
+            iUSBSendingBufferTimeOutCounter = 0
+            CalculateUSBSendingBufferFilledInPercent()
+        End SyncLock
+    End Sub
+
+    Private Sub CalculateUSBSendingBufferFilledInPercent()
+        FriendGlobal_iUSBSendingBufferFilledInPercent = ((FriendGlobal_iUSBSendingBufferWriteInIndex - FriendGlobal_iUSBSendingBufferReadOutIndex + ciUSBSendingBufferMaxEntries) Mod ciUSBSendingBufferMaxEntries) * 100 \ ciUSBSendingBufferMaxEntries
+    End Sub
+
+    ''' <summary>
+    ''' The USB loop: writes the sending buffer out, one frame a pass, reads what the device sends, cuts it into
+    ''' frames (STX ... ETX) and hands each frame to the UI thread (ProgressChanged), where the decoder runs.
+    ''' It sets bFT_DeviceOpen when it starts; RunWorkerCompleted clears it.
+    ''' </summary>
+    Private Sub BackGroundWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackGroundWorker.DoWork
+        Dim sSendingData As String
+        Dim sReceivedCompoundedUSBData As String = String.Empty
+        Dim sReceivedDataToBeDecoded As String
+        Dim iBytesWritten As Integer
+        Dim iBytesRead As Integer
+        Dim iSTX As Integer
+        Dim iETX As Integer
+        Dim bSomethingDone As Boolean
+        Dim encOneBytePerChar As System.Text.Encoding = System.Text.Encoding.GetEncoding(28591)
+
+        bFT_DeviceOpen = True
+
+        Do Until BackGroundWorker.CancellationPending
+            bSomethingDone = False
+
+            '---- Send one entry of the sending buffer
+            If FriendGlobal_iUSBSendingBufferReadOutIndex <> FriendGlobal_iUSBSendingBufferWriteInIndex Then
+                sSendingData = sUSBSendingDataStringArray(FriendGlobal_iUSBSendingBufferReadOutIndex)
+                FT_Status = FT_Write_String(FT_Handle, sSendingData, sSendingData.Length, iBytesWritten)
+                If FT_Status <> FT_OK Then
+                    e.Result = "Writing to the USB device failed. FT error code: " & FT_Status.ToString("00")
+                    WriteDataIntoUSBDiagnosticLogFileDataStruct(sSendingData, "", sReceivedCompoundedUSBData, CStr(e.Result))
+                    Exit Sub
+                End If
+                FriendGlobal_iUSBSendingBufferReadOutIndex = (FriendGlobal_iUSBSendingBufferReadOutIndex + 1) Mod ciUSBSendingBufferMaxEntries
+                iUSBSendingBufferTimeOutCounter = 0
+                CalculateUSBSendingBufferFilledInPercent()
+                WriteDataIntoUSBDiagnosticLogFileDataStruct(sSendingData, "", sReceivedCompoundedUSBData, "Sent")
+                bSomethingDone = True
+            End If
+
+            '---- Receive what the device sent
+            FT_Status = FT_GetQueueStatus(FT_Handle, FT_RxQ_Bytes)
+            If FT_Status <> FT_OK Then
+                e.Result = "Reading the USB receive queue failed. FT error code: " & FT_Status.ToString("00")
+                WriteDataIntoUSBDiagnosticLogFileDataStruct("", "", sReceivedCompoundedUSBData, CStr(e.Result))
+                Exit Sub
+            End If
+            If FT_RxQ_Bytes > 0 Then
+                ReDim FT_Request_Array(FT_RxQ_Bytes - 1)
+                FT_Status = FT_Read_Bytes(FT_Handle, FT_Request_Array(0), FT_RxQ_Bytes, iBytesRead)
+                If FT_Status <> FT_OK Then
+                    e.Result = "Reading from the USB device failed. FT error code: " & FT_Status.ToString("00")
+                    WriteDataIntoUSBDiagnosticLogFileDataStruct("", "", sReceivedCompoundedUSBData, CStr(e.Result))
+                    Exit Sub
+                End If
+                sReceivedCompoundedUSBData &= encOneBytePerChar.GetString(FT_Request_Array, 0, iBytesRead)
+                bSomethingDone = True
+
+                ' Each complete frame is cut out; an incomplete one waits for the rest, what stands before an STX
+                ' belongs to no frame and is dropped.
+                Do
+                    iSTX = sReceivedCompoundedUSBData.IndexOf(ChrW(2))
+                    If iSTX < 0 Then
+                        sReceivedCompoundedUSBData = String.Empty
+                        Exit Do
+                    End If
+                    iETX = sReceivedCompoundedUSBData.IndexOf(ChrW(3), iSTX)
+                    If iETX < 0 Then
+                        sReceivedCompoundedUSBData = sReceivedCompoundedUSBData.Substring(iSTX)
+                        Exit Do
+                    End If
+                    sReceivedDataToBeDecoded = sReceivedCompoundedUSBData.Substring(iSTX, iETX - iSTX + 1)
+                    sReceivedCompoundedUSBData = sReceivedCompoundedUSBData.Substring(iETX + 1)
+                    WriteDataIntoUSBDiagnosticLogFileDataStruct("", sReceivedDataToBeDecoded, sReceivedCompoundedUSBData, "Received")
+                    BackGroundWorker.ReportProgress(FriendGlobal_iUSBSendingBufferFilledInPercent, sReceivedDataToBeDecoded)
+                Loop
+            End If
+
+            If Not bSomethingDone Then
+                System.Threading.Thread.Sleep(1)
+            End If
+        Loop
+
+        e.Cancel = True
+    End Sub
+
+    ''' <summary>
+    ''' Runs on the UI thread: the decoders write into the module forms.
+    ''' </summary>
+    Private Sub BackGroundWorker_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BackGroundWorker.ProgressChanged
+        mod_USIDecoder.DecodeUSIString(CStr(e.UserState))
+    End Sub
+
+    ''' <summary>
+    ''' The USB loop has ended: cancelled (disconnect, ReadCfgFromMFUFlash, closing PCA) or by an FT error, in
+    ''' which case the device is closed and the USB menu shows that no device is connected.
+    ''' </summary>
+    Private Sub BackGroundWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackGroundWorker.RunWorkerCompleted
+        bFT_DeviceOpen = False
+
+        If Not e.Cancelled And Not bApplicationIsTerminated Then
+            bFT_Error = True
+            If e.Error IsNot Nothing Then
+                sFT_Message = e.Error.Message
+            Else
+                sFT_Message = CStr(e.Result)
+            End If
+            FT_Status = FT_Close(FT_Handle)
+            mnuUSB_ConnectUSBDevice.Checked = False
+            mnuUSBcbo_USBFoundDevicesList.Enabled = True
+            mnuUSB_ConnectUSBDevice.Text = "No USB Device connected (click to connect)"
+            ShowMessage.ShowMessage.ShowMsg(sFT_Message, ShowMessage.ShowMsgImage.Error, "USB connection lost", "Microsoft Sans Serif", 8)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Collects one entry for the USB diagnostic log file while it is enabled (status 1 or 2); the file is
+    ''' written when the log is switched off. Entries beyond the array are not kept.
+    ''' </summary>
+    Private Sub WriteDataIntoUSBDiagnosticLogFileDataStruct(ByVal sSendingData As String, ByVal sReceivedDataToBeDecoded As String, ByVal sReceivedCompoundedUSBData As String, ByVal sStatus As String)
+        SyncLock BlockLock
+            If (iWritingDataIntoUSBDiagnosticLogFileStatus = 1 Or iWritingDataIntoUSBDiagnosticLogFileStatus = 2) And _
+                iWriteDataIntoUSBDiagnosticLogFileDataStructCounter <= structWriteDataIntoUSBDiagnosticLogFileDataStruct.GetUpperBound(0) Then
+                With structWriteDataIntoUSBDiagnosticLogFileDataStruct(iWriteDataIntoUSBDiagnosticLogFileDataStructCounter)
+                    .dateDiagTimeDate = Date.Now
+                    .iWriteCounter = FriendGlobal_iUSBSendingBufferWriteInIndex
+                    .iSendCounter = FriendGlobal_iUSBSendingBufferReadOutIndex
+                    .iTimeOutCounter = iUSBSendingBufferTimeOutCounter
+                    .sSendingData = sSendingData
+                    .sReceivedDataToBeDecoded = sReceivedDataToBeDecoded
+                    .sReceivedCompoundedUSBData = sReceivedCompoundedUSBData
+                    .sStatus = sStatus
+                End With
+                iWriteDataIntoUSBDiagnosticLogFileDataStructCounter += 1
+            End If
+        End SyncLock
+    End Sub
+
+    ''' <summary>
+    ''' frm_Main's part of the answers: the CPU status of the MFU (FSP242), for SendParameters and every other
+    ''' waiter on ProjectWideVariables.bFSP242_CPUStatus_Received.
+    ''' </summary>
+    Private Sub EvaluateResponseOfReadFSPxx_Event(ByVal sender As Object, ByVal e As MyUSIDataEventArgs)
+        If e.iUSINr = 0 And e.iModuleNr = 0 And e.iFSP = mod_Convert_FSPStringIntoInteger("FSP242_CPU_Status") Then
+            ulFSP242_CPUStatus_Received = Convert.ToUInt64(e.sData, 16)
+            bFSP242_CPUStatus_PSU_IsOn = mod_Functions_CheckIfSpecificBitIsSet(ulFSP242_CPUStatus_Received, enumCpuStatusBitDef.posMaskPwSupplyState)
+            bFSP242_CPUStatus_Received = True
+            bWaitForResponse = False
         End If
     End Sub
 #End Region ' USB part

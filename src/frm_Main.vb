@@ -26,7 +26,7 @@ Partial Class frm_Main
     ''' With WithEvents, handlers declared with Handles attach to whatever instance the field holds.
     ''' Assigning a new worker moves them, and Nothing detaches them.
     ''' </summary>
-    Private WithEvents BackGroundWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BackGroundWorker As System.ComponentModel.BackgroundWorker
     Friend WithEvents mnuUSB_EnableDisableUSBDiagnosticLogFile As Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuTools As Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFile_Load As Windows.Forms.ToolStripMenuItem
