@@ -26,7 +26,8 @@ Public Module FTD2XX
 
     Private ReadOnly oLock As New Object
     Private bOpen As Boolean
-    Private lReadPosition As Long
+    Private sReadFileInUse As String = ""
+    Private lReadPosition As Long                       'Bytes of the read file already read (a new read file starts at 0)
 
     Private Function WrittenFile() As String
         Dim sFile As String = Environment.GetEnvironmentVariable("FTD2XX_WRITTEN_FILE")
@@ -37,6 +38,10 @@ Public Module FTD2XX
     Private Function ReadFile() As String
         Dim sFile As String = Environment.GetEnvironmentVariable("FTD2XX_READ_FILE")
         If String.IsNullOrEmpty(sFile) Then sFile = Path.Combine(Path.GetTempPath(), "ftd2xx_read.bin")
+        If sFile <> sReadFileInUse Then
+            sReadFileInUse = sFile
+            lReadPosition = 0
+        End If
         Return sFile
     End Function
 

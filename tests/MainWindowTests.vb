@@ -1,0 +1,173 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Text
+Imports Power_Config_Advanced
+
+' frm_Main's USB path against the FTDI D2XX stand-in of stubs/ (the frames it is handed and the frames it records,
+' one pair of files a test): requests leave as frames, frames from the device reach a module form, the USB
+' diagnostic log, the sending buffer and the ACU_PARA text file. Each test opens the main window as the program does.
+Public Class MainWindowTests
+    Implements IDisposable
+
+    Private ReadOnly sFolder As String = Path.Combine(Path.GetTempPath(), "PCA_MainWindowTests_" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly sWrittenFile As String = Path.Combine(sFolder, "written.bin")
+    Private ReadOnly sReadFile As String = Path.Combine(sFolder, "read.bin")
+    Private ReadOnly encOneBytePerChar As Encoding = Encoding.GetEncoding(28591)
+    Private ReadOnly frmMain As frm_Main
+
+    Public Sub New()
+        Directory.CreateDirectory(sFolder)
+        File.WriteAllBytes(sReadFile, New Byte() {})
+        Environment.SetEnvironmentVariable("FTD2XX_WRITTEN_FILE", sWrittenFile)
+        Environment.SetEnvironmentVariable("FTD2XX_READ_FILE", sReadFile)
+
+        ' Load ends PCA when the D2XX driver is missing from the system directory; the stand-in goes there as in .ci/run.
+        Dim sDriver As String = Environment.SystemDirectory & "\ftd2xx.dll"
+        If Not File.Exists(sDriver) Then File.Copy(GetType(FTD2XX).Assembly.Location, sDriver)
+
+        ProjectWideVariables.bApplicationIsTerminated = False
+        frmMain = New frm_Main
+        frmMain.Show()
+        ' Load connects to the one device the stand-in lists (USB>AutoConnect is ticked).
+        WaitUntil(Function() ProjectWideVariables.bFT_DeviceOpen)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ProjectWideVariables.iUnsavedChanges = 0
+        ProjectWideVariables.bGeneratingPARATextFile = False
+        frmMain.Close()
+        WaitUntil(Function() Not frmMain.BackGroundWorker.IsBusy)
+        Environment.SetEnvironmentVariable("FTD2XX_WRITTEN_FILE", Nothing)
+        Environment.SetEnvironmentVariable("FTD2XX_READ_FILE", Nothing)
+        Try
+            Directory.Delete(sFolder, True)
+        Catch ex As IOException
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RequestLeavesAsFrameAtTheDevice()
+        Dim sFrame As String = ChrW(2) & "WR" & "1" & "2" & "1E" & "00FF" & mod_General.mod_General_GenerateChecksum("00FF") & ChrW(3)
+
+        Assert.True(mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", 1, 2, "FSP030_SetValue_A", "00FF"))
+
+        WaitUntil(Function() Written().Contains(sFrame))
+        Assert.Contains(sFrame, Written())
+    End Sub
+
+    <Fact>
+    Public Sub FrameFromTheDeviceReachesTheModuleForm()
+        Dim frmADC As frm_ADCII_7_0 = OpenModuleForm()
+        frmADC.chk_EnvironmentLiveView.Checked = True
+
+        ' FSP001 (module status) of USI 1, module 2: bit 8 set means the USI runs in high speed.
+        HandToTheDevice(ChrW(2) & "1" & "2" & "01" & "00013F" & mod_General.mod_General_GenerateChecksum("00013F") & ChrW(3))
+
+        WaitUntil(Function() frmADC.lbl_USIInHighspeed.Text = "USI in Highspeed mode")
+        Assert.Equal("USI in Highspeed mode", frmADC.lbl_USIInHighspeed.Text)
+    End Sub
+
+    <Fact>
+    Public Sub DiagnosticLogFileHoldsWhatWasSent()
+        Dim sLogFile As String = Path.Combine(sFolder, "USBDiagnosticLogFile.txt")
+        Dim sFrame As String = ChrW(2) & "WR341F" & "ABCD" & mod_General.mod_General_GenerateChecksum("ABCD") & ChrW(3)
+
+        ' What USB>Enable/disable USB diagnostic log file sets once its save dialog returns the file.
+        ProjectWideVariables.sUSBDiagnosticLogFile_PathAndName = sLogFile
+        SetField("iWriteDataIntoUSBDiagnosticLogFileDataStructCounter", 0)
+        SetField("iWritingDataIntoUSBDiagnosticLogFileStatus", 1)
+        frmMain.mnuUSB_EnableDisableUSBDiagnosticLogFile.Checked = True
+
+        mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", 3, 4, "FSP031_SetValue_B", "ABCD")
+        WaitUntil(Function() Written().Contains(sFrame))
+
+        ' Unticking writes the log file; its "saved" message is closed.
+        Using tmCloseMessages As New System.Windows.Forms.Timer With {.Interval = 200}
+            AddHandler tmCloseMessages.Tick, Sub() CloseModalForms()
+            tmCloseMessages.Start()
+            frmMain.mnuUSB_EnableDisableUSBDiagnosticLogFile.PerformClick()
+        End Using
+
+        Assert.Contains("SendingDataString         :" & sFrame, File.ReadAllText(sLogFile))
+    End Sub
+
+    <Fact>
+    Public Sub ClearingTheSendingBufferEmptiesIt()
+        ' The USB loop is stopped, as ReadCfgFromMFUFlash does, so the requests stay in the buffer.
+        frmMain.BackGroundWorker.CancelAsync()
+        WaitUntil(Function() Not frmMain.BackGroundWorker.IsBusy)
+        ProjectWideVariables.bFT_DeviceOpen = True
+        mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", 1, 2, "FSP030_SetValue_A", "0001")
+        mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", 1, 2, "FSP030_SetValue_A", "0002")
+        Assert.NotEqual(FriendGlobal_iUSBSendingBufferReadOutIndex, FriendGlobal_iUSBSendingBufferWriteInIndex)
+
+        frmMain.mnuUSB_ClearUSBSendingBuffer.PerformClick()
+
+        Assert.Equal(FriendGlobal_iUSBSendingBufferWriteInIndex, FriendGlobal_iUSBSendingBufferReadOutIndex)
+        Assert.Equal(0, FriendGlobal_iUSBSendingBufferFilledInPercent)
+        ProjectWideVariables.bFT_DeviceOpen = False
+    End Sub
+
+    <Fact>
+    Public Sub ACU_PARATextFileHoldsTheParametersOfAnOpenModuleForm()
+        Dim sParaFile As String = Path.Combine(sFolder, "ACU_PARA.TXT")
+        OpenModuleForm()
+
+        ' What Tools>ACU_PARA.TXT File Generator does once its save dialog returns the file.
+        ProjectWideVariables.bGeneratingPARATextFile = True
+        frmMain.FriendClass_fsGlobal_PARA = File.Create(sParaFile)
+        GetType(frm_Main).GetMethod("SendParameters", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frmMain, New Object() {False})
+        frmMain.FriendClass_fsGlobal_PARA.Close()
+        ProjectWideVariables.bGeneratingPARATextFile = False
+
+        ' FSP011 (interlock masks) of USI 1, module 2 is one of the ADC II parameters.
+        Assert.Contains("WR120B", File.ReadAllText(sParaFile))
+    End Sub
+
+    Private Function OpenModuleForm() As frm_ADCII_7_0
+        Dim frmADC As New frm_ADCII_7_0 With {.MdiParent = frmMain, .Name = "ADC II - USI No.:01 - Module No.:02"}
+        frmADC.Show()
+        Application.DoEvents()
+        Return frmADC
+    End Function
+
+    Private Function Written() As String
+        If Not File.Exists(sWrittenFile) Then Return String.Empty
+        Using fsWritten As New FileStream(sWrittenFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+            Using srWritten As New StreamReader(fsWritten, encOneBytePerChar)
+                Return srWritten.ReadToEnd()
+            End Using
+        End Using
+    End Function
+
+    Private Sub HandToTheDevice(ByVal sFrame As String)
+        Using fsRead As New FileStream(sReadFile, FileMode.Append, FileAccess.Write, FileShare.ReadWrite)
+            Dim abFrame() As Byte = encOneBytePerChar.GetBytes(sFrame)
+            fsRead.Write(abFrame, 0, abFrame.Length)
+        End Using
+    End Sub
+
+    Private Sub SetField(ByVal sName As String, ByVal oValue As Object)
+        GetType(frm_Main).GetField(sName, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(frmMain, oValue)
+    End Sub
+
+    Private Shared Sub CloseModalForms()
+        Dim lstOpenForms As New List(Of Form)
+        For Each frmOpen As Form In Application.OpenForms
+            lstOpenForms.Add(frmOpen)
+        Next
+        For Each frmOpen As Form In lstOpenForms
+            If frmOpen.Modal Then frmOpen.Close()
+        Next
+    End Sub
+
+    ''' <summary>Pumps the message loop (the USB loop's frames reach the forms through it) until the condition holds, 10 s at most.</summary>
+    Private Shared Sub WaitUntil(ByVal fnCondition As Func(Of Boolean))
+        Dim swWaited As System.Diagnostics.Stopwatch = System.Diagnostics.Stopwatch.StartNew()
+        While Not fnCondition() And swWaited.ElapsedMilliseconds < 10000
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
+
+End Class
