@@ -450,7 +450,7 @@ Partial Class frm_Main
     ''' on. Returns False when nothing was sent.
     ''' </summary>
     Private Function SendParameters(ByVal bSendParametersToFlash As Boolean) As Boolean
-        Const ciWaitForFSP242ResponseTicks As Integer = 3000  'tm_DeadManTimeOutTimer ticks every millisecond
+        Const ciWaitForFSP242ResponseTicks As Integer = 200   'tm_DeadManTimeOutTimer ticks at the system timer's pace (15.6 ms): about 3 s
         Dim lstModuleForms As New List(Of Form)
         Dim frmModule As Form
 
