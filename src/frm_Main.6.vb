@@ -693,7 +693,6 @@ Partial Class frm_Main
             If mnuUSBcbo_USBFoundDevicesList.Items.Count > 0 AndAlso mnuUSBcbo_USBFoundDevicesList.Items(0).ToString <> "No USB devices available" Then
                 ' Selecting the entry fills FT_Description, FT_Serial_Number and FT_Device_ID.
                 mnuUSBcbo_USBFoundDevicesList.SelectedIndex = 0
-                mnu_cboUSBFoundDevicesList_Click(Me, EventArgs.Empty)
                 mnuUSB_ConnectUSBDevice.Checked = USBTryToConnect()
             End If
         End If
@@ -813,9 +812,14 @@ Partial Class frm_Main
                     WriteDataIntoUSBDiagnosticLogFileDataStruct(sSendingData, "", sReceivedCompoundedUSBData, CStr(e.Result))
                     Exit Sub
                 End If
-                FriendGlobal_iUSBSendingBufferReadOutIndex = (FriendGlobal_iUSBSendingBufferReadOutIndex + 1) Mod ciUSBSendingBufferMaxEntries
-                iUSBSendingBufferTimeOutCounter = 0
-                CalculateUSBSendingBufferFilledInPercent()
+                ' Under the lock of USB>Clear USB sending buffer, which may have emptied the buffer meanwhile.
+                SyncLock BlockLock
+                    If FriendGlobal_iUSBSendingBufferReadOutIndex <> FriendGlobal_iUSBSendingBufferWriteInIndex Then
+                        FriendGlobal_iUSBSendingBufferReadOutIndex = (FriendGlobal_iUSBSendingBufferReadOutIndex + 1) Mod ciUSBSendingBufferMaxEntries
+                    End If
+                    iUSBSendingBufferTimeOutCounter = 0
+                    CalculateUSBSendingBufferFilledInPercent()
+                End SyncLock
                 WriteDataIntoUSBDiagnosticLogFileDataStruct(sSendingData, "", sReceivedCompoundedUSBData, "Sent")
                 bSomethingDone = True
             End If
