@@ -36,6 +36,21 @@ Partial Class frm_Main
 #End Region
 
     ''' <summary>
+    ''' One row of the interlock list file that Tools>Interlock List Generator writes.
+    ''' </summary>
+    Private Structure struct_InterlocksData
+        Dim sGlobaleInterlockBitCounter As String
+        Dim sModuleName As String
+        Dim sUSINr As String
+        Dim sModuelNr As String
+        Dim sModuleInterlockBitCounter As String
+        Dim sInterlockType As String
+        Dim sInterlockName As String
+        Dim sInterlockTFTDisplayedName As String
+        Dim bInterlockBitIsInUse As Boolean
+    End Structure
+
+    ''' <summary>
     ''' Collects every interlock entry of all open module forms and writes them as a
     ''' semicolon-separated list, each module padded to whole bytes. Nothing is collected or written
     ''' if the dialog is cancelled.
