@@ -14,6 +14,7 @@ Public Class MainWindowTests
     Private ReadOnly sReadFile As String = Path.Combine(sFolder, "read.bin")
     Private ReadOnly encOneBytePerChar As Encoding = Encoding.GetEncoding(28591)
     Private ReadOnly frmMain As frm_Main
+    Private ReadOnly tmCloseMessages As New System.Windows.Forms.Timer With {.Interval = 200}
 
     Public Sub New()
         Directory.CreateDirectory(sFolder)
@@ -24,6 +25,10 @@ Public Class MainWindowTests
         ' Load ends PCA when the D2XX driver is missing from the system directory; the stand-in goes there as in .ci/run.
         Dim sDriver As String = Environment.SystemDirectory & "\ftd2xx.dll"
         If Not File.Exists(sDriver) Then File.Copy(GetType(FTD2XX).Assembly.Location, sDriver)
+
+        ' Messages that PCA shows on the way (e.g. the USB diagnostic log's "saved") are closed.
+        AddHandler tmCloseMessages.Tick, Sub() CloseModalForms()
+        tmCloseMessages.Start()
 
         ProjectWideVariables.bApplicationIsTerminated = False
         frmMain = New frm_Main
@@ -37,6 +42,7 @@ Public Class MainWindowTests
         ProjectWideVariables.bGeneratingPARATextFile = False
         frmMain.Close()
         WaitUntil(Function() Not frmMain.BackGroundWorker.IsBusy)
+        tmCloseMessages.Dispose()
         Environment.SetEnvironmentVariable("FTD2XX_WRITTEN_FILE", Nothing)
         Environment.SetEnvironmentVariable("FTD2XX_READ_FILE", Nothing)
         Try
@@ -81,12 +87,8 @@ Public Class MainWindowTests
         mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", 3, 4, "FSP031_SetValue_B", "ABCD")
         WaitUntil(Function() Written().Contains(sFrame))
 
-        ' Unticking writes the log file; its "saved" message is closed.
-        Using tmCloseMessages As New System.Windows.Forms.Timer With {.Interval = 200}
-            AddHandler tmCloseMessages.Tick, Sub() CloseModalForms()
-            tmCloseMessages.Start()
-            frmMain.mnuUSB_EnableDisableUSBDiagnosticLogFile.PerformClick()
-        End Using
+        ' Unticking writes the log file.
+        frmMain.mnuUSB_EnableDisableUSBDiagnosticLogFile.PerformClick()
 
         Assert.Contains("SendingDataString         :" & sFrame, File.ReadAllText(sLogFile))
     End Sub
