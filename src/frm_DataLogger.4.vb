@@ -504,6 +504,38 @@ Partial Class frm_DataLogger
     End Function
 
     ''' <summary>
+    ''' Appends one record under the header CreateDataLoggerLogFile wrote: record number, date and time of the
+    ''' values, then the value of each in-use channel in channel order (the same columns as the header).
+    ''' </summary>
+    Private Sub AddDataToDataLoggerLogFile(ByVal sFilePathAndName As String)
+
+        Dim sFileContent As String
+
+        Try
+
+            sFileContent = iRecordNumber.ToString & ";" & strctDataLoggerData.dtLogTime.ToString("dd.MM.yyyy") & ";" & strctDataLoggerData.dtLogTime.ToString("HH:mm:ss")
+
+            For index_DataLoggerChannels As Integer = 1 To iNmbOfDataLoggerChannels
+
+                If FriendGlobal_strctDataLogger(index_DataLoggerChannels).bDLChannelInUse Then
+
+                    sFileContent = sFileContent & ";" & strctDataLoggerData.dData(index_DataLoggerChannels - 1).ToString(FriendGlobal_strctDataLogger(index_DataLoggerChannels).sDLChannelValueFormat)
+
+                End If
+
+            Next
+
+            File.AppendAllText(sFilePathAndName, sFileContent & vbNewLine, System.Text.Encoding.UTF8)
+
+        Catch ex As Exception
+
+            ShowMessage.ShowMessage.ShowMsg(ex, "frm_DataLogger.AddDataToDataLoggerLogFile")
+
+        End Try
+
+    End Sub
+
+    ''' <summary>
     ''' Builds one table per checked channel. It holds only the points inside the visible X range
     ''' and inside the Y range of that curve's axis. The "Nr." column receives the X value, which is
     ''' the record count, and "Normalized" is written as 0 here.

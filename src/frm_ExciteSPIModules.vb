@@ -74,6 +74,18 @@ Partial Public Class frm_ExciteSPIModules
 
 End Class
 ''' <summary>
+''' The SPI modules by the module ID their EEPROM holds (Set_lbl_x_ConnectedModule shows the names); the last
+''' entry stands for an ID none of them has, so the ID list takes all entries but the last.
+''' </summary>
+Friend Enum enumSPIModuleType
+    FG662_08x_SPI_IO_Extension = 0
+    FG662_11x_SPI_Optical_IO_Extension = 1
+    FG662_13x_SPI_MainsSync_Module = 2
+    FG662_10x_SPI_ADC = 3
+    Undefined = 4
+End Enum
+
+''' <summary>
 ''' Sub modules an SPI port can carry, by the module ID their EEPROM holds (the ID shown in
 ''' lbl_CurrentModuleID; Set_lbl_x_ConnectedModule names it by value + 1).
 ''' </summary>

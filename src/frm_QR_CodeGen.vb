@@ -88,6 +88,8 @@ Friend Class frm_QR_CodeGen
                 If txb.Text.Length > 32 Then
                     Throw New StringTooLong("Text to display too long")
                 End If
+                ' The code keeps the text to code when only the text to show changes.
+                str2Code = rtf_Text2code.Text.Replace(Convert.ToChar(10), Convert.ToChar(10) & Convert.ToChar(13))
             End If
             ' Reached only when the limit checks pass, so on a too-long entry the preview and
             ' print label keep the last good code.
