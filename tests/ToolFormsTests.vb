@@ -1,0 +1,228 @@
+Imports System.Drawing
+Imports System.IO
+Imports System.Reflection
+Imports Power_Config_Advanced
+
+' The tool forms, each opened from its item in frm_Main's menu as the program does (frm_Main against the FTDI D2XX
+' stand-in of stubs/, one pair of files a test), driven through their own controls. Messages shown on the way are
+' closed, and a file dialog is answered with the file name the program suggests, in the folder the test set.
+Public Class ToolFormsTests
+    Implements IDisposable
+
+    Private ReadOnly sFolder As String = Path.Combine(Path.GetTempPath(), "PCA_ToolFormsTests_" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly frmMain As frm_Main
+    Private ReadOnly tmAnswerDialogs As New System.Windows.Forms.Timer With {.Interval = 200}
+
+    Public Sub New()
+        Directory.CreateDirectory(sFolder)
+        File.WriteAllBytes(Path.Combine(sFolder, "read.bin"), New Byte() {})
+        Environment.SetEnvironmentVariable("FTD2XX_WRITTEN_FILE", Path.Combine(sFolder, "written.bin"))
+        Environment.SetEnvironmentVariable("FTD2XX_READ_FILE", Path.Combine(sFolder, "read.bin"))
+
+        ' Load ends PCA when the D2XX driver is missing from the system directory; the stand-in goes there as in .ci/run.
+        Dim sDriver As String = Environment.SystemDirectory & "\ftd2xx.dll"
+        If Not File.Exists(sDriver) Then File.Copy(GetType(FTD2XX).Assembly.Location, sDriver)
+
+        AddHandler tmAnswerDialogs.Tick, Sub() AnswerModalForms()
+        tmAnswerDialogs.Start()
+
+        ProjectWideVariables.bApplicationIsTerminated = False
+        frmMain = New frm_Main
+        frmMain.Show()
+        WaitUntil(Function() ProjectWideVariables.bFT_DeviceOpen)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ProjectWideVariables.iUnsavedChanges = 0
+        frmMain.Close()
+        WaitUntil(Function() Not frmMain.BackGroundWorker.IsBusy)
+        tmAnswerDialogs.Dispose()
+        Environment.SetEnvironmentVariable("FTD2XX_WRITTEN_FILE", Nothing)
+        Environment.SetEnvironmentVariable("FTD2XX_READ_FILE", Nothing)
+        Try
+            Directory.Delete(sFolder, True)
+        Catch ex As IOException
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub QRCodeGeneratorTurnsTheTextIntoACodeThatReadsBack()
+        frmMain.mnuTools_QRCodeGenerator.PerformClick()
+        Dim frmQR As frm_QR_CodeGen = CType(OpenForm("frm_QR_CodeGen"), frm_QR_CodeGen)
+
+        frmQR.rtf_Text2code.Text = "PCA SN 4711"
+        frmQR.rtf_Text2Show.Text = "Serial number"
+
+        Assert.Equal("PCA SN 4711", ReadQRCode(frmQR.pbo_QR_Code.Image))
+    End Sub
+
+    <Fact>
+    Public Sub DataLoggerWritesTheChosenChannelsIntoTheCSVFile()
+        ' Channels 2 and 5 chosen in a module form (uc_DataLogger), the others unused.
+        mod_Functions.mod_Functions_InitDataLoggerArray()
+        ChooseDataLoggerChannel(2, "Output current", "A", "0.00", 12.5)
+        ChooseDataLoggerChannel(5, "Output voltage", "V", "0.0", 230.4)
+        ' The save dialog starts in the folder of the last recording.
+        ProjectWideVariables.sDataLoggerLogFile_PathAndName = Path.Combine(sFolder, "last.csv")
+
+        frmMain.mnuTools_DataLogger.PerformClick()
+        Dim frmDataLogger As frm_DataLogger = CType(OpenForm("frm_DataLogger"), frm_DataLogger)
+        frmDataLogger.chk_RecordDataIntoFile.Checked = True
+        WaitUntil(Function() Directory.GetFiles(sFolder, "DataLoggerRecord_*.csv").Length = 1)
+        ' One tick of the acquisition timer stores one record.
+        GetType(frm_DataLogger).GetMethod("Timer1000ms_Tick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frmDataLogger, New Object() {Nothing, EventArgs.Empty})
+        frmDataLogger.chk_RecordDataIntoFile.Checked = False
+
+        Dim asLines() As String = File.ReadAllLines(Directory.GetFiles(sFolder, "DataLoggerRecord_*.csv")(0))
+        Dim asHeader() As String = asLines(0).Split(";"c)
+        Dim asRecord() As String = asLines(1).Split(";"c)
+        Assert.Equal(5, asHeader.Length)
+        Assert.EndsWith("Output current in [A]", asHeader(3))
+        Assert.EndsWith("Output voltage in [V]", asHeader(4))
+        Assert.Equal("1", asRecord(0))
+        Assert.Equal((12.5).ToString("0.00"), asRecord(3))
+        Assert.Equal((230.4).ToString("0.0"), asRecord(4))
+    End Sub
+
+    <Fact>
+    Public Sub InterlockListGeneratorWritesTheInterlocksOfAnOpenModuleForm()
+        Dim frmADC As New frm_ADCII_7_0 With {.MdiParent = frmMain, .Name = "ADC II - USI No.:01 - Module No.:02"}
+        frmADC.Show()
+        Application.DoEvents()
+        ProjectWideVariables.sInterlockListFile_Path = sFolder
+
+        frmMain.mnuTools_InterlockListGenerator.PerformClick()
+
+        Dim asFiles() As String = Directory.GetFiles(sFolder, "InterlockListFile_*.csv")
+        Assert.Single(asFiles)
+        ' The first interlock row of the module carries its name, USI and module number.
+        Assert.Contains("[0];ADC II;01;02;[0];", File.ReadAllText(asFiles(0)))
+    End Sub
+
+    <Fact>
+    Public Sub SetupLeftClickWithSetupEnabledPutsTheChosenModuleTypeIntoTheSlot()
+        Dim frmSetup As frm_Setup = CType(OpenForm("frm_Setup"), frm_Setup)
+        Dim iModuleType As Integer = enum_PCAModuleTypeNumber.cPCAModuleType_ADCII_7_0
+
+        frmSetup.chk_EnableUSIConnectionSetup.Checked = True
+        frmSetup.lb_ModuleTypeSelection.SelectedItem = FriendGlobal_strctAvailableModulesDefinition(iModuleType).sPCADescriptionLong
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frmSetup.USI_01_02, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+
+        Assert.Equal(iModuleType, FriendGlobal_strctModuleInfo(1, 2).MinRequirementsForPCA.iPCAModuleTypeNumber)
+        Assert.Equal(FriendGlobal_strctAvailableModulesDefinition(iModuleType).sPCADescriptionShort, frmSetup.USI_01_02.Text)
+        Assert.True(mod_Functions.mod_Functions_FormIsOpened(1, 2))
+    End Sub
+
+    <Fact>
+    Public Sub DirectoriesFormKeepsAChangedFolder()
+        frmMain.PathToolStripMenuItem.PerformClick()
+        Dim frmDirectories As frm_Directories = CType(OpenForm("frm_Directories_evts"), frm_Directories)
+
+        ' Click the interlock list folder, type another one and leave the box.
+        InvokeOn(frmDirectories.tbo_InterlockListFile_Path, "OnClick")
+        frmDirectories.tbo_InterlockListFile_Path.Text = sFolder
+        InvokeOn(frmDirectories.tbo_InterlockListFile_Path, "OnLeave")
+        frmDirectories.Close()
+        Application.DoEvents()
+
+        Assert.Equal(sFolder, ProjectWideVariables.sInterlockListFile_Path)
+        frmMain.PathToolStripMenuItem.PerformClick()
+        Assert.Equal(sFolder, CType(OpenForm("frm_Directories_evts"), frm_Directories).tbo_InterlockListFile_Path.Text)
+    End Sub
+
+    <Fact>
+    Public Sub DecryptFormRefusesAWrongSecondPassword()
+        Dim sReportFile As String = Path.Combine(sFolder, "report.xrep")
+        File.WriteAllText(sReportFile, "report")
+        frmMain.mnuTools_DecryptXREPFile.PerformClick()
+        Dim frmDecrypt As frm_DecryptXREPFile = CType(OpenForm("frm_DecryptXREPFile"), frm_DecryptXREPFile)
+
+        ' What Browse sets once its dialog returns the file.
+        GetType(frm_DecryptXREPFile).GetField("strFileToDecrypt", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(frmDecrypt, sReportFile)
+        frmDecrypt.tbo_DestinationDecrypt.Text = sReportFile & "_decrypted"
+        frmDecrypt.btn_Decrypt.Enabled = True
+        frmDecrypt.tbo_PasswordDecrypt.Text = "first password"
+        frmDecrypt.tbo_ConfirmPasswordDecrypt.Text = "second password"
+
+        frmDecrypt.btn_Decrypt.PerformClick()
+
+        Assert.False(File.Exists(sReportFile & "_decrypted"))
+        Assert.Equal(String.Empty, frmDecrypt.tbo_PasswordDecrypt.Text)
+        Assert.Equal(String.Empty, frmDecrypt.tbo_ConfirmPasswordDecrypt.Text)
+    End Sub
+
+    Private Shared Sub ChooseDataLoggerChannel(ByVal iChannel As Integer, ByVal sName As String, ByVal sUnit As String, ByVal sFormat As String, ByVal dValue As Double)
+        FriendGlobal_strctDataLogger(iChannel).bDLChannelInUse = True
+        FriendGlobal_strctDataLogger(iChannel).sDLChannelInUseByThisForm = "ADC II - USI No.:01 - Module No.:02"
+        FriendGlobal_strctDataLogger(iChannel).sDLCurrentChannelName = sName
+        FriendGlobal_strctDataLogger(iChannel).sDLChannelUnit = sUnit
+        FriendGlobal_strctDataLogger(iChannel).sDLChannelValueFormat = sFormat
+        FriendGlobal_strctDataLogger(iChannel).dDLCurrentChannelValue = dValue
+    End Sub
+
+    ''' <summary>The QR code of the image, read with ZXing (white under the transparent parts, four pixels a module).</summary>
+    Private Shared Function ReadQRCode(ByVal imgLabel As Image) As String
+        Const iScale As Integer = 4
+        Using bmpRead As New Bitmap(imgLabel.Width * iScale, imgLabel.Height * iScale)
+            Using g As Graphics = Graphics.FromImage(bmpRead)
+                g.Clear(Color.White)
+                g.InterpolationMode = Drawing2D.InterpolationMode.NearestNeighbor
+                g.PixelOffsetMode = Drawing2D.PixelOffsetMode.Half
+                g.DrawImage(imgLabel, 0, 0, bmpRead.Width, bmpRead.Height)
+            End Using
+            Dim oReader As New ZXing.BarcodeReader
+            oReader.Options.PossibleFormats = New List(Of ZXing.BarcodeFormat) From {ZXing.BarcodeFormat.QR_CODE}
+            oReader.Options.TryHarder = True
+            Dim oResult As ZXing.Result = oReader.Decode(bmpRead)
+            Return If(oResult Is Nothing, Nothing, oResult.Text)
+        End Using
+    End Function
+
+    Private Shared Sub InvokeOn(ByVal ctlControl As Control, ByVal sMethod As String)
+        GetType(Control).GetMethod(sMethod, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctlControl, New Object() {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function OpenForm(ByVal sName As String) As Form
+        WaitUntil(Function() Application.OpenForms(sName) IsNot Nothing)
+        Return Application.OpenForms(sName)
+    End Function
+
+    ''' <summary>
+    ''' A file dialog gets the file name the program suggested (its Save/Open button); any other modal form (a message) is closed.
+    ''' </summary>
+    Private Shared Sub AnswerModalForms()
+        Dim lstOpenForms As New List(Of Form)
+        For Each frmOpen As Form In Application.OpenForms
+            lstOpenForms.Add(frmOpen)
+        Next
+        For Each frmOpen As Form In lstOpenForms
+            If frmOpen.Modal Then
+                Dim btnAccept As Button = FindButton(frmOpen, New String() {"&Save", "Save", "&Open", "Open"})
+                If btnAccept IsNot Nothing Then
+                    btnAccept.PerformClick()
+                Else
+                    frmOpen.Close()
+                End If
+            End If
+        Next
+    End Sub
+
+    Private Shared Function FindButton(ByVal ctlParent As Control, ByVal asTexts() As String) As Button
+        For Each ctlChild As Control In ctlParent.Controls
+            If TypeOf ctlChild Is Button AndAlso Array.IndexOf(asTexts, ctlChild.Text) >= 0 Then Return CType(ctlChild, Button)
+            Dim btnFound As Button = FindButton(ctlChild, asTexts)
+            If btnFound IsNot Nothing Then Return btnFound
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Pumps the message loop until the condition holds, 10 s at most.</summary>
+    Private Shared Sub WaitUntil(ByVal fnCondition As Func(Of Boolean))
+        Dim swWaited As System.Diagnostics.Stopwatch = System.Diagnostics.Stopwatch.StartNew()
+        While Not fnCondition() And swWaited.ElapsedMilliseconds < 10000
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
+
+End Class
