@@ -567,7 +567,6 @@ Partial Friend Class frm_Setup
             Case enum_Setup.USI_WaitingForMFUFSP242Response
                 ' The MFU answers the CPU status again once the rescan lets it transfer data.
                 iUSIRescanTimer += 1
-                If frm_SetupProgressBar_evts IsNot Nothing Then frm_SetupProgressBar_evts.piCurrentValue = Math.Min(iUSIRescanTimer, ciProgressBarType_USIRescanTimerMax)
                 If ProjectWideVariables.bFSP242_CPUStatus_Received Then
                     If Not ProjectWideVariables.bFSP242_CPUStatus_MFU_CannotTransferAnyDataRightNow Then
                         iSetupState = enum_Setup.USI_UpdateEverythingThatIsDisplayedForTheUser
