@@ -643,11 +643,12 @@ Partial Friend Class frm_Setup
     End Sub
 
     Private Sub CloseSetupProgressBar()
-        ' Let go of the events first: a progress bar closed by the program does not stop the setup.
+        ' Let go of the events first: a progress bar removed by the program does not stop the setup. Dispose (not Close)
+        ' so that its "Do you really want to abort?" question is not asked.
         Dim frmProgressBar As frm_ProgressBar = frm_SetupProgressBar_evts
         frm_SetupProgressBar_evts = Nothing
         If frmProgressBar IsNot Nothing Then
-            frmProgressBar.Close()
+            frmProgressBar.Dispose()
         End If
     End Sub
 
