@@ -670,8 +670,9 @@ Partial Friend Class frm_Setup
 #Region " USI connection tab "
     ''' <summary>
     ''' Shows on every USI button the module defined for the slot (or, if none is, the one connected), coloured:
-    ''' green = defined and connected module match, coral = defined but not connected, yellow = connected but not defined.
-    ''' With bLoadActiveUSIModules the forms of all defined modules are opened as well.
+    ''' green = defined and connected module match, coral = defined but not connected, yellow = connected but not defined
+    ''' or not matching. With bIgnoreConfigVerification (File>Settings) a defined module is not checked against the
+    ''' connected one. With bLoadActiveUSIModules the forms of all defined modules are opened as well.
     ''' </summary>
     Friend Sub frm_Setup_UpdateUSIConnection(ByVal bLoadActiveUSIModules As Boolean)
         Dim iUSINumber, iModuleNumber As Integer
@@ -683,10 +684,10 @@ Partial Friend Class frm_Setup
                     Dim bConnected As Boolean = Convert.ToBoolean(.iAttributes And 1)
                     If .MinRequirementsForPCA.iPCAModuleTypeNumber <> 0 Then
                         objControl.Text = .MinRequirementsForPCA.sPCADescriptionShort
-                        If Not bConnected Then
-                            objControl.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
-                        ElseIf Convert.ToBoolean(.iAttributes And 65536) Then
+                        If bIgnoreConfigVerification Or (bConnected And Convert.ToBoolean(.iAttributes And 65536)) Then
                             objControl.BackColor = mod_Constants.ProjectWideConstants.cColorLightGreen
+                        ElseIf Not bConnected Then
+                            objControl.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
                         Else
                             objControl.BackColor = mod_Constants.ProjectWideConstants.cColorLightYellow
                         End If
