@@ -3,10 +3,6 @@ Imports System.IO
 Imports System.Reflection
 Imports Power_Config_Advanced
 
-' frm_Main, the FTDI stand-in's files (environment variables) and ProjectWideVariables are one per process: the test
-' classes that open the main window must not run side by side.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ' The tool forms, each opened from its item in frm_Main's menu as the program does (frm_Main against the FTDI D2XX
 ' stand-in of stubs/, one pair of files a test), driven through their own controls. Messages shown on the way are
 ' closed, and a file dialog is answered with the file name the program suggests, in the folder the test set.
