@@ -246,7 +246,7 @@ Partial Friend Class frm_ICMIII_7_0
                                            pwmc_PWM1.f_sPWMInhibitValue())
     End Sub  'Sub SendControllerConfigTabParameters()
 
-    Private Sub btn_SendUSIHighSpeedConfigurationIntoModuleRAM_Click(sender As Object, e As EventArgs)
+    Private Sub btn_SendUSIHighSpeedConfigurationIntoModuleRAM_Click(sender As Object, e As EventArgs) Handles btn_SendUSIHighSpeedConfigurationIntoModuleRAM.Click
         WriteFSP113_HS_TransferChannelCfg()
     End Sub
 

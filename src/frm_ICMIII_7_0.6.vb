@@ -17,11 +17,6 @@ Partial Class frm_ICMIII_7_0
     Implements Ichk_AddConfigurationToParameters
     Implements ISendModuleConfiguration
 
-#Region "Form-Window & Modul Variablen"
-    ''' <summary> Used to get the current window handle </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
-#End Region
 
 #Region "Hilfsfunktionen"
     ''' <summary>

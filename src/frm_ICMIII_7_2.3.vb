@@ -287,7 +287,7 @@ Partial Friend Class frm_ICMIII_7_2
     '''' </summary>
     '''' <param name="sender">Passed through object.</param>
     '''' <param name="e">Passed through event.</param>
-    Private Sub tbo_ModuleName_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub tbo_ModuleName_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles tbo_ModuleName.TextChanged
         'Rewrite all the interlock names in the interlock list control
         Me.InterlocklistControl.psInterlockNamePreFix = (Me.tbo_ModuleName.Text.ToString & " " & strctModulePosition.iUSINr.ToString("X0") & strctModulePosition.iModuleNr.ToString("X0"))
     End Sub
@@ -297,7 +297,7 @@ Partial Friend Class frm_ICMIII_7_2
     '''' </summary>
     '''' <param name="sender">Passed through object.</param>
     '''' <param name="e">Passed through event.</param>
-    Private Sub chk_EnvironmentLiveView_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub chk_EnvironmentLiveView_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chk_EnvironmentLiveView.CheckedChanged
         'Definitions
         Dim chk_Temp As CheckBox = DirectCast(sender, CheckBox)
 
@@ -322,7 +322,7 @@ Partial Friend Class frm_ICMIII_7_2
     ''' "tbo_FieldToleranceBand" has 22 characters and yields "FieldToleranceBand" for the message.
     ''' The text is checked and reformatted against the limits 1000 and 0 in mV with no decimals.
     ''' </summary>
-    Private Sub tbo_FieldToleranceBand_Leave()
+    Private Sub tbo_FieldToleranceBand_Leave() Handles tbo_FieldToleranceBand.Leave
         'Definitions
         Dim sTemp As String = mod_Functions.mod_Functions_StringRight(Me.tbo_FieldToleranceBand.Name, Me.tbo_FieldToleranceBand.Name.Length - 4)
 
@@ -338,7 +338,7 @@ Partial Friend Class frm_ICMIII_7_2
     '''' </summary>
     '''' <param name="sender">Passed through object.</param>
     '''' <param name="e">Passed through event.</param>
-    Private Sub btn_MigrateReadModuleSNIntoExpectedModuleSN_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btn_MigrateReadModuleSNIntoExpectedModuleSN_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_MigrateReadModuleSNIntoExpectedModuleSN.Click
         'Definitions
         Dim iIter As Integer = 0
 
@@ -361,7 +361,7 @@ Partial Friend Class frm_ICMIII_7_2
         Me.tbo_ExpectedICM_SN.Text = Me.lbl_ICM_SN.Text
     End Sub
 
-    Private Sub btn_CopySerialNumbersAndModuleMDSToClipboard_Click()
+    Private Sub btn_CopySerialNumbersAndModuleMDSToClipboard_Click() Handles btn_CopySerialNumbersAndModuleMDSToClipboard.Click
         'Definitions
         Dim sWFC As String = ""
         Dim iIter As Integer = 0
@@ -392,7 +392,7 @@ Partial Friend Class frm_ICMIII_7_2
     ''' </summary>
     ''' <param name="sender">Is passed through and keeps the information for which button this sub was called.</param>
     ''' <param name="e">Passed through event. Usually empty.</param>
-    Private Sub chk_AddConfigurationToParameters_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chk_AddConfigurationToParameters_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_AddConfigurationToParameters.CheckedChanged
         '----------------------------------------------------------------------------------------------------------
         'Declaration
         'arguments

@@ -652,7 +652,7 @@ Partial Friend Class frm_ICMIII_7_2
     ''' <summary>
     ''' The three registers are queued into the USB send buffer in the order FSP011, FSP064, FSP094.
     ''' </summary>
-    Private Sub btn_WriteInterlockSettingsIntoRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_WriteInterlockSettingsIntoRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteInterlockSettingsIntoRAM.Click
         'Method 1
         WriteFSP011_InterlockMasksConfiguration()
         WriteFSP064_InterlockSelectMUX()
@@ -764,7 +764,7 @@ Partial Friend Class frm_ICMIII_7_2
     ''' Switches bits 32 to 39 in or out of use with the extension checkbox. This is the same range
     ''' WriteFSP011 forces when the box is unchecked.
     ''' </summary>
-    Private Sub chk_OptoExtensionModuleConnected_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chk_OptoExtensionModuleConnected_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_OptoExtensionModuleConnected.CheckedChanged
 
 
         If chk_OptoExtensionModuleConnected.Checked Then

@@ -22,7 +22,7 @@ Partial Friend Class frm_ICMIII_7_2
     ''' <summary>
     '''     Sets all labels in the controller configuration to the current interlock texts
     ''' </summary>
-    Private Sub InterlocklistUpdate()
+    Private Sub InterlocklistUpdate() Handles InterlocklistControl.UpdateInterlockList
         ' Only even bit indices 0, 2, 4, 6 and 8 feed the five channel labels. Each read
         ' overwrites psInterlockTFTDisplayedName, so every label must be copied right after its
         ' own read and before the next index is set.
@@ -366,7 +366,7 @@ Partial Friend Class frm_ICMIII_7_2
     ''' controller-tab controls listed below. The PWM control, water valve control and water
     ''' measurement panels are not switched here.
     ''' </summary>
-    Private Sub chk_ControllerLiveView_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chk_ControllerLiveView_CheckedChanged(sender As Object, e As EventArgs) Handles chk_ControllerLiveView.CheckedChanged
         ' CType throws if this handler is attached to anything other than a CheckBox.
         Dim lchk As CheckBox = CType(sender, CheckBox)
         If lchk.Checked Then
@@ -400,7 +400,7 @@ Partial Friend Class frm_ICMIII_7_2
     ''' converted and queued. The limits 11 and -11 passed to the conversion match the limits in
     ''' tbo_SetValueX_Leave. Keep both places in step if the range changes.
     ''' </summary>
-    Private Sub btn_WriteSetValueA_Click()
+    Private Sub btn_WriteSetValueA_Click() Handles btn_WriteSetValueA.Click
         ' No event arguments are needed because the leave handler uses only the sender.
         tbo_SetValueX_Leave(tbo_SetValueA, Nothing)
         ' The set value is queued as a "WR" request to the USI and module numbers held in
@@ -408,14 +408,14 @@ Partial Friend Class frm_ICMIII_7_2
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueA.Text), 6, 11, -11, 32, 5.122274161577754E-09))
     End Sub
 
-    Private Sub btn_WriteSetValueB_Click()
+    Private Sub btn_WriteSetValueB_Click() Handles btn_WriteSetValueB.Click
         ' Follows the same check-then-send order as set value A, with the same conversion
         ' arguments.
         tbo_SetValueX_Leave(tbo_SetValueB, Nothing)
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueB.Text), 6, 11, -11, 32, 5.122274161577754E-09))
     End Sub
 
-    Private Sub tbo_SetValueX_Leave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub tbo_SetValueX_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles tbo_SetValueA.Leave, tbo_SetValueB.Leave
         Dim ltbo As TextBox = CType(sender, TextBox)
         ' Drops the four-character control prefix. For example, "tbo_SetValueA" (13 characters)
         ' keeps its right 9 characters, giving "SetValueA". That name is used in the message and
@@ -435,7 +435,7 @@ Partial Friend Class frm_ICMIII_7_2
     ''' All controller-tab parameters are sent together. Nothing on this screen sends them one
     ''' control at a time.
     ''' </summary>
-    Private Sub btn_WriteConfigurationIntoRAM_Click(sender As Object, e As EventArgs)
+    Private Sub btn_WriteConfigurationIntoRAM_Click(sender As Object, e As EventArgs) Handles btn_WriteConfigurationIntoRAM.Click
         SendControllerConfigTabParameters()
     End Sub
 

@@ -622,7 +622,7 @@ Partial Class frm_ICMIII_7_2
 
 #Region "WaterValve Communication"
 
-    Private Sub chk_WaterFlowLiveView_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chk_WaterFlowLiveView_CheckedChanged(sender As Object, e As EventArgs) Handles chk_WaterFlowLiveView.CheckedChanged
 
         ' DirectCast throws InvalidCastException when the sender is not a CheckBox, so only check
         ' boxes may raise this handler.
@@ -642,7 +642,7 @@ Partial Class frm_ICMIII_7_2
 
     End Sub
 
-    Private Sub btn_WriteWaterflowConfiguration_Click()
+    Private Sub btn_WriteWaterflowConfiguration_Click() Handles btn_WriteWaterflowConfiguration.Click
 
         Dim lDataIn As Int64 = 0L
         Dim sSingleEntry As String = ""

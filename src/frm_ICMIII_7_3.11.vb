@@ -21,10 +21,6 @@ Partial Friend Class frm_ICMIII_7_3
 
 #End Region
     ''' <summary>
-    ''' Returns the active window of the calling thread, or zero when it has none.
-    ''' </summary>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-    ''' <summary>
     ''' False raises the input by the percentage and True lowers it, so 200 with 5 percent gives 210
     ''' or 190. A negative input moves the opposite way.
     ''' </summary>

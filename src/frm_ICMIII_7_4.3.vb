@@ -7,7 +7,7 @@ Partial Class frm_ICMIII_7_4
     ''' 2*(n-1), so CH1 to CH5 read 0, 2, 4, 6 and 8, and odd indices are skipped. The control is
     ''' left at index 8 afterwards.
     ''' </summary>
-    Private Sub InterlocklistUpdate()
+    Private Sub InterlocklistUpdate() Handles InterlocklistControl.UpdateInterlockList
         ' Set the index before each read, and copy psInterlockTFTDisplayedName to its label before
         ' the next index is set, because all five channels read that same property.
         InterlocklistControl.piInterlockBitIndex = 0

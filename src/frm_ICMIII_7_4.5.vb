@@ -16,7 +16,7 @@ Partial Friend Class frm_ICMIII_7_4
 
 #Region "Code Controller Config"
 
-    Private Sub chk_ControllerLiveView_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chk_ControllerLiveView_CheckedChanged(sender As Object, e As EventArgs) Handles chk_ControllerLiveView.CheckedChanged
         Dim chk_ControllerLiveView As CheckBox = sender
 
         If chk_ControllerLiveView.Checked = True Then
@@ -48,14 +48,14 @@ Partial Friend Class frm_ICMIII_7_4
     End Sub
 
 
-    Private Sub btn_SendSetValueA_Click()
+    Private Sub btn_SendSetValueA_Click() Handles btn_SendSetValueA.Click
         tbo_SetValueX_Leave(tbo_SetValueA, Nothing)
         ' The Leave handler runs first so the text is checked and reformatted before it is
         ' converted. Its limits 11 and -11 are the same ones passed to the converter here.
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueA.Text), 6, 11, -11, 32, 5.122274161577754E-09))
     End Sub
 
-    Private Sub btn_SendSetValueB_Click()
+    Private Sub btn_SendSetValueB_Click() Handles btn_SendSetValueB.Click
         ' Same as set value A: validate and reformat first, then convert with the same limits.
         tbo_SetValueX_Leave(tbo_SetValueB, Nothing)
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueB.Text), 6, 11, -11, 32, 5.122274161577754E-09))
@@ -66,7 +66,7 @@ Partial Friend Class frm_ICMIII_7_4
     ''' designation is the box name without its 4-character prefix, e.g. "tbo_SetValueB" gives
     ''' "SetValueB", and it is used in the message text.
     ''' </summary>
-    Private Sub tbo_SetValueX_Leave(sender As Object, e As EventArgs)
+    Private Sub tbo_SetValueX_Leave(sender As Object, e As EventArgs) Handles tbo_SetValueA.Leave, tbo_SetValueB.Leave
         Dim tbo_TextBox As TextBox = sender
         Dim strValueDesignation As String
         Dim strValueUnit As String = "V"
@@ -329,7 +329,7 @@ Partial Friend Class frm_ICMIII_7_4
 
 #Region "Code Waterflow Config"
 
-    Private Sub chk_WaterFlowLiveView_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chk_WaterFlowLiveView_CheckedChanged(sender As Object, e As EventArgs) Handles chk_WaterFlowLiveView.CheckedChanged
         Dim chk_WaterFlowLiveView As CheckBox = sender
 
         If chk_WaterFlowLiveView.Checked = True Then
@@ -349,7 +349,7 @@ Partial Friend Class frm_ICMIII_7_4
     ''' Control 02 comes before control 01 in both telegrams. For FSP101 both operands are strings,
     ''' so + concatenates.
     ''' </summary>
-    Private Sub btn_WriteWaterflowConfigurationIntoModuleRAM_Click(sender As Object, e As EventArgs)
+    Private Sub btn_WriteWaterflowConfigurationIntoModuleRAM_Click(sender As Object, e As EventArgs) Handles btn_WriteWaterflowConfigurationIntoModuleRAM.Click
         'FSP101_WaterFlowThresholds
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP101_WaterFlowThresholds", _
                               WaterMeasurementControl02.f_sFSPxxx_MaxMinFlowTime + WaterMeasurementControl01.f_sFSPxxx_MaxMinFlowTime)

@@ -25,15 +25,6 @@ Partial Friend Class frm_ICMIII_7_5
    Implements IInterlockNotPending
    Implements IInterlockNotMemorized
 
-#Region " Define win32api's to get the active window "
-
-   ''' <summary>
-   ''' GetActiveWindow returns the active window of the calling thread. The timer compares it with
-   ''' Me.Handle so that it polls only while this form is the active window.
-   ''' </summary>
-   Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
-#End Region
 
 #Region " Controls "
 

@@ -28,18 +28,6 @@ Partial Public Class uc_SPI_ADC_Module_03_00
     Friend Delegate Sub evt_uc_WritesIntoUSBSendBufferEventHandler(sender As Object, e As uc_SPI_ModuleEventArgs)
 
 
-    ''' <summary>
-    ''' A 20 V span over 2^16 codes: 20 / 65536 = 305.17578125 microvolts per LSB.
-    ''' </summary>
-    Private Const cdADS8584SLSB_16Bits20V As Double = 305.17578125 / 1000000
-
-    ''' <summary>
-    ''' Compared with the parent form's handle, so the panel acts only while its form is the active
-    ''' window of this thread.
-    ''' </summary>
-    <SuppressMessage("Microsoft.Security", "CA2118:ReviewSuppressUnmanagedCodeSecurityUsage")>
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
 
     ''' <summary>
     ''' Drives both live-view polling and the EEPROM write state machine, taking at most one

@@ -10,8 +10,6 @@ Partial Public Class uc_SPI_IO_Extension_Module_00_00
   Friend Delegate Sub evt_uc_WriteWaterMeassurementSettingsEventHandler(ByVal sender As Object, ByVal e As EventArgs)
   Friend Delegate Sub evt_uc_WritesIntoUSBSendBufferEventHandler(ByVal sender As Object, ByVal e As uc_SPI_ModuleEventArgs)
 
-  Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
-
   Private Sub TimerXXXms_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles TimerXXXms.Tick
 
     ' Countdown in ticks before the delayed load-switch command is sent. For example, a value of 3

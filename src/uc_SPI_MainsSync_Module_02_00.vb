@@ -170,7 +170,7 @@ Public Class uc_SPI_MainsSync_Module_02_00
     End Sub
 
 
-    Private Sub chk_LiveView_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chk_LiveView_CheckedChanged(sender As Object, e As EventArgs) Handles chk_LiveView.CheckedChanged
 
 
     End Sub
