@@ -74,13 +74,13 @@ Partial Public Class uc_SPI_ADC_Module_03_00
 
     Private _handler As System.EventHandler
 
-    Public Event evt_uc_WritesIntoUSBSendBuffer As evt_uc_WritesIntoUSBSendBufferEventHandler
-    Public Event evt_uc_SendsResultOfModuleID_VersionComparison As evt_uc_SendsResultOfModuleID_VersionComparisonEventHandler
+    Friend Event evt_uc_WritesIntoUSBSendBuffer As evt_uc_WritesIntoUSBSendBufferEventHandler
+    Friend Event evt_uc_SendsResultOfModuleID_VersionComparison As evt_uc_SendsResultOfModuleID_VersionComparisonEventHandler
     ''' <summary>
     ''' Event, being triggered indirectly by the ParentModel when any module is changed. This only happens via FormMain as one property of this Usercontrol changes. Reason for this bubble chain is the much better readable Propertygrid in FormMain
     ''' --> Required data here is sent via args, being the usercontrol, the channelnumber and the array index
     ''' </summary>
-    Public Event evt_uc_WriteWaterMeassurementSettings As evt_uc_WriteWaterMeassurementSettingsEventHandler
+    Friend Event evt_uc_WriteWaterMeassurementSettings As evt_uc_WriteWaterMeassurementSettingsEventHandler
 
     Friend bFSP101InitializationDone As Boolean
 

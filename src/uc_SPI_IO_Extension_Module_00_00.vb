@@ -68,12 +68,12 @@ Partial Public Class uc_SPI_IO_Extension_Module_00_00
     ''' RaiseEvent does nothing when no handler is attached, so raising any of these events before
     ''' the parent has subscribed is silently lost.
     ''' </summary>
-    Public Event evt_uc_WritesIntoUSBSendBuffer As evt_uc_WritesIntoUSBSendBufferEventHandler
+    Friend Event evt_uc_WritesIntoUSBSendBuffer As evt_uc_WritesIntoUSBSendBufferEventHandler
 
-    Public Event evt_uc_SendsResultOfModuleID_VersionComparison As evt_uc_SendsResultOfModuleID_VersionComparisonEventHandler
-    Public Event evt_uc_WriteWaterMeassurementSettings As evt_uc_WriteWaterMeassurementSettingsEventHandler
+    Friend Event evt_uc_SendsResultOfModuleID_VersionComparison As evt_uc_SendsResultOfModuleID_VersionComparisonEventHandler
+    Friend Event evt_uc_WriteWaterMeassurementSettings As evt_uc_WriteWaterMeassurementSettingsEventHandler
 
-    Public Event evt_uc_SPI_IO_Extension_UpdateInterlockSettings As evt_uc_SPI_IO_Extension_UpdateInterlockSettingsEventHandler
+    Friend Event evt_uc_SPI_IO_Extension_UpdateInterlockSettings As evt_uc_SPI_IO_Extension_UpdateInterlockSettingsEventHandler
 
     ''' <summary>
     ''' Win32 call that returns the handle of the active window attached to the calling thread's
