@@ -709,6 +709,21 @@ Partial Friend Class frm_ICMIII_7_4
                         End If
                     End If
 
+                Case mod_Convert_FSPStringIntoInteger("FSP054_ModuleTemperaturesComparationThresholds")
+
+                    ' The shared handlers are detached while the three threshold textboxes are
+                    ' filled, so filling them from the reply does not mark the form as changed.
+                    mod_Functions_RemoveCommonHandlers(Me, _handler)
+                    ' Three one-byte thresholds at offsets 0, 2 and 4.
+                    tbo_EnvironmentTemperatureValueThreshold.Text = Convert.ToInt16(e.sData.Substring(0, 2), 16).ToString("00") & "°C"
+                    tbo_FPGATemperatureValueThreshold.Text = Convert.ToInt16(e.sData.Substring(2, 2), 16).ToString("00") & "°C"
+                    tbo_RegulatorTemperatureValueThreshold.Text = Convert.ToInt16(e.sData.Substring(4, 2), 16).ToString("00") & "°C"
+                    mod_Functions_AddCommonHandlers(Me, _handler)
+                    ' The write button and the parameter checkbox are enabled only after the
+                    ' thresholds have been read back once.
+                    btn_WriteTemperatureThresholds.Enabled = True
+                    chk_AddTemperatureThresholdsToParameters.Enabled = True
+
             End Select
         End If
         ' This runs for every event, including other modules and other FSP numbers, and only after

@@ -95,6 +95,9 @@ Partial Class frm_ICMIII_7_4
     Friend Sub SendModuleParameters(ByVal bSendParametersToFlash As Boolean) Implements ISendModuleConfiguration.SendModuleParameters
         'send all tab pages of this form as following
         WriteFSP011_InterlockMasksConfiguration()
+        If chk_AddTemperatureThresholdsToParameters.Checked Then
+            WriteFSP054_ModuleTemperaturesComparationThresholds()
+        End If
         ' The module configuration goes out in this fixed order, one block after another.
         SendControllerConfigTabParameters()
         WriteFSP064_InterlockSelectMUX()
@@ -183,6 +186,11 @@ Partial Class frm_ICMIII_7_4
 
         'default
         chk_WaterFlowLiveView_CheckedChanged(chk_WaterFlowLiveView, Nothing)
+
+        ' The threshold write and its parameter checkbox start disabled until the thresholds were read
+        ' back once (FSP054 reply).
+        chk_AddTemperatureThresholdsToParameters.Enabled = False
+        btn_WriteTemperatureThresholds.Enabled = False
 
         'default state
         chk_AddConfigurationToParameters.Checked = True
