@@ -663,18 +663,18 @@ Partial Friend Class frm_ICMIII_7_4
                                 If mod_Functions_CheckIfSpecificBitIsSet(ltmpMDSCheck, iSPIHubchannel + 7) Then
                                     CType(tabctl_FunctionalityCollection.TabPages.Item( _
                                     iTabPageIndex).Controls("lbl_ConnectionStatus_SPI_CH" & iSPIHubchannel.ToString( _
-                                    "0")), Label).Text = "No connection status available"
+                                    "0")), System.Windows.Forms.Label).Text = "No connection status available"
                                     CType(tabctl_FunctionalityCollection.TabPages.Item( _
                                     iTabPageIndex).Controls("lbl_ConnectionStatus_SPI_CH" & iSPIHubchannel.ToString( _
-                                    "0")), Label).BackColor = ProjectWideConstants.cColorLightCoral
+                                    "0")), System.Windows.Forms.Label).BackColor = ProjectWideConstants.cColorLightCoral
                                     bArraySPIModuleAvailable(iSPIHubchannel - 1) = False
                                 Else
                                     CType(tabctl_FunctionalityCollection.TabPages.Item( _
                                     iTabPageIndex).Controls("lbl_ConnectionStatus_SPI_CH" & iSPIHubchannel.ToString( _
-                                    "0")), Label).Text = "An unidentifiable module is connected to this SPI hub channel"
+                                    "0")), System.Windows.Forms.Label).Text = "An unidentifiable module is connected to this SPI hub channel"
                                     CType(tabctl_FunctionalityCollection.TabPages.Item( _
                                     iTabPageIndex).Controls("lbl_ConnectionStatus_SPI_CH" & iSPIHubchannel.ToString( _
-                                    "0")), Label).BackColor = ProjectWideConstants.cColorLightYellow
+                                    "0")), System.Windows.Forms.Label).BackColor = ProjectWideConstants.cColorLightYellow
                                     ' These flags decide which channels the FSP096_ExtSPI_ID
                                     ' branch fills in. This reply must therefore be handled before
                                     ' that one for the dropdowns to update.
@@ -701,10 +701,10 @@ Partial Friend Class frm_ICMIII_7_4
 
                                 CType(tabctl_FunctionalityCollection.TabPages.Item( _
                                 iTabPageIndex).Controls("lbl_ConnectionStatus_SPI_CH" & iSPIHubchannel.ToString( _
-                                "0")), Label).Text = "No SPI Hub available"
+                                "0")), System.Windows.Forms.Label).Text = "No SPI Hub available"
                                 CType(tabctl_FunctionalityCollection.TabPages.Item( _
                                 iTabPageIndex).Controls("lbl_ConnectionStatus_SPI_CH" & iSPIHubchannel.ToString( _
-                                "0")), Label).BackColor = Color.FromArgb(211, 225, 250)
+                                "0")), System.Windows.Forms.Label).BackColor = Color.FromArgb(211, 225, 250)
                             Next
                         End If
                     End If

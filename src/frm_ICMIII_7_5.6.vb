@@ -593,12 +593,12 @@ Partial Friend Class frm_ICMIII_7_5
             ' interlocks of that type, not its bit index. The first Electrical interlock found
             ' gets bit 0, the next gets bit 1. The flag passed is the inverse of
             ' pbInterlockDigitalFilterIsEnabled.
-            If InterlocklistControl.piInterlockType = enum_InterlockType.Electrical Then
+            If InterlocklistControl.piInterlockType = e_InterlockType.ElectricInterlock Then
                 iElectricalInterlockConfigData7FRAMByte = iElectricalInterlockConfigData7FRAMByte + mod_Functions_GenerateBitValue(iDigitalInputFilterCounter3Bit, Not InterlocklistControl.pbInterlockDigitalFilterIsEnabled)
                 iDigitalInputFilterCounter3Bit = iDigitalInputFilterCounter3Bit + 1
             End If
 
-            If InterlocklistControl.piInterlockType = enum_InterlockType.Waterflow Then
+            If InterlocklistControl.piInterlockType = e_InterlockType.WaterFlow Then
                 iWaterflowInterlockConfigData3FRAMByte = iWaterflowInterlockConfigData3FRAMByte + mod_Functions_GenerateBitValue(iInterlockCounter, Not InterlocklistControl.pbInterlockDigitalFilterIsEnabled)
                 iInterlockCounter = iInterlockCounter + 1
             End If

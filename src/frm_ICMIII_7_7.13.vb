@@ -510,11 +510,11 @@ Partial Friend Class frm_ICMIII_7_7
                         Dim strPulseTimerCounterValue As String = e.sData.Substring((1 - i) * 4 + 16, 4) 'we start the first counter which holds the lowest value of 1. PulseTimerCounter for its control from the right
                         Dim sPulseTimeFullStep As Int64 = Convert.ToInt64(strPulseTimerCounterValue, 16)
 
-                        dWaterFlowMeasurement_ActValue(i) = DirectCast(tabpg_WaterFlowConfiguration.Controls("WaterMeasurementControl" & (i + 1).ToString("00")), WaterMeasurementControl_7_0).f_dCalcFlowValueInLiters(sPulseTimeFullStep)
+                        dWaterFlowMeasurement_ActValue(i) = DirectCast(tabpg_WaterFlowConfiguration.Controls("WaterMeasurementControl" & (i + 1).ToString("00")), ACU_Controls.WaterMeasurementControl_7_0).f_dCalcFlowValueInLiters(sPulseTimeFullStep)
 
                         If chk_WaterFlowLiveView.Checked = True Then
-                            DirectCast(tabpg_WaterFlowConfiguration.Controls("WaterMeasurementControl" & (i + 1).ToString("00")), WaterMeasurementControl_7_0).pdValueToBeShownInLiveView = dWaterFlowMeasurement_ActValue(i)
-                            DirectCast(tabpg_WaterFlowConfiguration.Controls("WaterMeasurementControl" & (i + 1).ToString("00")), WaterMeasurementControl_7_0).chk_ExpandControl_DoWork()
+                            DirectCast(tabpg_WaterFlowConfiguration.Controls("WaterMeasurementControl" & (i + 1).ToString("00")), ACU_Controls.WaterMeasurementControl_7_0).pdValueToBeShownInLiveView = dWaterFlowMeasurement_ActValue(i)
+                            DirectCast(tabpg_WaterFlowConfiguration.Controls("WaterMeasurementControl" & (i + 1).ToString("00")), ACU_Controls.WaterMeasurementControl_7_0).chk_ExpandControl_DoWork()
                         End If
                     Next
 
@@ -544,7 +544,7 @@ Partial Friend Class frm_ICMIII_7_7
                                     ' and 3 and hub 2 fills slots 4 and 5. Slots 0 and 1 come from
                                     ' the loop above. The interlock mapping further down depends
                                     ' on this order.
-                                    dWaterFlowMeasurement_ActValue(iSPIHubNr * 2 + iSPICHNr) = DirectCast(UserControls.Controls("WaterMeasurementControl" & (iSPICHNr + 1).ToString("00")), WaterMeasurementControl_7_0).f_dCalcFlowValueInLiters(sPulseTimeFullStep)
+                                    dWaterFlowMeasurement_ActValue(iSPIHubNr * 2 + iSPICHNr) = DirectCast(UserControls.Controls("WaterMeasurementControl" & (iSPICHNr + 1).ToString("00")), ACU_Controls.WaterMeasurementControl_7_0).f_dCalcFlowValueInLiters(sPulseTimeFullStep)
                                 Next
                             End If
                         Next

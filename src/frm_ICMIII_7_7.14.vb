@@ -61,7 +61,7 @@ Partial Friend Class frm_ICMIII_7_7
 
                 ' Reads are queued only when the form is not minimized, it is the active window,
                 ' and the module has the LiveView attribute.
-                If Me.WindowState <> System.Windows.Forms.FormWindowState.Minimized And GetActiveWindow() = Me.Handle And Convert.ToBoolean(mod_Variables.FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And ModuleAttribute.LiveView) Then
+                If Me.WindowState <> System.Windows.Forms.FormWindowState.Minimized And GetActiveWindow() = Me.Handle And Convert.ToBoolean(mod_Variables.FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And bMIA_ConnectedAndDefinedModuleDoMatch) Then
 
                     Select Case tabctl_FunctionalityCollection.SelectedTab.Name
                         Case tabpg_EnvironmentData.Name

@@ -126,7 +126,7 @@ Partial Public Class uc_SPI_IO_Extension_Module_00_00
 
         ' Set back to False only after the handlers are attached, so the initial value changes
         ' below do not mark the tab as changed.
-        bDoNotSetAsterisk = True                ' do not display asterisk in the tab banner
+        ProjectWideVariables.bDoNotSetAsterisk = True                ' do not display asterisk in the tab banner
 
         '--- Create the "Functionality" dropdown list ---
         cbo_Functionality.Items.Clear()
@@ -172,7 +172,7 @@ Partial Public Class uc_SPI_IO_Extension_Module_00_00
         '--- Add the tooltip strings to the objects ---
         InitToolTip()
         AddHandlers()
-        bDoNotSetAsterisk = False
+        ProjectWideVariables.bDoNotSetAsterisk = False
 
 
         '--- change to automatic polling every 500ms ---
@@ -192,9 +192,9 @@ Partial Public Class uc_SPI_IO_Extension_Module_00_00
         ' The key is built from the USI, module and port numbers, so IndexOf must match on those
         ' values. Only the first matching entry is removed, and -1 (not in load switch mode)
         ' removes nothing.
-        IndexOfExtensionModule = lstAtLeastOneSPIExtensionModuleIsInLoadSwitchMode.IndexOf(strct_SPIExtensionModuleIsInLoadSwitchMode)
+        IndexOfExtensionModule = ProjectWideVariables.lstAtLeastOneSPIExtensionModuleIsInLoadSwitchMode.IndexOf(strct_SPIExtensionModuleIsInLoadSwitchMode)
         If IndexOfExtensionModule <> -1 Then
-            lstAtLeastOneSPIExtensionModuleIsInLoadSwitchMode.RemoveAt(IndexOfExtensionModule)
+            ProjectWideVariables.lstAtLeastOneSPIExtensionModuleIsInLoadSwitchMode.RemoveAt(IndexOfExtensionModule)
         End If
 
         '--- RemoveHandlers ---
@@ -289,7 +289,7 @@ Partial Public Class uc_SPI_IO_Extension_Module_00_00
     Private Sub WaterMeasurementControlx_UserChangedControlSettings(ByVal ender As Object, ByVal e As System.EventArgs) Handles WaterMeasurementControl01.UserChangedControlSettingsRepetitive, WaterMeasurementControl02.UserChangedControlSettingsRepetitive
         ' While a file is loading the write button is left as it is, so loaded settings are not
         ' offered for writing.
-        If bCurrentlyLoadingFile = False Then
+        If ProjectWideVariables.bCurrentlyLoadingFile = False Then
             btn_WriteWaterflowConfiguration.BackColor = cColorLightGreen
             btn_WriteWaterflowConfiguration.Enabled = True
         End If
@@ -304,7 +304,7 @@ Partial Public Class uc_SPI_IO_Extension_Module_00_00
         CType(Me.Controls("lbl_WaterMeasurementControl_Desc" & sI_byte_Number), Label).Visible = chk.Checked
 
         '--- Show the md_Advanced "Write device settings" button to write the device information into the EEPROM only if the user changes this check box not at a file load ---
-        If bCurrentlyLoadingFile = False Then
+        If ProjectWideVariables.bCurrentlyLoadingFile = False Then
             btn_WriteWaterflowConfiguration.BackColor = cColorLightGreen
             btn_WriteWaterflowConfiguration.Enabled = True
         End If
@@ -468,7 +468,7 @@ Partial Public Class uc_SPI_IO_Extension_Module_00_00
                     bIgnoreCheckedChangedEvent = False
 
                     '--- Write the gap period into the register only if it is not loading a file ---
-                    If bCurrentlyLoadingFile = False Then
+                    If ProjectWideVariables.bCurrentlyLoadingFile = False Then
                         ' The count is the selected index plus two. Index 0 ("100ms") gives 2, the
                         ' default index 2 ("300ms") gives 4, and index 4 ("500ms") gives 6.
                         ' Reordering the dropdown items changes this value.
