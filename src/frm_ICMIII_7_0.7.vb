@@ -219,11 +219,11 @@ Partial Friend Class frm_ICMIII_7_0
 
     Private Sub btn_MigrateReadModuleSNIntoExpectedModuleSN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_MigrateReadModuleSNIntoExpectedModuleSN.Click
         Dim iLoopVar32 As Int32
-        ' Needs controls tbo_ExpectedComparatorModuleSN1 to 5 and lbl_ComparatorModuleSN1 to 5
+        ' Needs controls tbo_ExpectedComparatorModuleSN1 to 5 and lbl_ComparatorModuleReadSN1 to 5
         ' directly in TabEnvironmentData.Controls. A missing name makes Item return Nothing, and
         ' accessing .Text then throws.
         For iLoopVar32 = 0 To 4
-            CType((TabEnvironmentData.Controls.Item("tbo_ExpectedComparatorModuleSN" + (iLoopVar32 + 1).ToString("0"))), TextBox).Text = CType((TabEnvironmentData.Controls.Item("lbl_ComparatorModuleSN" + (iLoopVar32 + 1).ToString("0"))), Label).Text
+            CType((TabEnvironmentData.Controls.Item("tbo_ExpectedComparatorModuleSN" + (iLoopVar32 + 1).ToString("0"))), TextBox).Text = CType((TabEnvironmentData.Controls.Item("lbl_ComparatorModuleReadSN" + (iLoopVar32 + 1).ToString("0"))), Label).Text
         Next
         tbo_ExpectedExtensionModuleSN.Text = lbl_ExtensionModuleSN.Text
         tbo_ExpectedICM_SN.Text = lbl_ICM_SN.Text
@@ -237,7 +237,7 @@ Partial Friend Class frm_ICMIII_7_0
         ' Builds one line per comparator module, 1 to 5, after the ICM line. The MDS info text is
         ' appended last.
         For iLoopVar32 = 0 To 4
-            sSerialNumbers = sSerialNumbers & "Comparator module " & (iLoopVar32 + 1).ToString("0") & " S/N: " & CType((TabEnvironmentData.Controls.Item("lbl_ComparatorModuleSN" & (iLoopVar32 + 1).ToString("0"))), Label).Text & ControlChars.NewLine
+            sSerialNumbers = sSerialNumbers & "Comparator module " & (iLoopVar32 + 1).ToString("0") & " S/N: " & CType((TabEnvironmentData.Controls.Item("lbl_ComparatorModuleReadSN" & (iLoopVar32 + 1).ToString("0"))), Label).Text & ControlChars.NewLine
         Next
         sSerialNumbers = sSerialNumbers & mod_Functions_GenerateStringFromMDSInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr, False)
 

@@ -348,7 +348,7 @@ Partial Friend Class frm_ICMIII_7_2
             ' searches only the tab page's direct children and returns Nothing when no control
             ' matches, which makes .Text throw. Every such label and text box must sit directly on
             ' TabEnvironmentData.
-            CType(Me.TabEnvironmentData.Controls("tbo_ExpectedComparatorModuleSN" & (iIter + 1).ToString("0")), TextBox).Text = CType(Me.TabEnvironmentData.Controls("lbl_ComparatorModuleSN" & (iIter + 1).ToString("0")), Label).Text
+            CType(Me.TabEnvironmentData.Controls("tbo_ExpectedComparatorModuleSN" & (iIter + 1).ToString("0")), TextBox).Text = CType(Me.TabEnvironmentData.Controls("lbl_ComparatorModuleReadSN" & (iIter + 1).ToString("0")), Label).Text
 
             'Increase count
             iIter = iIter + 1
@@ -374,7 +374,7 @@ Partial Friend Class frm_ICMIII_7_2
             ' Same lookup rule as the migrate button. The text has one line for the ICM, five
             ' comparator lines such as "Comparator module 1 S/N: " plus the label text, then the
             ' MDS string.
-            sWFC = sWFC & "Comparator module " & (iIter + 1).ToString("0") & " S/N: " & CType(Me.TabEnvironmentData.Controls("lbl_ComparatorModuleSN" & (iIter + 1).ToString("0")), Label).Text & vbNewLine
+            sWFC = sWFC & "Comparator module " & (iIter + 1).ToString("0") & " S/N: " & CType(Me.TabEnvironmentData.Controls("lbl_ComparatorModuleReadSN" & (iIter + 1).ToString("0")), Label).Text & vbNewLine
 
             'Increase count
             iIter = iIter + 1

@@ -243,7 +243,7 @@ Partial Class frm_ICMIII_7_3
         ' throws.
         For i = 0 To 4
             DirectCast(TabEnvironmentData.Controls("tbo_ExpectedComparatorModuleSN" & (i + 1).ToString("0")), TextBox).Text = _
-                DirectCast(TabEnvironmentData.Controls("lbl_ComparatorModuleSN" & (i + 1).ToString("0")), Label).Text
+                DirectCast(TabEnvironmentData.Controls("lbl_ComparatorModuleReadSN" & (i + 1).ToString("0")), Label).Text
         Next i
 
         tbo_ExpectedExtensionModuleSN.Text = lbl_ExtensionModuleSN.Text
@@ -258,7 +258,7 @@ Partial Class frm_ICMIII_7_3
 
         For i = 0 To 4
             strToClipboard = strToClipboard & "Comparator module " & (i + 1).ToString("0") & " S/N: " & _
-                DirectCast(TabEnvironmentData.Controls("lbl_ComparatorModuleSN" & (i + 1).ToString("0")), Label).Text & vbNewLine
+                DirectCast(TabEnvironmentData.Controls("lbl_ComparatorModuleReadSN" & (i + 1).ToString("0")), Label).Text & vbNewLine
         Next i
 
         strToClipboard = strToClipboard & mod_Functions_GenerateStringFromMDSInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr, False)
