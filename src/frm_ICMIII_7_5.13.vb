@@ -25,7 +25,6 @@ Partial Friend Class frm_ICMIII_7_5
    Implements IInterlockNotPending
    Implements IInterlockNotMemorized
 
-
 #Region " Controls "
 
 #End Region
