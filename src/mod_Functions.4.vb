@@ -239,7 +239,7 @@ Partial Module mod_Functions
                     frmCreatedForm = New frm_MFU_SE_7_6()
 
                 Case cPCAModuleType_SMM_7_0
-                    frmCreatedForm = New frm_SemiMonModule_7_0()
+                    frmCreatedForm = New frm_MonitoringModule_7_0()
 
                 Case cPCAModuleType_NC_TestFacility_7_1
                     frmCreatedForm = New frm_NC_TestFacility_7_1()

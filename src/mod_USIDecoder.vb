@@ -168,6 +168,8 @@ Module mod_USIDecoder
                                 TS1MU1USIDecoder_7_2(iUSI, iModule, iOPCode, sDataToBeDecoded)
                             Case enum_PCAModuleTypeNumber.cPCAModuleType_WMEPSU
                                 WMEPSUUSIDecoder(iUSI, iModule, iOPCode, sDataToBeDecoded)
+                            Case enum_PCAModuleTypeNumber.cPCAModuleType_SMM_7_0
+                                MMUSIDecoder_7_0(iUSI, iModule, iOPCode, sDataToBeDecoded)
                         End Select
                     End If
                 End If

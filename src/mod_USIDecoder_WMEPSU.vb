@@ -63,7 +63,7 @@ Module mod_USIDecoder_WMEPSU
                     frm_DisplayForm.lbl_Temperatur_Slave_2_Sensor_2.Text = Format(Val("&H" & Mid(sDataToBeDecoded, 18, 4)) * 0.0038909912109375, "0.00°C")
                     frm_DisplayForm.lbl_Temperatur_Slave_1_Sensor_1.Text = Format(Val("&H" & Mid(sDataToBeDecoded, 22, 4)) * 0.0038909912109375, "0.00°C")
                     frm_DisplayForm.lbl_Temperatur_Slave_1_Sensor_2.Text = Format(Val("&H" & Mid(sDataToBeDecoded, 26, 4)) * 0.0038909912109375, "0.00°C")
-                    frm_DisplayForm.lbl_Temperatur_Master_Sensor_2.Text = Format(Val("&H" & Mid(sDataToBeDecoded, 30, 4)) * 0.0038909912109375, "0.00°C")
+                    frm_DisplayForm.lbl_Temperatur_Master_Sensor_1.Text = Format(Val("&H" & Mid(sDataToBeDecoded, 30, 4)) * 0.0038909912109375, "0.00°C")
                     frm_DisplayForm.lbl_Temperatur_Master_Sensor_2.Text = Format(Val("&H" & Mid(sDataToBeDecoded, 34, 4)) * 0.0038909912109375, "0.00°C")
 
                 ' Eight fields, six hex characters wide, start at characters 6, 12, ..., 48. They
