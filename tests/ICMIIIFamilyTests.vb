@@ -49,11 +49,8 @@ Public Class ICMIIIFamilyTests
     ''' <summary> Opens the form of the given module type (its mod_Constants name) at USI iUSINr, module iModuleNr as frm_Setup's slot does. </summary>
     Private Function OpenModuleForm(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer) As Form
         Dim eType As enum_PCAModuleTypeNumber = CType(System.Enum.Parse(GetType(enum_PCAModuleTypeNumber), sType), enum_PCAModuleTypeNumber)
-        Dim iTypes As Integer = System.Enum.GetValues(GetType(enum_PCAModuleTypeNumber)).Cast(Of Integer)().Max() + 1
-        If mod_Variables.FriendGlobal_strctAvailableModulesDefinition Is Nothing OrElse mod_Variables.FriendGlobal_strctAvailableModulesDefinition.Length < iTypes Then
-            ReDim Preserve mod_Variables.FriendGlobal_strctAvailableModulesDefinition(iTypes - 1)
-        End If
-        mod_Variables.FriendGlobal_strctAvailableModulesDefinition(eType).sPCADescriptionLong = eType.ToString()
+        ' The program's table of module types, as the start fills it.
+        If mod_Variables.FriendGlobal_strctAvailableModulesDefinition Is Nothing Then mod_Constants.mod_Constants_SetModulDefinition()
         mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MinRequirementsForPCA.iPCAModuleTypeNumber = eType
         ' A module that answered the scan (attribute bit 0) with its descriptor's release fields.
         mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).iAttributes = 1
