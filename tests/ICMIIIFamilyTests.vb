@@ -1,125 +1,74 @@
 Imports System.Globalization
+Imports System.IO
 Imports System.Linq
+Imports System.Text
+Imports System.Text.RegularExpressions
 Imports System.Threading
 Imports Power_Config_Advanced
 Imports Power_Config_Advanced.mod_Constants
 
-' The ICM III module forms (frm_ICMIII_7_0 to 7_6), opened the way the program opens them: the module type
-' is set for a USI/module slot and mod_Functions_OpenSlaveModuleForm creates the form. Requests are taken
-' where the forms hand them on (mod_Events' event to frm_Main's USB send buffer); replies go in through
-' the program's own decoder entry, mod_USIDecoder.DecodeUSIString.
-' The program formats and parses numbers with a comma as decimal mark, so the tests run under de-DE.
+' The ICM III module forms (frm_ICMIII_7_0 to 7_6), opened the way the program opens them: the main window runs
+' against the FTDI D2XX stand-in of stubs/ (the frames it is handed and the frames it records, one pair of files a
+' test), the module type is set for a USI/module slot and mod_Functions_OpenSlaveModuleForm creates the form.
+' Requests are checked as frames at the device; module replies are handed to the device as frames.
+' Numbers are entered as the program reads them (mod_Strings, mod_Convert): with a comma as decimal mark.
 Public Class ICMIIIFamilyTests
     Implements IDisposable
 
-    Private ReadOnly lstRequests As New List(Of ACU_Controls.USICommunication)
+    Private ReadOnly sFolder As String = Path.Combine(Path.GetTempPath(), "PCA_ICMIIIFamilyTests_" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly sWrittenFile As String = Path.Combine(sFolder, "written.bin")
+    Private ReadOnly sReadFile As String = Path.Combine(sFolder, "read.bin")
+    Private ReadOnly encOneBytePerChar As Encoding = Encoding.GetEncoding(28591)
+    Private ReadOnly frmMain As frm_Main
+    Private ReadOnly tmCloseMessages As New System.Windows.Forms.Timer With {.Interval = 200}
+    Private iMessagesClosed As Integer = 0
     Private ReadOnly lstOpenedForms As New List(Of Form)
     Private ReadOnly ciPrevious As CultureInfo
 
     Public Sub New()
         ciPrevious = Thread.CurrentThread.CurrentCulture
-        Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
-        mod_Variables.ProjectWideVariables.bFT_DeviceOpen = True
-        mod_Variables.ProjectWideVariables.bCurrentlyLoadingFile = False
-        AddHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, AddressOf RecordRequest
-        ' The module forms mark unsaved changes in frm_Main's title too, so the main window is open as in the program.
-        If mod_Functions.mod_Functions_FormSelect("frm_Main") Is Nothing Then
-            Dim frmMain As New frm_Main()
-            frmMain.Name = "frm_Main"
-            frmMain.WindowState = FormWindowState.Minimized
-            frmMain.Show()
-        End If
+
+        Directory.CreateDirectory(sFolder)
+        File.WriteAllBytes(sReadFile, New Byte() {})
+        Environment.SetEnvironmentVariable("FTD2XX_WRITTEN_FILE", sWrittenFile)
+        Environment.SetEnvironmentVariable("FTD2XX_READ_FILE", sReadFile)
+        ' Load ends PCA when the D2XX driver is missing from the system directory; the stand-in goes there as in .ci/run.
+        Dim sDriver As String = Environment.SystemDirectory & "\ftd2xx.dll"
+        If Not File.Exists(sDriver) Then File.Copy(GetType(FTD2XX).Assembly.Location, sDriver)
+
+        ' Messages that PCA shows on the way (e.g. for an entry it refuses) are closed, as a user would, and counted.
+        AddHandler tmCloseMessages.Tick, Sub() CloseModalForms()
+        tmCloseMessages.Start()
+
+        ProjectWideVariables.bApplicationIsTerminated = False
+        frmMain = New frm_Main
+        frmMain.Show()
+        ' Load connects to the one device the stand-in lists (USB>AutoConnect is ticked).
+        WaitUntil(Function() ProjectWideVariables.bFT_DeviceOpen)
+        iMessagesClosed = 0
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        RemoveHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, AddressOf RecordRequest
         For Each frm As Form In lstOpenedForms
-            mod_Variables.FriendGlobal_bReallyCloseTheFormDontMinimizeIt = True
+            FriendGlobal_bReallyCloseTheFormDontMinimizeIt = True
             frm.Close()
-            frm.Dispose()
         Next
-        mod_Variables.ProjectWideVariables.bFT_DeviceOpen = False
+        ProjectWideVariables.iUnsavedChanges = 0
+        frmMain.Close()
+        WaitUntil(Function() Not frmMain.BackGroundWorker.IsBusy)
+        tmCloseMessages.Dispose()
+        Environment.SetEnvironmentVariable("FTD2XX_WRITTEN_FILE", Nothing)
+        Environment.SetEnvironmentVariable("FTD2XX_READ_FILE", Nothing)
+        Try
+            Directory.Delete(sFolder, True)
+        Catch ex As IOException
+        End Try
+        ' frm_Main's Load sets the culture of the thread for the program.
         Thread.CurrentThread.CurrentCulture = ciPrevious
     End Sub
 
-    Private Sub RecordRequest(ByVal sender As Object, ByVal e As ACU_Controls.USICommunication)
-        lstRequests.Add(e)
-    End Sub
-
-    ''' <summary> Opens the form of the given module type (its mod_Constants name) at USI iUSINr, module iModuleNr as frm_Setup's slot does. </summary>
-    Private Function OpenModuleForm(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer) As Form
-        Dim eType As enum_PCAModuleTypeNumber = CType(System.Enum.Parse(GetType(enum_PCAModuleTypeNumber), sType), enum_PCAModuleTypeNumber)
-        ' The program's table of module types, as the start fills it.
-        If mod_Variables.FriendGlobal_strctAvailableModulesDefinition Is Nothing Then mod_Constants.mod_Constants_SetModulDefinition()
-        mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MinRequirementsForPCA.iPCAModuleTypeNumber = eType
-        ' A module that answered the scan (attribute bit 0) with its descriptor's release fields.
-        mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).iAttributes = 1
-        mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_wHWMajorRelease = "01"
-        mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_wHWMinorRelease = "0000"
-        mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_wFWMajorRelease = "07"
-        mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_wFWMinorRelease = "0000"
-
-        Assert.True(mod_Functions.mod_Functions_OpenSlaveModuleForm(iUSINr, iModuleNr, True))
-        Dim frm As Form = mod_Functions.mod_Functions_FormSelect(iUSINr, iModuleNr)
-        Assert.NotNull(frm)
-        lstOpenedForms.Add(frm)
-        Application.DoEvents()          ' lets Shown run, after which the forms check their entries
-        lstRequests.Clear()
-        Return frm
-    End Function
-
-    Private Shared Function Find(Of T As Control)(ByVal frm As Form, ByVal sName As String) As T
-        Dim ctl As Control() = frm.Controls.Find(sName, True)
-        Assert.True(ctl.Length = 1, sName & " not found on " & frm.GetType().Name)
-        Return DirectCast(ctl(0), T)
-    End Function
-
-    ''' <summary> Brings the control's tab page to the front, as the user does before pressing it, and clicks it. </summary>
-    Private Shared Sub Press(ByVal frm As Form, ByVal sButton As String)
-        Dim btn As Button = Find(Of Button)(frm, sButton)
-        Dim ctl As Control = btn
-        While ctl IsNot Nothing
-            If TypeOf ctl Is TabPage Then DirectCast(ctl.Parent, TabControl).SelectedTab = DirectCast(ctl, TabPage)
-            ctl = ctl.Parent
-        End While
-        btn.PerformClick()
-    End Sub
-
-    ''' <summary> Answers the message boxes the program shows while sAction runs, as a user would; returns how many there were. </summary>
-    Private Shared Function AnswerMessages(ByVal sAction As Action) As Integer
-        Dim iAnswered As Integer = 0
-        Dim tmrAnswer As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler tmrAnswer.Tick, Sub()
-                                       For Each frmOpen As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                           If frmOpen.Modal Then
-                                               frmOpen.Close()
-                                               iAnswered += 1
-                                           End If
-                                       Next
-                                   End Sub
-        tmrAnswer.Start()
-        Try
-            sAction()
-        Finally
-            tmrAnswer.Stop()
-            tmrAnswer.Dispose()
-        End Try
-        Return iAnswered
-    End Function
-
-    Private Function Request(ByVal sRDWR As String, ByVal sFSP As String) As ACU_Controls.USICommunication
-        Dim lst = lstRequests.Where(Function(r) r.sRDWR = sRDWR And r.sFSPNr = sFSP).ToList()
-        Assert.True(lst.Count > 0, sRDWR & " " & sFSP & " was not put into the send buffer; got: " & String.Join(", ", lstRequests.Select(Function(r) r.sRDWR & " " & r.sFSPNr)))
-        Return lst.Last()
-    End Function
-
-    ''' <summary> Hands one module reply to the program's decoder: "#", USI and module as hex digits, FSP as two hex digits, data, 3 trailing characters. </summary>
-    Private Shared Sub HandReply(ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal iFSP As Integer, ByVal sData As String)
-        mod_USIDecoder.DecodeUSIString("#" & iUSINr.ToString("X1") & iModuleNr.ToString("X1") & iFSP.ToString("X2") & sData & "###")
-    End Sub
-
 #Region "One write job a form"
-    ' Set value A of 1 V: the set value is sent as FSP030 with 6 hex digits of 11 V / 2^31 steps.
+    ' Set value A of 1 V leaves as FSP030 with 6 hex digits of 11 V / 2^31 steps.
     <Theory>
     <InlineData("cPCAModuleType_ICMIII_7_0", 1, 1, "btn_WriteSetValueA")>
     <InlineData("cPCAModuleType_ICMIII_7_1", 1, 2, "btn_WriteSetValueA")>
@@ -128,31 +77,32 @@ Public Class ICMIIIFamilyTests
     <InlineData("cPCAModuleType_ICMIII_7_4", 1, 5, "btn_SendSetValueA")>
     <InlineData("cPCAModuleType_ICMIII_7_5", 1, 6, "btn_SendSetValueA")>
     <InlineData("cPCAModuleType_ICMIII_7_6", 1, 7, "btn_SendSetValueA")>
-    Public Sub SendSetValueAPutsFSP030IntoTheSendBuffer(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal sButton As String)
+    Public Sub SendSetValueALeavesAsFSP030AtTheDevice(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal sButton As String)
         Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
         Find(Of TextBox)(frm, "tbo_SetValueA").Text = "1,00"
         Press(frm, sButton)
 
-        Dim r = Request("WR", "FSP030_SetValue_A")
-        Assert.Equal(iUSINr, r.iUSINr)
-        Assert.Equal(iModuleNr, r.iModuleNr)
-        Assert.Equal("0BA2E8", r.sOptFSPData)
+        Dim sFrame As String = Frame("WR", iUSINr, iModuleNr, 30, "0BA2E8")
+        WaitUntil(Function() Written().Contains(sFrame))
+        Assert.Contains(sFrame, Written())
     End Sub
 #End Region
 
 #Region "Decoders"
-    ' FSP053 carries the environment, FPGA and regulator temperatures as 2 hex digits each after a 2 digit prefix.
+    ' FSP053 carries the environment, FPGA and regulator temperatures, 2 hex digits each after a 2 digit prefix.
     <Theory>
     <InlineData("cPCAModuleType_ICMIII_7_0", 2, 1)>
     <InlineData("cPCAModuleType_ICMIII_7_1", 2, 2)>
     <InlineData("cPCAModuleType_ICMIII_7_4", 2, 5)>
-    Public Sub TemperatureReplyEndsInTheEnvironmentTab(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer)
+    Public Sub TemperatureFrameEndsInTheEnvironmentTab(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer)
         Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
         Find(Of CheckBox)(frm, "chk_EnvironmentLiveView").Checked = True
 
-        HandReply(iUSINr, iModuleNr, 53, "001E2832")
+        HandToTheDevice(iUSINr, iModuleNr, 53, "001E2832")
 
-        Assert.Equal("30°C", Find(Of Label)(frm, "lbl_EnvironmentTemperatureValue").Text)
+        Dim lblEnvironment As Label = Find(Of Label)(frm, "lbl_EnvironmentTemperatureValue")
+        WaitUntil(Function() lblEnvironment.Text = "30°C")
+        Assert.Equal("30°C", lblEnvironment.Text)
         Assert.Equal("40°C", Find(Of Label)(frm, "lbl_FPGATemperatureValue").Text)
     End Sub
 
@@ -163,64 +113,64 @@ Public Class ICMIIIFamilyTests
     Public Sub EnvironmentLiveViewReadsTheTemperatures(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer)
         Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
         ' Live view runs for a module that matches its definition (attribute bit 16), in a window that is not minimized.
-        mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).iAttributes = 1 Or &H10000
-        mod_Variables.FriendGlobal_iUSBSendingBufferFilledInPercent = 0
+        FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).iAttributes = 1 Or &H10000
         frm.WindowState = FormWindowState.Normal
-        Find(Of CheckBox)(frm, "chk_EnvironmentLiveView").Checked = True
-        Dim tab As TabPage = DirectCast(Find(Of CheckBox)(frm, "chk_EnvironmentLiveView").Parent, TabPage)
-        DirectCast(tab.Parent, TabControl).SelectedTab = tab
-        lstRequests.Clear()
+        Dim chkLiveView As CheckBox = Find(Of CheckBox)(frm, "chk_EnvironmentLiveView")
+        chkLiveView.Checked = True
+        DirectCast(chkLiveView.Parent.Parent, TabControl).SelectedTab = DirectCast(chkLiveView.Parent, TabPage)
 
-        Dim dtEnd As Date = Date.Now.AddSeconds(3)
-        While Date.Now < dtEnd And Not lstRequests.Any(Function(r) r.sFSPNr = "FSP053_ModuleTemperatures")
-            Application.DoEvents()
-            Thread.Sleep(20)
-        End While
-        mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).iAttributes = 1
-
-        Dim r053 = Request("RD", "FSP053_ModuleTemperatures")
-        Assert.Equal(iModuleNr, r053.iModuleNr)
+        Dim sFrame As String = Frame("RD", iUSINr, iModuleNr, 53, "")
+        WaitUntil(Function() Written().Contains(sFrame))
+        FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).iAttributes = 1
+        Assert.Contains(sFrame, Written())
     End Sub
 
-    ' A reply for another module position leaves the form's fields alone.
+    ' A frame for another module position leaves the form's fields alone.
     <Fact>
-    Public Sub ReplyForAnotherModuleIsNotShown()
+    Public Sub FrameForAnotherModuleIsNotShown()
         Dim frm As Form = OpenModuleForm("cPCAModuleType_ICMIII_7_1", 3, 2)
         Find(Of CheckBox)(frm, "chk_EnvironmentLiveView").Checked = True
-        Dim sBefore As String = Find(Of Label)(frm, "lbl_EnvironmentTemperatureValue").Text
+        Dim lblEnvironment As Label = Find(Of Label)(frm, "lbl_EnvironmentTemperatureValue")
+        Dim sBefore As String = lblEnvironment.Text
 
-        HandReply(3, 3, 53, "001E2832")
+        HandToTheDevice(3, 3, 53, "001E2832")
+        HandToTheDevice(3, 2, 53, "00142832")
 
-        Assert.Equal(sBefore, Find(Of Label)(frm, "lbl_EnvironmentTemperatureValue").Text)
+        WaitUntil(Function() lblEnvironment.Text = "20°C")
+        Assert.Equal("20°C", lblEnvironment.Text)
+        Assert.NotEqual("30°C", sBefore)
     End Sub
 #End Region
 
 #Region "Rules and error paths"
-    ' The set value is limited to +-11 V: 20 V is refused with a message and the limit is sent instead.
+    ' The set value is limited to +-11 V: 20 V is refused with a message and the limit leaves instead.
     <Fact>
-    Public Sub SetValueAboveTheLimitIsClampedTo11V()
+    Public Sub SetValueAboveTheLimitIsRefusedAndClampedTo11V()
         Dim frm As Form = OpenModuleForm("cPCAModuleType_ICMIII_7_3", 4, 1)
         Dim tbo As TextBox = Find(Of TextBox)(frm, "tbo_SetValueA")
         tbo.Text = "20"
-        Assert.Equal(1, AnswerMessages(Sub() Press(frm, "btn_WriteSetValueA")))
+        Press(frm, "btn_WriteSetValueA")
 
+        Dim sFrame As String = Frame("WR", 4, 1, 30, "7FFFFF")
+        WaitUntil(Function() Written().Contains(sFrame))
+        Assert.Contains(sFrame, Written())
         Assert.Equal("11,00", tbo.Text)
-        Assert.Equal("7FFFFF", Request("WR", "FSP030_SetValue_A").sOptFSPData)
+        Assert.Equal(1, iMessagesClosed)
     End Sub
 
-    ' The interlock masks go out as FSP011 (three 40 bit masks) followed by the trip-line selection FSP064.
+    ' The interlock masks leave as FSP011 (three 40 bit masks) followed by the trip-line selection FSP064.
     <Fact>
     Public Sub WriteInterlockMasksSendsFSP011ThenFSP064()
         Dim frm As Form = OpenModuleForm("cPCAModuleType_ICMIII_7_0", 4, 2)
         Press(frm, "btn_WriteInterlockMasksConfigurationIntoModuleRAM")
 
-        Dim r011 = Request("WR", "FSP011_ModuleInterlocksMask_n")
-        Dim r064 = Request("WR", "FSP064_InterlockSelectMUX")
-        Assert.Equal(30, r011.sOptFSPData.Length)
-        Assert.Equal(6, r064.sOptFSPData.Length)
-        Assert.True(lstRequests.IndexOf(r011) < lstRequests.IndexOf(r064))
+        WaitUntil(Function() FrameData("WR", 4, 2, 64).Count > 0)
+        Dim sMasks As String = FrameData("WR", 4, 2, 11).Single()
+        Assert.Single(FrameData("WR", 4, 2, 64))
+        Assert.True(Written().IndexOf(Frame("WR", 4, 2, 11, sMasks)) < Written().IndexOf(ChrW(2) & "WR4240"))
         ' Without the optical extension module, bits 32-39 are set in all three masks.
-        Assert.All({0, 10, 20}, Sub(i) Assert.Equal("FF", r011.sOptFSPData.Substring(i, 2)))
+        Assert.Equal(30, sMasks.Length)
+        Assert.All({0, 10, 20}, Sub(i) Assert.Equal("FF", sMasks.Substring(i, 2)))
     End Sub
 
     ' "Migrate read module SN into expected SN" copies the read serial numbers into the expected ones.
@@ -253,14 +203,13 @@ Public Class ICMIIIFamilyTests
         Dim frm As Form = OpenModuleForm("cPCAModuleType_ICMIII_7_4", 4, 5)
         DirectCast(frm, ISendModuleConfiguration).SendModuleParameters(False)
 
-        Request("WR", "FSP011_ModuleInterlocksMask_n")
-        Request("WR", "FSP064_InterlockSelectMUX")
-        Request("WR", "FSP086_SPI_Ext_Cfg")
-        Request("WR", "FSP094_InputFilterDelay")
-        Request("WR", "FSP097_ExtSPI_IO_Outputs")
+        WaitUntil(Function() FrameData("WR", 4, 5, 97).Count > 0)
+        For Each iFSP As Integer In {11, 64, 86, 94, 97}
+            Assert.NotEmpty(FrameData("WR", 4, 5, iFSP))
+        Next
     End Sub
 
-    ' Choosing "SPI IO Extension" on an SPI hub channel puts its user control on that channel's tab.
+    ' Choosing "SPI IO Extension" on an SPI hub channel puts its user control on that channel's tab and sets FSP086.
     <Fact>
     Public Sub SelectingAnSPIModulePutsItsControlOnTheChannelTab()
         Dim frm As Form = OpenModuleForm("cPCAModuleType_ICMIII_7_5", 5, 1)
@@ -268,7 +217,95 @@ Public Class ICMIIIFamilyTests
 
         Dim tab As TabPage = Find(Of TabPage)(frm, "tabpg_SPIHubCH2")
         Assert.Single(tab.Controls.OfType(Of uc_SPI_IO_Extension_Module_00_00)())
-        Request("WR", "FSP086_SPI_Ext_Cfg")
+        WaitUntil(Function() FrameData("WR", 5, 1, 86).Count > 0)
+        Assert.NotEmpty(FrameData("WR", 5, 1, 86))
+    End Sub
+#End Region
+
+#Region "Helpers"
+    ''' <summary> Opens the form of the given module type (its mod_Constants name) at USI iUSINr, module iModuleNr as frm_Setup's slot does. </summary>
+    Private Function OpenModuleForm(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer) As Form
+        Dim eType As enum_PCAModuleTypeNumber = CType(System.Enum.Parse(GetType(enum_PCAModuleTypeNumber), sType), enum_PCAModuleTypeNumber)
+        FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MinRequirementsForPCA.iPCAModuleTypeNumber = eType
+        ' A module that answered the scan (attribute bit 0) with its descriptor's release fields.
+        FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).iAttributes = 1
+        FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_wHWMajorRelease = "01"
+        FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_wHWMinorRelease = "0000"
+        FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_wFWMajorRelease = "07"
+        FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_wFWMinorRelease = "0000"
+
+        Assert.True(mod_Functions.mod_Functions_OpenSlaveModuleForm(iUSINr, iModuleNr, True))
+        Dim frm As Form = mod_Functions.mod_Functions_FormSelect(iUSINr, iModuleNr)
+        Assert.NotNull(frm)
+        lstOpenedForms.Add(frm)
+        Application.DoEvents()          ' lets Shown run, after which the forms check their entries
+        Return frm
+    End Function
+
+    Private Shared Function Find(Of T As Control)(ByVal frm As Form, ByVal sName As String) As T
+        Dim ctl As Control() = frm.Controls.Find(sName, True)
+        Assert.True(ctl.Length = 1, sName & " not found on " & frm.GetType().Name)
+        Return DirectCast(ctl(0), T)
+    End Function
+
+    ''' <summary> Brings the button's tab page to the front, as the user does before pressing it, and clicks it. </summary>
+    Private Shared Sub Press(ByVal frm As Form, ByVal sButton As String)
+        Dim btn As Button = Find(Of Button)(frm, sButton)
+        Dim ctl As Control = btn
+        While ctl IsNot Nothing
+            If TypeOf ctl Is TabPage Then DirectCast(ctl.Parent, TabControl).SelectedTab = DirectCast(ctl, TabPage)
+            ctl = ctl.Parent
+        End While
+        btn.PerformClick()
+    End Sub
+
+    ''' <summary> A frame at the device: STX, RD/WR, USI and module (one hex digit each), FSP (two), data and its checksum, ETX. </summary>
+    Private Shared Function Frame(ByVal sRDWR As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal iFSP As Integer, ByVal sData As String) As String
+        Return ChrW(2) & sRDWR & iUSINr.ToString("X1") & iModuleNr.ToString("X1") & iFSP.ToString("X2") & sData &
+               If(sData = "", "", mod_General.mod_General_GenerateChecksum(sData)) & ChrW(3)
+    End Function
+
+    ''' <summary> The data of each frame of this kind the device got, checksum taken off. </summary>
+    Private Function FrameData(ByVal sRDWR As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal iFSP As Integer) As List(Of String)
+        Dim sHead As String = sRDWR & iUSINr.ToString("X1") & iModuleNr.ToString("X1") & iFSP.ToString("X2")
+        Return (From m As Match In Regex.Matches(Written(), ChrW(2) & sHead & "([^" & ChrW(3) & "]*)" & ChrW(3))
+                Select m.Groups(1).Value.Substring(0, Math.Max(0, m.Groups(1).Value.Length - 2))).ToList()
+    End Function
+
+    ''' <summary> Hands one module reply to the device: STX, USI and module, FSP, data, checksum, ETX. </summary>
+    Private Sub HandToTheDevice(ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal iFSP As Integer, ByVal sData As String)
+        Dim sFrame As String = ChrW(2) & iUSINr.ToString("X1") & iModuleNr.ToString("X1") & iFSP.ToString("X2") & sData & mod_General.mod_General_GenerateChecksum(sData) & ChrW(3)
+        Using fsRead As New FileStream(sReadFile, FileMode.Append, FileAccess.Write, FileShare.ReadWrite)
+            Dim abFrame() As Byte = encOneBytePerChar.GetBytes(sFrame)
+            fsRead.Write(abFrame, 0, abFrame.Length)
+        End Using
+    End Sub
+
+    Private Function Written() As String
+        If Not File.Exists(sWrittenFile) Then Return String.Empty
+        Using fsWritten As New FileStream(sWrittenFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+            Using srWritten As New StreamReader(fsWritten, encOneBytePerChar)
+                Return srWritten.ReadToEnd()
+            End Using
+        End Using
+    End Function
+
+    Private Sub CloseModalForms()
+        For Each frmOpen As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If frmOpen.Modal Then
+                frmOpen.Close()
+                iMessagesClosed += 1
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Pumps the message loop (the USB loop's frames reach the forms through it) until the condition holds, 10 s at most.</summary>
+    Private Shared Sub WaitUntil(ByVal fnCondition As Func(Of Boolean))
+        Dim swWaited As System.Diagnostics.Stopwatch = System.Diagnostics.Stopwatch.StartNew()
+        While Not fnCondition() And swWaited.ElapsedMilliseconds < 10000
+            Application.DoEvents()
+            Thread.Sleep(10)
+        End While
     End Sub
 #End Region
 
