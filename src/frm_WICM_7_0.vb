@@ -41,7 +41,7 @@ Partial Friend Class frm_WICM_7_0
   Friend WithEvents lbl_FPGATemperatureValue As Label
   Friend WithEvents PictureBox1 As PictureBox
   Friend WithEvents TabInterlockConfiguration As TabPage
-  Friend WithEvents Timer500ms As Timer
+  Friend WithEvents Timer500ms As System.Windows.Forms.Timer
   Friend WithEvents chk_EnvironmentLiveView As CheckBox
   Friend WithEvents TabWaterflowConfigurationData As TabPage
   Friend WithEvents Label11 As Label

@@ -23,11 +23,11 @@ Partial Class frm_ZFCPortA_7_0
          Dim iCounter As Integer
 
          mod_Events_WriteIntoUSBSendBuffer(
-            sRDWRVal:="RD",
-            iUSINrVal:=strctModulePosition.iUSINr,
-            iModuleNrVal:=strctModulePosition.iModuleNr,
-            sFSPNrVal:="FSP004_ModuleInterlocks",
-            sOptFSPDataVal:="")
+            sRDWR:="RD",
+            iUSINr:=strctModulePosition.iUSINr,
+            iModuleNr:=strctModulePosition.iModuleNr,
+            sFSPNr:="FSP004_ModuleInterlocks",
+            sFSPData:="")
 
          ' Bits 0 to 23 are scanned. This range must match the loop in plst_AllInterlockTexts.
          For iCounter = 0 To 23
@@ -124,58 +124,58 @@ Partial Class frm_ZFCPortA_7_0
       ' The payload is the flags, then the actual value mux index, then the set value mux index.
       ' The concatenation order is the field order sent to the module.
       mod_Events_WriteIntoUSBSendBuffer(
-         sRDWRVal:="WR",
-         iUSINrVal:=strctModulePosition.iUSINr,
-         iModuleNrVal:=strctModulePosition.iModuleNr,
-         sFSPNrVal:="FSP074_PI_ContrInSelMux",
-         sOptFSPDataVal:=mod_Convert_LongToHexString(lVarValue, 2) & mxc_lActualValue.f_sMuxSelectedIndexAsHexValue() & mxc_SetValue.f_sMuxSelectedIndexAsHexValue())
+         sRDWR:="WR",
+         iUSINr:=strctModulePosition.iUSINr,
+         iModuleNr:=strctModulePosition.iModuleNr,
+         sFSPNr:="FSP074_PI_ContrInSelMux",
+         sFSPData:=mod_Convert_LongToHexString(lVarValue, 2) & mxc_lActualValue.f_sMuxSelectedIndexAsHexValue() & mxc_SetValue.f_sMuxSelectedIndexAsHexValue())
       mod_Events_WriteIntoUSBSendBuffer(
-         sRDWRVal:="WR",
-         iUSINrVal:=strctModulePosition.iUSINr,
-         iModuleNrVal:=strctModulePosition.iModuleNr,
-         sFSPNrVal:="FSP075_Controller1_DifferenceCalculatorMultiplier",
-         sOptFSPDataVal:=DifferenceMultiplierControl.f_sMultiplierAsHexValue)
+         sRDWR:="WR",
+         iUSINr:=strctModulePosition.iUSINr,
+         iModuleNr:=strctModulePosition.iModuleNr,
+         sFSPNr:="FSP075_Controller1_DifferenceCalculatorMultiplier",
+         sFSPData:=DifferenceMultiplierControl.f_sMultiplierAsHexValue)
       mod_Events_WriteIntoUSBSendBuffer(
-         sRDWRVal:="WR",
-         iUSINrVal:=strctModulePosition.iUSINr,
-         iModuleNrVal:=strctModulePosition.iModuleNr,
-         sFSPNrVal:="FSP076_PI_Controller_PI_Settings",
-         sOptFSPDataVal:=PiControllerControl.f_sPI_ControllerSettings)
+         sRDWR:="WR",
+         iUSINr:=strctModulePosition.iUSINr,
+         iModuleNr:=strctModulePosition.iModuleNr,
+         sFSPNr:="FSP076_PI_Controller_PI_Settings",
+         sFSPData:=PiControllerControl.f_sPI_ControllerSettings)
       mod_Events_WriteIntoUSBSendBuffer(
-         sRDWRVal:="WR",
-         iUSINrVal:=strctModulePosition.iUSINr,
-         iModuleNrVal:=strctModulePosition.iModuleNr,
-         sFSPNrVal:="FSP077_PI_Controller_Limits",
-         sOptFSPDataVal:=PiControllerControl.f_sPI_ControllerUoLimits)
+         sRDWR:="WR",
+         iUSINr:=strctModulePosition.iUSINr,
+         iModuleNr:=strctModulePosition.iModuleNr,
+         sFSPNr:="FSP077_PI_Controller_Limits",
+         sFSPData:=PiControllerControl.f_sPI_ControllerUoLimits)
       mod_Events_WriteIntoUSBSendBuffer(
-         sRDWRVal:="WR",
-         iUSINrVal:=strctModulePosition.iUSINr,
-         iModuleNrVal:=strctModulePosition.iModuleNr,
-         sFSPNrVal:="FSP078_PI_Controller_ComparatorLimits",
-         sOptFSPDataVal:=PiControllerControl.f_sI_DisableComparatorThresholds() & PiControllerControl.f_sP2_EnableComparatorThresholds)
+         sRDWR:="WR",
+         iUSINr:=strctModulePosition.iUSINr,
+         iModuleNr:=strctModulePosition.iModuleNr,
+         sFSPNr:="FSP078_PI_Controller_ComparatorLimits",
+         sFSPData:=PiControllerControl.f_sI_DisableComparatorThresholds() & PiControllerControl.f_sP2_EnableComparatorThresholds)
       lVarValue = mod_Functions_GenerateBitValue(0, mxc_Adder1.pbInvertedOutput)
       lVarValue += mod_Functions_GenerateBitValue(1, mxc_Adder2.pbInvertedOutput)
       ' The Adder1 flag is bit 0, but the Adder2 mux index is sent before Adder1's.
       mod_Events_WriteIntoUSBSendBuffer(
-         sRDWRVal:="WR",
-         iUSINrVal:=strctModulePosition.iUSINr,
-         iModuleNrVal:=strctModulePosition.iModuleNr,
-         sFSPNrVal:="FSP080_AdderSourceSelectionMultiplexer",
-         sOptFSPDataVal:=mod_Convert_LongToHexString(lVarValue, 2) & mxc_Adder2.f_sMuxSelectedIndexAsHexValue() & mxc_Adder1.f_sMuxSelectedIndexAsHexValue)
+         sRDWR:="WR",
+         iUSINr:=strctModulePosition.iUSINr,
+         iModuleNr:=strctModulePosition.iModuleNr,
+         sFSPNr:="FSP080_AdderSourceSelectionMultiplexer",
+         sFSPData:=mod_Convert_LongToHexString(lVarValue, 2) & mxc_Adder2.f_sMuxSelectedIndexAsHexValue() & mxc_Adder1.f_sMuxSelectedIndexAsHexValue)
       mod_Events_WriteIntoUSBSendBuffer(
-         sRDWRVal:="WR",
-         iUSINrVal:=strctModulePosition.iUSINr,
-         iModuleNrVal:=strctModulePosition.iModuleNr,
-         sFSPNrVal:="FSP081_AdderLimits",
-         sOptFSPDataVal:=AdderControl.f_sFSPxxx_MinMaxValue_24Bits)
+         sRDWR:="WR",
+         iUSINr:=strctModulePosition.iUSINr,
+         iModuleNr:=strctModulePosition.iModuleNr,
+         sFSPNr:="FSP081_AdderLimits",
+         sFSPData:=AdderControl.f_sFSPxxx_MinMaxValue_24Bits)
       ' CLng rounds half to even, so a dead time of 2.5 is sent as 2 and 3.5 as 4. The field
       ' widths are 2, 2, 2 and 4 hex digits, 10 in total.
       mod_Events_WriteIntoUSBSendBuffer(
-         sRDWRVal:="WR",
-         iUSINrVal:=strctModulePosition.iUSINr,
-         iModuleNrVal:=strctModulePosition.iModuleNr,
-         sFSPNrVal:="FSP082_PWM_Settings",
-         sOptFSPDataVal:=
+         sRDWR:="WR",
+         iUSINr:=strctModulePosition.iUSINr,
+         iModuleNr:=strctModulePosition.iModuleNr,
+         sFSPNr:="FSP082_PWM_Settings",
+         sFSPData:=
             mod_Convert_LongToHexString(mod_Functions_GenerateBitValue(0, ZfC_PWM_Control.pbTrParallel), 2) &
             mod_Convert_LongToHexString(CLng(ZfC_PWM_Control.pdDeadTime), 2) &
             mod_Convert_LongToHexString(mod_Functions_GenerateBitValue(0, ZfC_PWM_Control.pbPWM_Enable), 2) &
@@ -183,21 +183,21 @@ Partial Class frm_ZFCPortA_7_0
 
       ' The enable field takes 2 hex digits and the threshold takes 4.
       mod_Events_WriteIntoUSBSendBuffer(
-         sRDWRVal:="WR",
-         iUSINrVal:=strctModulePosition.iUSINr,
-         iModuleNrVal:=strctModulePosition.iModuleNr,
-         sFSPNrVal:="FSP083_Walter_PWM_Settings",
-         sOptFSPDataVal:=
+         sRDWR:="WR",
+         iUSINr:=strctModulePosition.iUSINr,
+         iModuleNr:=strctModulePosition.iModuleNr,
+         sFSPNr:="FSP083_Walter_PWM_Settings",
+         sFSPData:=
             mod_Convert_LongToHexString(mod_Functions_GenerateBitValue(0, ZfC_PWM_Control.pb_chk_WalterPWM_Enable), 2) &
             mod_Convert_LongToHexString(CLng(ZfC_PWM_Control.pdWalterPWM_Thrs), 4))
       ' The fields are sent as switch-off time, then on time 2, then on time 1, each in 2 hex
       ' digits.
       mod_Events_WriteIntoUSBSendBuffer(
-         sRDWRVal:="WR",
-         iUSINrVal:=strctModulePosition.iUSINr,
-         iModuleNrVal:=strctModulePosition.iModuleNr,
-         sFSPNrVal:="FSP084_PWM_SoftSwitch_Settings",
-         sOptFSPDataVal:=
+         sRDWR:="WR",
+         iUSINr:=strctModulePosition.iUSINr,
+         iModuleNr:=strctModulePosition.iModuleNr,
+         sFSPNr:="FSP084_PWM_SoftSwitch_Settings",
+         sFSPData:=
             mod_Convert_LongToHexString(mod_Functions_GenerateBitValue(0, ZfC_PWM_Control.pbSoftSwitching), 2) &
             mod_Convert_LongToHexString(CLng(ZfC_PWM_Control.pdSoftSwitchOffTr), 2) &
             mod_Convert_LongToHexString(CLng(ZfC_PWM_Control.pdSoftSwitchOnTr_2), 2) &
@@ -205,40 +205,40 @@ Partial Class frm_ZFCPortA_7_0
 
       ' Correction factors are sent from 4 down to 1.
       mod_Events_WriteIntoUSBSendBuffer(
-         sRDWRVal:="WR",
-         iUSINrVal:=strctModulePosition.iUSINr,
-         iModuleNrVal:=strctModulePosition.iModuleNr,
-         sFSPNrVal:="FSP085_PWM_CorrectionTimes",
-         sOptFSPDataVal:=
+         sRDWR:="WR",
+         iUSINr:=strctModulePosition.iUSINr,
+         iModuleNr:=strctModulePosition.iModuleNr,
+         sFSPNr:="FSP085_PWM_CorrectionTimes",
+         sFSPData:=
             mod_Convert_LongToHexString(CLng(ZfC_PWM_Control.pdCorrFactor_4), 2) &
             mod_Convert_LongToHexString(CLng(ZfC_PWM_Control.pdCorrFactor_3), 2) &
             mod_Convert_LongToHexString(CLng(ZfC_PWM_Control.pdCorrFactor_2), 2) &
             mod_Convert_LongToHexString(CLng(ZfC_PWM_Control.pdCorrFactor_1), 2))
 
       mod_Events_WriteIntoUSBSendBuffer(
-         sRDWRVal:="WR",
-         iUSINrVal:=strctModulePosition.iUSINr,
-         iModuleNrVal:=strctModulePosition.iModuleNr,
-         sFSPNrVal:="FSP087_ZFC_CmdGen_HystThrs",
-         sOptFSPDataVal:=ZfcCmdGenControl.f_sZFC_Comparators_Settings)
+         sRDWR:="WR",
+         iUSINr:=strctModulePosition.iUSINr,
+         iModuleNr:=strctModulePosition.iModuleNr,
+         sFSPNr:="FSP087_ZFC_CmdGen_HystThrs",
+         sFSPData:=ZfcCmdGenControl.f_sZFC_Comparators_Settings)
 
       ' Each mux index gets one hex digit, which holds 0 to 15. Input 2 is sent first.
       mod_Events_WriteIntoUSBSendBuffer(
-         sRDWRVal:="WR",
-         iUSINrVal:=strctModulePosition.iUSINr,
-         iModuleNrVal:=strctModulePosition.iModuleNr,
-         sFSPNrVal:="FSP088_ZFC_CmdGen_InMuxSel",
-         sOptFSPDataVal:=mod_Convert_LongToHexString(ZfcCmdGenControl.pi_mco_CmdGenInpu2tSel_SelectedIndex, 1) &
+         sRDWR:="WR",
+         iUSINr:=strctModulePosition.iUSINr,
+         iModuleNr:=strctModulePosition.iModuleNr,
+         sFSPNr:="FSP088_ZFC_CmdGen_InMuxSel",
+         sFSPData:=mod_Convert_LongToHexString(ZfcCmdGenControl.pi_mco_CmdGenInpu2tSel_SelectedIndex, 1) &
          mod_Convert_LongToHexString(ZfcCmdGenControl.pi_mco_CmdGenInpu1tSel_SelectedIndex, 1))
 
       ' Four delays of 6 hex digits each, 24 digits in total, so each value fits up to 16777215.
       ' The falling edge is sent before the rising edge for each signal.
       mod_Events_WriteIntoUSBSendBuffer(
-         sRDWRVal:="WR",
-         iUSINrVal:=strctModulePosition.iUSINr,
-         iModuleNrVal:=strctModulePosition.iModuleNr,
-         sFSPNrVal:="FSP089_ZFC_CmdGen_DelCfg",
-         sOptFSPDataVal:=
+         sRDWR:="WR",
+         iUSINr:=strctModulePosition.iUSINr,
+         iModuleNr:=strctModulePosition.iModuleNr,
+         sFSPNr:="FSP089_ZFC_CmdGen_DelCfg",
+         sFSPData:=
             mod_Convert_LongToHexString(CLng(ZfcCmdGenControl.pdThyFir_FE_DelayValue), 6) &
             mod_Convert_LongToHexString(CLng(ZfcCmdGenControl.pdThyFir_RE_DelayValue), 6) &
             mod_Convert_LongToHexString(CLng(ZfcCmdGenControl.pdOE_FE_DelayValue), 6) &
@@ -259,11 +259,11 @@ Partial Class frm_ZFCPortA_7_0
       e As USICommunication) _
    Handles UserControl_ADCCalibration.evt_WriteIntoUSBSendBuffer
       mod_Events_WriteIntoUSBSendBuffer(
-         sRDWRVal:=e.sRDWR,
-         iUSINrVal:=e.iUSINr,
-         iModuleNrVal:=e.iModuleNr,
-         sFSPNrVal:=e.sFSPNr,
-         sOptFSPDataVal:=e.sOptFSPData)
+         sRDWR:=e.sRDWR,
+         iUSINr:=e.iUSINr,
+         iModuleNr:=e.iModuleNr,
+         sFSPNr:=e.sFSPNr,
+         sFSPData:=e.sOptFSPData)
    End Sub
 
    Private Sub LoadThisForm_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
@@ -305,7 +305,7 @@ Partial Class frm_ZFCPortA_7_0
       UserControl_ADCCalibration.psFSPxxx_ADCFAVResult = "FSP063_ADCFAVResult"
       UserControl_ADCCalibration.pchk_CalibrateManually = True
 
-      mod_Functions_InitDACOffsetGainSettings(form:=Me)
+      mod_Functions_InitDACOffsetGainSettings(frmActiveForm:=Me)
       EnterAllCommonMultiplexerItems() 'Application must run to get the form name.
 
       WriteFSP072_Configure_ICJX_Chip()

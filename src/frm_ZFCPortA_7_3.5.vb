@@ -393,7 +393,7 @@ Partial Friend Class frm_ZFCPortA_7_3
                 .ReadInterlockDataFromInterlockList(-1)
                 ' The enable flag is inverted, so the mask marks bits whose digital filter is off.
                 ' The sum acts as a bitwise OR only because each index is added once.
-                lDigitalFilter_Disable_mask = lDigitalFilter_Disable_mask + GenerateBitValue(i, Not .pbInterlockDigitalFilterIsEnabled)
+                lDigitalFilter_Disable_mask = lDigitalFilter_Disable_mask + mod_Functions_GenerateBitValue(i, Not .pbInterlockDigitalFilterIsEnabled)
             End With
         Next
 
@@ -409,7 +409,7 @@ Partial Friend Class frm_ZFCPortA_7_3
         End Select
         ' The payload is 10 hex digits: 6 for the 24-bit filter-disable mask, then 4 for the
         ' delay.
-        WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP092_InputFilterDelay", LongToHexString(lDigitalFilter_Disable_mask, 6) & LongToHexString(lDigitalFilter_Delay_mask, 4))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP092_InputFilterDelay", mod_Convert_LongToHexString(lDigitalFilter_Disable_mask, 6) & mod_Convert_LongToHexString(lDigitalFilter_Delay_mask, 4))
     End Sub
     Friend Sub WriteFSP011_InterlockMasksConfiguration()
         'This function writes all necessary FSP011_InterlockMasks
@@ -427,18 +427,18 @@ Partial Friend Class frm_ZFCPortA_7_3
                 ' Capture flags are inverted. A bit that captures neither pending nor memorized
                 ' state, such as every unused bit, gets a 1 in both the hard and the soft mask.
                 ' The conditional-enable mask is taken as is.
-                lHardInterlockmask = lHardInterlockmask + GenerateBitValue(i, Not .pbCapturePendingInterlock)
-                lSoftInterlockmask = lSoftInterlockmask + GenerateBitValue(i, Not .pbCaptureMemorizedInterlock)
-                lConditionalEnablemask = lConditionalEnablemask + GenerateBitValue(i, .pbInterlockConditionallyEnabled)
+                lHardInterlockmask = lHardInterlockmask + mod_Functions_GenerateBitValue(i, Not .pbCapturePendingInterlock)
+                lSoftInterlockmask = lSoftInterlockmask + mod_Functions_GenerateBitValue(i, Not .pbCaptureMemorizedInterlock)
+                lConditionalEnablemask = lConditionalEnablemask + mod_Functions_GenerateBitValue(i, .pbInterlockConditionallyEnabled)
             End With
         Next
 
         ' The field order is fixed: conditional enable, soft, hard, 6 hex digits each (18 digits).
         ' The old model drops the conditional mask and sends 12 digits.
         If InterlocklistControl.pbchk_NewInterlockModel_Checked Then
-            WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP011_ModuleInterlocksMask_n", LongToHexString(lConditionalEnablemask, 6) & LongToHexString(lSoftInterlockmask, 6) & LongToHexString(lHardInterlockmask, 6))
+            mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP011_ModuleInterlocksMask_n", mod_Convert_LongToHexString(lConditionalEnablemask, 6) & mod_Convert_LongToHexString(lSoftInterlockmask, 6) & mod_Convert_LongToHexString(lHardInterlockmask, 6))
         Else
-            WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP011_ModuleInterlocksMask_n", LongToHexString(lSoftInterlockmask, 6) & LongToHexString(lHardInterlockmask, 6))
+            mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP011_ModuleInterlocksMask_n", mod_Convert_LongToHexString(lSoftInterlockmask, 6) & mod_Convert_LongToHexString(lHardInterlockmask, 6))
         End If
     End Sub
     Private Sub btn_WriteSetValueA_Click()
@@ -447,11 +447,11 @@ Partial Friend Class frm_ZFCPortA_7_3
         tbo_SetValueX_Leave(tbo_SetValueA, Nothing)
         ' The ±11 bounds must match those in tbo_SetValueX_Leave and in the DAC offsets, since all
         ' of them share this 6-digit scaling.
-        WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", DoubleToHexString(StringToDouble(tbo_SetValueA.Text), 6, 11, -11, 32, 5.122274161577754E-09))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueA.Text), 6, 11, -11, 32, 5.122274161577754E-09))
     End Sub
     Private Sub btn_WriteSetValueB_Click()
         tbo_SetValueX_Leave(tbo_SetValueB, Nothing)
-        WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", DoubleToHexString(StringToDouble(tbo_SetValueB.Text), 6, 11, -11, 32, 5.122274161577754E-09))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueB.Text), 6, 11, -11, 32, 5.122274161577754E-09))
     End Sub
     Private Sub InitAllControls()
 
@@ -556,7 +556,7 @@ Partial Friend Class frm_ZFCPortA_7_3
             ' The sender must be a TextBox: any other control raises an InvalidCastException here,
             ' and Nothing fails on the next line.
             Dim TextBoxItem As System.Windows.Forms.TextBox = sender
-            TextBoxItem.Text = CheckAndFormatValue(TextBoxItem.Text, 11, -11, "The set value must not", "V", "0.00", TextBoxItem.Name, False)
+            TextBoxItem.Text = mod_Strings_CheckAndFormatValue(TextBoxItem.Text, 11, -11, "The set value must not", "V", "0.00", TextBoxItem.Name, False)
         End If
 
     End Sub
@@ -566,8 +566,8 @@ Partial Friend Class frm_ZFCPortA_7_3
     Private Sub WriteFSP070_FSP071_USIHighSpeedChannelConfiguration()
         ' Down comes before Up here, and B before A on the next line. The hex fields are joined
         ' without separators, so swapping them swaps the routing.
-        WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP070_HS_BackCH_MuxSel", MuxControl_SendingHS_USI1_Dw.f_sMuxSelectedIndexAsHexValue & MuxControl_SendingHS_USI1_Up.f_sMuxSelectedIndexAsHexValue)
-        WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP071_HS_IncomCH_MuxSel", MuxControl_HighspeedInput_B.f_sMuxSelectedIndexAsHexValue & MuxControl_HighspeedInput_A.f_sMuxSelectedIndexAsHexValue)
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP070_HS_BackCH_MuxSel", MuxControl_SendingHS_USI1_Dw.f_sMuxSelectedIndexAsHexValue & MuxControl_SendingHS_USI1_Up.f_sMuxSelectedIndexAsHexValue)
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP071_HS_IncomCH_MuxSel", MuxControl_HighspeedInput_B.f_sMuxSelectedIndexAsHexValue & MuxControl_HighspeedInput_A.f_sMuxSelectedIndexAsHexValue)
     End Sub
 
     Private Sub btn_SendUSIHighSpeedConfigurationIntoModuleRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_SendUSIHighSpeedConfigurationIntoModuleRAM.Click
@@ -575,7 +575,7 @@ Partial Friend Class frm_ZFCPortA_7_3
     End Sub
 
     Private Sub btn_DefineHS_DummyModuleUSI_Connection_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ModuleCallToEnableDummyModuleUSIConnectionOnFrmSetup(Name)
+        mod_Events_ModuleCallToEnableDummyModuleUSIConnectionOnFrmSetup(Name)
     End Sub
     Private Sub tbo_DAC_Gain_x_TextBoxLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbo_DAC_Gain_4.Leave, tbo_DAC_Gain_3.Leave, tbo_DAC_Gain_1.Leave, tbo_DAC_Gain_2.Leave
 
@@ -584,10 +584,10 @@ Partial Friend Class frm_ZFCPortA_7_3
 
         ' Drops the 4-character prefix for the message text: "tbo_DAC_Gain_3" (14 characters)
         ' keeps its last 10, "DAC_Gain_3".
-        sDACname = StringRight(TextBoxItem.Name, TextBoxItem.Name.Length - 4)
+        sDACname = mod_Functions_StringRight(TextBoxItem.Name, TextBoxItem.Name.Length - 4)
         ' Gain is limited to 0 to cdMaxDACGainValue; the 24-bit limit in
         ' WriteFSP066_FSP067_DAC_Settings bounds that constant.
-        TextBoxItem.Text = CheckAndFormatValue(TextBoxItem.Text, cdMaxDACGainValue, 0, "The " & sDACname & " value must not", "", "", "ZFC DAC " & sDACname, False)
+        TextBoxItem.Text = mod_Strings_CheckAndFormatValue(TextBoxItem.Text, cdMaxDACGainValue, 0, "The " & sDACname & " value must not", "", "", "ZFC DAC " & sDACname, False)
 
     End Sub
     Private Sub WriteFSP066_FSP067_DAC_Settings()
@@ -595,19 +595,19 @@ Partial Friend Class frm_ZFCPortA_7_3
 
         ' Bits 0 to 3 flag inverted output for DAC1 to DAC4 and are sent as the first 2 hex
         ' digits.
-        lMux_mask = GenerateBitValue(0, MuxControlDAC1.pbInvertedOutput)
-        lMux_mask = lMux_mask + GenerateBitValue(1, MuxControlDAC2.pbInvertedOutput)
-        lMux_mask = lMux_mask + GenerateBitValue(2, MuxControlDAC3.pbInvertedOutput)
-        lMux_mask = lMux_mask + GenerateBitValue(3, MuxControlDAC4.pbInvertedOutput)
+        lMux_mask = mod_Functions_GenerateBitValue(0, MuxControlDAC1.pbInvertedOutput)
+        lMux_mask = lMux_mask + mod_Functions_GenerateBitValue(1, MuxControlDAC2.pbInvertedOutput)
+        lMux_mask = lMux_mask + mod_Functions_GenerateBitValue(2, MuxControlDAC3.pbInvertedOutput)
+        lMux_mask = lMux_mask + mod_Functions_GenerateBitValue(3, MuxControlDAC4.pbInvertedOutput)
         ' The mux selections follow the mask from DAC4 down to DAC1. The fields carry no
         ' separators, so position alone identifies each channel.
-        WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP066_DACxSourceSelectionMultiplexer", LongToHexString(lMux_mask, 2) & MuxControlDAC4.f_sMuxSelectedIndexAsHexValue & MuxControlDAC3.f_sMuxSelectedIndexAsHexValue & MuxControlDAC2.f_sMuxSelectedIndexAsHexValue & MuxControlDAC1.f_sMuxSelectedIndexAsHexValue)
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP066_DACxSourceSelectionMultiplexer", mod_Convert_LongToHexString(lMux_mask, 2) & MuxControlDAC4.f_sMuxSelectedIndexAsHexValue & MuxControlDAC3.f_sMuxSelectedIndexAsHexValue & MuxControlDAC2.f_sMuxSelectedIndexAsHexValue & MuxControlDAC1.f_sMuxSelectedIndexAsHexValue)
         ' Gains are sent as fixed point with 22 fraction bits: gain × &H400000, so 1.0 gives
         ' 400000 and 0.5 gives 200000. Six hex digits hold at most FFFFFF, so a gain must stay
         ' below 4.0, and cdMaxDACGainValue must respect that. CType rounds to the nearest Long,
         ' with halves going to even. The pairs run from DAC4 down to DAC1, each gain before its
         ' offset, and offsets use the same ±11 scaling as the set values.
-        WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP067_DACGain_Offset", LongToHexString(CType(StringToDouble(tbo_DAC_Gain_4.Text) * CDbl(&H400000), Long), 6) & DoubleToHexString(StringToDouble(tbo_DAC_Offset_4.Text), 6, 11, -11, 32, 5.122274161577754E-09) & LongToHexString(CType(StringToDouble(tbo_DAC_Gain_3.Text) * CDbl(&H400000), Long), 6) & DoubleToHexString(StringToDouble(tbo_DAC_Offset_3.Text), 6, 11, -11, 32, 5.122274161577754E-09) & LongToHexString(CType(StringToDouble(tbo_DAC_Gain_2.Text) * CDbl(&H400000), Long), 6) & DoubleToHexString(StringToDouble(tbo_DAC_Offset_2.Text), 6, 11, -11, 32, 5.122274161577754E-09) & LongToHexString(CType(StringToDouble(tbo_DAC_Gain_1.Text) * CDbl(&H400000), Long), 6) & DoubleToHexString(StringToDouble(tbo_DAC_Offset_1.Text), 6, 11, -11, 32, 5.122274161577754E-09))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP067_DACGain_Offset", mod_Convert_LongToHexString(CType(mod_Convert_StringToDouble(tbo_DAC_Gain_4.Text) * CDbl(&H400000), Long), 6) & mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_4.Text), 6, 11, -11, 32, 5.122274161577754E-09) & mod_Convert_LongToHexString(CType(mod_Convert_StringToDouble(tbo_DAC_Gain_3.Text) * CDbl(&H400000), Long), 6) & mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_3.Text), 6, 11, -11, 32, 5.122274161577754E-09) & mod_Convert_LongToHexString(CType(mod_Convert_StringToDouble(tbo_DAC_Gain_2.Text) * CDbl(&H400000), Long), 6) & mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_2.Text), 6, 11, -11, 32, 5.122274161577754E-09) & mod_Convert_LongToHexString(CType(mod_Convert_StringToDouble(tbo_DAC_Gain_1.Text) * CDbl(&H400000), Long), 6) & mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_1.Text), 6, 11, -11, 32, 5.122274161577754E-09))
     End Sub
 
     Private Sub btn_WriteDACConfigurationIntoModuleRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteDACConfigurationIntoModuleRAM.Click

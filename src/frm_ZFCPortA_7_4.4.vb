@@ -11,10 +11,6 @@ Partial Friend Class frm_ZFCPortA_7_4
     'Form globals
 
     'Constants
-    ''' <summary>
-    ''' Lower Uo limit for both the adder and the PWM. It pairs with an upper limit of 10.
-    ''' </summary>
-    Private Const cdComparatorXnMinTreshold As Double = -10
 
 #Region "Form Functions"
     ''' <summary>

@@ -42,11 +42,6 @@ Partial Friend Class frm_ZFCPortA_7_4
 
 #End Region
 
-    ''' <summary>
-    ''' Lower limit for the comparator thresholds. The upper limit of 10 is passed as a literal in
-    ''' the Leave handler.
-    ''' </summary>
-    Const cdComparatorXnMinTreshold As Double = -10
 
 
 #Region "Interface Functions"

@@ -16,7 +16,7 @@ Module mod_USIDecoder_TS1MU1_7_1
 
         Dim DecodedFormPort As frm_TS1MU1PortA_7_1
 
-        DecodedFormPort = FormSelect(iUSINr, iModuleNr)
+        DecodedFormPort = mod_Functions_FormSelect(iUSINr, iModuleNr)
 
         ' s32 is reused for every reading; each Case overwrites it before use.
         Dim s32 As Double
@@ -32,7 +32,7 @@ Module mod_USIDecoder_TS1MU1_7_1
 
                 'Fill up content as decoding is defined
 
-                Case FSPStringIntoInteger("FSP001_ModuleStatus_USI_Slave_1")
+                Case mod_Convert_FSPStringIntoInteger("FSP001_ModuleStatus_USI_Slave_1")
 
                     ''''''''' Begin FSP 001 Analysis '''''''''
                     uiStatusRegisterValue = CULng("&H" + Mid(sDataToBeDecoded, 6, 10))
@@ -44,7 +44,7 @@ Module mod_USIDecoder_TS1MU1_7_1
 
                     'Bit 63 till 32 tested with corresponding bit mask
                     'if equal then show with good color code the corresponding word in a specific label                
-                    If CheckIfSpecificBitIsSet(uiStatusRegisterValue, 37) = True Then
+                    If mod_Functions_CheckIfSpecificBitIsSet(uiStatusRegisterValue, 37) = True Then
                         ' Bits 37 and 36 appear as Tripline 3 and Tripline 2 on lbl_Tripline1 and
                         ' lbl_Tripline0; the shown text, not the label name, carries the number.
                         ' For every flag in this frame a set bit gives the green state and a clear
@@ -56,7 +56,7 @@ Module mod_USIDecoder_TS1MU1_7_1
                         DecodedFormPort.lbl_Tripline1.Text = "Tripline 3 KO"
                     End If
 
-                    If CheckIfSpecificBitIsSet(uiStatusRegisterValue, 36) = True Then
+                    If mod_Functions_CheckIfSpecificBitIsSet(uiStatusRegisterValue, 36) = True Then
                         DecodedFormPort.lbl_Tripline0.BackColor = cColorLightGreen
                         DecodedFormPort.lbl_Tripline0.Text = "Tripline 2 OK"
                     Else
@@ -64,7 +64,7 @@ Module mod_USIDecoder_TS1MU1_7_1
                         DecodedFormPort.lbl_Tripline0.Text = "Tripline 2 KO"
                     End If
 
-                    If CheckIfSpecificBitIsSet(uiStatusRegisterValue, 35) = True Then
+                    If mod_Functions_CheckIfSpecificBitIsSet(uiStatusRegisterValue, 35) = True Then
                         DecodedFormPort.lbl_TriplineMem1.BackColor = cColorLightGreen
                         DecodedFormPort.lbl_TriplineMem1.Text = "Tripline Mem 1 OK"
                     Else
@@ -72,7 +72,7 @@ Module mod_USIDecoder_TS1MU1_7_1
                         DecodedFormPort.lbl_TriplineMem1.Text = "Tripline Mem 1 KO"
                     End If
 
-                    If CheckIfSpecificBitIsSet(uiStatusRegisterValue, 34) = True Then
+                    If mod_Functions_CheckIfSpecificBitIsSet(uiStatusRegisterValue, 34) = True Then
                         DecodedFormPort.lbl_TriplineMem0.BackColor = cColorLightGreen
                         DecodedFormPort.lbl_TriplineMem0.Text = "Tripline Mem 0 OK"
                     Else
@@ -83,7 +83,7 @@ Module mod_USIDecoder_TS1MU1_7_1
 
                     'Bit 31 till 0 tested with corresponding bit mask
                     'if equal then show with good color code the corresponding word in a specific label                
-                    If CheckIfSpecificBitIsSet(uiStatusRegisterValue, 24) = True Then
+                    If mod_Functions_CheckIfSpecificBitIsSet(uiStatusRegisterValue, 24) = True Then
                         DecodedFormPort.lbl_USI_Tripline.BackColor = cColorLightGreen
                         DecodedFormPort.lbl_USI_Tripline.Text = "Ext USI Tripline OK"
                     Else
@@ -91,7 +91,7 @@ Module mod_USIDecoder_TS1MU1_7_1
                         DecodedFormPort.lbl_USI_Tripline.Text = "Ext USI Tripline KO"
                     End If
 
-                    If CheckIfSpecificBitIsSet(uiStatusRegisterValue, 21) = True Then
+                    If mod_Functions_CheckIfSpecificBitIsSet(uiStatusRegisterValue, 21) = True Then
                         DecodedFormPort.lbl_ControllerEnabled.BackColor = cColorLightGreen
                         DecodedFormPort.lbl_ControllerEnabled.Text = "Controller Enabled"
                     Else
@@ -99,7 +99,7 @@ Module mod_USIDecoder_TS1MU1_7_1
                         DecodedFormPort.lbl_ControllerEnabled.Text = "Controller Disabled"
                     End If
 
-                    If CheckIfSpecificBitIsSet(uiStatusRegisterValue, 8) = True Then
+                    If mod_Functions_CheckIfSpecificBitIsSet(uiStatusRegisterValue, 8) = True Then
                         DecodedFormPort.lbl_USI_Slave3_is_HS.BackColor = cColorLightGreen
                         DecodedFormPort.lbl_USI_Slave3_is_HS.Text = "USI Slave 3 HS"
                     Else
@@ -107,7 +107,7 @@ Module mod_USIDecoder_TS1MU1_7_1
                         DecodedFormPort.lbl_USI_Slave3_is_HS.Text = "USI Slave 3"
                     End If
 
-                    If CheckIfSpecificBitIsSet(uiStatusRegisterValue, 7) = True Then
+                    If mod_Functions_CheckIfSpecificBitIsSet(uiStatusRegisterValue, 7) = True Then
                         DecodedFormPort.lbl_USI_Slave1_is_HS.BackColor = cColorLightGreen
                         DecodedFormPort.lbl_USI_Slave1_is_HS.Text = "USI Slave 1 HS"
                     Else
@@ -115,7 +115,7 @@ Module mod_USIDecoder_TS1MU1_7_1
                         DecodedFormPort.lbl_USI_Slave1_is_HS.Text = "USI Slave 1"
                     End If
 
-                    If CheckIfSpecificBitIsSet(uiStatusRegisterValue, 5) = True Then
+                    If mod_Functions_CheckIfSpecificBitIsSet(uiStatusRegisterValue, 5) = True Then
                         DecodedFormPort.lbl_noInterlock.BackColor = cColorLightGreen
                         DecodedFormPort.lbl_noInterlock.Text = "No Interlock"
                     Else
@@ -123,7 +123,7 @@ Module mod_USIDecoder_TS1MU1_7_1
                         DecodedFormPort.lbl_noInterlock.Text = "Interlock/s"
                     End If
 
-                    If CheckIfSpecificBitIsSet(uiStatusRegisterValue, 1) = True Then
+                    If mod_Functions_CheckIfSpecificBitIsSet(uiStatusRegisterValue, 1) = True Then
                         DecodedFormPort.lbl_ParamCheckSumOK.BackColor = cColorLightGreen
                         DecodedFormPort.lbl_ParamCheckSumOK.Text = "Param ChekSum OK"
                     Else
@@ -135,7 +135,7 @@ Module mod_USIDecoder_TS1MU1_7_1
                     ' green, all others red; 12 and 13 fall to Case Else. This block uses
                     ' Drawing.Color directly rather than the cColor constants used for the other
                     ' labels.
-                    Select Case ExtractNibbleAndGetItsValueAsInteger(uiStatusRegisterValue, 16)
+                    Select Case mod_Functions_ExtractNibbleAndGetItsValueAsInteger(uiStatusRegisterValue, 16)
 
                         Case 0  '0HEX   No valid state readable
                             DecodedFormPort.lbl_ModuleStatus.Text = "No Status Readable"
@@ -201,7 +201,7 @@ Module mod_USIDecoder_TS1MU1_7_1
 
                     ''''''''' End FSP 001 Analysis '''''''''
 
-                Case FSPStringIntoInteger("FSP004_ModuleInterlocks_USI_Slave_1")
+                Case mod_Convert_FSPStringIntoInteger("FSP004_ModuleInterlocks_USI_Slave_1")
                     ''''''''' Begin FSP 004 Analysis '''''''''
 
                     'Used to distribute the messages to the content labels
@@ -213,13 +213,13 @@ Module mod_USIDecoder_TS1MU1_7_1
                         ' error. Word one (characters 6 to 13) fills bInterlockNotMemorized, word
                         ' two (14 to 21) fills bInterlockNotPending; bit n goes to interlock n.
                         ' Both words are parsed again on every pass.
-                        DecodedFormPort.FriendClass_strctInterlockData(siLoopCounter).bInterlockNotMemorized = CheckIfSpecificBitIsSet(CULng("&h0" + Mid(sDataToBeDecoded, 6, 8)), siLoopCounter)
-                        DecodedFormPort.FriendClass_strctInterlockData(siLoopCounter).bInterlockNotPending = CheckIfSpecificBitIsSet(CULng("&h0" + Mid(sDataToBeDecoded, 14, 8)), siLoopCounter)
+                        DecodedFormPort.FriendClass_strctInterlockData(siLoopCounter).bInterlockNotMemorized = mod_Functions_CheckIfSpecificBitIsSet(CULng("&h0" + Mid(sDataToBeDecoded, 6, 8)), siLoopCounter)
+                        DecodedFormPort.FriendClass_strctInterlockData(siLoopCounter).bInterlockNotPending = mod_Functions_CheckIfSpecificBitIsSet(CULng("&h0" + Mid(sDataToBeDecoded, 14, 8)), siLoopCounter)
 
                     Next
                     ''''''''' End FSP 004 Analysis '''''''''
 
-                Case FSPStringIntoInteger("FSP005_InterlocksEnable_USI_Slave_1")
+                Case mod_Convert_FSPStringIntoInteger("FSP005_InterlocksEnable_USI_Slave_1")
                     ''''''''' Begin FSP 005 Analysis '''''''''
 
                     'Used to distribute the messages to the content labels
@@ -228,12 +228,12 @@ Module mod_USIDecoder_TS1MU1_7_1
 
                         ' This is the only flag FSP005 writes; the other interlock flags keep the
                         ' values from the last FSP004 frame.
-                        DecodedFormPort.FriendClass_strctInterlockData(siLoopCounter).bInterlockArmedByHWJumperActualValue = CheckIfSpecificBitIsSet(CULng("&h0" + Mid(sDataToBeDecoded, 6, 8)), siLoopCounter)
+                        DecodedFormPort.FriendClass_strctInterlockData(siLoopCounter).bInterlockArmedByHWJumperActualValue = mod_Functions_CheckIfSpecificBitIsSet(CULng("&h0" + Mid(sDataToBeDecoded, 6, 8)), siLoopCounter)
 
                     Next
                     ''''''''' End FSP 005 Analysis ''''''''
 
-                Case FSPStringIntoInteger("FSP009_ModuleSerialNumber_USI_Slave_1")
+                Case mod_Convert_FSPStringIntoInteger("FSP009_ModuleSerialNumber_USI_Slave_1")
                     ''''''''' Begin FSP 009 Analysis '''''''''
 
                     DecodedFormPort.lbl_ExtesnionModuleSN_X28.Text = Mid(sDataToBeDecoded, 10, 8)
@@ -288,7 +288,7 @@ Module mod_USIDecoder_TS1MU1_7_1
 
                     ''''''''' End FSP 009 Analysis '''''''''
 
-                Case FSPStringIntoInteger("FSP011_ModuleInterlocksMask_n_USI_Slave_1")
+                Case mod_Convert_FSPStringIntoInteger("FSP011_ModuleInterlocksMask_n_USI_Slave_1")
                     ''''''''' Begin FSP 011 Analysis '''''''''
 
                     ShowMessage.ShowMessage.ShowMsg(Mid(sDataToBeDecoded, 6, 8), "")
@@ -298,7 +298,7 @@ Module mod_USIDecoder_TS1MU1_7_1
 
                     ''''''''' Begin FSP 050'''''''''
 
-                Case FSPStringIntoInteger("FSP050_SupplyMonitoring_USI_Slave_1")
+                Case mod_Convert_FSPStringIntoInteger("FSP050_SupplyMonitoring_USI_Slave_1")
                     '"&h0"   "000 0003 0000 0000 00c3  0001  e310  FF18  0000		D100  0000  0000  0701 0000  0088 0000  0000"
                     '"1D0F0003 0000 0000 00C3,0001 E310 FF18 0000 D100,0000 0000 0701 0000 0088 0000 0000 A98C" 1FA4
                     '"1D0F0003 0000 0000 00C3,0001 E310	FF18	0000	2031,0000 0000 0000	0000 0000 0000 8F7B 223C
@@ -308,41 +308,41 @@ Module mod_USIDecoder_TS1MU1_7_1
                     ' 2.8125 V, shown as 2.81V. Limits go to CheckValueSetColor as maximum first,
                     ' then minimum.
                     DecodedFormPort.lbl_ModuleAnalogPowerPos2_75V.Text = Format(s32, "0.00") + "V"
-                    DecodedFormPort.lbl_ModuleAnalogPowerPos2_75V.BackColor = CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleAnalogPowerPos2_75V, DecodedFormPort.FriendClass_dMinModuleAnalogPowerPos2_75V, cColorLightCoral, cColorLightGreen)
+                    DecodedFormPort.lbl_ModuleAnalogPowerPos2_75V.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleAnalogPowerPos2_75V, DecodedFormPort.FriendClass_dMinModuleAnalogPowerPos2_75V, cColorLightCoral, cColorLightGreen)
 
                     ' The 12 V rails carry an extra factor of 1.524: 6000 hex (24576) gives 7.5 V,
                     ' times 1.524 is 11.43 V. Fields are 4 hex digits each, stepping from
                     ' character 6 to 34.
                     s32 = Val("&H" + Mid(sDataToBeDecoded, 10, 4)) * 0.000305175781250 * 1.524
                     DecodedFormPort.lbl_ModuleAnalogPowerNeg12_0V.Text = Format(s32, "0.00") + "V"
-                    DecodedFormPort.lbl_ModuleAnalogPowerNeg12_0V.BackColor = CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleAnalogPowerNeg12_0V, DecodedFormPort.FriendClass_dMinModuleAnalogPowerNeg12_0V, cColorLightCoral, cColorLightGreen)
+                    DecodedFormPort.lbl_ModuleAnalogPowerNeg12_0V.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleAnalogPowerNeg12_0V, DecodedFormPort.FriendClass_dMinModuleAnalogPowerNeg12_0V, cColorLightCoral, cColorLightGreen)
 
                     s32 = Val("&H" + Mid(sDataToBeDecoded, 14, 4)) * 0.000305175781250 * 1.524
                     DecodedFormPort.lbl_ModuleAnalogPowerPos12_0V.Text = Format(s32, "0.00") + "V"
-                    DecodedFormPort.lbl_ModuleAnalogPowerPos12_0V.BackColor = CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleAnalogPowerPos12_0V, DecodedFormPort.FriendClass_dMinModuleAnalogPowerPos12_0V, cColorLightCoral, cColorLightGreen)
+                    DecodedFormPort.lbl_ModuleAnalogPowerPos12_0V.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleAnalogPowerPos12_0V, DecodedFormPort.FriendClass_dMinModuleAnalogPowerPos12_0V, cColorLightCoral, cColorLightGreen)
 
                     s32 = Val("&H" + Mid(sDataToBeDecoded, 18, 4)) * 0.000305175781250 * 1.524
                     DecodedFormPort.lbl_ModuleDigitalPowerPos12_0V.Text = Format(s32, "0.00") + "V"
-                    DecodedFormPort.lbl_ModuleDigitalPowerPos12_0V.BackColor = CheckValueSetColor(s32, DecodedFormPort.FriendGlobal_dMaxModuleDigitalPowerPos12_0V, DecodedFormPort.FriendGlobal_dMinModuleDigitalPowerPos12_0V, cColorLightCoral, cColorLightGreen)
+                    DecodedFormPort.lbl_ModuleDigitalPowerPos12_0V.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendGlobal_dMaxModuleDigitalPowerPos12_0V, DecodedFormPort.FriendGlobal_dMinModuleDigitalPowerPos12_0V, cColorLightCoral, cColorLightGreen)
 
                     s32 = Val("&H" + Mid(sDataToBeDecoded, 22, 4)) * 0.000305175781250
                     DecodedFormPort.lbl_ModuleDigitalPowerPos5_0V.Text = Format(s32, "0.00") + "V"
-                    DecodedFormPort.lbl_ModuleDigitalPowerPos5_0V.BackColor = CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleDigitalPowerPos5_0V, DecodedFormPort.FriendClass_dMinModuleDigitalPowerPos5_0V, cColorLightCoral, cColorLightGreen)
+                    DecodedFormPort.lbl_ModuleDigitalPowerPos5_0V.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleDigitalPowerPos5_0V, DecodedFormPort.FriendClass_dMinModuleDigitalPowerPos5_0V, cColorLightCoral, cColorLightGreen)
 
                     s32 = Val("&H" + Mid(sDataToBeDecoded, 26, 4)) * 0.000305175781250
                     DecodedFormPort.lbl_ModuleDigitalPowerPos3_3V.Text = Format(s32, "0.00") + "V"
-                    DecodedFormPort.lbl_ModuleDigitalPowerPos3_3V.BackColor = CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleDigitalPowerPos3_3V, DecodedFormPort.FriendClass_dMinModuleDigitalPowerPos3_3V, cColorLightCoral, cColorLightGreen)
+                    DecodedFormPort.lbl_ModuleDigitalPowerPos3_3V.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleDigitalPowerPos3_3V, DecodedFormPort.FriendClass_dMinModuleDigitalPowerPos3_3V, cColorLightCoral, cColorLightGreen)
 
                     s32 = Val("&H" + Mid(sDataToBeDecoded, 30, 4)) * 0.000305175781250
                     DecodedFormPort.lbl_ModuleDigitalPowerPos2_5V.Text = Format(s32, "0.00") + "V"
-                    DecodedFormPort.lbl_ModuleDigitalPowerPos2_5V.BackColor = CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleDigitalPowerPos2_5V, DecodedFormPort.FriendClass_dMinModuleDigitalPowerPos2_5V, cColorLightCoral, cColorLightGreen)
+                    DecodedFormPort.lbl_ModuleDigitalPowerPos2_5V.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleDigitalPowerPos2_5V, DecodedFormPort.FriendClass_dMinModuleDigitalPowerPos2_5V, cColorLightCoral, cColorLightGreen)
 
                     s32 = Val("&H" + Mid(sDataToBeDecoded, 34, 4)) * 0.000305175781250
                     DecodedFormPort.lbl_ModuleDigitalPowerPos1_2V.Text = Format(s32, "0.00") + "V"
-                    DecodedFormPort.lbl_ModuleDigitalPowerPos1_2V.BackColor = CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleDigitalPowerPos1_2V, DecodedFormPort.FriendClass_dMinModuleDigitalPowerPos1_2V, cColorLightCoral, cColorLightGreen)
+                    DecodedFormPort.lbl_ModuleDigitalPowerPos1_2V.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleDigitalPowerPos1_2V, DecodedFormPort.FriendClass_dMinModuleDigitalPowerPos1_2V, cColorLightCoral, cColorLightGreen)
 
                     ''''''''' Begin FSP 051'''''''''                
-                Case FSPStringIntoInteger("FSP051_PotiValues_USI_Slave_1")
+                Case mod_Convert_FSPStringIntoInteger("FSP051_PotiValues_USI_Slave_1")
 
                     'Get set-threshold values
 
@@ -360,7 +360,7 @@ Module mod_USIDecoder_TS1MU1_7_1
                                 ' the loop below parses this text back, so the tolerance band is
                                 ' centred on the rounded value.
                                 lblSetPosThreshold.Text = Format(GetSetTresholdValue(DecodedFormPort, siLoopCounter), "0.00V")
-                                StringToDouble(lblSetPosThreshold.Text)
+                                mod_Convert_StringToDouble(lblSetPosThreshold.Text)
                             Case 1, 3, 5, 7, 9, 11
                                 'All odd values are negative bit indexes and thresholds
                                 DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleSetNegThresholdValue" + Format(CInt((siLoopCounter - 1) / 2) + 1, "0")), Label).Text = Format(GetSetTresholdValue(DecodedFormPort, siLoopCounter), "0.00V")
@@ -385,20 +385,20 @@ Module mod_USIDecoder_TS1MU1_7_1
                             ' tbo_FieldToleranceBand in mV. With a set value of 2.50V and a band
                             ' of 50, the window is 2.45 V to 2.55 V. CheckValueSetColor takes the
                             ' upper limit before the lower one.
-                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = CheckValueSetColor(s32, CalcToleranceBandOfAccuracy(StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleSetNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), StringToDouble(DecodedFormPort.tbo_FieldToleranceBand.Text), False), CalcToleranceBandOfAccuracy(StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleSetNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), StringToDouble(DecodedFormPort.tbo_FieldToleranceBand.Text), True), cColorLightCoral, cColorLightGreen)
+                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = mod_Functions_CheckValueSetColor(s32, CalcToleranceBandOfAccuracy(mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleSetNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), mod_Convert_StringToDouble(DecodedFormPort.tbo_FieldToleranceBand.Text), False), CalcToleranceBandOfAccuracy(mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleSetNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), mod_Convert_StringToDouble(DecodedFormPort.tbo_FieldToleranceBand.Text), True), cColorLightCoral, cColorLightGreen)
 
                         End If
 
                         s32 = Val("&H" + Mid(sDataToBeDecoded, siLoopCounter * 8 + 10, 4)) * 0.000335693359375
                         DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text = Format(s32, "0.00") + "V"
                         DecodedFormPort.FriendClass_strctComparatorModule(siLoopCounter).dPosAdjustedThresholdValue = s32
-                        DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = CheckValueSetColor(s32, CalcToleranceBandOfAccuracy(StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleSetPosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), StringToDouble(DecodedFormPort.tbo_FieldToleranceBand.Text), False), CalcToleranceBandOfAccuracy(StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleSetPosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), StringToDouble(DecodedFormPort.tbo_FieldToleranceBand.Text), True), cColorLightCoral, cColorLightGreen)
+                        DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = mod_Functions_CheckValueSetColor(s32, CalcToleranceBandOfAccuracy(mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleSetPosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), mod_Convert_StringToDouble(DecodedFormPort.tbo_FieldToleranceBand.Text), False), CalcToleranceBandOfAccuracy(mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleSetPosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), mod_Convert_StringToDouble(DecodedFormPort.tbo_FieldToleranceBand.Text), True), cColorLightCoral, cColorLightGreen)
                     Next siLoopCounter
 
                     ''''''''' End FSP 051'''''''''  
 
                     ''''''''' Begin FSP 052'''''''''                
-                Case FSPStringIntoInteger("FSP052_ComparatorValues_USI_Slave_1")
+                Case mod_Convert_FSPStringIntoInteger("FSP052_ComparatorValues_USI_Slave_1")
                     'Filtered measured values are valid values and are not adjusted
 
                     For siLoopCounter As Integer = 0 To 6
@@ -414,11 +414,11 @@ Module mod_USIDecoder_TS1MU1_7_1
                             ' The window is the adjusted thresholds shown on the FSP051 labels,
                             ' positive as upper and negative as lower limit, so these colours
                             ' follow whatever FSP051 frame was decoded last.
-                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleFilterValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = CheckValueSetColor(s32, StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), cColorLightCoral, cColorLightGreen)
+                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleFilterValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = mod_Functions_CheckValueSetColor(s32, mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), cColorLightCoral, cColorLightGreen)
 
                         Else
                             'For bit indexes 7 & 8
-                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleFilterValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = CheckValueSetColor(s32, StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), CDbl(-11), cColorLightCoral, cColorLightGreen)
+                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleFilterValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = mod_Functions_CheckValueSetColor(s32, mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), CDbl(-11), cColorLightCoral, cColorLightGreen)
 
                         End If
 
@@ -426,11 +426,11 @@ Module mod_USIDecoder_TS1MU1_7_1
                         DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleDirectValue" + Format(siLoopCounter + 1, "0")), Label).Text = Format(s32, "0.00") + "V"
                         DecodedFormPort.FriendClass_strctComparatorModule(siLoopCounter).dDirectMeasuredValue = s32
                         If siLoopCounter < 6 Then
-                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleDirectValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = CheckValueSetColor(s32, StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), cColorLightCoral, cColorLightGreen)
+                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleDirectValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = mod_Functions_CheckValueSetColor(s32, mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), cColorLightCoral, cColorLightGreen)
 
                         Else
                             'For bit indexes 7 & 8
-                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleDirectValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = CheckValueSetColor(s32, StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), CDbl(-11), cColorLightCoral, cColorLightGreen)
+                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleDirectValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = mod_Functions_CheckValueSetColor(s32, mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), CDbl(-11), cColorLightCoral, cColorLightGreen)
 
                         End If
 
@@ -439,7 +439,7 @@ Module mod_USIDecoder_TS1MU1_7_1
                     ''''''''' End FSP 052'''''''''  
 
                     ''''''''' Begin FSP 053'''''''''                    
-                Case FSPStringIntoInteger("FSP053_ModuleTemperatures_USI_Slave_1")
+                Case mod_Convert_FSPStringIntoInteger("FSP053_ModuleTemperatures_USI_Slave_1")
 
                     'Temperature values are not scaled and are in data word in hex coded and must be read before the full hit of the data vector is used.
 
@@ -449,23 +449,23 @@ Module mod_USIDecoder_TS1MU1_7_1
                     ' values above 99 show three.
                     DecodedFormPort.FriendClass_dEnvironmentTemperatureValue = s32
                     DecodedFormPort.lbl_EnvirementTemperatureValue.Text = Format(s32, "00") + "°C"
-                    DecodedFormPort.lbl_EnvirementTemperatureValue.BackColor = CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxEnvironmentTemperatureValue, DecodedFormPort.FriendClass_dMinEnvironmentTemperatureValue, cColorLightCoral, cColorLightGreen)
+                    DecodedFormPort.lbl_EnvirementTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxEnvironmentTemperatureValue, DecodedFormPort.FriendClass_dMinEnvironmentTemperatureValue, cColorLightCoral, cColorLightGreen)
 
                     s32 = Val("&H" + Mid(sDataToBeDecoded, 10, 2))
                     DecodedFormPort.FriendClass_dFPGATemperatureValue = s32
                     DecodedFormPort.lbl_FPGATemperatureValue.Text = Format(s32, "00") + "°C"
-                    DecodedFormPort.lbl_FPGATemperatureValue.BackColor = CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxFPGATemperatureValue, DecodedFormPort.FriendClass_dMinFPGATemperatureValue, cColorLightCoral, cColorLightGreen)
+                    DecodedFormPort.lbl_FPGATemperatureValue.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxFPGATemperatureValue, DecodedFormPort.FriendClass_dMinFPGATemperatureValue, cColorLightCoral, cColorLightGreen)
 
                     s32 = Val("&H" + Mid(sDataToBeDecoded, 12, 2))
                     DecodedFormPort.FriendClass_dRegulatorTemperatureValue = s32
                     DecodedFormPort.lbl_RegulatorTemperatureValue.Text = Format(s32, "00") + "°C"
-                    DecodedFormPort.lbl_RegulatorTemperatureValue.BackColor = CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxRegulatorTemperatureValue, DecodedFormPort.FriendClass_dMinRegulatorTemperatureValue, cColorLightCoral, cColorLightGreen)
+                    DecodedFormPort.lbl_RegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxRegulatorTemperatureValue, DecodedFormPort.FriendClass_dMinRegulatorTemperatureValue, cColorLightCoral, cColorLightGreen)
 
 
                     ''''''''' End FSP 053'''''''''
 
                     ''''''''' Begin FSP 054'''''''''                   
-                Case FSPStringIntoInteger("FSP054_HS_ADC_Values_USI_Slave_1")
+                Case mod_Convert_FSPStringIntoInteger("FSP054_HS_ADC_Values_USI_Slave_1")
 
                     'High speed ADC values are directly displayed in V and have according to PI an accuracy over temp of 0.5%
                     DecodedFormPort.lbl_HS_Ch1_Value.Text = Val("&H" + Mid(sDataToBeDecoded, 6, 4)) * 0.000335693359375
@@ -480,15 +480,15 @@ Module mod_USIDecoder_TS1MU1_7_1
                     ''''''''' End FSP 054 Analysis '''''''''
 
                     ''''''''' Begin FSP 069 Analysis '''''''''
-                Case FSPStringIntoInteger("FSP069_Mux_Cx_ADC_CompVal_DorF_USI_Slave_1") 'Muxcontrol
+                Case mod_Convert_FSPStringIntoInteger("FSP069_Mux_Cx_ADC_CompVal_DorF_USI_Slave_1") 'Muxcontrol
 
                     ' Each field is 6 hex digits; appending "00" multiplies it by 256, so the
                     ' 24-bit value fills the upper three bytes of a 32-bit word before
                     ' IntegerToDouble32BitScale. For example 123456 becomes 12345600 hex.
-                    DecodedFormPort.MuxControlADC_ActVal_C2.pdValueToBeShownInLiveView = IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 6, 6) + "00"))
-                    DecodedFormPort.MuxControlADC_SetVal_C2.pdValueToBeShownInLiveView = IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 12, 6) + "00"))
-                    DecodedFormPort.MuxControlADC_ActVal_C1.pdValueToBeShownInLiveView = IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 18, 6) + "00"))
-                    DecodedFormPort.MuxControlADC_SetVal_C1.pdValueToBeShownInLiveView = IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 24, 6) + "00"))
+                    DecodedFormPort.MuxControlADC_ActVal_C2.pdValueToBeShownInLiveView = mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 6, 6) + "00"))
+                    DecodedFormPort.MuxControlADC_SetVal_C2.pdValueToBeShownInLiveView = mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 12, 6) + "00"))
+                    DecodedFormPort.MuxControlADC_ActVal_C1.pdValueToBeShownInLiveView = mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 18, 6) + "00"))
+                    DecodedFormPort.MuxControlADC_SetVal_C1.pdValueToBeShownInLiveView = mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 24, 6) + "00"))
 
                     ' The expand routines are called only after all four values have been written.
                     DecodedFormPort.MuxControlADC_ActVal_C2.chk_ExpandControl_DoWork()
@@ -501,10 +501,10 @@ Module mod_USIDecoder_TS1MU1_7_1
                     'No service available in compairing mode for MUX on TS1MU1
 
                     ''''''''' Begin FSP 079 Analysis '''''''''
-                Case FSPStringIntoInteger("FSP079_Controller_1_Values_USI_Slave_1")
+                Case mod_Convert_FSPStringIntoInteger("FSP079_Controller_1_Values_USI_Slave_1")
 
                     ' '0. = NumberForDecimalDecoding        6xbyte    
-                    DecodedFormPort.SlopeLimiterControl_C1.pdValueToBeShownInLiveView = IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 6, 6) + "00"))
+                    DecodedFormPort.SlopeLimiterControl_C1.pdValueToBeShownInLiveView = mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 6, 6) + "00"))
                     ' This frame holds seven 6-hex-digit fields starting at characters 6, 12, 18,
                     ' 24, 30, 36 and 42, ending at 47. Each control's expand routine runs right
                     ' after its own values are written.
@@ -512,58 +512,58 @@ Module mod_USIDecoder_TS1MU1_7_1
 
                     '1. = DataStructure        4*6xbyte    
 
-                    DecodedFormPort.PiController1Control.pdPI_Out_PI_Value = IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 12, 6) + "00"))
-                    DecodedFormPort.PiController1Control.pdPI_Out_I_Value = IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 18, 6) + "00"))
-                    DecodedFormPort.PiController1Control.pdPI_Out_P_Value = IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 24, 6) + "00"))
+                    DecodedFormPort.PiController1Control.pdPI_Out_PI_Value = mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 12, 6) + "00"))
+                    DecodedFormPort.PiController1Control.pdPI_Out_I_Value = mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 18, 6) + "00"))
+                    DecodedFormPort.PiController1Control.pdPI_Out_P_Value = mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 24, 6) + "00"))
                     DecodedFormPort.PiController1Control.chk_ExpandControl_DoWork()
 
 
                     '2. = NumberForDecimalDecoding         6xbyte    
-                    DecodedFormPort.DifferenceMultiplierController1.pdValueToBeShownInLiveView = IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 30, 6) + "00"))
+                    DecodedFormPort.DifferenceMultiplierController1.pdValueToBeShownInLiveView = mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 30, 6) + "00"))
                     DecodedFormPort.DifferenceMultiplierController1.chk_ExpandControl_DoWork()
 
                     '3. = NumberForDecimalDecoding         6xbyte    
-                    DecodedFormPort.MuxControl_ActVal_C1.pdValueToBeShownInLiveView = IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 36, 6) + "00"))
+                    DecodedFormPort.MuxControl_ActVal_C1.pdValueToBeShownInLiveView = mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 36, 6) + "00"))
                     DecodedFormPort.MuxControl_ActVal_C1.chk_ExpandControl_DoWork()
                     '4. = NumberForDecimalDecoding         6xbyte    
-                    DecodedFormPort.MuxControl_SetVal_C1.pdValueToBeShownInLiveView = IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 42, 6) + "00"))
+                    DecodedFormPort.MuxControl_SetVal_C1.pdValueToBeShownInLiveView = mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 42, 6) + "00"))
                     DecodedFormPort.MuxControl_SetVal_C1.chk_ExpandControl_DoWork()
 
                     ''''''''' End FSP 079 Analysis '''''''''
 
-                Case FSPStringIntoInteger("FSP089_Controller_2_Values_USI_Slave_1")
+                Case mod_Convert_FSPStringIntoInteger("FSP089_Controller_2_Values_USI_Slave_1")
 
                     ' Controller 2 uses the same seven-field layout as FSP079 does for controller
                     ' 1.
-                    DecodedFormPort.SlopeLimiterControl_C2.pdValueToBeShownInLiveView = IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 6, 6) + "00"))
+                    DecodedFormPort.SlopeLimiterControl_C2.pdValueToBeShownInLiveView = mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 6, 6) + "00"))
                     DecodedFormPort.SlopeLimiterControl_C2.chk_ExpandControl_DoWork()
 
                     '1. = DataStructure        4*6xbyte    
 
-                    DecodedFormPort.PiController2Control.pdPI_Out_PI_Value = IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 12, 6) + "00"))
-                    DecodedFormPort.PiController2Control.pdPI_Out_I_Value = IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 18, 6) + "00"))
-                    DecodedFormPort.PiController2Control.pdPI_Out_P_Value = IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 24, 6) + "00"))
+                    DecodedFormPort.PiController2Control.pdPI_Out_PI_Value = mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 12, 6) + "00"))
+                    DecodedFormPort.PiController2Control.pdPI_Out_I_Value = mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 18, 6) + "00"))
+                    DecodedFormPort.PiController2Control.pdPI_Out_P_Value = mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 24, 6) + "00"))
                     DecodedFormPort.PiController2Control.chk_ExpandControl_DoWork()
 
 
                     '2. = NumberForDecimalDecoding         6xbyte    
-                    DecodedFormPort.DifferenceMultiplierController2.pdValueToBeShownInLiveView = IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 30, 6) + "00"))
+                    DecodedFormPort.DifferenceMultiplierController2.pdValueToBeShownInLiveView = mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 30, 6) + "00"))
                     DecodedFormPort.DifferenceMultiplierController2.chk_ExpandControl_DoWork()
 
                     '3. = NumberForDecimalDecoding         6xbyte    
-                    DecodedFormPort.MuxControl_ActVal_C2.pdValueToBeShownInLiveView = IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 36, 6) + "00"))
+                    DecodedFormPort.MuxControl_ActVal_C2.pdValueToBeShownInLiveView = mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 36, 6) + "00"))
                     DecodedFormPort.MuxControl_ActVal_C2.chk_ExpandControl_DoWork()
 
                     '4. = NumberForDecimalDecoding         6xbyte    
-                    DecodedFormPort.MuxControl_SetVal_C2.pdValueToBeShownInLiveView = IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 42, 6) + "00"))
+                    DecodedFormPort.MuxControl_SetVal_C2.pdValueToBeShownInLiveView = mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 42, 6) + "00"))
                     DecodedFormPort.MuxControl_SetVal_C2.chk_ExpandControl_DoWork()
 
 
                     ''''''''' End FSP 089 Analysis '''''''''
-                Case FSPStringIntoInteger("FSP099_PWM_SetValueIn_USI_Slave_1")
+                Case mod_Convert_FSPStringIntoInteger("FSP099_PWM_SetValueIn_USI_Slave_1")
                     ' A single 6-digit field at character 6, widened with "00" like the controller
                     ' values.
-                    DecodedFormPort.MuxControlSetPWM_Value.pdValueToBeShownInLiveView = IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 6, 6) + "00"))
+                    DecodedFormPort.MuxControlSetPWM_Value.pdValueToBeShownInLiveView = mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid(sDataToBeDecoded, 6, 6) + "00"))
                     DecodedFormPort.MuxControlSetPWM_Value.chk_ExpandControl_DoWork()
 
             End Select
