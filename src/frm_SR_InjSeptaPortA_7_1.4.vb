@@ -25,7 +25,7 @@ Partial Friend Class frm_SR_InjSeptaPortA_7_1
     ''' high-speed and DAC settings, filter, the four controller blocks, PWM, then the four set
     ''' values. The flag argument is not read here.
     ''' </summary>
-    Private Sub ISendModuleConfiguration_SendModuleParameters(ByVal bSendParametersToFlash As Boolean) Implements ISendModuleConfiguration.SendModuleParameters
+    Private Sub SendModuleParameters(ByVal bSendParametersToFlash As Boolean) Implements ISendModuleConfiguration.SendModuleParameters
 
         Dim lwert As Long = 0
 

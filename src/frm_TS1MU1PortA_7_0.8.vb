@@ -183,11 +183,10 @@ Partial Class frm_TS1MU1PortA_7_0
     ''' the form is not in front.
     ''' </summary>
     Private Sub Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer100ms.Tick
-        With ProjectWideVariables
             ' No reads are queued while the device is closed, while flash programming runs, or
             ' while parameters are being written into the send buffer. This keeps poll requests
             ' from mixing into those writes.
-            If .bFT_DeviceOpen And FriendGlobal_bMFUFlashProgrammingActive = False And ProjectWideVariables.bCurrentlyWritingParametersIntoUSBSendBuffer = False Then
+            If ProjectWideVariables.bFT_DeviceOpen And FriendGlobal_bMFUFlashProgrammingActive = False And ProjectWideVariables.bCurrentlyWritingParametersIntoUSBSendBuffer = False Then
                 ' Polling is throttled by how full the USB send buffer is. The counter must reach
                 ' the fill percentage before a poll runs. At 30 percent, ticks with the counter at
                 ' 0 to 29 are skipped and the 31st tick polls, so one poll happens per 31 ticks.
@@ -263,7 +262,6 @@ Partial Class frm_TS1MU1PortA_7_0
                     iSkipTimerExecutionCounter += 1
                 End If
             End If
-        End With
     End Sub
 
 End Class

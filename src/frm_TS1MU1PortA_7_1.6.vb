@@ -1,5 +1,4 @@
 Imports NationalInstruments.NI4882
-Imports ZedGraph
 Imports System.Math
 Namespace Power_Config_Advanced
 Partial Class frm_TS1MU1PortA_7_1

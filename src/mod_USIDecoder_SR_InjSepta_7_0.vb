@@ -5,7 +5,6 @@ Imports VB = Microsoft.VisualBasic
 Imports System.Net.Mail
 Imports System.Threading.Thread
 Imports System.Drawing.Printing
-Imports ZedGraph
 
 Namespace Power_Config_Advanced
 Module mod_USIDecoder_SR_InjSepta_7_0
