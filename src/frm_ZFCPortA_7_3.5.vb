@@ -441,7 +441,7 @@ Partial Friend Class frm_ZFCPortA_7_3
             mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP011_ModuleInterlocksMask_n", mod_Convert_LongToHexString(lSoftInterlockmask, 6) & mod_Convert_LongToHexString(lHardInterlockmask, 6))
         End If
     End Sub
-    Private Sub btn_WriteSetValueA_Click()
+    Private Sub btn_WriteSetValueA_Click() Handles btn_WriteSetValueA.Click
         ' Runs the ±11 V check and formatting before the text is converted. Before the form has
         ' fully loaded that check is skipped and the text is sent as typed.
         tbo_SetValueX_Leave(tbo_SetValueA, Nothing)
@@ -449,7 +449,7 @@ Partial Friend Class frm_ZFCPortA_7_3
         ' of them share this 6-digit scaling.
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueA.Text), 6, 11, -11, 32, 5.122274161577754E-09))
     End Sub
-    Private Sub btn_WriteSetValueB_Click()
+    Private Sub btn_WriteSetValueB_Click() Handles btn_WriteSetValueB.Click
         tbo_SetValueX_Leave(tbo_SetValueB, Nothing)
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueB.Text), 6, 11, -11, 32, 5.122274161577754E-09))
     End Sub
@@ -509,7 +509,7 @@ Partial Friend Class frm_ZFCPortA_7_3
         chk_MainPC_IPM.Checked = False
         ToolTip_ZFC.SetToolTip(chk_MainPC_IPM, "Click here is the main power converter is an IPM one")
     End Sub
-    Private Sub chk_ControllerLiveView_CheckedChanged()
+    Private Sub chk_ControllerLiveView_CheckedChanged() Handles chk_ControllerLiveView.CheckedChanged
 
         'The following controls live views shall only be updated if live view is checked:
         'SetValue Mux
@@ -550,7 +550,7 @@ Partial Friend Class frm_ZFCPortA_7_3
         PiControllerControl.chk_ExpandControl_DoWork()
 
     End Sub
-    Private Sub tbo_SetValueX_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbo_SetValueX_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbo_SetValueA.Leave, tbo_SetValueB.Leave
 
         If (bFormCompletelyLoaded = True) Then
             ' The sender must be a TextBox: any other control raises an InvalidCastException here,
@@ -560,7 +560,7 @@ Partial Friend Class frm_ZFCPortA_7_3
         End If
 
     End Sub
-    Private Sub btn_WriteConfigurationIntoModuleRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_WriteConfigurationIntoModuleRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteConfigurationIntoModuleRAM.Click
         SendModuleParameters(False)
     End Sub
     Private Sub WriteFSP070_FSP071_USIHighSpeedChannelConfiguration()
@@ -574,7 +574,7 @@ Partial Friend Class frm_ZFCPortA_7_3
         WriteFSP070_FSP071_USIHighSpeedChannelConfiguration()
     End Sub
 
-    Private Sub btn_DefineHS_DummyModuleUSI_Connection_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_DefineHS_DummyModuleUSI_Connection_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_DefineHS_DummyModuleUSI2.Click
         mod_Events_ModuleCallToEnableDummyModuleUSIConnectionOnFrmSetup(Name)
     End Sub
     Private Sub tbo_DAC_Gain_x_TextBoxLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbo_DAC_Gain_4.Leave, tbo_DAC_Gain_3.Leave, tbo_DAC_Gain_1.Leave, tbo_DAC_Gain_2.Leave
