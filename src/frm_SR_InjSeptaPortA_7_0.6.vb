@@ -1232,5 +1232,16 @@ Partial Friend Class frm_SR_InjSeptaPortA_7_0
 
 #End Region
 
+    ''' <summary>
+    ''' Copies the serial numbers read from the comparator modules 1 to 7 into the expected module
+    ''' ID boxes, as the labels show them; the decoder colours each label by comparing the two.
+    ''' </summary>
+    Private Sub btn_MigrateReadModuleSNIntoExpectedModuleSN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_MigrateReadModuleSNIntoExpectedModuleSN.Click
+        Dim iLoopVar32 As Int32
+        For iLoopVar32 = 0 To 6
+            CType((TabEnvironmentData.Controls.Item("tbo_ComparatorSetModuleID" + (iLoopVar32 + 1).ToString("0"))), TextBox).Text = CType((TabEnvironmentData.Controls.Item("lbl_ComparatorModuleSN" + (iLoopVar32 + 1).ToString("0"))), System.Windows.Forms.Label).Text
+        Next
+    End Sub
+
 End Class
 End Namespace

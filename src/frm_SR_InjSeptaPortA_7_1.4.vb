@@ -2,7 +2,6 @@ Option Explicit On
 Option Strict On
 Option Infer On
 
-Imports ACU_Controls.InterlocklistControlVII_7_1
 Imports ShowMessage.ShowMessage
 Imports ShowMessage.ShowMsgDefaultButton
 Imports ShowMessage.ShowMsgButtons

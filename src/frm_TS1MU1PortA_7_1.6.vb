@@ -603,5 +603,18 @@ Partial Class frm_TS1MU1PortA_7_1
         chk_ControllerLiveView.Checked = False
     End Sub
 
+    ''' <summary>
+    ''' Copies the serial numbers read from the comparator modules 1 to 5 and from the extension
+    ''' modules at X25 and X28 into the expected serial number boxes, as the labels show them.
+    ''' </summary>
+    Private Sub btn_MigrateReadModuleSNIntoExpectedModuleSN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_MigrateReadModuleSNIntoExpectedModuleSN.Click
+        Dim iLoopVar32 As Int32
+        For iLoopVar32 = 0 To 4
+            CType((TabEnvironmentData.Controls.Item("tbo_ExpectedComparatorModuleSN" + (iLoopVar32 + 1).ToString("0"))), TextBox).Text = CType((TabEnvironmentData.Controls.Item("lbl_ComparatorModuleSN" + (iLoopVar32 + 1).ToString("0"))), System.Windows.Forms.Label).Text
+        Next
+        tbo_ExpectedExtensionModuleSN_X25.Text = lbl_ExtesnionModuleSN_X25.Text
+        tbo_ExpectedExtensionModuleSN_X28.Text = lbl_ExtesnionModuleSN_X28.Text
+    End Sub
+
 End Class
 End Namespace
