@@ -2,10 +2,8 @@ Option Explicit On
 Option Strict On
 Option Infer On
 
+Imports ACU_Controls.InterlocklistControlVII_7_1
 Imports ShowMessage.ShowMessage
-Imports ShowMessage.ShowMsgDefaultButton
-Imports ShowMessage.ShowMsgButtons
-Imports ShowMessage.ShowMsgImage
 
 Namespace Power_Config_Advanced
 Partial Friend Class frm_SR_InjSeptaPortA_7_1
