@@ -11,6 +11,16 @@ Partial Friend Class frm_ZFCPortA_7_3
 
 
     'The interlock list of this card:
+    ''' <summary>
+    ''' Interlock types of the entries below, with the numbers the 7.1 and 7.4 forms give the same
+    ''' blocks: unused bits 0, PIC selection bits 2, hard cold-switch bits 7.
+    ''' </summary>
+    Private Enum Interlock_Type
+        Unused_Interlock_Type = 0
+        Bit_PIC_Waehlstelle_Interlock_Type = 2
+        Hard_Kaltschaltung_Interlock_Type = 7
+    End Enum
+
     Private Sub InitInterlockListControl()
 
         'This interlocklist contains all interlocks supported by Modul 070

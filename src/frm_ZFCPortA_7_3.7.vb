@@ -24,6 +24,23 @@ Partial Class frm_ZFCPortA_7_3
     Implements Iplst_AllCurrentlyPendingOrMemorizedInterlocks, IInterlockNotPending, IInterlockNotMemorized, Iplst_AllInterlockTexts, IpsModuleName, Ichk_AddConfigurationToParameters, ISendModuleConfiguration
 
     ''' <summary>
+    ''' Bit positions of the FSP001_ModuleStatus word, the same bits the 7.4 form reads by number.
+    ''' </summary>
+    Private Enum uCinABMOD_StatusBits
+        ParamcheckSum = 1
+        Interlocks = 5
+        USI_Input_Highspeed = 6
+        CmpSetValStatus = 7
+        CmpActValStatus = 8
+        FiringSignalStatus = 9
+        OutputEnable = 10
+        CmpExtActValStatus = 11
+        ControllerEnabled = 20
+        ZFC_Tripline = 21
+        MainPCStatus = 22
+    End Enum
+
+    ''' <summary>
     ''' Decodes one reply frame from the module. e.iFSP selects the layout, and e.sData carries the
     ''' payload as a hex string. Every Substring below assumes the payload is long enough: a shorter
     ''' one throws ArgumentOutOfRangeException, and a non-hex character throws FormatException.
