@@ -95,7 +95,7 @@ Partial Friend Class frm_TS1MU1PortA_7_0
 
         'Bits0-13
         For lIndex = 0 To 13
-            InterlocklistControl.piInterlockType = InterlockListControlLib.InterlockType.Comparator
+            InterlocklistControl.piInterlockType = 1                              ' 1 = comparator interlock type
 
             InterlocklistControl.psInterlockName = "Comparator " + Format(lIndex + 1, "00")
             InterlocklistControl.psInterlockTFTDisplayedName = InterlocklistControl.psInterlockName
@@ -145,7 +145,7 @@ Partial Friend Class frm_TS1MU1PortA_7_0
 
         'Bit 14, 15
         For lIndex = 14 To 15
-            InterlocklistControl.piInterlockType = InterlockListControlLib.InterlockType.Unused
+            InterlocklistControl.piInterlockType = 0                              ' 0 = unused interlock type
 
             ' Unused bits are named with the bit number itself and no space, for example "Unused
             ' Bit14".
@@ -189,7 +189,7 @@ Partial Friend Class frm_TS1MU1PortA_7_0
 
         'Bits 16-23
         For lIndex = 16 To 23
-            InterlocklistControl.piInterlockType = InterlockListControlLib.InterlockType.Optical
+            InterlocklistControl.piInterlockType = 3                              ' 3 = optical interlock type
 
             ' Optical bits 16 to 23 are numbered 01 to 08 by subtracting 15. Bit 24 comes right
             ' after them under its own name.
@@ -231,7 +231,7 @@ Partial Friend Class frm_TS1MU1PortA_7_0
 
         'Bit 24 QuenchDetection
         lIndex = 24
-        InterlocklistControl.piInterlockType = InterlockListControlLib.InterlockType.Optical
+        InterlocklistControl.piInterlockType = 3                              ' 3 = optical interlock type
 
         InterlocklistControl.psInterlockName = "Quench Detection"
         InterlocklistControl.psInterlockTFTDisplayedName = InterlocklistControl.psInterlockName
@@ -269,7 +269,7 @@ Partial Friend Class frm_TS1MU1PortA_7_0
 
         'Bits 25-28
         For lIndex = 25 To 28
-            InterlocklistControl.piInterlockType = InterlockListControlLib.InterlockType.Electrical
+            InterlocklistControl.piInterlockType = 2                              ' 2 = electrical interlock type
 
             ' Bits 25 to 28 are numbered 01 to 04 by subtracting 24.
             InterlocklistControl.psInterlockName = "Electrical Interlock " + Format(lIndex - 24, "00")
@@ -312,7 +312,7 @@ Partial Friend Class frm_TS1MU1PortA_7_0
 
         ' USI_Slave3_Highspeed
         lIndex = 29
-        InterlocklistControl.piInterlockType = InterlockListControlLib.InterlockType.USIHighspeed
+        InterlocklistControl.piInterlockType = 7                              ' 7 = USI high-speed interlock type, as on the 7.1 form
 
         InterlocklistControl.psInterlockName = "USI_Slave3_Highspeed"
         InterlocklistControl.psInterlockTFTDisplayedName = InterlocklistControl.psInterlockName
@@ -356,7 +356,7 @@ Partial Friend Class frm_TS1MU1PortA_7_0
 
         ' USI_Slave1_Highspeed
         lIndex = 30
-        InterlocklistControl.piInterlockType = InterlockListControlLib.InterlockType.USIHighspeed
+        InterlocklistControl.piInterlockType = 7                              ' 7 = USI high-speed interlock type, as on the 7.1 form
 
         InterlocklistControl.psInterlockName = "USI_Slave1_Highspeed"
         InterlocklistControl.psInterlockTFTDisplayedName = InterlocklistControl.psInterlockName
@@ -395,7 +395,7 @@ Partial Friend Class frm_TS1MU1PortA_7_0
         'Bit 31
         lIndex = 31
 
-        InterlocklistControl.piInterlockType = InterlockListControlLib.InterlockType.Unused
+        InterlocklistControl.piInterlockType = 0                              ' 0 = unused interlock type
 
         InterlocklistControl.psInterlockName = "Unused Bit" + Format(lIndex, "00")
         InterlocklistControl.psInterlockTFTDisplayedName = InterlocklistControl.psInterlockName
