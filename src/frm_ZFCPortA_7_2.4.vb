@@ -659,7 +659,9 @@ Partial Friend Class frm_ZFCPortA_7_2
     End Sub
 
     Private Sub btn_WriteInterlockMasksConfigurationIntoModuleRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteInterlockMasksConfigurationIntoModuleRAM.Click
+        ' Both writes only queue into the USB send buffer: masks first, then filter settings, as in 7.3.
         WriteFSP011_InterlockMasksConfiguration()
+        WriteFSP094_DigitalFilterSettings()
     End Sub
 
     ''' <summary>
