@@ -253,7 +253,7 @@ Partial Friend Class frm_ZFCPortA_7_3
     ''' writes "11" to FSP070. The end rewrites FSP070 and FSP071 from the current settings, so an
     ''' end event must follow each start, or the temporary "11" stays in place.
     ''' </summary>
-    Private Sub evt_UserControl_ADCCalibration_evt_uc_StartOrEndOf_xxx_Detected(sender As Object, e As MyGenericEventArgs)
+    Private Sub evt_UserControl_ADCCalibration_evt_uc_StartOrEndOf_xxx_Detected(sender As Object, e As MyGenericEventArgs) Handles UserControl_ADCCalibration.evt_uc_StartOrEndOfCalibrationDetected, UserControl_ADCCalibration.evt_uc_StartOrEndOfDataMeasurementDetected
         If e.bBooleanArg Then
             'Start: Redirect ADC Value adder to ADder1 with short pulse (1.2 uS duration)
             mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP070_HS_BackCH_MuxSel", "11")
