@@ -328,6 +328,7 @@ Partial Friend Class frm_ZFCPortA_7_2
             .pbcbo_ExternalControllerLockInterlockBit_Visible = False
             .pbcbo_ModuleControllerLockInterlockBit_Visible = False
             .pbcbo_MainContactorInterlockBit_Visible = False
+            .pbThisModuleHasDigitalFilters = True
             .piMaxNumberOfTripLines = 1
             .pbchk_NewInterlockModel_Visible = False
             .pbchk_NewInterlockModel_Checked = True
