@@ -321,9 +321,31 @@ Partial Friend Class frm_ZFCPortA_7_2
 #End Region 'Module Methodes
 
 #Region "Interlock list and write USB parameters into the module RAM"
-    Private Sub InitInterlockListControl()
-        With InterlocklistControl
+    ''' <summary>
+    ''' Interlock types of the entries below, with the numbers the 7.1 and 7.4 forms give the same
+    ''' blocks: unused bits 0, PIC selection bits 2, hard cold-switch bits 7.
+    ''' </summary>
+    Private Enum Interlock_Type
+        Unused_Interlock_Type = 0
+        Bit_PIC_Waehlstelle_Interlock_Type = 2
+        Hard_Kaltschaltung_Interlock_Type = 7
+    End Enum
 
+    Private Sub InitInterlockListControl()
+
+        'This interlocklist contains all interlocks supported by Modul 070
+        'Version 3 (22.10.2016):
+        '------------------------------------------------------------------
+        'BIT20: Extended actual value comparator fiels actval. Low active"
+        'BIT 21: Extended actual value comparator fiels actval. Low active"
+
+        'The TFT name is in most cases the same as the interlock name
+        'See in the following lines if this is the case.
+        Dim i As Integer
+
+        ' Only one trip line is offered (piMaxNumberOfTripLines = 1), so every used bit below is
+        ' connected to tripline 1, and triplines 2 to 4 stay False.
+        With InterlocklistControl
             .pbcbo_PSSInterlockBit_Visible = False
             .pbcbo_ExternalControllerLockInterlockBit_Visible = False
             .pbcbo_ModuleControllerLockInterlockBit_Visible = False
@@ -331,58 +353,89 @@ Partial Friend Class frm_ZFCPortA_7_2
             .pbThisModuleHasDigitalFilters = True
             .piMaxNumberOfTripLines = 1
             .pbchk_NewInterlockModel_Visible = False
+            ' The new interlock model is checked and its checkbox hidden, so
+            ' WriteFSP011_InterlockMasksConfiguration sends the three-mask form unless other code
+            ' clears this flag.
             .pbchk_NewInterlockModel_Checked = True
+        End With
 
-            ' The array is indexed up to 23, so ciNumberOfModuleInterlocks must be at least 24.
-            Dim psInterlockNamesArray(ciNumberOfModuleInterlocks - 1) As String
-            For i = 0 To 3
-                psInterlockNamesArray(i) = "Unused Bit"
-            Next
-            psInterlockNamesArray(4) = "Ext ActVal Comp Out"
-            psInterlockNamesArray(5) = "Freischaltung"
-            psInterlockNamesArray(6) = "Fehler extern"
-            psInterlockNamesArray(7) = "Optischer Eingang"
-            For i = 8 To 11
-                psInterlockNamesArray(i) = "Unused Bit"
-            Next
-            psInterlockNamesArray(12) = "Main PC Tripline in"
-            psInterlockNamesArray(13) = "Fehler H-Bruecke"
-            psInterlockNamesArray(14) = "Fehler Hallsonde"
-            psInterlockNamesArray(15) = "Fehler Abschaltung"
-            psInterlockNamesArray(16) = "U_ZW_ExeedsThrs_n"
-            psInterlockNamesArray(17) = "InADC_Val_ExeedsThrs_n"
-            psInterlockNamesArray(18) = "I_Load_ExeedsThrs_n"
-            psInterlockNamesArray(19) = "ZF_ActVal_ExeedsThrs_n"
-            psInterlockNamesArray(20) = "FieldActValueExeedsPosThr_n"
-            psInterlockNamesArray(21) = "FieldActValueExeedsNegThr_n"
-            psInterlockNamesArray(22) = "Unused Bit"
-            psInterlockNamesArray(23) = "Unused Bit"
+        ' Bits 0 to 23 are filled below, so ciNumberOfModuleInterlocks must be at least 24.
+        ' Entries named "Unused Bit" are never read, because the unused blocks build their own
+        ' numbered names.
+        Dim asInterlockNames(ciNumberOfModuleInterlocks - 1) As String
 
-            ' Generate the new interlock type for all interlocks
-            ' ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-            '     1st section
-            ' ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-            For i = 0 To 3
-                ' The control holds one staged entry, and AddNewInterlockToAllLists appends it.
-                ' The order of the add calls gives each entry its bit index, so the sections must
-                ' run from 0 to 23 with no gap. Every property is set before each add so that
-                ' nothing left from the previous entry carries over.
-                .piInterlockType = 0
-                ' The index is part of the name, so each unused bit gets a distinct name such as
-                ' "Unused Bit02".
+        '***************************************************************************************************
+        '*******************Bitweise Deklaration der einzelnen Verriegelungen*******************************
+        '***************************************************************************************************
+
+        '0-3=unused
+        For i = 0 To 3
+            asInterlockNames(i) = "Unused Bit"
+        Next
+        '4=Ext ActVal Comp Out (Warnung)
+        asInterlockNames(4) = "Ext ActVal Comp Out"
+        '5="Freischaltung (dig. Eingang)
+        asInterlockNames(5) = "Freischaltung"
+        '6 Fehler extern (dig. Eingang)
+        asInterlockNames(6) = "Fehler extern"
+        '7="Optischer Eingang (dig. Eingang)
+        asInterlockNames(7) = "Optischer Eingang"
+        '8-11=Unused
+        For i = 8 To 11
+            asInterlockNames(i) = "Unused Bit"
+        Next
+        '12=Freischaltung (dig. Tripline Hauptstromkreis)
+        asInterlockNames(12) = "Main PC Tripline in"
+        '13=Fehler H-Bruecke
+        asInterlockNames(13) = "Fehler H-Bruecke"
+        '14=Fehler Hallsonde (dig. Eingang)
+        asInterlockNames(14) = "Fehler Hallsonde"
+        '15=Fehler Abschaltung (dig. Eingang)
+        asInterlockNames(15) = "Fehler Abschaltung"
+        '16=VC 1: U_ZW >= Threshold (Bei Schutzpflichtigkeit abschalten)
+        asInterlockNames(16) = "U_ZW_ExeedsThrs_n"
+        '17=VC 2: InADC_Val >= Threshold (Bei Schutzpflichtigkeit abschalten)
+        asInterlockNames(17) = "InADC_Val_ExeedsThrs_n"
+        '18=VC 3: I_Load >= %ImaxTastverhaeltnis (Warnung)
+        asInterlockNames(18) = "I_Load_ExeedsThrs_n"
+        '19=VC 4: ActValue > ActValueThreshold / SetValueThreshold_neu (Warnung)
+        asInterlockNames(19) = "ZF_ActVal_ExeedsThrs_n"
+        '22.10.2016:
+        '20=Digital input "Field actual value positive threshold exceeded, low active
+        asInterlockNames(20) = "FieldActValueExeedsPosThr_n"
+        '21=Digital input "Field actual value negative threshold exceeded, low active
+        asInterlockNames(21) = "FieldActValueExeedsNegThr_n"
+        '22-23=Unused
+        '22 & 23 were "Extended actual value comparator fiels actval. Low active" in card version 2 (04.07.16)
+        asInterlockNames(22) = "Unused Bit"
+        asInterlockNames(23) = "Unused Bit"
+        '***************************************************************************************************
+        '*********************** KEIN Ende der Deklaration*************************************************************
+        '***************************************************************************************************
+
+        With InterlocklistControl
+
+            '------------------------
+            '-- Bit range 0 - 3 -- reserved
+            '-------------------------
+            For i = 0 To 3 'keine.Wenn etwas angeschlossen wird zu number of pending changes hinzufügen
+                ' Blocks are added in ascending bit order 0 to 23, and the write routines read
+                ' entries back by bit index 0 to 23. A block inserted or moved out of order shifts
+                ' the meaning of every later bit. Each block sets the full property set because
+                ' any value left on the control carries over into the next add.
+                .piInterlockType = Interlock_Type.Unused_Interlock_Type
+                ' Gives each reserved bit a distinct name, "Unused Bit00" to "Unused Bit03".
                 .psInterlockName = "Unused Bit" & i.ToString("00")
                 .psInterlockTFTDisplayedName = .psInterlockName
                 .pbInterlockBitIsInUse = False
-
                 .pbHWDisableJumperAvailable = False
                 .pbInterlockArmedByHWJumperSetValue = False
                 .pbInterlockArmedByHWJumperActualValue = False
                 .pdInterlockFilterRValue = 0
                 .pdInterlockFilterCValue = 0
-                .pdInterlockComparatorThresholdSetValue = 0
-                .plInterlockComparatorFilterModuleID = 0
-
-                .pbInterlockToTriplineConnectionIsEditable = False
+                .pdInterlockComparatorThresholdSetValue = 0 'BIT4 only
+                .plInterlockComparatorFilterModuleID = 0 'BIT4 only
+                .pbInterlockToTriplineConnectionIsEditable = False 'FuseCheckModule interlock: Fix connection to tripline!
                 .pbInterlockIsConnectableToTripline1 = False
                 .pbInterlockIsConnectableToTripline2 = False
                 .pbInterlockIsConnectableToTripline3 = False
@@ -391,37 +444,35 @@ Partial Friend Class frm_ZFCPortA_7_2
                 .pbInterlockConnectedToTripline2 = False
                 .pbInterlockConnectedToTripline3 = False
                 .pbInterlockConnectedToTripline4 = False
-
                 .pbInterlockNotPending = True
                 .pbInterlockNotMemorized = True
                 .pbCapturePendingInterlock = False
                 .pbCaptureMemorizedInterlock = False
-
                 .pbInterlockSupportsConditonalEnable = False
                 .pbInterlockConditionallyEnabled = False
+                ' Unlike the unused bits 8 to 11 and 22 to 23, these reserved bits still report
+                ' digital filter support.
+                .pbInterlockSupportsDigitalFilter = True
                 .AddNewInterlockToAllLists()
-            Next
+            Next i
 
-            ' ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-            '     2nd section
-            ' ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-            For i = 4 To 7
-                ' Used interlocks are wired to tripline 1 only. This matches
-                ' piMaxNumberOfTripLines = 1 set above.
-                .piInterlockType = 2
-                .psInterlockName = psInterlockNamesArray(i)
+            '------------------------
+            '-- 09.12.2016  --
+            '-- Warnung 1 - 4 - Bit4...7 --
+            '-------------------------
+            For i = 4 To 7 '
+                .piInterlockType = Interlock_Type.Bit_PIC_Waehlstelle_Interlock_Type
+                .psInterlockName = asInterlockNames(i)
                 .psInterlockTFTDisplayedName = .psInterlockName
                 .pbInterlockBitIsInUse = True
-
                 .pbHWDisableJumperAvailable = False
                 .pbInterlockArmedByHWJumperSetValue = False
                 .pbInterlockArmedByHWJumperActualValue = False
                 .pdInterlockFilterRValue = 0
                 .pdInterlockFilterCValue = 0
-                .pdInterlockComparatorThresholdSetValue = 0
-                .plInterlockComparatorFilterModuleID = 0
-
-                .pbInterlockToTriplineConnectionIsEditable = True
+                .pdInterlockComparatorThresholdSetValue = 0 'BIT4 only
+                .plInterlockComparatorFilterModuleID = 0 'BIT4 only
+                .pbInterlockToTriplineConnectionIsEditable = True '09.12.2016 das connection soll angezigt werden!
                 .pbInterlockIsConnectableToTripline1 = False
                 .pbInterlockIsConnectableToTripline2 = False
                 .pbInterlockIsConnectableToTripline3 = False
@@ -430,36 +481,32 @@ Partial Friend Class frm_ZFCPortA_7_2
                 .pbInterlockConnectedToTripline2 = False
                 .pbInterlockConnectedToTripline3 = False
                 .pbInterlockConnectedToTripline4 = False
-
                 .pbInterlockNotPending = True
                 .pbInterlockNotMemorized = True
                 .pbCapturePendingInterlock = True
                 .pbCaptureMemorizedInterlock = True
-
                 .pbInterlockSupportsConditonalEnable = True
                 .pbInterlockConditionallyEnabled = False
-
+                .pbInterlockSupportsDigitalFilter = True
                 .AddNewInterlockToAllLists()
-            Next
-
-            ' ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-            '     3rd section
-            ' ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-            For i = 8 To 11
-                .piInterlockType = 0
+            Next i
+            '------------------------
+            '-- 09.12.2016 --
+            '-- nicht vorhandene Bitspeicherstellen setzen, um Übersichtlichkeit zu wahren --
+            '-------------------------
+            For i = 8 To 11 'kein PIC_register
+                .piInterlockType = Interlock_Type.Unused_Interlock_Type
                 .psInterlockName = "Unused Bit" & i.ToString("00")
                 .psInterlockTFTDisplayedName = .psInterlockName
                 .pbInterlockBitIsInUse = False
-
                 .pbHWDisableJumperAvailable = False
                 .pbInterlockArmedByHWJumperSetValue = False
                 .pbInterlockArmedByHWJumperActualValue = False
                 .pdInterlockFilterRValue = 0
                 .pdInterlockFilterCValue = 0
-                .pdInterlockComparatorThresholdSetValue = 0
-                .plInterlockComparatorFilterModuleID = 0
-
-                .pbInterlockToTriplineConnectionIsEditable = False
+                .pdInterlockComparatorThresholdSetValue = 0 'BIT4 only
+                .plInterlockComparatorFilterModuleID = 0 'BIT4 only
+                .pbInterlockToTriplineConnectionIsEditable = False 'Fix connection to tripline!
                 .pbInterlockIsConnectableToTripline1 = False
                 .pbInterlockIsConnectableToTripline2 = False
                 .pbInterlockIsConnectableToTripline3 = False
@@ -468,37 +515,33 @@ Partial Friend Class frm_ZFCPortA_7_2
                 .pbInterlockConnectedToTripline2 = False
                 .pbInterlockConnectedToTripline3 = False
                 .pbInterlockConnectedToTripline4 = False
-
                 .pbInterlockNotPending = True
                 .pbInterlockNotMemorized = True
                 .pbCapturePendingInterlock = False
                 .pbCaptureMemorizedInterlock = False
-
                 .pbInterlockSupportsConditonalEnable = False
                 .pbInterlockConditionallyEnabled = False
+                .pbInterlockSupportsDigitalFilter = False
                 .AddNewInterlockToAllLists()
             Next
-
-            ' ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-            '     4th section
-            ' ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
+            '------------------------
+            '-- Ab hier nur der PIC aber kein DSP Bit! --
+            '-------------------------
             For i = 12 To 19
-                ' Bits 16 to 19 in this range are the four threshold interlocks that
-                ' InterlocklistUpdate shows as comparator names 1 to 4.
-                .piInterlockType = 7
-                .psInterlockName = psInterlockNamesArray(i)
+                ' Bits 12 to 19 use the hard type. Bits 16 to 19 are the four value comparators
+                ' whose names InterlocklistUpdate copies to lbl_ComparatorName1 to 4.
+                .piInterlockType = Interlock_Type.Hard_Kaltschaltung_Interlock_Type
+                .psInterlockName = asInterlockNames(i)
                 .psInterlockTFTDisplayedName = .psInterlockName
                 .pbInterlockBitIsInUse = True
-
                 .pbHWDisableJumperAvailable = False
                 .pbInterlockArmedByHWJumperSetValue = False
                 .pbInterlockArmedByHWJumperActualValue = False
                 .pdInterlockFilterRValue = 0
                 .pdInterlockFilterCValue = 0
-                .pdInterlockComparatorThresholdSetValue = 0
-                .plInterlockComparatorFilterModuleID = 0
-
-                .pbInterlockToTriplineConnectionIsEditable = True
+                .pdInterlockComparatorThresholdSetValue = 0 'BIT4 only
+                .plInterlockComparatorFilterModuleID = 0 'BIT4 only
+                .pbInterlockToTriplineConnectionIsEditable = True '09.12.2016 das connection soll angezigt werden!
                 .pbInterlockIsConnectableToTripline1 = False
                 .pbInterlockIsConnectableToTripline2 = False
                 .pbInterlockIsConnectableToTripline3 = False
@@ -507,41 +550,68 @@ Partial Friend Class frm_ZFCPortA_7_2
                 .pbInterlockConnectedToTripline2 = False
                 .pbInterlockConnectedToTripline3 = False
                 .pbInterlockConnectedToTripline4 = False
-
                 .pbInterlockNotPending = True
                 .pbInterlockNotMemorized = True
                 .pbCapturePendingInterlock = True
                 .pbCaptureMemorizedInterlock = True
-
                 .pbInterlockSupportsConditonalEnable = True
                 .pbInterlockConditionallyEnabled = False
-
+                .pbInterlockSupportsDigitalFilter = True
                 .AddNewInterlockToAllLists()
-            Next
-
-            ' ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-            '     5th section
-            ' ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-            .piInterlockType = 2
-            ' Bits 20 and 21 are added one at a time, because they differ only in their threshold,
-            ' +11 and -11.
-            .psInterlockName = psInterlockNamesArray(20)
+            Next i
+            '------------------------
+            '-- Bit 20 add comparator TFT Verriegelung--
+            '-- Bit 21 add comparator TFT Verriegelung 2--
+            '-------------------------
+            .piInterlockType = Interlock_Type.Bit_PIC_Waehlstelle_Interlock_Type
+            .psInterlockName = asInterlockNames(20)
             .psInterlockTFTDisplayedName = .psInterlockName
             .pbInterlockBitIsInUse = True
-
             .pbHWDisableJumperAvailable = False
             .pbInterlockArmedByHWJumperSetValue = False
             .pbInterlockArmedByHWJumperActualValue = False
             .pdInterlockFilterRValue = 0
             .pdInterlockFilterCValue = 0
-            ' pbInterlockComparatorValuePositive is set only for bits 20 and 21. It is never
-            ' reset, so it stays True for the later unused entries.
+            ' Properties stay on the control between AddNewInterlockToAllLists calls.
+            ' pbInterlockComparatorValuePositive is set only for bits 20 and 21, and no later
+            ' block resets it, so bits 22 and 23 are added with it still True.
             .pbInterlockComparatorValuePositive = True
-            ' The thresholds of ±11 match the limits used for the set values and DAC offsets on
-            ' this form.
-            .pdInterlockComparatorThresholdSetValue = 11
-            .plInterlockComparatorFilterModuleID = 0
+            ' Bit 20 takes the positive bound, +11, of the ±11 range used for set values and DAC
+            ' offsets on this form.
+            .pdInterlockComparatorThresholdSetValue = 11 'BIT4 only
+            .plInterlockComparatorFilterModuleID = 0 'BIT4 only
+            .pbInterlockToTriplineConnectionIsEditable = True '09.12.2016 das connection soll angezigt werden!
+            .pbInterlockIsConnectableToTripline1 = False
+            .pbInterlockIsConnectableToTripline2 = False
+            .pbInterlockIsConnectableToTripline3 = False
+            .pbInterlockIsConnectableToTripline4 = False
+            .pbInterlockConnectedToTripline1 = True
+            .pbInterlockConnectedToTripline2 = False
+            .pbInterlockConnectedToTripline3 = False
+            .pbInterlockConnectedToTripline4 = False
+            .pbInterlockNotPending = True
+            .pbInterlockNotMemorized = True
+            .pbCapturePendingInterlock = True
+            .pbCaptureMemorizedInterlock = True
+            .pbInterlockSupportsConditonalEnable = True
+            .pbInterlockConditionallyEnabled = False
+            .pbInterlockSupportsDigitalFilter = True
+            .AddNewInterlockToAllLists()
 
+            .piInterlockType = Interlock_Type.Bit_PIC_Waehlstelle_Interlock_Type
+            .psInterlockName = asInterlockNames(21)
+            .psInterlockTFTDisplayedName = .psInterlockName
+            .pbInterlockBitIsInUse = True
+            .pbHWDisableJumperAvailable = False
+            .pbInterlockArmedByHWJumperSetValue = False
+            .pbInterlockArmedByHWJumperActualValue = False
+            .pdInterlockFilterRValue = 0
+            .pdInterlockFilterCValue = 0
+            .pbInterlockComparatorValuePositive = True
+            ' Bit 21 is the negative-threshold counterpart of bit 20, so its threshold is the
+            ' opposite bound, -11.
+            .pdInterlockComparatorThresholdSetValue = -11 'Changed from 11 to -11 18.10.2016
+            .plInterlockComparatorFilterModuleID = 0 'BIT4 only
             .pbInterlockToTriplineConnectionIsEditable = True
             .pbInterlockIsConnectableToTripline1 = False
             .pbInterlockIsConnectableToTripline2 = False
@@ -551,69 +621,32 @@ Partial Friend Class frm_ZFCPortA_7_2
             .pbInterlockConnectedToTripline2 = False
             .pbInterlockConnectedToTripline3 = False
             .pbInterlockConnectedToTripline4 = False
-
             .pbInterlockNotPending = True
             .pbInterlockNotMemorized = True
             .pbCapturePendingInterlock = True
             .pbCaptureMemorizedInterlock = True
-
             .pbInterlockSupportsConditonalEnable = True
             .pbInterlockConditionallyEnabled = False
-
+            .pbInterlockSupportsDigitalFilter = True
             .AddNewInterlockToAllLists()
 
-            .piInterlockType = 2
-            .psInterlockName = psInterlockNamesArray(21)
-            .psInterlockTFTDisplayedName = .psInterlockName
-            .pbInterlockBitIsInUse = True
-
-            .pbHWDisableJumperAvailable = False
-            .pbInterlockArmedByHWJumperSetValue = False
-            .pbInterlockArmedByHWJumperActualValue = False
-            .pdInterlockFilterRValue = 0
-            .pdInterlockFilterCValue = 0
-            .pbInterlockComparatorValuePositive = True
-            .pdInterlockComparatorThresholdSetValue = -11
-            .plInterlockComparatorFilterModuleID = 0
-
-            .pbInterlockToTriplineConnectionIsEditable = True
-            .pbInterlockIsConnectableToTripline1 = False
-            .pbInterlockIsConnectableToTripline2 = False
-            .pbInterlockIsConnectableToTripline3 = False
-            .pbInterlockIsConnectableToTripline4 = False
-            .pbInterlockConnectedToTripline1 = True
-            .pbInterlockConnectedToTripline2 = False
-            .pbInterlockConnectedToTripline3 = False
-            .pbInterlockConnectedToTripline4 = False
-
-            .pbInterlockNotPending = True
-            .pbInterlockNotMemorized = True
-            .pbCapturePendingInterlock = True
-            .pbCaptureMemorizedInterlock = True
-
-            .pbInterlockSupportsConditonalEnable = True
-            .pbInterlockConditionallyEnabled = False
-
-            .AddNewInterlockToAllLists()
-
-            ' ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-            '     6th section
-            ' ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
+            '------------------------
+            '-- 09.12.2016 --
+            '-- nicht vorhandene Bit 22...23 rest Comparator setzen, um Übersichtlichkeit zu wahren --
+            '-------------------------
             For i = 22 To 23
-                .piInterlockType = 0
+                .piInterlockType = Interlock_Type.Unused_Interlock_Type
                 .psInterlockName = "Unused Bit" & i.ToString("00")
                 .psInterlockTFTDisplayedName = .psInterlockName
                 .pbInterlockBitIsInUse = False
-
                 .pbHWDisableJumperAvailable = False
                 .pbInterlockArmedByHWJumperSetValue = False
                 .pbInterlockArmedByHWJumperActualValue = False
                 .pdInterlockFilterRValue = 0
                 .pdInterlockFilterCValue = 0
-                .pdInterlockComparatorThresholdSetValue = 0
-                .plInterlockComparatorFilterModuleID = 0
-
-                .pbInterlockToTriplineConnectionIsEditable = False
+                .pdInterlockComparatorThresholdSetValue = 0 'BIT4 only
+                .plInterlockComparatorFilterModuleID = 0 'BIT4 only
+                .pbInterlockToTriplineConnectionIsEditable = False 'Fix connection to tripline!
                 .pbInterlockIsConnectableToTripline1 = False
                 .pbInterlockIsConnectableToTripline2 = False
                 .pbInterlockIsConnectableToTripline3 = False
@@ -622,18 +655,18 @@ Partial Friend Class frm_ZFCPortA_7_2
                 .pbInterlockConnectedToTripline2 = False
                 .pbInterlockConnectedToTripline3 = False
                 .pbInterlockConnectedToTripline4 = False
-
                 .pbInterlockNotPending = True
                 .pbInterlockNotMemorized = True
                 .pbCapturePendingInterlock = False
                 .pbCaptureMemorizedInterlock = False
-
                 .pbInterlockSupportsConditonalEnable = False
                 .pbInterlockConditionallyEnabled = False
+                .pbInterlockSupportsDigitalFilter = False
                 .AddNewInterlockToAllLists()
-            Next
+            Next i
 
         End With
+
     End Sub
 
     Private Sub InterlocklistUpdate() Handles InterlocklistControl.UpdateInterlockList

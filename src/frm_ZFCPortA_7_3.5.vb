@@ -359,7 +359,7 @@ Partial Friend Class frm_ZFCPortA_7_3
 
     End Sub
     'This is a new function. The identical function is planed to be used in all modules:
-    Private Sub InterlocklistUpdate()
+    Private Sub InterlocklistUpdate() Handles InterlocklistControl.UpdateInterlockList
         'This function will be called as soon something is changed in the Interlocklist tab.
         'The purpose is that all other controls also updates if necessary.
         'As soon it is available on all modules it shall be called by the USB_ReceiveConrtol
