@@ -13,6 +13,11 @@ Public Class TS1ZFCFamilyTests
     Private ReadOnly lstOpenedForms As New List(Of Form)
 
     Public Sub New()
+        ' The forms mark unsaved changes in the main window's title too, so it has to be open.
+        If mod_Functions_FormSelect("frm_Main") Is Nothing Then
+            Dim frmMain As New frm_Main
+            frmMain.Show()
+        End If
         mod_Constants_SetModulDefinition()
         ProjectWideVariables.bFT_DeviceOpen = True
         ProjectWideVariables.bCurrentlyLoadingFile = False
