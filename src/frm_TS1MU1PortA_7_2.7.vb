@@ -584,6 +584,7 @@ Partial Class frm_TS1MU1PortA_7_2
             InterlocklistControl.pbCaptureMemorizedInterlock = True
             InterlocklistControl.pbInterlockSupportsConditonalEnable = True
             InterlocklistControl.pbInterlockConditionallyEnabled = False
+            InterlocklistControl.pbInterlockSupportsDigitalFilter = True
             InterlocklistControl.AddNewInterlockToAllLists()
 
         Next iBitIndex
@@ -620,6 +621,7 @@ Partial Class frm_TS1MU1PortA_7_2
             InterlocklistControl.pbCaptureMemorizedInterlock = False
             InterlocklistControl.pbInterlockSupportsConditonalEnable = False
             InterlocklistControl.pbInterlockConditionallyEnabled = False
+            InterlocklistControl.pbInterlockSupportsDigitalFilter = False
             InterlocklistControl.AddNewInterlockToAllLists()
 
         Next iBitIndex
@@ -656,6 +658,7 @@ Partial Class frm_TS1MU1PortA_7_2
             InterlocklistControl.pbCaptureMemorizedInterlock = True
             InterlocklistControl.pbInterlockSupportsConditonalEnable = True
             InterlocklistControl.pbInterlockConditionallyEnabled = False
+            InterlocklistControl.pbInterlockSupportsDigitalFilter = True
             InterlocklistControl.AddNewInterlockToAllLists()
         Next
 
@@ -690,6 +693,7 @@ Partial Class frm_TS1MU1PortA_7_2
         InterlocklistControl.pbCaptureMemorizedInterlock = True
         InterlocklistControl.pbInterlockSupportsConditonalEnable = True
         InterlocklistControl.pbInterlockConditionallyEnabled = False
+        InterlocklistControl.pbInterlockSupportsDigitalFilter = True
         InterlocklistControl.AddNewInterlockToAllLists()
 
         '===========================================================================================================================================================
@@ -724,6 +728,7 @@ Partial Class frm_TS1MU1PortA_7_2
             InterlocklistControl.pbCaptureMemorizedInterlock = True
             InterlocklistControl.pbInterlockSupportsConditonalEnable = True
             InterlocklistControl.pbInterlockConditionallyEnabled = False
+            InterlocklistControl.pbInterlockSupportsDigitalFilter = True
             InterlocklistControl.AddNewInterlockToAllLists()
 
         Next iBitIndex
@@ -761,6 +766,7 @@ Partial Class frm_TS1MU1PortA_7_2
         ' conditional enable mask until the user sets it.
         InterlocklistControl.pbInterlockSupportsConditonalEnable = True
         InterlocklistControl.pbInterlockConditionallyEnabled = False
+        InterlocklistControl.pbInterlockSupportsDigitalFilter = True
         InterlocklistControl.AddNewInterlockToAllLists()
 
         '==============================================================================
@@ -792,6 +798,7 @@ Partial Class frm_TS1MU1PortA_7_2
         InterlocklistControl.pbCaptureMemorizedInterlock = False
         InterlocklistControl.pbInterlockSupportsConditonalEnable = True
         InterlocklistControl.pbInterlockConditionallyEnabled = False
+        InterlocklistControl.pbInterlockSupportsDigitalFilter = True
         InterlocklistControl.AddNewInterlockToAllLists()
 
         '==============================================================================
@@ -824,6 +831,7 @@ Partial Class frm_TS1MU1PortA_7_2
         InterlocklistControl.pbCaptureMemorizedInterlock = False
         InterlocklistControl.pbInterlockSupportsConditonalEnable = False
         InterlocklistControl.pbInterlockConditionallyEnabled = False
+        InterlocklistControl.pbInterlockSupportsDigitalFilter = False
         InterlocklistControl.AddNewInterlockToAllLists()
 
     End Sub
