@@ -194,8 +194,9 @@ Partial Class frm_TS1MU1PortA_7_0
                 If (iSkipTimerExecutionCounter >= FriendGlobal_iUSBSendingBufferFilledInPercent) Then
                     iSkipTimerExecutionCounter = 0
                     ' The module is only polled while this form is not minimized, is the active
-                    ' window of this thread, and has the Module_Activated attribute.
-                    If Not (Me.WindowState = FormWindowState.Minimized) = True And GetActiveWindow = Me.Handle And Convert.ToBoolean(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And enumModuleAttributes.Module_Activated) Then
+                    ' window of this thread, and has the ModuleUpToDate attribute (bit 16, the bit
+                    ' the 7.1 and 7.2 forms test).
+                    If Not (Me.WindowState = FormWindowState.Minimized) = True And GetActiveWindow = Me.Handle And Convert.ToBoolean(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And enum_eModuleAttributes.ModuleUpToDate) Then
                         ' Only the data of the tab being shown is requested. The Case values
                         ' compare against tab names, so renaming a tab page has no effect on this.
                         Select Case Tab_Control_Select.SelectedTab.Name
