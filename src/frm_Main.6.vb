@@ -576,7 +576,7 @@ Partial Class frm_Main
                     ' is raised on the UI thread, can run. Without it, this loop would wait on
                     ' itself.
                     While BackGroundWorker.IsBusy
-                        Application.DoEvents()
+                        Windows.Forms.Application.DoEvents()
                     End While
                 End If
 
@@ -774,7 +774,7 @@ Partial Class frm_Main
 
         ' A full buffer is waited for: the background worker empties it meanwhile.
         While (FriendGlobal_iUSBSendingBufferWriteInIndex + 1) Mod ciUSBSendingBufferMaxEntries = FriendGlobal_iUSBSendingBufferReadOutIndex And bFT_DeviceOpen
-            Application.DoEvents()
+            Windows.Forms.Application.DoEvents()
         End While
 
         sUSBSendingDataStringArray(FriendGlobal_iUSBSendingBufferWriteInIndex) = ChrW(2) & sFrame & ChrW(3)
