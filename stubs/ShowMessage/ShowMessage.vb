@@ -200,14 +200,14 @@ Namespace ShowMessage
         End Function
 
         ''' <summary>Shows the exception's message; the caption names where it was caught.</summary>
-        Public Function ShowMsg(ByVal ex As Exception, Optional ByVal sCaption As String = "",
-                                Optional ByVal eImage As ShowMsgImage = ShowMsgImage.Error) As DialogResult
-            Return ShowMsg(ex.Message, "", eImage, ShowMsgButtons.OK, ShowMsgDefaultButton.Button1, sCaption)
+        Public Function ShowMsg(ByVal sMsg As Exception, Optional ByVal sModuleName As String = "",
+                                Optional ByVal iImage As ShowMsgImage = ShowMsgImage.Error) As DialogResult
+            Return ShowMsg(sMsg.Message, "", iImage, ShowMsgButtons.OK, ShowMsgDefaultButton.Button1, sModuleName)
         End Function
 
-        Public Function ShowMsg(ByVal sMessage As String, ByVal eButtons As ShowMsgButtons, Optional ByVal sCaption As String = "",
-                                Optional ByVal eImage As ShowMsgImage = ShowMsgImage.None) As DialogResult
-            Return ShowMsg(sMessage, "", eImage, eButtons, ShowMsgDefaultButton.Button1, sCaption)
+        Public Function ShowMsg(ByVal sMsg As String, ByVal ButtonSet As ShowMsgButtons, Optional ByVal sTitle As String = "",
+                                Optional ByVal iImage As ShowMsgImage = ShowMsgImage.None) As DialogResult
+            Return ShowMsg(sMsg, "", iImage, ButtonSet, ShowMsgDefaultButton.Button1, sTitle)
         End Function
 
 #End Region
