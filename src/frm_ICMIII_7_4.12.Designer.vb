@@ -1,5 +1,6 @@
 ' The layout of frm_ICMIII_7_4, whose designer part is missing: the plainest one that creates the controls
-' the form declares, names them and puts each on the tab page its code reads it from.
+' the form declares, names them, puts each on the tab page its code reads it from and gives buttons, check
+' boxes and labels the texts the sibling versions give them (the filter delay choices too).
 Namespace Power_Config_Advanced
 Partial Class frm_ICMIII_7_4
     Inherits System.Windows.Forms.Form
