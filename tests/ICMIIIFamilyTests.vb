@@ -140,6 +140,30 @@ Public Class ICMIIIFamilyTests
         Assert.Equal("20°C", lblEnvironment.Text)
         Assert.NotEqual("30°C", sBefore)
     End Sub
+
+    ' The SPI hub's module controls decode their own replies: the IO extension of version 01 on CH1 checks the
+    ' module ID and version (FSP096, one 12 digit record a port, port 4 first), the ADC module on CH3 shows its
+    ' own offset and gain (FSP115: offset in 16 bit counts of 20 V, gain with 4000 hex = 1).
+    <Fact>
+    Public Sub SPIModuleControlsDecodeTheirReplies()
+        Dim frm As Form = OpenModuleForm("cPCAModuleType_ICMIII_7_5", 5, 2)
+        Find(Of ComboBox)(frm, "cbo_SelectConnectedModule_SPI_CH1").SelectedIndex = 1
+        Find(Of ComboBox)(frm, "cbo_ModuleVersion_SPI_CH1").SelectedIndex = 1
+        Find(Of ComboBox)(frm, "cbo_SelectConnectedModule_SPI_CH3").SelectedIndex = 4
+        Assert.Single(Find(Of TabPage)(frm, "tabpg_SPIHubCH1").Controls.OfType(Of uc_SPI_IO_Extension_Module_00_01)())
+        Dim ucADC As uc_SPI_ADC_Module_03_00 = Find(Of TabPage)(frm, "tabpg_SPIHubCH3").Controls.OfType(Of uc_SPI_ADC_Module_03_00)().Single()
+
+        HandToTheDevice(5, 2, 96, "000000000000" & "030012345678" & "000000000000" & "000187654321")
+        HandToTheDevice(5, 2, 115, "00054000")
+
+        Dim lblStatusCH1 As Label = Find(Of Label)(frm, "lbl_ConnectionStatus_SPI_CH1")
+        Dim lblOffset As Label = DirectCast(ucADC.Controls.Find("lbl_ADCsOffset", True)(0), Label)
+        WaitUntil(Function() lblOffset.Text = "0,0015")
+        Assert.Equal("The module defined by PCA corresponds to the connected one.", lblStatusCH1.Text)
+        Assert.Equal("The module defined by PCA corresponds to the connected one.", Find(Of Label)(frm, "lbl_ConnectionStatus_SPI_CH3").Text)
+        Assert.Equal("0,0015", lblOffset.Text)
+        Assert.Equal("1,0000", DirectCast(ucADC.Controls.Find("lbl_ADCsGain", True)(0), Label).Text)
+    End Sub
 #End Region
 
 #Region "Rules and error paths"
