@@ -2,7 +2,7 @@ Imports System.Reflection
 
 Imports ZedGraph
 Imports System.Math
-Imports SOLBENOR_Controls
+Imports ACU_Controls
 Imports NationalInstruments.NI4882
 Namespace Power_Config_Advanced
 Partial Friend Class frm_ADIOMII_7_0

@@ -9,11 +9,6 @@ Partial Class frm_ADIOMII_7_0
     Implements Ichk_AddConfigurationToParameters
     Implements ISendModuleConfiguration
 
-    ''' <summary>
-    ''' Lower limit for the DAC offset boxes. The upper limit of 10 is written directly in the
-    ''' offset Leave handler.
-    ''' </summary>
-    Private Const cdMinDACOffsetValue As Double = -10
 
 #Region "ADC (Generic) Status"
 

@@ -11,13 +11,6 @@ Partial Friend Class frm_ADIOMII_7_1
 
 #Region " UNIQUE CODE "
 
-    Const ciNumberOfModuleInterlocks As Integer = 32
-
-    ''' <summary>
-    ''' This is the lower limit for the DAC offset boxes. The upper limit, 10, is written directly
-    ''' in the offset Leave handler.
-    ''' </summary>
-    Const cdMinDACOffsetValue As Double = -10.0
 
 #Region " Write module parameters "
 

@@ -160,11 +160,6 @@ Partial Friend Class frm_ADIOM_7_0
 
     End Sub
 
-    ''' <summary>
-    ''' This is the upper gain limit checked on leave. At 2^22 scaling it still fits the 6-digit
-    ''' gain field.
-    ''' </summary>
-    Private Const cdMaxDACGainValue As Double = 1.9
 
     Private Sub tbo_DAC_x_Gain_TextBox_Leave _
     (ByVal sender As Object, ByVal e As System.EventArgs) _
@@ -186,12 +181,6 @@ Partial Friend Class frm_ADIOM_7_0
         End If
 
     End Sub
-
-    ''' <summary>
-    ''' This is the lower offset limit. The range of -10 to +10 lies inside the ±11 span used when
-    ''' the offset is encoded.
-    ''' </summary>
-    Private Const cdMinDACOffsetValue As Double = -10.0
 
     Private Sub tbo_DAC_x_Offset_TextBox_Leave _
     (ByVal sender As Object, ByVal e As System.EventArgs) _

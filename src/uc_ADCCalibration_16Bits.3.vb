@@ -25,11 +25,6 @@ Partial Class uc_ADCCalibration_16Bits
 
 #Region "private variables"
 
-    ''' <summary>
-    ''' One count is 10/32768 V, so a signed 16-bit count spans -10 V to 9.999695 V. Used both ways
-    ''' between counts and volts.
-    ''' </summary>
-    Private Const cdADC_LSB = 0.000305175781250
 
 
 #End Region

@@ -14,7 +14,6 @@ Partial Class uc_ADCCalibration_24Bits
 
 #Region "--> Class variables"
 
-    Private Const cdLTC2380LSB_24Bits22V As Double = 0.0000013113021850585938
 
 #End Region
 

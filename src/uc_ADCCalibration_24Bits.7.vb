@@ -2,7 +2,7 @@ Namespace Power_Config_Advanced
 Partial Class uc_ADCCalibration_24Bits
     Inherits System.Windows.Forms.UserControl
 
-    Friend Delegate Sub evt_WriteIntoUSBSendBufferEventHandler(sender As Object, e As SOLBENOR_Controls.USICommunication)
+    Friend Delegate Sub evt_WriteIntoUSBSendBufferEventHandler(sender As Object, e As ACU_Controls.USICommunication)
 
     Friend Delegate Sub evt_uc_StartOrEndOfCalibrationDetectedEventHandler(sender As Object, e As MyGenericEventArgs)
 
