@@ -191,7 +191,7 @@ Partial Friend Class frm_ADC_24Bits_Class1_7_0
     ''' Besides recolouring the box, this marks the module's item in the main form. That way the
     ''' main form shows whether this module's configuration is added to the parameters.
     ''' </summary>
-    Private Sub chk_AddConfigurationToParameters_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chk_AddConfigurationToParameters_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_AddConfigurationToParameters.CheckedChanged
         '-----------------------------------------------------------------------
         If chk_AddConfigurationToParameters.Checked = True Then
             chk_AddConfigurationToParameters.BackColor = cColorLightGreen
@@ -265,7 +265,7 @@ Partial Friend Class frm_ADC_24Bits_Class1_7_0
     ''' <summary>
     ''' This only queues read requests. The replies are handled outside this routine.
     ''' </summary>
-    Private Sub ReadBackModuleConfiguration(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReadBackModuleConfiguration(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ReadConfig.Click
         '-----------------------------------------------------------------------
         Call mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", "")
 
@@ -294,7 +294,7 @@ Partial Friend Class frm_ADC_24Bits_Class1_7_0
     ''' sTextBoxName drops the first four characters of the control name. For example,
     ''' "tbo_SetValue_A" gives "SetValue_A", which appears in the validation message.
     ''' </summary>
-    Private Sub tbo_SetValue_A_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbo_SetValue_A_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_SetValue_A.Leave
         '-----------------------------------------------------------------------
         Dim sTextBoxName As String = Microsoft.VisualBasic.Right(tbo_SetValue_A.Name, Len(tbo_SetValue_A.Name) - 4)
 
@@ -311,7 +311,7 @@ Partial Friend Class frm_ADC_24Bits_Class1_7_0
     ''' together. For example, 30 divided by 23.181818181818183 gives about 1.294 before the hex
     ''' conversion. CDbl throws on empty or non-numeric text.
     ''' </summary>
-    Private Sub btn_SendSetValueA_Click(sender As Object, e As System.EventArgs)
+    Private Sub btn_SendSetValueA_Click(sender As Object, e As System.EventArgs) Handles btn_SendSetValueA.Click
         '-----------------------------------------------------------------------
         Call mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", mod_Convert_DoubleToHexString(CDbl(Me.tbo_SetValue_A.Text) / 23.181818181818183, 6, 11, -11, 32, 5.122274161577754E-09))
     End Sub

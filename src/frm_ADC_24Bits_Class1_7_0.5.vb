@@ -56,7 +56,7 @@ Partial Friend Class frm_ADC_24Bits_Class1_7_0
 	''' step with the send buffer fill level: at 25 percent fill it skips 25 ticks and runs on the
 	''' 26th; at 0 percent it runs every tick.
 	''' </summary>
-	Private Sub Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer100ms.Tick
         ' All three conditions are checked with And, not AndAlso, so every one is evaluated on
         ' each tick. The skip counter is reset to 0 only when a tick actually runs, and it grows
         ' by one on each skipped tick.

@@ -468,7 +468,7 @@ Partial Friend Class frm_ADIOMII_7_0
     ''' <summary>
     ''' One handler serves several port checkboxes. The sender decides which nibble is affected.
     ''' </summary>
-    Private Sub chk_ICJXIOModeNibblex_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chk_ICJXIOModeNibblex_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_ICJXIOModeNibble0.CheckedChanged, chk_ICJXIOModeNibble1.CheckedChanged, chk_ICJXIOModeNibble2.CheckedChanged, chk_ICJXIOModeNibble3.CheckedChanged
         Dim oActiveCheckbox As System.Windows.Forms.CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
 
         ' Nothing happens until bFormCompletelyLoaded is True, so checkbox changes made while the
@@ -501,7 +501,7 @@ Partial Friend Class frm_ADIOMII_7_0
         End If
     End Sub
 
-    Private Sub chb_FlashingLEDs_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chb_FlashingLEDs_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_FlashingLEDs.CheckedChanged
         ' This sends the configuration on every change. Unlike the nibble handler, it does not
         ' check bFormCompletelyLoaded.
         SetICHausConfiguration()

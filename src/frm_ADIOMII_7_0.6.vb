@@ -102,7 +102,7 @@ Partial Friend Class frm_ADIOMII_7_0
         mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP091_ICJX_RD_Data", "")
     End Sub
 
-    Private Sub chk_ICJXLiveView_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chk_ICJXLiveView_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk_ICJXLiveView.CheckedChanged
         ' With Option Strict Off the sender is cast implicitly; a sender that is not a CheckBox
         ' throws InvalidCastException.
         Dim chk_Sender As CheckBox = sender
@@ -119,7 +119,7 @@ Partial Friend Class frm_ADIOMII_7_0
     ''' When unchecked, all nibble controls are greyed out; when checked, the LED and mode controls
     ''' are enabled and a nibble's bit control is editable only while its mode box is unchecked.
     ''' </summary>
-    Private Sub chk_ICJXRunsIndependently_CheckedChanged()
+    Private Sub chk_ICJXRunsIndependently_CheckedChanged() Handles chk_ICJXRunsIndependently.CheckedChanged
         'True means NOT PCA controlled
         If chk_ICJXRunsIndependently.Checked = False Then
             chk_ICJXRunsIndependently.BackColor = Color.LightGreen
@@ -193,7 +193,7 @@ Partial Friend Class frm_ADIOMII_7_0
         SetICHausConfiguration()
     End Sub
 
-    Private Sub chk_UseMultiplexer_CheckedChanged()
+    Private Sub chk_UseMultiplexer_CheckedChanged() Handles chk_UseMultiplexer.CheckedChanged
         Dim ilIndex As Integer
 
         If chk_UseMultiplexer.Checked Then
@@ -235,7 +235,7 @@ Partial Friend Class frm_ADIOMII_7_0
             lbl_MuxedADCValueChannel4.Text = "---"
         End If
     End Sub
-    Private Sub chk_ADCMuxChannelx_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chk_ADCMuxChannelx_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk_ADCMuxChannel1.CheckedChanged, chk_ADCMuxChannel2.CheckedChanged, chk_ADCMuxChannel3.CheckedChanged, chk_ADCMuxChannel4.CheckedChanged
         Dim chk_Sender As CheckBox = sender
         ' The channel comes from the last character of the checkbox name, so this works only for
         ' single-digit suffixes 1 to 4.
@@ -244,7 +244,7 @@ Partial Friend Class frm_ADIOMII_7_0
     End Sub
 
 
-    Private Sub tbo_NmbOfIgnoredADCResultOutputs_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbo_NmbOfIgnoredADCResultOutputs_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_NmbOfIgnoredADCResultOutputs.Leave
         Dim Sender_Name As String
 
         ' Drops the four-character prefix "tbo_", leaving "NmbOfIgnoredADCResultOutputs" for the
@@ -544,7 +544,7 @@ Partial Friend Class frm_ADIOMII_7_0
 
     End Sub
 
-    Private Sub btn_WriteInterlockMasksConfigurationIntoModuleRAM_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btn_WriteInterlockMasksConfigurationIntoModuleRAM_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_WriteInterlockMasksConfigurationIntoModuleRAM.Click
         WriteFSP011_InterlockMasksConfiguration()
         WriteFSP121_Generic_ADCs_ComparatorThresholds()
     End Sub

@@ -65,26 +65,26 @@ Partial Class frm_ADIOMII_7_0
     ''' The Leave check runs first so the text is clamped to -11..11 and reformatted before it is
     ''' converted. Passing Nothing as EventArgs works because the handler never reads e.
     ''' </summary>
-    Private Sub btn_WriteSetValueA_Click()
+    Private Sub btn_WriteSetValueA_Click() Handles btn_WriteSetValueA.Click
         tbo_SetValueX_Leave(tbo_SetValueA, Nothing)
 
         ' 24 \ 4 gives 6. The range -11..11 matches the limits used by tbo_SetValueX_Leave.
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueA.Text), 24 \ 4, 11, -11, ciNumberOfModuleInterlocks, 5.122274161577754E-09))
     End Sub
 
-    Private Sub btn_WriteSetValueB_Click()
+    Private Sub btn_WriteSetValueB_Click() Handles btn_WriteSetValueB.Click
         tbo_SetValueX_Leave(tbo_SetValueB, Nothing)
 
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueB.Text), 24 \ 4, 11, -11, ciNumberOfModuleInterlocks, 5.122274161577754E-09))
     End Sub
 
-    Private Sub btn_WriteSetValueC_Click()
+    Private Sub btn_WriteSetValueC_Click() Handles btn_WriteSetValueC.Click
         tbo_SetValueX_Leave(tbo_SetValueC, Nothing)
 
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP032_SetValue_C", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueC.Text), 24 \ 4, 11, -11, ciNumberOfModuleInterlocks, 5.122274161577754E-09))
     End Sub
 
-    Private Sub btn_WriteSetValueD_Click()
+    Private Sub btn_WriteSetValueD_Click() Handles btn_WriteSetValueD.Click
         tbo_SetValueX_Leave(tbo_SetValueD, Nothing)
 
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP033_SetValue_D", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueD.Text), 24 \ 4, 11, -11, ciNumberOfModuleInterlocks, 5.122274161577754E-09))
@@ -93,7 +93,7 @@ Partial Class frm_ADIOMII_7_0
     ''' <summary>
     ''' Shared range check for the four set-value boxes: -11 to 11 V, shown with two decimals.
     ''' </summary>
-    Private Sub tbo_SetValueX_Leave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub tbo_SetValueX_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles tbo_SetValueA.Leave, tbo_SetValueB.Leave, tbo_SetValueC.Leave, tbo_SetValueD.Leave
         Dim e1 As System.Windows.Forms.TextBox
 
         e1 = CType(sender, System.Windows.Forms.TextBox)
@@ -116,7 +116,7 @@ Partial Class frm_ADIOMII_7_0
         End If
     End Sub
 
-    Private Sub btn_WriteConfigurationIntoModuleRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_WriteConfigurationIntoModuleRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteConfigurationIntoModuleRAM.Click
         SendModuleParameters(False)
     End Sub
 

@@ -43,7 +43,7 @@ Partial Friend Class frm_ADIOMII_7_1
                                           ))
     End Sub
 
-    Private Sub btn_WriteSetValueA_Click()
+    Private Sub btn_WriteSetValueA_Click() Handles btn_WriteSetValueA.Click
 
         ' The write buttons run the set-value check first, so the text is limited to -11..11
         ' before it is converted and sent. That check does nothing until the form has completely
@@ -55,7 +55,7 @@ Partial Friend Class frm_ADIOMII_7_1
                                           mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueA.Text), 6, 11.0, -11.0, 32, 5.122274161577754E-09))
     End Sub
 
-    Private Sub btn_WriteSetValueB_Click()
+    Private Sub btn_WriteSetValueB_Click() Handles btn_WriteSetValueB.Click
 
         tbo_SetValueX_Leave(tbo_SetValueB, Nothing)
 
@@ -64,7 +64,7 @@ Partial Friend Class frm_ADIOMII_7_1
                                           mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueB.Text), 6, 11.0, -11.0, 32, 5.122274161577754E-09))
     End Sub
 
-    Private Sub btn_WriteSetValueC_Click()
+    Private Sub btn_WriteSetValueC_Click() Handles btn_WriteSetValueC.Click
 
         tbo_SetValueX_Leave(tbo_SetValueC, Nothing)
 
@@ -73,7 +73,7 @@ Partial Friend Class frm_ADIOMII_7_1
                                           mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueC.Text), 6, 11.0, -11.0, 32, 5.122274161577754E-09))
     End Sub
 
-    Private Sub btn_WriteSetValueD_Click()
+    Private Sub btn_WriteSetValueD_Click() Handles btn_WriteSetValueD.Click
 
         tbo_SetValueX_Leave(tbo_SetValueD, Nothing)
 
@@ -166,7 +166,7 @@ Partial Friend Class frm_ADIOMII_7_1
         End If
     End Sub
 
-    Friend Sub btn_WriteDACConfigurationIntoModuleRAM_Click()
+    Friend Sub btn_WriteDACConfigurationIntoModuleRAM_Click() Handles btn_WriteDACConfigurationIntoModuleRAM.Click
 
         ' FSP072 - DAC x source selection multiplexer.
         Dim lDACSourceMultiplexerValue As Long = 0

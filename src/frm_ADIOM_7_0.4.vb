@@ -253,13 +253,13 @@ Partial Class frm_ADIOM_7_0
     End Sub
 
 
-    Private Sub tbo_ModuleName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbo_ModuleName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_ModuleName.TextChanged
         ' The prefix is the module name, a space, then the USI and module numbers in hex without
         ' padding. Name "ADIOM", USI 1, module 10 gives "ADIOM 1A".
         InterlocklistControl.psInterlockNamePreFix = tbo_ModuleName.Text.ToString & " " & strctModulePosition.iUSINr.ToString("X0") & strctModulePosition.iModuleNr.ToString("X0")
     End Sub
 
-    Private Sub chk_AddConfigurationToParameters_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chk_AddConfigurationToParameters_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_AddConfigurationToParameters.CheckedChanged
         If chk_AddConfigurationToParameters.Checked Then
             chk_AddConfigurationToParameters.BackColor = ProjectWideConstants.cColorLightGreen
             chk_AddConfigurationToParameters.Text = "Add ADIOM configuration to parameters"
@@ -271,7 +271,7 @@ Partial Class frm_ADIOM_7_0
         frm_Main.frm_Main_ChangeToolStripForModuleDirectAccessItemBackColor(strctModulePosition.iUSINr, strctModulePosition.iModuleNr, chk_AddConfigurationToParameters.Checked)
     End Sub
 
-    Private Sub evt_UserControl_ADCCalibration_24Bits_evt_StartOrEndOfCalibrationDetected(ByVal sender As Object, ByVal e As MyGenericEventArgs)
+    Private Sub evt_UserControl_ADCCalibration_24Bits_evt_StartOrEndOfCalibrationDetected(ByVal sender As Object, ByVal e As MyGenericEventArgs) Handles UserControl_ADCCalibration.evt_uc_StartOrEndOfCalibrationDetected, UserControl_ADCCalibration.evt_uc_StartOrEndOfDataMeasurementDetected
         ' At the start of calibration the return channel multiplexer gets the fixed value "2199".
         ' At the end, WriteUSIHighSpeedReturnChannelConfiguration is called instead of writing a
         ' value here.

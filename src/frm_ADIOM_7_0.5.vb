@@ -118,9 +118,9 @@ Partial Friend Class frm_ADIOM_7_0
     End Sub
 
     ''' <summary>
-    ''' This sub has no Handles clause, so it runs only when it is called directly.
+    ''' Runs on its button's click and is also called directly from SendModuleParameters.
     ''' </summary>
-    Friend Sub btn_WriteDACConfigurationIntoModuleRAM_Click()
+    Friend Sub btn_WriteDACConfigurationIntoModuleRAM_Click() Handles btn_WriteDACConfigurationIntoModuleRAM.Click
 
         Dim iData As Long
         iData = 0 '00 00 0(DAC4 Inverted) (DAC3 Inverted) (DAC2 Inverted) (DAC1 Inverted)

@@ -95,7 +95,7 @@ Partial Friend Class frm_FPGA_QuD_7_0
 
 #Region "Debug Output and File"
 
-    Private Sub btn_StartStopFSPDataRecording_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btn_StartStopFSPDataRecording_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_StartStopFSPDataRecording.Click
 
     End Sub
 

@@ -555,7 +555,7 @@ Partial Class frm_ResonanceSextupole_7_0
     ''' <summary>
     ''' Writes the currently selected return channel sources into the module's RAM.
     ''' </summary>
-    Private Sub btn_WriteUSIHighSpeedConfigurationIntoModuleRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_WriteUSIHighSpeedConfigurationIntoModuleRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.Click
         WriteFSP071_HighSpeed_ReturnChannel_SourceSelectionMux()
     End Sub
 
