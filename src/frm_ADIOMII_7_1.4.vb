@@ -203,7 +203,7 @@ Partial Friend Class frm_ADIOMII_7_1
     ''' <summary>
     ''' Sends the full module parameter set, passing False to SendModuleParameters.
     ''' </summary>
-    Private Sub btn_WriteConfigurationIntoModuleRAM_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btn_WriteConfigurationIntoModuleRAM_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_WriteConfigurationIntoModuleRAM.Click
         SendModuleParameters(False)
     End Sub
 
