@@ -201,7 +201,7 @@ Partial Class frm_ADCII_7_1
         Me.PictureBox1.Location = New System.Drawing.Point(608, 138)
         Me.ADCTabControl.Name = "ADCTabControl"
         Me.ADCTabControl.Size = New System.Drawing.Size(1200, 690)
-        Me.ADCTabControl.Location = New System.Drawing.Point(8, 462)
+        Me.ADCTabControl.Location = New System.Drawing.Point(8, 436)
         Me.chk_AddConfigurationToParameters.Name = "chk_AddConfigurationToParameters"
         Me.chk_AddConfigurationToParameters.Text = "chk_AddConfigurationToParameters"
         Me.chk_AddConfigurationToParameters.Location = New System.Drawing.Point(758, 138)
@@ -273,7 +273,7 @@ Partial Class frm_ADCII_7_1
         Me.lbl_CorrFator.Name = "lbl_CorrFator"
         Me.lbl_CorrFator.Location = New System.Drawing.Point(308, 268)
         Me.lbl_SelectedCorrFactor.Name = "lbl_SelectedCorrFactor"
-        Me.lbl_SelectedCorrFactor.Location = New System.Drawing.Point(8, 8)
+        Me.lbl_SelectedCorrFactor.Location = New System.Drawing.Point(608, 268)
         Me.UserControl_DataLogger.Name = "UserControl_DataLogger"
         Me.UserControl_DataLogger.Location = New System.Drawing.Point(8, 16)
         Me.lbl_TempControl_PI_Controller_PI_Part.Name = "lbl_TempControl_PI_Controller_PI_Part"
@@ -291,56 +291,56 @@ Partial Class frm_ADCII_7_1
         Me.lbl_TempControl_ActValue.Name = "lbl_TempControl_ActValue"
         Me.lbl_TempControl_ActValue.Location = New System.Drawing.Point(158, 34)
         Me.lbl_Values_Headline.Name = "lbl_Values_Headline"
-        Me.lbl_Values_Headline.Location = New System.Drawing.Point(308, 34)
+        Me.lbl_Values_Headline.Location = New System.Drawing.Point(458, 60)
         Me.lbl_ControllerOutputs_Headline.Name = "lbl_ControllerOutputs_Headline"
-        Me.lbl_ControllerOutputs_Headline.Location = New System.Drawing.Point(458, 34)
+        Me.lbl_ControllerOutputs_Headline.Location = New System.Drawing.Point(608, 60)
         Me.lbl_PI.Name = "lbl_PI"
-        Me.lbl_PI.Location = New System.Drawing.Point(608, 34)
+        Me.lbl_PI.Location = New System.Drawing.Point(758, 60)
         Me.lbl_I.Name = "lbl_I"
-        Me.lbl_I.Location = New System.Drawing.Point(758, 34)
+        Me.lbl_I.Location = New System.Drawing.Point(8, 86)
         Me.lbl_Difference.Name = "lbl_Difference"
-        Me.lbl_Difference.Location = New System.Drawing.Point(8, 60)
+        Me.lbl_Difference.Location = New System.Drawing.Point(158, 86)
         Me.lbl_P.Name = "lbl_P"
-        Me.lbl_P.Location = New System.Drawing.Point(158, 60)
+        Me.lbl_P.Location = New System.Drawing.Point(308, 86)
         Me.Label30.Name = "Label30"
-        Me.Label30.Location = New System.Drawing.Point(308, 60)
+        Me.Label30.Location = New System.Drawing.Point(308, 34)
         Me.Label20.Name = "Label20"
-        Me.Label20.Location = New System.Drawing.Point(458, 60)
+        Me.Label20.Location = New System.Drawing.Point(458, 34)
         Me.Label2.Name = "Label2"
-        Me.Label2.Location = New System.Drawing.Point(608, 60)
+        Me.Label2.Location = New System.Drawing.Point(458, 86)
         Me.lbl_Values_Rect.Name = "lbl_Values_Rect"
-        Me.lbl_Values_Rect.Location = New System.Drawing.Point(758, 60)
+        Me.lbl_Values_Rect.Location = New System.Drawing.Point(608, 86)
         Me.lbl_ControllerOutputs_Rect.Name = "lbl_ControllerOutputs_Rect"
-        Me.lbl_ControllerOutputs_Rect.Location = New System.Drawing.Point(8, 86)
+        Me.lbl_ControllerOutputs_Rect.Location = New System.Drawing.Point(758, 86)
         Me.Label1.Name = "Label1"
-        Me.Label1.Location = New System.Drawing.Point(158, 86)
+        Me.Label1.Location = New System.Drawing.Point(8, 112)
         Me.PiControllerControl.Name = "PiControllerControl"
         Me.PiControllerControl.Location = New System.Drawing.Point(8, 566)
         Me.tbo_SetValue_A.Name = "tbo_SetValue_A"
-        Me.tbo_SetValue_A.Location = New System.Drawing.Point(308, 86)
+        Me.tbo_SetValue_A.Location = New System.Drawing.Point(608, 34)
         Me.btn_ReadTempContrPIConfiguration.Name = "btn_ReadTempContrPIConfiguration"
         Me.btn_ReadTempContrPIConfiguration.Text = "btn_ReadTempContrPIConfiguration"
-        Me.btn_ReadTempContrPIConfiguration.Location = New System.Drawing.Point(458, 86)
+        Me.btn_ReadTempContrPIConfiguration.Location = New System.Drawing.Point(758, 34)
         Me.btn_SetTempContrPIConfiguration.Name = "btn_SetTempContrPIConfiguration"
         Me.btn_SetTempContrPIConfiguration.Text = "btn_SetTempContrPIConfiguration"
-        Me.btn_SetTempContrPIConfiguration.Location = New System.Drawing.Point(608, 86)
+        Me.btn_SetTempContrPIConfiguration.Location = New System.Drawing.Point(8, 60)
         Me.lbl_SetValueA_C.Name = "lbl_SetValueA_C"
-        Me.lbl_SetValueA_C.Location = New System.Drawing.Point(758, 86)
+        Me.lbl_SetValueA_C.Location = New System.Drawing.Point(158, 112)
         Me.btn_SendSetValueA.Name = "btn_SendSetValueA"
         Me.btn_SendSetValueA.Text = "btn_SendSetValueA"
-        Me.btn_SendSetValueA.Location = New System.Drawing.Point(8, 112)
+        Me.btn_SendSetValueA.Location = New System.Drawing.Point(158, 60)
         Me.lbl_Settings_Headline.Name = "lbl_Settings_Headline"
-        Me.lbl_Settings_Headline.Location = New System.Drawing.Point(158, 112)
+        Me.lbl_Settings_Headline.Location = New System.Drawing.Point(308, 112)
         Me.lbl_Settings_Rect.Name = "lbl_Settings_Rect"
-        Me.lbl_Settings_Rect.Location = New System.Drawing.Point(308, 112)
+        Me.lbl_Settings_Rect.Location = New System.Drawing.Point(458, 112)
         Me.lbl_SetValueA.Name = "lbl_SetValueA"
-        Me.lbl_SetValueA.Location = New System.Drawing.Point(458, 112)
+        Me.lbl_SetValueA.Location = New System.Drawing.Point(308, 60)
         Me.lbl_CorrFatorRect.Name = "lbl_CorrFatorRect"
         Me.lbl_CorrFatorRect.Location = New System.Drawing.Point(458, 268)
         Me.TabUSI2RAM.Name = "TabUSI2RAM"
         Me.TabUSI2RAM.Text = "TabUSI2RAM"
         Me.UserControl_USI2RAM_Bridge.Name = "UserControl_USI2RAM_Bridge"
-        Me.UserControl_USI2RAM_Bridge.Location = New System.Drawing.Point(8, 42)
+        Me.UserControl_USI2RAM_Bridge.Location = New System.Drawing.Point(8, 16)
         Me.ADCTabControl.Controls.Add(Me.TabInterlockConfiguration)
         Me.ADCTabControl.Controls.Add(Me.TabTemperatureControl)
         Me.TabTemperatureControl.Controls.Add(Me.zgc)
@@ -415,7 +415,7 @@ Partial Class frm_ADCII_7_1
         Me.TabEnvironmentData.Controls.Add(Me.lbl_Parameters)
         Me.TabEnvironmentData.Controls.Add(Me.mux_CorrFactorSelector)
         Me.TabEnvironmentData.Controls.Add(Me.lbl_CorrFator)
-        Me.Controls.Add(Me.lbl_SelectedCorrFactor)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_SelectedCorrFactor)
         Me.TabDatalogger.Controls.Add(Me.UserControl_DataLogger)
         Me.TabTemperatureControl.Controls.Add(Me.lbl_TempControl_PI_Controller_PI_Part)
         Me.TabTemperatureControl.Controls.Add(Me.lbl_TempControl_PI_Controller_I_Part)

@@ -711,7 +711,7 @@ Partial Class frm_ADIOMII_7_0
         Me.TabIC_HAUS_Configuration.Text = "TabIC_HAUS_Configuration"
         Me.chk_ICJXLiveView.Name = "chk_ICJXLiveView"
         Me.chk_ICJXLiveView.Text = "chk_ICJXLiveView"
-        Me.chk_ICJXLiveView.Location = New System.Drawing.Point(758, 8)
+        Me.chk_ICJXLiveView.Location = New System.Drawing.Point(158, 164)
         Me.lbl_Nibble0LEDs.Name = "lbl_Nibble0LEDs"
         Me.lbl_Nibble0LEDs.Location = New System.Drawing.Point(8, 8)
         Me.lbl_Nibble1LEDs.Name = "lbl_Nibble1LEDs"
@@ -895,9 +895,9 @@ Partial Class frm_ADIOMII_7_0
         Me.tbo_DACOffset_2.Name = "tbo_DACOffset_2"
         Me.tbo_DACOffset_2.Location = New System.Drawing.Point(308, 346)
         Me.lbl_Info.Name = "lbl_Info"
-        Me.lbl_Info.Location = New System.Drawing.Point(8, 34)
+        Me.lbl_Info.Location = New System.Drawing.Point(758, 8)
         Me.lbl_Info2.Name = "lbl_Info2"
-        Me.lbl_Info2.Location = New System.Drawing.Point(158, 34)
+        Me.lbl_Info2.Location = New System.Drawing.Point(8, 34)
         Me.TabEnvironment_data.Controls.Add(Me.lbl_ModuleAnalogPowerNeg12_0V)
         Me.TabEnvironment_data.Controls.Add(Me.lbl_ModuleAnalogPowerPos2_75V)
         Me.TabEnvironment_data.Controls.Add(Me.lbl_SupplyAnalog)
@@ -1096,7 +1096,7 @@ Partial Class frm_ADIOMII_7_0
         Me.TabInterlock_Configuration.Controls.Add(Me.btn_WriteInterlockMasksConfigurationIntoModuleRAM)
         Me.TabInterlock_Configuration.Controls.Add(Me.InterlocklistControl)
         Me.tabctl_ADIOMII.Controls.Add(Me.TabIC_HAUS_Configuration)
-        Me.Controls.Add(Me.chk_ICJXLiveView)
+        Me.TabIC_HAUS_Configuration.Controls.Add(Me.chk_ICJXLiveView)
         Me.TabIC_HAUS_Configuration.Controls.Add(Me.lbl_Nibble0LEDs)
         Me.TabIC_HAUS_Configuration.Controls.Add(Me.lbl_Nibble1LEDs)
         Me.TabIC_HAUS_Configuration.Controls.Add(Me.lbl_Nibble2LEDs)

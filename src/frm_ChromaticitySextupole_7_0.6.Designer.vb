@@ -129,42 +129,42 @@ Partial Class frm_ChromaticitySextupole_7_0
         Me.TabInterlockConfiguration.Name = "TabInterlockConfiguration"
         Me.TabInterlockConfiguration.Text = "TabInterlockConfiguration"
         Me.lbl_Display_PI_Controller_PI_Part.Name = "lbl_Display_PI_Controller_PI_Part"
-        Me.lbl_Display_PI_Controller_PI_Part.Location = New System.Drawing.Point(458, 8)
+        Me.lbl_Display_PI_Controller_PI_Part.Location = New System.Drawing.Point(8, 8)
         Me.lbl_Display_PI_Controller_I_Part.Name = "lbl_Display_PI_Controller_I_Part"
-        Me.lbl_Display_PI_Controller_I_Part.Location = New System.Drawing.Point(608, 8)
+        Me.lbl_Display_PI_Controller_I_Part.Location = New System.Drawing.Point(158, 8)
         Me.lbl_Display_PI_Controller_P_Part.Name = "lbl_Display_PI_Controller_P_Part"
-        Me.lbl_Display_PI_Controller_P_Part.Location = New System.Drawing.Point(758, 8)
+        Me.lbl_Display_PI_Controller_P_Part.Location = New System.Drawing.Point(308, 8)
         Me.lbl_DisplayDifferenceInV.Name = "lbl_DisplayDifferenceInV"
-        Me.lbl_DisplayDifferenceInV.Location = New System.Drawing.Point(8, 34)
+        Me.lbl_DisplayDifferenceInV.Location = New System.Drawing.Point(458, 8)
         Me.lbl_DisplayDifferenceInC.Name = "lbl_DisplayDifferenceInC"
-        Me.lbl_DisplayDifferenceInC.Location = New System.Drawing.Point(158, 34)
+        Me.lbl_DisplayDifferenceInC.Location = New System.Drawing.Point(608, 8)
         Me.lbl_Display_Set_Value.Name = "lbl_Display_Set_Value"
-        Me.lbl_Display_Set_Value.Location = New System.Drawing.Point(308, 34)
+        Me.lbl_Display_Set_Value.Location = New System.Drawing.Point(758, 8)
         Me.lbl_Display_Actual_Value.Name = "lbl_Display_Actual_Value"
-        Me.lbl_Display_Actual_Value.Location = New System.Drawing.Point(458, 34)
+        Me.lbl_Display_Actual_Value.Location = New System.Drawing.Point(8, 34)
         Me.Label11.Name = "Label11"
-        Me.Label11.Location = New System.Drawing.Point(608, 34)
+        Me.Label11.Location = New System.Drawing.Point(158, 34)
         Me.btn_ReadTempContrConfig.Name = "btn_ReadTempContrConfig"
         Me.btn_ReadTempContrConfig.Text = "btn_ReadTempContrConfig"
-        Me.btn_ReadTempContrConfig.Location = New System.Drawing.Point(8, 8)
+        Me.btn_ReadTempContrConfig.Location = New System.Drawing.Point(308, 34)
         Me.Label32.Name = "Label32"
-        Me.Label32.Location = New System.Drawing.Point(758, 34)
+        Me.Label32.Location = New System.Drawing.Point(458, 34)
         Me.Label31.Name = "Label31"
-        Me.Label31.Location = New System.Drawing.Point(8, 60)
+        Me.Label31.Location = New System.Drawing.Point(608, 34)
         Me.Label33.Name = "Label33"
-        Me.Label33.Location = New System.Drawing.Point(158, 60)
+        Me.Label33.Location = New System.Drawing.Point(758, 34)
         Me.Label21.Name = "Label21"
-        Me.Label21.Location = New System.Drawing.Point(308, 60)
+        Me.Label21.Location = New System.Drawing.Point(8, 60)
         Me.btn_SendTempContrConfig.Name = "btn_SendTempContrConfig"
         Me.btn_SendTempContrConfig.Text = "btn_SendTempContrConfig"
-        Me.btn_SendTempContrConfig.Location = New System.Drawing.Point(158, 8)
+        Me.btn_SendTempContrConfig.Location = New System.Drawing.Point(158, 60)
         Me.Label19.Name = "Label19"
-        Me.Label19.Location = New System.Drawing.Point(458, 60)
+        Me.Label19.Location = New System.Drawing.Point(308, 60)
         Me.TabEnvironmentData.Name = "TabEnvironmentData"
         Me.TabEnvironmentData.Text = "TabEnvironmentData"
         Me.tc_TabControl.Name = "tc_TabControl"
         Me.tc_TabControl.Size = New System.Drawing.Size(1200, 690)
-        Me.tc_TabControl.Location = New System.Drawing.Point(8, 458)
+        Me.tc_TabControl.Location = New System.Drawing.Point(8, 224)
         Me.chk_AddConfigurationToParameters.Name = "chk_AddConfigurationToParameters"
         Me.chk_AddConfigurationToParameters.Text = "chk_AddConfigurationToParameters"
         Me.chk_AddConfigurationToParameters.Location = New System.Drawing.Point(8, 8)
@@ -190,188 +190,188 @@ Partial Class frm_ChromaticitySextupole_7_0
         Me.lbl_USIInHighspeed.Name = "lbl_USIInHighspeed"
         Me.lbl_USIInHighspeed.Location = New System.Drawing.Point(608, 34)
         Me.lbl_PowerStagePWMisInLimit.Name = "lbl_PowerStagePWMisInLimit"
-        Me.lbl_PowerStagePWMisInLimit.Location = New System.Drawing.Point(608, 60)
+        Me.lbl_PowerStagePWMisInLimit.Location = New System.Drawing.Point(158, 86)
         Me.lbl_WaterFlowMeasurementBelowWarningThreshold.Name = "lbl_WaterFlowMeasurementBelowWarningThreshold"
-        Me.lbl_WaterFlowMeasurementBelowWarningThreshold.Location = New System.Drawing.Point(758, 60)
+        Me.lbl_WaterFlowMeasurementBelowWarningThreshold.Location = New System.Drawing.Point(458, 86)
         Me.lbl_FanUnitIndicatesWarning.Name = "lbl_FanUnitIndicatesWarning"
-        Me.lbl_FanUnitIndicatesWarning.Location = New System.Drawing.Point(8, 86)
+        Me.lbl_FanUnitIndicatesWarning.Location = New System.Drawing.Point(308, 86)
         Me.lbl_ModuleStatus.Name = "lbl_ModuleStatus"
         Me.lbl_ModuleStatus.Location = New System.Drawing.Point(758, 34)
         Me.lbl_ModuleWarnings.Name = "lbl_ModuleWarnings"
-        Me.lbl_ModuleWarnings.Location = New System.Drawing.Point(158, 86)
+        Me.lbl_ModuleWarnings.Location = New System.Drawing.Point(458, 60)
         Me.lbl_ModuleWarnings_Rect.Name = "lbl_ModuleWarnings_Rect"
-        Me.lbl_ModuleWarnings_Rect.Location = New System.Drawing.Point(308, 86)
+        Me.lbl_ModuleWarnings_Rect.Location = New System.Drawing.Point(608, 60)
         Me.lbl_ModuleStatus_Rect.Name = "lbl_ModuleStatus_Rect"
-        Me.lbl_ModuleStatus_Rect.Location = New System.Drawing.Point(458, 86)
+        Me.lbl_ModuleStatus_Rect.Location = New System.Drawing.Point(758, 60)
         Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches.Name = "lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches"
-        Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches.Location = New System.Drawing.Point(608, 86)
+        Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches.Location = New System.Drawing.Point(758, 60)
         Me.lbl_FSP068_ActualValue_DCLinkVoltage.Name = "lbl_FSP068_ActualValue_DCLinkVoltage"
         Me.lbl_FSP068_ActualValue_DCLinkVoltage.Location = New System.Drawing.Point(758, 86)
         Me.lbl_FSP067_ActualValue_OutputVoltage.Name = "lbl_FSP067_ActualValue_OutputVoltage"
-        Me.lbl_FSP067_ActualValue_OutputVoltage.Location = New System.Drawing.Point(8, 112)
+        Me.lbl_FSP067_ActualValue_OutputVoltage.Location = New System.Drawing.Point(608, 86)
         Me.lbl_FSP066_ActualValue_OutputCurrent.Name = "lbl_FSP066_ActualValue_OutputCurrent"
         Me.lbl_FSP066_ActualValue_OutputCurrent.Location = New System.Drawing.Point(158, 112)
         Me.chk_ActualValues_LiveView.Name = "chk_ActualValues_LiveView"
         Me.chk_ActualValues_LiveView.Text = "chk_ActualValues_LiveView"
-        Me.chk_ActualValues_LiveView.Location = New System.Drawing.Point(308, 112)
+        Me.chk_ActualValues_LiveView.Location = New System.Drawing.Point(158, 60)
         Me.lbl_ActualValues.Name = "lbl_ActualValues"
-        Me.lbl_ActualValues.Location = New System.Drawing.Point(458, 112)
+        Me.lbl_ActualValues.Location = New System.Drawing.Point(8, 86)
         Me.lbl_ActualValues_Rect.Name = "lbl_ActualValues_Rect"
-        Me.lbl_ActualValues_Rect.Location = New System.Drawing.Point(608, 112)
+        Me.lbl_ActualValues_Rect.Location = New System.Drawing.Point(158, 86)
         Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches_Desc.Name = "lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches_Desc"
-        Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches_Desc.Location = New System.Drawing.Point(758, 112)
+        Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches_Desc.Location = New System.Drawing.Point(308, 86)
         Me.lbl_FSP068_ActualValue_DCLinkVoltage_Desc.Name = "lbl_FSP068_ActualValue_DCLinkVoltage_Desc"
-        Me.lbl_FSP068_ActualValue_DCLinkVoltage_Desc.Location = New System.Drawing.Point(8, 138)
+        Me.lbl_FSP068_ActualValue_DCLinkVoltage_Desc.Location = New System.Drawing.Point(458, 86)
         Me.lbl_FSP067_ActualValue_OutputVoltage_Desc.Name = "lbl_FSP067_ActualValue_OutputVoltage_Desc"
-        Me.lbl_FSP067_ActualValue_OutputVoltage_Desc.Location = New System.Drawing.Point(158, 138)
+        Me.lbl_FSP067_ActualValue_OutputVoltage_Desc.Location = New System.Drawing.Point(608, 86)
         Me.lbl_FSP066_ActualValue_OutputCurrent_Desc.Name = "lbl_FSP066_ActualValue_OutputCurrent_Desc"
-        Me.lbl_FSP066_ActualValue_OutputCurrent_Desc.Location = New System.Drawing.Point(308, 138)
+        Me.lbl_FSP066_ActualValue_OutputCurrent_Desc.Location = New System.Drawing.Point(758, 86)
         Me.Label1.Name = "Label1"
-        Me.Label1.Location = New System.Drawing.Point(308, 8)
+        Me.Label1.Location = New System.Drawing.Point(8, 60)
         Me.lbl_FSP070_WaterFlowMeasurement.Name = "lbl_FSP070_WaterFlowMeasurement"
-        Me.lbl_FSP070_WaterFlowMeasurement.Location = New System.Drawing.Point(458, 138)
+        Me.lbl_FSP070_WaterFlowMeasurement.Location = New System.Drawing.Point(8, 86)
         Me.chk_FSP070_WaterFlowMeasurement_LiveView.Name = "chk_FSP070_WaterFlowMeasurement_LiveView"
         Me.chk_FSP070_WaterFlowMeasurement_LiveView.Text = "chk_FSP070_WaterFlowMeasurement_LiveView"
-        Me.chk_FSP070_WaterFlowMeasurement_LiveView.Location = New System.Drawing.Point(608, 138)
+        Me.chk_FSP070_WaterFlowMeasurement_LiveView.Location = New System.Drawing.Point(608, 60)
         Me.lbl_WaterFlowMeasurement_Desc.Name = "lbl_WaterFlowMeasurement_Desc"
-        Me.lbl_WaterFlowMeasurement_Desc.Location = New System.Drawing.Point(758, 138)
+        Me.lbl_WaterFlowMeasurement_Desc.Location = New System.Drawing.Point(8, 112)
         Me.lbl_WaterFlowMeasurement_Rect.Name = "lbl_WaterFlowMeasurement_Rect"
-        Me.lbl_WaterFlowMeasurement_Rect.Location = New System.Drawing.Point(8, 164)
+        Me.lbl_WaterFlowMeasurement_Rect.Location = New System.Drawing.Point(158, 112)
         Me.InterlocklistControlVII_7_1.Name = "InterlocklistControlVII_7_1"
         Me.InterlocklistControlVII_7_1.Location = New System.Drawing.Point(8, 16)
         Me.TabPowerStages.Name = "TabPowerStages"
         Me.TabPowerStages.Text = "TabPowerStages"
         Me.lbl_FSP060_CurrentPowerStage08.Name = "lbl_FSP060_CurrentPowerStage08"
-        Me.lbl_FSP060_CurrentPowerStage08.Location = New System.Drawing.Point(158, 164)
+        Me.lbl_FSP060_CurrentPowerStage08.Location = New System.Drawing.Point(8, 8)
         Me.lbl_FSP060_CurrentPowerStage07.Name = "lbl_FSP060_CurrentPowerStage07"
-        Me.lbl_FSP060_CurrentPowerStage07.Location = New System.Drawing.Point(308, 164)
+        Me.lbl_FSP060_CurrentPowerStage07.Location = New System.Drawing.Point(158, 8)
         Me.lbl_FSP060_CurrentPowerStage06.Name = "lbl_FSP060_CurrentPowerStage06"
-        Me.lbl_FSP060_CurrentPowerStage06.Location = New System.Drawing.Point(458, 164)
+        Me.lbl_FSP060_CurrentPowerStage06.Location = New System.Drawing.Point(308, 8)
         Me.lbl_FSP060_CurrentPowerStage05.Name = "lbl_FSP060_CurrentPowerStage05"
-        Me.lbl_FSP060_CurrentPowerStage05.Location = New System.Drawing.Point(608, 164)
+        Me.lbl_FSP060_CurrentPowerStage05.Location = New System.Drawing.Point(458, 8)
         Me.lbl_FSP060_CurrentPowerStage04.Name = "lbl_FSP060_CurrentPowerStage04"
-        Me.lbl_FSP060_CurrentPowerStage04.Location = New System.Drawing.Point(758, 164)
+        Me.lbl_FSP060_CurrentPowerStage04.Location = New System.Drawing.Point(608, 8)
         Me.lbl_FSP060_CurrentPowerStage03.Name = "lbl_FSP060_CurrentPowerStage03"
-        Me.lbl_FSP060_CurrentPowerStage03.Location = New System.Drawing.Point(8, 190)
+        Me.lbl_FSP060_CurrentPowerStage03.Location = New System.Drawing.Point(758, 8)
         Me.lbl_FSP060_CurrentPowerStage02.Name = "lbl_FSP060_CurrentPowerStage02"
-        Me.lbl_FSP060_CurrentPowerStage02.Location = New System.Drawing.Point(158, 190)
+        Me.lbl_FSP060_CurrentPowerStage02.Location = New System.Drawing.Point(8, 34)
         Me.lbl_FSP060_CurrentPowerStage01.Name = "lbl_FSP060_CurrentPowerStage01"
-        Me.lbl_FSP060_CurrentPowerStage01.Location = New System.Drawing.Point(308, 190)
+        Me.lbl_FSP060_CurrentPowerStage01.Location = New System.Drawing.Point(158, 34)
         Me.lbl_FSP060_CurrentPowerStage08_Desc.Name = "lbl_FSP060_CurrentPowerStage08_Desc"
-        Me.lbl_FSP060_CurrentPowerStage08_Desc.Location = New System.Drawing.Point(458, 190)
+        Me.lbl_FSP060_CurrentPowerStage08_Desc.Location = New System.Drawing.Point(308, 34)
         Me.lbl_FSP060_CurrentPowerStage07_Desc.Name = "lbl_FSP060_CurrentPowerStage07_Desc"
-        Me.lbl_FSP060_CurrentPowerStage07_Desc.Location = New System.Drawing.Point(608, 190)
+        Me.lbl_FSP060_CurrentPowerStage07_Desc.Location = New System.Drawing.Point(458, 34)
         Me.lbl_FSP060_CurrentPowerStage06_Desc.Name = "lbl_FSP060_CurrentPowerStage06_Desc"
-        Me.lbl_FSP060_CurrentPowerStage06_Desc.Location = New System.Drawing.Point(758, 190)
+        Me.lbl_FSP060_CurrentPowerStage06_Desc.Location = New System.Drawing.Point(608, 34)
         Me.lbl_FSP060_CurrentPowerStage05_Desc.Name = "lbl_FSP060_CurrentPowerStage05_Desc"
-        Me.lbl_FSP060_CurrentPowerStage05_Desc.Location = New System.Drawing.Point(8, 216)
+        Me.lbl_FSP060_CurrentPowerStage05_Desc.Location = New System.Drawing.Point(758, 34)
         Me.lbl_FSP060_CurrentPowerStage04_Desc.Name = "lbl_FSP060_CurrentPowerStage04_Desc"
-        Me.lbl_FSP060_CurrentPowerStage04_Desc.Location = New System.Drawing.Point(158, 216)
+        Me.lbl_FSP060_CurrentPowerStage04_Desc.Location = New System.Drawing.Point(8, 60)
         Me.lbl_FSP060_CurrentPowerStage03_Desc.Name = "lbl_FSP060_CurrentPowerStage03_Desc"
-        Me.lbl_FSP060_CurrentPowerStage03_Desc.Location = New System.Drawing.Point(308, 216)
+        Me.lbl_FSP060_CurrentPowerStage03_Desc.Location = New System.Drawing.Point(158, 60)
         Me.lbl_FSP060_CurrentPowerStage02_Desc.Name = "lbl_FSP060_CurrentPowerStage02_Desc"
-        Me.lbl_FSP060_CurrentPowerStage02_Desc.Location = New System.Drawing.Point(458, 216)
+        Me.lbl_FSP060_CurrentPowerStage02_Desc.Location = New System.Drawing.Point(308, 60)
         Me.lbl_FSP060_CurrentPowerStage01_Desc.Name = "lbl_FSP060_CurrentPowerStage01_Desc"
-        Me.lbl_FSP060_CurrentPowerStage01_Desc.Location = New System.Drawing.Point(608, 216)
+        Me.lbl_FSP060_CurrentPowerStage01_Desc.Location = New System.Drawing.Point(458, 60)
         Me.lbl_FSP060_CurrentPowerStages_Headline.Name = "lbl_FSP060_CurrentPowerStages_Headline"
-        Me.lbl_FSP060_CurrentPowerStages_Headline.Location = New System.Drawing.Point(758, 216)
+        Me.lbl_FSP060_CurrentPowerStages_Headline.Location = New System.Drawing.Point(608, 60)
         Me.lbl_FSP060_CurrentPowerStages_Rect.Name = "lbl_FSP060_CurrentPowerStages_Rect"
-        Me.lbl_FSP060_CurrentPowerStages_Rect.Location = New System.Drawing.Point(8, 242)
+        Me.lbl_FSP060_CurrentPowerStages_Rect.Location = New System.Drawing.Point(758, 60)
         Me.chk_FSP060_CurrentPowerStages_LiveView.Name = "chk_FSP060_CurrentPowerStages_LiveView"
         Me.chk_FSP060_CurrentPowerStages_LiveView.Text = "chk_FSP060_CurrentPowerStages_LiveView"
-        Me.chk_FSP060_CurrentPowerStages_LiveView.Location = New System.Drawing.Point(158, 242)
+        Me.chk_FSP060_CurrentPowerStages_LiveView.Location = New System.Drawing.Point(8, 164)
         Me.chk_FSP061_OffsetCorrectionPowerStages_LiveView.Name = "chk_FSP061_OffsetCorrectionPowerStages_LiveView"
         Me.chk_FSP061_OffsetCorrectionPowerStages_LiveView.Text = "chk_FSP061_OffsetCorrectionPowerStages_LiveView"
-        Me.chk_FSP061_OffsetCorrectionPowerStages_LiveView.Location = New System.Drawing.Point(308, 242)
+        Me.chk_FSP061_OffsetCorrectionPowerStages_LiveView.Location = New System.Drawing.Point(158, 164)
         Me.lbl_FSP061_OffsetCorrectionPowerStage08.Name = "lbl_FSP061_OffsetCorrectionPowerStage08"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage08.Location = New System.Drawing.Point(458, 242)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage08.Location = New System.Drawing.Point(8, 86)
         Me.lbl_FSP061_OffsetCorrectionPowerStage07.Name = "lbl_FSP061_OffsetCorrectionPowerStage07"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage07.Location = New System.Drawing.Point(608, 242)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage07.Location = New System.Drawing.Point(158, 86)
         Me.lbl_FSP061_OffsetCorrectionPowerStage06.Name = "lbl_FSP061_OffsetCorrectionPowerStage06"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage06.Location = New System.Drawing.Point(758, 242)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage06.Location = New System.Drawing.Point(308, 86)
         Me.lbl_FSP061_OffsetCorrectionPowerStage05.Name = "lbl_FSP061_OffsetCorrectionPowerStage05"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage05.Location = New System.Drawing.Point(8, 268)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage05.Location = New System.Drawing.Point(458, 86)
         Me.lbl_FSP061_OffsetCorrectionPowerStage04.Name = "lbl_FSP061_OffsetCorrectionPowerStage04"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage04.Location = New System.Drawing.Point(158, 268)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage04.Location = New System.Drawing.Point(608, 86)
         Me.lbl_FSP061_OffsetCorrectionPowerStage03.Name = "lbl_FSP061_OffsetCorrectionPowerStage03"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage03.Location = New System.Drawing.Point(308, 268)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage03.Location = New System.Drawing.Point(758, 86)
         Me.lbl_FSP061_OffsetCorrectionPowerStage02.Name = "lbl_FSP061_OffsetCorrectionPowerStage02"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage02.Location = New System.Drawing.Point(458, 268)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage02.Location = New System.Drawing.Point(8, 112)
         Me.lbl_FSP061_OffsetCorrectionPowerStage01.Name = "lbl_FSP061_OffsetCorrectionPowerStage01"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage01.Location = New System.Drawing.Point(608, 268)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage01.Location = New System.Drawing.Point(158, 112)
         Me.lbl_FSP061_OffsetCorrectionPowerStage08_Desc.Name = "lbl_FSP061_OffsetCorrectionPowerStage08_Desc"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage08_Desc.Location = New System.Drawing.Point(758, 268)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage08_Desc.Location = New System.Drawing.Point(308, 112)
         Me.lbl_FSP061_OffsetCorrectionPowerStage07_Desc.Name = "lbl_FSP061_OffsetCorrectionPowerStage07_Desc"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage07_Desc.Location = New System.Drawing.Point(8, 294)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage07_Desc.Location = New System.Drawing.Point(458, 112)
         Me.lbl_FSP061_OffsetCorrectionPowerStage06_Desc.Name = "lbl_FSP061_OffsetCorrectionPowerStage06_Desc"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage06_Desc.Location = New System.Drawing.Point(158, 294)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage06_Desc.Location = New System.Drawing.Point(608, 112)
         Me.lbl_FSP061_OffsetCorrectionPowerStage05_Desc.Name = "lbl_FSP061_OffsetCorrectionPowerStage05_Desc"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage05_Desc.Location = New System.Drawing.Point(308, 294)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage05_Desc.Location = New System.Drawing.Point(758, 112)
         Me.lbl_FSP061_OffsetCorrectionPowerStage04_Desc.Name = "lbl_FSP061_OffsetCorrectionPowerStage04_Desc"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage04_Desc.Location = New System.Drawing.Point(458, 294)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage04_Desc.Location = New System.Drawing.Point(8, 138)
         Me.lbl_FSP061_OffsetCorrectionPowerStage03_Desc.Name = "lbl_FSP061_OffsetCorrectionPowerStage03_Desc"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage03_Desc.Location = New System.Drawing.Point(608, 294)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage03_Desc.Location = New System.Drawing.Point(158, 138)
         Me.lbl_FSP061_OffsetCorrectionPowerStage02_Desc.Name = "lbl_FSP061_OffsetCorrectionPowerStage02_Desc"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage02_Desc.Location = New System.Drawing.Point(758, 294)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage02_Desc.Location = New System.Drawing.Point(308, 138)
         Me.lbl_FSP061_OffsetCorrectionPowerStage01_Desc.Name = "lbl_FSP061_OffsetCorrectionPowerStage01_Desc"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage01_Desc.Location = New System.Drawing.Point(8, 320)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage01_Desc.Location = New System.Drawing.Point(458, 138)
         Me.lbl_FSP061_OffsetCorrectionPowerStages.Name = "lbl_FSP061_OffsetCorrectionPowerStages"
-        Me.lbl_FSP061_OffsetCorrectionPowerStages.Location = New System.Drawing.Point(158, 320)
+        Me.lbl_FSP061_OffsetCorrectionPowerStages.Location = New System.Drawing.Point(608, 138)
         Me.lbl_FSP063_VoltageDCLinkLowerHalf.Name = "lbl_FSP063_VoltageDCLinkLowerHalf"
-        Me.lbl_FSP063_VoltageDCLinkLowerHalf.Location = New System.Drawing.Point(308, 320)
+        Me.lbl_FSP063_VoltageDCLinkLowerHalf.Location = New System.Drawing.Point(8, 112)
         Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage.Name = "lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage"
-        Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage.Location = New System.Drawing.Point(458, 320)
+        Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage.Location = New System.Drawing.Point(458, 112)
         Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent.Name = "lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent"
-        Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent.Location = New System.Drawing.Point(608, 320)
+        Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent.Location = New System.Drawing.Point(308, 112)
         Me.chk_FSP063_VoltageDCLinkLowerHalf_LiveView.Name = "chk_FSP063_VoltageDCLinkLowerHalf_LiveView"
         Me.chk_FSP063_VoltageDCLinkLowerHalf_LiveView.Text = "chk_FSP063_VoltageDCLinkLowerHalf_LiveView"
-        Me.chk_FSP063_VoltageDCLinkLowerHalf_LiveView.Location = New System.Drawing.Point(758, 320)
+        Me.chk_FSP063_VoltageDCLinkLowerHalf_LiveView.Location = New System.Drawing.Point(458, 60)
         Me.chk_FSP062_OffsetCorrectionGeneral_LiveView.Name = "chk_FSP062_OffsetCorrectionGeneral_LiveView"
         Me.chk_FSP062_OffsetCorrectionGeneral_LiveView.Text = "chk_FSP062_OffsetCorrectionGeneral_LiveView"
-        Me.chk_FSP062_OffsetCorrectionGeneral_LiveView.Location = New System.Drawing.Point(8, 346)
+        Me.chk_FSP062_OffsetCorrectionGeneral_LiveView.Location = New System.Drawing.Point(308, 60)
         Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage_Desc.Name = "lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage_Desc"
-        Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage_Desc.Location = New System.Drawing.Point(158, 346)
+        Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage_Desc.Location = New System.Drawing.Point(308, 112)
         Me.lbl_FSP063_VoltageDCLinkLowerHalf_Desc.Name = "lbl_FSP063_VoltageDCLinkLowerHalf_Desc"
-        Me.lbl_FSP063_VoltageDCLinkLowerHalf_Desc.Location = New System.Drawing.Point(308, 346)
+        Me.lbl_FSP063_VoltageDCLinkLowerHalf_Desc.Location = New System.Drawing.Point(458, 112)
         Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent_Desc.Name = "lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent_Desc"
-        Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent_Desc.Location = New System.Drawing.Point(458, 346)
+        Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent_Desc.Location = New System.Drawing.Point(608, 112)
         Me.lbl_FSP063_VoltageDCLinkLowerHalf_Headline.Name = "lbl_FSP063_VoltageDCLinkLowerHalf_Headline"
-        Me.lbl_FSP063_VoltageDCLinkLowerHalf_Headline.Location = New System.Drawing.Point(608, 346)
+        Me.lbl_FSP063_VoltageDCLinkLowerHalf_Headline.Location = New System.Drawing.Point(758, 112)
         Me.lbl_FSP062_OffsetCorrectionGeneral_Headline.Name = "lbl_FSP062_OffsetCorrectionGeneral_Headline"
-        Me.lbl_FSP062_OffsetCorrectionGeneral_Headline.Location = New System.Drawing.Point(758, 346)
+        Me.lbl_FSP062_OffsetCorrectionGeneral_Headline.Location = New System.Drawing.Point(8, 138)
         Me.lbl_FSP063_VoltageDCLinkLowerHalf_Rect.Name = "lbl_FSP063_VoltageDCLinkLowerHalf_Rect"
-        Me.lbl_FSP063_VoltageDCLinkLowerHalf_Rect.Location = New System.Drawing.Point(8, 372)
+        Me.lbl_FSP063_VoltageDCLinkLowerHalf_Rect.Location = New System.Drawing.Point(158, 138)
         Me.lbl_FSP062_OffsetCorrectionGeneral_Rect.Name = "lbl_FSP062_OffsetCorrectionGeneral_Rect"
-        Me.lbl_FSP062_OffsetCorrectionGeneral_Rect.Location = New System.Drawing.Point(158, 372)
+        Me.lbl_FSP062_OffsetCorrectionGeneral_Rect.Location = New System.Drawing.Point(308, 138)
         Me.btn_WriteInterlockConfigurationIntoModuleRAM.Name = "btn_WriteInterlockConfigurationIntoModuleRAM"
         Me.btn_WriteInterlockConfigurationIntoModuleRAM.Text = "btn_WriteInterlockConfigurationIntoModuleRAM"
-        Me.btn_WriteInterlockConfigurationIntoModuleRAM.Location = New System.Drawing.Point(308, 372)
+        Me.btn_WriteInterlockConfigurationIntoModuleRAM.Location = New System.Drawing.Point(458, 138)
         Me.TabUSIHighSpeedConfiguration.Name = "TabUSIHighSpeedConfiguration"
         Me.TabUSIHighSpeedConfiguration.Text = "TabUSIHighSpeedConfiguration"
         Me.muxc_USIHighSpeedReturnChannel_LowerWord.Name = "muxc_USIHighSpeedReturnChannel_LowerWord"
-        Me.muxc_USIHighSpeedReturnChannel_LowerWord.Location = New System.Drawing.Point(458, 372)
+        Me.muxc_USIHighSpeedReturnChannel_LowerWord.Location = New System.Drawing.Point(608, 138)
         Me.muxc_USIHighSpeedReturnChannel_UpperWord.Name = "muxc_USIHighSpeedReturnChannel_UpperWord"
-        Me.muxc_USIHighSpeedReturnChannel_UpperWord.Location = New System.Drawing.Point(608, 372)
+        Me.muxc_USIHighSpeedReturnChannel_UpperWord.Location = New System.Drawing.Point(758, 138)
         Me.lbl_USIHighSpeedReturnChannel_Line.Name = "lbl_USIHighSpeedReturnChannel_Line"
-        Me.lbl_USIHighSpeedReturnChannel_Line.Location = New System.Drawing.Point(758, 372)
+        Me.lbl_USIHighSpeedReturnChannel_Line.Location = New System.Drawing.Point(8, 164)
         Me.lbl_HighSpeedTransferChannels.Name = "lbl_HighSpeedTransferChannels"
-        Me.lbl_HighSpeedTransferChannels.Location = New System.Drawing.Point(8, 398)
+        Me.lbl_HighSpeedTransferChannels.Location = New System.Drawing.Point(158, 164)
         Me.lbl_USIHighSpeedReturnChannel_LowerWord.Name = "lbl_USIHighSpeedReturnChannel_LowerWord"
-        Me.lbl_USIHighSpeedReturnChannel_LowerWord.Location = New System.Drawing.Point(158, 398)
+        Me.lbl_USIHighSpeedReturnChannel_LowerWord.Location = New System.Drawing.Point(308, 164)
         Me.btn_USIHighSpeedReturnChannel.Name = "btn_USIHighSpeedReturnChannel"
         Me.btn_USIHighSpeedReturnChannel.Text = "btn_USIHighSpeedReturnChannel"
-        Me.btn_USIHighSpeedReturnChannel.Location = New System.Drawing.Point(308, 398)
+        Me.btn_USIHighSpeedReturnChannel.Location = New System.Drawing.Point(458, 164)
         Me.lbl_USIHighSpeedReturnChannel_UpperWord.Name = "lbl_USIHighSpeedReturnChannel_UpperWord"
-        Me.lbl_USIHighSpeedReturnChannel_UpperWord.Location = New System.Drawing.Point(458, 398)
+        Me.lbl_USIHighSpeedReturnChannel_UpperWord.Location = New System.Drawing.Point(608, 164)
         Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.Name = "btn_WriteUSIHighSpeedConfigurationIntoModuleRAM"
         Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.Text = "btn_WriteUSIHighSpeedConfigurationIntoModuleRAM"
-        Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.Location = New System.Drawing.Point(608, 398)
+        Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.Location = New System.Drawing.Point(758, 164)
         Me.lbl_HighSpeedTransferChannel_Frame.Name = "lbl_HighSpeedTransferChannel_Frame"
-        Me.lbl_HighSpeedTransferChannel_Frame.Location = New System.Drawing.Point(758, 398)
+        Me.lbl_HighSpeedTransferChannel_Frame.Location = New System.Drawing.Point(8, 190)
         Me.lbl_HideButtons.Name = "lbl_HideButtons"
-        Me.lbl_HideButtons.Location = New System.Drawing.Point(8, 424)
+        Me.lbl_HideButtons.Location = New System.Drawing.Point(158, 190)
         Me.lbl_FSP061_OffsetCorrectionPowerStages_Rect.Name = "lbl_FSP061_OffsetCorrectionPowerStages_Rect"
-        Me.lbl_FSP061_OffsetCorrectionPowerStages_Rect.Location = New System.Drawing.Point(158, 424)
+        Me.lbl_FSP061_OffsetCorrectionPowerStages_Rect.Location = New System.Drawing.Point(758, 138)
         Me.tc_TabControl.Controls.Add(Me.TabInterlockConfiguration)
         Me.Controls.Add(Me.lbl_Display_PI_Controller_PI_Part)
         Me.Controls.Add(Me.lbl_Display_PI_Controller_I_Part)
@@ -401,73 +401,73 @@ Partial Class frm_ChromaticitySextupole_7_0
         Me.TabEnvironmentData.Controls.Add(Me.lbl_Warnings)
         Me.TabEnvironmentData.Controls.Add(Me.lbl_Interlocks)
         Me.TabEnvironmentData.Controls.Add(Me.lbl_USIInHighspeed)
-        Me.Controls.Add(Me.lbl_PowerStagePWMisInLimit)
-        Me.Controls.Add(Me.lbl_WaterFlowMeasurementBelowWarningThreshold)
-        Me.Controls.Add(Me.lbl_FanUnitIndicatesWarning)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_PowerStagePWMisInLimit)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_WaterFlowMeasurementBelowWarningThreshold)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_FanUnitIndicatesWarning)
         Me.TabEnvironmentData.Controls.Add(Me.lbl_ModuleStatus)
         Me.Controls.Add(Me.lbl_ModuleWarnings)
         Me.Controls.Add(Me.lbl_ModuleWarnings_Rect)
         Me.Controls.Add(Me.lbl_ModuleStatus_Rect)
-        Me.Controls.Add(Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches)
-        Me.Controls.Add(Me.lbl_FSP068_ActualValue_DCLinkVoltage)
-        Me.Controls.Add(Me.lbl_FSP067_ActualValue_OutputVoltage)
-        Me.Controls.Add(Me.lbl_FSP066_ActualValue_OutputCurrent)
-        Me.Controls.Add(Me.chk_ActualValues_LiveView)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_FSP068_ActualValue_DCLinkVoltage)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_FSP067_ActualValue_OutputVoltage)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_FSP066_ActualValue_OutputCurrent)
+        Me.TabEnvironmentData.Controls.Add(Me.chk_ActualValues_LiveView)
         Me.Controls.Add(Me.lbl_ActualValues)
         Me.Controls.Add(Me.lbl_ActualValues_Rect)
         Me.Controls.Add(Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches_Desc)
         Me.Controls.Add(Me.lbl_FSP068_ActualValue_DCLinkVoltage_Desc)
         Me.Controls.Add(Me.lbl_FSP067_ActualValue_OutputVoltage_Desc)
         Me.Controls.Add(Me.lbl_FSP066_ActualValue_OutputCurrent_Desc)
-        Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.lbl_FSP070_WaterFlowMeasurement)
-        Me.Controls.Add(Me.chk_FSP070_WaterFlowMeasurement_LiveView)
+        Me.TabEnvironmentData.Controls.Add(Me.Label1)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_FSP070_WaterFlowMeasurement)
+        Me.TabEnvironmentData.Controls.Add(Me.chk_FSP070_WaterFlowMeasurement_LiveView)
         Me.Controls.Add(Me.lbl_WaterFlowMeasurement_Desc)
         Me.Controls.Add(Me.lbl_WaterFlowMeasurement_Rect)
         Me.TabInterlockConfiguration.Controls.Add(Me.InterlocklistControlVII_7_1)
         Me.tc_TabControl.Controls.Add(Me.TabPowerStages)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage08)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage07)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage06)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage05)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage04)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage03)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage02)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage01)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage08_Desc)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage07_Desc)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage06_Desc)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage05_Desc)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage04_Desc)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage03_Desc)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage02_Desc)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage01_Desc)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStages_Headline)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStages_Rect)
-        Me.Controls.Add(Me.chk_FSP060_CurrentPowerStages_LiveView)
-        Me.Controls.Add(Me.chk_FSP061_OffsetCorrectionPowerStages_LiveView)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage08)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage07)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage06)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage05)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage04)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage03)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage02)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage01)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage08_Desc)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage07_Desc)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage06_Desc)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage05_Desc)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage04_Desc)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage03_Desc)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage02_Desc)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage01_Desc)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStages)
-        Me.Controls.Add(Me.lbl_FSP063_VoltageDCLinkLowerHalf)
-        Me.Controls.Add(Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage)
-        Me.Controls.Add(Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent)
-        Me.Controls.Add(Me.chk_FSP063_VoltageDCLinkLowerHalf_LiveView)
-        Me.Controls.Add(Me.chk_FSP062_OffsetCorrectionGeneral_LiveView)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage08)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage07)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage06)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage05)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage04)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage03)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage02)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage01)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage08_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage07_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage06_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage05_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage04_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage03_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage02_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage01_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStages_Headline)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStages_Rect)
+        Me.TabPowerStages.Controls.Add(Me.chk_FSP060_CurrentPowerStages_LiveView)
+        Me.TabPowerStages.Controls.Add(Me.chk_FSP061_OffsetCorrectionPowerStages_LiveView)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage08)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage07)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage06)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage05)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage04)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage03)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage02)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage01)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage08_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage07_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage06_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage05_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage04_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage03_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage02_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage01_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStages)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_FSP063_VoltageDCLinkLowerHalf)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent)
+        Me.TabEnvironmentData.Controls.Add(Me.chk_FSP063_VoltageDCLinkLowerHalf_LiveView)
+        Me.TabEnvironmentData.Controls.Add(Me.chk_FSP062_OffsetCorrectionGeneral_LiveView)
         Me.Controls.Add(Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage_Desc)
         Me.Controls.Add(Me.lbl_FSP063_VoltageDCLinkLowerHalf_Desc)
         Me.Controls.Add(Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent_Desc)
@@ -487,7 +487,7 @@ Partial Class frm_ChromaticitySextupole_7_0
         Me.Controls.Add(Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM)
         Me.Controls.Add(Me.lbl_HighSpeedTransferChannel_Frame)
         Me.Controls.Add(Me.lbl_HideButtons)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStages_Rect)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStages_Rect)
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(1220, 720)
         Me.Name = "frm_ChromaticitySextupole_7_0"

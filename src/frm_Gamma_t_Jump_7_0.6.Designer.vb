@@ -154,7 +154,7 @@ Partial Class frm_Gamma_t_Jump_7_0
         Me.TabEnvironmentData.Text = "TabEnvironmentData"
         Me.tc_TabControl.Name = "tc_TabControl"
         Me.tc_TabControl.Size = New System.Drawing.Size(1200, 690)
-        Me.tc_TabControl.Location = New System.Drawing.Point(8, 406)
+        Me.tc_TabControl.Location = New System.Drawing.Point(8, 276)
         Me.chk_AddConfigurationToParameters.Name = "chk_AddConfigurationToParameters"
         Me.chk_AddConfigurationToParameters.Text = "chk_AddConfigurationToParameters"
         Me.chk_AddConfigurationToParameters.Location = New System.Drawing.Point(8, 8)
@@ -180,170 +180,170 @@ Partial Class frm_Gamma_t_Jump_7_0
         Me.lbl_USIInHighspeed.Name = "lbl_USIInHighspeed"
         Me.lbl_USIInHighspeed.Location = New System.Drawing.Point(608, 34)
         Me.lbl_PowerStagePWMisInLimit.Name = "lbl_PowerStagePWMisInLimit"
-        Me.lbl_PowerStagePWMisInLimit.Location = New System.Drawing.Point(458, 60)
+        Me.lbl_PowerStagePWMisInLimit.Location = New System.Drawing.Point(758, 34)
         Me.lbl_WaterFlowMeasurementBelowWarningThreshold.Name = "lbl_WaterFlowMeasurementBelowWarningThreshold"
-        Me.lbl_WaterFlowMeasurementBelowWarningThreshold.Location = New System.Drawing.Point(608, 60)
+        Me.lbl_WaterFlowMeasurementBelowWarningThreshold.Location = New System.Drawing.Point(8, 60)
         Me.lbl_ModuleStatus.Name = "lbl_ModuleStatus"
-        Me.lbl_ModuleStatus.Location = New System.Drawing.Point(758, 34)
+        Me.lbl_ModuleStatus.Location = New System.Drawing.Point(158, 60)
         Me.lbl_ModuleWarnings.Name = "lbl_ModuleWarnings"
-        Me.lbl_ModuleWarnings.Location = New System.Drawing.Point(758, 60)
+        Me.lbl_ModuleWarnings.Location = New System.Drawing.Point(458, 60)
         Me.lbl_ModuleWarnings_Rect.Name = "lbl_ModuleWarnings_Rect"
-        Me.lbl_ModuleWarnings_Rect.Location = New System.Drawing.Point(8, 86)
+        Me.lbl_ModuleWarnings_Rect.Location = New System.Drawing.Point(608, 60)
         Me.lbl_ModuleStatus_Rect.Name = "lbl_ModuleStatus_Rect"
-        Me.lbl_ModuleStatus_Rect.Location = New System.Drawing.Point(158, 86)
+        Me.lbl_ModuleStatus_Rect.Location = New System.Drawing.Point(758, 60)
         Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches.Name = "lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches"
-        Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches.Location = New System.Drawing.Point(308, 86)
+        Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches.Location = New System.Drawing.Point(308, 60)
         Me.lbl_FSP068_ActualValue_LVDCLinkVoltage.Name = "lbl_FSP068_ActualValue_LVDCLinkVoltage"
-        Me.lbl_FSP068_ActualValue_LVDCLinkVoltage.Location = New System.Drawing.Point(758, 294)
+        Me.lbl_FSP068_ActualValue_LVDCLinkVoltage.Location = New System.Drawing.Point(8, 86)
         Me.lbl_FSP067_ActualValue_OutputVoltage.Name = "lbl_FSP067_ActualValue_OutputVoltage"
-        Me.lbl_FSP067_ActualValue_OutputVoltage.Location = New System.Drawing.Point(458, 86)
+        Me.lbl_FSP067_ActualValue_OutputVoltage.Location = New System.Drawing.Point(458, 60)
         Me.lbl_FSP066_ActualValue_OutputCurrent.Name = "lbl_FSP066_ActualValue_OutputCurrent"
-        Me.lbl_FSP066_ActualValue_OutputCurrent.Location = New System.Drawing.Point(608, 86)
+        Me.lbl_FSP066_ActualValue_OutputCurrent.Location = New System.Drawing.Point(608, 60)
         Me.chk_ActualValues_LiveView.Name = "chk_ActualValues_LiveView"
         Me.chk_ActualValues_LiveView.Text = "chk_ActualValues_LiveView"
-        Me.chk_ActualValues_LiveView.Location = New System.Drawing.Point(758, 86)
+        Me.chk_ActualValues_LiveView.Location = New System.Drawing.Point(758, 60)
         Me.lbl_ActualValues.Name = "lbl_ActualValues"
-        Me.lbl_ActualValues.Location = New System.Drawing.Point(8, 112)
+        Me.lbl_ActualValues.Location = New System.Drawing.Point(158, 86)
         Me.lbl_ActualValues_Rect.Name = "lbl_ActualValues_Rect"
-        Me.lbl_ActualValues_Rect.Location = New System.Drawing.Point(158, 112)
+        Me.lbl_ActualValues_Rect.Location = New System.Drawing.Point(308, 86)
         Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches_Desc.Name = "lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches_Desc"
-        Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches_Desc.Location = New System.Drawing.Point(308, 112)
+        Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches_Desc.Location = New System.Drawing.Point(458, 86)
         Me.lbl_FSP068_ActualValue_LVDCLinkVoltage_Desc.Name = "lbl_FSP068_ActualValue_LVDCLinkVoltage_Desc"
-        Me.lbl_FSP068_ActualValue_LVDCLinkVoltage_Desc.Location = New System.Drawing.Point(8, 320)
+        Me.lbl_FSP068_ActualValue_LVDCLinkVoltage_Desc.Location = New System.Drawing.Point(608, 86)
         Me.lbl_FSP067_ActualValue_OutputVoltage_Desc.Name = "lbl_FSP067_ActualValue_OutputVoltage_Desc"
-        Me.lbl_FSP067_ActualValue_OutputVoltage_Desc.Location = New System.Drawing.Point(458, 112)
+        Me.lbl_FSP067_ActualValue_OutputVoltage_Desc.Location = New System.Drawing.Point(758, 86)
         Me.lbl_FSP066_ActualValue_OutputCurrent_Desc.Name = "lbl_FSP066_ActualValue_OutputCurrent_Desc"
-        Me.lbl_FSP066_ActualValue_OutputCurrent_Desc.Location = New System.Drawing.Point(608, 112)
+        Me.lbl_FSP066_ActualValue_OutputCurrent_Desc.Location = New System.Drawing.Point(8, 112)
         Me.Label1.Name = "Label1"
-        Me.Label1.Location = New System.Drawing.Point(758, 112)
+        Me.Label1.Location = New System.Drawing.Point(8, 86)
         Me.lbl_FSP070_WaterFlowMeasurement.Name = "lbl_FSP070_WaterFlowMeasurement"
-        Me.lbl_FSP070_WaterFlowMeasurement.Location = New System.Drawing.Point(8, 138)
+        Me.lbl_FSP070_WaterFlowMeasurement.Location = New System.Drawing.Point(158, 86)
         Me.chk_FSP070_WaterFlowMeasurement_LiveView.Name = "chk_FSP070_WaterFlowMeasurement_LiveView"
         Me.chk_FSP070_WaterFlowMeasurement_LiveView.Text = "chk_FSP070_WaterFlowMeasurement_LiveView"
-        Me.chk_FSP070_WaterFlowMeasurement_LiveView.Location = New System.Drawing.Point(158, 138)
+        Me.chk_FSP070_WaterFlowMeasurement_LiveView.Location = New System.Drawing.Point(308, 86)
         Me.lbl_WaterFlowMeasurement_Desc.Name = "lbl_WaterFlowMeasurement_Desc"
-        Me.lbl_WaterFlowMeasurement_Desc.Location = New System.Drawing.Point(308, 138)
+        Me.lbl_WaterFlowMeasurement_Desc.Location = New System.Drawing.Point(158, 112)
         Me.lbl_WaterFlowMeasurement_Rect.Name = "lbl_WaterFlowMeasurement_Rect"
-        Me.lbl_WaterFlowMeasurement_Rect.Location = New System.Drawing.Point(458, 138)
+        Me.lbl_WaterFlowMeasurement_Rect.Location = New System.Drawing.Point(308, 112)
         Me.InterlocklistControlVII_7_1.Name = "InterlocklistControlVII_7_1"
         Me.InterlocklistControlVII_7_1.Location = New System.Drawing.Point(8, 16)
         Me.TabPowerStages.Name = "TabPowerStages"
         Me.TabPowerStages.Text = "TabPowerStages"
         Me.lbl_FSP060_CurrentPowerStage03.Name = "lbl_FSP060_CurrentPowerStage03"
-        Me.lbl_FSP060_CurrentPowerStage03.Location = New System.Drawing.Point(608, 138)
+        Me.lbl_FSP060_CurrentPowerStage03.Location = New System.Drawing.Point(8, 8)
         Me.lbl_FSP060_CurrentPowerStage02.Name = "lbl_FSP060_CurrentPowerStage02"
-        Me.lbl_FSP060_CurrentPowerStage02.Location = New System.Drawing.Point(758, 138)
+        Me.lbl_FSP060_CurrentPowerStage02.Location = New System.Drawing.Point(158, 8)
         Me.lbl_FSP060_CurrentPowerStage01.Name = "lbl_FSP060_CurrentPowerStage01"
-        Me.lbl_FSP060_CurrentPowerStage01.Location = New System.Drawing.Point(8, 164)
+        Me.lbl_FSP060_CurrentPowerStage01.Location = New System.Drawing.Point(308, 8)
         Me.lbl_FSP060_CurrentPowerStage03_Desc.Name = "lbl_FSP060_CurrentPowerStage03_Desc"
-        Me.lbl_FSP060_CurrentPowerStage03_Desc.Location = New System.Drawing.Point(158, 164)
+        Me.lbl_FSP060_CurrentPowerStage03_Desc.Location = New System.Drawing.Point(458, 8)
         Me.lbl_FSP060_CurrentPowerStage02_Desc.Name = "lbl_FSP060_CurrentPowerStage02_Desc"
-        Me.lbl_FSP060_CurrentPowerStage02_Desc.Location = New System.Drawing.Point(308, 164)
+        Me.lbl_FSP060_CurrentPowerStage02_Desc.Location = New System.Drawing.Point(608, 8)
         Me.lbl_FSP060_CurrentPowerStage01_Desc.Name = "lbl_FSP060_CurrentPowerStage01_Desc"
-        Me.lbl_FSP060_CurrentPowerStage01_Desc.Location = New System.Drawing.Point(458, 164)
+        Me.lbl_FSP060_CurrentPowerStage01_Desc.Location = New System.Drawing.Point(758, 8)
         Me.lbl_FSP060_CurrentPowerStages_Headline.Name = "lbl_FSP060_CurrentPowerStages_Headline"
-        Me.lbl_FSP060_CurrentPowerStages_Headline.Location = New System.Drawing.Point(608, 164)
+        Me.lbl_FSP060_CurrentPowerStages_Headline.Location = New System.Drawing.Point(8, 34)
         Me.lbl_FSP060_CurrentPowerStages_Rect.Name = "lbl_FSP060_CurrentPowerStages_Rect"
-        Me.lbl_FSP060_CurrentPowerStages_Rect.Location = New System.Drawing.Point(758, 164)
+        Me.lbl_FSP060_CurrentPowerStages_Rect.Location = New System.Drawing.Point(158, 34)
         Me.chk_FSP060_CurrentPowerStages_LiveView.Name = "chk_FSP060_CurrentPowerStages_LiveView"
         Me.chk_FSP060_CurrentPowerStages_LiveView.Text = "chk_FSP060_CurrentPowerStages_LiveView"
-        Me.chk_FSP060_CurrentPowerStages_LiveView.Location = New System.Drawing.Point(8, 190)
+        Me.chk_FSP060_CurrentPowerStages_LiveView.Location = New System.Drawing.Point(308, 34)
         Me.chk_FSP061_OffsetCorrectionPowerStages_LiveView.Name = "chk_FSP061_OffsetCorrectionPowerStages_LiveView"
         Me.chk_FSP061_OffsetCorrectionPowerStages_LiveView.Text = "chk_FSP061_OffsetCorrectionPowerStages_LiveView"
-        Me.chk_FSP061_OffsetCorrectionPowerStages_LiveView.Location = New System.Drawing.Point(158, 190)
+        Me.chk_FSP061_OffsetCorrectionPowerStages_LiveView.Location = New System.Drawing.Point(458, 34)
         Me.lbl_FSP061_OffsetCorrectionPowerStage03.Name = "lbl_FSP061_OffsetCorrectionPowerStage03"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage03.Location = New System.Drawing.Point(308, 190)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage03.Location = New System.Drawing.Point(608, 34)
         Me.lbl_FSP061_OffsetCorrectionPowerStage02.Name = "lbl_FSP061_OffsetCorrectionPowerStage02"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage02.Location = New System.Drawing.Point(458, 190)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage02.Location = New System.Drawing.Point(758, 34)
         Me.lbl_FSP061_OffsetCorrectionPowerStage01.Name = "lbl_FSP061_OffsetCorrectionPowerStage01"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage01.Location = New System.Drawing.Point(608, 190)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage01.Location = New System.Drawing.Point(8, 60)
         Me.lbl_FSP061_OffsetCorrectionPowerStage03_Desc.Name = "lbl_FSP061_OffsetCorrectionPowerStage03_Desc"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage03_Desc.Location = New System.Drawing.Point(758, 190)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage03_Desc.Location = New System.Drawing.Point(158, 60)
         Me.lbl_FSP061_OffsetCorrectionPowerStage02_Desc.Name = "lbl_FSP061_OffsetCorrectionPowerStage02_Desc"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage02_Desc.Location = New System.Drawing.Point(8, 216)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage02_Desc.Location = New System.Drawing.Point(308, 60)
         Me.lbl_FSP061_OffsetCorrectionPowerStage01_Desc.Name = "lbl_FSP061_OffsetCorrectionPowerStage01_Desc"
-        Me.lbl_FSP061_OffsetCorrectionPowerStage01_Desc.Location = New System.Drawing.Point(158, 216)
+        Me.lbl_FSP061_OffsetCorrectionPowerStage01_Desc.Location = New System.Drawing.Point(458, 60)
         Me.lbl_FSP061_OffsetCorrectionPowerStages.Name = "lbl_FSP061_OffsetCorrectionPowerStages"
-        Me.lbl_FSP061_OffsetCorrectionPowerStages.Location = New System.Drawing.Point(308, 216)
+        Me.lbl_FSP061_OffsetCorrectionPowerStages.Location = New System.Drawing.Point(608, 60)
         Me.lbl_FSP063_ActualValue_HV_DCLinkVoltage.Name = "lbl_FSP063_ActualValue_HV_DCLinkVoltage"
-        Me.lbl_FSP063_ActualValue_HV_DCLinkVoltage.Location = New System.Drawing.Point(158, 320)
+        Me.lbl_FSP063_ActualValue_HV_DCLinkVoltage.Location = New System.Drawing.Point(458, 112)
         Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage.Name = "lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage"
-        Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage.Location = New System.Drawing.Point(458, 216)
+        Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage.Location = New System.Drawing.Point(458, 86)
         Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent.Name = "lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent"
-        Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent.Location = New System.Drawing.Point(608, 216)
+        Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent.Location = New System.Drawing.Point(608, 86)
         Me.chk_FSP063_ActualValue_HV_DCLinkVoltage_LiveView.Name = "chk_FSP063_ActualValue_HV_DCLinkVoltage_LiveView"
         Me.chk_FSP063_ActualValue_HV_DCLinkVoltage_LiveView.Text = "chk_FSP063_ActualValue_HV_DCLinkVoltage_LiveView"
-        Me.chk_FSP063_ActualValue_HV_DCLinkVoltage_LiveView.Location = New System.Drawing.Point(308, 320)
+        Me.chk_FSP063_ActualValue_HV_DCLinkVoltage_LiveView.Location = New System.Drawing.Point(8, 112)
         Me.chk_FSP062_OffsetCorrectionGeneral_LiveView.Name = "chk_FSP062_OffsetCorrectionGeneral_LiveView"
         Me.chk_FSP062_OffsetCorrectionGeneral_LiveView.Text = "chk_FSP062_OffsetCorrectionGeneral_LiveView"
-        Me.chk_FSP062_OffsetCorrectionGeneral_LiveView.Location = New System.Drawing.Point(758, 216)
+        Me.chk_FSP062_OffsetCorrectionGeneral_LiveView.Location = New System.Drawing.Point(758, 86)
         Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage_Desc.Name = "lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage_Desc"
-        Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage_Desc.Location = New System.Drawing.Point(8, 242)
+        Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage_Desc.Location = New System.Drawing.Point(608, 112)
         Me.lbl_FSP063_VoltageDCLinkLowerHalf_Desc.Name = "lbl_FSP063_VoltageDCLinkLowerHalf_Desc"
-        Me.lbl_FSP063_VoltageDCLinkLowerHalf_Desc.Location = New System.Drawing.Point(158, 242)
+        Me.lbl_FSP063_VoltageDCLinkLowerHalf_Desc.Location = New System.Drawing.Point(758, 112)
         Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent_Desc.Name = "lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent_Desc"
-        Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent_Desc.Location = New System.Drawing.Point(308, 242)
+        Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent_Desc.Location = New System.Drawing.Point(8, 138)
         Me.lbl_FSP063_ActualValue_HV_DCLinkVoltage_Headline.Name = "lbl_FSP063_ActualValue_HV_DCLinkVoltage_Headline"
-        Me.lbl_FSP063_ActualValue_HV_DCLinkVoltage_Headline.Location = New System.Drawing.Point(458, 320)
+        Me.lbl_FSP063_ActualValue_HV_DCLinkVoltage_Headline.Location = New System.Drawing.Point(158, 138)
         Me.lbl_FSP062_OffsetCorrectionGeneral_Headline.Name = "lbl_FSP062_OffsetCorrectionGeneral_Headline"
-        Me.lbl_FSP062_OffsetCorrectionGeneral_Headline.Location = New System.Drawing.Point(458, 242)
+        Me.lbl_FSP062_OffsetCorrectionGeneral_Headline.Location = New System.Drawing.Point(308, 138)
         Me.lbl_FSP063_ActualValue_HV_DCLinkVoltage_Rect.Name = "lbl_FSP063_ActualValue_HV_DCLinkVoltage_Rect"
-        Me.lbl_FSP063_ActualValue_HV_DCLinkVoltage_Rect.Location = New System.Drawing.Point(608, 320)
+        Me.lbl_FSP063_ActualValue_HV_DCLinkVoltage_Rect.Location = New System.Drawing.Point(458, 138)
         Me.lbl_FSP062_OffsetCorrectionGeneral_Rect.Name = "lbl_FSP062_OffsetCorrectionGeneral_Rect"
-        Me.lbl_FSP062_OffsetCorrectionGeneral_Rect.Location = New System.Drawing.Point(608, 242)
+        Me.lbl_FSP062_OffsetCorrectionGeneral_Rect.Location = New System.Drawing.Point(608, 138)
         Me.btn_WriteInterlockConfigurationIntoModuleRAM.Name = "btn_WriteInterlockConfigurationIntoModuleRAM"
         Me.btn_WriteInterlockConfigurationIntoModuleRAM.Text = "btn_WriteInterlockConfigurationIntoModuleRAM"
-        Me.btn_WriteInterlockConfigurationIntoModuleRAM.Location = New System.Drawing.Point(758, 242)
+        Me.btn_WriteInterlockConfigurationIntoModuleRAM.Location = New System.Drawing.Point(758, 138)
         Me.TabUSIHighSpeedConfiguration.Name = "TabUSIHighSpeedConfiguration"
         Me.TabUSIHighSpeedConfiguration.Text = "TabUSIHighSpeedConfiguration"
         Me.muxc_USIHighSpeedReturnChannel_LowerWord.Name = "muxc_USIHighSpeedReturnChannel_LowerWord"
-        Me.muxc_USIHighSpeedReturnChannel_LowerWord.Location = New System.Drawing.Point(8, 268)
+        Me.muxc_USIHighSpeedReturnChannel_LowerWord.Location = New System.Drawing.Point(8, 164)
         Me.muxc_USIHighSpeedReturnChannel_UpperWord.Name = "muxc_USIHighSpeedReturnChannel_UpperWord"
-        Me.muxc_USIHighSpeedReturnChannel_UpperWord.Location = New System.Drawing.Point(158, 268)
+        Me.muxc_USIHighSpeedReturnChannel_UpperWord.Location = New System.Drawing.Point(158, 164)
         Me.lbl_USIHighSpeedReturnChannel_Line.Name = "lbl_USIHighSpeedReturnChannel_Line"
-        Me.lbl_USIHighSpeedReturnChannel_Line.Location = New System.Drawing.Point(308, 268)
+        Me.lbl_USIHighSpeedReturnChannel_Line.Location = New System.Drawing.Point(308, 164)
         Me.lbl_HighSpeedTransferChannels.Name = "lbl_HighSpeedTransferChannels"
-        Me.lbl_HighSpeedTransferChannels.Location = New System.Drawing.Point(458, 268)
+        Me.lbl_HighSpeedTransferChannels.Location = New System.Drawing.Point(458, 164)
         Me.lbl_USIHighSpeedReturnChannel_LowerWord.Name = "lbl_USIHighSpeedReturnChannel_LowerWord"
-        Me.lbl_USIHighSpeedReturnChannel_LowerWord.Location = New System.Drawing.Point(608, 268)
+        Me.lbl_USIHighSpeedReturnChannel_LowerWord.Location = New System.Drawing.Point(608, 164)
         Me.btn_USIHighSpeedReturnChannel.Name = "btn_USIHighSpeedReturnChannel"
         Me.btn_USIHighSpeedReturnChannel.Text = "btn_USIHighSpeedReturnChannel"
-        Me.btn_USIHighSpeedReturnChannel.Location = New System.Drawing.Point(758, 268)
+        Me.btn_USIHighSpeedReturnChannel.Location = New System.Drawing.Point(758, 164)
         Me.lbl_USIHighSpeedReturnChannel_UpperWord.Name = "lbl_USIHighSpeedReturnChannel_UpperWord"
-        Me.lbl_USIHighSpeedReturnChannel_UpperWord.Location = New System.Drawing.Point(8, 294)
+        Me.lbl_USIHighSpeedReturnChannel_UpperWord.Location = New System.Drawing.Point(8, 190)
         Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.Name = "btn_WriteUSIHighSpeedConfigurationIntoModuleRAM"
         Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.Text = "btn_WriteUSIHighSpeedConfigurationIntoModuleRAM"
-        Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.Location = New System.Drawing.Point(158, 294)
+        Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.Location = New System.Drawing.Point(158, 190)
         Me.lbl_HighSpeedTransferChannel_Frame.Name = "lbl_HighSpeedTransferChannel_Frame"
-        Me.lbl_HighSpeedTransferChannel_Frame.Location = New System.Drawing.Point(308, 294)
+        Me.lbl_HighSpeedTransferChannel_Frame.Location = New System.Drawing.Point(308, 190)
         Me.lbl_HideButtons.Name = "lbl_HideButtons"
-        Me.lbl_HideButtons.Location = New System.Drawing.Point(458, 294)
+        Me.lbl_HideButtons.Location = New System.Drawing.Point(458, 190)
         Me.lbl_FSP061_OffsetCorrectionPowerStages_Rect.Name = "lbl_FSP061_OffsetCorrectionPowerStages_Rect"
-        Me.lbl_FSP061_OffsetCorrectionPowerStages_Rect.Location = New System.Drawing.Point(608, 294)
+        Me.lbl_FSP061_OffsetCorrectionPowerStages_Rect.Location = New System.Drawing.Point(758, 60)
         Me.TabSetValues.Name = "TabSetValues"
         Me.TabSetValues.Text = "TabSetValues"
         Me.lbl_FSP072_SetValue_HVDCLinkVoltage_Desc.Name = "lbl_FSP072_SetValue_HVDCLinkVoltage_Desc"
-        Me.lbl_FSP072_SetValue_HVDCLinkVoltage_Desc.Location = New System.Drawing.Point(758, 320)
+        Me.lbl_FSP072_SetValue_HVDCLinkVoltage_Desc.Location = New System.Drawing.Point(608, 190)
         Me.lbl_SetValues_Headline.Name = "lbl_SetValues_Headline"
-        Me.lbl_SetValues_Headline.Location = New System.Drawing.Point(8, 346)
+        Me.lbl_SetValues_Headline.Location = New System.Drawing.Point(758, 190)
         Me.btn_FSP073_SendPwmValueJump.Name = "btn_FSP073_SendPwmValueJump"
         Me.btn_FSP073_SendPwmValueJump.Text = "btn_FSP073_SendPwmValueJump"
-        Me.btn_FSP073_SendPwmValueJump.Location = New System.Drawing.Point(158, 346)
+        Me.btn_FSP073_SendPwmValueJump.Location = New System.Drawing.Point(8, 216)
         Me.btn_FSP072_SendSetValue_HVDCLinkVoltage.Name = "btn_FSP072_SendSetValue_HVDCLinkVoltage"
         Me.btn_FSP072_SendSetValue_HVDCLinkVoltage.Text = "btn_FSP072_SendSetValue_HVDCLinkVoltage"
-        Me.btn_FSP072_SendSetValue_HVDCLinkVoltage.Location = New System.Drawing.Point(308, 346)
+        Me.btn_FSP072_SendSetValue_HVDCLinkVoltage.Location = New System.Drawing.Point(158, 216)
         Me.tbo_FSP072_SetValue_HVDCLinkVoltage.Name = "tbo_FSP072_SetValue_HVDCLinkVoltage"
-        Me.tbo_FSP072_SetValue_HVDCLinkVoltage.Location = New System.Drawing.Point(458, 346)
+        Me.tbo_FSP072_SetValue_HVDCLinkVoltage.Location = New System.Drawing.Point(308, 216)
         Me.tbo_FSP073_PwmValueJump.Name = "tbo_FSP073_PwmValueJump"
-        Me.tbo_FSP073_PwmValueJump.Location = New System.Drawing.Point(608, 346)
+        Me.tbo_FSP073_PwmValueJump.Location = New System.Drawing.Point(458, 216)
         Me.lbl_FSP073_PwmValueJump_Unit.Name = "lbl_FSP073_PwmValueJump_Unit"
-        Me.lbl_FSP073_PwmValueJump_Unit.Location = New System.Drawing.Point(758, 346)
+        Me.lbl_FSP073_PwmValueJump_Unit.Location = New System.Drawing.Point(608, 216)
         Me.lbl_FSP072_SetValue_HVDCLinkVoltage_Unit.Name = "lbl_FSP072_SetValue_HVDCLinkVoltage_Unit"
-        Me.lbl_FSP072_SetValue_HVDCLinkVoltage_Unit.Location = New System.Drawing.Point(8, 372)
+        Me.lbl_FSP072_SetValue_HVDCLinkVoltage_Unit.Location = New System.Drawing.Point(758, 216)
         Me.lbl_SetValues_Rect.Name = "lbl_SetValues_Rect"
-        Me.lbl_SetValues_Rect.Location = New System.Drawing.Point(158, 372)
+        Me.lbl_SetValues_Rect.Location = New System.Drawing.Point(8, 242)
         Me.lbl_FSP073_PwmValueJump.Name = "lbl_FSP073_PwmValueJump"
-        Me.lbl_FSP073_PwmValueJump.Location = New System.Drawing.Point(308, 372)
+        Me.lbl_FSP073_PwmValueJump.Location = New System.Drawing.Point(158, 242)
         Me.tc_TabControl.Controls.Add(Me.TabInterlockConfiguration)
         Me.Controls.Add(Me.lbl_Display_PI_Controller_PI_Part)
         Me.Controls.Add(Me.lbl_Display_PI_Controller_I_Part)
@@ -373,52 +373,52 @@ Partial Class frm_Gamma_t_Jump_7_0
         Me.TabEnvironmentData.Controls.Add(Me.lbl_Warnings)
         Me.TabEnvironmentData.Controls.Add(Me.lbl_Interlocks)
         Me.TabEnvironmentData.Controls.Add(Me.lbl_USIInHighspeed)
-        Me.Controls.Add(Me.lbl_PowerStagePWMisInLimit)
-        Me.Controls.Add(Me.lbl_WaterFlowMeasurementBelowWarningThreshold)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_PowerStagePWMisInLimit)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_WaterFlowMeasurementBelowWarningThreshold)
         Me.TabEnvironmentData.Controls.Add(Me.lbl_ModuleStatus)
         Me.Controls.Add(Me.lbl_ModuleWarnings)
         Me.Controls.Add(Me.lbl_ModuleWarnings_Rect)
         Me.Controls.Add(Me.lbl_ModuleStatus_Rect)
-        Me.Controls.Add(Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches)
         Me.Controls.Add(Me.lbl_FSP068_ActualValue_LVDCLinkVoltage)
-        Me.Controls.Add(Me.lbl_FSP067_ActualValue_OutputVoltage)
-        Me.Controls.Add(Me.lbl_FSP066_ActualValue_OutputCurrent)
-        Me.Controls.Add(Me.chk_ActualValues_LiveView)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_FSP067_ActualValue_OutputVoltage)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_FSP066_ActualValue_OutputCurrent)
+        Me.TabEnvironmentData.Controls.Add(Me.chk_ActualValues_LiveView)
         Me.Controls.Add(Me.lbl_ActualValues)
         Me.Controls.Add(Me.lbl_ActualValues_Rect)
         Me.Controls.Add(Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches_Desc)
         Me.Controls.Add(Me.lbl_FSP068_ActualValue_LVDCLinkVoltage_Desc)
         Me.Controls.Add(Me.lbl_FSP067_ActualValue_OutputVoltage_Desc)
         Me.Controls.Add(Me.lbl_FSP066_ActualValue_OutputCurrent_Desc)
-        Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.lbl_FSP070_WaterFlowMeasurement)
-        Me.Controls.Add(Me.chk_FSP070_WaterFlowMeasurement_LiveView)
+        Me.TabEnvironmentData.Controls.Add(Me.Label1)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_FSP070_WaterFlowMeasurement)
+        Me.TabEnvironmentData.Controls.Add(Me.chk_FSP070_WaterFlowMeasurement_LiveView)
         Me.Controls.Add(Me.lbl_WaterFlowMeasurement_Desc)
         Me.Controls.Add(Me.lbl_WaterFlowMeasurement_Rect)
         Me.TabInterlockConfiguration.Controls.Add(Me.InterlocklistControlVII_7_1)
         Me.tc_TabControl.Controls.Add(Me.TabPowerStages)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage03)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage02)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage01)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage03_Desc)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage02_Desc)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStage01_Desc)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStages_Headline)
-        Me.Controls.Add(Me.lbl_FSP060_CurrentPowerStages_Rect)
-        Me.Controls.Add(Me.chk_FSP060_CurrentPowerStages_LiveView)
-        Me.Controls.Add(Me.chk_FSP061_OffsetCorrectionPowerStages_LiveView)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage03)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage02)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage01)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage03_Desc)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage02_Desc)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage01_Desc)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStages)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage03)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage02)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage01)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage03_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage02_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStage01_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStages_Headline)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP060_CurrentPowerStages_Rect)
+        Me.TabPowerStages.Controls.Add(Me.chk_FSP060_CurrentPowerStages_LiveView)
+        Me.TabPowerStages.Controls.Add(Me.chk_FSP061_OffsetCorrectionPowerStages_LiveView)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage03)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage02)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage01)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage03_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage02_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStage01_Desc)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStages)
         Me.Controls.Add(Me.lbl_FSP063_ActualValue_HV_DCLinkVoltage)
-        Me.Controls.Add(Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage)
-        Me.Controls.Add(Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent)
-        Me.Controls.Add(Me.chk_FSP063_ActualValue_HV_DCLinkVoltage_LiveView)
-        Me.Controls.Add(Me.chk_FSP062_OffsetCorrectionGeneral_LiveView)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent)
+        Me.TabEnvironmentData.Controls.Add(Me.chk_FSP063_ActualValue_HV_DCLinkVoltage_LiveView)
+        Me.TabEnvironmentData.Controls.Add(Me.chk_FSP062_OffsetCorrectionGeneral_LiveView)
         Me.Controls.Add(Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage_Desc)
         Me.Controls.Add(Me.lbl_FSP063_VoltageDCLinkLowerHalf_Desc)
         Me.Controls.Add(Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent_Desc)
@@ -438,7 +438,7 @@ Partial Class frm_Gamma_t_Jump_7_0
         Me.Controls.Add(Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM)
         Me.Controls.Add(Me.lbl_HighSpeedTransferChannel_Frame)
         Me.Controls.Add(Me.lbl_HideButtons)
-        Me.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStages_Rect)
+        Me.TabPowerStages.Controls.Add(Me.lbl_FSP061_OffsetCorrectionPowerStages_Rect)
         Me.tc_TabControl.Controls.Add(Me.TabSetValues)
         Me.Controls.Add(Me.lbl_FSP072_SetValue_HVDCLinkVoltage_Desc)
         Me.Controls.Add(Me.lbl_SetValues_Headline)
