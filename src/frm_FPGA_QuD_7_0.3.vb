@@ -1,7 +1,0 @@
-Namespace Power_Config_Advanced
-Partial Class frm_FPGA_QuD_7_0
-    Inherits System.Windows.Forms.Form
-    Implements Ichk_AddConfigurationToParameters
-
-End Class
-End Namespace
