@@ -100,7 +100,7 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_0
                     strInterlockActuallySet = Convert.ToUInt64(e.sData.Substring(0, 2), 16)
                     strInterlockMemorized = Convert.ToUInt64(e.sData.Substring(2, 2), 16)
                     For TempVariable = 0 To 4
-                        InterlocklistControl.f_WriteInterlockNotPendingNotMemorizedIntoInterlockList(TempVariable, System.Convert.ToBoolean(mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(strInterlockMemorized, TempVariable)), System.Convert.ToBoolean(mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(strInterlockActuallySet, TempVariable)))
+                        InterlocklistControlVII_7_1.f_WriteInterlockNotPendingNotMemorizedIntoInterlockList(TempVariable, System.Convert.ToBoolean(mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(strInterlockMemorized, TempVariable)), System.Convert.ToBoolean(mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(strInterlockActuallySet, TempVariable)))
                     Next
                 Case mod_Convert.mod_Convert_FSPStringIntoInteger("FSP009_ModuleSerialNumber")
                     'Display serial number
@@ -123,11 +123,11 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_0
                         ' The read and copy calls that follow take no bit number, so the index is
                         ' set before them in every pass. The capture flags are set after the read
                         ' and before the copy.
-                        InterlocklistControl.piInterlockBitIndex = i
-                        Call InterlocklistControl.ReadInterlockDataFromInterlockList(-1)
-                        InterlocklistControl.pbCaptureMemorizedInterlock = Not mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(Masking, i)
-                        InterlocklistControl.pbCapturePendingInterlock = Not mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(Memorized, i)
-                        Call InterlocklistControl.CopyInterlockIntoInterlockList()
+                        InterlocklistControlVII_7_1.piInterlockBitIndex = i
+                        Call InterlocklistControlVII_7_1.ReadInterlockDataFromInterlockList(-1)
+                        InterlocklistControlVII_7_1.pbCaptureMemorizedInterlock = Not mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(Masking, i)
+                        InterlocklistControlVII_7_1.pbCapturePendingInterlock = Not mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(Memorized, i)
+                        Call InterlocklistControlVII_7_1.CopyInterlockIntoInterlockList()
                     Next
 
                 Case mod_Convert.mod_Convert_FSPStringIntoInteger("FSP030_SetValue_A")
@@ -196,12 +196,12 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_0
                     ' The interlock list receives the thresholds based only on its own live view
                     ' box, not the environment one. Indexes 0 to 3 are negative filtered, negative
                     ' direct, positive filtered and positive direct.
-                    If InterlocklistControl.pbchk_LiveView_Checked = True Then
-                        Call InterlocklistControl.f_WriteComparatorActualValuesIntoInterlockList(0, dThresholdAnIntlkNegFilter)
-                        Call InterlocklistControl.f_WriteComparatorActualValuesIntoInterlockList(1, dThresholdAnIntlkNegDirect)
-                        Call InterlocklistControl.f_WriteComparatorActualValuesIntoInterlockList(2, dThresholdAnIntlkPosFilter)
-                        Call InterlocklistControl.f_WriteComparatorActualValuesIntoInterlockList(3, dThresholdAnIntlkPosDirect)
-                        Call InterlocklistControl.RefreshInterlockList()
+                    If InterlocklistControlVII_7_1.pbchk_LiveView_Checked = True Then
+                        Call InterlocklistControlVII_7_1.f_WriteComparatorActualValuesIntoInterlockList(0, dThresholdAnIntlkNegFilter)
+                        Call InterlocklistControlVII_7_1.f_WriteComparatorActualValuesIntoInterlockList(1, dThresholdAnIntlkNegDirect)
+                        Call InterlocklistControlVII_7_1.f_WriteComparatorActualValuesIntoInterlockList(2, dThresholdAnIntlkPosFilter)
+                        Call InterlocklistControlVII_7_1.f_WriteComparatorActualValuesIntoInterlockList(3, dThresholdAnIntlkPosDirect)
+                        Call InterlocklistControlVII_7_1.RefreshInterlockList()
                     End If
 
                 Case mod_Convert.mod_Convert_FSPStringIntoInteger("FSP052_ComparatorValues")

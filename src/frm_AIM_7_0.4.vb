@@ -12,7 +12,6 @@ Imports System.ComponentModel
 Imports System.Reflection
 Imports System.Threading
 Imports System.Security.Permissions
-Imports ZedGraph
 Imports NationalInstruments
 Imports NationalInstruments.NI4882
 Imports ACU_Controls

@@ -1,3 +1,5 @@
+Imports System.Math
+
 Namespace Power_Config_Advanced
 Partial Friend Class frm_AIM_7_1
     Inherits System.Windows.Forms.Form

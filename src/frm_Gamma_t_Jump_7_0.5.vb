@@ -1,7 +1,6 @@
 Imports ACU_Controls.XR_USB_Driver_for_VB.NET_4_0
 Imports ACU_Controls
 Imports System.Runtime.InteropServices
-Imports ZedGraph
 Imports System.Linq
 
 Namespace Power_Config_Advanced

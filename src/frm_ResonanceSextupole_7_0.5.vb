@@ -1,3 +1,6 @@
+Imports ShowMessage
+Imports ShowMessage.ShowMessage
+
 Namespace Power_Config_Advanced
 Partial Friend Class frm_ResonanceSextupole_7_0
     Inherits System.Windows.Forms.Form

@@ -235,7 +235,7 @@ Partial Class uc_ADCCalibration_24Bits
         chk_ADCCalibrationLiveView.Checked = False
         chk_ADCCalibrationLiveView_CheckedChanged(chk_ADCCalibrationLiveView, Nothing)
         ' Listeners are told a measurement starts before the state machine is switched.
-        RaiseEvent evt_uc_StartOrEndOfDataMeasurementDetected(Me, New MyGenericEventArgs(True))
+        RaiseEvent evt_uc_StartOrEndOfDataMeasurementDetected(Me, New MyGenericEventArgs(True, 0, String.Empty, Nothing))
         iADCCalibrationState = enumADCCalibrationState.MeasuringValues
     End Sub
 
@@ -449,7 +449,7 @@ Partial Class uc_ADCCalibration_24Bits
 
             End If
             If authorized = Windows.Forms.DialogResult.OK Then
-                RaiseEvent evt_uc_StartOrEndOfCalibrationDetected(Me, New MyGenericEventArgs(True))
+                RaiseEvent evt_uc_StartOrEndOfCalibrationDetected(Me, New MyGenericEventArgs(True, 0, String.Empty, Nothing))
                 chk_ADCCalibrationLiveView.Checked = False
                 chk_ADCCalibrationLiveView_CheckedChanged(chk_ADCCalibrationLiveView, Nothing)
                 ' Saving stays disabled until calibration ends.
