@@ -1,0 +1,248 @@
+Imports System.Globalization
+Imports System.Linq
+Imports System.Threading
+Imports Power_Config_Advanced
+Imports Power_Config_Advanced.mod_Constants
+
+' The ADC, ADC 24 bits, ADIOM, AIM, 40xDIM, FPGA QuD and sextupole/gamma-t module forms, opened the way the
+' program opens them: the module type is set for a USI/module slot and mod_Functions_OpenSlaveModuleForm
+' creates the form. Requests are taken where the forms hand them on (mod_Events' event to frm_Main's USB send
+' buffer); replies go in through the program's own decoder entry, mod_USIDecoder.DecodeUSIString.
+' The program formats and parses numbers with a comma as decimal mark, so the tests run under de-DE.
+Public Class ADCFamilyTests
+    Implements IDisposable
+
+    Private ReadOnly lstRequests As New List(Of ACU_Controls.USICommunication)
+    Private ReadOnly lstOpenedForms As New List(Of Form)
+    Private ReadOnly ciPrevious As CultureInfo
+
+    Public Sub New()
+        ciPrevious = Thread.CurrentThread.CurrentCulture
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
+        mod_Variables.ProjectWideVariables.bFT_DeviceOpen = True
+        mod_Variables.ProjectWideVariables.bCurrentlyLoadingFile = False
+        AddHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, AddressOf RecordRequest
+        ' The module forms mark unsaved changes in frm_Main's title too, so the main window is open as in the program.
+        If mod_Functions.mod_Functions_FormSelect("frm_Main") Is Nothing Then
+            Dim frmMain As New frm_Main()
+            frmMain.Name = "frm_Main"
+            frmMain.WindowState = FormWindowState.Minimized
+            frmMain.Show()
+        End If
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        RemoveHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, AddressOf RecordRequest
+        For Each frm As Form In lstOpenedForms
+            mod_Variables.FriendGlobal_bReallyCloseTheFormDontMinimizeIt = True
+            frm.Close()
+            frm.Dispose()
+        Next
+        mod_Variables.ProjectWideVariables.bFT_DeviceOpen = False
+        Thread.CurrentThread.CurrentCulture = ciPrevious
+    End Sub
+
+    Private Sub RecordRequest(ByVal sender As Object, ByVal e As ACU_Controls.USICommunication)
+        lstRequests.Add(e)
+    End Sub
+
+    ''' <summary> Opens the form of the given module type (its mod_Constants name) at USI iUSINr, module iModuleNr as frm_Setup's slot does. </summary>
+    Private Function OpenModuleForm(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer) As Form
+        Dim eType As enum_PCAModuleTypeNumber = CType(System.Enum.Parse(GetType(enum_PCAModuleTypeNumber), sType), enum_PCAModuleTypeNumber)
+        Dim iTypes As Integer = System.Enum.GetValues(GetType(enum_PCAModuleTypeNumber)).Cast(Of Integer)().Max() + 1
+        If mod_Variables.FriendGlobal_strctAvailableModulesDefinition Is Nothing OrElse mod_Variables.FriendGlobal_strctAvailableModulesDefinition.Length < iTypes Then
+            ReDim Preserve mod_Variables.FriendGlobal_strctAvailableModulesDefinition(iTypes - 1)
+        End If
+        mod_Variables.FriendGlobal_strctAvailableModulesDefinition(eType).sPCADescriptionLong = eType.ToString()
+        mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MinRequirementsForPCA.iPCAModuleTypeNumber = eType
+        ' A module that answered the scan (attribute bit 0) with its descriptor's release fields.
+        mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).iAttributes = 1
+        mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_wHWMajorRelease = "01"
+        mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_wHWMinorRelease = "0000"
+        mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_wFWMajorRelease = "07"
+        mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_wFWMinorRelease = "0000"
+
+        Assert.True(mod_Functions.mod_Functions_OpenSlaveModuleForm(iUSINr, iModuleNr, True))
+        Dim frm As Form = mod_Functions.mod_Functions_FormSelect(iUSINr, iModuleNr)
+        Assert.NotNull(frm)
+        lstOpenedForms.Add(frm)
+        Application.DoEvents()          ' lets Shown run, after which the forms check their entries
+        lstRequests.Clear()
+        Return frm
+    End Function
+
+    Private Shared Function Find(Of T As Control)(ByVal frm As Form, ByVal sName As String) As T
+        Dim ctl As Control() = frm.Controls.Find(sName, True)
+        Assert.True(ctl.Length = 1, sName & " not found on " & frm.GetType().Name)
+        Return DirectCast(ctl(0), T)
+    End Function
+
+    ''' <summary> Brings the control's tab page to the front, as the user does before pressing it, and clicks it. </summary>
+    Private Shared Sub Press(ByVal frm As Form, ByVal sButton As String)
+        Dim btn As Button = Find(Of Button)(frm, sButton)
+        Dim ctl As Control = btn
+        While ctl IsNot Nothing
+            If TypeOf ctl Is TabPage Then DirectCast(ctl.Parent, TabControl).SelectedTab = DirectCast(ctl, TabPage)
+            ctl = ctl.Parent
+        End While
+        btn.PerformClick()
+    End Sub
+
+    ''' <summary> Answers the message boxes the program shows while sAction runs, as a user would; returns how many there were. </summary>
+    Private Shared Function AnswerMessages(ByVal sAction As Action) As Integer
+        Dim iAnswered As Integer = 0
+        Dim tmrAnswer As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler tmrAnswer.Tick, Sub()
+                                       For Each frmOpen As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                           If frmOpen.Modal Then
+                                               frmOpen.Close()
+                                               iAnswered += 1
+                                           End If
+                                       Next
+                                   End Sub
+        tmrAnswer.Start()
+        Try
+            sAction()
+        Finally
+            tmrAnswer.Stop()
+            tmrAnswer.Dispose()
+        End Try
+        Return iAnswered
+    End Function
+
+    Private Function Request(ByVal sRDWR As String, ByVal sFSP As String) As ACU_Controls.USICommunication
+        Dim lst = lstRequests.Where(Function(r) r.sRDWR = sRDWR And r.sFSPNr = sFSP).ToList()
+        Assert.True(lst.Count > 0, sRDWR & " " & sFSP & " was not put into the send buffer; got: " & String.Join(", ", lstRequests.Select(Function(r) r.sRDWR & " " & r.sFSPNr)))
+        Return lst.Last()
+    End Function
+
+    ''' <summary> Hands one module reply to the program's decoder: "#", USI and module as hex digits, FSP as two hex digits, data, 3 trailing characters. </summary>
+    Private Shared Sub HandReply(ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal iFSP As Integer, ByVal sData As String)
+        mod_USIDecoder.DecodeUSIString("#" & iUSINr.ToString("X1") & iModuleNr.ToString("X1") & iFSP.ToString("X2") & sData & "###")
+    End Sub
+
+#Region "One write job a form"
+    ' Each form's write button puts its request, for the form's own slot, into the send buffer. Where the
+    ' value is given: set value 1 V as 6 hex digits of 11 V / 2^31 steps ("0BA2E8"), 100 as 4 hex digits ("0064").
+    <Theory>
+    <InlineData("cPCAModuleType_ADIOMII_7_0", 1, 1, "tbo_SetValueA", "1,00", "btn_WriteSetValueA", "FSP030_SetValue_A", "0BA2E8")>
+    <InlineData("cPCAModuleType_ADIOMII_7_1", 1, 2, "tbo_SetValueA", "1,00", "btn_WriteSetValueA", "FSP030_SetValue_A", "0BA2E8")>
+    <InlineData("cPCAModuleType_ADIOMII_7_2", 1, 3, "tbo_SetValueA", "1,00", "btn_WriteSetValueA", "FSP030_SetValue_A", "0BA2E8")>
+    <InlineData("cPCAModuleType_ADIOM_7_0", 1, 4, "tbo_SetValueA", "1,00", "btn_WriteSetValueA", "FSP030_SetValue_A", "0BA2E8")>
+    <InlineData("cPCAModuleType_ADCII_7_0", 1, 5, "tbo_SetValue_A", "1,00", "btn_SendSetValueA", "FSP030_SetValue_A", "")>
+    <InlineData("cPCAModuleType_ADCII_7_1", 1, 6, "tbo_SetValue_A", "1,00", "btn_SendSetValueA", "FSP030_SetValue_A", "")>
+    <InlineData("cPCAModuleType_ADC24BitsClass1_7_0", 1, 7, "tbo_SetValue_A", "1,00", "btn_SendSetValueA", "FSP030_SetValue_A", "")>
+    <InlineData("cPCAModuleType_ADC24BitsClass2_7_0", 1, 8, "tbo_SetValue_A", "1,00", "btn_SendSetValueA", "FSP030_SetValue_A", "")>
+    <InlineData("cPCAModuleType_ADC24BitsClass2_7_1", 1, 9, "tbo_SetValue_A", "1,00", "btn_SendSetValueA", "FSP030_SetValue_A", "")>
+    <InlineData("cPCAModuleType_AIM_7_0", 1, 10, "", "", "btn_WriteDACSettingsIntoModuleRAM", "FSP062_DACGain_Offset", "")>
+    <InlineData("cPCAModuleType_AIM_7_1", 1, 11, "", "", "btn_WriteDACSettingsIntoModuleRAM", "FSP062_DACGain_Offset", "")>
+    <InlineData("cPCAModuleType_40xDIM_7_0", 1, 12, "", "", "btn_WriteInterlockConfigIntoModuleRAM", "FSP011_ModuleInterlocksMask_n", "")>
+    <InlineData("cPCAModuleType_40xDIM_7_1", 1, 13, "", "", "btn_WriteInterlockConfigIntoModuleRAM", "FSP011_ModuleInterlocksMask_n", "")>
+    <InlineData("cPCAModuleType_FPGA_QuD_7_0", 1, 14, "tbo_FSP030_SetValue_A_ForTripline_Emultation", "100", "btn_FSP030_SetValue_A_ForTripline_Emultation", "FSP030_SetValue_A_ForTripline_Emultation", "0064")>
+    <InlineData("cPCAModuleType_ChromaticitySextupole_7_0", 2, 1, "", "", "btn_WriteUSIHighSpeedConfigurationIntoModuleRAM", "FSP071_HighSpeed_ReturnChannel_SourceSelectionMux", "")>
+    <InlineData("cPCAModuleType_Gamma_t_Jump_7_0", 2, 2, "", "", "btn_WriteUSIHighSpeedConfigurationIntoModuleRAM", "FSP071_HighSpeed_ReturnChannel_SourceSelectionMux", "")>
+    <InlineData("cPCAModuleType_ResonanceSextupole_7_1", 2, 3, "", "", "btn_WriteUSIHighSpeedConfigurationIntoModuleRAM", "FSP071_HighSpeed_ReturnChannel_SourceSelectionMux", "")>
+    Public Sub WriteButtonPutsItsRequestIntoTheSendBuffer(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer,
+                                                          ByVal sTextBox As String, ByVal sText As String, ByVal sButton As String,
+                                                          ByVal sFSP As String, ByVal sExpectedData As String)
+        Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
+        If sTextBox <> "" Then Find(Of TextBox)(frm, sTextBox).Text = sText
+        Press(frm, sButton)
+
+        Dim r = Request("WR", sFSP)
+        Assert.Equal(iUSINr, r.iUSINr)
+        Assert.Equal(iModuleNr, r.iModuleNr)
+        Assert.False(String.IsNullOrEmpty(r.sOptFSPData))
+        If sExpectedData <> "" Then Assert.Equal(sExpectedData, r.sOptFSPData)
+    End Sub
+#End Region
+
+#Region "Decoders"
+    ' mod_USIDecoder_FPGAQuD_7_0: FSP070 carries the DAC 1 threshold in 5 hex digits of 5 V / (2^20 - 1); &H80000 is 2.5 V.
+    <Fact>
+    Public Sub FPGAQuDDecoderShowsTheDACThreshold()
+        Dim frm As Form = OpenModuleForm("cPCAModuleType_FPGA_QuD_7_0", 3, 1)
+
+        HandReply(3, 1, 70, "80000")
+
+        Assert.Equal("2,500V", Find(Of TextBox)(frm, "tbo_FSP070_OnCarriereBoard_DAC1ThrsVal").Text)
+    End Sub
+
+    ' mod_USIDecoder_ADC24BitClass1_7_0: FSP050 carries the +2.75 V rail first, 4 hex digits of 10 V / 2^15; &H2000 is 2.5 V.
+    <Fact>
+    Public Sub ADC24BitClass1DecoderTakesTheSupplyRail()
+        Dim frm As frm_ADC_24Bits_Class1_7_0 = DirectCast(OpenModuleForm("cPCAModuleType_ADC24BitsClass1_7_0", 3, 2), frm_ADC_24Bits_Class1_7_0)
+
+        HandReply(3, 2, 50, "2000" & New String("0"c, 28))
+
+        Assert.Equal(2.5, frm.FriendClass_dModuleAnalogPowerPos2_75V, 6)
+    End Sub
+
+    ' The reply decoder the ADIOM II 7.1 form got after 7.2: FSP009 shows the 8 serial number digits after the first four.
+    <Theory>
+    <InlineData("cPCAModuleType_ADIOMII_7_1", 3, 3)>
+    <InlineData("cPCAModuleType_ADIOMII_7_0", 3, 4)>
+    Public Sub ADIOMIISerialNumberReplyEndsInTheEnvironmentTab(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer)
+        Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
+
+        HandReply(iUSINr, iModuleNr, 9, "0000ABCD1234")
+
+        Assert.Equal("ABCD1234", Find(Of Label)(frm, "lbl_ModuleSerialNumber").Text)
+    End Sub
+
+    ' The resonance sextupole decodes 16 power stage currents (250 A full scale); stage 01 is the last group.
+    <Fact>
+    Public Sub ResonanceSextupoleShowsAllSixteenPowerStages()
+        Dim frm As Form = OpenModuleForm("cPCAModuleType_ResonanceSextupole_7_1", 3, 5)
+        Find(Of CheckBox)(frm, "chk_FSP060_CurrentPowerStages_LiveView").Checked = True
+
+        HandReply(3, 5, 60, "0200" & New String("0"c, 56) & "0100")
+
+        Assert.Equal("1,953A", Find(Of Label)(frm, "lbl_FSP060_CurrentPowerStage01").Text)
+        Assert.Equal("3,906A", Find(Of Label)(frm, "lbl_FSP060_CurrentPowerStage16").Text)
+    End Sub
+
+    ' A reply for another module position leaves the form's fields alone.
+    <Fact>
+    Public Sub ReplyForAnotherModuleIsNotShown()
+        Dim frm As Form = OpenModuleForm("cPCAModuleType_ADIOMII_7_2", 3, 6)
+        Dim sBefore As String = Find(Of Label)(frm, "lbl_ModuleSerialNumber").Text
+
+        HandReply(3, 7, 9, "0000ABCD1234")
+
+        Assert.Equal(sBefore, Find(Of Label)(frm, "lbl_ModuleSerialNumber").Text)
+    End Sub
+#End Region
+
+#Region "Rules and error paths"
+    ' A set value above 11 V is refused with a message, limited to 11 V and sent as such.
+    <Theory>
+    <InlineData("cPCAModuleType_ADIOMII_7_1", 4, 1)>
+    <InlineData("cPCAModuleType_ADIOM_7_0", 4, 2)>
+    Public Sub SetValueAboveTheRangeIsLimited(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer)
+        Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
+        Find(Of TextBox)(frm, "tbo_SetValueA").Text = "20"
+
+        Dim iMessages As Integer = AnswerMessages(Sub() Press(frm, "btn_WriteSetValueA"))
+
+        Assert.Equal(1, iMessages)
+        Assert.Equal("11,00", Find(Of TextBox)(frm, "tbo_SetValueA").Text)
+        Assert.Equal(mod_Convert.mod_Convert_DoubleToHexString(11.0, 6, 11.0, -11.0, 32, 5.122274161577754E-09), Request("WR", "FSP030_SetValue_A").sOptFSPData)
+    End Sub
+
+    ' The FPGA QuD pins are written bit by bit (FSP227 with USI, module, FSP 084, bit, value) once the
+    ' read-back of FSP084 and FSP088 has come in; the pins the read-back sets are not written back.
+    <Fact>
+    Public Sub FPGAQuDPinIsWrittenOnlyAfterTheReadBack()
+        Dim frm As frm_FPGA_QuD_7_0 = DirectCast(OpenModuleForm("cPCAModuleType_FPGA_QuD_7_0", 4, 3), frm_FPGA_QuD_7_0)
+        HandReply(4, 3, 84, "04")
+        Assert.DoesNotContain(lstRequests, Function(r) r.sFSPNr = "FSP227_SW_BitManipulationEnhanced")
+
+        HandReply(4, 3, 88, "00")
+        Find(Of CheckBox)(frm, "chk_FSP084_QuD_2_QuA_Pin1").Checked = True
+
+        Assert.Equal("4354011", Request("WR", "FSP227_SW_BitManipulationEnhanced").sOptFSPData)
+    End Sub
+#End Region
+
+End Class
