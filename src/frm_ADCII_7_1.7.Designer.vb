@@ -1,5 +1,6 @@
 ' The layout of frm_ADCII_7_1, whose designer part is missing: the plainest one that creates the controls
-' the form declares, names them and puts each where its code and its sibling versions read it from.
+' the form declares, names them and puts each where its code and its sibling versions read it from; text boxes
+' start with the sibling versions' values, or 0 where a number is entered.
 Namespace Power_Config_Advanced
 Partial Class frm_ADCII_7_1
     Inherits System.Windows.Forms.Form
@@ -214,6 +215,7 @@ Partial Class frm_ADCII_7_1
         Me.lbl_ModuleName.Name = "lbl_ModuleName"
         Me.lbl_ModuleName.Location = New System.Drawing.Point(158, 164)
         Me.tbo_ModuleName.Name = "tbo_ModuleName"
+        Me.tbo_ModuleName.Text = "- - -"
         Me.tbo_ModuleName.Location = New System.Drawing.Point(308, 164)
         Me.lbl_CompPosUnfiltered.Name = "lbl_CompPosUnfiltered"
         Me.lbl_CompPosUnfiltered.Location = New System.Drawing.Point(458, 164)
@@ -273,7 +275,7 @@ Partial Class frm_ADCII_7_1
         Me.lbl_CorrFator.Name = "lbl_CorrFator"
         Me.lbl_CorrFator.Location = New System.Drawing.Point(308, 268)
         Me.lbl_SelectedCorrFactor.Name = "lbl_SelectedCorrFactor"
-        Me.lbl_SelectedCorrFactor.Location = New System.Drawing.Point(608, 268)
+        Me.lbl_SelectedCorrFactor.Location = New System.Drawing.Point(458, 268)
         Me.UserControl_DataLogger.Name = "UserControl_DataLogger"
         Me.UserControl_DataLogger.Location = New System.Drawing.Point(8, 16)
         Me.lbl_TempControl_PI_Controller_PI_Part.Name = "lbl_TempControl_PI_Controller_PI_Part"
@@ -317,6 +319,7 @@ Partial Class frm_ADCII_7_1
         Me.PiControllerControl.Name = "PiControllerControl"
         Me.PiControllerControl.Location = New System.Drawing.Point(8, 566)
         Me.tbo_SetValue_A.Name = "tbo_SetValue_A"
+        Me.tbo_SetValue_A.Text = "20"
         Me.tbo_SetValue_A.Location = New System.Drawing.Point(608, 34)
         Me.btn_ReadTempContrPIConfiguration.Name = "btn_ReadTempContrPIConfiguration"
         Me.btn_ReadTempContrPIConfiguration.Text = "btn_ReadTempContrPIConfiguration"
@@ -336,7 +339,7 @@ Partial Class frm_ADCII_7_1
         Me.lbl_SetValueA.Name = "lbl_SetValueA"
         Me.lbl_SetValueA.Location = New System.Drawing.Point(308, 60)
         Me.lbl_CorrFatorRect.Name = "lbl_CorrFatorRect"
-        Me.lbl_CorrFatorRect.Location = New System.Drawing.Point(458, 268)
+        Me.lbl_CorrFatorRect.Location = New System.Drawing.Point(608, 268)
         Me.TabUSI2RAM.Name = "TabUSI2RAM"
         Me.TabUSI2RAM.Text = "TabUSI2RAM"
         Me.UserControl_USI2RAM_Bridge.Name = "UserControl_USI2RAM_Bridge"

@@ -1,5 +1,6 @@
 ' The layout of frm_ADC_24Bits_Class2_7_0, whose designer part is missing: the plainest one that creates the controls
-' the form declares, names them and puts each where its code and its sibling versions read it from.
+' the form declares, names them and puts each where its code and its sibling versions read it from; text boxes
+' start with the sibling versions' values, or 0 where a number is entered.
 Namespace Power_Config_Advanced
 Partial Class frm_ADC_24Bits_Class2_7_0
     Inherits System.Windows.Forms.Form
@@ -272,6 +273,7 @@ Partial Class frm_ADC_24Bits_Class2_7_0
         Me.lbl_Display_Actual_Value.Name = "lbl_Display_Actual_Value"
         Me.lbl_Display_Actual_Value.Location = New System.Drawing.Point(608, 138)
         Me.tbo_SetValue_A.Name = "tbo_SetValue_A"
+        Me.tbo_SetValue_A.Text = "20"
         Me.tbo_SetValue_A.Location = New System.Drawing.Point(308, 86)
         Me.PiControllerControl.Name = "PiControllerControl"
         Me.PiControllerControl.Location = New System.Drawing.Point(8, 618)

@@ -1,5 +1,6 @@
 ' The layout of frm_ADIOMII_7_0, whose designer part is missing: the plainest one that creates the controls
-' the form declares, names them and puts each where its code and its sibling versions read it from.
+' the form declares, names them and puts each where its code and its sibling versions read it from; text boxes
+' start with the sibling versions' values, or 0 where a number is entered.
 Namespace Power_Config_Advanced
 Partial Class frm_ADIOMII_7_0
     Inherits System.Windows.Forms.Form
@@ -613,18 +614,25 @@ Partial Class frm_ADIOMII_7_0
         Me.btn_WriteSetValueB.Text = "btn_WriteSetValueB"
         Me.btn_WriteSetValueB.Location = New System.Drawing.Point(608, 86)
         Me.tbo_SetValueC.Name = "tbo_SetValueC"
+        Me.tbo_SetValueC.Text = "0"
         Me.tbo_SetValueC.Location = New System.Drawing.Point(758, 86)
         Me.tbo_SetValueD.Name = "tbo_SetValueD"
+        Me.tbo_SetValueD.Text = "0"
         Me.tbo_SetValueD.Location = New System.Drawing.Point(8, 112)
         Me.tbo_SetValueA.Name = "tbo_SetValueA"
+        Me.tbo_SetValueA.Text = "0"
         Me.tbo_SetValueA.Location = New System.Drawing.Point(158, 112)
         Me.tbo_SetValueB.Name = "tbo_SetValueB"
+        Me.tbo_SetValueB.Text = "0"
         Me.tbo_SetValueB.Location = New System.Drawing.Point(308, 112)
         Me.tbo_BlockingTimeForReclosing.Name = "tbo_BlockingTimeForReclosing"
+        Me.tbo_BlockingTimeForReclosing.Text = "0"
         Me.tbo_BlockingTimeForReclosing.Location = New System.Drawing.Point(458, 112)
         Me.tbo_BlockingTimeBeforeControllerEnables.Name = "tbo_BlockingTimeBeforeControllerEnables"
+        Me.tbo_BlockingTimeBeforeControllerEnables.Text = "0"
         Me.tbo_BlockingTimeBeforeControllerEnables.Location = New System.Drawing.Point(608, 112)
         Me.tbo_ChargingTimeForTheCapacitorBank.Name = "tbo_ChargingTimeForTheCapacitorBank"
+        Me.tbo_ChargingTimeForTheCapacitorBank.Text = "0"
         Me.tbo_ChargingTimeForTheCapacitorBank.Location = New System.Drawing.Point(758, 112)
         Me.btn_WriteSetValueA.Name = "btn_WriteSetValueA"
         Me.btn_WriteSetValueA.Text = "btn_WriteSetValueA"
@@ -777,6 +785,7 @@ Partial Class frm_ADIOMII_7_0
         Me.chk_UseMultiplexer.Text = "chk_UseMultiplexer"
         Me.chk_UseMultiplexer.Location = New System.Drawing.Point(758, 86)
         Me.tbo_NmbOfIgnoredADCResultOutputs.Name = "tbo_NmbOfIgnoredADCResultOutputs"
+        Me.tbo_NmbOfIgnoredADCResultOutputs.Text = "16"
         Me.tbo_NmbOfIgnoredADCResultOutputs.Location = New System.Drawing.Point(8, 112)
         Me.chk_ADCMuxChannel4.Name = "chk_ADCMuxChannel4"
         Me.chk_ADCMuxChannel4.Text = "chk_ADCMuxChannel4"
@@ -871,12 +880,16 @@ Partial Class frm_ADIOMII_7_0
         Me.lbl_DACOffset.Name = "lbl_DACOffset"
         Me.lbl_DACOffset.Location = New System.Drawing.Point(8, 320)
         Me.tbo_DACGain_4.Name = "tbo_DACGain_4"
+        Me.tbo_DACGain_4.Text = "1"
         Me.tbo_DACGain_4.Location = New System.Drawing.Point(158, 320)
         Me.tbo_DACGain_3.Name = "tbo_DACGain_3"
+        Me.tbo_DACGain_3.Text = "1"
         Me.tbo_DACGain_3.Location = New System.Drawing.Point(308, 320)
         Me.tbo_DACGain_1.Name = "tbo_DACGain_1"
+        Me.tbo_DACGain_1.Text = "1"
         Me.tbo_DACGain_1.Location = New System.Drawing.Point(458, 320)
         Me.tbo_DACGain_2.Name = "tbo_DACGain_2"
+        Me.tbo_DACGain_2.Text = "1"
         Me.tbo_DACGain_2.Location = New System.Drawing.Point(608, 320)
         Me.Label198.Name = "Label198"
         Me.Label198.Location = New System.Drawing.Point(8, 8)
@@ -887,12 +900,16 @@ Partial Class frm_ADIOMII_7_0
         Me.Label201.Name = "Label201"
         Me.Label201.Location = New System.Drawing.Point(458, 8)
         Me.tbo_DACOffset_4.Name = "tbo_DACOffset_4"
+        Me.tbo_DACOffset_4.Text = "0"
         Me.tbo_DACOffset_4.Location = New System.Drawing.Point(758, 320)
         Me.tbo_DACOffset_3.Name = "tbo_DACOffset_3"
+        Me.tbo_DACOffset_3.Text = "0"
         Me.tbo_DACOffset_3.Location = New System.Drawing.Point(8, 346)
         Me.tbo_DACOffset_1.Name = "tbo_DACOffset_1"
+        Me.tbo_DACOffset_1.Text = "0"
         Me.tbo_DACOffset_1.Location = New System.Drawing.Point(158, 346)
         Me.tbo_DACOffset_2.Name = "tbo_DACOffset_2"
+        Me.tbo_DACOffset_2.Text = "0"
         Me.tbo_DACOffset_2.Location = New System.Drawing.Point(308, 346)
         Me.lbl_Info.Name = "lbl_Info"
         Me.lbl_Info.Location = New System.Drawing.Point(758, 8)

@@ -1,5 +1,6 @@
 ' The layout of frm_ChromaticitySextupole_7_0, whose designer part is missing: the plainest one that creates the controls
-' the form declares, names them and puts each where its code and its sibling versions read it from.
+' the form declares, names them and puts each where its code and its sibling versions read it from; text boxes
+' start with the sibling versions' values, or 0 where a number is entered.
 Namespace Power_Config_Advanced
 Partial Class frm_ChromaticitySextupole_7_0
     Inherits System.Windows.Forms.Form
@@ -190,13 +191,13 @@ Partial Class frm_ChromaticitySextupole_7_0
         Me.lbl_USIInHighspeed.Name = "lbl_USIInHighspeed"
         Me.lbl_USIInHighspeed.Location = New System.Drawing.Point(608, 34)
         Me.lbl_PowerStagePWMisInLimit.Name = "lbl_PowerStagePWMisInLimit"
-        Me.lbl_PowerStagePWMisInLimit.Location = New System.Drawing.Point(158, 86)
+        Me.lbl_PowerStagePWMisInLimit.Location = New System.Drawing.Point(758, 34)
         Me.lbl_WaterFlowMeasurementBelowWarningThreshold.Name = "lbl_WaterFlowMeasurementBelowWarningThreshold"
-        Me.lbl_WaterFlowMeasurementBelowWarningThreshold.Location = New System.Drawing.Point(458, 86)
+        Me.lbl_WaterFlowMeasurementBelowWarningThreshold.Location = New System.Drawing.Point(8, 60)
         Me.lbl_FanUnitIndicatesWarning.Name = "lbl_FanUnitIndicatesWarning"
-        Me.lbl_FanUnitIndicatesWarning.Location = New System.Drawing.Point(308, 86)
+        Me.lbl_FanUnitIndicatesWarning.Location = New System.Drawing.Point(158, 60)
         Me.lbl_ModuleStatus.Name = "lbl_ModuleStatus"
-        Me.lbl_ModuleStatus.Location = New System.Drawing.Point(758, 34)
+        Me.lbl_ModuleStatus.Location = New System.Drawing.Point(308, 60)
         Me.lbl_ModuleWarnings.Name = "lbl_ModuleWarnings"
         Me.lbl_ModuleWarnings.Location = New System.Drawing.Point(458, 60)
         Me.lbl_ModuleWarnings_Rect.Name = "lbl_ModuleWarnings_Rect"
@@ -204,16 +205,16 @@ Partial Class frm_ChromaticitySextupole_7_0
         Me.lbl_ModuleStatus_Rect.Name = "lbl_ModuleStatus_Rect"
         Me.lbl_ModuleStatus_Rect.Location = New System.Drawing.Point(758, 60)
         Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches.Name = "lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches"
-        Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches.Location = New System.Drawing.Point(758, 60)
+        Me.lbl_FSP069_ActualValue_SumOfCurrentViaAllPowerStageBranches.Location = New System.Drawing.Point(458, 60)
         Me.lbl_FSP068_ActualValue_DCLinkVoltage.Name = "lbl_FSP068_ActualValue_DCLinkVoltage"
-        Me.lbl_FSP068_ActualValue_DCLinkVoltage.Location = New System.Drawing.Point(758, 86)
+        Me.lbl_FSP068_ActualValue_DCLinkVoltage.Location = New System.Drawing.Point(608, 60)
         Me.lbl_FSP067_ActualValue_OutputVoltage.Name = "lbl_FSP067_ActualValue_OutputVoltage"
-        Me.lbl_FSP067_ActualValue_OutputVoltage.Location = New System.Drawing.Point(608, 86)
+        Me.lbl_FSP067_ActualValue_OutputVoltage.Location = New System.Drawing.Point(758, 60)
         Me.lbl_FSP066_ActualValue_OutputCurrent.Name = "lbl_FSP066_ActualValue_OutputCurrent"
-        Me.lbl_FSP066_ActualValue_OutputCurrent.Location = New System.Drawing.Point(158, 112)
+        Me.lbl_FSP066_ActualValue_OutputCurrent.Location = New System.Drawing.Point(8, 86)
         Me.chk_ActualValues_LiveView.Name = "chk_ActualValues_LiveView"
         Me.chk_ActualValues_LiveView.Text = "chk_ActualValues_LiveView"
-        Me.chk_ActualValues_LiveView.Location = New System.Drawing.Point(158, 60)
+        Me.chk_ActualValues_LiveView.Location = New System.Drawing.Point(158, 86)
         Me.lbl_ActualValues.Name = "lbl_ActualValues"
         Me.lbl_ActualValues.Location = New System.Drawing.Point(8, 86)
         Me.lbl_ActualValues_Rect.Name = "lbl_ActualValues_Rect"
@@ -227,12 +228,12 @@ Partial Class frm_ChromaticitySextupole_7_0
         Me.lbl_FSP066_ActualValue_OutputCurrent_Desc.Name = "lbl_FSP066_ActualValue_OutputCurrent_Desc"
         Me.lbl_FSP066_ActualValue_OutputCurrent_Desc.Location = New System.Drawing.Point(758, 86)
         Me.Label1.Name = "Label1"
-        Me.Label1.Location = New System.Drawing.Point(8, 60)
+        Me.Label1.Location = New System.Drawing.Point(308, 86)
         Me.lbl_FSP070_WaterFlowMeasurement.Name = "lbl_FSP070_WaterFlowMeasurement"
-        Me.lbl_FSP070_WaterFlowMeasurement.Location = New System.Drawing.Point(8, 86)
+        Me.lbl_FSP070_WaterFlowMeasurement.Location = New System.Drawing.Point(458, 86)
         Me.chk_FSP070_WaterFlowMeasurement_LiveView.Name = "chk_FSP070_WaterFlowMeasurement_LiveView"
         Me.chk_FSP070_WaterFlowMeasurement_LiveView.Text = "chk_FSP070_WaterFlowMeasurement_LiveView"
-        Me.chk_FSP070_WaterFlowMeasurement_LiveView.Location = New System.Drawing.Point(608, 60)
+        Me.chk_FSP070_WaterFlowMeasurement_LiveView.Location = New System.Drawing.Point(608, 86)
         Me.lbl_WaterFlowMeasurement_Desc.Name = "lbl_WaterFlowMeasurement_Desc"
         Me.lbl_WaterFlowMeasurement_Desc.Location = New System.Drawing.Point(8, 112)
         Me.lbl_WaterFlowMeasurement_Rect.Name = "lbl_WaterFlowMeasurement_Rect"
@@ -318,17 +319,17 @@ Partial Class frm_ChromaticitySextupole_7_0
         Me.lbl_FSP061_OffsetCorrectionPowerStages.Name = "lbl_FSP061_OffsetCorrectionPowerStages"
         Me.lbl_FSP061_OffsetCorrectionPowerStages.Location = New System.Drawing.Point(608, 138)
         Me.lbl_FSP063_VoltageDCLinkLowerHalf.Name = "lbl_FSP063_VoltageDCLinkLowerHalf"
-        Me.lbl_FSP063_VoltageDCLinkLowerHalf.Location = New System.Drawing.Point(8, 112)
+        Me.lbl_FSP063_VoltageDCLinkLowerHalf.Location = New System.Drawing.Point(758, 86)
         Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage.Name = "lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage"
-        Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage.Location = New System.Drawing.Point(458, 112)
+        Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage.Location = New System.Drawing.Point(8, 112)
         Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent.Name = "lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent"
-        Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent.Location = New System.Drawing.Point(308, 112)
+        Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent.Location = New System.Drawing.Point(158, 112)
         Me.chk_FSP063_VoltageDCLinkLowerHalf_LiveView.Name = "chk_FSP063_VoltageDCLinkLowerHalf_LiveView"
         Me.chk_FSP063_VoltageDCLinkLowerHalf_LiveView.Text = "chk_FSP063_VoltageDCLinkLowerHalf_LiveView"
-        Me.chk_FSP063_VoltageDCLinkLowerHalf_LiveView.Location = New System.Drawing.Point(458, 60)
+        Me.chk_FSP063_VoltageDCLinkLowerHalf_LiveView.Location = New System.Drawing.Point(308, 112)
         Me.chk_FSP062_OffsetCorrectionGeneral_LiveView.Name = "chk_FSP062_OffsetCorrectionGeneral_LiveView"
         Me.chk_FSP062_OffsetCorrectionGeneral_LiveView.Text = "chk_FSP062_OffsetCorrectionGeneral_LiveView"
-        Me.chk_FSP062_OffsetCorrectionGeneral_LiveView.Location = New System.Drawing.Point(308, 60)
+        Me.chk_FSP062_OffsetCorrectionGeneral_LiveView.Location = New System.Drawing.Point(458, 112)
         Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage_Desc.Name = "lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage_Desc"
         Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage_Desc.Location = New System.Drawing.Point(308, 112)
         Me.lbl_FSP063_VoltageDCLinkLowerHalf_Desc.Name = "lbl_FSP063_VoltageDCLinkLowerHalf_Desc"

@@ -1,5 +1,6 @@
 ' The layout of frm_Gamma_t_Jump_7_0, whose designer part is missing: the plainest one that creates the controls
-' the form declares, names them and puts each where its code and its sibling versions read it from.
+' the form declares, names them and puts each where its code and its sibling versions read it from; text boxes
+' start with the sibling versions' values, or 0 where a number is entered.
 Namespace Power_Config_Advanced
 Partial Class frm_Gamma_t_Jump_7_0
     Inherits System.Windows.Forms.Form
@@ -273,10 +274,10 @@ Partial Class frm_Gamma_t_Jump_7_0
         Me.lbl_FSP062_OffsetCorrectionGeneral_OutputCurrent.Location = New System.Drawing.Point(608, 86)
         Me.chk_FSP063_ActualValue_HV_DCLinkVoltage_LiveView.Name = "chk_FSP063_ActualValue_HV_DCLinkVoltage_LiveView"
         Me.chk_FSP063_ActualValue_HV_DCLinkVoltage_LiveView.Text = "chk_FSP063_ActualValue_HV_DCLinkVoltage_LiveView"
-        Me.chk_FSP063_ActualValue_HV_DCLinkVoltage_LiveView.Location = New System.Drawing.Point(8, 112)
+        Me.chk_FSP063_ActualValue_HV_DCLinkVoltage_LiveView.Location = New System.Drawing.Point(758, 86)
         Me.chk_FSP062_OffsetCorrectionGeneral_LiveView.Name = "chk_FSP062_OffsetCorrectionGeneral_LiveView"
         Me.chk_FSP062_OffsetCorrectionGeneral_LiveView.Text = "chk_FSP062_OffsetCorrectionGeneral_LiveView"
-        Me.chk_FSP062_OffsetCorrectionGeneral_LiveView.Location = New System.Drawing.Point(758, 86)
+        Me.chk_FSP062_OffsetCorrectionGeneral_LiveView.Location = New System.Drawing.Point(8, 112)
         Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage_Desc.Name = "lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage_Desc"
         Me.lbl_FSP062_OffsetCorrectionGeneral_OutputVoltage_Desc.Location = New System.Drawing.Point(608, 112)
         Me.lbl_FSP063_VoltageDCLinkLowerHalf_Desc.Name = "lbl_FSP063_VoltageDCLinkLowerHalf_Desc"
@@ -333,8 +334,10 @@ Partial Class frm_Gamma_t_Jump_7_0
         Me.btn_FSP072_SendSetValue_HVDCLinkVoltage.Text = "btn_FSP072_SendSetValue_HVDCLinkVoltage"
         Me.btn_FSP072_SendSetValue_HVDCLinkVoltage.Location = New System.Drawing.Point(158, 216)
         Me.tbo_FSP072_SetValue_HVDCLinkVoltage.Name = "tbo_FSP072_SetValue_HVDCLinkVoltage"
+        Me.tbo_FSP072_SetValue_HVDCLinkVoltage.Text = "0"
         Me.tbo_FSP072_SetValue_HVDCLinkVoltage.Location = New System.Drawing.Point(308, 216)
         Me.tbo_FSP073_PwmValueJump.Name = "tbo_FSP073_PwmValueJump"
+        Me.tbo_FSP073_PwmValueJump.Text = "0"
         Me.tbo_FSP073_PwmValueJump.Location = New System.Drawing.Point(458, 216)
         Me.lbl_FSP073_PwmValueJump_Unit.Name = "lbl_FSP073_PwmValueJump_Unit"
         Me.lbl_FSP073_PwmValueJump_Unit.Location = New System.Drawing.Point(608, 216)

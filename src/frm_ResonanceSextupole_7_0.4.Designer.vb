@@ -1,5 +1,6 @@
 ' The layout of frm_ResonanceSextupole_7_0, whose designer part is missing: the plainest one that creates the controls
-' the form declares, names them and puts each where its code and its sibling versions read it from.
+' the form declares, names them and puts each where its code and its sibling versions read it from; text boxes
+' start with the sibling versions' values, or 0 where a number is entered.
 Namespace Power_Config_Advanced
 Partial Class frm_ResonanceSextupole_7_0
     Inherits System.Windows.Forms.Form
