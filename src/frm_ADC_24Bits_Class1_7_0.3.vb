@@ -238,7 +238,7 @@ Partial Friend Class frm_ADC_24Bits_Class1_7_0
     End Sub
 
     '   SetTemperatureControllerConfiguration 
-    Private Sub SetTemperatureControllerConfiguration()
+    Private Sub SetTemperatureControllerConfiguration() Handles btn_SetConfiguration.Click
         '-----------------------------------------------------------------------
 
         'Write to Underlying Modul

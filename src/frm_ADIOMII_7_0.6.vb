@@ -15,7 +15,7 @@ Partial Friend Class frm_ADIOMII_7_0
     ''' 12 (nibble bits), 24 (fixed word) and 14 (LED flashing). Each payload is a header byte from
     ''' GenICJXFSPConfig_RegAddr_RDnWR_nByteWord_Mode followed by the data word.
     ''' </summary>
-    Friend Sub SetICHausConfiguration()
+    Friend Sub SetICHausConfiguration() Handles ctr_ICJXIOBitsNibble3.ControlChanged, ctr_ICJXIOBitsNibble0.ControlChanged, ctr_ICJXIOBitsNibble1.ControlChanged, ctr_ICJXIOBitsNibble2.ControlChanged, btn_WriteICJXConfiguartionIntoModuleRAM.Click
         Dim ilConfigWord As Int64
         Dim bfsp090_bRDnWR As Boolean = False 'True: Read; False: Write
         Dim bfsp090_bDW2n As Boolean = True 'False: Word; True: Double Word

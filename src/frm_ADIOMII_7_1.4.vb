@@ -207,7 +207,7 @@ Partial Friend Class frm_ADIOMII_7_1
         SendModuleParameters(False)
     End Sub
 
-    Friend Sub Configure_ICJX_Chip()
+    Friend Sub Configure_ICJX_Chip() Handles btn_ConfigureICJXChipWithStaticDefaultValues.Click
         ' Configure front end to accept very fast chagnes of input
         If bFormCompletelyLoaded = True Then
             ' The four FSP070 words are sent one after another in this order, and only once the

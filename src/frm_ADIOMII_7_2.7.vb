@@ -309,7 +309,7 @@ Partial Class frm_ADIOMII_7_2
         SendModuleParameters(False)
     End Sub
 
-    Friend Sub WriteFSP070_Configure_ICJX_Chip()
+    Friend Sub WriteFSP070_Configure_ICJX_Chip() Handles btn_ConfigureICJXChipWithStaticDefaultValues.Click
         ' Configure front end to accept very fast chagnes of input
         If bFormCompletelyLoaded = True Then
             ' The four FSP070 words are sent one after another in this order, and only once the

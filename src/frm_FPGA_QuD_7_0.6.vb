@@ -87,6 +87,18 @@ Partial Friend Class frm_FPGA_QuD_7_0
 
 #Region "Read buttons"
 
+    ''' <summary>
+    ''' Writes the data source of the four external board DACs in the layout the decoder reads back:
+    ''' two zero digits, then one hex digit each for DAC4, DAC3, DAC2 and DAC1.
+    ''' </summary>
+    Private Sub btn_Write_FSP061_Dt2DAC_OnExternalBoard_Sel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Write_FSP061_Dt2DAC_OnExternalBoard_Sel.Click
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP061_Dt2DAC_OnExternalBoard_Sel", "00" & _
+                                          muxCtrl_OnExternalBoard_DAC4.f_sMuxSelectedIndexAsHexValue() & _
+                                          muxCtrl_OnExternalBoard_DAC3.f_sMuxSelectedIndexAsHexValue() & _
+                                          muxCtrl_OnExternalBoard_DAC2.f_sMuxSelectedIndexAsHexValue() & _
+                                          muxCtrl_OnExternalBoard_DAC1.f_sMuxSelectedIndexAsHexValue())
+    End Sub
+
     Private Sub btn_Read_FSP061_Dt2DAC_OnExternalBoard_Sel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Read_FSP061_Dt2DAC_OnExternalBoard_Sel.Click
         mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP061_Dt2DAC_OnExternalBoard_Sel", "")
     End Sub
