@@ -120,6 +120,33 @@ Partial Friend Class frm_FPGA_QuD_7_0
 
 #End Region
 
+#Region "On carrier board DAC thresholds"
+
+    ''' <summary>
+    ''' Writes the four on carrier board DAC thresholds (FSP070 to FSP073) in the form the decoder reads them
+    ''' back: five hex digits of 5 V / (2^20 - 1); the boxes may carry the "V" the read-back shows.
+    ''' </summary>
+    Private Sub btn_Write_OnCarrierBoard_DACThresholdValuesIntoFSPs_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Write_OnCarrierBoard_DACThresholdValuesIntoFSPs.Click
+        Dim atbo_Threshold() As TextBox = {tbo_FSP070_OnCarriereBoard_DAC1ThrsVal, tbo_FSP071__OnCarriereBoard_DAC2ThrsVal, tbo_FSP072__OnCarriereBoard_DAC3ThrsVal, tbo_FSP073__OnCarriereBoard_DAC4ThrsVal}
+        Dim asFSP() As String = {"FSP070_OnCarrierBoard_DAC1ThrsVal", "FSP071_OnCarrierBoard_DAC2ThrsVal", "FSP072_OnCarrierBoard_DAC3ThrsVal", "FSP073_OnCarrierBoard_DAC4ThrsVal"}
+        For iDAC As Integer = 0 To 3
+            Dim dThreshold As Double = mod_Convert_StringToDouble(atbo_Threshold(iDAC).Text.Replace("V", ""))
+            mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, asFSP(iDAC), _
+                                              mod_Convert_LongToHexString(CLng(dThreshold * (2 ^ 20 - 1) / 5), 5))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Sets or clears bit 0 of FSP083 (on carrier board DAC threshold configuration), as the FSP066 check boxes do
+    ''' with their bits.
+    ''' </summary>
+    Private Sub chk_Write_FSP083_Bit0_OnCarrierBoard_DACThrsConfig_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk_Write_FSP083_Bit0_OnCarrierBoard_DACThrsConfig.CheckedChanged
+        mod_General_GenericFSP_BitManipulation(strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP083_Bit0_OnBoardDACThrsConfig", 0, chk_Write_FSP083_Bit0_OnCarrierBoard_DACThrsConfig.Checked)
+        chk_Write_FSP083_Bit0_OnCarrierBoard_DACThrsConfig.BackColor = If(chk_Write_FSP083_Bit0_OnCarrierBoard_DACThrsConfig.Checked, Color.LightGreen, Color.LightCoral)
+    End Sub
+
+#End Region
+
 #Region "FSP066 and FSP069 data acquisition"
 
     ''' <summary>
