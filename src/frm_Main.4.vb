@@ -310,8 +310,8 @@ Partial Class frm_Main
     ''' the culture in use.
     ''' </summary>
     Private Sub ChangeCulture()
-        System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
-        System.Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo("en-US")
+        System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("de-DE")
+        System.Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo("de-DE")
         lbl_SystemCulture.Text = "Culture: " & System.Threading.Thread.CurrentThread.CurrentCulture.Name
     End Sub
 
