@@ -3,7 +3,6 @@ Partial Class frm_MFU_SE_7_4
     Inherits System.Windows.Forms.Form
     Implements ISendModuleConfiguration, Ichk_AddConfigurationToParameters
 
-    Private Const cdMinDACOffsetValue As Double = -10.0
 
 #Region "ISendModuleConfiguration"
     ''' <summary>

@@ -13,11 +13,6 @@ Partial Class frm_MFU_7_2
     Implements Ichk_AddConfigurationToParameters
 
     ' Dieses Formular wird vollständig geladen
-    ''' <summary>
-    ''' Offset entries are limited to -10..10 when the box is left, a narrower band than the ±11
-    ''' passed to the hex conversion when sending.
-    ''' </summary>
-    Private Const cdMinDACOffsetValue As Double = -10.0
 
 
 #Region "Sendewerte in die Module übertragen bzw. Read-Befehle an die Module senden, um Info über Parameter zu erhalten "

@@ -8,11 +8,6 @@ Partial Class frm_MFU_SE_7_0
     Implements ISendModuleConfiguration
     Implements Ichk_AddConfigurationToParameters
 
-    ''' <summary>
-    ''' This is the lower limit of the DAC offset check. The upper limit is the literal 10 in the
-    ''' offset Leave handler.
-    ''' </summary>
-    Private Const cdMinDACOffsetValue As Double = -10
 
     ''' <summary>
     ''' Sends every controller-tab setting as a series of WR writes, in the order below. The

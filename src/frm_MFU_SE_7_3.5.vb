@@ -16,11 +16,6 @@ Partial Class frm_MFU_SE_7_3
 
     'Form constants
     '**************
-    ''' <summary>
-    ''' The offset range is symmetric: this value is the lower limit and its negation, +10, is the
-    ''' upper limit.
-    ''' </summary>
-    Private Const cdMinDACOffsetValue As Double = -10
 
 
 #Region "ISendModuleConfiguration Implementations"

@@ -33,12 +33,12 @@ Partial Public Class uc_MFUPSUData
 
 #End Region
 
-    Const cdPosCurrentMaxValue As Double = 30000, cdPosVoltageMaxValue As Double = 2000, cdNegCurrentMaxValue As Double = -30000 'this is not the maximum current value of the current source but a default global max/min value in order to prevent wrong entries by the customer while generating a new XML file
 
     ''' <summary>
     ''' Loads the default values for all textboxes
     ''' </summary>
-    Private Sub LoadThisUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LoadThisUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs) _
+    Handles Me.Load
 
         ' The flag stays True while every default is written and is cleared only at the end of
         ' this method.
@@ -145,16 +145,20 @@ Partial Public Class uc_MFUPSUData
 
     End Sub
 
-    Private Sub tbo_PSUName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbo_PSUName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Handles tbo_PSUName.TextChanged
         ' The name is copied to the global on every keystroke, without any check.
         ProjectWideVariables.sPowerConverterDeviceName = tbo_PSUName.Text
     End Sub
 
-    Private Sub tbo_LoadName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbo_LoadName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Handles tbo_LoadName.TextChanged
         ProjectWideVariables.sPowerConverterLoadName = tbo_LoadName.Text
     End Sub
 
-    Private Sub cbo_SetValue_PhysicalQuantity_X_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbo_SetValue_PhysicalQuantity_X_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Handles cbo_SetValue_PhysicalQuantity_A.SelectedIndexChanged, cbo_SetValue_PhysicalQuantity_B.SelectedIndexChanged, _
+    cbo_SetValue_PhysicalQuantity_C.SelectedIndexChanged, cbo_SetValue_PhysicalQuantity_D.SelectedIndexChanged
         Try
             If bParentFormCompletelyLoaded Then
                 Dim cbo As ComboBox = CType(sender, ComboBox)
@@ -169,7 +173,9 @@ Partial Public Class uc_MFUPSUData
         End Try
     End Sub
 
-    Private Sub tbo_PSUData_with_A_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbo_PSUData_with_A_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Handles tbo_ImaxPositive.Leave, tbo_ImaxNegative.Leave, tbo_IminPositive.Leave, tbo_IminNegative.Leave, _
+    tbo_InominalPositive.Leave, tbo_InominalNegative.Leave, tbo_Ip10VValue.Leave, tbo_DCCT10Volts.Leave
         If bParentFormCompletelyLoaded Then
             Dim tbo As TextBox = CType(sender, TextBox)
             ' Drops the "tbo_" prefix for messages, e.g. "tbo_ImaxPositive" becomes
@@ -194,7 +200,8 @@ Partial Public Class uc_MFUPSUData
         End If
     End Sub
 
-    Private Sub tbo_PSUData_with_V_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbo_PSUData_with_V_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Handles tbo_ULoad10VValue.Leave, tbo_ULoadMax.Leave, tbo_Ud10VValue.Leave, tbo_UdOpenCircuit.Leave
         If bParentFormCompletelyLoaded Then
             Dim tbo As TextBox = CType(sender, TextBox)
             Dim sFieldName As String = mod_Functions_StringRight(tbo.Name, tbo.Name.Length - 4)
@@ -202,7 +209,8 @@ Partial Public Class uc_MFUPSUData
         End If
     End Sub
 
-    Private Sub tbo_PSUData_with_ms_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbo_PSUData_with_ms_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Handles tbo_MaxFlattop.Leave, tbo_MaxRampDown.Leave, tbo_MaxRampUp.Leave
         If bParentFormCompletelyLoaded Then
             Dim tbo As TextBox = CType(sender, TextBox)
             Dim sFieldName As String = mod_Functions_StringRight(tbo.Name, tbo.Name.Length - 4)
@@ -221,7 +229,8 @@ Partial Public Class uc_MFUPSUData
         End If
     End Sub
 
-    Private Sub tbo_PSUData_with_Ohm_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbo_PSUData_with_Ohm_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Handles tbo_IPBurden.Leave, tbo_IEarthBurden.Leave, tbo_LoadResistor.Leave
         If bParentFormCompletelyLoaded Then
             Dim tbo As TextBox = CType(sender, TextBox)
             Dim sFieldName As String = mod_Functions_StringRight(tbo.Name, tbo.Name.Length - 4)
@@ -235,7 +244,8 @@ Partial Public Class uc_MFUPSUData
         End If
     End Sub
 
-    Private Sub tbo_PSUData_with_mH_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbo_PSUData_with_mH_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Handles tbo_LoadInductance.Leave
         If bParentFormCompletelyLoaded Then
             Dim tbo As TextBox = CType(sender, TextBox)
             Dim sFieldName As String = mod_Functions_StringRight(tbo.Name, tbo.Name.Length - 4)
@@ -243,7 +253,8 @@ Partial Public Class uc_MFUPSUData
         End If
     End Sub
 
-    Private Sub tbo_PSUData_with_Hz_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbo_PSUData_with_Hz_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Handles tbo_MaxRepetitionRate.Leave
         If bParentFormCompletelyLoaded Then
             Dim tbo As TextBox = CType(sender, TextBox)
             Dim sFieldName As String = mod_Functions_StringRight(tbo.Name, tbo.Name.Length - 4)
@@ -251,7 +262,8 @@ Partial Public Class uc_MFUPSUData
         End If
     End Sub
 
-    Private Sub tbo_PSUData_with_LitersPerMin_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbo_PSUData_with_LitersPerMin_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Handles tbo_H2OFlow.Leave
         If bParentFormCompletelyLoaded Then
             Dim tbo As TextBox = CType(sender, TextBox)
             Dim sFieldName As String = mod_Functions_StringRight(tbo.Name, tbo.Name.Length - 4)
@@ -259,7 +271,9 @@ Partial Public Class uc_MFUPSUData
         End If
     End Sub
 
-    Private Sub tbo_PSUData_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbo_PSUData_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Handles tbo_TransducerRatio.Leave, tbo_AccuracyBase.Leave, tbo_AccuracyExponent.Leave, tbo_ActualValueBFactor.Leave, _
+    tbo_PSUName.Leave, tbo_LoadName.Leave
         If bParentFormCompletelyLoaded Then
             Dim tbo As TextBox = CType(sender, TextBox)
             Dim sFieldName As String = mod_Functions_StringRight(tbo.Name, tbo.Name.Length - 4)
@@ -284,7 +298,8 @@ Partial Public Class uc_MFUPSUData
         End If
     End Sub
 
-    Private Sub chk_CopyFactor_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chk_CopyFactor_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Handles chk_CopyFactor.CheckedChanged
         If chk_CopyFactor.Checked Then
             ' When checked, B cannot be edited and mirrors A. B is also published here directly,
             ' so it does not wait for the next global update.
@@ -301,7 +316,8 @@ Partial Public Class uc_MFUPSUData
         End If
     End Sub
 
-    Private Sub tbo_ForActualValueAFactorCalculation_TextChange(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbo_ForActualValueAFactorCalculation_TextChange(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Handles tbo_ImaxPositive.TextChanged, tbo_DCCT10Volts.TextChanged
         Dim dImaxPositive, dDCCT10Volts As Double
         If Double.TryParse(tbo_ImaxPositive.Text, dImaxPositive) And Double.TryParse(tbo_DCCT10Volts.Text, dDCCT10Volts) Then
             ' A zero or negative value in either field resets A to 1.000000 without a message.
