@@ -150,11 +150,11 @@ Partial Friend Class frm_MFU_7_2
     ''' <summary>
     ''' This forwards send requests raised by the user controls to the shared USB send buffer.
     ''' </summary>
-    Private Sub evt_UserControl_______evt_WriteIntoUSBSendBuffer(ByVal sender As Object, ByVal e As ACU_Controls.USICommunication)
+    Private Sub evt_UserControl_______evt_WriteIntoUSBSendBuffer(ByVal sender As Object, ByVal e As ACU_Controls.USICommunication) Handles UserControl_MFULogbook.evt_WriteIntoUSBSendBuffer, UserControl_MFURemoteControl.evt_WriteIntoUSBSendBuffer
         mod_Events_WriteIntoUSBSendBuffer(sender, e)
     End Sub
 
-    Private Sub LoadThisForm_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LoadThisForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Set the form name as window caption
         Me.Text = Me.Name
 
@@ -292,7 +292,7 @@ Partial Friend Class frm_MFU_7_2
         mod_Functions_RemoveCommonHandlers(Me, evt_modFunctions_GetFocusVariableEventHandler)
     End Sub
 
-    Private Sub FormShownForTheFirstTime()
+    Private Sub FormShownForTheFirstTime() Handles Me.Shown
 
 
         UserControl_MFUintScope.uc_MFUintScope_Shown()
@@ -309,7 +309,7 @@ Partial Friend Class frm_MFU_7_2
 
     End Sub
 
-    Private Sub CloseThisForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub CloseThisForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Only UserClosing is acted on. Other close reasons let the form close without calling
         ' RemoveHandlers.
@@ -344,7 +344,7 @@ Partial Friend Class frm_MFU_7_2
     ''' USI-to-system combo boxes are refilled in both cases.
     ''' </summary>
     Private Sub TabControl_GotFocus_Me_Activated(ByVal sender As Object, ByVal e As System.EventArgs) _
-    Handles TabControl.GotFocus
+    Handles TabControl.GotFocus, Me.Activated
         ' ADDED 20.12.2011
         UserControl_MFUUSIHighSpeedConfiguration.FillUSIToSystemMuxControlComboBoxes(False, False, Nothing)
     End Sub
@@ -390,7 +390,7 @@ Partial Friend Class frm_MFU_7_2
 
     End Sub
 
-    Private Sub chk_EnvironmentLiveView_CheckedChanged()
+    Private Sub chk_EnvironmentLiveView_CheckedChanged() Handles chk_EnvironmentLiveView.CheckedChanged
         If chk_EnvironmentLiveView.Checked Then
             chk_EnvironmentLiveView.BackColor = ProjectWideConstants.cColorLightGreen
             chk_EnvironmentLiveView.Text = "Live View Enabled"
@@ -400,7 +400,7 @@ Partial Friend Class frm_MFU_7_2
         End If
     End Sub
 
-    Private Sub chk_AddConfigurationToParameters_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chk_AddConfigurationToParameters_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk_AddConfigurationToParameters.CheckedChanged
         If chk_AddConfigurationToParameters.Checked Then
             chk_AddConfigurationToParameters.BackColor = ProjectWideConstants.cColorLightGreen
             chk_AddConfigurationToParameters.Text = "Add MFU configuration to parameters"
@@ -413,7 +413,7 @@ Partial Friend Class frm_MFU_7_2
 
     End Sub
 
-    Private Sub btn_SetMFUSystemClock_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btn_SetMFUSystemClock_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_SetMFURealTimeClock.Click
         ' No is the default button, so pressing Enter does not set the clock.
         If ShowMsg("Would you like to set the MFU real-time clock?", "", ShowMsgImage.Question, ShowMsgButtons.OK_No, ShowMsgDefaultButton.No_Is_Default, "Set MFU real time clock", "Microsoft Sans Serif", 8) = DialogResult.Yes Then
             ' The device clock is set from the PC's local time at the moment of confirmation.

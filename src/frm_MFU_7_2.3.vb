@@ -607,7 +607,7 @@ Partial Class frm_MFU_7_2
     ''' Toggles the enable state label
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub chk_ControllerLiveView_CheckedChanged()
+    Private Sub chk_ControllerLiveView_CheckedChanged() Handles chk_ControllerLiveView.CheckedChanged
         ' Back colour and text are set together in both branches, so the indicator never shows one
         ' state's colour with the other state's text.
         If chk_ControllerLiveView.Checked = True Then
@@ -623,7 +623,7 @@ Partial Class frm_MFU_7_2
     ''' Sends the controller configuration tab parameters
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub btn_WriteTabParam_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_WriteTabParam_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteTabParam.Click
         ' All work happens in SendControllerConfTabParameters. Sender and event arguments are not
         ' used.
         SendControllerConfTabParameters()

@@ -131,7 +131,7 @@ Partial Class frm_MFU_7_2
     '--------------------------------------------------
     ' MFU Config - DifferenceMultiplierControl1
     '--------------------------------------------------
-    Private Sub WriteDifferenceMultiplierSettingsIntoMFURAM_Click()
+    Private Sub WriteDifferenceMultiplierSettingsIntoMFURAM_Click() Handles btn_MFUModuleWriteDifferenceMultiplierSettingsIntoMFURAM.Click
         ' Multiplier 3 comes first and multiplier 1 last in FSP061.
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP061_DifferenceCalculatorMultiplier", DifferenceMultiplierControl3.f_sMultiplierAsHexValue & DifferenceMultiplierControl2.f_sMultiplierAsHexValue & DifferenceMultiplierControl1.f_sMultiplierAsHexValue)
     End Sub
@@ -173,7 +173,7 @@ Partial Class frm_MFU_7_2
     End Sub
 
 
-    Private Sub btn_MFUModuleWriteDACConfiguartionIntoMFURAM_Click()
+    Private Sub btn_MFUModuleWriteDACConfiguartionIntoMFURAM_Click() Handles btn_MFUModuleWriteDACConfiguartionIntoMFURAM.Click
         Dim lFSPxxx_Value As Long = 0
         ' Sourcemultiplexer
         lFSPxxx_Value = mod_Functions_GenerateBitValue(0, MuxControlDAC1.pbInvertedOutput)
@@ -241,19 +241,19 @@ Partial Class frm_MFU_7_2
     ''' Each set value is read straight from its text box and converted with the same parameters as
     ''' the DAC offsets.
     ''' </summary>
-    Private Sub ControllerSendSetValueA_Click(sender As Object, e As EventArgs)
+    Private Sub ControllerSendSetValueA_Click(sender As Object, e As EventArgs) Handles btn_ControllerConfiguration_SendSetValueA.Click
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP030_SetValue_A", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ControllerSetValueA.Text), 6, 11.0, -11.0, 32, 5.122274161577754E-09))
     End Sub
-    Private Sub ControllerSendSetValueB_Click(sender As Object, e As EventArgs)
+    Private Sub ControllerSendSetValueB_Click(sender As Object, e As EventArgs) Handles btn_ControllerConfiguration_SendSetValueB.Click
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP031_SetValue_B", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ControllerSetValueB.Text), 6, 11.0, -11.0, 32, 5.122274161577754E-09))
     End Sub
-    Private Sub ControllerSendSetValueC_Click(sender As Object, e As EventArgs)
+    Private Sub ControllerSendSetValueC_Click(sender As Object, e As EventArgs) Handles btn_ControllerConfiguration_SendSetValueC.Click
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP032_SetValue_C", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ControllerSetValueC.Text), 6, 11.0, -11.0, 32, 5.122274161577754E-09))
     End Sub
-    Private Sub ControllerSendSetValueD_Click(sender As Object, e As EventArgs)
+    Private Sub ControllerSendSetValueD_Click(sender As Object, e As EventArgs) Handles btn_ControllerConfiguration_SendSetValueD.Click
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP033_SetValue_D", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ControllerSetValueD.Text), 6, 11.0, -11.0, 32, 5.122274161577754E-09))
     End Sub
-    Private Sub ControllerSetValueX_Leave(sender As Object, e As EventArgs)
+    Private Sub ControllerSetValueX_Leave(sender As Object, e As EventArgs) Handles tbo_ControllerSetValueA.Leave, tbo_ControllerSetValueB.Leave, tbo_ControllerSetValueC.Leave, tbo_ControllerSetValueD.Leave
         Dim objTBElement As TextBox = CType(sender, TextBox)
         Dim strDeviceSetValue As String = Microsoft.VisualBasic.Right(objTBElement.Name, Len(objTBElement.Name) - 4)
 
@@ -267,7 +267,7 @@ Partial Class frm_MFU_7_2
     '--------------------------------------------------
     ' frm_MFU_7x1 - Control Configuration - Expert Mode
     '--------------------------------------------------
-    Private Sub chb_ControllerConfig_ExpertMode_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chb_ControllerConfig_ExpertMode_CheckedChanged(sender As Object, e As EventArgs) Handles chb_ControllerConfig_ExpertMode.CheckedChanged
 
         ControllerConfig_ExpertModeCheck()
 
