@@ -12,7 +12,7 @@ Partial Public Class uc_MFUintScope_4ch
     ''' Once a command has been written into the SendBuffer, the name of the parent form has to be forwarded, so this parent form can
     ''' send the command via USB to the device or generate this command based upon the name passed to this event
     ''' </summary>
-    Public Event evt_WriteIntoUSBSendBuffer As evt_WriteIntoUSBSendBufferEventHandler
+    Friend Event evt_WriteIntoUSBSendBuffer As evt_WriteIntoUSBSendBufferEventHandler
 
     Private lNmbOfDownloadedValues As Long
     Private iReadBackTriggerStatus As Integer
