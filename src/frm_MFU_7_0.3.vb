@@ -416,7 +416,7 @@ Partial Class frm_MFU_7_0
     ''' <summary>
     ''' Only changes the look of the live-view box. Nothing is sent to the device here.
     ''' </summary>
-    Private Sub chk_ControllerLiveView_CheckedChanged()
+    Private Sub chk_ControllerLiveView_CheckedChanged() Handles chk_ControllerLiveView.CheckedChanged
         ' A CheckBox reports Checked as True for both the checked and the indeterminate state, so
         ' an indeterminate box also shows as enabled.
         If chk_ControllerLiveView.Checked = True Then
@@ -434,7 +434,7 @@ Partial Class frm_MFU_7_0
 #Region "Event listeners for module_SQUIDcontrols"
     'This tab communicates directly with the module
 
-    Private Sub btn_WriteTabParam_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_WriteTabParam_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteTabParam.Click
         '*************************************************************************************************
         ' A new common click for controller configuration tab calculates and goes the data to the module
         '*************************************************************************************************

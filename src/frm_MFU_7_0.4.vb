@@ -96,7 +96,7 @@ Partial Friend Class frm_MFU_7_0
 
     End Sub
 
-    Private Sub WriteDifferenceMultiplierSettingsIntoMFURAM_Click()
+    Private Sub WriteDifferenceMultiplierSettingsIntoMFURAM_Click() Handles btn_MFUModuleWriteDifferenceMultiplierSettingsIntoMFURAM.Click
         ' Multipliers go out as 3, 2, 1, so the last field belongs to control 1.
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP061_DifferenceCalculatorMultiplier", DifferenceMultiplierControl3.f_sMultiplierAsHexValue + _
             DifferenceMultiplierControl2.f_sMultiplierAsHexValue + DifferenceMultiplierControl1.f_sMultiplierAsHexValue)
@@ -133,7 +133,7 @@ Partial Friend Class frm_MFU_7_0
     End Sub
 
     'procedure=FSP110_DACxSourceSelectionMultiplexer
-    Private Sub btn_MFUModuleWriteDACConfiguartionIntoMFURAM_Click()
+    Private Sub btn_MFUModuleWriteDACConfiguartionIntoMFURAM_Click() Handles btn_MFUModuleWriteDACConfiguartionIntoMFURAM.Click
         Dim lTempValue As Long = 0
 
         lTempValue = mod_Functions_GenerateBitValue(0, MuxControlDAC1.pbInvertedOutput)
@@ -158,7 +158,7 @@ Partial Friend Class frm_MFU_7_0
 
     End Sub
 
-    Private Sub tbo_DAC_x_Gain_TextBox_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbo_DAC_x_Gain_TextBox_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbo_DACGain_1.Leave, tbo_DACGain_2.Leave, tbo_DACGain_3.Leave, tbo_DACGain_4.Leave
         Dim TextboxModule As TextBox = DirectCast(sender, TextBox)
         ' Strips the four-character "tbo_" prefix, so "tbo_DACGain_4" becomes "DACGain_4" for the
         ' message text. A name shorter than four characters makes Right throw ArgumentException.
@@ -170,7 +170,7 @@ Partial Friend Class frm_MFU_7_0
         End If
     End Sub
 
-    Private Sub tbo_DAC_x_Offset_TextBox_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbo_DAC_x_Offset_TextBox_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbo_DACOffset_1.Leave, tbo_DACOffset_2.Leave, tbo_DACOffset_3.Leave, tbo_DACOffset_4.Leave
         Dim TextboxModule As TextBox = DirectCast(sender, TextBox)
         Dim sDACOffset As String = Microsoft.VisualBasic.Right(TextboxModule.Name, Len(TextboxModule.Name) - 4)
         If bFormCompletelyLoaded Then
@@ -185,23 +185,23 @@ Partial Friend Class frm_MFU_7_0
     ''' Sends the box text as it stands at click time. The range check lives only in the Leave
     ''' handler.
     ''' </summary>
-    Private Sub ControllerSendSetValueA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ControllerSendSetValueA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ControllerConfiguration_SendSetValueA.Click
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP030_SetValue_A", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ControllerSetValueA.Text), 6, 11, -11, 32, 0.000000005122274161577754))
     End Sub
 
-    Private Sub ControllerSendSetValueB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ControllerSendSetValueB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ControllerConfiguration_SendSetValueB.Click
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP031_SetValue_B", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ControllerSetValueB.Text), 6, 11, -11, 32, 0.000000005122274161577754))
     End Sub
 
-    Private Sub ControllerSendSetValueC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ControllerSendSetValueC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ControllerConfiguration_SendSetValueC.Click
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP032_SetValue_C", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ControllerSetValueC.Text), 6, 11, -11, 32, 0.000000005122274161577754))
     End Sub
 
-    Private Sub ControllerSendSetValueD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ControllerSendSetValueD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ControllerConfiguration_SendSetValueD.Click
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP033_SetValue_D", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ControllerSetValueD.Text), 6, 11, -11, 32, 0.000000005122274161577754))
     End Sub
 
-    Private Sub ControllerSetValueX_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ControllerSetValueX_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbo_ControllerSetValueA.Leave, tbo_ControllerSetValueB.Leave, tbo_ControllerSetValueC.Leave, tbo_ControllerSetValueD.Leave
         Dim TextboxModule As TextBox = DirectCast(sender, TextBox)
         ' "tbo_ControllerSetValueA" gives "ControllerSetValueA", which the message uses.
         Dim sSetValue As String = Microsoft.VisualBasic.Right(TextboxModule.Name, Len(TextboxModule.Name) - 4)
@@ -211,7 +211,7 @@ Partial Friend Class frm_MFU_7_0
                         "The set value must not", "V", "0.00", sSetValue, False)
     End Sub
 
-    Private Sub chb_ControllerConfig_ExpertMode_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chb_ControllerConfig_ExpertMode_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chb_ControllerConfig_ExpertMode.CheckedChanged
         ControllerConfig_ExpertModeCheck()
     End Sub
 

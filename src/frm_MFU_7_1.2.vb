@@ -471,7 +471,7 @@ Partial Class frm_MFU_7_1
     ''' Keeps the checkbox colour and text in step with Checked. Both branches set both properties,
     ''' so neither is left over from the previous state.
     ''' </summary>
-    Private Sub chk_ControllerLiveView_CheckedChanged()
+    Private Sub chk_ControllerLiveView_CheckedChanged() Handles chk_ControllerLiveView.CheckedChanged
         If (chk_ControllerLiveView.Checked) Then
             chk_ControllerLiveView.BackColor = mod_Constants.ProjectWideConstants.cColorLightGreen
             chk_ControllerLiveView.Text = "Live View Enabled"
@@ -484,7 +484,7 @@ Partial Class frm_MFU_7_1
     ''' <summary>
     ''' Sender and e are not used. The click only starts the send of this tab's parameters.
     ''' </summary>
-    Private Sub btn_WriteTabParam_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_WriteTabParam_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteTabParam.Click
         SendControllerConfTabParameters()
     End Sub
 

@@ -87,7 +87,7 @@ Partial Friend Class frm_MFU_7_1
         UserControl_MFUintScope.FSP116_WriteConfiguration()
     End Sub
 
-    Private Sub WriteDifferenceMultiplierSettingsIntoMFURAM_Click()
+    Private Sub WriteDifferenceMultiplierSettingsIntoMFURAM_Click() Handles btn_MFUModuleWriteDifferenceMultiplierSettingsIntoMFURAM.Click
         ' The multipliers are concatenated in the order 3, 2, 1.
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP061_DifferenceCalculatorMultiplier", _
                                    DifferenceMultiplierControl3.f_sMultiplierAsHexValue + _
@@ -131,7 +131,7 @@ Partial Friend Class frm_MFU_7_1
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP058_ParameterChecksumValue", mod_Convert_LongToHexString(FriendGlobal_lBuildChecksumOverAllWRParameterData, 6))
     End Sub
 
-    Private Sub btn_MFUModuleWriteDACConfiguartionIntoMFURAM_Click()
+    Private Sub btn_MFUModuleWriteDACConfiguartionIntoMFURAM_Click() Handles btn_MFUModuleWriteDACConfiguartionIntoMFURAM.Click
         Dim lValue As Long = 0
 
         ' The invert flags for DAC1 to DAC4 go in bits 0 to 3. DAC4 is sent first in the selection
@@ -159,7 +159,7 @@ Partial Friend Class frm_MFU_7_1
     End Sub
 
 
-    Private Sub tbo_DAC_x_Gain_TextBox_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbo_DAC_x_Gain_TextBox_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbo_DACGain_1.Leave, tbo_DACGain_2.Leave, tbo_DACGain_3.Leave, tbo_DACGain_4.Leave
         Dim tbo_DACx_Gain_Name As TextBox
         Dim sName As String
 
@@ -175,7 +175,7 @@ Partial Friend Class frm_MFU_7_1
     End Sub
 
 
-    Private Sub tbo_DAC_x_Offset_TextBox_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbo_DAC_x_Offset_TextBox_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbo_DACOffset_1.Leave, tbo_DACOffset_2.Leave, tbo_DACOffset_3.Leave, tbo_DACOffset_4.Leave
         Dim tbo_DACx_Offset_Name As TextBox
         Dim sName As String
 
@@ -188,25 +188,25 @@ Partial Friend Class frm_MFU_7_1
                                           "The " & sName & " value must not", "", "0.0000", "DAC " & sName, False)
     End Sub
 
-    Private Sub ControllerSendSetValueA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ControllerSendSetValueA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ControllerConfiguration_SendSetValueA.Click
         ' The text is sent as it stands at click time. The range check only happens when the box
         ' is left after the form has loaded.
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP030_SetValue_A", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ControllerSetValueA.Text), 6, 11.0, -11.0, 32, 5.122274161577754E-09))
     End Sub
 
-    Private Sub ControllerSendSetValueB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ControllerSendSetValueB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ControllerConfiguration_SendSetValueB.Click
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP031_SetValue_B", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ControllerSetValueB.Text), 6, 11.0, -11.0, 32, 5.122274161577754E-09))
     End Sub
 
-    Private Sub ControllerSendSetValueC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ControllerSendSetValueC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ControllerConfiguration_SendSetValueC.Click
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP032_SetValue_C", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ControllerSetValueC.Text), 6, 11.0, -11.0, 32, 5.122274161577754E-09))
     End Sub
 
-    Private Sub ControllerSendSetValueD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ControllerSendSetValueD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ControllerConfiguration_SendSetValueD.Click
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP033_SetValue_D", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ControllerSetValueD.Text), 6, 11.0, -11.0, 32, 5.122274161577754E-09))
     End Sub
 
-    Private Sub ControllerSetValueX_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ControllerSetValueX_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_ControllerSetValueA.Leave, tbo_ControllerSetValueB.Leave, tbo_ControllerSetValueC.Leave, tbo_ControllerSetValueD.Leave
         Dim tbo_ControllerSetValue_Name As TextBox
         Dim sName As String
 
@@ -219,7 +219,7 @@ Partial Friend Class frm_MFU_7_1
                                                   "The set value must not", "V", "0.00", sName, False)
     End Sub
 
-    Private Sub chb_ControllerConfig_ExpertMode_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub chb_ControllerConfig_ExpertMode_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chb_ControllerConfig_ExpertMode.CheckedChanged
         ControllerConfig_ExpertModeCheck()
     End Sub
 

@@ -101,7 +101,7 @@ Partial Friend Class frm_MFU_7_1
     Friend WithEvents lbl_SwitchAdderSummand1Mux As Label
     Friend WithEvents lbl_SwitchAdderSummand2 As Label
 
-    Private _handler As EventHandler
+    Private _handler As EventHandler = Sub(sender As Object, e As EventArgs) mod_Functions.mod_Functions_ControlContentOrIndexChanged(sender, e, Me)
 
     ''' <summary>
     ''' Being Friend, this can be written from anywhere in the assembly, not only from this form. It

@@ -282,14 +282,14 @@ Partial Friend Class frm_MFU_7_2
         AddHandler evt_modEvents_Induce_frm_xxx_ToFetchDataFor_frmDataLogger, AddressOf DataLogger_RecordData
         AddHandler evt_modEvents_frmSetup_to_frmMFU_UpdateUSIToSystemComboBoxes, AddressOf TabControl_GotFocus_Me_Activated
         ' Add Handlers commmon to all Form
-        mod_Functions_AddCommonHandlers(Me, evt_modFunctions_GetFocusVariableEventHandler)
+        mod_Functions_AddCommonHandlers(Me, _handler)
     End Sub
 
     Private Sub RemoveHandlers()
         RemoveHandler evt_modEvents_Induce_frm_xxx_ToFetchDataFor_frmDataLogger, AddressOf DataLogger_RecordData
         RemoveHandler evt_modEvents_frmSetup_to_frmMFU_UpdateUSIToSystemComboBoxes, AddressOf TabControl_GotFocus_Me_Activated
         ' Remove Handlers commmon to all Form
-        mod_Functions_RemoveCommonHandlers(Me, evt_modFunctions_GetFocusVariableEventHandler)
+        mod_Functions_RemoveCommonHandlers(Me, _handler)
     End Sub
 
     Private Sub FormShownForTheFirstTime() Handles Me.Shown

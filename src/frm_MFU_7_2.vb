@@ -171,7 +171,7 @@ Partial Friend Class frm_MFU_7_2
     Friend WithEvents lbl_SwitchAdderSummand1Mux As System.Windows.Forms.Label
     Friend WithEvents lbl_SwitchAdderSummand2 As System.Windows.Forms.Label
 
-    Private _handler As EventHandler
+    Private _handler As EventHandler = Sub(sender As Object, e As EventArgs) mod_Functions.mod_Functions_ControlContentOrIndexChanged(sender, e, Me)
     'make dim public to be able to read the value in the main form
     Friend FriendClass_dateMFURealtimeClock As Date
 
