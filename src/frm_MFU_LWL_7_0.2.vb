@@ -33,7 +33,6 @@ Partial Class frm_MFU_LWL_7_0
     Private iMuxControlDACx_Previous() As Integer = {-1, -1, -1, -1}
 #End Region ' Private Variables
 
-    Private Property frm_ConvenientDACSetting_evts As frm_ConvenientDACSetting = New frm_ConvenientDACSetting
 
     Public Sub New()
         InitializeComponent()

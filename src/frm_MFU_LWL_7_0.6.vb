@@ -387,7 +387,7 @@ Partial Class frm_MFU_LWL_7_0
     End Function
 
 #Region "New form for the convenienet DAC-Offset and DAC-Gain setting on MFU"
-    Private WithEvents frm_ConvenientDACSetting_evts As frm_ConvenientDACSetting
+    Private WithEvents frm_ConvenientDACSetting_evts As New frm_ConvenientDACSetting
     Private Sub btn_ConvenientDACSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ConvenientDACSetting.Click
         ' Lock the controls until the frm_ConvenientDACSetting form is closed
         tbo_DACOffset_1.Enabled = False
