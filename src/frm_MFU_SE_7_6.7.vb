@@ -30,11 +30,11 @@ Partial Class frm_MFU_SE_7_6
             ' Starting at N delays the write by N-1 ticks.
             If iMFUCommandNOPTimer = 1 Then
                 ' Writes 0 to FSP010_ModuleCommands, formatted as a two-character hex string.
-                Call mod_Events.mod_Events_WriteIntoUSBSendBuffer(strReadWrite:="WR", _
-                                                                  iProp1:=0, _
-                                                                  iProp2:=0, _
-                                                                  strSourceName:="FSP010_ModuleCommands", _
-                                                                  strFramNameOrParamValue:=mod_Convert.mod_Convert_LongToHexString(lngValue:=0, iLengthOfHexString:=2))
+                Call mod_Events.mod_Events_WriteIntoUSBSendBuffer(sRDWR:="WR", _
+                                                                  iUSINr:=0, _
+                                                                  iModuleNr:=0, _
+                                                                  sFSPNr:="FSP010_ModuleCommands", _
+                                                                  sFSPData:=mod_Convert.mod_Convert_LongToHexString(l:=0, iLengthOfStringInNibbles:=2))
             End If
         End If
 
@@ -64,23 +64,23 @@ Partial Class frm_MFU_SE_7_6
 
                                 ' Three independent read requests, queued in this order: supply
                                 ' voltages, module temperatures and the module's real-time clock.
-                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(strReadWrite:="RD", _
-                                                                   iProp1:=0, _
-                                                                   iProp2:=0, _
-                                                                   strSourceName:="FSP050_SupplyMonitoring", _
-                                                                   strFramNameOrParamValue:="")
+                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(sRDWR:="RD", _
+                                                                   iUSINr:=0, _
+                                                                   iModuleNr:=0, _
+                                                                   sFSPNr:="FSP050_SupplyMonitoring", _
+                                                                   sFSPData:="")
 
-                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(strReadWrite:="RD", _
-                                                                   iProp1:=0, _
-                                                                   iProp2:=0, _
-                                                                   strSourceName:="FSP053_ModuleTemperatures", _
-                                                                   strFramNameOrParamValue:="")
+                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(sRDWR:="RD", _
+                                                                   iUSINr:=0, _
+                                                                   iModuleNr:=0, _
+                                                                   sFSPNr:="FSP053_ModuleTemperatures", _
+                                                                   sFSPData:="")
 
-                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(strReadWrite:="RD", _
-                                                                   iProp1:=0, _
-                                                                   iProp2:=0, _
-                                                                   strSourceName:="FSP240_SW_RealTimeClock", _
-                                                                   strFramNameOrParamValue:="")
+                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(sRDWR:="RD", _
+                                                                   iUSINr:=0, _
+                                                                   iModuleNr:=0, _
+                                                                   sFSPNr:="FSP240_SW_RealTimeClock", _
+                                                                   sFSPData:="")
                             Else
                                 ' Live view is off. The readings are reset on every poll cycle
                                 ' while the box is unchecked, not just once, so values written
@@ -121,97 +121,97 @@ Partial Class frm_MFU_SE_7_6
                             If chk_ControllerLiveView.Checked = True Then
 
                                 'Status Bits
-                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(strReadWrite:="RD", _
-                                                                             iProp1:=0, _
-                                                                             iProp2:=0, _
-                                                                             strSourceName:="FSP001_ModuleStatus", _
-                                                                             strFramNameOrParamValue:="")
+                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(sRDWR:="RD", _
+                                                                             iUSINr:=0, _
+                                                                             iModuleNr:=0, _
+                                                                             sFSPNr:="FSP001_ModuleStatus", _
+                                                                             sFSPData:="")
 
                                 'controller 1 and 2
-                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(strReadWrite:="RD", _
-                                                                             iProp1:=0, _
-                                                                             iProp2:=0, _
-                                                                             strSourceName:="FSP071_Controller1_SetValue", _
-                                                                             strFramNameOrParamValue:="")
+                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(sRDWR:="RD", _
+                                                                             iUSINr:=0, _
+                                                                             iModuleNr:=0, _
+                                                                             sFSPNr:="FSP071_Controller1_SetValue", _
+                                                                             sFSPData:="")
 
                                 ' Controller 1 block: set value, actual value, deviation, PI
                                 ' output and slope limiter, queued in that order.
-                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(strReadWrite:="RD", _
-                                                                             iProp1:=0, _
-                                                                             iProp2:=0, _
-                                                                             strSourceName:="FSP072_Controller1_ActualValue", _
-                                                                             strFramNameOrParamValue:="")
+                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(sRDWR:="RD", _
+                                                                             iUSINr:=0, _
+                                                                             iModuleNr:=0, _
+                                                                             sFSPNr:="FSP072_Controller1_ActualValue", _
+                                                                             sFSPData:="")
 
-                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(strReadWrite:="RD", _
-                                                                             iProp1:=0, _
-                                                                             iProp2:=0, _
-                                                                             strSourceName:="FSP076_Controller1_SetValueDeviation", _
-                                                                             strFramNameOrParamValue:="")
+                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(sRDWR:="RD", _
+                                                                             iUSINr:=0, _
+                                                                             iModuleNr:=0, _
+                                                                             sFSPNr:="FSP076_Controller1_SetValueDeviation", _
+                                                                             sFSPData:="")
 
-                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(strReadWrite:="RD", _
-                                                                             iProp1:=0, _
-                                                                             iProp2:=0, _
-                                                                             strSourceName:="FSP077_Controller1_PI_Output", _
-                                                                             strFramNameOrParamValue:="")
+                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(sRDWR:="RD", _
+                                                                             iUSINr:=0, _
+                                                                             iModuleNr:=0, _
+                                                                             sFSPNr:="FSP077_Controller1_PI_Output", _
+                                                                             sFSPData:="")
 
-                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(strReadWrite:="RD", _
-                                                                             iProp1:=0, _
-                                                                             iProp2:=0, _
-                                                                             strSourceName:="FSP079_SlopeLimiterValues_C1", _
-                                                                             strFramNameOrParamValue:="")
+                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(sRDWR:="RD", _
+                                                                             iUSINr:=0, _
+                                                                             iModuleNr:=0, _
+                                                                             sFSPNr:="FSP079_SlopeLimiterValues_C1", _
+                                                                             sFSPData:="")
 
 
                                 ' Controller 2 block, queued in the same order as the controller 1
                                 ' block.
-                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(strReadWrite:="RD", _
-                                                                             iProp1:=0, _
-                                                                             iProp2:=0, _
-                                                                             strSourceName:="FSP081_Controller2_SetValue", _
-                                                                             strFramNameOrParamValue:="")
+                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(sRDWR:="RD", _
+                                                                             iUSINr:=0, _
+                                                                             iModuleNr:=0, _
+                                                                             sFSPNr:="FSP081_Controller2_SetValue", _
+                                                                             sFSPData:="")
 
 
-                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(strReadWrite:="RD", _
-                                                                             iProp1:=0, _
-                                                                             iProp2:=0, _
-                                                                             strSourceName:="FSP082_Controller2_ActualValue", _
-                                                                             strFramNameOrParamValue:="")
+                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(sRDWR:="RD", _
+                                                                             iUSINr:=0, _
+                                                                             iModuleNr:=0, _
+                                                                             sFSPNr:="FSP082_Controller2_ActualValue", _
+                                                                             sFSPData:="")
 
 
-                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(strReadWrite:="RD", _
-                                                                             iProp1:=0, _
-                                                                             iProp2:=0, _
-                                                                             strSourceName:="FSP086_Controller2_SetValueDeviation", _
-                                                                             strFramNameOrParamValue:="")
+                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(sRDWR:="RD", _
+                                                                             iUSINr:=0, _
+                                                                             iModuleNr:=0, _
+                                                                             sFSPNr:="FSP086_Controller2_SetValueDeviation", _
+                                                                             sFSPData:="")
 
 
-                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(strReadWrite:="RD", _
-                                                                             iProp1:=0, _
-                                                                             iProp2:=0, _
-                                                                             strSourceName:="FSP087_Controller2_PI_Output", _
-                                                                             strFramNameOrParamValue:="")
+                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(sRDWR:="RD", _
+                                                                             iUSINr:=0, _
+                                                                             iModuleNr:=0, _
+                                                                             sFSPNr:="FSP087_Controller2_PI_Output", _
+                                                                             sFSPData:="")
 
 
-                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(strReadWrite:="RD", _
-                                                                             iProp1:=0, _
-                                                                             iProp2:=0, _
-                                                                             strSourceName:="FSP089_SlopeLimiterValues_C2", _
-                                                                             strFramNameOrParamValue:="")
+                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(sRDWR:="RD", _
+                                                                             iUSINr:=0, _
+                                                                             iModuleNr:=0, _
+                                                                             sFSPNr:="FSP089_SlopeLimiterValues_C2", _
+                                                                             sFSPData:="")
 
 
                                 ' Adder output and controller status bits are queued after both
                                 ' controller blocks. This tab sends thirteen requests per cycle in
                                 ' total.
-                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(strReadWrite:="RD", _
-                                                                             iProp1:=0, _
-                                                                             iProp2:=0, _
-                                                                             strSourceName:="FSP092_AdderSumOut", _
-                                                                             strFramNameOrParamValue:="")
+                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(sRDWR:="RD", _
+                                                                             iUSINr:=0, _
+                                                                             iModuleNr:=0, _
+                                                                             sFSPNr:="FSP092_AdderSumOut", _
+                                                                             sFSPData:="")
 
-                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(strReadWrite:="RD", _
-                                                                             iProp1:=0, _
-                                                                             iProp2:=0, _
-                                                                             strSourceName:="FSP121_Controller_Status_Bits", _
-                                                                             strFramNameOrParamValue:="")
+                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(sRDWR:="RD", _
+                                                                             iUSINr:=0, _
+                                                                             iModuleNr:=0, _
+                                                                             sFSPNr:="FSP121_Controller_Status_Bits", _
+                                                                             sFSPData:="")
 
                             Else
                                 ' Reset to the idle layout. Local set values 1 and 2 and the
@@ -285,27 +285,27 @@ Partial Class frm_MFU_SE_7_6
                             If chk_MPSLiveView.Checked = True Then
 
                                 'Status Bits
-                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(strReadWrite:="RD", _
-                                                                             iProp1:=0, _
-                                                                             iProp2:=0, _
-                                                                             strSourceName:="FSP001_ModuleStatus", _
-                                                                             strFramNameOrParamValue:="")
+                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(sRDWR:="RD", _
+                                                                             iUSINr:=0, _
+                                                                             iModuleNr:=0, _
+                                                                             sFSPNr:="FSP001_ModuleStatus", _
+                                                                             sFSPData:="")
 
                                 'controller 1 and 2
-                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(strReadWrite:="RD", _
-                                                                             iProp1:=0, _
-                                                                             iProp2:=0, _
-                                                                             strSourceName:="FSP076_Controller1_SetValueDeviation", _
-                                                                             strFramNameOrParamValue:="")
+                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(sRDWR:="RD", _
+                                                                             iUSINr:=0, _
+                                                                             iModuleNr:=0, _
+                                                                             sFSPNr:="FSP076_Controller1_SetValueDeviation", _
+                                                                             sFSPData:="")
 
 
                                 ' Only the two deviation values are read for this page, not the
                                 ' full controller blocks.
-                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(strReadWrite:="RD", _
-                                                                             iProp1:=0, _
-                                                                             iProp2:=0, _
-                                                                             strSourceName:="FSP086_Controller2_SetValueDeviation", _
-                                                                             strFramNameOrParamValue:="")
+                                mod_Events.mod_Events_WriteIntoUSBSendBuffer(sRDWR:="RD", _
+                                                                             iUSINr:=0, _
+                                                                             iModuleNr:=0, _
+                                                                             sFSPNr:="FSP086_Controller2_SetValueDeviation", _
+                                                                             sFSPData:="")
                             Else
 
                                 ' Only the status label is reset when live view is off on this
