@@ -4,7 +4,6 @@ Imports System.Threading
 Imports ACU_Controls
 Imports System.Globalization.CultureInfo
 Imports MessagingToolkit.QRCode.Codec
-Imports ZedGraph
 
 
 Namespace Power_Config_Advanced
