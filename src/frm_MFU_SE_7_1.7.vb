@@ -65,7 +65,7 @@ Partial Friend Class frm_MFU_SE_7_1
 
         '-------------------------------------------------------------------------------
         'refresh only if the form is not minimized, the window is active and the module is ready
-        If Not (Me.WindowState = FormWindowState.Minimized) And GetActiveWindow() = Me.Handle And CBool(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And mod_Enums.eModuleAttributes.ReadyForCommunication) Then
+        If Not (Me.WindowState = FormWindowState.Minimized) And GetActiveWindow() = Me.Handle And CBool(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And bMIA_ConnectedAndDefinedModuleDoMatch) Then
 
         '-------------------------------------------------------------------------------
         Select Case TabControl.SelectedTab.Name

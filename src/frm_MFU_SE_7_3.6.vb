@@ -65,7 +65,7 @@ Partial Friend Class frm_MFU_SE_7_3
             ' of FriendGlobal_strctModuleInfo. Polling also stops whenever any other window of
             ' this thread is active, including a dialog opened from this form. The live-view
             ' attribute counts as on for any nonzero result of the bit mask.
-            If Me.WindowState <> FormWindowState.Minimized And GetActiveWindow() = Me.Handle And Convert.ToBoolean(FriendGlobal_strctModuleInfo(Me.strctModulePosition.iUSINr, Me.strctModulePosition.iModuleNr).iAttributes And mod_Enum.Attributes.bLiveView) Then
+            If Me.WindowState <> FormWindowState.Minimized And GetActiveWindow() = Me.Handle And Convert.ToBoolean(FriendGlobal_strctModuleInfo(Me.strctModulePosition.iUSINr, Me.strctModulePosition.iModuleNr).iAttributes And bMIA_ConnectedAndDefinedModuleDoMatch) Then
                 ' Only the selected tab is served, so switching tabs stops the reads for the tab
                 ' left behind. Its labels keep their last values until that tab is selected again.
                 Select Case Me.TabControl.SelectedTab.Name

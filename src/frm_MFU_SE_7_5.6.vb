@@ -234,7 +234,7 @@ Partial Friend Class frm_MFU_SE_7_5
         '---------------------------------------
         ' we must write FSP013
         ' Bit 7 Config_cpl_cks 0 stops the calculation of the build checksum
-        bResult = mod_General_FSP_BitManipulation(0, 0, "FSP013_PeripheralConfig", 7, True)
+        Call mod_General_FSP_BitManipulation(0, 0, "FSP013_PeripheralConfig", 7, True)
 
         ' send the checksum to the module
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP058_ParameterChecksumValue", mod_Convert_LongToHexString(FriendGlobal_lBuildChecksumOverAllWRParameterData, 6))
