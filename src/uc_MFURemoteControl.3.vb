@@ -318,6 +318,17 @@ Partial Friend Class uc_MFURemoteControl
     End Sub
 
     ''' <summary>
+    ''' Row colours of the interlock list, one per interlock type it draws.
+    ''' </summary>
+    Private Shared ReadOnly BackColorAnalogInterlock As System.Drawing.Color = System.Drawing.Color.LightSkyBlue
+    Private Shared ReadOnly BackColorAnalogSoftwareInterlock As System.Drawing.Color = System.Drawing.Color.LightCyan
+    Private Shared ReadOnly BackColorDigitalInterlock As System.Drawing.Color = System.Drawing.Color.Khaki
+    Private Shared ReadOnly BackColorDigitalSoftwareInterlock As System.Drawing.Color = System.Drawing.Color.LemonChiffon
+    Private Shared ReadOnly BackColorDigitalOpticalInterlock As System.Drawing.Color = System.Drawing.Color.Plum
+    Private Shared ReadOnly BackColorPulsedWaterInterlock As System.Drawing.Color = System.Drawing.Color.Aquamarine
+    Private Shared ReadOnly BackColorUndefinedInterlock As System.Drawing.Color = System.Drawing.Color.LightGray
+
+    ''' <summary>
     ''' Owner-draws the interlock list. Row 0 also gets a column header. Each item's content is
     ''' drawn one row height below its own bounds, so item k appears in row k + 1. The column
     ''' borders at x = 95, 385, 475, 530 and 600 are repeated in the header, the fills and the body,
