@@ -404,7 +404,7 @@ Partial Class frm_MFU_SE_7_6
     ''' DirectCast throws InvalidCastException if the sender is not a CheckBox. Without a Handles
     ''' clause, this runs only where it is attached with AddHandler.
     ''' </summary>
-    Private Sub chk_ControllerLiveView_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chk_ControllerLiveView_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk_ControllerLiveView.CheckedChanged
         Dim chkLiveView As CheckBox = DirectCast(sender, CheckBox)
         If chkLiveView.Checked = True Then
             chkLiveView.BackColor = mod_Constants.ProjectWideConstants.cColorLightGreen
@@ -433,7 +433,7 @@ Partial Class frm_MFU_SE_7_6
         lbl_Adder2_Output.Text = "- - -"
     End Sub
 
-    Private Sub btn_ControllerConfiguration_SendTabParam_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_ControllerConfiguration_SendTabParam_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ControllerConfiguration_SendTabParam.Click
         SendControllerConfTabParameters(True)
     End Sub
 

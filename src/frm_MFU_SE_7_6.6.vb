@@ -136,7 +136,7 @@ Partial Friend Class frm_MFU_SE_7_6
 
     End Sub
 
-    Private Sub btn_ControllerConfiguration_SendDifferenceMultiplierSettingsIntoMFURAM_Click()
+    Private Sub btn_ControllerConfiguration_SendDifferenceMultiplierSettingsIntoMFURAM_Click() Handles btn_ControllerConfiguration_SendDifferenceMultiplierSettingsIntoMFURAM.Click
 
         ' The value is "0000", then multiplier 2, then multiplier 1. This routine takes no
         ' arguments and is also called from the controller send routine.
@@ -212,13 +212,13 @@ Partial Friend Class frm_MFU_SE_7_6
 
     End Sub
 
-    Private Sub btn_MFUModuleWriteDACConfiguartionIntoMFURAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_MFUModuleWriteDACConfiguartionIntoMFURAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_MFUModuleWriteDACConfiguartionIntoMFURAM.Click
 
         SendMFUFSP110_DACMuxSelection_And_TFTFSPxxx_DACOffsetAndGAIN(True) '= TRUE is equivalent to TFT
 
     End Sub
 
-    Private Sub tbo_DACGain_x_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_DACGain_4.Leave
+    Private Sub tbo_DACGain_x_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_DACGain_1.Leave, tbo_DACGain_2.Leave, tbo_DACGain_3.Leave, tbo_DACGain_4.Leave
 
         Dim tmp_textBox As TextBox = DirectCast(sender, TextBox)
         ' Drops the 4-character prefix from the name, for example "tbo_DACGain_4" becomes
@@ -234,7 +234,7 @@ Partial Friend Class frm_MFU_SE_7_6
 
     End Sub
 
-    Private Sub tbo_DACOffset_x_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbo_DACOffset_x_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_DACOffset_1.Leave, tbo_DACOffset_2.Leave, tbo_DACOffset_3.Leave, tbo_DACOffset_4.Leave
         Dim tmp_textBox As TextBox = DirectCast(sender, TextBox)
         Dim tmp_TextBoxText As String = mod_Functions_StringRight(tmp_textBox.Name, tmp_textBox.Name.Length - 4)
 
@@ -244,7 +244,7 @@ Partial Friend Class frm_MFU_SE_7_6
                                                                                          "", "0.0000", "DAC " & tmp_TextBoxText, False)
     End Sub
 
-    Private Sub MuxControlDACx_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MuxControlDACx_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MuxControlDAC1.Leave, MuxControlDAC2.Leave, MuxControlDAC3.Leave, MuxControlDAC4.Leave
         Dim tmp_muxcontrol As ACU_Controls.MuxControl = DirectCast(sender, ACU_Controls.MuxControl)
         ' The last character of the control name is taken as the DAC number 1 to 4, so only
         ' single-digit names work. The previous-index array is zero-based.
@@ -342,7 +342,7 @@ Partial Friend Class frm_MFU_SE_7_6
 
     End Sub
 
-    Private Sub btn_ControllerConfiguration_SendSetValueA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_ControllerConfiguration_SendSetValueA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ControllerConfiguration_SendSetValueA.Click
 
         ' The range passed here is -11 to 11, the same bounds that the set value boxes enforce on
         ' leave. Set value B uses identical arguments.
@@ -351,14 +351,14 @@ Partial Friend Class frm_MFU_SE_7_6
 
     End Sub
 
-    Private Sub btn_ControllerConfiguration_SendSetValueB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_ControllerConfiguration_SendSetValueB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ControllerConfiguration_SendSetValueB.Click
 
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP031_SetValue_B", _
                                           mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ControllerSetValueB.Text), 6, 11, -11, 32, 0.000000005122274161577754))
 
     End Sub
 
-    Private Sub tbo_ControllerSetValueX_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbo_ControllerSetValueX_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_ControllerSetValueA.Leave, tbo_ControllerSetValueB.Leave
 
         Dim tmp_textBox As TextBox = DirectCast(sender, TextBox)
         Dim tmp_TextBoxText As String = mod_Functions_StringRight(tmp_textBox.Name, tmp_textBox.Name.Length - 4)
@@ -399,7 +399,7 @@ Partial Friend Class frm_MFU_SE_7_6
 
     '___________________________________________Convenient DAC Setting Form____________________________________________________
 
-    Private Sub btn_ConvenientDACSetting_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btn_ConvenientDACSetting_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_ConvenientDACSetting.Click
         'disable all dactxx_offset and dactxx_gain tbos
         tbo_DACOffset_1.Enabled = False
         tbo_DACOffset_2.Enabled = False

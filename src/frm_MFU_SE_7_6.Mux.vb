@@ -38,7 +38,7 @@ Partial Friend Class frm_MFU_SE_7_6
     ''' <summary>
     ''' Shows the live-view state through colour and text.
     ''' </summary>
-    Private Sub chk_MPSLiveView_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub chk_MPSLiveView_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chk_MPSLiveView.CheckedChanged
         Dim chk As CheckBox = DirectCast(sender, CheckBox)
         If chk.Checked Then
             chk.BackColor = ProjectWideConstants.cColorLightGreen
@@ -53,7 +53,7 @@ Partial Friend Class frm_MFU_SE_7_6
 
     End Sub
 
-    Private Sub btn_MPS_SendTabParam_Click(sender As Object, e As EventArgs)
+    Private Sub btn_MPS_SendTabParam_Click(sender As Object, e As EventArgs) Handles btn_MPS_SendTabParam.Click
         SendFSP063_MPSConfiguration()
     End Sub
 
