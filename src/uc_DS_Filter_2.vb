@@ -85,7 +85,7 @@ Partial Friend Class uc_DS_Filter_2
 
     End Sub
 
-    Private Sub tbo_DontShowBarsWithLessThanXValues_Leave(sender As Object, e As System.EventArgs)
+    Private Sub tbo_DontShowBarsWithLessThanXValues_Leave(sender As Object, e As System.EventArgs) Handles tbo_DontShowBarsWithLessThanXValues.Leave
 
         If lst_dMeassuredValuesCH(0).Count > 0 Then
             tbo_DontShowBarsWithLessThanXValues.Text = mod_Strings_CheckAndFormatValue(tbo_DontShowBarsWithLessThanXValues.Text, Convert.ToDouble(lst_dMeassuredValuesCH(0).Count), 0, "The number of values must not", "", "0", Name & "-" & mod_Functions_StringRight(tbo_DontShowBarsWithLessThanXValues.Name, tbo_DontShowBarsWithLessThanXValues.Name.Length - 4), False)

@@ -113,7 +113,7 @@ Class uc_DS_Filter_4
         End If
     End Sub
 
-    Private Sub tbo_DontShowBarsWithLessThanXValues_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbo_DontShowBarsWithLessThanXValues_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbo_DontShowBarsWithLessThanXValues.Leave
         If lst_dMeassuredValuesCH(2).Count > 0 Then
 
 
