@@ -8,7 +8,7 @@ Partial Class frm_MFU_LWL_7_1
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_MFU_LWL_7_0))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_MFU_LWL_7_1))
         Me.TimerXXXms = New System.Windows.Forms.Timer(Me.components)
         Me.TabPSUData = New System.Windows.Forms.TabPage()
         Me.UserControl_MFUPSUData = New Power_Config_Advanced.uc_MFUPSUData()
