@@ -1,0 +1,249 @@
+Imports System.Globalization
+Imports System.Linq
+Imports System.Reflection
+Imports System.Threading
+Imports Power_Config_Advanced
+Imports Power_Config_Advanced.mod_Constants
+
+' The MFU module forms (frm_MFU_7_0 to 7_2, frm_MFU_LWL_7_0/7_1, frm_MFU_SE_7_0 to 7_6), opened the way the program
+' opens the master unit: its module type is set for USI 0, module 0 and mod_Functions_OpenSlaveModuleForm creates the
+' form. Requests are taken where the forms hand them on (mod_Events' event to frm_Main's USB send buffer); replies go
+' in through the program's own decoder entry, mod_USIDecoder.DecodeUSIString.
+' The program formats and parses numbers with a comma as decimal mark, so the tests run under de-DE.
+Public Class MFUFamilyTests
+    Implements IDisposable
+
+    Private ReadOnly lstRequests As New List(Of ACU_Controls.USICommunication)
+    Private ReadOnly lstOpenedForms As New List(Of Form)
+    Private ReadOnly ciPrevious As CultureInfo
+
+    Public Sub New()
+        ciPrevious = Thread.CurrentThread.CurrentCulture
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
+        mod_Variables.ProjectWideVariables.bFT_DeviceOpen = True
+        mod_Variables.ProjectWideVariables.bCurrentlyLoadingFile = False
+        AddHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, AddressOf RecordRequest
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        RemoveHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, AddressOf RecordRequest
+        For Each frm As Form In lstOpenedForms
+            mod_Variables.FriendGlobal_bReallyCloseTheFormDontMinimizeIt = True
+            frm.Close()
+            frm.Dispose()
+        Next
+        mod_Variables.ProjectWideVariables.bFT_DeviceOpen = False
+        Thread.CurrentThread.CurrentCulture = ciPrevious
+    End Sub
+
+    Private Sub RecordRequest(ByVal sender As Object, ByVal e As ACU_Controls.USICommunication)
+        lstRequests.Add(e)
+    End Sub
+
+    ''' <summary> Opens the MFU form of the given module type at USI 0, module 0 as frm_Setup's slot does. </summary>
+    Private Function OpenMFUForm(ByVal eType As enum_PCAModuleTypeNumber) As Form
+        Dim iTypes As Integer = System.Enum.GetValues(GetType(enum_PCAModuleTypeNumber)).Cast(Of Integer)().Max() + 1
+        If mod_Variables.FriendGlobal_strctAvailableModulesDefinition Is Nothing OrElse mod_Variables.FriendGlobal_strctAvailableModulesDefinition.Length < iTypes Then
+            ReDim Preserve mod_Variables.FriendGlobal_strctAvailableModulesDefinition(iTypes - 1)
+        End If
+        mod_Variables.FriendGlobal_strctAvailableModulesDefinition(eType).sPCADescriptionLong = eType.ToString()
+        mod_Variables.FriendGlobal_strctModuleInfo(0, 0).MinRequirementsForPCA.iPCAModuleTypeNumber = eType
+        ' A module that answered the scan (attribute bit 0) with its descriptor's release fields.
+        mod_Variables.FriendGlobal_strctModuleInfo(0, 0).iAttributes = 1
+        mod_Variables.FriendGlobal_strctModuleInfo(0, 0).MDS.s_wHWMajorRelease = "01"
+        mod_Variables.FriendGlobal_strctModuleInfo(0, 0).MDS.s_wHWMinorRelease = "0000"
+        mod_Variables.FriendGlobal_strctModuleInfo(0, 0).MDS.s_wFWMajorRelease = "07"
+        mod_Variables.FriendGlobal_strctModuleInfo(0, 0).MDS.s_wFWMinorRelease = "0000"
+
+        Assert.True(mod_Functions.mod_Functions_OpenSlaveModuleForm(0, 0, True))
+        Dim frm As Form = mod_Functions.mod_Functions_FormSelect(0, 0)
+        Assert.NotNull(frm)
+        lstOpenedForms.Add(frm)
+        Application.DoEvents()          ' lets Shown run, after which the forms check their entries
+        lstRequests.Clear()
+        Return frm
+    End Function
+
+    Private Shared Function Find(Of T As Control)(ByVal frm As Control, ByVal sName As String) As T
+        Dim ctl As Control() = frm.Controls.Find(sName, True)
+        Assert.True(ctl.Length = 1, sName & " not found on " & frm.GetType().Name)
+        Return DirectCast(ctl(0), T)
+    End Function
+
+    ''' <summary> The user leaves the box (its Leave handlers run as on a focus change). </summary>
+    Private Shared Sub LeaveBox(ByVal ctl As Control)
+        GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, New Object() {EventArgs.Empty})
+    End Sub
+
+    Private Function Request(ByVal sRDWR As String, ByVal sFSP As String) As ACU_Controls.USICommunication
+        Dim lst = lstRequests.Where(Function(r) r.sRDWR = sRDWR And r.sFSPNr = sFSP).ToList()
+        Assert.True(lst.Count > 0, sRDWR & " " & sFSP & " was not put into the send buffer; got: " & String.Join(", ", lstRequests.Select(Function(r) r.sRDWR & " " & r.sFSPNr)))
+        Return lst.Last()
+    End Function
+
+    ''' <summary> Hands one MFU reply to the program's decoder: "#", USI 0 and module 0, FSP as two hex digits, data, 3 trailing characters. </summary>
+    Private Shared Sub HandReply(ByVal iFSP As Integer, ByVal sData As String)
+        mod_USIDecoder.DecodeUSIString("#00" & iFSP.ToString("X2") & sData & "###")
+    End Sub
+
+#Region "One write job a form"
+    ' Set value A of 1 V goes out as FSP030 at USI 0, module 0, 6 hex digits of 11 V / 2^31 steps.
+    <Theory>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_0)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_1)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_LWL_7_0)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_LWL_7_1)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_0)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_1)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_2)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_3)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_4)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_5)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_6)>
+    Public Sub SendSetValueAPutsFSP030IntoTheSendBuffer(ByVal eType As enum_PCAModuleTypeNumber)
+        Dim frm As Form = OpenMFUForm(eType)
+        Find(Of TextBox)(frm, "tbo_ControllerSetValueA").Text = "1,00"
+        Find(Of Button)(frm, "btn_ControllerConfiguration_SendSetValueA").PerformClick()
+
+        Dim r = Request("WR", "FSP030_SetValue_A")
+        Assert.Equal(0, r.iUSINr)
+        Assert.Equal(0, r.iModuleNr)
+        Assert.Equal("0BA2E8", r.sOptFSPData)
+    End Sub
+
+    ' "Write DAC configuration into MFU RAM": FSP110 (inversion flags, then the sources DAC4..DAC1) and FSP111 (gain x 2^22
+    ' and offset, 6 hex digits each, DAC4 first).
+    <Fact>
+    Public Sub WriteDACConfigurationSendsFSP110ThenFSP111()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        For i As Integer = 1 To 4
+            Find(Of TextBox)(frm, "tbo_DACGain_" & i).Text = "1"
+            Find(Of TextBox)(frm, "tbo_DACOffset_" & i).Text = "0"
+        Next
+        Find(Of Button)(frm, "btn_MFUModuleWriteDACConfiguartionIntoMFURAM").PerformClick()
+
+        Dim r110 = Request("WR", "FSP110_DACxSourceSelectionMultiplexer")
+        Dim r111 = Request("WR", "FSP111_DACGain_Offset")
+        Assert.True(lstRequests.IndexOf(r110) < lstRequests.IndexOf(r111))
+        Assert.Equal(String.Concat(Enumerable.Repeat("400000000000", 4)), r111.sOptFSPData)
+    End Sub
+
+    ' "Add configuration to parameters" (SendModuleParameters) writes the PSU data: the current scale of a unipolar 600 A
+    ' supply is "00" and 600 as six hex digits, inside the checksummed block FSP013 bit 7 and FSP058 close.
+    <Fact>
+    Public Sub SendModuleParametersWritesTheCurrentScaleFromThePSUData()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim ucPSU As Control = Find(Of Control)(frm, "UserControl_MFUPSUData")
+        Find(Of ComboBox)(ucPSU, "cbo_PSUpolarity").SelectedItem = "Unipolar"
+        Find(Of TextBox)(ucPSU, "tbo_ImaxPositive").Text = "600"
+
+        DirectCast(frm, ISendModuleConfiguration).SendModuleParameters(False)
+
+        Assert.Equal("00000258", Request("WR", "FSP014_CurrentScale").sOptFSPData)
+        Request("WR", "FSP058_ParameterChecksumValue")
+        Request("WR", "FSP243_SW_VerifyHWConfig_ModuleClasses")
+    End Sub
+
+    ' "Add configuration to parameters": the check box's text follows it, and the parameter writer asks the form through
+    ' Ichk_AddConfigurationToParameters.
+    <Fact>
+    Public Sub AddConfigurationToParametersAnswersTheParameterWriter()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_0)
+        Dim chk As CheckBox = Find(Of CheckBox)(frm, "chk_AddConfigurationToParameters")
+        chk.Checked = False
+        Assert.Equal("Do not add MFU configuration to parameters", chk.Text)
+        chk.Checked = True
+        Assert.Equal("Add MFU configuration to parameters", chk.Text)
+        Assert.True(DirectCast(frm, Ichk_AddConfigurationToParameters).pbchk_AddConfigurationToParameters)
+    End Sub
+#End Region
+
+#Region "Decoders"
+    ' The MFU decoders put a set value reply (FSP030) into the controller tab's set value box.
+    <Theory>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_0)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_1)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_0)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_1)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_2)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_3)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_4)>
+    Public Sub SetValueReplyEndsInTheSetValueBox(ByVal eType As enum_PCAModuleTypeNumber)
+        Dim frm As Form = OpenMFUForm(eType)
+
+        HandReply(&H1E, "0BA2E8")
+
+        Assert.Equal("1,00", Find(Of TextBox)(frm, "tbo_ControllerSetValueA").Text)
+    End Sub
+
+    ' The forms that decode their own replies (mod_Events' ForwardReadFSPData) show the supply rails (FSP050) while the
+    ' environment live view is on: "F209" is -3575 counts, x 10/32768 x 11 = -12,00 V.
+    <Theory>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_LWL_7_0)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_LWL_7_1)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_5)>
+    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_6)>
+    Public Sub SupplyReplyEndsInTheEnvironmentTab(ByVal eType As enum_PCAModuleTypeNumber)
+        Dim frm As Form = OpenMFUForm(eType)
+        Find(Of CheckBox)(frm, "chk_EnvironmentLiveView").Checked = True
+
+        HandReply(&H32, "F209" & New String("0"c, 28))
+
+        Assert.Equal("-12,00V", Find(Of Label)(frm, "lbl_ModuleAnalogPowerNeg12_0V").Text)
+    End Sub
+
+    ' The real-time clock reply (FSP240: day, month, year, hour, minute, second as decimal pairs from character 8).
+    <Fact>
+    Public Sub RealTimeClockReplyEndsInTheClockLabel()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+
+        HandReply(&HF0, "00141226153045")
+
+        Assert.Equal("15:30:45 14.12.2026", Find(Of Label)(frm, "MFULocalTime").Text)
+    End Sub
+#End Region
+
+#Region "Rules and error paths"
+    ' The set value is limited to +-11 V: 20 V is refused on leaving the box and the limit is sent instead.
+    <Fact>
+    Public Sub SetValueAboveTheLimitIsClampedTo11V()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim tbo As TextBox = Find(Of TextBox)(frm, "tbo_ControllerSetValueA")
+        tbo.Text = "20"
+        LeaveBox(tbo)
+        Find(Of Button)(frm, "btn_ControllerConfiguration_SendSetValueA").PerformClick()
+
+        Assert.Equal("11,00", tbo.Text)
+        Assert.Equal("7FFFFF", Request("WR", "FSP030_SetValue_A").sOptFSPData)
+    End Sub
+
+    ' A DAC gain above 1.9 is refused and set to the limit.
+    <Fact>
+    Public Sub DACGainAboveTheLimitIsClamped()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_1)
+        Dim tbo As TextBox = Find(Of TextBox)(frm, "tbo_DACGain_2")
+        tbo.Text = "5"
+        LeaveBox(tbo)
+
+        Assert.Equal("1,9000", tbo.Text)
+    End Sub
+
+    ' PSU data: Imax positive is limited to 200000 A, and the actual value A factor follows DCCT 10 V / Imax.
+    <Fact>
+    Public Sub PSUDataImaxAboveTheLimitIsClampedAndTheFactorFollows()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim ucPSU As Control = Find(Of Control)(frm, "UserControl_MFUPSUData")
+        Dim tbo As TextBox = Find(Of TextBox)(ucPSU, "tbo_ImaxPositive")
+        tbo.Text = "300000"
+        LeaveBox(tbo)
+        Assert.Equal("200000,00", tbo.Text)
+
+        tbo.Text = "500"
+        Find(Of TextBox)(ucPSU, "tbo_DCCT10Volts").Text = "10"
+        Assert.Equal("0,020000", Find(Of Label)(ucPSU, "lbl_ActualValueAFactorValue").Text)
+    End Sub
+#End Region
+
+End Class
