@@ -309,6 +309,21 @@ Partial Friend Class frm_MFU_7_2
 
     End Sub
 
+    ''' <summary>
+    ''' The form's Dispose, as the designer writes it: releases the components (Timer100ms among them), so the timer does
+    ''' not tick on a disposed form.
+    ''' </summary>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
     Private Sub CloseThisForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Only UserClosing is acted on. Other close reasons let the form close without calling

@@ -22,6 +22,7 @@ Public Class MFUFamilyTests
         Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
         mod_Variables.ProjectWideVariables.bFT_DeviceOpen = True
         mod_Variables.ProjectWideVariables.bCurrentlyLoadingFile = False
+        mod_Functions.mod_Functions_InitDataLoggerArray()       ' as the program does at start
         AddHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, AddressOf RecordRequest
     End Sub
 
@@ -64,11 +65,34 @@ Public Class MFUFamilyTests
         Return frm
     End Function
 
+    ''' <summary> The same, for a module type given by its name (the Theory data). </summary>
+    Private Function OpenMFUForm(ByVal sType As String) As Form
+        Return OpenMFUForm(DirectCast(System.Enum.Parse(GetType(enum_PCAModuleTypeNumber), sType), enum_PCAModuleTypeNumber))
+    End Function
+
     Private Shared Function Find(Of T As Control)(ByVal frm As Control, ByVal sName As String) As T
         Dim ctl As Control() = frm.Controls.Find(sName, True)
         Assert.True(ctl.Length = 1, sName & " not found on " & frm.GetType().Name)
         Return DirectCast(ctl(0), T)
     End Function
+
+    ''' <summary> Brings the tab pages that hold the control to the front, as the user does before using it. </summary>
+    Private Shared Function OnItsTab(Of T As Control)(ByVal ctl As T) As T
+        Dim ctlParent As Control = ctl.Parent
+        While ctlParent IsNot Nothing
+            If TypeOf ctlParent Is TabPage AndAlso TypeOf ctlParent.Parent Is TabControl Then
+                DirectCast(ctlParent.Parent, TabControl).SelectedTab = DirectCast(ctlParent, TabPage)
+            End If
+            ctlParent = ctlParent.Parent
+        End While
+        Application.DoEvents()
+        Return ctl
+    End Function
+
+    ''' <summary> The user presses the button on its tab page. </summary>
+    Private Shared Sub Press(ByVal frm As Form, ByVal sName As String)
+        OnItsTab(Find(Of Button)(frm, sName)).PerformClick()
+    End Sub
 
     ''' <summary> The user leaves the box (its Leave handlers run as on a focus change). </summary>
     Private Shared Sub LeaveBox(ByVal ctl As Control)
@@ -89,22 +113,22 @@ Public Class MFUFamilyTests
 #Region "One write job a form"
     ' Set value A of 1 V goes out as FSP030 at USI 0, module 0, 6 hex digits of 11 V / 2^31 steps.
     <Theory>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_0)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_1)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_LWL_7_0)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_LWL_7_1)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_0)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_1)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_2)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_3)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_4)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_5)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_6)>
-    Public Sub SendSetValueAPutsFSP030IntoTheSendBuffer(ByVal eType As enum_PCAModuleTypeNumber)
-        Dim frm As Form = OpenMFUForm(eType)
+    <InlineData("cPCAModuleType_MFU_7_0")>
+    <InlineData("cPCAModuleType_MFU_7_1")>
+    <InlineData("cPCAModuleType_MFU_7_2")>
+    <InlineData("cPCAModuleType_MFU_LWL_7_0")>
+    <InlineData("cPCAModuleType_MFU_LWL_7_1")>
+    <InlineData("cPCAModuleType_MFU_SE_7_0")>
+    <InlineData("cPCAModuleType_MFU_SE_7_1")>
+    <InlineData("cPCAModuleType_MFU_SE_7_2")>
+    <InlineData("cPCAModuleType_MFU_SE_7_3")>
+    <InlineData("cPCAModuleType_MFU_SE_7_4")>
+    <InlineData("cPCAModuleType_MFU_SE_7_5")>
+    <InlineData("cPCAModuleType_MFU_SE_7_6")>
+    Public Sub SendSetValueAPutsFSP030IntoTheSendBuffer(ByVal sType As String)
+        Dim frm As Form = OpenMFUForm(sType)
         Find(Of TextBox)(frm, "tbo_ControllerSetValueA").Text = "1,00"
-        Find(Of Button)(frm, "btn_ControllerConfiguration_SendSetValueA").PerformClick()
+        Press(frm, "btn_ControllerConfiguration_SendSetValueA")
 
         Dim r = Request("WR", "FSP030_SetValue_A")
         Assert.Equal(0, r.iUSINr)
@@ -121,7 +145,7 @@ Public Class MFUFamilyTests
             Find(Of TextBox)(frm, "tbo_DACGain_" & i).Text = "1"
             Find(Of TextBox)(frm, "tbo_DACOffset_" & i).Text = "0"
         Next
-        Find(Of Button)(frm, "btn_MFUModuleWriteDACConfiguartionIntoMFURAM").PerformClick()
+        Press(frm, "btn_MFUModuleWriteDACConfiguartionIntoMFURAM")
 
         Dim r110 = Request("WR", "FSP110_DACxSourceSelectionMultiplexer")
         Dim r111 = Request("WR", "FSP111_DACGain_Offset")
@@ -162,16 +186,16 @@ Public Class MFUFamilyTests
 #Region "Decoders"
     ' The MFU decoders put a set value reply (FSP030) into the controller tab's set value box.
     <Theory>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_0)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_1)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_0)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_1)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_2)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_3)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_4)>
-    Public Sub SetValueReplyEndsInTheSetValueBox(ByVal eType As enum_PCAModuleTypeNumber)
-        Dim frm As Form = OpenMFUForm(eType)
+    <InlineData("cPCAModuleType_MFU_7_0")>
+    <InlineData("cPCAModuleType_MFU_7_1")>
+    <InlineData("cPCAModuleType_MFU_7_2")>
+    <InlineData("cPCAModuleType_MFU_SE_7_0")>
+    <InlineData("cPCAModuleType_MFU_SE_7_1")>
+    <InlineData("cPCAModuleType_MFU_SE_7_2")>
+    <InlineData("cPCAModuleType_MFU_SE_7_3")>
+    <InlineData("cPCAModuleType_MFU_SE_7_4")>
+    Public Sub SetValueReplyEndsInTheSetValueBox(ByVal sType As String)
+        Dim frm As Form = OpenMFUForm(sType)
 
         HandReply(&H1E, "0BA2E8")
 
@@ -181,12 +205,12 @@ Public Class MFUFamilyTests
     ' The forms that decode their own replies (mod_Events' ForwardReadFSPData) show the supply rails (FSP050) while the
     ' environment live view is on: "F209" is -3575 counts, x 10/32768 x 11 = -12,00 V.
     <Theory>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_LWL_7_0)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_LWL_7_1)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_5)>
-    <InlineData(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_6)>
-    Public Sub SupplyReplyEndsInTheEnvironmentTab(ByVal eType As enum_PCAModuleTypeNumber)
-        Dim frm As Form = OpenMFUForm(eType)
+    <InlineData("cPCAModuleType_MFU_LWL_7_0")>
+    <InlineData("cPCAModuleType_MFU_LWL_7_1")>
+    <InlineData("cPCAModuleType_MFU_SE_7_5")>
+    <InlineData("cPCAModuleType_MFU_SE_7_6")>
+    Public Sub SupplyReplyEndsInTheEnvironmentTab(ByVal sType As String)
+        Dim frm As Form = OpenMFUForm(sType)
         Find(Of CheckBox)(frm, "chk_EnvironmentLiveView").Checked = True
 
         HandReply(&H32, "F209" & New String("0"c, 28))
@@ -213,7 +237,7 @@ Public Class MFUFamilyTests
         Dim tbo As TextBox = Find(Of TextBox)(frm, "tbo_ControllerSetValueA")
         tbo.Text = "20"
         LeaveBox(tbo)
-        Find(Of Button)(frm, "btn_ControllerConfiguration_SendSetValueA").PerformClick()
+        Press(frm, "btn_ControllerConfiguration_SendSetValueA")
 
         Assert.Equal("11,00", tbo.Text)
         Assert.Equal("7FFFFF", Request("WR", "FSP030_SetValue_A").sOptFSPData)
