@@ -23,6 +23,8 @@ Public Class MFUFamilyTests
         mod_Variables.ProjectWideVariables.bFT_DeviceOpen = True
         mod_Variables.ProjectWideVariables.bCurrentlyLoadingFile = False
         mod_Functions.mod_Functions_InitDataLoggerArray()       ' as the program does at start
+        ' Entries made here mark no window title with "*": that would also mark frm_Main's, which is not open here.
+        mod_Variables.ProjectWideVariables.bDoNotSetAsterisk = True
         AddHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, AddressOf RecordRequest
     End Sub
 
@@ -34,6 +36,7 @@ Public Class MFUFamilyTests
             frm.Dispose()
         Next
         mod_Variables.ProjectWideVariables.bFT_DeviceOpen = False
+        mod_Variables.ProjectWideVariables.bDoNotSetAsterisk = False
         Thread.CurrentThread.CurrentCulture = ciPrevious
     End Sub
 
