@@ -23,8 +23,6 @@ Public Class MFUFamilyTests
         mod_Variables.ProjectWideVariables.bFT_DeviceOpen = True
         mod_Variables.ProjectWideVariables.bCurrentlyLoadingFile = False
         mod_Functions.mod_Functions_InitDataLoggerArray()       ' as the program does at start
-        ' Entries made here mark no window title with "*": that would also mark frm_Main's, which is not open here.
-        mod_Variables.ProjectWideVariables.bDoNotSetAsterisk = True
         AddHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, AddressOf RecordRequest
     End Sub
 
@@ -64,6 +62,8 @@ Public Class MFUFamilyTests
         Assert.NotNull(frm)
         lstOpenedForms.Add(frm)
         Application.DoEvents()          ' lets Shown run, after which the forms check their entries
+        ' Entries made by the tests mark no window title with "*": that would also mark frm_Main's, which is not open here.
+        mod_Variables.ProjectWideVariables.bDoNotSetAsterisk = True
         lstRequests.Clear()
         Return frm
     End Function
