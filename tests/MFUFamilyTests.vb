@@ -44,21 +44,26 @@ Public Class MFUFamilyTests
 
     ''' <summary> Opens the MFU form of the given module type at USI 0, module 0 as frm_Setup's slot does. </summary>
     Private Function OpenMFUForm(ByVal eType As enum_PCAModuleTypeNumber) As Form
+        Return OpenModuleForm(eType, 0, 0)
+    End Function
+
+    ''' <summary> Opens the form of the given module type at USI iUSINr, module iModuleNr. </summary>
+    Private Function OpenModuleForm(ByVal eType As enum_PCAModuleTypeNumber, ByVal iUSINr As Integer, ByVal iModuleNr As Integer) As Form
         Dim iTypes As Integer = System.Enum.GetValues(GetType(enum_PCAModuleTypeNumber)).Cast(Of Integer)().Max() + 1
         If mod_Variables.FriendGlobal_strctAvailableModulesDefinition Is Nothing OrElse mod_Variables.FriendGlobal_strctAvailableModulesDefinition.Length < iTypes Then
             ReDim Preserve mod_Variables.FriendGlobal_strctAvailableModulesDefinition(iTypes - 1)
         End If
         mod_Variables.FriendGlobal_strctAvailableModulesDefinition(eType).sPCADescriptionLong = eType.ToString()
-        mod_Variables.FriendGlobal_strctModuleInfo(0, 0).MinRequirementsForPCA.iPCAModuleTypeNumber = eType
+        mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MinRequirementsForPCA.iPCAModuleTypeNumber = eType
         ' A module that answered the scan (attribute bit 0) with its descriptor's release fields.
-        mod_Variables.FriendGlobal_strctModuleInfo(0, 0).iAttributes = 1
-        mod_Variables.FriendGlobal_strctModuleInfo(0, 0).MDS.s_wHWMajorRelease = "01"
-        mod_Variables.FriendGlobal_strctModuleInfo(0, 0).MDS.s_wHWMinorRelease = "0000"
-        mod_Variables.FriendGlobal_strctModuleInfo(0, 0).MDS.s_wFWMajorRelease = "07"
-        mod_Variables.FriendGlobal_strctModuleInfo(0, 0).MDS.s_wFWMinorRelease = "0000"
+        mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).iAttributes = 1
+        mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_wHWMajorRelease = "01"
+        mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_wHWMinorRelease = "0000"
+        mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_wFWMajorRelease = "07"
+        mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_wFWMinorRelease = "0000"
 
-        Assert.True(mod_Functions.mod_Functions_OpenSlaveModuleForm(0, 0, True))
-        Dim frm As Form = mod_Functions.mod_Functions_FormSelect(0, 0)
+        Assert.True(mod_Functions.mod_Functions_OpenSlaveModuleForm(iUSINr, iModuleNr, True))
+        Dim frm As Form = mod_Functions.mod_Functions_FormSelect(iUSINr, iModuleNr)
         Assert.NotNull(frm)
         lstOpenedForms.Add(frm)
         Application.DoEvents()          ' lets Shown run, after which the forms check their entries
@@ -184,6 +189,25 @@ Public Class MFUFamilyTests
         Assert.Equal("Add MFU configuration to parameters", chk.Text)
         Assert.True(DirectCast(frm, Ichk_AddConfigurationToParameters).pbchk_AddConfigurationToParameters)
     End Sub
+
+    ' The TFT module takes the MFU's DAC offsets and gains (mod_Events): writing the DAC configuration on the MFU SE 7.6
+    ' sends them from the TFT form, at the TFT's own slot, as FSP065 (gain x 2^22 and offset, DAC4 first).
+    <Fact>
+    Public Sub TFTWritesTheDACSettingsTheMFUHandsOn()
+        Dim frmMFU As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_6)
+        OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_TFT_7_1, 2, 1)
+        For i As Integer = 1 To 4
+            Find(Of TextBox)(frmMFU, "tbo_DACGain_" & i).Text = "1"
+            Find(Of TextBox)(frmMFU, "tbo_DACOffset_" & i).Text = "0"
+        Next
+        Press(frmMFU, "btn_MFUModuleWriteDACConfiguartionIntoMFURAM")
+
+        Request("WR", "FSP110_DACxSourceSelectionMultiplexer")
+        Dim r = Request("WR", "FSP065_DACGain_Offset")
+        Assert.Equal(2, r.iUSINr)
+        Assert.Equal(1, r.iModuleNr)
+        Assert.Equal(String.Concat(Enumerable.Repeat("400000000000", 4)), r.sOptFSPData)
+    End Sub
 #End Region
 
 #Region "Decoders"
@@ -229,6 +253,16 @@ Public Class MFUFamilyTests
         HandReply(&HF0, "00141226153045")
 
         Assert.Equal("15:30:45 14.12.2026", Find(Of Label)(frm, "MFULocalTime").Text)
+    End Sub
+
+    ' The TFT 7.0 form decodes its own replies: the serial number (FSP009) from the fifth character on.
+    <Fact>
+    Public Sub TFTSerialNumberReplyEndsInItsLabel()
+        Dim frm As Form = OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_TFT_7_0, 3, 2)
+
+        mod_USIDecoder.DecodeUSIString("#3209" & "0000CA8E0500" & "###")
+
+        Assert.Equal("CA8E0500", Find(Of Label)(frm, "lbl_ModuleSerialNumber").Text)
     End Sub
 #End Region
 
