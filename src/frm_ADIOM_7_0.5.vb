@@ -118,9 +118,9 @@ Partial Friend Class frm_ADIOM_7_0
     End Sub
 
     ''' <summary>
-    ''' This sub has no Handles clause, so it runs only when it is called directly.
+    ''' Runs on its button's click and is also called directly from SendModuleParameters.
     ''' </summary>
-    Friend Sub btn_WriteDACConfigurationIntoModuleRAM_Click()
+    Friend Sub btn_WriteDACConfigurationIntoModuleRAM_Click() Handles btn_WriteDACConfigurationIntoModuleRAM.Click
 
         Dim iData As Long
         iData = 0 '00 00 0(DAC4 Inverted) (DAC3 Inverted) (DAC2 Inverted) (DAC1 Inverted)
@@ -160,11 +160,6 @@ Partial Friend Class frm_ADIOM_7_0
 
     End Sub
 
-    ''' <summary>
-    ''' This is the upper gain limit checked on leave. At 2^22 scaling it still fits the 6-digit
-    ''' gain field.
-    ''' </summary>
-    Private Const cdMaxDACGainValue As Double = 1.9
 
     Private Sub tbo_DAC_x_Gain_TextBox_Leave _
     (ByVal sender As Object, ByVal e As System.EventArgs) _
@@ -186,12 +181,6 @@ Partial Friend Class frm_ADIOM_7_0
         End If
 
     End Sub
-
-    ''' <summary>
-    ''' This is the lower offset limit. The range of -10 to +10 lies inside the ±11 span used when
-    ''' the offset is encoded.
-    ''' </summary>
-    Private Const cdMinDACOffsetValue As Double = -10.0
 
     Private Sub tbo_DAC_x_Offset_TextBox_Leave _
     (ByVal sender As Object, ByVal e As System.EventArgs) _

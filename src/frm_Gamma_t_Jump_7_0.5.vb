@@ -1,7 +1,6 @@
 Imports ACU_Controls.XR_USB_Driver_for_VB.NET_4_0
 Imports ACU_Controls
 Imports System.Runtime.InteropServices
-Imports ZedGraph
 Imports System.Linq
 
 Namespace Power_Config_Advanced
@@ -14,13 +13,6 @@ Namespace Power_Config_Advanced
         Implements IpsModuleName
         Implements Ichk_AddConfigurationToParameters
         Implements ISendModuleConfiguration
-
-        ''' <summary>
-        ''' Win32 GetActiveWindow returns the active window attached to the calling thread's message
-        ''' queue, or zero if there is none. Polling therefore stops as soon as another window of
-        ''' this thread is active.
-        ''' </summary>
-        Private Declare Function GetActiveWindow Lib "user32" () As IntPtr  'Needed in TimerXXXms_Tick when updating the tab page in focus
 
         ''' <summary>
         ''' Incoming USB Data Event: Filter for received data and write evaluated data into module information
