@@ -24,6 +24,13 @@ Public Class MFUFamilyTests
         mod_Variables.ProjectWideVariables.bCurrentlyLoadingFile = False
         mod_Functions.mod_Functions_InitDataLoggerArray()       ' as the program does at start
         AddHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, AddressOf RecordRequest
+        ' The module forms mark unsaved changes in frm_Main's title too, so the main window is open as in the program.
+        If mod_Functions.mod_Functions_FormSelect("frm_Main") Is Nothing Then
+            Dim frmMain As New frm_Main()
+            frmMain.Name = "frm_Main"
+            frmMain.WindowState = FormWindowState.Minimized
+            frmMain.Show()
+        End If
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -34,7 +41,6 @@ Public Class MFUFamilyTests
             frm.Dispose()
         Next
         mod_Variables.ProjectWideVariables.bFT_DeviceOpen = False
-        mod_Variables.ProjectWideVariables.bDoNotSetAsterisk = False
         Thread.CurrentThread.CurrentCulture = ciPrevious
     End Sub
 
@@ -67,8 +73,6 @@ Public Class MFUFamilyTests
         Assert.NotNull(frm)
         lstOpenedForms.Add(frm)
         Application.DoEvents()          ' lets Shown run, after which the forms check their entries
-        ' Entries made by the tests mark no window title with "*": that would also mark frm_Main's, which is not open here.
-        mod_Variables.ProjectWideVariables.bDoNotSetAsterisk = True
         lstRequests.Clear()
         Return frm
     End Function
