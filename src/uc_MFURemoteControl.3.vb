@@ -681,7 +681,7 @@ Partial Friend Class uc_MFURemoteControl
 
             ShowMsg("It is not allowed to write more than one character in this field. " + _
                     "In addition, this character must be A, V, C, T, or G. The content of the field is set to the associated standard physical unit of the ""PSU data"" tab.", _
-                    Nothing, _
+                    ShowMessage.ShowMsgImage.None, _
                     sValueName)
             senderTextBox.Text = GetPhysicalQuantitiesFromParentForm(senderTextBox.Name)
         End If
