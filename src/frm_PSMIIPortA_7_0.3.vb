@@ -98,6 +98,12 @@ Partial Friend Class frm_PSMIIPortA_7_0
 
     End Sub
 
+    Public ReadOnly Property pbchk_AddConfigurationToParameters() As Boolean Implements Ichk_AddConfigurationToParameters.pbchk_AddConfigurationToParameters
+        Get
+            Return chk_AddConfigurationToParameters.Checked
+        End Get
+    End Property
+
     ''' <summary>
     ''' Each parameter register is queued into the USB send buffer in the order below.
     ''' </summary>

@@ -381,10 +381,9 @@ Partial Class frm_PSMIIPortA_7_0
     End Sub
 
     ''' <summary>
-    ''' There is no Handles clause, so this runs only for check boxes attached with AddHandler.
     ''' Because it works through sender, one handler can serve several live view check boxes.
     ''' </summary>
-    Private Sub chk_EnvironmentLiveView_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chk_EnvironmentLiveView_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk_EnvironmentLiveView.CheckedChanged
         ' DirectCast throws InvalidCastException if the sender is not a CheckBox.
         Dim chk_EnvLiveView As CheckBox = DirectCast(sender, CheckBox)
         If chk_EnvLiveView.Checked = True Then

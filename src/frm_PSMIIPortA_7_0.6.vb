@@ -52,7 +52,7 @@ Partial Friend Class frm_PSMIIPortA_7_0
     ''' <summary>
     ''' Every click writes all four high-speed multiplexer parameters at once.
     ''' </summary>
-    Private Sub btn_WrHS_Param_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_WrHS_Param_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WrHS_Param.Click
 
 
         ' Each parameter string is built with the highest-numbered control first, so control 1
@@ -66,7 +66,7 @@ Partial Friend Class frm_PSMIIPortA_7_0
     ''' and reformatted only after the form has fully loaded, which means values set during loading
     ''' are left as they are.
     ''' </summary>
-    Private Sub tbo_DAC_x_Gain_TextBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbo_DAC_x_Gain_TextBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_DACGain_4.Leave, tbo_DACGain_3.Leave, tbo_DACGain_1.Leave, tbo_DACGain_2.Leave
         Dim tbo_DACGain As TextBox = DirectCast(sender, TextBox)
         Dim sName As String
 
@@ -83,7 +83,7 @@ Partial Friend Class frm_PSMIIPortA_7_0
     ''' This handler is shared by all DAC offset boxes. It applies the same load check as the gain
     ''' handler, but with limits taken from the offset constants.
     ''' </summary>
-    Private Sub tbo_DAC_x_Offset_TextBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbo_DAC_x_Offset_TextBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_DACOffset_4.Leave, tbo_DACOffset_3.Leave, tbo_DACOffset_1.Leave, tbo_DACOffset_2.Leave
         Dim tbo_DACOffset As TextBox = DirectCast(sender, TextBox)
         Dim sName As String
 
@@ -102,7 +102,7 @@ Partial Friend Class frm_PSMIIPortA_7_0
     ''' keeps the value in range. Each offset is converted into six hex digits with 11.0 and -11.0
     ''' passed as its limits.
     ''' </summary>
-    Friend Sub btn_SetDACConfiguartion_Click()
+    Friend Sub btn_SetDACConfiguartion_Click() Handles btn_SetDACConfiguartion.Click
 
         ' Holds one bit per DAC, taken from the pbInvertedOutput flag of its mux control. It is
         ' sent as the first two hex digits of FSP110.
@@ -144,7 +144,7 @@ Partial Friend Class frm_PSMIIPortA_7_0
     ''' <param name="sender">Sender of the event (button).</param>
     ''' <param name="e">Arguments of the event.</param>
     ''' <remarks></remarks>
-    Private Sub PrepareForReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PrepareForReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_PrepareForReset.Click
 
         ' Asks for confirmation before the prepare-for-reset command is sent.
         Dim sQuestion As String
@@ -184,7 +184,7 @@ Partial Friend Class frm_PSMIIPortA_7_0
     ''' <param name="sender">Sender of the event (timer).</param>
     ''' <param name="e">Arguments of the event.</param>
     ''' <remarks></remarks>
-    Private Sub Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer100ms.Tick
 
         Dim iIndexVariable As Integer
 

@@ -4,10 +4,6 @@ Partial Class frm_PSMIIPortA_7_1
     Implements ISendModuleConfiguration
     Implements Ichk_AddConfigurationToParameters
 
-#Region "Constants"
-    Const cdMaxDACOffsetValue As Double = 10.0
-#End Region
-
 #Region "Variables"
     ''' <summary>
     ''' Each maximum pairs with the matching minimum below, e.g. the 1.2 V rail passes from 1.0 to

@@ -14,6 +14,12 @@ Partial Friend Class frm_PSMIIPortA_7_1
     Implements ISendModuleConfiguration
     Implements Ichk_AddConfigurationToParameters
 
+    Public ReadOnly Property pbchk_AddConfigurationToParameters() As Boolean Implements Ichk_AddConfigurationToParameters.pbchk_AddConfigurationToParameters
+        Get
+            Return chk_AddConfigurationToParameters.Checked
+        End Get
+    End Property
+
     ''' <summary>
     ''' Queues every parameter of this port as a "WR" record for the module stored in
     ''' strctModulePosition. Records enter the USB send buffer in the order of the calls below.

@@ -301,7 +301,7 @@ Partial Friend Class frm_PSMIIPortA_7_1
     ''' InvalidCastException. Only the sender is changed, so one handler can serve several live view
     ''' checkboxes.
     ''' </summary>
-    Private Sub chk_EnvironmentLiveView_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chk_EnvironmentLiveView_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_EnvironmentLiveView.CheckedChanged
         With CType(sender, System.Windows.Forms.CheckBox)
             If .Checked = True Then
                 .BackColor = ProjectWideConstants.cColorLightGreen

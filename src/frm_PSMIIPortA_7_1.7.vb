@@ -368,7 +368,7 @@ Partial Friend Class frm_PSMIIPortA_7_1
     ''' Yes rebuilds with default names and values. No rebuilds but keeps the names and comparator
     ''' settings staged in the control. Any other result leaves the lists as they are.
     ''' </summary>
-    Private Sub btn_InterlockReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_InterlockReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_InterlockReset.Click
         Dim bOverrideValues As Boolean
         Dim dlgResult As System.Windows.Forms.DialogResult
 
@@ -390,7 +390,7 @@ Partial Friend Class frm_PSMIIPortA_7_1
 
     End Sub
 
-    Private Sub btn_WriteInterlockMasksConfigurationIntoModuleRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_WriteInterlockMasksConfigurationIntoModuleRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteInterlockMasksConfigurationIntoModuleRAM.Click
         ' The masks are queued before the MUX selection, and both go into the USB send buffer in
         ' this order.
         WriteFSP011_InterlockMasksConfiguration()
@@ -401,29 +401,29 @@ Partial Friend Class frm_PSMIIPortA_7_1
 
 #Region "Controller"
 
-    Private Sub btn_SendSetValueA_Click()
+    Private Sub btn_SendSetValueA_Click() Handles btn_SendSetValueA.Click
         ' Runs the same check as leaving the box, so the sent value is limited to -11 to 11 V and
         ' formatted like the display. The check does nothing until bFormCompletelyLoaded is True.
         tbo_SetValueX_Leave(tbo_SetValueA, Nothing)
         mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", mod_Convert.mod_Convert_DoubleToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_SetValueA.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09))
     End Sub
 
-    Private Sub btn_SendSetValueB_Click()
+    Private Sub btn_SendSetValueB_Click() Handles btn_SendSetValueB.Click
         tbo_SetValueX_Leave(tbo_SetValueB, Nothing)
         mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", mod_Convert.mod_Convert_DoubleToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_SetValueB.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09))
     End Sub
 
-    Private Sub btn_SendSetValueC_Click()
+    Private Sub btn_SendSetValueC_Click() Handles btn_SendSetValueC.Click
         tbo_SetValueX_Leave(tbo_SetValueC, Nothing)
         mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP032_SetValue_C", mod_Convert.mod_Convert_DoubleToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_SetValueC.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09))
     End Sub
 
-    Private Sub btn_SendSetValueD_Click()
+    Private Sub btn_SendSetValueD_Click() Handles btn_SendSetValueD.Click
         tbo_SetValueX_Leave(tbo_SetValueD, Nothing)
         mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP033_SetValue_D", mod_Convert.mod_Convert_DoubleToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_SetValueD.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09))
     End Sub
 
-    Private Sub tbo_SetValueX_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbo_SetValueX_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_SetValueA.Leave, tbo_SetValueB.Leave, tbo_SetValueC.Leave, tbo_SetValueD.Leave
         Dim textbox_Current As System.Windows.Forms.TextBox
         ' The sender must be a TextBox, since any other control fails on this assignment.
         textbox_Current = sender
@@ -444,7 +444,7 @@ Partial Friend Class frm_PSMIIPortA_7_1
 
 #Region "LiveView a,b,c,d and e"
 
-    Friend Sub btn_WriteConfigurationIntoModuleRAM_Slick()
+    Friend Sub btn_WriteConfigurationIntoModuleRAM_Slick() Handles btn_WriteConfigurationIntoModuleRAM.Click
         Me.SendModuleParameters(False)
     End Sub
 
@@ -453,7 +453,7 @@ Partial Friend Class frm_PSMIIPortA_7_1
     ''' on each so the flag is applied. A control added to the view has to appear in both branches
     ''' and in the DoWork list.
     ''' </summary>
-    Private Sub chk_ControllerLiveView_CheckedChanged()
+    Private Sub chk_ControllerLiveView_CheckedChanged() Handles chk_ControllerLiveView.CheckedChanged
         If chk_ControllerLiveView.Checked = True Then
             chk_ControllerLiveView.BackColor = mod_Constants.ProjectWideConstants.cColorLightGreen
             chk_ControllerLiveView.Text = "Live View Enabled"
@@ -580,7 +580,7 @@ Partial Friend Class frm_PSMIIPortA_7_1
 
 #End Region
 
-    Private Sub tbo_TimeValues_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbo_TimeValues_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_BlockingTimeForReclosing.Leave, tbo_BlockingTimeBeforeControllerEnables.Leave, tbo_ChargingTimeForTheCapacitorBank.Leave, tbo_WaitTime2Value.Leave
         Dim Textbox_Current As System.Windows.Forms.TextBox
         Textbox_Current = sender
         Dim s_CurrentName As String = Microsoft.VisualBasic.Right(Textbox_Current.Name, Len(Textbox_Current.Name) - 4)
@@ -590,7 +590,7 @@ Partial Friend Class frm_PSMIIPortA_7_1
         End If
     End Sub
 
-    Private Sub btn_DefineHS_DummyModuleUSI_Connection_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_DefineHS_DummyModuleUSI_Connection_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_DefineHS_DummyModuleUSI3.Click
         mod_Events.mod_Events_ModuleCallToEnableDummyModuleUSIConnectionOnFrmSetup(Me.Name)
     End Sub
 

@@ -27,7 +27,7 @@ Partial Friend Class frm_PSMIIPortA_7_1
 #Region "Tab Highpseed"
 
 
-    Private Sub btn_WrHS_Param_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_WrHS_Param_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WrHS_Param.Click
         WriteHighSpeedParam()
     End Sub
 
@@ -35,7 +35,7 @@ Partial Friend Class frm_PSMIIPortA_7_1
 
 #Region "Analog Outputs"
 
-    Private Sub tbo_DAC_x_Gain_TextBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbo_DAC_x_Gain_TextBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_DACGain_4.Leave, tbo_DACGain_3.Leave, tbo_DACGain_1.Leave, tbo_DACGain_2.Leave
         Dim CurrentTextBox As TextBox = DirectCast(sender, TextBox)
         ' The first four characters of the control name are dropped: "tbo_DACGain_1" gives
         ' "DACGain_1", which is used in the message text.
@@ -50,7 +50,7 @@ Partial Friend Class frm_PSMIIPortA_7_1
         End If
     End Sub
 
-    Private Sub tbo_DAC_x_Offset_TextBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbo_DAC_x_Offset_TextBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_DACOffset_4.Leave, tbo_DACOffset_3.Leave, tbo_DACOffset_1.Leave, tbo_DACOffset_2.Leave
         Dim CurrentTextBox As TextBox = DirectCast(sender, TextBox)
         Dim sGainNumeration As String = Strings.Right(CurrentTextBox.Name, Len(CurrentTextBox.Name) - 4)
 
@@ -59,7 +59,7 @@ Partial Friend Class frm_PSMIIPortA_7_1
         End If
     End Sub
 
-    Friend Sub btn_SetDACConfiguartion_Click()
+    Friend Sub btn_SetDACConfiguartion_Click() Handles btn_SetDACConfiguartion.Click
         Dim lInvertedOutputBitValue As Long = 0
 
         ' DAC n uses bit index n-1. The results are added rather than combined bitwise, so the
@@ -91,7 +91,7 @@ Partial Friend Class frm_PSMIIPortA_7_1
 
 #Region "Tab Firing Signals Config"
 
-    Private Sub PrepareForReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PrepareForReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_PrepareForReset.Click
         Const cMsg As String = "Do you really want to prepare the module for a reset?"
         Const cTitle As String = ""
         Dim cmdButtons As ShowMessage.ShowMsgButtons
@@ -127,7 +127,7 @@ Partial Friend Class frm_PSMIIPortA_7_1
 
 #Region "Refresh Page"
 
-    Private Sub Timer_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer_Tick(sender As System.Object, e As System.EventArgs) Handles Timer100ms.Tick
         ' Cyclic reads pause while no device is open, while flash programming is active, or while
         ' parameters are being written into the send buffer.
         If ProjectWideVariables.bFT_DeviceOpen = True And FriendGlobal_bMFUFlashProgrammingActive = False And ProjectWideVariables.bCurrentlyWritingParametersIntoUSBSendBuffer = False Then

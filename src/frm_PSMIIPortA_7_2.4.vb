@@ -18,6 +18,12 @@ Partial Class frm_PSMIIPortA_7_2
 
 #Region "Main Form Routines"
 
+    Public ReadOnly Property pbchk_AddConfigurationToParameters() As Boolean Implements Ichk_AddConfigurationToParameters.pbchk_AddConfigurationToParameters
+        Get
+            Return chk_AddConfigurationToParameters.Checked
+        End Get
+    End Property
+
     ''' <summary>
     ''' Queues one WR command per FSP register for the module in strctModulePosition. Each call only
     ''' adds to the USB send buffer, in the order written here. Load must already have decoded the

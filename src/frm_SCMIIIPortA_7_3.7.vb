@@ -1,6 +1,5 @@
 Imports NationalInstruments.NI4882
 Imports Power_Config_Advanced.Module1
-Imports Power_Config_Advanced.ISendModuleConfiguration
 Imports ACU_Controls
 Namespace Power_Config_Advanced
 Partial Class frm_SCMIIIPortA_7_3

@@ -7,6 +7,12 @@ Partial Class frm_SCMIIPortA
     Implements ISendModuleConfiguration
     Implements Ichk_AddConfigurationToParameters
 
+    Public ReadOnly Property pbchk_AddConfigurationToParameters() As Boolean Implements Ichk_AddConfigurationToParameters.pbchk_AddConfigurationToParameters
+        Get
+            Return chk_AddConfigurationToParameters.Checked
+        End Get
+    End Property
+
     ''' <summary>
     ''' Queues the whole port-A configuration as "WR" entries in the USB send buffer. Entries enter
     ''' the buffer in call order, which is not numeric FSP order: FSP060 follows FSP103, and FSP114

@@ -1,5 +1,5 @@
 Namespace Power_Config_Advanced
-Friend Class frm_SCMIIPortB
+Partial Friend Class frm_SCMIIPortB
     Implements Ichk_AddConfigurationToParameters
 
     Public ReadOnly Property pbchk_AddConfigurationToParameters() As Boolean Implements Ichk_AddConfigurationToParameters.pbchk_AddConfigurationToParameters
