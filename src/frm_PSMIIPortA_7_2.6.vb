@@ -25,7 +25,7 @@ Partial Friend Class frm_PSMIIPortA_7_2
 
 #End Region
 
-    Private Sub tbo_TimeValues_Leave(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs)
+    Private Sub tbo_TimeValues_Leave(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles tbo_BlockingTimeForReclosing.Leave, tbo_BlockingTimeBeforeControllerEnables.Leave, tbo_ChargingTimeForTheCapacitorBank.Leave, tbo_WaitTime2Value.Leave
         Dim tbo As TextBox = eventSender
         ' Dropping the first four characters of the control name gives the text for the message,
         ' e.g. "tbo_DeadTime" → "DeadTime". A name shorter than four characters makes the length
@@ -38,7 +38,7 @@ Partial Friend Class frm_PSMIIPortA_7_2
         If bFormCompletelyLoaded Then tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, 15, 0, "The """ & lsTemp & """ must not", "sec", "0", lsTemp, False)
     End Sub
 
-    Private Sub btn_DefineHS_DummyModuleUSI_Connection_Click(eventSender As Object, eventArgs As EventArgs)
+    Private Sub btn_DefineHS_DummyModuleUSI_Connection_Click(eventSender As Object, eventArgs As EventArgs) Handles btn_DefineHS_DummyModuleUSI3.Click
         mod_Events_ModuleCallToEnableDummyModuleUSIConnectionOnFrmSetup(Me.Name)
     End Sub
 
@@ -94,11 +94,11 @@ Partial Friend Class frm_PSMIIPortA_7_2
     End Sub
 
 
-    Private Sub btn_WrHS_Param_Click(eventSender As Object, eventArgs As EventArgs)
+    Private Sub btn_WrHS_Param_Click(eventSender As Object, eventArgs As EventArgs) Handles btn_WrHS_Param.Click
         WriteHighSpeedParam()
     End Sub
 
-    Private Sub tbo_DAC_x_Gain_TextBox_Leave(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs)
+    Private Sub tbo_DAC_x_Gain_TextBox_Leave(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles tbo_DACGain_4.Leave, tbo_DACGain_3.Leave, tbo_DACGain_1.Leave, tbo_DACGain_2.Leave
         Dim tbo As TextBox = eventSender
         Dim lsTemp As String = Microsoft.VisualBasic.Right(tbo.Name, Len(tbo.Name) - 4)
 
@@ -110,7 +110,7 @@ Partial Friend Class frm_PSMIIPortA_7_2
         End If
     End Sub
 
-    Private Sub tbo_DAC_x_Offset_TextBox_Leave(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs)
+    Private Sub tbo_DAC_x_Offset_TextBox_Leave(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles tbo_DACOffset_4.Leave, tbo_DACOffset_3.Leave, tbo_DACOffset_1.Leave, tbo_DACOffset_2.Leave
         Dim tbo As TextBox = eventSender
         Dim lsTemp As String = Microsoft.VisualBasic.Right(tbo.Name, Len(tbo.Name) - 4)
 
@@ -120,7 +120,7 @@ Partial Friend Class frm_PSMIIPortA_7_2
         End If
     End Sub
 
-    Friend Sub btn_SetDACConfiguartion_Click()
+    Friend Sub btn_SetDACConfiguartion_Click() Handles btn_SetDACConfiguartion.Click
 
         '//NOTE: mulitline strings can be concatenated the following way 
         Dim liInvertedOutputValue As Long = 0
@@ -158,7 +158,7 @@ Partial Friend Class frm_PSMIIPortA_7_2
                                          mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_4.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09))
     End Sub
 
-    Private Sub PrepareForReset_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PrepareForReset_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btn_PrepareForReset.Click
         ' Only a Yes answer sends the command; any other dialog result leaves the module
         ' untouched.
         If ShowMsg("Do you really want to prepare the module for a reset?", "", , , , _
@@ -183,7 +183,7 @@ Partial Friend Class frm_PSMIIPortA_7_2
 
 #Region "   process timer events"
 
-    Private Sub Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer100ms.Tick
 
         ' No reads are queued while flash programming runs or while parameters are being written
         ' into the send buffer, so poll requests are not mixed into a parameter write.
