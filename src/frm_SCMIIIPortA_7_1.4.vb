@@ -247,7 +247,7 @@ Partial Friend Class frm_SCMIIIPortA_7_1
     ''' Every controller block appears three times, in the enable list, the disable list and the
     ''' refresh list. A new block must be added to all three.
     ''' </summary>
-    Private Sub chk_ControllerLiveView_CheckedChanged()
+    Private Sub chk_ControllerLiveView_CheckedChanged() Handles chk_ControllerLiveView.CheckedChanged
         If chk_ControllerLiveView.Checked = True Then
             chk_ControllerLiveView.BackColor = ProjectWideConstants.cColorLightGreen
             chk_ControllerLiveView.Text = "Live View Enabled"
@@ -362,7 +362,7 @@ Partial Friend Class frm_SCMIIIPortA_7_1
     ''' rebuilds with bOverride True and No with False. Cancel or closing the dialog leaves the
     ''' lists untouched, because the method exits before ClearAllLists.
     ''' </summary>
-    Private Sub btn_InterlockReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_InterlockReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_InterlockReset.Click
         Dim bOverride As Boolean
         Dim iReply As DialogResult = ShowMessage.ShowMessage.ShowMsg("Override values", ShowMessage.ShowMsgButtons.YesNoCancel, "Overide Interlockvalues", ShowMessage.ShowMsgImage.Question)
 

@@ -382,6 +382,11 @@ Partial Friend Class frm_SCMIIIPortA_7_1
     Friend sFSP001_ModuleStatus As String               'Define the status text for the module
     Private iSkipTimerExecutionCounter As Integer
 
+    ''' <summary>
+    ''' The module's 32 interlock bits; also the word width the set value conversion is given.
+    ''' </summary>
+    Friend Const FriendClass_ciNumberOfModuleInterlocks As Integer = 32
+
     Friend dHS_ADC_Value() As Double
 
     'Readings of the PS configuration
@@ -390,14 +395,14 @@ Partial Friend Class frm_SCMIIIPortA_7_1
     ''' These fields are Friend, so code elsewhere in the assembly can read and overwrite the
     ''' current readings as well as this form.
     ''' </summary>
-    Friend dModuleDigitalPowerPos1_2V As Double
-    Friend dModuleDigitalPowerPos2_5V As Double
-    Friend dModuleDigitalPowerPos3_3V As Double
-    Friend dModuleDigitalPowerPos5_0V As Double
-    Friend dModuleDigitalPowerPos12_0V As Double
-    Friend dModuleAnalogPowerPos12_0V As Double
-    Friend dModuleAnalogPowerNeg12_0V As Double
-    Friend dModuleAnalogPowerPos2_75V As Double
+    Friend FriendClass_dModuleDigitalPowerPos1_2V As Double
+    Friend FriendClass_dModuleDigitalPowerPos2_5V As Double
+    Friend FriendClass_dModuleDigitalPowerPos3_3V As Double
+    Friend FriendClass_dModuleDigitalPowerPos5_0V As Double
+    Friend FriendClass_dModuleDigitalPowerPos12_0V As Double
+    Friend FriendClass_dModuleAnalogPowerPos12_0V As Double
+    Friend FriendClass_dModuleAnalogPowerNeg12_0V As Double
+    Friend FriendClass_dModuleAnalogPowerPos2_75V As Double
 
     'Readings of Temperature
     Friend dMaxFPGATemperatureValue As Double
@@ -416,9 +421,9 @@ Partial Friend Class frm_SCMIIIPortA_7_1
     Friend dMinADCTemperatureValue As Double
 
 
-    Friend dFPGATemperatureValue As Double
-    Friend dRegulatorTemperatureValue As Double
-    Friend dEnvironmentTemperatureValue As Double
+    Friend FriendClass_dFPGATemperatureValue As Double
+    Friend FriendClass_dRegulatorTemperatureValue As Double
+    Friend FriendClass_dEnvironmentTemperatureValue As Double
 
     Friend strctInterlockData() As strct_Interlock
 

@@ -43,7 +43,7 @@ Partial Class frm_SCMIIIPortA_7_2
     Private WithEvents lbl_ComparatorModuleNegThresholdValue5 As System.Windows.Forms.Label
     Private WithEvents lbl_ComparatorModuleFilterValue5 As System.Windows.Forms.Label
     Private WithEvents lbl_ComparatorModulePosThresholdValue5 As System.Windows.Forms.Label
-    Private WithEvents lbl_ComparatorModuleNegThresholdValue6 As Label
+    Private WithEvents lbl_ComparatorModuleNegThresholdValue6 As System.Windows.Forms.Label
 
 #End Region
 

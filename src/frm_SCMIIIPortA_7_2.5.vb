@@ -261,7 +261,7 @@ Partial Class frm_SCMIIIPortA_7_2
     ''' both branches and in the chk_ExpandControl_DoWork list below. Otherwise it keeps its old
     ''' live view state.
     ''' </summary>
-    Private Sub chk_ControllerLiveView_CheckedChanged()
+    Private Sub chk_ControllerLiveView_CheckedChanged() Handles chk_ControllerLiveView.CheckedChanged
         If chk_ControllerLiveView.Checked = True Then
             chk_ControllerLiveView.BackColor = cColorLightGreen
             chk_ControllerLiveView.Text = "Live View Enabled"
@@ -349,7 +349,7 @@ Partial Class frm_SCMIIIPortA_7_2
     ''' Clears and rebuilds the interlock lists, applying the user's answer about overriding the
     ''' values. Cancel, or closing the dialog, leaves the lists unchanged.
     ''' </summary>
-    Private Sub btn_InterlockReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_InterlockReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_InterlockReset.Click
         Dim bOverride As Boolean
 
         ' Yes and No both continue, with different override settings. Any other result returns

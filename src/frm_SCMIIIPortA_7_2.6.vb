@@ -404,7 +404,7 @@ Partial Friend Class frm_SCMIIIPortA_7_2 : Inherits System.Windows.Forms.Form
     ''' Sends set value A to the controller as a "WR" write to FSP030 of the module addressed by
     ''' strctModulePosition.
     ''' </summary>
-    Private Sub btn_ControllerConfiguration_SendSetValueA_Click()
+    Private Sub btn_ControllerConfiguration_SendSetValueA_Click() Handles btn_ControllerConfiguration_SendSetValueA.Click
         ' The text is checked and reformatted first, so the conversion below reads the corrected
         ' value and not the raw input. The event argument is passed as Nothing because
         ' Set_Value_X_Leave only uses the sender.
@@ -422,7 +422,7 @@ Partial Friend Class frm_SCMIIIPortA_7_2 : Inherits System.Windows.Forms.Form
     ''' Send the Current Setvalue B to the controller.
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub btn_ControllerConfiguration_SendSetValueB_Click()
+    Private Sub btn_ControllerConfiguration_SendSetValueB_Click() Handles btn_ControllerConfiguration_SendSetValueB.Click
         ' Check and reformat before converting, as for set value A. The target is FSP031.
         Set_Value_X_Leave(tbo_SetValueB, Nothing)
         mod_Events_WriteIntoUSBSendBuffer("WR",
@@ -437,7 +437,7 @@ Partial Friend Class frm_SCMIIIPortA_7_2 : Inherits System.Windows.Forms.Form
     ''' Send the Current Setvalue C to the controller.
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub btn_ControllerConfiguration_SendSetValueC_Click()
+    Private Sub btn_ControllerConfiguration_SendSetValueC_Click() Handles btn_ControllerConfiguration_SendSetValueC.Click
         ' Check and reformat before converting, as for set value A. The target is FSP032.
         Set_Value_X_Leave(tbo_SetValueC, Nothing)
         mod_Events_WriteIntoUSBSendBuffer("WR",
@@ -451,7 +451,7 @@ Partial Friend Class frm_SCMIIIPortA_7_2 : Inherits System.Windows.Forms.Form
     ''' Send the Current Setvalue D to the controller.
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub btn_ControllerConfiguration_SendSetValueD_Click()
+    Private Sub btn_ControllerConfiguration_SendSetValueD_Click() Handles btn_ControllerConfiguration_SendSetValueD.Click
         ' Check and reformat before converting, as for set value A. The target is FSP033.
         Set_Value_X_Leave(tbo_SetValueD, Nothing)
         mod_Events_WriteIntoUSBSendBuffer("WR",
@@ -467,7 +467,7 @@ Partial Friend Class frm_SCMIIIPortA_7_2 : Inherits System.Windows.Forms.Form
     ''' <param name="sender">Textbox Set Value</param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Set_Value_X_Leave(sender As Object, e As EventArgs)
+    Private Sub Set_Value_X_Leave(sender As Object, e As EventArgs) Handles tbo_SetValueD.Leave, tbo_SetValueC.Leave, tbo_SetValueA.Leave, tbo_SetValueB.Leave
 
         ' Until bFormCompletelyLoaded is True the text is left exactly as typed. A send button
         ' used before then converts the unchecked text.

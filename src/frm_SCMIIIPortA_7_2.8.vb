@@ -15,10 +15,10 @@ Partial Friend Class frm_SCMIIIPortA_7_2
     Implements ISendModuleConfiguration
     Implements Ichk_AddConfigurationToParameters
 
-    Private WithEvents lbl_HsADC2Value2 As Label
-    Private WithEvents lbl_HsADC2Value1 As Label
-    Private WithEvents lbl_HsADC1Value1 As Label
-    Private WithEvents lbl_HsADC1Value2 As Label
+    Private WithEvents lbl_HsADC2Value2 As System.Windows.Forms.Label
+    Private WithEvents lbl_HsADC2Value1 As System.Windows.Forms.Label
+    Private WithEvents lbl_HsADC1Value1 As System.Windows.Forms.Label
+    Private WithEvents lbl_HsADC1Value2 As System.Windows.Forms.Label
 
     ''' <summary>
     ''' Queues the signal-comparator input selection, difference multiplier and comparator settings
@@ -54,11 +54,7 @@ Partial Friend Class frm_SCMIIIPortA_7_2
 
     End Sub
 
-    ''' <summary>
-    ''' This method has no Handles clause. It runs only if it is attached to a timer with
-    ''' AddHandler.
-    ''' </summary>
-    Private Sub Timer_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_Tick(sender As Object, e As EventArgs) Handles Timer100ms.Tick
         Dim iLoopCounter As Integer
         Dim iInterlockNumber As Integer
 

@@ -315,7 +315,7 @@ Partial Friend Class frm_SCMIIIPortA_7_3
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub btn_WriteParametersIntoRAM_Click() Handles btn_WriteParametersIntoRAM.Click
-        SendModuleParameters()
+        SendModuleParameters(False)
     End Sub
 
 

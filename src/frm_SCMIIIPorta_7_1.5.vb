@@ -381,12 +381,12 @@ Partial Friend Class frm_SCMIIIPortA_7_1
     ''' <summary>
     ''' Write Interlock Mask configuration
     ''' </summary>
-    Private Sub btn_WriteInterlockMasksConfigurationIntoModuleRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_WriteInterlockMasksConfigurationIntoModuleRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteInterlockMasksConfigurationIntoModuleRAM.Click
         ' The interlock masks are written first, then the MUX selection, on the same click.
         WriteFSP011_InterlockMasksConfiguration()
         WriteFSP064_InterlockSelectMUX()
     End Sub
-    Private Sub btn_ControllerConfiguration_SendSetValueA_Click()
+    Private Sub btn_ControllerConfiguration_SendSetValueA_Click() Handles btn_ControllerConfiguration_SendSetValueA.Click
         ' The text is checked and reformatted before conversion, so the value sent is the one the
         ' box shows afterwards. Until the form is completely loaded the check is skipped and the
         ' text is sent as typed.
@@ -395,15 +395,15 @@ Partial Friend Class frm_SCMIIIPortA_7_1
         ' four send handlers differ only in the text box and the FSP030 to FSP033 parameter name.
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueA.Text), 6, 11, -11, 32, 5.122274161577754E-09))
     End Sub
-    Private Sub btn_ControllerConfiguration_SendSetValueB_Click()
+    Private Sub btn_ControllerConfiguration_SendSetValueB_Click() Handles btn_ControllerConfiguration_SendSetValueB.Click
         Set_Value_X_Leave(tbo_SetValueB, Nothing)
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueB.Text), 6, 11, -11, 32, 5.122274161577754E-09))
     End Sub
-    Private Sub btn_ControllerConfiguration_SendSetValueC_Click()
+    Private Sub btn_ControllerConfiguration_SendSetValueC_Click() Handles btn_ControllerConfiguration_SendSetValueC.Click
         Set_Value_X_Leave(tbo_SetValueC, Nothing)
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP032_SetValue_C", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueC.Text), 6, 11, -11, 32, 5.122274161577754E-09))
     End Sub
-    Private Sub btn_ControllerConfiguration_SendSetValueD_Click()
+    Private Sub btn_ControllerConfiguration_SendSetValueD_Click() Handles btn_ControllerConfiguration_SendSetValueD.Click
         Set_Value_X_Leave(tbo_SetValueD, Nothing)
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP033_SetValue_D", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueD.Text), 6, 11, -11, 32, 5.122274161577754E-09))
     End Sub
@@ -411,7 +411,7 @@ Partial Friend Class frm_SCMIIIPortA_7_1
     ''' This handler is shared by the four set-value boxes. A sender that is not a TextBox throws on
     ''' the cast. e is never read, so the send handlers pass Nothing.
     ''' </summary>
-    Private Sub Set_Value_X_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Set_Value_X_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbo_SetValueD.Leave, tbo_SetValueC.Leave, tbo_SetValueA.Leave, tbo_SetValueB.Leave
         ' Until bFormCompletelyLoaded is True, leave events change nothing, including those raised
         ' while the form is still being set up.
         If bFormCompletelyLoaded Then

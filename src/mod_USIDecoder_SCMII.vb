@@ -39,14 +39,14 @@ Module mod_USIDecoder_SCMII
                     ' not-memorized flags and 14-21 the not-pending flags. Bit i goes to entry i,
                     ' so the array needs at least 32 entries.
                     For i = 0 To 31 Step 1
-                        frmOpenUSIForm.FriendClass_strctInterlockData(i).bInterlockNotMemorized = mod_Functions_CheckIfSpecificBitIsSet("&h0" & Mid(sDataToBeDecoded, 6, 8), i)
-                        frmOpenUSIForm.FriendClass_strctInterlockData(i).bInterlockNotPending = mod_Functions_CheckIfSpecificBitIsSet("&h0" & Mid(sDataToBeDecoded, 14, 8), i)
+                        frmOpenUSIForm.FriendClass_strctInterlockData(i).bInterlockNotMemorized = mod_Functions_CheckIfSpecificBitIsSet(CULng("&h0" & Mid(sDataToBeDecoded, 6, 8)), i)
+                        frmOpenUSIForm.FriendClass_strctInterlockData(i).bInterlockNotPending = mod_Functions_CheckIfSpecificBitIsSet(CULng("&h0" & Mid(sDataToBeDecoded, 14, 8)), i)
                     Next
                 Case mod_Convert_FSPStringIntoInteger("FSP005_InterlocksEnable")
                     ' One 32-bit word at characters 6-13 gives the jumper-armed state, with bit i
                     ' going to interlock i.
                     For i = 0 To 31 Step 1
-                        frmOpenUSIForm.FriendClass_strctInterlockData(i).bInterlockArmedByHWJumperActualValue = mod_Functions_CheckIfSpecificBitIsSet("&h0" & Mid(sDataToBeDecoded, 6, 8), i)
+                        frmOpenUSIForm.FriendClass_strctInterlockData(i).bInterlockArmedByHWJumperActualValue = mod_Functions_CheckIfSpecificBitIsSet(CULng("&h0" & Mid(sDataToBeDecoded, 6, 8)), i)
                     Next
                 ' Eight 4-hex-digit readings follow back to back, each 4 characters after the
                 ' last. The factor 0.00030517578125 is 10/32768, so 0x2000 (8192) reads as 2.5.

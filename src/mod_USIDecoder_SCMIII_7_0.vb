@@ -36,15 +36,15 @@ Module mod_USIDecoder_SCMIII_7_0
                     ' next eight are the pending mask. Bit i belongs to interlock i. Unlike Val,
                     ' CLng throws on a non-hex character, so a corrupted reply raises an exception
                     ' here.
-                    frm.FriendClass_strctInterlockData(i).bInterlockNotMemorized = mod_Functions_CheckIfSpecificBitIsSet(CLng("&h0" & Mid(sDataToBeDecoded, 6, 8)), i)
-                    frm.FriendClass_strctInterlockData(i).bInterlockNotPending = mod_Functions_CheckIfSpecificBitIsSet(CLng("&h0" & Mid(sDataToBeDecoded, 14, 8)), i)
+                    frm.FriendClass_strctInterlockData(i).bInterlockNotMemorized = mod_Functions_CheckIfSpecificBitIsSet(CULng("&h0" & Mid(sDataToBeDecoded, 6, 8)), i)
+                    frm.FriendClass_strctInterlockData(i).bInterlockNotPending = mod_Functions_CheckIfSpecificBitIsSet(CULng("&h0" & Mid(sDataToBeDecoded, 14, 8)), i)
                 Next
 
             Case mod_Convert_FSPStringIntoInteger("FSP005_InterlocksEnable")
                 For i = 0 To 31
                     ' Only the first eight hex digits are used. Bit i sets the armed flag of
                     ' interlock i.
-                    frm.FriendClass_strctInterlockData(i).bInterlockArmedByHWJumperActualValue = mod_Functions_CheckIfSpecificBitIsSet(CLng("&h0" & Mid(sDataToBeDecoded, 6, 8)), i)
+                    frm.FriendClass_strctInterlockData(i).bInterlockArmedByHWJumperActualValue = mod_Functions_CheckIfSpecificBitIsSet(CULng("&h0" & Mid(sDataToBeDecoded, 6, 8)), i)
                 Next
 
             Case mod_Convert_FSPStringIntoInteger("FSP050_SupplyMonitoring")

@@ -35,17 +35,17 @@ Module mod_USIDecoder_SCMIII_7_1
                 ' the top flag does not turn the mask negative.
                 For iCounter = 0 To 39
                     'Interlock Not Memorized
-                    frmTemp.FriendClass_strctInterlockData(iCounter).bInterlockNotMemorized = mod_Functions_CheckIfSpecificBitIsSet(CLng("&h" & "0" & Mid$(sDataToBeDecoded, 6, 10)), iCounter)
+                    frmTemp.FriendClass_strctInterlockData(iCounter).bInterlockNotMemorized = mod_Functions_CheckIfSpecificBitIsSet(CULng("&h" & "0" & Mid$(sDataToBeDecoded, 6, 10)), iCounter)
 
                     'Interlock Not Pending
-                    frmTemp.FriendClass_strctInterlockData(iCounter).bInterlockNotPending = mod_Functions_CheckIfSpecificBitIsSet(CLng("&h" & "0" & Mid$(sDataToBeDecoded, 16, 10)), iCounter)
+                    frmTemp.FriendClass_strctInterlockData(iCounter).bInterlockNotPending = mod_Functions_CheckIfSpecificBitIsSet(CULng("&h" & "0" & Mid$(sDataToBeDecoded, 16, 10)), iCounter)
                 Next iCounter
 
             Case mod_Convert_FSPStringIntoInteger("FSP005_InterlocksEnable")
                 For iCounter = 0 To 39
                     ' Only one 40-bit mask is read here. The same "0" padding turns a missing
                     ' field into all False.
-                    frmTemp.FriendClass_strctInterlockData(iCounter).bInterlockArmedByHWJumperActualValue = mod_Functions_CheckIfSpecificBitIsSet(CLng("&h" & "0" & Mid$(sDataToBeDecoded, 6, 10)), iCounter)
+                    frmTemp.FriendClass_strctInterlockData(iCounter).bInterlockArmedByHWJumperActualValue = mod_Functions_CheckIfSpecificBitIsSet(CULng("&h" & "0" & Mid$(sDataToBeDecoded, 6, 10)), iCounter)
                 Next iCounter
 
             Case mod_Convert_FSPStringIntoInteger("FSP050_SupplyMonitoring")
