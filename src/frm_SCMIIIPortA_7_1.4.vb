@@ -243,7 +243,6 @@ Partial Friend Class frm_SCMIIIPortA_7_1
     End Sub
 
     ''' <summary>
-    ''' This has no Handles clause and takes no arguments, so it runs only when called explicitly.
     ''' Every controller block appears three times, in the enable list, the disable list and the
     ''' refresh list. A new block must be added to all three.
     ''' </summary>
@@ -358,8 +357,7 @@ Partial Friend Class frm_SCMIIIPortA_7_1
     End Sub
 
     ''' <summary>
-    ''' This has no Handles clause, so it runs only when it is wired or called elsewhere. Yes
-    ''' rebuilds with bOverride True and No with False. Cancel or closing the dialog leaves the
+    ''' Yes rebuilds with bOverride True and No with False. Cancel or closing the dialog leaves the
     ''' lists untouched, because the method exits before ClearAllLists.
     ''' </summary>
     Private Sub btn_InterlockReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_InterlockReset.Click
