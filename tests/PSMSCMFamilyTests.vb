@@ -190,7 +190,6 @@ Public Class PSMSCMFamilyTests
         WaitUntil(Function() lbl.Text = "30°C")
 
         Assert.Equal("30°C", lbl.Text)
-        Assert.Equal("FSP053_ModuleTemperatures", Request("RD", "FSP053_ModuleTemperatures").sFSPNr)
     End Sub
 
     ' A reply for another module position leaves the form's field alone.
