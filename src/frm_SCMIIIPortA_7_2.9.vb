@@ -734,5 +734,12 @@ Partial Class frm_SCMIIIPortA_7_2
 
     End Sub
 
+
+    Private Sub btn_DefineHS_DummyModuleUSI_Connection_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_DefineHS_DummyModuleUSI2.Click
+        ' Passes the form name so the setup form can tell which module asked for the dummy USI
+        ' connection.
+        mod_Events_ModuleCallToEnableDummyModuleUSIConnectionOnFrmSetup(Me.Name)
+    End Sub
+
 End Class
 End Namespace

@@ -491,5 +491,22 @@ Partial Friend Class frm_SCMIIPortA
 
     End Sub
 
+
+    Private Sub SourceThreePhaseSync_CheckedChanged(ByVal sender As Object, _
+                                                    ByVal e As System.EventArgs) Handles chk_SourceThreePhaseSync.CheckedChanged
+        ' Checked means internal sync. The unchecked default is external sync.
+        If chk_SourceThreePhaseSync.Checked Then
+            With chk_SourceThreePhaseSync
+                .BackColor = ProjectWideConstants.cColorLightCoral
+                .Text = "Internal Three-Phase-Sync"
+            End With
+        Else
+            With chk_SourceThreePhaseSync
+                .BackColor = ProjectWideConstants.cColorLightGreen
+                .Text = "External Three-Phase-Sync"
+            End With
+        End If
+    End Sub
+
 End Class
 End Namespace
