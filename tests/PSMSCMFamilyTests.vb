@@ -25,6 +25,8 @@ Public Class PSMSCMFamilyTests
         Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
         mod_Variables.ProjectWideVariables.bFT_DeviceOpen = True
         mod_Variables.ProjectWideVariables.bCurrentlyLoadingFile = False
+        ' frm_Main is not open here; the unsaved-changes asterisk that an edit sets needs its title.
+        mod_Variables.ProjectWideVariables.bDoNotSetAsterisk = True
         AddHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, AddressOf RecordRequest
         AddHandler tmCloseMessages.Tick, Sub() CloseModalForms()
         tmCloseMessages.Start()
@@ -39,6 +41,7 @@ Public Class PSMSCMFamilyTests
             frm.Dispose()
         Next
         mod_Variables.ProjectWideVariables.bFT_DeviceOpen = False
+        mod_Variables.ProjectWideVariables.bDoNotSetAsterisk = False
         Thread.CurrentThread.CurrentCulture = ciPrevious
     End Sub
 
