@@ -714,22 +714,22 @@ Partial Class frm_SCMIIIPortA_7_1
                                         mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_4.Text), 6, _
                                                                       11.0#, _
                                                                       -11.0#, _
-                                                                      FriendClass_ciNumberOfModuleInterlocks, 22.0# / (2 ^ 32 - 1)) & _
+                                                                      32, 22.0# / (2 ^ 32 - 1)) & _
                                         mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain_3.Text) * 2 ^ 22), 6) & _
                                         mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_3.Text), 6, _
                                                                       11.0#, _
                                                                       -11.0#, _
-                                                                      FriendClass_ciNumberOfModuleInterlocks, 22.0# / (2 ^ 32 - 1)) & _
+                                                                      32, 22.0# / (2 ^ 32 - 1)) & _
                                         mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain_2.Text) * 2 ^ 22), 6) & _
                                         mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_2.Text), 6, _
                                                                       11.0#, _
                                                                       -11.0#, _
-                                                                      FriendClass_ciNumberOfModuleInterlocks, 22.0# / (2 ^ 32 - 1)) & _
+                                                                      32, 22.0# / (2 ^ 32 - 1)) & _
                                         mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain_1.Text) * 2 ^ 22), 6) & _
                                         mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_1.Text), 6, _
                                                                       11.0#, _
                                                                       -11.0#, _
-                                                                      FriendClass_ciNumberOfModuleInterlocks, 22.0# / (2 ^ 32 - 1)))
+                                                                      32, 22.0# / (2 ^ 32 - 1)))
 
 
     End Sub
@@ -924,10 +924,9 @@ Partial Class frm_SCMIIIPortA_7_1
                                     mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP004_ModuleInterlocks", "")
                                     mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP005_InterlocksEnable", "")
 
-                                    ' The loop runs from 0 to the constant inclusive, which is 41
-                                    ' passes for a constant of 40. FriendClass_strctInterlockData
-                                    ' therefore needs at least 41 entries.
-                                    For iInterlockNumber = 0 To FriendClass_ciNumberOfModuleInterlocks
+                                    ' The loop runs over every entry of FriendClass_strctInterlockData,
+                                    ' 41 passes for the 40 interlocks InitInterlockListControl sets up.
+                                    For iInterlockNumber = 0 To UBound(FriendClass_strctInterlockData)
                                         ' Interlocks 16 and above match no case. For them
                                         ' pdInterlockComparatorMeasuredActualValue keeps whatever
                                         ' was last assigned.
