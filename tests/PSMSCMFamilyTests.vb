@@ -11,6 +11,7 @@ Imports Power_Config_Advanced.mod_Constants
 ' the program's own decoder entry, mod_USIDecoder.DecodeUSIString, which hands them to the family's
 ' decoders (mod_USIDecoder_PSMII_*, _SCMII, _SCMIII_*) by module type.
 ' The program formats and parses numbers with a comma as decimal mark, so the tests run under de-DE.
+<Collection("PSM II, SCM II and SCM III forms")>
 Public Class PSMSCMFamilyTests
     Implements IDisposable
 
@@ -291,5 +292,109 @@ Public Class PSMSCMFamilyTests
         Assert.Equal("FSP111_DACGain_Offset", lstRequests.Last().sFSPNr)
     End Sub
 #End Region
+
+End Class
+
+' The same family through frm_Main's USB path and the FTDI D2XX stand-in of stubs/: a reply frame handed to the
+' device ends in the module form's field, as MainWindowTests does for the ADC II form. The two classes share one
+' collection, so xunit runs them one after the other.
+<Collection("PSM II, SCM II and SCM III forms")>
+Public Class PSMSCMDeviceTests
+    Implements IDisposable
+
+    Private ReadOnly sFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "PCA_PSMSCMDeviceTests_" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly sWrittenFile As String = IO.Path.Combine(sFolder, "written.bin")
+    Private ReadOnly sReadFile As String = IO.Path.Combine(sFolder, "read.bin")
+    Private ReadOnly encOneBytePerChar As Text.Encoding = Text.Encoding.GetEncoding(28591)
+    Private ReadOnly frmMain As frm_Main
+    Private ReadOnly tmCloseMessages As New System.Windows.Forms.Timer With {.Interval = 200}
+    Private ReadOnly ciPrevious As CultureInfo
+
+    Public Sub New()
+        ciPrevious = Thread.CurrentThread.CurrentCulture
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
+        IO.Directory.CreateDirectory(sFolder)
+        IO.File.WriteAllBytes(sReadFile, New Byte() {})
+        Environment.SetEnvironmentVariable("FTD2XX_WRITTEN_FILE", sWrittenFile)
+        Environment.SetEnvironmentVariable("FTD2XX_READ_FILE", sReadFile)
+        ' Load ends PCA when the D2XX driver is missing from the system directory; the stand-in goes there as in .ci/run.
+        Dim sDriver As String = Environment.SystemDirectory & "\ftd2xx.dll"
+        If Not IO.File.Exists(sDriver) Then IO.File.Copy(GetType(FTD2XX).Assembly.Location, sDriver)
+        AddHandler tmCloseMessages.Tick, Sub() CloseModalForms()
+        tmCloseMessages.Start()
+
+        mod_Variables.ProjectWideVariables.bApplicationIsTerminated = False
+        frmMain = New frm_Main
+        frmMain.Show()
+        ' Load connects to the one device the stand-in lists (USB>AutoConnect is ticked).
+        WaitUntil(Function() mod_Variables.ProjectWideVariables.bFT_DeviceOpen)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mod_Variables.ProjectWideVariables.iUnsavedChanges = 0
+        frmMain.Close()
+        WaitUntil(Function() Not frmMain.BackGroundWorker.IsBusy)
+        tmCloseMessages.Dispose()
+        Environment.SetEnvironmentVariable("FTD2XX_WRITTEN_FILE", Nothing)
+        Environment.SetEnvironmentVariable("FTD2XX_READ_FILE", Nothing)
+        Thread.CurrentThread.CurrentCulture = ciPrevious
+        Try
+            IO.Directory.Delete(sFolder, True)
+        Catch ex As IO.IOException
+        End Try
+    End Sub
+
+    ' FSP053 (module temperatures) of USI 1, module 2: the environment temperature 0x1E reaches the SCM II form.
+    <Fact>
+    Public Sub TemperatureFrameFromTheDeviceReachesTheSCMIIForm()
+        Dim eType As enum_PCAModuleTypeNumber = enum_PCAModuleTypeNumber.cPCAModuleType_SCMIIPortA
+        Dim iTypes As Integer = System.Enum.GetValues(GetType(enum_PCAModuleTypeNumber)).Cast(Of Integer)().Max() + 1
+        If mod_Variables.FriendGlobal_strctAvailableModulesDefinition Is Nothing OrElse mod_Variables.FriendGlobal_strctAvailableModulesDefinition.Length < iTypes Then
+            ReDim Preserve mod_Variables.FriendGlobal_strctAvailableModulesDefinition(iTypes - 1)
+        End If
+        mod_Variables.FriendGlobal_strctAvailableModulesDefinition(eType).sPCADescriptionLong = eType.ToString()
+        mod_Variables.FriendGlobal_strctModuleInfo(1, 2).MinRequirementsForPCA.iPCAModuleTypeNumber = eType
+        mod_Variables.FriendGlobal_strctModuleInfo(1, 2).iAttributes = 1
+        mod_Variables.FriendGlobal_strctModuleInfo(1, 2).MDS.s_wHWMajorRelease = "01"
+        mod_Variables.FriendGlobal_strctModuleInfo(1, 2).MDS.s_wHWMinorRelease = "0000"
+        mod_Variables.FriendGlobal_strctModuleInfo(1, 2).MDS.s_wFWMajorRelease = "07"
+        mod_Variables.FriendGlobal_strctModuleInfo(1, 2).MDS.s_wFWMinorRelease = "0000"
+        Assert.True(mod_Functions.mod_Functions_OpenSlaveModuleForm(1, 2, True))
+        Dim frm As frm_SCMIIPortA = DirectCast(mod_Functions.mod_Functions_FormSelect(1, 2), frm_SCMIIPortA)
+        Application.DoEvents()
+
+        HandToTheDevice(ChrW(2) & "1" & "2" & "35" & "001E2832" & mod_General.mod_General_GenerateChecksum("001E2832") & ChrW(3))
+
+        WaitUntil(Function() frm.FriendClass_dEnvironmentTemperatureValue = 30)
+        Assert.Equal(30.0, frm.FriendClass_dEnvironmentTemperatureValue)
+        mod_Variables.FriendGlobal_bReallyCloseTheFormDontMinimizeIt = True
+        frm.Close()
+    End Sub
+
+    Private Sub HandToTheDevice(ByVal sFrame As String)
+        Using fsRead As New IO.FileStream(sReadFile, IO.FileMode.Append, IO.FileAccess.Write, IO.FileShare.ReadWrite)
+            Dim abFrame() As Byte = encOneBytePerChar.GetBytes(sFrame)
+            fsRead.Write(abFrame, 0, abFrame.Length)
+        End Using
+    End Sub
+
+    Private Shared Sub CloseModalForms()
+        Dim lstOpenForms As New List(Of Form)
+        For Each frmOpen As Form In Application.OpenForms
+            lstOpenForms.Add(frmOpen)
+        Next
+        For Each frmOpen As Form In lstOpenForms
+            If frmOpen.Modal Then frmOpen.Close()
+        Next
+    End Sub
+
+    ''' <summary> Pumps the message loop (the USB loop's frames reach the forms through it) until the condition holds, 10 s at most. </summary>
+    Private Shared Sub WaitUntil(ByVal fnCondition As Func(Of Boolean))
+        Dim swWaited As System.Diagnostics.Stopwatch = System.Diagnostics.Stopwatch.StartNew()
+        While Not fnCondition() And swWaited.ElapsedMilliseconds < 10000
+            Application.DoEvents()
+            Thread.Sleep(10)
+        End While
+    End Sub
 
 End Class
