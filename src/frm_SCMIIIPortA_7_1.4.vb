@@ -243,11 +243,10 @@ Partial Friend Class frm_SCMIIIPortA_7_1
     End Sub
 
     ''' <summary>
-    ''' This has no Handles clause and takes no arguments, so it runs only when called explicitly.
     ''' Every controller block appears three times, in the enable list, the disable list and the
     ''' refresh list. A new block must be added to all three.
     ''' </summary>
-    Private Sub chk_ControllerLiveView_CheckedChanged()
+    Private Sub chk_ControllerLiveView_CheckedChanged() Handles chk_ControllerLiveView.CheckedChanged
         If chk_ControllerLiveView.Checked = True Then
             chk_ControllerLiveView.BackColor = ProjectWideConstants.cColorLightGreen
             chk_ControllerLiveView.Text = "Live View Enabled"
@@ -358,11 +357,10 @@ Partial Friend Class frm_SCMIIIPortA_7_1
     End Sub
 
     ''' <summary>
-    ''' This has no Handles clause, so it runs only when it is wired or called elsewhere. Yes
-    ''' rebuilds with bOverride True and No with False. Cancel or closing the dialog leaves the
+    ''' Yes rebuilds with bOverride True and No with False. Cancel or closing the dialog leaves the
     ''' lists untouched, because the method exits before ClearAllLists.
     ''' </summary>
-    Private Sub btn_InterlockReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_InterlockReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_InterlockReset.Click
         Dim bOverride As Boolean
         Dim iReply As DialogResult = ShowMessage.ShowMessage.ShowMsg("Override values", ShowMessage.ShowMsgButtons.YesNoCancel, "Overide Interlockvalues", ShowMessage.ShowMsgImage.Question)
 
