@@ -43,10 +43,8 @@ Partial Public Class frm_ExciteSPIModules
     Private iSomethingWentWrongInADCCalibrationState As Integer = 0
 
     ''' <summary>
-    ''' InitializeComponent must run before any control on the form is used.
-    ''' </summary>
-    ''' <summary>
-    ''' States of the EEPROM programming machine in Timer_500ms_Tick (Idle = 0: no write running).
+    ''' States of the EEPROM programming machine in Timer_500ms_Tick, numbered from 0 without gaps: Idle = 0 (no write
+    ''' running); btn_Write starts with 1.
     ''' </summary>
     Public Enum enum_ProgEEPROMState
         Idle
@@ -68,12 +66,15 @@ Partial Public Class frm_ExciteSPIModules
     End Enum
 
     ''' <summary>
-    ''' States of the ADC calibration machine in Timer_500ms_Tick (Idle = 0: no calibration running).
+    ''' States of the ADC calibration machine in Timer_500ms_Tick, numbered from 0 without gaps (the progress bar shows the
+    ''' number): Idle = 0 (no calibration running); btn_Calibrate starts with 4 and aborts with 36.
     ''' </summary>
     Public Enum enum_ADCCalibrationState
         Idle
         AbortSuccess
-        StartsCalibration
+        CalibrationSucess
+        CalibrationFailed
+        StartsCalibration = 4
         ModuleStatusRequestWaitAnswer
         SysPwRSTCheck
         SysPwRSTCheckWaitAnswer
@@ -105,9 +106,7 @@ Partial Public Class frm_ExciteSPIModules
         SetupEndOk
         WaitWriteEndOrTimeout
         SomethingWentWrong
-        MeasurementAborted
-        CalibrationFailed
-        CalibrationSucess
+        MeasurementAborted = 36
     End Enum
 
     ''' <summary>
@@ -119,6 +118,9 @@ Partial Public Class frm_ExciteSPIModules
         RoundRobinMeasurement_FixedThreshWithOffset
     End Enum
 
+    ''' <summary>
+    ''' InitializeComponent must run before any control on the form is used.
+    ''' </summary>
     Public Sub New()
         InitializeComponent()
     End Sub
