@@ -23,12 +23,7 @@ Public Class ADCFamilyTests
         mod_Variables.ProjectWideVariables.bCurrentlyLoadingFile = False
         AddHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, AddressOf RecordRequest
         ' The module forms mark unsaved changes in frm_Main's title too, so the main window is open as in the program.
-        If mod_Functions.mod_Functions_FormSelect("frm_Main") Is Nothing Then
-            Dim frmMain As New frm_Main()
-            frmMain.Name = "frm_Main"
-            frmMain.WindowState = FormWindowState.Minimized
-            frmMain.Show()
-        End If
+        TestProgram.OpenMainWindowOnce()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
