@@ -20,7 +20,6 @@ Partial Friend Class frm_ICM_SR_7_0
     Implements Ichk_AddConfigurationToParameters
     Implements ISendModuleConfiguration
 
-    Friend WithEvents InterlocklistControl As InterlocklistControlVII_7_1
 
 #Region "InterlocklistControl"
     ''' <summary>
