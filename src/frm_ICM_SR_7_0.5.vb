@@ -404,28 +404,28 @@ Partial Friend Class frm_ICM_SR_7_0
             For piAdcChannel = 1 To 5
                 ' Labels are looked up by name among the direct children of tabpg_EnvironmentData.
                 ' A missing label makes the lookup return Nothing, and the next access throws.
-                CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleMeasPosThresholdValue" & piAdcChannel.ToString("0"))), Label).Text = "- - -"
-                CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleMeasPosThresholdValue" & piAdcChannel.ToString("0"))), Label).BackColor = Color.FromArgb(224, 224, 224)
-                CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModulePosThresholdSetValue" & piAdcChannel.ToString("0"))), Label).Text = "- - -"
-                CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModulePosThresholdSetValue" & piAdcChannel.ToString("0"))), Label).BackColor = Color.FromArgb(255, 255, 255)
+                CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleMeasPosThresholdValue" & piAdcChannel.ToString("0"))), Windows.Forms.Label).Text = "- - -"
+                CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleMeasPosThresholdValue" & piAdcChannel.ToString("0"))), Windows.Forms.Label).BackColor = Color.FromArgb(224, 224, 224)
+                CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModulePosThresholdSetValue" & piAdcChannel.ToString("0"))), Windows.Forms.Label).Text = "- - -"
+                CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModulePosThresholdSetValue" & piAdcChannel.ToString("0"))), Windows.Forms.Label).BackColor = Color.FromArgb(255, 255, 255)
 
 
                 ' Channel 5 has only positive-threshold, direct and filtered labels.
                 ' Negative-threshold and compensated labels exist for channels 1 to 4 only.
                 If piAdcChannel < 5 Then
-                    CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleMeasNegThresholdValue" & piAdcChannel.ToString("0"))), Label).Text = "- - -"
-                    CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleMeasNegThresholdValue" & piAdcChannel.ToString("0"))), Label).BackColor = Color.FromArgb(224, 224, 224)
-                    CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleNegThresholdSetValue" & piAdcChannel.ToString("0"))), Label).Text = "- - -"
-                    CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleNegThresholdSetValue" & piAdcChannel.ToString("0"))), Label).BackColor = Color.FromArgb(255, 255, 255)
-                    CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleFilterMeasValueCompensatedAndAveraged" & piAdcChannel.ToString("0"))), Label).Text = "- - -"
-                    CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleFilterMeasValueCompensatedAndAveraged" & piAdcChannel.ToString("0"))), Label).BackColor = Color.FromArgb(255, 255, 255)
+                    CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleMeasNegThresholdValue" & piAdcChannel.ToString("0"))), Windows.Forms.Label).Text = "- - -"
+                    CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleMeasNegThresholdValue" & piAdcChannel.ToString("0"))), Windows.Forms.Label).BackColor = Color.FromArgb(224, 224, 224)
+                    CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleNegThresholdSetValue" & piAdcChannel.ToString("0"))), Windows.Forms.Label).Text = "- - -"
+                    CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleNegThresholdSetValue" & piAdcChannel.ToString("0"))), Windows.Forms.Label).BackColor = Color.FromArgb(255, 255, 255)
+                    CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleFilterMeasValueCompensatedAndAveraged" & piAdcChannel.ToString("0"))), Windows.Forms.Label).Text = "- - -"
+                    CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleFilterMeasValueCompensatedAndAveraged" & piAdcChannel.ToString("0"))), Windows.Forms.Label).BackColor = Color.FromArgb(255, 255, 255)
 
                 End If
 
-                CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleDirectMeasValue" & piAdcChannel.ToString("0"))), Label).Text = "- - -"
-                CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleDirectMeasValue" & piAdcChannel.ToString("0"))), Label).BackColor = Color.FromArgb(224, 224, 224)
-                CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleFilterMeasValue" & piAdcChannel.ToString("0"))), Label).Text = "- - -"
-                CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleFilterMeasValue" & piAdcChannel.ToString("0"))), Label).BackColor = Color.FromArgb(224, 224, 224)
+                CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleDirectMeasValue" & piAdcChannel.ToString("0"))), Windows.Forms.Label).Text = "- - -"
+                CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleDirectMeasValue" & piAdcChannel.ToString("0"))), Windows.Forms.Label).BackColor = Color.FromArgb(224, 224, 224)
+                CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleFilterMeasValue" & piAdcChannel.ToString("0"))), Windows.Forms.Label).Text = "- - -"
+                CType(tabpg_EnvironmentData.Controls(("lbl_ComparatorModuleFilterMeasValue" & piAdcChannel.ToString("0"))), Windows.Forms.Label).BackColor = Color.FromArgb(224, 224, 224)
             Next piAdcChannel
 
             lbl_ExtensionModuleReadSN.Text = "- - -"

@@ -64,9 +64,9 @@ Partial Friend Class frm_ICM_SR_7_0
             ' A channel is filled only when it is in use and the form name stored for it appears
             ' within this form's Name. The test is containment, not equality, so the stored name
             ' may be a shorter part of Me.Name.
-            If strctDataLogger(intI).bDLChannelInUse = True And Me.Name.Contains(strctDataLogger(intI).sDLChannelInUseByThisForm) = True Then
+            If FriendGlobal_strctDataLogger(intI).bDLChannelInUse = True And Me.Name.Contains(FriendGlobal_strctDataLogger(intI).sDLChannelInUseByThisForm) = True Then
 
-                Dim sVariableName As String = strctDataLogger(intI).sDLCurrentChannelName
+                Dim sVariableName As String = FriendGlobal_strctDataLogger(intI).sDLCurrentChannelName
 
                 ' Matching is on the exact channel-name text, including the decimal comma and the
                 ' spelling used. A name that matches no case leaves that channel's value, unit and
@@ -74,229 +74,229 @@ Partial Friend Class frm_ICM_SR_7_0
                 Select Case sVariableName
 
                     Case "+1,2V supply"
-                        strctDataLogger(intI).dDLCurrentChannelValue = dModuleDigitalPowerPos1_2V
-                        strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = dModuleDigitalPowerPos1_2V
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
                         ' Supply voltages are shown with two decimals, so a reading of 3.2987
                         ' appears as "3.30".
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.00"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.00"
 
                     Case "+2,5V supply"
-                        strctDataLogger(intI).dDLCurrentChannelValue = dModuleDigitalPowerPos2_5V
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.00"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = dModuleDigitalPowerPos2_5V
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.00"
 
                     Case "+3,3V supply"
-                        strctDataLogger(intI).dDLCurrentChannelValue = dModuleDigitalPowerPos3_3V
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.00"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = dModuleDigitalPowerPos3_3V
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.00"
 
                     Case "+5,0V supply"
-                        strctDataLogger(intI).dDLCurrentChannelValue = dModuleDigitalPowerPos5_0V
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.00"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = dModuleDigitalPowerPos5_0V
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.00"
 
                     Case "+12,0V supply"
-                        strctDataLogger(intI).dDLCurrentChannelValue = dModuleAnalogPowerPos12_0V
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.00"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = dModuleAnalogPowerPos12_0V
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.00"
 
                     Case "-12,0V supply"
-                        strctDataLogger(intI).dDLCurrentChannelValue = dModuleAnalogPowerNeg12_0V
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.00"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = dModuleAnalogPowerNeg12_0V
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.00"
 
                     ' Unlike the other supply labels, this one has no "V" after the number. It
                     ' must still match the stored channel name character for character.
                     Case "+2,75 supply (Vref)"
-                        strctDataLogger(intI).dDLCurrentChannelValue = dModuleAnalogPowerPos2_75V
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.00"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = dModuleAnalogPowerPos2_75V
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.00"
 
 
                     ' Comparator channel CHn reads element n-1 of strctComparatorModule. CH1 to
                     ' CH5 need elements 0 to 4, and the array is only indexed when a matching
                     ' channel is in use.
                     Case "Comp. CH1 tresh. value pos."
-                        strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(0).dPosAdjustedThresholdValue
-                        strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(0).dPosAdjustedThresholdValue
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
                         ' Comparator thresholds and readings use three decimals, so 1.23456
                         ' appears as "1.235".
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Comp. CH2 tresh. value pos."
-                        strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(1).dPosAdjustedThresholdValue
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(1).dPosAdjustedThresholdValue
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Comp. CH3 tresh. value pos."
-                        strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(2).dPosAdjustedThresholdValue
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(2).dPosAdjustedThresholdValue
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Comp. CH4 tresh. value pos."
-                        strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(3).dPosAdjustedThresholdValue
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(3).dPosAdjustedThresholdValue
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Comp. CH5 tresh. value pos."
-                        strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(4).dPosAdjustedThresholdValue
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(4).dPosAdjustedThresholdValue
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
 
                     Case "Comp. CH1 tresh. value neg."
-                        strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(0).dNegAdjustedThresholdValue
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(0).dNegAdjustedThresholdValue
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Comp. CH2 tresh. value neg."
-                        strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(1).dNegAdjustedThresholdValue
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(1).dNegAdjustedThresholdValue
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Comp. CH3 tresh. value neg."
-                        strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(2).dNegAdjustedThresholdValue
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(2).dNegAdjustedThresholdValue
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Comp. CH4 tresh. value neg."
-                        strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(3).dNegAdjustedThresholdValue
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(3).dNegAdjustedThresholdValue
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
 
                     Case "Comp. CH1 raw value"
-                        strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(0).dDirectMeasuredValue
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(0).dDirectMeasuredValue
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Comp. CH2 raw value"
-                        strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(1).dDirectMeasuredValue
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(1).dDirectMeasuredValue
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Comp. CH3 raw value"
-                        strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(2).dDirectMeasuredValue
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(2).dDirectMeasuredValue
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Comp. CH4 raw value"
-                        strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(3).dDirectMeasuredValue
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(3).dDirectMeasuredValue
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Comp. CH5 raw value"
-                        strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(4).dDirectMeasuredValue
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(4).dDirectMeasuredValue
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
 
                     Case "Comp. CH1 filtered value"
-                        strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(0).dFilteredMeasuredValue
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(0).dFilteredMeasuredValue
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Comp. CH2 filtered value"
-                        strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(1).dFilteredMeasuredValue
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(1).dFilteredMeasuredValue
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Comp. CH3 filtered value"
-                        strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(2).dFilteredMeasuredValue
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(2).dFilteredMeasuredValue
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Comp. CH4 filtered value"
-                        strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(3).dFilteredMeasuredValue
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(3).dFilteredMeasuredValue
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Comp. CH5 filtered value"
-                        strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(4).dFilteredMeasuredValue
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = strctComparatorModule(4).dFilteredMeasuredValue
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
 
                     ' For the mux controls, the channel name is the control's own name, and the
                     ' value is whatever that control currently offers for live view.
                     Case "MuxControlBalanceCtrl_1_1"
-                        strctDataLogger(intI).dDLCurrentChannelValue = MuxControlBalanceCtrl_1_1.pdValueToBeShownInLiveView
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = MuxControlBalanceCtrl_1_1.pdValueToBeShownInLiveView
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "MuxControlBalanceCtrl_1_2"
-                        strctDataLogger(intI).dDLCurrentChannelValue = MuxControlBalanceCtrl_1_2.pdValueToBeShownInLiveView
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = MuxControlBalanceCtrl_1_2.pdValueToBeShownInLiveView
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "MuxControlBalanceCtrl_2_1"
-                        strctDataLogger(intI).dDLCurrentChannelValue = MuxControlBalanceCtrl_2_1.pdValueToBeShownInLiveView
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = MuxControlBalanceCtrl_2_1.pdValueToBeShownInLiveView
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "MuxControlBalanceCtrl_2_2"
-                        strctDataLogger(intI).dDLCurrentChannelValue = MuxControlBalanceCtrl_2_2.pdValueToBeShownInLiveView
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = MuxControlBalanceCtrl_2_2.pdValueToBeShownInLiveView
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Controller SetValueDeviation"
-                        strctDataLogger(intI).dDLCurrentChannelValue = DifferenceMultiplierControl1.pdValueToBeShownInLiveView
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = DifferenceMultiplierControl1.pdValueToBeShownInLiveView
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Controller P_Output"
-                        strctDataLogger(intI).dDLCurrentChannelValue = PiControllerControl1.pdPI_Out_P_Value
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = PiControllerControl1.pdPI_Out_P_Value
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Controller I_Output"
-                        strctDataLogger(intI).dDLCurrentChannelValue = PiControllerControl1.pdPI_Out_I_Value
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = PiControllerControl1.pdPI_Out_I_Value
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Controller PI_Output"
-                        strctDataLogger(intI).dDLCurrentChannelValue = PiControllerControl1.pdPI_Out_PI_Value
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = PiControllerControl1.pdPI_Out_PI_Value
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
 
                     ' SetValue and ActualValue read elements 0 and 1 of dBalanceAdderXOut. The
                     ' array needs at least two elements before either channel is in use.
                     Case "Controller SetValue"
-                        strctDataLogger(intI).dDLCurrentChannelValue = dBalanceAdderXOut(0)
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = dBalanceAdderXOut(0)
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Controller ActualValue"
-                        strctDataLogger(intI).dDLCurrentChannelValue = dBalanceAdderXOut(1)
-                        strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = dBalanceAdderXOut(1)
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
                         ' ActualValue is shown with four decimals, one more than the other
                         ' controller channels, so 0.12345 appears as "0.1235".
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.0000"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.0000"
 
                     ' Adder 1 and Adder 2 map to elements 0 and 1 of dAdderXSumOut.
                     Case "Adder 1 SumOut"
-                        strctDataLogger(intI).dDLCurrentChannelValue = dAdderXSumOut(0)
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = dAdderXSumOut(0)
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
                     Case "Adder 2 SumOut"
-                        strctDataLogger(intI).dDLCurrentChannelValue = dAdderXSumOut(1)
-                        strctDataLogger(intI).sDLChannelUnit = "V"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.000"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = dAdderXSumOut(1)
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "V"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.000"
 
 
                     Case "Waterflow 1"
-                        strctDataLogger(intI).dDLCurrentChannelValue = WaterMeasurementControl01.pdValueToBeShownInLiveView
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = WaterMeasurementControl01.pdValueToBeShownInLiveView
                         ' Water flow is logged in l/min with one decimal, so 12.46 appears as
                         ' "12.5".
-                        strctDataLogger(intI).sDLChannelUnit = "l/min"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.0"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "l/min"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.0"
 
                     Case "Waterflow 2"
-                        strctDataLogger(intI).dDLCurrentChannelValue = WaterMeasurementControl02.pdValueToBeShownInLiveView
-                        strctDataLogger(intI).sDLChannelUnit = "l/min"
-                        strctDataLogger(intI).sDLChannelValueFormat = "0.0"
+                        FriendGlobal_strctDataLogger(intI).dDLCurrentChannelValue = WaterMeasurementControl02.pdValueToBeShownInLiveView
+                        FriendGlobal_strctDataLogger(intI).sDLChannelUnit = "l/min"
+                        FriendGlobal_strctDataLogger(intI).sDLChannelValueFormat = "0.0"
 
                 End Select
             End If
