@@ -4,9 +4,6 @@ Option Infer On
 
 Imports ACU_Controls.InterlocklistControlVII_7_1
 Imports ShowMessage.ShowMessage
-Imports ShowMessage.ShowMsgDefaultButton
-Imports ShowMessage.ShowMsgButtons
-Imports ShowMessage.ShowMsgImage
 
 Namespace Power_Config_Advanced
 Partial Friend Class frm_SR_InjSeptaPortA_7_1
@@ -25,7 +22,7 @@ Partial Friend Class frm_SR_InjSeptaPortA_7_1
     ''' high-speed and DAC settings, filter, the four controller blocks, PWM, then the four set
     ''' values. The flag argument is not read here.
     ''' </summary>
-    Private Sub ISendModuleConfiguration_SendModuleParameters(ByVal bSendParametersToFlash As Boolean) Implements ISendModuleConfiguration.SendModuleParameters
+    Private Sub SendModuleParameters(ByVal bSendParametersToFlash As Boolean) Implements ISendModuleConfiguration.SendModuleParameters
 
         Dim lwert As Long = 0
 

@@ -91,7 +91,7 @@ Partial Friend Class frm_ZFCPortA_7_2
             CType(tab_DigitalComp.Controls("lbl_ComparatorNegThresholdSetValueV" & k), Label).Enabled = CType(tab_DigitalComp.Controls("chk_ComparatorEnable" & k), CheckBox).Checked
         Next k
     End Sub
-    Private Sub btn_WriteComparatorSettingsIntoModuleRAM_Click()
+    Private Sub btn_WriteComparatorSettingsIntoModuleRAM_Click() Handles btn_WriteComparatorSettingsIntoModuleRAM.Click
         WriteFSP065_ComparatorSettingsIntoModuleRAM()
     End Sub
     ''' <summary>
@@ -319,6 +319,648 @@ Partial Friend Class frm_ZFCPortA_7_2
         End If
     End Sub
 #End Region 'Module Methodes
+
+#Region "Interlock list and write USB parameters into the module RAM"
+    ''' <summary>
+    ''' Interlock types of the entries below, with the numbers the 7.1 and 7.4 forms give the same
+    ''' blocks: unused bits 0, PIC selection bits 2, hard cold-switch bits 7.
+    ''' </summary>
+    Private Enum Interlock_Type
+        Unused_Interlock_Type = 0
+        Bit_PIC_Waehlstelle_Interlock_Type = 2
+        Hard_Kaltschaltung_Interlock_Type = 7
+    End Enum
+
+    Private Sub InitInterlockListControl()
+
+        'This interlocklist contains all interlocks supported by Modul 070
+        'Version 3 (22.10.2016):
+        '------------------------------------------------------------------
+        'BIT20: Extended actual value comparator fiels actval. Low active"
+        'BIT 21: Extended actual value comparator fiels actval. Low active"
+
+        'The TFT name is in most cases the same as the interlock name
+        'See in the following lines if this is the case.
+        Dim i As Integer
+
+        ' Only one trip line is offered (piMaxNumberOfTripLines = 1), so every used bit below is
+        ' connected to tripline 1, and triplines 2 to 4 stay False.
+        With InterlocklistControl
+            .pbcbo_PSSInterlockBit_Visible = False
+            .pbcbo_ExternalControllerLockInterlockBit_Visible = False
+            .pbcbo_ModuleControllerLockInterlockBit_Visible = False
+            .pbcbo_MainContactorInterlockBit_Visible = False
+            .pbThisModuleHasDigitalFilters = True
+            .piMaxNumberOfTripLines = 1
+            .pbchk_NewInterlockModel_Visible = False
+            ' The new interlock model is checked and its checkbox hidden, so
+            ' WriteFSP011_InterlockMasksConfiguration sends the three-mask form unless other code
+            ' clears this flag.
+            .pbchk_NewInterlockModel_Checked = True
+        End With
+
+        ' Bits 0 to 23 are filled below, so ciNumberOfModuleInterlocks must be at least 24.
+        ' Entries named "Unused Bit" are never read, because the unused blocks build their own
+        ' numbered names.
+        Dim asInterlockNames(ciNumberOfModuleInterlocks - 1) As String
+
+        '***************************************************************************************************
+        '*******************Bitweise Deklaration der einzelnen Verriegelungen*******************************
+        '***************************************************************************************************
+
+        '0-3=unused
+        For i = 0 To 3
+            asInterlockNames(i) = "Unused Bit"
+        Next
+        '4=Ext ActVal Comp Out (Warnung)
+        asInterlockNames(4) = "Ext ActVal Comp Out"
+        '5="Freischaltung (dig. Eingang)
+        asInterlockNames(5) = "Freischaltung"
+        '6 Fehler extern (dig. Eingang)
+        asInterlockNames(6) = "Fehler extern"
+        '7="Optischer Eingang (dig. Eingang)
+        asInterlockNames(7) = "Optischer Eingang"
+        '8-11=Unused
+        For i = 8 To 11
+            asInterlockNames(i) = "Unused Bit"
+        Next
+        '12=Freischaltung (dig. Tripline Hauptstromkreis)
+        asInterlockNames(12) = "Main PC Tripline in"
+        '13=Fehler H-Bruecke
+        asInterlockNames(13) = "Fehler H-Bruecke"
+        '14=Fehler Hallsonde (dig. Eingang)
+        asInterlockNames(14) = "Fehler Hallsonde"
+        '15=Fehler Abschaltung (dig. Eingang)
+        asInterlockNames(15) = "Fehler Abschaltung"
+        '16=VC 1: U_ZW >= Threshold (Bei Schutzpflichtigkeit abschalten)
+        asInterlockNames(16) = "U_ZW_ExeedsThrs_n"
+        '17=VC 2: InADC_Val >= Threshold (Bei Schutzpflichtigkeit abschalten)
+        asInterlockNames(17) = "InADC_Val_ExeedsThrs_n"
+        '18=VC 3: I_Load >= %ImaxTastverhaeltnis (Warnung)
+        asInterlockNames(18) = "I_Load_ExeedsThrs_n"
+        '19=VC 4: ActValue > ActValueThreshold / SetValueThreshold_neu (Warnung)
+        asInterlockNames(19) = "ZF_ActVal_ExeedsThrs_n"
+        '22.10.2016:
+        '20=Digital input "Field actual value positive threshold exceeded, low active
+        asInterlockNames(20) = "FieldActValueExeedsPosThr_n"
+        '21=Digital input "Field actual value negative threshold exceeded, low active
+        asInterlockNames(21) = "FieldActValueExeedsNegThr_n"
+        '22-23=Unused
+        '22 & 23 were "Extended actual value comparator fiels actval. Low active" in card version 2 (04.07.16)
+        asInterlockNames(22) = "Unused Bit"
+        asInterlockNames(23) = "Unused Bit"
+        '***************************************************************************************************
+        '*********************** KEIN Ende der Deklaration*************************************************************
+        '***************************************************************************************************
+
+        With InterlocklistControl
+
+            '------------------------
+            '-- Bit range 0 - 3 -- reserved
+            '-------------------------
+            For i = 0 To 3 'keine.Wenn etwas angeschlossen wird zu number of pending changes hinzufügen
+                ' Blocks are added in ascending bit order 0 to 23, and the write routines read
+                ' entries back by bit index 0 to 23. A block inserted or moved out of order shifts
+                ' the meaning of every later bit. Each block sets the full property set because
+                ' any value left on the control carries over into the next add.
+                .piInterlockType = Interlock_Type.Unused_Interlock_Type
+                ' Gives each reserved bit a distinct name, "Unused Bit00" to "Unused Bit03".
+                .psInterlockName = "Unused Bit" & i.ToString("00")
+                .psInterlockTFTDisplayedName = .psInterlockName
+                .pbInterlockBitIsInUse = False
+                .pbHWDisableJumperAvailable = False
+                .pbInterlockArmedByHWJumperSetValue = False
+                .pbInterlockArmedByHWJumperActualValue = False
+                .pdInterlockFilterRValue = 0
+                .pdInterlockFilterCValue = 0
+                .pdInterlockComparatorThresholdSetValue = 0 'BIT4 only
+                .plInterlockComparatorFilterModuleID = 0 'BIT4 only
+                .pbInterlockToTriplineConnectionIsEditable = False 'FuseCheckModule interlock: Fix connection to tripline!
+                .pbInterlockIsConnectableToTripline1 = False
+                .pbInterlockIsConnectableToTripline2 = False
+                .pbInterlockIsConnectableToTripline3 = False
+                .pbInterlockIsConnectableToTripline4 = False
+                .pbInterlockConnectedToTripline1 = False
+                .pbInterlockConnectedToTripline2 = False
+                .pbInterlockConnectedToTripline3 = False
+                .pbInterlockConnectedToTripline4 = False
+                .pbInterlockNotPending = True
+                .pbInterlockNotMemorized = True
+                .pbCapturePendingInterlock = False
+                .pbCaptureMemorizedInterlock = False
+                .pbInterlockSupportsConditonalEnable = False
+                .pbInterlockConditionallyEnabled = False
+                ' Unlike the unused bits 8 to 11 and 22 to 23, these reserved bits still report
+                ' digital filter support.
+                .pbInterlockSupportsDigitalFilter = True
+                .AddNewInterlockToAllLists()
+            Next i
+
+            '------------------------
+            '-- 09.12.2016  --
+            '-- Warnung 1 - 4 - Bit4...7 --
+            '-------------------------
+            For i = 4 To 7 '
+                .piInterlockType = Interlock_Type.Bit_PIC_Waehlstelle_Interlock_Type
+                .psInterlockName = asInterlockNames(i)
+                .psInterlockTFTDisplayedName = .psInterlockName
+                .pbInterlockBitIsInUse = True
+                .pbHWDisableJumperAvailable = False
+                .pbInterlockArmedByHWJumperSetValue = False
+                .pbInterlockArmedByHWJumperActualValue = False
+                .pdInterlockFilterRValue = 0
+                .pdInterlockFilterCValue = 0
+                .pdInterlockComparatorThresholdSetValue = 0 'BIT4 only
+                .plInterlockComparatorFilterModuleID = 0 'BIT4 only
+                .pbInterlockToTriplineConnectionIsEditable = True '09.12.2016 das connection soll angezigt werden!
+                .pbInterlockIsConnectableToTripline1 = False
+                .pbInterlockIsConnectableToTripline2 = False
+                .pbInterlockIsConnectableToTripline3 = False
+                .pbInterlockIsConnectableToTripline4 = False
+                .pbInterlockConnectedToTripline1 = True
+                .pbInterlockConnectedToTripline2 = False
+                .pbInterlockConnectedToTripline3 = False
+                .pbInterlockConnectedToTripline4 = False
+                .pbInterlockNotPending = True
+                .pbInterlockNotMemorized = True
+                .pbCapturePendingInterlock = True
+                .pbCaptureMemorizedInterlock = True
+                .pbInterlockSupportsConditonalEnable = True
+                .pbInterlockConditionallyEnabled = False
+                .pbInterlockSupportsDigitalFilter = True
+                .AddNewInterlockToAllLists()
+            Next i
+            '------------------------
+            '-- 09.12.2016 --
+            '-- nicht vorhandene Bitspeicherstellen setzen, um Übersichtlichkeit zu wahren --
+            '-------------------------
+            For i = 8 To 11 'kein PIC_register
+                .piInterlockType = Interlock_Type.Unused_Interlock_Type
+                .psInterlockName = "Unused Bit" & i.ToString("00")
+                .psInterlockTFTDisplayedName = .psInterlockName
+                .pbInterlockBitIsInUse = False
+                .pbHWDisableJumperAvailable = False
+                .pbInterlockArmedByHWJumperSetValue = False
+                .pbInterlockArmedByHWJumperActualValue = False
+                .pdInterlockFilterRValue = 0
+                .pdInterlockFilterCValue = 0
+                .pdInterlockComparatorThresholdSetValue = 0 'BIT4 only
+                .plInterlockComparatorFilterModuleID = 0 'BIT4 only
+                .pbInterlockToTriplineConnectionIsEditable = False 'Fix connection to tripline!
+                .pbInterlockIsConnectableToTripline1 = False
+                .pbInterlockIsConnectableToTripline2 = False
+                .pbInterlockIsConnectableToTripline3 = False
+                .pbInterlockIsConnectableToTripline4 = False
+                .pbInterlockConnectedToTripline1 = False
+                .pbInterlockConnectedToTripline2 = False
+                .pbInterlockConnectedToTripline3 = False
+                .pbInterlockConnectedToTripline4 = False
+                .pbInterlockNotPending = True
+                .pbInterlockNotMemorized = True
+                .pbCapturePendingInterlock = False
+                .pbCaptureMemorizedInterlock = False
+                .pbInterlockSupportsConditonalEnable = False
+                .pbInterlockConditionallyEnabled = False
+                .pbInterlockSupportsDigitalFilter = False
+                .AddNewInterlockToAllLists()
+            Next
+            '------------------------
+            '-- Ab hier nur der PIC aber kein DSP Bit! --
+            '-------------------------
+            For i = 12 To 19
+                ' Bits 12 to 19 use the hard type. Bits 16 to 19 are the four value comparators
+                ' whose names InterlocklistUpdate copies to lbl_ComparatorName1 to 4.
+                .piInterlockType = Interlock_Type.Hard_Kaltschaltung_Interlock_Type
+                .psInterlockName = asInterlockNames(i)
+                .psInterlockTFTDisplayedName = .psInterlockName
+                .pbInterlockBitIsInUse = True
+                .pbHWDisableJumperAvailable = False
+                .pbInterlockArmedByHWJumperSetValue = False
+                .pbInterlockArmedByHWJumperActualValue = False
+                .pdInterlockFilterRValue = 0
+                .pdInterlockFilterCValue = 0
+                .pdInterlockComparatorThresholdSetValue = 0 'BIT4 only
+                .plInterlockComparatorFilterModuleID = 0 'BIT4 only
+                .pbInterlockToTriplineConnectionIsEditable = True '09.12.2016 das connection soll angezigt werden!
+                .pbInterlockIsConnectableToTripline1 = False
+                .pbInterlockIsConnectableToTripline2 = False
+                .pbInterlockIsConnectableToTripline3 = False
+                .pbInterlockIsConnectableToTripline4 = False
+                .pbInterlockConnectedToTripline1 = True
+                .pbInterlockConnectedToTripline2 = False
+                .pbInterlockConnectedToTripline3 = False
+                .pbInterlockConnectedToTripline4 = False
+                .pbInterlockNotPending = True
+                .pbInterlockNotMemorized = True
+                .pbCapturePendingInterlock = True
+                .pbCaptureMemorizedInterlock = True
+                .pbInterlockSupportsConditonalEnable = True
+                .pbInterlockConditionallyEnabled = False
+                .pbInterlockSupportsDigitalFilter = True
+                .AddNewInterlockToAllLists()
+            Next i
+            '------------------------
+            '-- Bit 20 add comparator TFT Verriegelung--
+            '-- Bit 21 add comparator TFT Verriegelung 2--
+            '-------------------------
+            .piInterlockType = Interlock_Type.Bit_PIC_Waehlstelle_Interlock_Type
+            .psInterlockName = asInterlockNames(20)
+            .psInterlockTFTDisplayedName = .psInterlockName
+            .pbInterlockBitIsInUse = True
+            .pbHWDisableJumperAvailable = False
+            .pbInterlockArmedByHWJumperSetValue = False
+            .pbInterlockArmedByHWJumperActualValue = False
+            .pdInterlockFilterRValue = 0
+            .pdInterlockFilterCValue = 0
+            ' Properties stay on the control between AddNewInterlockToAllLists calls.
+            ' pbInterlockComparatorValuePositive is set only for bits 20 and 21, and no later
+            ' block resets it, so bits 22 and 23 are added with it still True.
+            .pbInterlockComparatorValuePositive = True
+            ' Bit 20 takes the positive bound, +11, of the ±11 range used for set values and DAC
+            ' offsets on this form.
+            .pdInterlockComparatorThresholdSetValue = 11 'BIT4 only
+            .plInterlockComparatorFilterModuleID = 0 'BIT4 only
+            .pbInterlockToTriplineConnectionIsEditable = True '09.12.2016 das connection soll angezigt werden!
+            .pbInterlockIsConnectableToTripline1 = False
+            .pbInterlockIsConnectableToTripline2 = False
+            .pbInterlockIsConnectableToTripline3 = False
+            .pbInterlockIsConnectableToTripline4 = False
+            .pbInterlockConnectedToTripline1 = True
+            .pbInterlockConnectedToTripline2 = False
+            .pbInterlockConnectedToTripline3 = False
+            .pbInterlockConnectedToTripline4 = False
+            .pbInterlockNotPending = True
+            .pbInterlockNotMemorized = True
+            .pbCapturePendingInterlock = True
+            .pbCaptureMemorizedInterlock = True
+            .pbInterlockSupportsConditonalEnable = True
+            .pbInterlockConditionallyEnabled = False
+            .pbInterlockSupportsDigitalFilter = True
+            .AddNewInterlockToAllLists()
+
+            .piInterlockType = Interlock_Type.Bit_PIC_Waehlstelle_Interlock_Type
+            .psInterlockName = asInterlockNames(21)
+            .psInterlockTFTDisplayedName = .psInterlockName
+            .pbInterlockBitIsInUse = True
+            .pbHWDisableJumperAvailable = False
+            .pbInterlockArmedByHWJumperSetValue = False
+            .pbInterlockArmedByHWJumperActualValue = False
+            .pdInterlockFilterRValue = 0
+            .pdInterlockFilterCValue = 0
+            .pbInterlockComparatorValuePositive = True
+            ' Bit 21 is the negative-threshold counterpart of bit 20, so its threshold is the
+            ' opposite bound, -11.
+            .pdInterlockComparatorThresholdSetValue = -11 'Changed from 11 to -11 18.10.2016
+            .plInterlockComparatorFilterModuleID = 0 'BIT4 only
+            .pbInterlockToTriplineConnectionIsEditable = True
+            .pbInterlockIsConnectableToTripline1 = False
+            .pbInterlockIsConnectableToTripline2 = False
+            .pbInterlockIsConnectableToTripline3 = False
+            .pbInterlockIsConnectableToTripline4 = False
+            .pbInterlockConnectedToTripline1 = True
+            .pbInterlockConnectedToTripline2 = False
+            .pbInterlockConnectedToTripline3 = False
+            .pbInterlockConnectedToTripline4 = False
+            .pbInterlockNotPending = True
+            .pbInterlockNotMemorized = True
+            .pbCapturePendingInterlock = True
+            .pbCaptureMemorizedInterlock = True
+            .pbInterlockSupportsConditonalEnable = True
+            .pbInterlockConditionallyEnabled = False
+            .pbInterlockSupportsDigitalFilter = True
+            .AddNewInterlockToAllLists()
+
+            '------------------------
+            '-- 09.12.2016 --
+            '-- nicht vorhandene Bit 22...23 rest Comparator setzen, um Übersichtlichkeit zu wahren --
+            '-------------------------
+            For i = 22 To 23
+                .piInterlockType = Interlock_Type.Unused_Interlock_Type
+                .psInterlockName = "Unused Bit" & i.ToString("00")
+                .psInterlockTFTDisplayedName = .psInterlockName
+                .pbInterlockBitIsInUse = False
+                .pbHWDisableJumperAvailable = False
+                .pbInterlockArmedByHWJumperSetValue = False
+                .pbInterlockArmedByHWJumperActualValue = False
+                .pdInterlockFilterRValue = 0
+                .pdInterlockFilterCValue = 0
+                .pdInterlockComparatorThresholdSetValue = 0 'BIT4 only
+                .plInterlockComparatorFilterModuleID = 0 'BIT4 only
+                .pbInterlockToTriplineConnectionIsEditable = False 'Fix connection to tripline!
+                .pbInterlockIsConnectableToTripline1 = False
+                .pbInterlockIsConnectableToTripline2 = False
+                .pbInterlockIsConnectableToTripline3 = False
+                .pbInterlockIsConnectableToTripline4 = False
+                .pbInterlockConnectedToTripline1 = False
+                .pbInterlockConnectedToTripline2 = False
+                .pbInterlockConnectedToTripline3 = False
+                .pbInterlockConnectedToTripline4 = False
+                .pbInterlockNotPending = True
+                .pbInterlockNotMemorized = True
+                .pbCapturePendingInterlock = False
+                .pbCaptureMemorizedInterlock = False
+                .pbInterlockSupportsConditonalEnable = False
+                .pbInterlockConditionallyEnabled = False
+                .pbInterlockSupportsDigitalFilter = False
+                .AddNewInterlockToAllLists()
+            Next i
+
+        End With
+
+    End Sub
+
+    Private Sub InterlocklistUpdate() Handles InterlocklistControl.UpdateInterlockList
+        With InterlocklistControl
+            ' The index must be set before each read, because the read loads that entry's fields
+            ' into the control's properties. Bits 16 to 19 map in order to comparator labels 1 to
+            ' 4.
+            .piInterlockBitIndex = 16
+            .ReadInterlockDataFromInterlockList(-1)
+            Me.lbl_ComparatorName1.Text = .psInterlockTFTDisplayedName
+
+            .piInterlockBitIndex = 17
+            .ReadInterlockDataFromInterlockList(-1)
+            Me.lbl_ComparatorName2.Text = .psInterlockTFTDisplayedName
+
+            .piInterlockBitIndex = 18
+            .ReadInterlockDataFromInterlockList(-1)
+            Me.lbl_ComparatorName3.Text = .psInterlockTFTDisplayedName
+
+            .piInterlockBitIndex = 19
+            .ReadInterlockDataFromInterlockList(-1)
+            Me.lbl_ComparatorName4.Text = .psInterlockTFTDisplayedName
+        End With
+    End Sub
+
+    Private Sub btn_WriteInterlockMasksConfigurationIntoModuleRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteInterlockMasksConfigurationIntoModuleRAM.Click
+        ' Both writes only queue into the USB send buffer: masks first, then filter settings, as in 7.3.
+        WriteFSP011_InterlockMasksConfiguration()
+        WriteFSP094_DigitalFilterSettings()
+    End Sub
+
+    ''' <summary>
+    '''OPCODE = FSP011_ModuleInterlocksMask_n
+    ''' </summary>
+    Friend Sub WriteFSP011_InterlockMasksConfiguration()
+        Dim lCaptureInNotPendingInterlocks As Long = 0
+        Dim lCaptureInNotMemorizedInterlocks As Long = 0
+        Dim lConditionalEnabledInterlocks As Long = 0
+
+        With InterlocklistControl
+            ' Bits 0 to 23 must match the 24 entries added in InitInterlockListControl. Each index
+            ' is added once per mask, so the sums fill 24 bits, which is what 6 hex digits can
+            ' hold.
+            For i = 0 To 23
+                .piInterlockBitIndex = i
+                .ReadInterlockDataFromInterlockList(-1)
+                ' The masks hold the inverse of the capture flags, hence the Not: a bit is passed
+                ' as set when capturing is off for that interlock.
+                lCaptureInNotPendingInterlocks += mod_Functions_GenerateBitValue(i, Not (.pbCapturePendingInterlock))
+                lCaptureInNotMemorizedInterlocks += mod_Functions_GenerateBitValue(i, Not (.pbCaptureMemorizedInterlock))
+                lConditionalEnabledInterlocks += mod_Functions_GenerateBitValue(i, .pbInterlockConditionallyEnabled)
+            Next
+        End With
+
+        If InterlocklistControl.pbchk_NewInterlockModel_Checked Then
+            ' The payload is built most significant field first: conditional enable, then
+            ' not-memorized capture, then not-pending capture, each as 6 hex digits for bits 0 to
+            ' 23. The old-model branch below drops the conditional-enable field.
+            ' InitInterlockListControl sets the checkbox to True and hides it.
+            mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP011_ModuleInterlocksMask_n", mod_Convert_LongToHexString(lConditionalEnabledInterlocks, 6) & mod_Convert_LongToHexString(lCaptureInNotMemorizedInterlocks, 6) & mod_Convert_LongToHexString(lCaptureInNotPendingInterlocks, 6))
+        Else
+            mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP011_ModuleInterlocksMask_n", mod_Convert_LongToHexString(lCaptureInNotMemorizedInterlocks, 6) & mod_Convert_LongToHexString(lCaptureInNotPendingInterlocks, 6))
+        End If
+
+    End Sub
+
+    Private Sub WriteFSP094_DigitalFilterSettings()
+        Dim lDigitalFilter_Disable_mask As Long = 0
+        Dim lDigitalFilter_Delay_mask As Long = 0
+
+        ' One pass per interlock bit; 24 bits fill exactly the 6 hex digits sent for the mask.
+        For i As Integer = 0 To 23
+            With InterlocklistControl
+                .piInterlockBitIndex = i
+                .ReadInterlockDataFromInterlockList(-1)
+                ' The enable flag is inverted, so the mask marks bits whose digital filter is off.
+                ' The sum acts as a bitwise OR only because each index is added once.
+                lDigitalFilter_Disable_mask = lDigitalFilter_Disable_mask + mod_Functions_GenerateBitValue(i, Not .pbInterlockDigitalFilterIsEnabled)
+            End With
+        Next
+
+        'Delay
+        Select Case cbo_DigFilterDelay.SelectedIndex
+            Case 0
+                lDigitalFilter_Delay_mask = 0
+            Case Else
+                ' Index 0 means no delay, and index n gives 10^(n-1): index 1 gives 1, index 3
+                ' gives 100. The delay goes out as 4 hex digits (at most 65535), so the combo box
+                ' must offer no more than six entries for the value to fit.
+                lDigitalFilter_Delay_mask = CLng(10 ^ (cbo_DigFilterDelay.SelectedIndex - 1))
+        End Select
+        ' The payload is 10 hex digits: 6 for the 24-bit filter-disable mask, then 4 for the
+        ' delay.
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP092_InputFilterDelay", mod_Convert_LongToHexString(lDigitalFilter_Disable_mask, 6) & mod_Convert_LongToHexString(lDigitalFilter_Delay_mask, 4))
+    End Sub
+
+    Private Sub btn_WriteSetValueA_Click() Handles btn_WriteSetValueA.Click
+        ' The Leave handler runs first so that the text is range-checked and reformatted before it
+        ' is converted. Before the form is fully loaded, the handler returns at once and the raw
+        ' text is sent.
+        tbo_SetValueX_Leave(Me.tbo_SetValueA, Nothing)
+        ' The bounds 11 and -11 here must stay equal to the limits in tbo_SetValueX_Leave. Change
+        ' both together.
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(Me.tbo_SetValueA.Text), 6, 11, -11, 32, 5.122274161577754E-09))
+    End Sub
+
+    Private Sub btn_WriteSetValueB_Click() Handles btn_WriteSetValueB.Click
+        tbo_SetValueX_Leave(Me.tbo_SetValueB, Nothing)
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(Me.tbo_SetValueB.Text), 6, 11, -11, 32, 5.122274161577754E-09))
+    End Sub
+
+    Private Sub InitAllControls()
+        With mxc_SetValue
+            .pbExpandControlButtonVisible = True
+            .pbchk_ExpandControl = False
+            .pbInvertedOutputCheckBoxVisible = True
+            .psControlName = "SetValue Contr.1"
+            .psToolTip = "This multiplexer selects one input as SetValue C1"
+            ToolTip_ZFC.SetToolTip(mxc_SetValue, "This multiplexer selects one input as SetValue C1")
+        End With
+
+        With mxc_lActualValue
+            .pbExpandControlButtonVisible = True
+            .pbchk_ExpandControl = False
+            .pbInvertedOutputCheckBoxVisible = True
+            .psControlName = "ActValue Contr.1"
+            .psToolTip = "This multiplexer selects one input as ActValue C1"
+            ToolTip_ZFC.SetToolTip(mxc_lActualValue, "This multiplexer selects one input as ActValue C1")
+        End With
+
+        With PiControllerControl
+            .pbchk_ExpandControl = False
+            .pbExpandControlPossible = True
+            .psControlName = "PI Controller 1"
+            .pbStaticValueOutComparatorEnable = False
+            .pbchk_ExpertMode_Visible = False
+        End With
+
+        With mxc_Adder1
+            .pbExpandControlButtonVisible = True
+            .pbchk_ExpandControl = False
+            .pbInvertedOutputCheckBoxVisible = True
+            .psControlName = "Adder Input 1"
+            .psToolTip = "PI controller output signal used as first adder input"
+            ToolTip_ZFC.SetToolTip(mxc_Adder1, "This multiplexer selects the first adder input")
+        End With
+
+        With mxc_Adder2
+            .pbExpandControlButtonVisible = True
+            .pbchk_ExpandControl = False
+            .pbInvertedOutputCheckBoxVisible = True
+            .psControlName = "Adder Input 1"
+            .psToolTip = "PI controller output signal used as first adder input"
+            ToolTip_ZFC.SetToolTip(mxc_Adder2, "This multiplexer selects the first adder input")
+        End With
+
+        With AdderControl
+            .pbLiveViewEnabled = True
+        End With
+
+        ZfC_PWM_Control.pbchk_ExpandControl = False
+        ZfcCmdGenControl.pbchk_ExpandControl = False
+
+        ' Setting True and then False makes CheckedChanged fire at least once, even when the box
+        ' already starts unchecked. This way the disabled live-view state is applied to every
+        ' control.
+        chk_ControllerLiveView.Checked = True
+        chk_ControllerLiveView.Checked = False
+
+    End Sub
+
+    ''' <summary>
+    ''' Method used after pressing the button.
+    ''' This should mainly be used to SHOW hidden contentds, enable editing, and renaming it's text to a smethind like hide, disable editing.
+    ''' </summary>
+    ''' <remarks>All other state changes that differs from the state according to the module logic needs to be corrected in here!</remarks>
+    Private Sub chk_ControllerLiveView_CheckedChanged() Handles chk_ControllerLiveView.CheckedChanged
+        If chk_ControllerLiveView.Checked Then
+            chk_ControllerLiveView.BackColor = mod_Constants.ProjectWideConstants.cColorLightGreen
+            chk_ControllerLiveView.Text = "Live View Enabled"
+
+            mxc_SetValue.pbLiveViewEnabled = True
+            mxc_lActualValue.pbLiveViewEnabled = True
+            mxc_Adder1.pbLiveViewEnabled = True
+            mxc_Adder2.pbLiveViewEnabled = True
+            DifferenceMultiplierControl.pbLiveViewEnabled = True
+            PiControllerControl.pbLiveViewEnabled = True
+
+        Else
+            chk_ControllerLiveView.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+            chk_ControllerLiveView.Text = "Live View Disabled"
+
+            mxc_SetValue.pbLiveViewEnabled = False
+            mxc_lActualValue.pbLiveViewEnabled = False
+            mxc_Adder1.pbLiveViewEnabled = False
+            mxc_Adder2.pbLiveViewEnabled = False
+            DifferenceMultiplierControl.pbLiveViewEnabled = False
+            PiControllerControl.pbLiveViewEnabled = False
+
+        End If
+        ' This runs in both branches, so each control re-applies its expand state with the new
+        ' live-view flag.
+        mxc_SetValue.chk_ExpandControl_DoWork()
+        mxc_lActualValue.chk_ExpandControl_DoWork()
+        mxc_Adder1.chk_ExpandControl_DoWork()
+        mxc_Adder2.chk_ExpandControl_DoWork()
+
+        DifferenceMultiplierControl.chk_ExpandControl_DoWork()
+        PiControllerControl.chk_ExpandControl_DoWork()
+
+    End Sub
+
+    Private Sub tbo_SetValueX_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbo_SetValueA.Leave, tbo_SetValueB.Leave
+        ' While the form loads, no check or reformat is done, so the initial values are left as
+        ' they were set.
+        If Not bFormCompletelyLoaded Then Exit Sub
+
+        Dim tbo As TextBox = CType(sender, TextBox)
+
+        ' The limits of 11 and -11 V are the same bounds passed to mod_Convert_DoubleToHexString
+        ' by the set-value write buttons.
+        tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, 11, -11, "The set value must not", "V", "0.00", tbo.Name, False)
+    End Sub
+
+    Private Sub btn_WriteConfigurationIntoModuleRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteConfigurationIntoModuleRAM.Click
+        SendModuleParameters(False)
+    End Sub
+
+    Private Sub WriteFSP070_FSP071_USIHighSpeedChannelConfiguration()
+        ' The string order fixes each field's position: for FSP070 the down channel comes before
+        ' the up channel, and for FSP071 input B comes before input A.
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP070_HS_BackCH_MuxSel", MuxControl_SendingHS_USI1_Dw.f_sMuxSelectedIndexAsHexValue & MuxControl_SendingHS_USI1_Up.f_sMuxSelectedIndexAsHexValue)
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP071_HS_IncomCH_MuxSel", MuxControl_HighspeedInput_B.f_sMuxSelectedIndexAsHexValue & MuxControl_HighspeedInput_A.f_sMuxSelectedIndexAsHexValue)
+    End Sub
+
+    ''' <summary>
+    ''' BuTTon usef to send the parameters of tis form into the module RAM
+    ''' </summary>
+    Private Sub btn_SendUSIHighSpeedConfigurationIntoModuleRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_SendUSIHighSpeedConfigurationIntoModuleRAM.Click
+        WriteFSP070_FSP071_USIHighSpeedChannelConfiguration()
+    End Sub
+
+    Private Sub btn_DefineHS_DummyModuleUSI_Connection_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_DefineHS_DummyModuleUSI2.Click
+        mod_Events_ModuleCallToEnableDummyModuleUSIConnectionOnFrmSetup(Me.Name)
+    End Sub
+
+    ''' <summary>
+    ''' Only number content is allowed to be written into this field
+    ''' </summary>
+    Private Sub tbo_DAC_Gain_x_TextBoxLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbo_DAC_Gain_4.Leave, tbo_DAC_Gain_3.Leave, tbo_DAC_Gain_1.Leave, tbo_DAC_Gain_2.Leave
+        Dim tboCurrentTextbox As TextBox = CType(sender, TextBox)
+        ' The first 4 characters of the name are dropped for the message. For example,
+        ' "tbo_DAC_Gain_1" becomes "DAC_Gain_1".
+        Dim sTextBoxNameCommonPart As String = mod_Functions.mod_Functions_StringRight(tboCurrentTextbox.Name, tboCurrentTextbox.Name.Length - 4)
+
+        ' The range is 0 to cdMaxDACGainValue. The gain is later multiplied by 4194304 and sent in
+        ' 6 hex digits.
+        tboCurrentTextbox.Text = mod_Strings_CheckAndFormatValue(tboCurrentTextbox.Text, cdMaxDACGainValue, 0, "The " & sTextBoxNameCommonPart & " value must not", "", "", "ZFC DAC " & sTextBoxNameCommonPart, False)
+
+    End Sub
+
+    Private Sub WriteFSP066_FSP067_DAC_Settings()
+        Dim llSummenBit As Long = 0
+        ' Each DAC has its own bit index, so the sum works as a bitwise OR of the four invert
+        ' flags.
+        llSummenBit = mod_Functions_GenerateBitValue(0, MuxControlDAC1.pbInvertedOutput)
+        llSummenBit = llSummenBit + mod_Functions_GenerateBitValue(1, MuxControlDAC2.pbInvertedOutput)
+        llSummenBit = llSummenBit + mod_Functions_GenerateBitValue(2, MuxControlDAC3.pbInvertedOutput)
+        llSummenBit = llSummenBit + mod_Functions_GenerateBitValue(3, MuxControlDAC4.pbInvertedOutput)
+        ' The first 2 hex digits carry the invert flags, with bit 0 for DAC1 through bit 3 for
+        ' DAC4. The mux selections follow from DAC4 down to DAC1, so the order of this string sets
+        ' each field's position.
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP066_DACxSourceSelectionMultiplexer", mod_Convert_LongToHexString(llSummenBit, 2) & _
+                               MuxControlDAC4.f_sMuxSelectedIndexAsHexValue & _
+                               MuxControlDAC3.f_sMuxSelectedIndexAsHexValue & _
+                               MuxControlDAC2.f_sMuxSelectedIndexAsHexValue & _
+                               MuxControlDAC1.f_sMuxSelectedIndexAsHexValue)
+
+        ' Gains are scaled by 4194304 (2^22), so a gain of 1.0 is sent as 0x400000. Six hex digits
+        ' hold at most 16777215, so only gains below 4.0 fit. Channels are sent from DAC 4 down to
+        ' DAC 1, each as a gain followed by an offset. The offsets use the same ±11 conversion as
+        ' the set values.
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP067_DACGain_Offset", mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DAC_Gain_4.Text) * 4194304), 6) & mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_4.Text), 6, 11, -11, 32, 5.122274161577754E-09) & _
+                                                                                                             mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DAC_Gain_3.Text) * 4194304), 6) & mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_3.Text), 6, 11, -11, 32, 5.122274161577754E-09) & _
+                                                                                                             mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DAC_Gain_2.Text) * 4194304), 6) & mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_2.Text), 6, 11, -11, 32, 5.122274161577754E-09) & _
+                                                                                                             mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DAC_Gain_1.Text) * 4194304), 6) & mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_1.Text), 6, 11, -11, 32, 5.122274161577754E-09))
+
+    End Sub
+
+    Private Sub btn_WriteDACConfigurationIntoModuleRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteDACConfigurationIntoModuleRAM.Click
+        WriteFSP066_FSP067_DAC_Settings()
+    End Sub
+
+#End Region
 
 End Class
 End Namespace
