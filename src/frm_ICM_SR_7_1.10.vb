@@ -61,7 +61,7 @@ Partial Friend Class frm_ICM_SR_7_1
                 iSkipTimerExecutionCounter = 0
                 ' Only polls when the form is the active, non-minimized window and the module has
                 ' the Switch_Mode attribute.
-                If WindowState <> FormWindowState.Minimized And GetActiveWindow() = Me.Handle And CBool(mod_Variables.FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And enumModuleAttributes.Switch_Mode) Then
+                If WindowState <> FormWindowState.Minimized And GetActiveWindow() = Me.Handle And CBool(mod_Variables.FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And enum_eModuleAttributes.ModuleUpToDate) Then
                     Dim sTabItem = tabctl_FunctionalityCollection.SelectedTab.Name
                     ' Each tab queues only the parameter blocks its own view shows.
                     Select Case sTabItem

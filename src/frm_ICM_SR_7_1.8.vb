@@ -332,11 +332,11 @@ Partial Friend Class frm_ICM_SR_7_1
                 .ReadInterlockDataFromInterlockList(-1)
                 .pbInterlockBitIsInUse = bInterlock_IsInUse
                 If bInterlock_IsInUse Then
-                    .piInterlockType = xIL_Type.ExtInterlock
+                    .piInterlockType = ACU_Controls.clsInterlockControlAdvanced.enumInterlockType.SPIModuleInterlock
                 Else
                     ' A freed bit is reset to no interlock, with capture, filter and conditional
                     ' enable all cleared.
-                    .piInterlockType = xIL_Type.NoInterlock
+                    .piInterlockType = ACU_Controls.clsInterlockControlAdvanced.enumInterlockType.NoInterlock
                     .pbCapturePendingInterlock = False
                     .pbCaptureMemorizedInterlock = False
                     .pbInterlockDigitalFilterIsEnabled = False

@@ -488,7 +488,7 @@ Partial Class frm_ICM_SR_7_2
         Me.InterlocklistControl.piInterlockBitNumberForMainContactor = -1
         Me.InterlocklistControl.piInterlockBitNumberForModuleControllerLock = -1
         Me.InterlocklistControl.piInterlockBitNumberForPSS = -1
-        Me.InterlocklistControl.piInterlockType = Power_Config_Advanced.IInterlockListColection.InterlockTypeConstants.NotAssigned
+        Me.InterlocklistControl.piInterlockType = 0
         Me.InterlocklistControl.piMaxNumberOfTripLines = 1
         Me.InterlocklistControl.plInterlockComparatorFilterModuleID = CType(0, Long)
         Me.InterlocklistControl.psInterlockName = Nothing
