@@ -406,10 +406,10 @@ Partial Friend Class frm_NC_TestFacility_7_1
                                 ' at the time of the reply.
                                 DirectCast(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleMeasNegThresholdValue" & (liLoopIndex + 1).ToString("0")), Label).BackColor = _
                                      mod_Functions_CheckValueSetColor(ldCalculatedThresholdValue, _
-                                     CalcToleranceBandOfAccuracy(mod_Convert_StringToDouble(DirectCast(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleNegThresholdSetValue" & (liLoopIndex + 1).ToString("0")), Label).Text), _
+                                     mod_USIDecoder_SR_InjSepta_7_1.CalcToleranceBandOfAccuracy(mod_Convert_StringToDouble(DirectCast(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleNegThresholdSetValue" & (liLoopIndex + 1).ToString("0")), Label).Text), _
                                                                  mod_Convert_StringToDouble(tbo_FieldToleranceBand.Text), _
                                                                  False), _
-                                     CalcToleranceBandOfAccuracy(mod_Convert_StringToDouble(DirectCast(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleNegThresholdSetValue" & (liLoopIndex + 1).ToString("0")), Label).Text), _
+                                     mod_USIDecoder_SR_InjSepta_7_1.CalcToleranceBandOfAccuracy(mod_Convert_StringToDouble(DirectCast(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleNegThresholdSetValue" & (liLoopIndex + 1).ToString("0")), Label).Text), _
                                                                  mod_Convert_StringToDouble(tbo_FieldToleranceBand.Text), _
                                                                  True), _
                                      ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
@@ -422,10 +422,10 @@ Partial Friend Class frm_NC_TestFacility_7_1
 
                             DirectCast(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleMeasPosThresholdValue" & (liLoopIndex + 1).ToString("0")), Label).BackColor = _
                                  mod_Functions_CheckValueSetColor(ldCalculatedThresholdValue, _
-                                 CalcToleranceBandOfAccuracy(mod_Convert_StringToDouble(DirectCast(tabpg_EnvironmentData.Controls("lbl_ComparatorModulePosThresholdSetValue" & (liLoopIndex + 1).ToString("0")), Label).Text), _
+                                 mod_USIDecoder_SR_InjSepta_7_1.CalcToleranceBandOfAccuracy(mod_Convert_StringToDouble(DirectCast(tabpg_EnvironmentData.Controls("lbl_ComparatorModulePosThresholdSetValue" & (liLoopIndex + 1).ToString("0")), Label).Text), _
                                                              mod_Convert_StringToDouble(tbo_FieldToleranceBand.Text), _
                                                              False), _
-                                 CalcToleranceBandOfAccuracy(mod_Convert_StringToDouble(DirectCast(tabpg_EnvironmentData.Controls("lbl_ComparatorModulePosThresholdSetValue" & (liLoopIndex + 1).ToString("0")), Label).Text), _
+                                 mod_USIDecoder_SR_InjSepta_7_1.CalcToleranceBandOfAccuracy(mod_Convert_StringToDouble(DirectCast(tabpg_EnvironmentData.Controls("lbl_ComparatorModulePosThresholdSetValue" & (liLoopIndex + 1).ToString("0")), Label).Text), _
                                                              mod_Convert_StringToDouble(tbo_FieldToleranceBand.Text), _
                                                              True), _
                                  ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
