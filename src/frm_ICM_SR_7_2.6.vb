@@ -165,7 +165,7 @@ Partial Friend Class frm_ICM_SR_7_2
     End Sub
 
     'Neuer Delay in Slope Limiter
-    Private Sub chk_EnDelay_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chk_EnDelay_CheckedChanged(sender As Object, e As EventArgs) Handles chk_EnDelay.CheckedChanged
 
         If chk_EnDelay.Checked = True Then
             chk_EnDelay.BackColor = ProjectWideConstants.cColorLightGreen
@@ -284,7 +284,7 @@ Partial Friend Class frm_ICM_SR_7_2
         WriteFSP113_HS_TransferChannelCfg()
     End Sub
 
-    Private Sub MuxControlUSIHighSpeedTransferChannel_USI1_MultiplexerControlChanged(sender As Object, e As EventArgs)
+    Private Sub MuxControlUSIHighSpeedTransferChannel_USI1_MultiplexerControlChanged(sender As Object, e As EventArgs) Handles MuxControlUSIHighSpeedTransferChannel_USI1.evt_MuxControlSelectedIndexORInvertCheckedChanged
         ' Same index 16 as in WriteFSP113_HS_TransferChannelCfg. Only the "14+14" mode lets the Up
         ' and Dw selectors be edited.
         If MuxControlUSIHighSpeedTransferChannel_USI1.piMuxSelectedIndex = 16 Then

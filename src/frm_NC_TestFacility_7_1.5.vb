@@ -241,10 +241,80 @@ Partial Class frm_NC_TestFacility_7_1
         mod_Functions_RemoveCommonHandlers(Me, Me._handler)
     End Sub
 #End Region
-    Private Sub tbo_ModuleName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbo_ModuleName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_ModuleName.TextChanged
         ' The prefix is the module name, a space, then USI and module numbers in hex with no
         ' separator. "PS1" on USI 3, module 12 gives "PS1 3C".
         InterlocklistControl.psInterlockNamePreFix = tbo_ModuleName.Text.ToString & " " & strctModulePosition.iUSINr.ToString("X0") & strctModulePosition.iModuleNr.ToString("X0")
+    End Sub
+
+    ''' <summary>
+    ''' Queues the reads of the open tab's live view, as the ICM forms do: not while the device is
+    ''' closed, the MFU flash is programmed or parameters are being written, skipping as many ticks
+    ''' as the send buffer is full in percent, and only while this form is the active, not minimized
+    ''' window of a connected module that matches its definition.
+    ''' </summary>
+    Private Sub Timer1000ms_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1000ms.Tick
+
+        If ProjectWideVariables.bFT_DeviceOpen = True And FriendGlobal_bMFUFlashProgrammingActive = False And Not ProjectWideVariables.bCurrentlyWritingParametersIntoUSBSendBuffer Then
+            If iSkipTimerExecutionCounter >= FriendGlobal_iUSBSendingBufferFilledInPercent Then
+                iSkipTimerExecutionCounter = 0
+
+                If Me.WindowState <> FormWindowState.Minimized And GetActiveWindow() = Me.Handle And Convert.ToBoolean(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And enum_eModuleAttributes.ModuleUpToDate) Then
+
+                    Select Case tabctl_FunctionalityCollection.SelectedTab.Name
+                        Case tabpg_EnvironmentData.Name
+                            bTheModuleSerialNumbersHaveBeenRead = False
+                            If chk_EnvironmentLiveView.Checked = True Then
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP009_ModuleSerialNumber", "")
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP050_SupplyMonitoring", "")
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP051_PotiValues", "")
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP052_ComparatorValues", "")
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP053_ModuleTemperatures", "")
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP066_ADT7410Temperatures", "")
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP001_ModuleStatus", "")
+                            End If
+
+                        Case tabpg_InterlockConfiguration.Name
+                            bTheModuleSerialNumbersHaveBeenRead = False
+                            If InterlocklistControl.pbchk_LiveView_Checked = True Then
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP051_PotiValues", "")
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP004_ModuleInterlocks", "")
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP005_InterlocksEnable", "")
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP100_WaterFlowValues", "")
+                            End If
+
+                        Case tabpg_ControllerConfiguration.Name
+                            If chk_ControllerLiveView.Checked = True Then
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP079_Controller_1_Values", "")
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP089_Controller_2_Values", "")
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP129_Controller_3_Values", "")
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP099_UdCorrection_Cx_ControlValues", "")
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP137_PWMMux_SetValue", "")
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP122_ExtSPI_4_ADC_SigScaledAndAveraged", "")
+                            End If
+                            ' The serial number is read once per visit to this tab; the other tabs
+                            ' clear the flag.
+                            If Not bTheModuleSerialNumbersHaveBeenRead Then
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP009_ModuleSerialNumber", "")
+                                bTheModuleSerialNumbersHaveBeenRead = True
+                            End If
+
+                        Case tabpg_WaterFlowConfiguration.Name
+                            bTheModuleSerialNumbersHaveBeenRead = False
+                            If chk_WaterFlowLiveView.Checked = True Then
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP100_WaterFlowValues", "")
+                            End If
+
+                        Case Else
+                            bTheModuleSerialNumbersHaveBeenRead = False
+
+                    End Select
+                End If
+            Else
+                iSkipTimerExecutionCounter += 1
+            End If
+        End If
+
     End Sub
 #End Region
 End Class

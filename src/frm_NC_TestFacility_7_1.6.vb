@@ -15,7 +15,7 @@ Partial Friend Class frm_NC_TestFacility_7_1
 
     ' Form variables
 
-    Private Sub chk_LiveView_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_WaterFlowLiveView.CheckedChanged
+    Private Sub chk_LiveView_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_WaterFlowLiveView.CheckedChanged, chk_EnvironmentLiveView.CheckedChanged
         ' Implicit cast from sender, so a sender that is not a CheckBox throws
         ' InvalidCastException here.
         Dim chk_LiveView As CheckBox = sender
@@ -115,7 +115,7 @@ Partial Friend Class frm_NC_TestFacility_7_1
         End If
     End Sub
 
-    Private Sub tbo_xxxTemperatureValueThreshold_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbo_xxxTemperatureValueThreshold_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbo_EnvironmentTemperatureValueThreshold.TextChanged, tbo_FPGATemperatureValueThreshold.TextChanged, tbo_RegulatorTemperatureValueThreshold.TextChanged
 
         Dim tbo_xxxTemperatureValueThreshold As System.Windows.Forms.TextBox
         Dim sControlNameWithoutTbo As String
@@ -145,7 +145,7 @@ Partial Friend Class frm_NC_TestFacility_7_1
 
     End Sub
 
-    Private Sub btn_WriteTemperatureThresholds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_WriteTemperatureThresholds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteTemperatureThresholds.Click
 
         Call WriteFSP054_ModuleTemperaturesComparationThresholds()
         ' The option to add the configuration to the parameters becomes available only after a
@@ -177,7 +177,7 @@ Partial Friend Class frm_NC_TestFacility_7_1
     End Sub
 
 
-    Private Sub btn_ReadTemperatureThresholds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_ReadTemperatureThresholds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ReadTemperatureThresholds.Click
 
         ' A read request carries an empty payload.
         Call mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP054_ModuleTemperaturesComparationThresholds", "")
@@ -188,7 +188,7 @@ Partial Friend Class frm_NC_TestFacility_7_1
     ''' Switches live view on all eighteen controller controls together, so they always share one
     ''' state.
     ''' </summary>
-    Private Sub chk_ControllerLiveView_CheckedChanged()
+    Private Sub chk_ControllerLiveView_CheckedChanged() Handles chk_ControllerLiveView.CheckedChanged
 
         If chk_ControllerLiveView.Checked = True Then
             chk_ControllerLiveView.BackColor = mod_Constants.ProjectWideConstants.cColorLightGreen
@@ -268,7 +268,7 @@ Partial Friend Class frm_NC_TestFacility_7_1
 
     End Sub
 
-    Private Sub tbo_FieldToleranceBand_Leave()
+    Private Sub tbo_FieldToleranceBand_Leave() Handles tbo_FieldToleranceBand.Leave
 
         Dim sControlNameWithoutTbo As String
         Dim sResult As String
@@ -287,7 +287,7 @@ Partial Friend Class frm_NC_TestFacility_7_1
 
     End Sub
 
-    Private Sub btn_MigrateReadModuleSNIntoExpectedModuleSN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_MigrateReadModuleSNIntoExpectedModuleSN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_MigrateReadModuleSNIntoExpectedModuleSN.Click
 
         ' The label text is copied as shown, so if the environment live view was switched off, the
         ' expected fields receive "- - -".
@@ -296,7 +296,7 @@ Partial Friend Class frm_NC_TestFacility_7_1
 
     End Sub
 
-    Private Sub btn_CopySerialNumbersAndModuleMDSToClipboard_Click()
+    Private Sub btn_CopySerialNumbersAndModuleMDSToClipboard_Click() Handles btn_CopySerialNumbersAndModuleMDSToClipboard.Click
 
         Dim sBuilder As String
 
@@ -317,7 +317,7 @@ Partial Friend Class frm_NC_TestFacility_7_1
 
     End Sub
 
-    Private Sub chk_AddConfigurationToParameters_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chk_AddConfigurationToParameters_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_AddConfigurationToParameters.CheckedChanged
 
         ' Off is shown in yellow, not coral, because this is a choice rather than a disabled
         ' state. The same checked state is passed to the main form to mark the tab header and the

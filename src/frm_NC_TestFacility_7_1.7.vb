@@ -438,7 +438,7 @@ Partial Friend Class frm_NC_TestFacility_7_1
     End Sub
 
 
-    Private Sub btn_WriteInterlockConfigurationIntoModuleRAM_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_WriteInterlockConfigurationIntoModuleRAM_Click(sender As System.Object, e As System.EventArgs) Handles btn_WriteInterlockConfigurationIntoModuleRAM.Click
         WriteFSP011_InterlockMasksConfiguration()                 'Send the device interlock to the FPGA
         WriteFSP064_InterlockSelectMUX()                          'Send connections between device and tripline to the FPGA
         WriteFSP094_DigitalFilterSettings()                       'Send Digital Filter settings to the FPGA
@@ -620,7 +620,7 @@ Partial Friend Class frm_NC_TestFacility_7_1
         tbo_WaterFlowInterlockDigitalFilterDelayValue.Text = mod_Strings_CheckAndFormatValue(tbo_WaterFlowInterlockDigitalFilterDelayValue.Text, dUpperLimit, 0, "The """ & sTextboxName & """ must not", sUnit, sFormat, sTextboxName, False)
     End Sub
 
-    Private Sub cbo_ElectricalInterlockDigitalFilterDelayValueTimeUnit_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cbo_ElectricalInterlockDigitalFilterDelayValueTimeUnit_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbo_ElectricalInterlockDigitalFilterDelayValueTimeUnit.SelectedIndexChanged
         ' Rechecks the existing number against the limit of the newly selected unit. The number is
         ' not converted, so 1000 entered in us is read as 1000 ms and checked against 655.35. Only
         ' the range handler is called, because the shared rounding handler casts its sender to

@@ -21,7 +21,7 @@ Partial Class frm_NC_TestFacility_7_1
     ''' Changing the time unit re-runs the delay value check, so the value is validated against the
     ''' new unit.
     ''' </summary>
-    Private Sub cbo_WaterFlowInterlockDigitalFilterDelayValueTimeUnit_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbo_WaterFlowInterlockDigitalFilterDelayValueTimeUnit_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbo_WaterFlowInterlockDigitalFilterDelayValueTimeUnit.SelectedIndexChanged
         tbo_WaterFlowInterlockDigitalFilterDelayValue_Leave(Me, EventArgs.Empty)
     End Sub
 
@@ -71,7 +71,7 @@ Partial Class frm_NC_TestFacility_7_1
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP064_InterlockSelectMUX", mod_Convert_LongToHexString(mod_Functions_CheckSmallerZero(InterlocklistControl.piInterlockBitNumberForMainContactor), 2) + mod_Convert_LongToHexString(mod_Functions_CheckSmallerZero(InterlocklistControl.piInterlockBitNumberForPSS), 2) + mod_Convert_LongToHexString(mod_Functions_CheckSmallerZero(InterlocklistControl.piInterlockBitNumberForExternalControllerLock), 2))
     End Sub
 
-    Private Sub chk_OptoExtensionModuleConnected_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chk_OptoExtensionModuleConnected_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_OptoExtensionModuleConnected.CheckedChanged
 
         ' Bits 32 to 35 belong to the opto extension module and follow this checkbox.
         For piInterlockBitIndex As Integer = 32 To 35
@@ -332,7 +332,7 @@ Partial Class frm_NC_TestFacility_7_1
     ''' The text is checked and formatted first, so the value sent is the corrected one. Before
     ''' loading is complete, that check is skipped.
     ''' </summary>
-    Private Sub btn_SendSetValueA_Click()
+    Private Sub btn_SendSetValueA_Click() Handles btn_SendSetValueA.Click
 
         tbo_SetValueX_Leave(tbo_SetValueA, Nothing)   'check that the limits are not exceeded.
 
@@ -342,7 +342,7 @@ Partial Class frm_NC_TestFacility_7_1
 
     End Sub
 
-    Private Sub btn_SendSetValueB_Click()
+    Private Sub btn_SendSetValueB_Click() Handles btn_SendSetValueB.Click
 
         tbo_SetValueX_Leave(tbo_SetValueB, Nothing)   'check that the limits are not exceeded.
 
@@ -354,7 +354,7 @@ Partial Class frm_NC_TestFacility_7_1
     ''' Shared handler for both set value boxes. The sender must be a TextBox whose name starts with
     ''' the 4 characters "tbo_", because the cast and the cut rely on that.
     ''' </summary>
-    Private Sub tbo_SetValueX_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbo_SetValueX_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_SetValueA.Leave, tbo_SetValueB.Leave
         Dim tbo_sender As TextBox = CType(sender, TextBox)
         Dim sName As String = mod_Functions_StringRight(tbo_sender.Name, tbo_sender.Name.Length - 4) ' This removes the leading "tbo_" from the control name
 
@@ -366,7 +366,7 @@ Partial Class frm_NC_TestFacility_7_1
 
     End Sub
 
-    Private Sub btn_WriteControllerConfigurationIntoModuleRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_WriteControllerConfigurationIntoModuleRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteControllerConfigurationIntoModuleRAM.Click
         SendControllerConfigTabParameters()
     End Sub
 

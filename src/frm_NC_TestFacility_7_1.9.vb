@@ -361,7 +361,7 @@ Partial Class frm_NC_TestFacility_7_1
     ''' unit. Skipped until bFormCompletelyLoaded is True and while a Leave handler is changing a
     ''' combo itself.
     ''' </summary>
-    Private Sub cbo_CrowBarPulsePeriodValueTimeUnit_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbo_CrowBarPulsePeriodValueTimeUnit_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbo_CrowBarPulsePeriodValueTimeUnit.SelectedIndexChanged
         If bFormCompletelyLoaded And Not bIgnore_CrowBarTimeUnitCbo_SelectedIndexChanges Then
             tbo_CrowBarPulsePeriod_Leave(Nothing, Nothing)
         End If
@@ -370,7 +370,7 @@ Partial Class frm_NC_TestFacility_7_1
     ''' <summary>
     ''' Same as for the period unit, but runs the Ton check.
     ''' </summary>
-    Private Sub cbo_CrowBarT_OnValueTimeUnit_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbo_CrowBarT_OnValueTimeUnit_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbo_CrowBarT_OnValueTimeUnit.SelectedIndexChanged
         If bFormCompletelyLoaded And Not bIgnore_CrowBarTimeUnitCbo_SelectedIndexChanges Then
             tbo_CrowBarT_On_Leave(Nothing, Nothing)
         End If
@@ -381,7 +381,7 @@ Partial Class frm_NC_TestFacility_7_1
     ''' in 10 ns ticks; if the period is not strictly longer than Ton, it raises the period and
     ''' informs the user.
     ''' </summary>
-    Private Sub tbo_CrowBarPulsePeriod_Leave(sender As Object, e As EventArgs)
+    Private Sub tbo_CrowBarPulsePeriod_Leave(sender As Object, e As EventArgs) Handles tbo_CrowBarPulsePeriodValue.Leave
         ' *********************************************************************
         '* Get Values ********************************************************
         bIgnore_CrowBarTimeUnitCbo_SelectedIndexChanges = True
@@ -583,7 +583,7 @@ Partial Class frm_NC_TestFacility_7_1
     ''' to 10 ns, and keeps Ton strictly below the period. On a correction in the µs and ms cases,
     ''' the Ton unit is switched to the period's unit before the new value is written.
     ''' </summary>
-    Private Sub tbo_CrowBarT_On_Leave(sender As Object, e As EventArgs)
+    Private Sub tbo_CrowBarT_On_Leave(sender As Object, e As EventArgs) Handles tbo_CrowBarT_OnValue.Leave
         ' *********************************************************************
         '* Get Values ********************************************************
         bIgnore_CrowBarTimeUnitCbo_SelectedIndexChanges = True
@@ -772,7 +772,7 @@ Partial Class frm_NC_TestFacility_7_1
     ''' Burst length is a plain count with no unit, checked against 1 to 255 on every leave. 255 is
     ''' the largest value that fits in one byte.
     ''' </summary>
-    Private Sub tbo_CrowBarBurstLength_Leave(sender As Object, e As EventArgs)
+    Private Sub tbo_CrowBarBurstLength_Leave(sender As Object, e As EventArgs) Handles tbo_CrowBarBurstLengthValue.Leave
         ' *********************************************************************
         '* Get Values ********************************************************
         ' *********************************************************************
@@ -789,7 +789,7 @@ Partial Class frm_NC_TestFacility_7_1
              sTemp, _
              False)
     End Sub
-    Private Sub bnt_WriteCrowBarSettingsINtoModuleRAM_Click(sender As Object, e As EventArgs)
+    Private Sub bnt_WriteCrowBarSettingsINtoModuleRAM_Click(sender As Object, e As EventArgs) Handles bnt_WriteCrowBarSettingsIntoModuleRAM.Click
         WriteCrowBarSettings()
     End Sub
     ''' <summary>
