@@ -400,48 +400,6 @@ Partial Friend Class frm_ICM_PrimCtrl_7_0
 
     End Sub
 
-    ''' <summary>
-    ''' Handles only chk_ControllerLiveView. The sender is cast to CheckBox, so wiring another kind
-    ''' of control to this handler would fail at the cast.
-    ''' </summary>
-    Private Sub chk_ControllerLiveView_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chk_ControllerLiveView.CheckedChanged
-        Dim chk_CurrentControllerLiveView As CheckBox = sender
-
-        If chk_CurrentControllerLiveView.Checked = True Then
-            chk_CurrentControllerLiveView.BackColor = mod_Constants.ProjectWideConstants.cColorLightGreen
-            chk_CurrentControllerLiveView.Text = "Live View Enabled"
-        Else
-            chk_CurrentControllerLiveView.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
-            chk_CurrentControllerLiveView.Text = "Live View Disabled"
-        End If
-
-        ' Every control that shows live values must be listed below, or it keeps its own state
-        ' when the checkbox changes. The ADC select multiplexers and the two optical output
-        ' selectors are not switched here.
-        muxc_SetValueC1.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        muxc_ActualValueC1.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        muxc_SetValueC2.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        muxc_ActualValueC2.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        muxc_SetValueC3.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        muxc_ActualValueC3.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        dmc_DifferenceMultiplierControl1.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        dmc_DifferenceMultiplierControl2.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        dmc_DifferenceMultiplierControl3.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        picc_PIController1.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        picc_PIController2.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        picc_PIController3.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        muxc_Adder1Summand1.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        muxc_Adder1Summand2.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        muxc_Adder2Summand1.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        muxc_Adder2Summand2.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        mmc_Adder1.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        mmc_Adder2.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        udcc_UdCorrectionControl0.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        muxc_UdCorrection_0_CtrlValue.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        muxc_UdCorrection_0_ActualValue.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-        muxc_PWMSetValue_0.pbLiveViewEnabled = chk_CurrentControllerLiveView.Checked
-
-    End Sub
     '--------------------------------------------------------------------------------------------------------------------------------------
     ''' <summary>
     ''' Sends set value A
