@@ -15,7 +15,7 @@ Partial Friend Class frm_ICM_PrimCtrl_7_0
     ''' Switches live view on every signal-chain control in one pass. The checkbox colour and text
     ''' show the chosen state.
     ''' </summary>
-    Private Sub chk_ControllerLiveView_CheckedChanged() _
+    Private Sub chk_ControllerLiveView_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles chk_ControllerLiveView.CheckedChanged
 
         If chk_ControllerLiveView.Checked Then
