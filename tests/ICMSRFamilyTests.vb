@@ -1,4 +1,6 @@
+Imports System.Globalization
 Imports System.Reflection
+Imports System.Threading
 Imports Power_Config_Advanced
 
 ' The ICM SR, ICM primary controller and NC test facility forms, run the way the program runs them:
@@ -10,26 +12,37 @@ Public Class ICMSRFamilyTests
 
     Private ReadOnly lstRequests As New List(Of ACU_Controls.USICommunication)
     Private ReadOnly lstOpenedForms As New List(Of Form)
+    Private ReadOnly tmCloseMessages As New System.Windows.Forms.Timer With {.Interval = 100}
+    Private ReadOnly ciPrevious As CultureInfo
 
     Public Sub New()
-        ' The forms mark unsaved changes in the main window's title too, so it has to be open.
-        If mod_Functions_FormSelect("frm_Main") Is Nothing Then
-            Dim frmMain As New frm_Main
-            frmMain.Show()
-        End If
+        ' The program reads and writes its numbers with the decimal comma.
+        ciPrevious = Thread.CurrentThread.CurrentCulture
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
+        ' frm_Main is not open here (its Load starts the automatic configuration, which waits for the
+        ' MFU); the unsaved-changes asterisk that an edit sets needs its title.
+        ProjectWideVariables.bDoNotSetAsterisk = True
         mod_Constants_SetModulDefinition()
+        mod_Functions_InitDataLoggerArray()       ' as the program does at start
         ProjectWideVariables.bFT_DeviceOpen = True
         ProjectWideVariables.bCurrentlyLoadingFile = False
         AddHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, AddressOf RecordRequest
+        ' The message boxes the forms' own checks show are closed as the user would close them.
+        AddHandler tmCloseMessages.Tick, Sub() CloseModalForms()
+        tmCloseMessages.Start()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        tmCloseMessages.Dispose()
         RemoveHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, AddressOf RecordRequest
         For Each frm As Form In lstOpenedForms
             FriendGlobal_bReallyCloseTheFormDontMinimizeIt = True
             frm.Close()
+            frm.Dispose()
         Next
         ProjectWideVariables.bFT_DeviceOpen = False
+        ProjectWideVariables.bDoNotSetAsterisk = False
+        Thread.CurrentThread.CurrentCulture = ciPrevious
     End Sub
 
 #Region "helpers"
@@ -42,7 +55,10 @@ Public Class ICMSRFamilyTests
         FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MinRequirementsForPCA.iPCAModuleTypeNumber = eType
         Assert.True(mod_Functions_OpenSlaveModuleForm(iUSINr, iModuleNr, False))
         Dim frm As Form = mod_Functions_FormSelect(iUSINr, iModuleNr)
+        Assert.NotNull(frm)
         lstOpenedForms.Add(frm)
+        ' The user controls on the form (ADC calibration, data storage) clear the flag as they load.
+        ProjectWideVariables.bDoNotSetAsterisk = True
         lstRequests.Clear()
         Return frm
     End Function
@@ -78,28 +94,22 @@ Public Class ICMSRFamilyTests
         Return oFound
     End Function
 
-    ''' <summary>Closes the message box a form's own check shows, as the user would.</summary>
-    Private Shared Function CloseDialogsWhileRunning(ByVal frmOwner As Form) As Timer
-        Dim tmr As New Timer With {.Interval = 100}
-        AddHandler tmr.Tick, Sub()
-                                 Dim lstDialogs As New List(Of Form)
-                                 For Each frm As Form In Application.OpenForms
-                                     If frm.Modal AndAlso frm IsNot frmOwner Then lstDialogs.Add(frm)
-                                 Next
-                                 For Each frm As Form In lstDialogs
-                                     frm.Close()
-                                 Next
-                             End Sub
-        tmr.Start()
-        Return tmr
-    End Function
+    Private Sub CloseModalForms()
+        Dim lstDialogs As New List(Of Form)
+        For Each frm As Form In Application.OpenForms
+            If frm.Modal Then lstDialogs.Add(frm)
+        Next
+        For Each frm As Form In lstDialogs
+            frm.Close()
+        Next
+    End Sub
 
     Private Shared Sub RaiseLeave(ByVal ctl As Control)
         GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, {EventArgs.Empty})
     End Sub
 
-    Private Shared Sub RaiseTick(ByVal tmr As Timer)
-        GetType(Timer).GetMethod("OnTick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tmr, {EventArgs.Empty})
+    Private Shared Sub RaiseTick(ByVal tmr As System.Windows.Forms.Timer)
+        GetType(System.Windows.Forms.Timer).GetMethod("OnTick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tmr, {EventArgs.Empty})
     End Sub
 #End Region
 
@@ -121,8 +131,8 @@ Public Class ICMSRFamilyTests
     Public Sub ICM_SR_7_1_WritesInterlockConfiguration()
         Dim frm As frm_ICM_SR_7_1 = OpenForm(enum_PCAModuleTypeNumber.cPCAModuleType_ICM_SR_7_1, 5, 2)
         Press(frm.btn_WriteInterlockConfigurationIntoModuleRAM)
-        ' Enable, memorized and pending masks of 40 interlocks, ten hex digits each.
-        Assert.Equal(30, Request("FSP011_ModuleInterlocksMask_n").sOptFSPData.Length)
+        ' Enable, memorized and pending masks of 48 interlocks, twelve hex digits each.
+        Assert.Equal(36, Request("FSP011_ModuleInterlocksMask_n").sOptFSPData.Length)
         Assert.Equal("WR", Request("FSP064").sRDWR)
         Assert.Equal(2, Request("FSP094").iModuleNr)
     End Sub
@@ -131,8 +141,8 @@ Public Class ICMSRFamilyTests
     Public Sub ICM_SR_7_2_WritesOnBoardADCUserOffsetAndGain()
         Dim frm As frm_ICM_SR_7_2 = OpenForm(enum_PCAModuleTypeNumber.cPCAModuleType_ICM_SR_7_2, 5, 3)
         For iCH As Integer = 1 To 4
-            frm.Controls.Find("tbo_OnBoardADC_UserOffsetCH" & iCH, True)(0).Text = If(iCH = 1, "0.1", "0")
-            frm.Controls.Find("tbo_OnBoardADC_UserGainCH" & iCH, True)(0).Text = If(iCH = 2, "1.5", "1")
+            frm.Controls.Find("tbo_OnBoardADC_UserOffsetCH" & iCH, True)(0).Text = If(iCH = 1, "0,1", "0")
+            frm.Controls.Find("tbo_OnBoardADC_UserGainCH" & iCH, True)(0).Text = If(iCH = 2, "1,5", "1")
         Next
         Press(frm.btn_WriteOnBoardADCUserOffsetGain)
         ' Channel 4 first; 0.1 V is 298 counts of 1.375 V / 4096, a gain of 1 is 0x4000.
@@ -143,7 +153,7 @@ Public Class ICMSRFamilyTests
     <Fact>
     Public Sub ICM_PrimCtrl_7_0_SendsSetValueB()
         Dim frm As frm_ICM_PrimCtrl_7_0 = OpenForm(enum_PCAModuleTypeNumber.cPCAModuleType_ICM_PrimCtrl_7_0, 5, 4)
-        frm.tbo_SetValueB.Text = "-2.5"
+        frm.tbo_SetValueB.Text = "-2,5"
         Press(frm.btn_SendSetValueB)
         Dim oReq As ACU_Controls.USICommunication = Request("FSP031_SetValue_B")
         Assert.Equal(4, oReq.iModuleNr)
@@ -152,11 +162,14 @@ Public Class ICMSRFamilyTests
     End Sub
 
     <Fact>
-    Public Sub NC_TestFacility_7_1_WritesTemperatureThresholds()
+    Public Sub NC_TestFacility_7_1_WritesTemperatureThresholdsOnceReadBack()
         Dim frm As frm_NC_TestFacility_7_1 = OpenForm(enum_PCAModuleTypeNumber.cPCAModuleType_NC_TestFacility_7_1, 5, 5)
+        ' The write button stays off until the module's thresholds have been read back.
+        Press(frm.btn_WriteTemperatureThresholds)
+        Assert.Empty(lstRequests)
+        DecodeUSIString(Frame(5, 5, 54, "505A64"))
+        Assert.Equal("80°C", frm.tbo_EnvironmentTemperatureValueThreshold.Text)
         frm.tbo_EnvironmentTemperatureValueThreshold.Text = "85°C"
-        frm.tbo_FPGATemperatureValueThreshold.Text = "90°C"
-        frm.tbo_RegulatorTemperatureValueThreshold.Text = "100°C"
         Press(frm.btn_WriteTemperatureThresholds)
         Assert.Equal("555A64", Request("FSP054_ModuleTemperaturesComparationThresholds").sOptFSPData)
         Assert.True(frm.chk_AddConfigurationToParameters.Enabled)
@@ -187,7 +200,7 @@ Public Class ICMSRFamilyTests
         Assert.Equal(ProjectWideConstants.cColorLightGreen, frm.lbl_ICMReadSN.BackColor)
         ' The 5 V rail at digits 16 to 19: 0x4000 counts of 10 V / 32768.
         DecodeUSIString(Frame(6, 4, 50, "0000000000000000" & "4000" & "000000000000"))
-        Assert.Equal("5.00V", frm.lbl_ModuleDigitalPowerPos5_0V.Text)
+        Assert.Equal("5,00V", frm.lbl_ModuleDigitalPowerPos5_0V.Text)
     End Sub
 
     <Fact>
@@ -196,7 +209,7 @@ Public Class ICMSRFamilyTests
         frm.chk_EnvironmentLiveView.Checked = True
         ' Sensor A at digits 14 to 17: 0x0C80 counts of 0.0078 °C.
         DecodeUSIString(Frame(6, 5, 66, "00" & "0000" & "0000" & "0000" & "0C80"))
-        Assert.Equal("24.9°C", frm.lbl_ExtTempSensor_A.Text)
+        Assert.Equal("24,9°C", frm.lbl_ExtTempSensor_A.Text)
     End Sub
 #End Region
 
@@ -215,18 +228,14 @@ Public Class ICMSRFamilyTests
     Public Sub ICM_SR_7_0_RefusesASetValueAboveElevenVolts()
         Dim frm As frm_ICM_SR_7_0 = OpenForm(enum_PCAModuleTypeNumber.cPCAModuleType_ICM_SR_7_0, 7, 2)
         frm.tbo_SetValueA.Text = "20"
-        Dim tmr As Timer = CloseDialogsWhileRunning(frm)
         RaiseLeave(frm.tbo_SetValueA)
-        tmr.Stop()
-        Assert.Equal("11.00V", frm.tbo_SetValueA.Text)
+        Assert.Equal("11,00", frm.tbo_SetValueA.Text)
     End Sub
 
     <Fact>
     Public Sub NC_TestFacility_7_1_RefusesATemperatureThresholdAbove127()
         Dim frm As frm_NC_TestFacility_7_1 = OpenForm(enum_PCAModuleTypeNumber.cPCAModuleType_NC_TestFacility_7_1, 7, 3)
-        Dim tmr As Timer = CloseDialogsWhileRunning(frm)
         frm.tbo_FPGATemperatureValueThreshold.Text = "200"
-        tmr.Stop()
         Assert.Equal("127°C", frm.tbo_FPGATemperatureValueThreshold.Text)
     End Sub
 
