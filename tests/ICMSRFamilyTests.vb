@@ -12,28 +12,23 @@ Public Class ICMSRFamilyTests
 
     Private ReadOnly lstRequests As New List(Of ACU_Controls.USICommunication)
     Private ReadOnly lstOpenedForms As New List(Of Form)
-    Private ReadOnly tmCloseMessages As New System.Windows.Forms.Timer With {.Interval = 100}
     Private ReadOnly ciPrevious As CultureInfo
 
     Public Sub New()
         ' The program reads and writes its numbers with the decimal comma.
         ciPrevious = Thread.CurrentThread.CurrentCulture
         Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
-        ' frm_Main is not open here (its Load starts the automatic configuration, which waits for the
-        ' MFU); the unsaved-changes asterisk that an edit sets needs its title.
-        ProjectWideVariables.bDoNotSetAsterisk = True
+        ' The forms mark unsaved changes in the main window's title too, so it is open as in the program;
+        ' the message boxes the forms' own checks show are closed there as the user would close them.
+        TestProgram.OpenMainWindowOnce()
         mod_Constants_SetModulDefinition()
         mod_Functions_InitDataLoggerArray()       ' as the program does at start
         ProjectWideVariables.bFT_DeviceOpen = True
         ProjectWideVariables.bCurrentlyLoadingFile = False
         AddHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, AddressOf RecordRequest
-        ' The message boxes the forms' own checks show are closed as the user would close them.
-        AddHandler tmCloseMessages.Tick, Sub() CloseModalForms()
-        tmCloseMessages.Start()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        tmCloseMessages.Dispose()
         RemoveHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, AddressOf RecordRequest
         For Each frm As Form In lstOpenedForms
             FriendGlobal_bReallyCloseTheFormDontMinimizeIt = True
@@ -41,7 +36,6 @@ Public Class ICMSRFamilyTests
             frm.Dispose()
         Next
         ProjectWideVariables.bFT_DeviceOpen = False
-        ProjectWideVariables.bDoNotSetAsterisk = False
         Thread.CurrentThread.CurrentCulture = ciPrevious
     End Sub
 
@@ -57,8 +51,6 @@ Public Class ICMSRFamilyTests
         Dim frm As Form = mod_Functions_FormSelect(iUSINr, iModuleNr)
         Assert.NotNull(frm)
         lstOpenedForms.Add(frm)
-        ' The user controls on the form (ADC calibration, data storage) clear the flag as they load.
-        ProjectWideVariables.bDoNotSetAsterisk = True
         lstRequests.Clear()
         Return frm
     End Function
@@ -93,16 +85,6 @@ Public Class ICMSRFamilyTests
         Assert.NotNull(oFound)
         Return oFound
     End Function
-
-    Private Sub CloseModalForms()
-        Dim lstDialogs As New List(Of Form)
-        For Each frm As Form In Application.OpenForms
-            If frm.Modal Then lstDialogs.Add(frm)
-        Next
-        For Each frm As Form In lstDialogs
-            frm.Close()
-        Next
-    End Sub
 
     Private Shared Sub RaiseLeave(ByVal ctl As Control)
         GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, {EventArgs.Empty})
