@@ -83,6 +83,8 @@ Public Class ConfigurationFileTests
         File.WriteAllText(sExistingFile, "")
         ProjectWideVariables.sRecentItemsFile_PathAndName = Path.Combine(sFolder, "recent.dat")
         File.WriteAllLines(ProjectWideVariables.sRecentItemsFile_PathAndName, {sMissingFile, sExistingFile})
+        ' Nothing unsaved, so no "save first?" question comes before the click is handled.
+        ProjectWideVariables.iUnsavedChanges = 0
 
         Using frmMain As New frm_Main
             ' The menu shows the list as "1.<path>", "2.<path>", ...
