@@ -43,6 +43,82 @@ Partial Public Class frm_ExciteSPIModules
     Private iSomethingWentWrongInADCCalibrationState As Integer = 0
 
     ''' <summary>
+    ''' States of the EEPROM programming machine in Timer_500ms_Tick, numbered from 0 without gaps: Idle = 0 (no write
+    ''' running); btn_Write starts with 1.
+    ''' </summary>
+    Public Enum enum_ProgEEPROMState
+        Idle
+        ButtonProgEECfg__Click
+        CheckIfModuleIDIsCorrect
+        WaitingForFSPAnswer
+        SPIEEPROMCfgRegRequest
+        CheckCfgEEPROMBitState
+        CheckSPIModulBusyState
+        WaitForFSP106ExtSPSIDDReadCycleFinished
+        SPIEEPROMCfgModifClearIt
+        SPIEEPROMCfgEEPROMSelect
+        SPIEEPROMCfgEEPROMData
+        SPIEEPROMCfgEEPROMDataTrig
+        SPIEEPROMCfgClearBitField
+        SPIEEPROMCfgLaunchIt
+        ProgrammationAborted
+        AllDoneRstForNxtCycle
+    End Enum
+
+    ''' <summary>
+    ''' States of the ADC calibration machine in Timer_500ms_Tick, numbered from 0 without gaps (the progress bar shows the
+    ''' number): Idle = 0 (no calibration running); btn_Calibrate starts with 4 and aborts with 36.
+    ''' </summary>
+    Public Enum enum_ADCCalibrationState
+        Idle
+        AbortSuccess
+        CalibrationSucess
+        CalibrationFailed
+        StartsCalibration = 4
+        ModuleStatusRequestWaitAnswer
+        SysPwRSTCheck
+        SysPwRSTCheckWaitAnswer
+        DataStorageRequestStatus
+        DataStorageRequestStatusWaitAnswer
+        DataStorageRequestConfig
+        DataStorageRequestConfigComplete
+        DataStorageRequestConfigProcessing
+        DataStorageForcedTrigger1
+        DataStorageSetForcedTrigger1
+        DataStorageClearForcedTrigger1
+        DataStorageStatusCheckForcedTrigger1
+        DataStorageStartFirstMeasureCycle
+        DataStorageCheckStatusAfterStartFirstMeasureCycle
+        DataStorageStartDataTransfer
+        DataStorageCheckStatusAfterDataTransfer
+        DataStorageSetWriteFinished
+        DataStorageStartTransferData
+        DataStorageTransferDataToHost
+        DataStorageWaitAnswer
+        DataForFactoryBinnedOffsetSetupMeasurement
+        ADCOffsetStartMeasurement
+        ADCOffsetConnect50OhmLoad
+        DecodeADCOffset
+        SetupRawADCAverageOffsetGainReady
+        ADCGainStartMeasurement
+        DecodeADCGain
+        SetupADCGainReady
+        SetupEndOk
+        WaitWriteEndOrTimeout
+        SomethingWentWrong
+        MeasurementAborted = 36
+    End Enum
+
+    ''' <summary>
+    ''' Which EEPROM content the next Write puts into the module; each write moves on to the next one.
+    ''' </summary>
+    Public Enum enum_EEPROMContentToProgrammState
+        OrginalCalibration
+        RoundRobinMeasurement_dBmThreshNoOffset
+        RoundRobinMeasurement_FixedThreshWithOffset
+    End Enum
+
+    ''' <summary>
     ''' InitializeComponent must run before any control on the form is used.
     ''' </summary>
     Public Sub New()
