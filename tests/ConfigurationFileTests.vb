@@ -83,6 +83,7 @@ Public Class ConfigurationFileTests
     Public Sub RecentFileThatNoLongerExistsIsDroppedFromTheList()
         Dim sMissingFile As String = Path.Combine(sFolder, "Gone.xpc7")
         Dim sExistingFile As String = Path.Combine(sFolder, "Here.xpc7")
+        Dim sRecentItemsFileOfPCA As String = ProjectWideVariables.sRecentItemsFile_PathAndName
         File.WriteAllText(sExistingFile, "")
         ProjectWideVariables.sRecentItemsFile_PathAndName = Path.Combine(sFolder, "recent.dat")
         File.WriteAllLines(ProjectWideVariables.sRecentItemsFile_PathAndName, {sMissingFile, sExistingFile})
@@ -95,7 +96,9 @@ Public Class ConfigurationFileTests
             frmMain.mnuFileRecentDropDown01.PerformClick()
         End Using
 
-        Assert.Equal({sExistingFile}, File.ReadAllLines(ProjectWideVariables.sRecentItemsFile_PathAndName))
+        Dim asRecentFiles() As String = File.ReadAllLines(ProjectWideVariables.sRecentItemsFile_PathAndName)
+        ProjectWideVariables.sRecentItemsFile_PathAndName = sRecentItemsFileOfPCA
+        Assert.Equal({sExistingFile}, asRecentFiles)
     End Sub
 
     <Fact>
