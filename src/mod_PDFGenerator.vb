@@ -351,7 +351,11 @@ Friend Module mod_PDFGenerator
             Dim fntTimesNewRomanBase As BaseFont
 
             ' Define font to use
-            If bBold Then
+            ' Where there is no Windows fonts folder (Mono on Linux), iTextSharp's built-in Times is
+            ' used, as the footer does; it has CP1252 only, so a symbol such as Ω does not print there.
+            If Not File.Exists(Environment.GetEnvironmentVariable("Windir") & "\fonts\" & "TIMES.TTF") Then
+                fntTimesNewRomanBase = BaseFont.CreateFont(If(bBold, BaseFont.TIMES_BOLD, BaseFont.TIMES_ROMAN), BaseFont.CP1252, BaseFont.NOT_EMBEDDED)
+            ElseIf bBold Then
                 ' The Windows TrueType fonts are embedded with IDENTITY_H encoding so symbols such
                 ' as Ω print. A new BaseFont is created for every row written.
                 fntTimesNewRomanBase = BaseFont.CreateFont(Environment.GetEnvironmentVariable("Windir") & "\fonts\" & "TIMESBD.TTF", _
