@@ -794,18 +794,17 @@ PrepareTestCase:
         If formActive Is Nothing Then
             iInterlockStatus = enum_InterlockStatus.cError
         Else
-            With ProjectWideVariables
                 ' Zero means no FSP004 read is in flight, so one is queued and marked with 3. No
                 ' code in this form sets bit 4. Until other code flags the reply that way, every
                 ' call returns cWaitingForFSP004Data.
-                If .iReadingInterlocksFSP004 = 0 Then
+                If ProjectWideVariables.iReadingInterlocksFSP004 = 0 Then
                     mod_Events_WriteIntoUSBSendBuffer("RD", iUSINr, iModuleNr, "FSP004_ModuleInterlocks", "")
-                    .iReadingInterlocksFSP004 = 3
+                    ProjectWideVariables.iReadingInterlocksFSP004 = 3
                 Else
-                    If Convert.ToBoolean(.iReadingInterlocksFSP004 And 4) Then
+                    If Convert.ToBoolean(ProjectWideVariables.iReadingInterlocksFSP004 And 4) Then
                         ' Cleared before evaluating, so the next call queues a fresh read instead
                         ' of reusing this reply.
-                        .iReadingInterlocksFSP004 = 0
+                        ProjectWideVariables.iReadingInterlocksFSP004 = 0
                         ' From here the result is built only from cPending (1) and cMemorized (2),
                         ' giving 0 to 3. The value 3 means pending and memorized.
                         iInterlockStatus = enum_InterlockStatus.cNoInterlock
@@ -888,7 +887,6 @@ PrepareTestCase:
                         End If
                     End If
                 End If
-            End With
         End If
         Return iInterlockStatus
     End Function

@@ -44,6 +44,12 @@ Friend Class frm_GPIBInterface
     Private bCurrentlyLoadingFile As Boolean = False
     Private sXGPBFile_PathAndName As String = String.Empty
     Private thr As Thread = Nothing
+    ''' <summary>
+    ''' What the poll thread hands to Me.Invoke: a control value to read on the UI thread, or a
+    ''' control update.
+    ''' </summary>
+    Private Delegate Function SetControlValueCallFunction(Of T)() As T
+    Private Delegate Sub SetControlValueCallSub()
 
     ''' <summary>
     ''' Device stays Nothing until a device type is chosen. bDeviceReadable becomes True only after
