@@ -28,11 +28,6 @@ Partial Public Class uc_SPI_ADC_Module_03_00
     Friend Delegate Sub evt_uc_WritesIntoUSBSendBufferEventHandler(sender As Object, e As uc_SPI_ModuleEventArgs)
 
 
-    ''' <summary>
-    ''' A 20 V span over 2^16 codes: 20 / 65536 = 305.17578125 microvolts per LSB.
-    ''' </summary>
-    Private Const cdADS8584SLSB_16Bits20V As Double = 305.17578125 / 1000000
-
 
     ''' <summary>
     ''' Drives both live-view polling and the EEPROM write state machine, taking at most one
