@@ -520,7 +520,7 @@ PrepareTestCase:
                             ' cPictureRequired to the old status.
                             TestCase.iStatus = TestCaseStates.cPictureRequired
                             .InitialDirectory = clsAcceptanceTest.sTestDirectoryPathAndName
-                            .Filter = "Image Files(*.JPEG;*.JPG;*.PNG;*.GIF;*.TIFF;*.BMP;*.WebP)|*.JPEG;*.JPG;*.PNG();*.GIF;*.TIFF;*.BMP;*.WebP|All files (*.*)|*.*"
+                            .Filter = "Image Files(*.JPEG;*.JPG;*.PNG;*.GIF;*.TIFF;*.BMP;*.WebP)|*.JPEG;*.JPG;*.PNG;*.GIF;*.TIFF;*.BMP;*.WebP|All files (*.*)|*.*"
                             If .ShowDialog(Me) = DialogResult.OK Then
                                 ' And binds tighter than Or, so the pick is rejected when the name
                                 ' is empty or its extension is none of the listed ones. The
