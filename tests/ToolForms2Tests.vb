@@ -4,31 +4,16 @@ Imports System.Text
 Imports Power_Config_Advanced
 
 ' The tool forms' jobs on files the tests make: the .xtst editor, the acceptance test, the PDF report of a loaded
-' .xrep and the GPIB interface's .xgpb file. Each test opens the main window as the program does (with the FTDI
-' stand-in, as in MainWindowTests); the messages shown on the way are closed, which answers them with "no".
+' .xrep and the GPIB interface's .xgpb file, with the main window open as in the program (TestProgram); the messages
+' shown on the way are closed, which answers them with "no".
 Public Class ToolForms2Tests
     Implements IDisposable
 
     Private ReadOnly sFolder As String = Path.Combine(Path.GetTempPath(), "PCA_ToolForms2Tests_" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly frmMain As frm_Main
-    Private ReadOnly tmCloseMessages As New System.Windows.Forms.Timer With {.Interval = 200}
 
     Public Sub New()
         Directory.CreateDirectory(sFolder)
-        File.WriteAllBytes(Path.Combine(sFolder, "read.bin"), New Byte() {})
-        Environment.SetEnvironmentVariable("FTD2XX_WRITTEN_FILE", Path.Combine(sFolder, "written.bin"))
-        Environment.SetEnvironmentVariable("FTD2XX_READ_FILE", Path.Combine(sFolder, "read.bin"))
-        Environment.SetEnvironmentVariable("PCA_GPIB_LOG", Path.Combine(sFolder, "gpib.log"))
-        Dim sDriver As String = Environment.SystemDirectory & "\ftd2xx.dll"
-        If Not File.Exists(sDriver) Then File.Copy(GetType(FTD2XX).Assembly.Location, sDriver)
-
-        AddHandler tmCloseMessages.Tick, Sub() CloseModalForms()
-        tmCloseMessages.Start()
-
-        ProjectWideVariables.bApplicationIsTerminated = False
-        frmMain = New frm_Main
-        frmMain.Show()
-        WaitUntil(Function() ProjectWideVariables.bFT_DeviceOpen)
+        TestProgram.OpenMainWindowOnce()
         clsAcceptanceTest.ClearAllMember()
     End Sub
 
@@ -36,13 +21,6 @@ Public Class ToolForms2Tests
         clsAcceptanceTest.ClearAllMember()
         ProjectWideVariables.sXREPFile_PathAndName = String.Empty
         ProjectWideVariables.sXTSTFile_PathAndName = String.Empty
-        ProjectWideVariables.iUnsavedChanges = 0
-        frmMain.Close()
-        WaitUntil(Function() Not frmMain.BackGroundWorker.IsBusy)
-        tmCloseMessages.Dispose()
-        Environment.SetEnvironmentVariable("FTD2XX_WRITTEN_FILE", Nothing)
-        Environment.SetEnvironmentVariable("FTD2XX_READ_FILE", Nothing)
-        Environment.SetEnvironmentVariable("PCA_GPIB_LOG", Nothing)
         Try
             Directory.Delete(sFolder, True)
         Catch ex As IOException
@@ -179,16 +157,6 @@ Public Class ToolForms2Tests
         tcNew.TestCaseDetails.sMode = "Manual"
         Return tcNew
     End Function
-
-    Private Shared Sub CloseModalForms()
-        Dim lstOpenForms As New List(Of Form)
-        For Each frmOpen As Form In Application.OpenForms
-            lstOpenForms.Add(frmOpen)
-        Next
-        For Each frmOpen As Form In lstOpenForms
-            If frmOpen.Modal Then frmOpen.Close()
-        Next
-    End Sub
 
     ''' <summary>Pumps the message loop until the condition holds, 10 s at most.</summary>
     Private Shared Sub WaitUntil(ByVal fnCondition As Func(Of Boolean))
