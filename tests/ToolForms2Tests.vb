@@ -74,9 +74,9 @@ Public Class ToolForms2Tests
 
         Assert.True(File.Exists(sXrepFile))
         Assert.True(mod_XMLFileHandling.mod_XMLHandling_LoadXREPFile(sXrepFile))
-        Assert.Equal(New Integer() {ProjectWideConstants.TestCaseStates.cPassed Or ProjectWideConstants.TestCaseStates.cSuccessful,
-                                    ProjectWideConstants.TestCaseStates.cPassed Or ProjectWideConstants.TestCaseStates.cFailed,
-                                    ProjectWideConstants.TestCaseStates.cPassed Or ProjectWideConstants.TestCaseStates.cSkipped},
+        Assert.Equal(New Integer() {mod_Constants.TestCaseStates.cPassed Or mod_Constants.TestCaseStates.cSuccessful,
+                                    mod_Constants.TestCaseStates.cPassed Or mod_Constants.TestCaseStates.cFailed,
+                                    mod_Constants.TestCaseStates.cPassed Or mod_Constants.TestCaseStates.cSkipped},
                      clsAcceptanceTest.lstTestCases.Select(Function(tc) tc.iStatus).ToArray())
         Assert.Equal("Door sticks", clsAcceptanceTest.lstTestCases(1).TestCaseDetails.sComments)
     End Sub
