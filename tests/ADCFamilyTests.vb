@@ -33,6 +33,7 @@ Public Class ADCFamilyTests
             frm.Close()
             frm.Dispose()
         Next
+        TestProgram.CloseMainWindow()
         mod_Variables.ProjectWideVariables.bFT_DeviceOpen = False
         Thread.CurrentThread.CurrentCulture = ciPrevious
     End Sub

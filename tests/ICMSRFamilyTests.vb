@@ -35,6 +35,7 @@ Public Class ICMSRFamilyTests
             frm.Close()
             frm.Dispose()
         Next
+        TestProgram.CloseMainWindow()
         ProjectWideVariables.bFT_DeviceOpen = False
         Thread.CurrentThread.CurrentCulture = ciPrevious
     End Sub

@@ -35,6 +35,7 @@ Public Class MFUFamilyTests
             frm.Close()
             frm.Dispose()
         Next
+        TestProgram.CloseMainWindow()
         mod_Variables.ProjectWideVariables.bFT_DeviceOpen = False
         Thread.CurrentThread.CurrentCulture = ciPrevious
     End Sub
