@@ -176,6 +176,8 @@ Partial Friend Class frm_Setup
             Case CloseReason.WindowsShutDown
                 Exit Sub
         End Select
+        ' The form really closes (with the main window): its handlers of the program's events go with it.
+        If Not e.Cancel Then RemoveHandlers()
     End Sub
 #End Region
 

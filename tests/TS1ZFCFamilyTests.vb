@@ -14,10 +14,7 @@ Public Class TS1ZFCFamilyTests
 
     Public Sub New()
         ' The forms mark unsaved changes in the main window's title too, so it has to be open.
-        If mod_Functions_FormSelect("frm_Main") Is Nothing Then
-            Dim frmMain As New frm_Main
-            frmMain.Show()
-        End If
+        TestProgram.OpenMainWindowOnce()
         mod_Constants_SetModulDefinition()
         ProjectWideVariables.bFT_DeviceOpen = True
         ProjectWideVariables.bCurrentlyLoadingFile = False
@@ -30,6 +27,7 @@ Public Class TS1ZFCFamilyTests
             FriendGlobal_bReallyCloseTheFormDontMinimizeIt = True
             frm.Close()
         Next
+        TestProgram.CloseMainWindow()
         ProjectWideVariables.bFT_DeviceOpen = False
     End Sub
 
