@@ -1,20 +1,24 @@
 Imports Power_Config_Advanced
 
-' What the family test classes share: the main window open as in the program while a test runs. The message that PCA
-' shows while the main window loads (frm_Setup's automatic configuration finds no MFU answer) is closed as a user would.
+' What the family test classes share: the main window open as in the program while a test runs, and the DEBUG
+' messages that PCA shows on the way closed as a user would close them: frm_Setup's automatic configuration finds no
+' MFU answer while the main window loads, and under Mono a form's Shown comes before its user controls have loaded.
 Friend Module TestProgram
+
+    <ThreadStatic> Private tmCloseDebugMessages As Timer
 
     ''' <summary>Opens frm_Main (minimized) unless it is open already.</summary>
     Friend Sub OpenMainWindowOnce()
+        If tmCloseDebugMessages Is Nothing Then
+            tmCloseDebugMessages = New Timer With {.Interval = 200}
+            AddHandler tmCloseDebugMessages.Tick, Sub() CloseDebugMessages()
+            tmCloseDebugMessages.Start()
+        End If
         If mod_Functions.mod_Functions_FormSelect("frm_Main") IsNot Nothing Then Return
-        Using tmCloseMessages As New Timer With {.Interval = 200}
-            AddHandler tmCloseMessages.Tick, Sub() CloseModalForms()
-            tmCloseMessages.Start()
-            Dim frmMain As New frm_Main()
-            frmMain.Name = "frm_Main"
-            frmMain.WindowState = FormWindowState.Minimized
-            frmMain.Show()
-        End Using
+        Dim frmMain As New frm_Main()
+        frmMain.Name = "frm_Main"
+        frmMain.WindowState = FormWindowState.Minimized
+        frmMain.Show()
     End Sub
 
     ''' <summary>Closes the main window again, so that the next test (or test class) starts with one of its own.</summary>
@@ -29,9 +33,9 @@ Friend Module TestProgram
         End While
     End Sub
 
-    Private Sub CloseModalForms()
+    Private Sub CloseDebugMessages()
         For Each frmOpen As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If frmOpen.Modal Then frmOpen.Close()
+            If frmOpen.Modal AndAlso frmOpen.Text.IndexOf("DEBUG", StringComparison.OrdinalIgnoreCase) >= 0 Then frmOpen.Close()
         Next
     End Sub
 
