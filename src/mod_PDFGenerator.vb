@@ -25,6 +25,11 @@ Friend Module mod_PDFGenerator
     Private oDoc As Document = Nothing
     Private Writer As PdfWriter = Nothing
     ''' <summary>
+    ''' The report file. iTextSharp.LGPLv2.Core's Close leaves the stream it was handed open, so it is
+    ''' closed here after the writer; the second pass could not open the file otherwise.
+    ''' </summary>
+    Private fsPDFFile As FileStream = Nothing
+    ''' <summary>
     ''' Shared with mod_PDFGenerator_WriteMultiTextLines, which starts new pages and increments it,
     ''' so wrapped text counts in the page total.
     ''' </summary>
@@ -565,7 +570,8 @@ Friend Module mod_PDFGenerator
             oDoc = New iTextSharp.text.Document(iTextSharp.text.PageSize.A4, (ciLeftMargin - 35), 10, 10, 10)
 
             'Create instance of PDF-file
-            Writer = PdfWriter.GetInstance(oDoc, New FileStream(sPDFPathAndFileName, FileMode.Create))
+            fsPDFFile = New FileStream(sPDFPathAndFileName, FileMode.Create)
+            Writer = PdfWriter.GetInstance(oDoc, fsPDFFile)
 
             'Permissions: printing, modifying contents, copying, screen readers
             Writer.SetEncryption(PdfWriter.STANDARD_ENCRYPTION_40, "", "", 2588)
@@ -1349,6 +1355,7 @@ Friend Module mod_PDFGenerator
         'Close the used iText object
         oDoc.Close()
         Writer.Close()
+        fsPDFFile.Close()
 
         Return bAllTestCasesPassed
 
@@ -1417,7 +1424,8 @@ Friend Module mod_PDFGenerator
             oDoc = New iTextSharp.text.Document(iTextSharp.text.PageSize.A4, (ciLeftMargin - 35), 10, 10, 10)
 
             'Create instance of PDF-file
-            Writer = PdfWriter.GetInstance(oDoc, New FileStream(sPDFPathAndFileName, FileMode.Create))
+            fsPDFFile = New FileStream(sPDFPathAndFileName, FileMode.Create)
+            Writer = PdfWriter.GetInstance(oDoc, fsPDFFile)
 
             'Permissions: printing, modifying contents, copying, screen readers
             Writer.SetEncryption(PdfWriter.STANDARD_ENCRYPTION_40, "", "", 2588)
@@ -1906,6 +1914,7 @@ Friend Module mod_PDFGenerator
             'Close the used iText object
             oDoc.Close()
             Writer.Close()
+            fsPDFFile.Close()
 
         Catch exc As Exception
             ShowMsg(exc)

@@ -65,18 +65,22 @@ Public Class ToolForms2Tests
 
         Dim frmTest As New frm_AcceptanceTest With {.Name = "frm_AcceptanceTest"}
         frmTest.Show()
+        ' The report is saved after each result, and the one before kept as a backup named by the second: the results
+        ' come a second apart, as an operator gives them.
         frmTest.rdo_OK_Check.Checked = True
+        Threading.Thread.Sleep(1100)
         frmTest.tbo_Comments.Text = "Door sticks"
         frmTest.rdo_Failed.Checked = True
+        Threading.Thread.Sleep(1100)
         frmTest.rdo_Skip.Checked = True
         ' The last case done, the test closes itself.
         WaitUntil(Function() frmTest.IsDisposed)
 
         Assert.True(File.Exists(sXrepFile))
         Assert.True(mod_XMLFileHandling.mod_XMLHandling_LoadXREPFile(sXrepFile))
-        Assert.Equal(New Integer() {ProjectWideConstants.TestCaseStates.cPassed Or ProjectWideConstants.TestCaseStates.cSuccessful,
-                                    ProjectWideConstants.TestCaseStates.cPassed Or ProjectWideConstants.TestCaseStates.cFailed,
-                                    ProjectWideConstants.TestCaseStates.cPassed Or ProjectWideConstants.TestCaseStates.cSkipped},
+        Assert.Equal(New Integer() {TestCaseStates.cPassed Or TestCaseStates.cSuccessful,
+                                    TestCaseStates.cPassed Or TestCaseStates.cFailed,
+                                    TestCaseStates.cPassed Or TestCaseStates.cSkipped},
                      clsAcceptanceTest.lstTestCases.Select(Function(tc) tc.iStatus).ToArray())
         Assert.Equal("Door sticks", clsAcceptanceTest.lstTestCases(1).TestCaseDetails.sComments)
     End Sub
@@ -85,7 +89,8 @@ Public Class ToolForms2Tests
     Public Sub PDFReportOfALoadedXrepHoldsItsSerialNumber()
         Dim sXrepFile As String = Path.Combine(sFolder, "report.xrep")
         Dim sPdfFile As String = Path.Combine(sFolder, "report.pdf")
-        File.WriteAllText(sXrepFile,
+        ' One element a line, as the program writes its reports.
+        File.WriteAllText(sXrepFile, (
             "<?xml version=""1.0"" encoding=""utf-8""?>" & vbCrLf &
             "<PowerConfigAdvanced_ReportFile_XREP>" &
             "<FileDate>14.12.2026</FileDate><FileTime>10:00:00</FileTime><PCA_Version>7.9.8 / 04.09.2026</PCA_Version>" &
@@ -98,8 +103,16 @@ Public Class ToolForms2Tests
             "<TestCases><TestCase_000><Group>Cooling</Group><Title>Fan runs</Title><Description>Look at the fan.</Description>" &
             "<Requirement>Must</Requirement><Mode>Manual</Mode><Status>3</Status><ExecutionDate>14.12.2026</ExecutionDate>" &
             "<ExecutionTime>10:00:00</ExecutionTime></TestCase_000></TestCases>" &
-            "<Defined_Module_List /><tbo_PSUSerialNumber>SN-4711</tbo_PSUSerialNumber>" &
-            "</PowerConfigAdvanced_ReportFile_XREP>")
+            "<Defined_Module_List />" &
+            "<tbo_PSUName>PSU 1</tbo_PSUName><tbo_PSUManufacturerNumber>M-1</tbo_PSUManufacturerNumber><tbo_PSUDrawingNumber>D-1</tbo_PSUDrawingNumber>" &
+            "<tbo_PSUSerialNumber>SN-4711</tbo_PSUSerialNumber><tbo_PSU_AID>A-1</tbo_PSU_AID><tbo_DCCT10Volts>100</tbo_DCCT10Volts>" &
+            "<tbo_IminPositive>10</tbo_IminPositive><tbo_InominalPositive>80</tbo_InominalPositive><tbo_ImaxPositive>100</tbo_ImaxPositive>" &
+            "<tbo_InominalNegative>0</tbo_InominalNegative><tbo_IminNegative>0</tbo_IminNegative><tbo_ImaxNegative>0</tbo_ImaxNegative>" &
+            "<tbo_AccuracyBase>5</tbo_AccuracyBase><tbo_AccuracyExponent>-5</tbo_AccuracyExponent><cbo_AccuracyCalculation>0</cbo_AccuracyCalculation>" &
+            "<tbo_MaxRampUp>10</tbo_MaxRampUp><tbo_MaxRampDown>10</tbo_MaxRampDown><tbo_MaxFlattop>1000</tbo_MaxFlattop><tbo_MaxRepetitionRate>1</tbo_MaxRepetitionRate>" &
+            "<tbo_Ud10VValue>50</tbo_Ud10VValue><tbo_UdOpenCircuit>60</tbo_UdOpenCircuit><tbo_H2OFlow>2</tbo_H2OFlow><tbo_Ip10VValue>100</tbo_Ip10VValue>" &
+            "<tbo_TransducerRatio>1000</tbo_TransducerRatio><tbo_IPBurden>10</tbo_IPBurden><tbo_IEarthBurden>10</tbo_IEarthBurden>" &
+            "</PowerConfigAdvanced_ReportFile_XREP>").Replace("><", ">" & vbCrLf & "<"))
 
         Assert.True(mod_XMLFileHandling.mod_XMLHandling_LoadXREPFile(sXrepFile))
         ' The two passes of mod_PDFGenerator_cmdCreatePDF once its save dialog returns the file.
