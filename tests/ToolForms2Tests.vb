@@ -11,8 +11,13 @@ Public Class ToolForms2Tests
 
     Private ReadOnly sFolder As String = Path.Combine(Path.GetTempPath(), "PCA_ToolForms2Tests_" & Guid.NewGuid().ToString("N"))
 
+    Private ReadOnly tmCloseMessages As New System.Windows.Forms.Timer With {.Interval = 200}
+
     Public Sub New()
         Directory.CreateDirectory(sFolder)
+        ' The messages the tool forms show on the way (e.g. "successfully saved") are closed for the whole test.
+        AddHandler tmCloseMessages.Tick, Sub() CloseModalForms()
+        tmCloseMessages.Start()
         TestProgram.OpenMainWindowOnce()
         clsAcceptanceTest.ClearAllMember()
     End Sub
@@ -21,6 +26,8 @@ Public Class ToolForms2Tests
         clsAcceptanceTest.ClearAllMember()
         ProjectWideVariables.sXREPFile_PathAndName = String.Empty
         ProjectWideVariables.sXTSTFile_PathAndName = String.Empty
+        TestProgram.CloseMainWindow()
+        tmCloseMessages.Dispose()
         Try
             Directory.Delete(sFolder, True)
         Catch ex As IOException
@@ -170,6 +177,12 @@ Public Class ToolForms2Tests
         tcNew.TestCaseDetails.sMode = "Manual"
         Return tcNew
     End Function
+
+    Private Shared Sub CloseModalForms()
+        For Each frmOpen As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If frmOpen.Modal Then frmOpen.Close()
+        Next
+    End Sub
 
     ''' <summary>Pumps the message loop until the condition holds, 10 s at most.</summary>
     Private Shared Sub WaitUntil(ByVal fnCondition As Func(Of Boolean))
