@@ -97,9 +97,11 @@ Public Class ADCFamilyTests
                                        Next
                                    End Sub
         tmrAnswer.Start()
+        TestProgram.bTestAnswersMessages = True
         Try
             sAction()
         Finally
+            TestProgram.bTestAnswersMessages = False
             tmrAnswer.Stop()
             tmrAnswer.Dispose()
         End Try

@@ -226,7 +226,7 @@ Public Class TS1ZFCFamilyTests
         Dim tmr As Timer = CloseDialogsWhileRunning(frm)
         RaiseLeave(frm.tbo_DAC_Gain_1)
         tmr.Stop()
-        Assert.Equal("1.9", frm.tbo_DAC_Gain_1.Text)
+        Assert.Equal(Format(1.9, "0.0"), frm.tbo_DAC_Gain_1.Text)
     End Sub
 
     <Fact>

@@ -1,18 +1,21 @@
 Imports Power_Config_Advanced
 
-' What the family test classes share: the main window open as in the program while a test runs, and the DEBUG
-' messages that PCA shows on the way closed as a user would close them: frm_Setup's automatic configuration finds no
-' MFU answer while the main window loads, and under Mono a form's Shown comes before its user controls have loaded.
+' What the family test classes share: the main window open as in the program while a test runs, and the messages that
+' PCA shows on the way closed as a user would close them (frm_Setup's automatic configuration finds no MFU answer while
+' the main window loads; under Mono a form's Shown comes before its user controls have loaded), unless a test answers
+' them itself.
 Friend Module TestProgram
 
-    <ThreadStatic> Private tmCloseDebugMessages As Timer
+    <ThreadStatic> Private tmCloseMessages As Timer
+    ''' <summary>Set while a test answers (and counts) the messages itself.</summary>
+    <ThreadStatic> Friend bTestAnswersMessages As Boolean
 
     ''' <summary>Opens frm_Main (minimized) unless it is open already.</summary>
     Friend Sub OpenMainWindowOnce()
-        If tmCloseDebugMessages Is Nothing Then
-            tmCloseDebugMessages = New Timer With {.Interval = 200}
-            AddHandler tmCloseDebugMessages.Tick, Sub() CloseDebugMessages()
-            tmCloseDebugMessages.Start()
+        If tmCloseMessages Is Nothing Then
+            tmCloseMessages = New Timer With {.Interval = 200}
+            AddHandler tmCloseMessages.Tick, Sub() CloseMessages()
+            tmCloseMessages.Start()
         End If
         If mod_Functions.mod_Functions_FormSelect("frm_Main") IsNot Nothing Then Return
         Dim frmMain As New frm_Main()
@@ -21,21 +24,27 @@ Friend Module TestProgram
         frmMain.Show()
     End Sub
 
-    ''' <summary>Closes the main window again, so that the next test (or test class) starts with one of its own.</summary>
+    ''' <summary>Closes the main window again, so that the next test (or test class) starts with one of its own; messages
+    ''' are no longer closed.</summary>
     Friend Sub CloseMainWindow()
         Dim frmMain As frm_Main = TryCast(mod_Functions.mod_Functions_FormSelect("frm_Main"), frm_Main)
-        If frmMain Is Nothing Then Return
-        ProjectWideVariables.iUnsavedChanges = 0
-        frmMain.Close()
-        Dim swWaited As Stopwatch = Stopwatch.StartNew()
-        While frmMain.BackGroundWorker.IsBusy And swWaited.ElapsedMilliseconds < 10000
-            Application.DoEvents()
-        End While
+        If frmMain IsNot Nothing Then
+            ProjectWideVariables.iUnsavedChanges = 0
+            frmMain.Close()
+            Dim swWaited As Stopwatch = Stopwatch.StartNew()
+            While frmMain.BackGroundWorker.IsBusy And swWaited.ElapsedMilliseconds < 10000
+                Application.DoEvents()
+            End While
+        End If
+        If tmCloseMessages IsNot Nothing Then
+            tmCloseMessages.Dispose()
+            tmCloseMessages = Nothing
+        End If
     End Sub
 
-    Private Sub CloseDebugMessages()
+    Private Sub CloseMessages()
         For Each frmOpen As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If frmOpen.Modal AndAlso frmOpen.Text.IndexOf("DEBUG", StringComparison.OrdinalIgnoreCase) >= 0 Then frmOpen.Close()
+            If frmOpen.Modal And Not bTestAnswersMessages Then frmOpen.Close()
         Next
     End Sub
 
