@@ -344,7 +344,8 @@ Public Class PSMSCMDeviceTests
         End Try
     End Sub
 
-    ' FSP053 (module temperatures) of USI 1, module 2: the environment temperature 0x1E reaches the SCM II form.
+    ' FSP053 (module temperatures) of USI 11, module 8 (a slot no other test uses): the environment temperature 0x1E
+    ' reaches the SCM II form.
     <Fact>
     Public Sub TemperatureFrameFromTheDeviceReachesTheSCMIIForm()
         Dim eType As enum_PCAModuleTypeNumber = enum_PCAModuleTypeNumber.cPCAModuleType_SCMIIPortA
@@ -353,17 +354,17 @@ Public Class PSMSCMDeviceTests
             ReDim Preserve mod_Variables.FriendGlobal_strctAvailableModulesDefinition(iTypes - 1)
         End If
         mod_Variables.FriendGlobal_strctAvailableModulesDefinition(eType).sPCADescriptionLong = eType.ToString()
-        mod_Variables.FriendGlobal_strctModuleInfo(1, 2).MinRequirementsForPCA.iPCAModuleTypeNumber = eType
-        mod_Variables.FriendGlobal_strctModuleInfo(1, 2).iAttributes = 1
-        mod_Variables.FriendGlobal_strctModuleInfo(1, 2).MDS.s_wHWMajorRelease = "01"
-        mod_Variables.FriendGlobal_strctModuleInfo(1, 2).MDS.s_wHWMinorRelease = "0000"
-        mod_Variables.FriendGlobal_strctModuleInfo(1, 2).MDS.s_wFWMajorRelease = "07"
-        mod_Variables.FriendGlobal_strctModuleInfo(1, 2).MDS.s_wFWMinorRelease = "0000"
-        Assert.True(mod_Functions.mod_Functions_OpenSlaveModuleForm(1, 2, True))
-        Dim frm As frm_SCMIIPortA = DirectCast(mod_Functions.mod_Functions_FormSelect(1, 2), frm_SCMIIPortA)
+        mod_Variables.FriendGlobal_strctModuleInfo(11, 8).MinRequirementsForPCA.iPCAModuleTypeNumber = eType
+        mod_Variables.FriendGlobal_strctModuleInfo(11, 8).iAttributes = 1
+        mod_Variables.FriendGlobal_strctModuleInfo(11, 8).MDS.s_wHWMajorRelease = "01"
+        mod_Variables.FriendGlobal_strctModuleInfo(11, 8).MDS.s_wHWMinorRelease = "0000"
+        mod_Variables.FriendGlobal_strctModuleInfo(11, 8).MDS.s_wFWMajorRelease = "07"
+        mod_Variables.FriendGlobal_strctModuleInfo(11, 8).MDS.s_wFWMinorRelease = "0000"
+        Assert.True(mod_Functions.mod_Functions_OpenSlaveModuleForm(11, 8, True))
+        Dim frm As frm_SCMIIPortA = DirectCast(mod_Functions.mod_Functions_FormSelect(11, 8), frm_SCMIIPortA)
         Application.DoEvents()
 
-        HandToTheDevice(ChrW(2) & "1" & "2" & "35" & "001E2832" & mod_General.mod_General_GenerateChecksum("001E2832") & ChrW(3))
+        HandToTheDevice(ChrW(2) & "B" & "8" & "35" & "001E2832" & mod_General.mod_General_GenerateChecksum("001E2832") & ChrW(3))
 
         WaitUntil(Function() frm.FriendClass_dEnvironmentTemperatureValue = 30)
         Assert.Equal(30.0, frm.FriendClass_dEnvironmentTemperatureValue)
