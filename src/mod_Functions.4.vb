@@ -348,28 +348,11 @@ Partial Module mod_Functions
                 ' The form is shown minimized. The user has to restore it, or open it again with
                 ' bBringToFront set, to see it at normal size.
                 frmCreatedForm.WindowState = FormWindowState.Minimized      'Must be set to "minimized" for saving resources
+                ' The tab pages are visited as the form loads, so that their user controls are loaded before the form's
+                ' Shown routine starts them (Mono raises Shown inside Visible = True, not afterwards).
+                AddHandler frmCreatedForm.Load, AddressOf mod_Functions_VisitAllTabPages
                 frmCreatedForm.Visible = True
                 frmCreatedForm.Show()
-
-                '---- Goes to the first tab. Necessary for 32bit address and data tab because properties are set true for visible property in debug mode
-                For Each ctreeForm As Control In frmCreatedForm.Controls.OfType(Of TabControl)()
-                    ' Selecting every tab once makes each page create its controls. Pages that
-                    ' were never shown would not bind or apply their properties. Only TabControls
-                    ' placed directly on the form are visited; nested ones are not.
-                    Dim tControl As TabControl = DirectCast(ctreeForm, TabControl)
-                    Dim nrOftab As Integer
-                    nrOftab = tControl.TabPages.Count
-
-                    For i As Integer = 0 To nrOftab - 1
-                        tControl.SelectedIndex = i
-                    Next
-
-
-                    ' Return to the first page so the form always opens on it, whatever the tab
-                    ' count.
-                    tControl.SelectedIndex = 0
-                Next
-
 
                 '----------
                 '---- Finished
@@ -430,6 +413,31 @@ Partial Module mod_Functions
 
 
     End Function
+
+
+    ''' <summary>
+    ''' Load handler of a module form that mod_Functions_OpenSlaveModuleForm creates: selects every tab once.
+    ''' </summary>
+    Private Sub mod_Functions_VisitAllTabPages(ByVal sender As Object, ByVal e As EventArgs)
+        '---- Goes to the first tab. Necessary for 32bit address and data tab because properties are set true for visible property in debug mode
+        For Each ctreeForm As Control In DirectCast(sender, Form).Controls.OfType(Of TabControl)()
+            ' Selecting every tab once makes each page create its controls. Pages that
+            ' were never shown would not bind or apply their properties. Only TabControls
+            ' placed directly on the form are visited; nested ones are not.
+            Dim tControl As TabControl = DirectCast(ctreeForm, TabControl)
+            Dim nrOftab As Integer
+            nrOftab = tControl.TabPages.Count
+
+            For i As Integer = 0 To nrOftab - 1
+                tControl.SelectedIndex = i
+            Next
+
+
+            ' Return to the first page so the form always opens on it, whatever the tab
+            ' count.
+            tControl.SelectedIndex = 0
+        Next
+    End Sub
 
 
     ''' <summary>

@@ -10,7 +10,7 @@ Imports Power_Config_Advanced.mod_Constants
 ' form. Requests are taken where the forms hand them on (mod_Events' event to frm_Main's USB send buffer); replies go
 ' in through the program's own decoder entry, mod_USIDecoder.DecodeUSIString.
 ' The program formats and parses numbers with a comma as decimal mark, so the tests run under de-DE.
-Public Class MFUFamilyTests
+Partial Public Class MFUFamilyTests
     Implements IDisposable
 
     Private ReadOnly lstRequests As New List(Of ACU_Controls.USICommunication)
@@ -267,6 +267,27 @@ Public Class MFUFamilyTests
 #End Region
 
 #Region "Rules and error paths"
+    ' The form's Shown routine starts its user controls only after the tab pages have created them: opening the MFU the
+    ' program's way starts the internal scope's timer and shows no "variables not initialized - DEBUG" message.
+    <Fact>
+    Public Sub OpeningTheMFUFormStartsItsUserControls()
+        Dim lstCaptions As New List(Of String)
+        TestProgram.bTestAnswersMessages = True
+        Using tmAnswer As New System.Windows.Forms.Timer With {.Interval = 100}
+            AddHandler tmAnswer.Tick, Sub()
+                                          For Each frmModal As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                              lstCaptions.Add(frmModal.Text)
+                                              frmModal.Close()
+                                          Next
+                                      End Sub
+            tmAnswer.Start()
+            Dim frm As frm_MFU_7_2 = DirectCast(OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2), frm_MFU_7_2)
+            TestProgram.bTestAnswersMessages = False
+            Assert.DoesNotContain("Debug", lstCaptions)
+            Assert.True(frm.UserControl_MFUintScope.Timer1s.Enabled)
+        End Using
+    End Sub
+
     ' The set value is limited to +-11 V: 20 V is refused on leaving the box and the limit is sent instead.
     <Fact>
     Public Sub SetValueAboveTheLimitIsClampedTo11V()
