@@ -23,6 +23,7 @@ Public Class ConfigurationFileTests
     Public Sub Dispose() Implements IDisposable.Dispose
         tmrAnswerMessageBoxes.Stop()
         CloseAllModuleForms()
+        TestProgram.CloseMainWindow()
         ProjectWideVariables.sXPC7File_PathAndName = String.Empty
         ProjectWideVariables.sXREPFile_PathAndName = String.Empty
         Directory.Delete(sFolder, True)
@@ -42,14 +43,13 @@ Public Class ConfigurationFileTests
 
         mod_Constants.mod_Constants_SetModulDefinition()
         mod_Functions.mod_Functions_ClearAllModuleInfosForALLModules()
+        ' The main window carries the "unsaved changes" asterisk that the forms' start and the edits set.
+        TestProgram.OpenMainWindowOnce()
         DefineSlotAndOpenItsForm(0, 0, enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
         DefineSlotAndOpenItsForm(1, 1, enum_PCAModuleTypeNumber.cPCAModuleType_ADIOMII_7_2)
-        ' One text box inside a user control (the MFU's PSU data), one straight on a tab page. No main
-        ' window is open here to carry the "unsaved changes" asterisk, so the edits don't set one.
-        ProjectWideVariables.bDoNotSetAsterisk = True
+        ' One text box inside a user control (the MFU's PSU data), one straight on a tab page.
         FindControl(0, 0, "tbo_PSUName").Text = "PSU 4711"
         FindControl(1, 1, "tbo_ModuleName").Text = "Septum supply"
-        ProjectWideVariables.bDoNotSetAsterisk = False
 
         mod_XMLFileHandling.mod_XMLHandling_SaveXPC7File(sXPC7File)
         CloseAllModuleForms()

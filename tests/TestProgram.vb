@@ -2,8 +2,7 @@ Imports Power_Config_Advanced
 
 ' What the family test classes share: the main window open as in the program while a test runs, and the messages that
 ' PCA shows on the way closed as a user would close them (frm_Setup's automatic configuration finds no MFU answer while
-' the main window loads; under Mono a form's Shown comes before its user controls have loaded), unless a test answers
-' them itself.
+' the main window loads; an entry that a form's own check refuses), unless a test answers them itself.
 Friend Module TestProgram
 
     <ThreadStatic> Private tmCloseMessages As Timer
