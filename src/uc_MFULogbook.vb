@@ -159,12 +159,10 @@ Friend Class uc_MFULogbook
 
         ' ----- Fill the list of logbook entries with the logbook content -----
         Cursor.Current = Cursors.WaitCursor
-        ' The listbox is rebuilt only when data exists. With no data, the placeholder below is
-        ' added only if the listbox is already empty.
+        ' The listbox is rebuilt every time. With no data, only the placeholder below is added.
+        ' ----- Clear list -----
+        Me.fflb_LogbookEntries.Items.Clear()
         If lstLogBookData.Count > 0 Then
-            ' ----- Clear list -----
-            Me.fflb_LogbookEntries.Items.Clear()
-
             ' ----- Add new data -----
             For iIterrator = lstLogBookData.Count - 1 To 0 Step -1
                 ' Entries whose data field is 0 are empty slots and are hidden no matter which
