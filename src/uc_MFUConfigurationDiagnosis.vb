@@ -871,6 +871,8 @@ Public Class uc_MFUConfigurationDiagnosis
 
         'Redimension the Reading buffer to the required length
         FriendGlobal_dMFUExtMemoryDataReadArray = New Double((CInt(Me.tbo_ExtRAMCountOfValues.Text) + 2)) {}
+        ' The decoders store the replies' words from this position on, so a new measurement starts at the first value.
+        FriendGlobal_lMFUExtMemoryDataReadCounter = 0
 
         'Trigger sending and receiving of MFU-FSP's
         mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP248_SW_ReadExtRAMData", mod_Convert_LongToHexString(CLng(Me.tbo_ExtRAMCountOfValues.Text) + 2, 6))

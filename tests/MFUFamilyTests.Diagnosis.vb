@@ -1,0 +1,441 @@
+Imports System.IO
+Imports System.Linq
+Imports System.Reflection
+Imports Power_Config_Advanced
+Imports Power_Config_Advanced.mod_Constants
+
+' The MFU's diagnosis part: system configuration and diagnosis (raw FSP read and write, external RAM and its CSV file),
+' the USI high speed configuration, the remote control (ON, OFF, RESET, set values A to D) and the convenient DAC
+' setting, whose values reach the TFT form through mod_Events. Each job is run on the tab the user opens for it.
+Partial Public Class MFUFamilyTests
+
+    ''' <summary> The user control on its tab page, found by its name on the form. </summary>
+    Private Shared Function UserControlOnItsTab(ByVal frm As Form, ByVal sName As String) As Control
+        Return OnItsTab(Find(Of Control)(frm, sName))
+    End Function
+
+    ''' <summary>
+    ''' Runs the action while the test answers the program's messages itself: each gets the button of eAnswer (closed
+    ''' where it has none); returns the captions of the messages shown.
+    ''' </summary>
+    Private Shared Function Answering(ByVal eAnswer As DialogResult, ByVal actUser As Action) As List(Of String)
+        Dim lstCaptions As New List(Of String)
+        TestProgram.bTestAnswersMessages = True
+        Using tmAnswer As New System.Windows.Forms.Timer With {.Interval = 100}
+            AddHandler tmAnswer.Tick, Sub()
+                                          For Each frmModal As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                              lstCaptions.Add(frmModal.Text)
+                                              Dim btn As Button = FindAnswer(frmModal, eAnswer)
+                                              If btn IsNot Nothing Then btn.PerformClick() Else frmModal.Close()
+                                          Next
+                                      End Sub
+            tmAnswer.Start()
+            Try
+                actUser()
+            Finally
+                TestProgram.bTestAnswersMessages = False
+            End Try
+        End Using
+        Return lstCaptions
+    End Function
+
+    Private Shared Function FindAnswer(ByVal ctlParent As Control, ByVal eAnswer As DialogResult) As Button
+        For Each ctl As Control In ctlParent.Controls
+            Dim btn As Button = TryCast(ctl, Button)
+            ' OK takes a file dialog's Save button too.
+            If btn IsNot Nothing AndAlso (btn.DialogResult = eAnswer Or btn.Text.Replace("&", "") = eAnswer.ToString() Or
+                                          (eAnswer = DialogResult.OK And btn.Text.Replace("&", "") = "Save")) Then Return btn
+            Dim btnFound As Button = FindAnswer(ctl, eAnswer)
+            If btnFound IsNot Nothing Then Return btnFound
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary> Pumps the message loop (the controls' timers tick) until the condition holds, 5 s at most. </summary>
+    Private Shared Sub WaitFor(ByVal fnCondition As Func(Of Boolean))
+        Dim swWaited As Stopwatch = Stopwatch.StartNew()
+        While Not fnCondition() And swWaited.ElapsedMilliseconds < 5000
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+
+#Region "System configuration and diagnosis"
+    ' Raw FSP write: USI 0, module 0, FSP 30, three bytes of hex data go out as they were typed (upper case).
+    <Fact>
+    Public Sub RawFSPWriteSendsTheEnteredHexData()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFUConfigurationDiagnosis")
+        Find(Of TextBox)(uc, "tbo_FSPDiagnosisFSPAddress").Text = "30"
+        Find(Of TextBox)(uc, "tbo_FSPDiagnosisFSPDataWriteLengthInByte").Text = "3"
+        Dim cbo As ComboBox = Find(Of ComboBox)(uc, "cbo_FSPDiagnosisFSPDataWrite")
+        cbo.Text = "0ba2e8"
+        LeaveBox(cbo)
+        Press(frm, "btn_DiagFspWR")
+
+        Dim r = Request("WR", "FSP030")
+        Assert.Equal(0, r.iUSINr)
+        Assert.Equal(0, r.iModuleNr)
+        Assert.Equal("0BA2E8", r.sOptFSPData)
+    End Sub
+
+    ' Raw FSP read: the request goes out, the reply is shown in hex, and as volts (24 bits, signed) in the SDEC format.
+    <Fact>
+    Public Sub RawFSPReadShowsTheReplyInTheChosenFormat()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFUConfigurationDiagnosis")
+        Find(Of TextBox)(uc, "tbo_FSPDiagnosisFSPAddress").Text = "30"
+        Press(frm, "btn_DiagFspRD")
+        Request("RD", "FSP030")
+
+        HandReply(&H1E, "0BA2E8")
+        Dim tboRead As TextBox = Find(Of TextBox)(uc, "tbo_FSPDiagnosisFSPDataRead")
+        Assert.Equal("0BA2E8", tboRead.Text)
+
+        Find(Of ComboBox)(uc, "cbo_FSPDiagnosticsFSPDataReadFormat").SelectedIndex = 2
+        Assert.Equal("1,0000", tboRead.Text)
+    End Sub
+
+    ' "Set local set value scaling factor" sends the chosen entry's index (1/400 is the fourth) as FSP249.
+    <Fact>
+    Public Sub LocalSetValueScalingFactorIsSentAsItsIndex()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFUConfigurationDiagnosis")
+        Find(Of ComboBox)(uc, "cbo_LocalSetvalueScalingFactor").SelectedItem = "1/400"
+        Press(frm, "btn_LocalSetvalueScalingFactor")
+
+        Assert.Equal("03", Request("WR", "FSP249_Local_Setvalue_Scaling_Factor").sOptFSPData)
+    End Sub
+
+    ' The module's scaling factor reply (FSP249) selects the entry in the box.
+    <Fact>
+    Public Sub LocalSetValueScalingFactorReplyEndsInItsBox()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFUConfigurationDiagnosis")
+
+        HandReply(&HF9, "05")
+
+        Assert.Equal("1/1600", Find(Of ComboBox)(uc, "cbo_LocalSetvalueScalingFactor").Text)
+    End Sub
+
+    ' "Write front lemo outputs": trigger out 2 in the high byte, trigger out 1 in the low byte (HIGH OUT is entry 22).
+    <Fact>
+    Public Sub FrontLemoOutputsAreWrittenAsFSP065()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFUConfigurationDiagnosis")
+        Find(Of ACU_Controls.MuxControl)(uc, "MuxControlTriggerOUT2").piMuxSelectedIndex = 22
+        Find(Of ACU_Controls.MuxControl)(uc, "MuxControlTriggerOUT1").piMuxSelectedIndex = 1
+        Press(frm, "btn_WriteFrontLemoOutIntoRAM")
+
+        Assert.Equal("1601", Request("WR", "FSP065_FrontLemoMultiplexer").sOptFSPData)
+    End Sub
+
+    ' External RAM: "Measure values" sends the count + 2 (FSP248 write) and then reads; the replies' 32 bit words
+    ' (11 V / 2^31 a step) go into the CSV file, one row a value.
+    <Fact>
+    Public Sub ExternalRAMValuesAreMeasuredAndWrittenIntoTheCSVFile()
+        Dim sFolder As String = Path.Combine(Path.GetTempPath(), "ExtRAM_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(sFolder)
+        Try
+            ProjectWideVariables.sExtRAMDataFile_Path = sFolder
+            Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+            Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFUConfigurationDiagnosis")
+            Find(Of TextBox)(uc, "tbo_ExtRAMCountOfValues").Text = "2"
+            Press(frm, "btn_StartMeasureValues")
+            Assert.Equal("000004", Request("WR", "FSP248_SW_ReadExtRAMData").sOptFSPData)
+            Assert.True(lstRequests.IndexOf(Request("WR", "FSP248_SW_ReadExtRAMData")) < lstRequests.IndexOf(Request("RD", "FSP248_SW_ReadExtRAMData")))
+
+            HandReply(&HF8, "40000000" & "C0000000" & "00000000" & "00000000")
+            Answering(DialogResult.OK, Sub() Press(frm, "btn_ExtRAMWriteValuesIntoCSVFile"))
+
+            Dim asFiles() As String = Directory.GetFiles(sFolder, "ExtRAMData_*.csv")
+            Assert.Single(asFiles)
+            Dim asLines() As String = File.ReadAllLines(asFiles(0))
+            Assert.Equal(4, asLines.Length)
+            Assert.Equal("000000;40000000H;5,500000V", asLines(1))
+            Assert.Equal("000001;C0000000H;-5,500000V", asLines(2))
+        Finally
+            ProjectWideVariables.sExtRAMDataFile_Path = String.Empty
+            Directory.Delete(sFolder, True)
+        End Try
+    End Sub
+
+    ' A second measurement fills the buffer from its start again.
+    <Fact>
+    Public Sub ExternalRAMSecondMeasurementStartsAtTheFirstValue()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFUConfigurationDiagnosis")
+        Find(Of TextBox)(uc, "tbo_ExtRAMCountOfValues").Text = "1"
+        Press(frm, "btn_StartMeasureValues")
+        HandReply(&HF8, "40000000" & "40000000" & "40000000")
+        Press(frm, "btn_StartMeasureValues")
+        HandReply(&HF8, "20000000")
+
+        Assert.Equal(2.75, mod_Variables.FriendGlobal_dMFUExtMemoryDataReadArray(0), 6)
+    End Sub
+#End Region
+
+#Region "System configuration and diagnosis: rules and error paths"
+    ' Hex data shorter than the data length: the user answers "No" and leading zeros fill it up.
+    <Fact>
+    Public Sub RawFSPWriteOfShortDataIsFilledWithLeadingZerosOnNo()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFUConfigurationDiagnosis")
+        Find(Of TextBox)(uc, "tbo_FSPDiagnosisFSPAddress").Text = "12"
+        Find(Of TextBox)(uc, "tbo_FSPDiagnosisFSPDataWriteLengthInByte").Text = "4"
+        Find(Of ComboBox)(uc, "cbo_FSPDiagnosisFSPDataWrite").Text = "AB"
+
+        Dim lstCaptions As List(Of String) = Answering(DialogResult.No, Sub() Press(frm, "btn_DiagFspWR"))
+
+        Assert.Contains("Data length missmatch", lstCaptions)
+        Assert.Equal("000000AB", Request("WR", "FSP012").sOptFSPData)
+    End Sub
+
+    ' A character that is no hex digit is refused on leaving the box and removed.
+    <Fact>
+    Public Sub RawFSPWriteDataRefusesCharactersThatAreNoHexDigits()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFUConfigurationDiagnosis")
+        Dim cbo As ComboBox = Find(Of ComboBox)(uc, "cbo_FSPDiagnosisFSPDataWrite")
+        cbo.Text = "0G12"
+
+        Dim lstCaptions As List(Of String) = Answering(DialogResult.OK, Sub() LeaveBox(cbo))
+
+        Assert.Contains("FSPDiagnosisFSPDataWrite-Illegal characters in USI string", lstCaptions)
+        Assert.Equal("012", cbo.Text)
+    End Sub
+
+    ' The FSP number is limited to 255.
+    <Fact>
+    Public Sub RawFSPNumberAboveTheLimitIsClamped()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFUConfigurationDiagnosis")
+        Dim tbo As TextBox = Find(Of TextBox)(uc, "tbo_FSPDiagnosisFSPAddress")
+        tbo.Text = "300"
+        LeaveBox(tbo)
+
+        Assert.Equal("255", tbo.Text)
+    End Sub
+#End Region
+
+#Region "USI high speed configuration"
+    ' "Write USI high speed configuration" asks first; on Yes the 26 multiplexer indices go out as FSP064, word selectors
+    ' 6..1, USI to system 10..01, data to USI 10..01 (the last digit is data to USI 01).
+    <Fact>
+    Public Sub USIHighSpeedConfigurationIsWrittenAfterYes()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFUUSIHighSpeedConfiguration")
+        Find(Of ACU_Controls.MuxControl)(uc, "DataToUSIMuxControl01").piMuxSelectedIndex = 6
+        Find(Of ACU_Controls.MuxControl)(uc, "USIWordSelectorMuxControl6").piMuxSelectedIndex = 2
+
+        Answering(DialogResult.Yes, Sub() Press(frm, "btn_WriteUSIHighSpeedConfiguration"))
+
+        Dim sData As String = Request("WR", "FSP064_USIMultiplexer").sOptFSPData
+        Assert.Equal(26, sData.Length)
+        Assert.Equal("2"c, sData(0))
+        Assert.Equal("1"c, sData(23))
+        Assert.Equal("6"c, sData(25))
+    End Sub
+
+    ' On No nothing is written.
+    <Fact>
+    Public Sub USIHighSpeedConfigurationIsNotWrittenOnNo()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        UserControlOnItsTab(frm, "UserControl_MFUUSIHighSpeedConfiguration")
+
+        Answering(DialogResult.No, Sub() Press(frm, "btn_WriteUSIHighSpeedConfiguration"))
+
+        Assert.DoesNotContain(lstRequests, Function(r) r.sFSPNr = "FSP064_USIMultiplexer")
+    End Sub
+
+    ' The module's FSP064 reply sets the multiplexers, one hex digit each in the written order.
+    <Fact>
+    Public Sub USIHighSpeedConfigurationReplyEndsInTheMultiplexers()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFUUSIHighSpeedConfiguration")
+
+        HandReply(&H40, "300000" & "0000000000" & "0000000005")
+
+        Assert.Equal(3, Find(Of ACU_Controls.MuxControl)(uc, "USIWordSelectorMuxControl6").piMuxSelectedIndex)
+        Assert.Equal(5, Find(Of ACU_Controls.MuxControl)(uc, "DataToUSIMuxControl01").piMuxSelectedIndex)
+    End Sub
+#End Region
+
+#Region "Remote control"
+    ''' <summary>
+    ''' Opens the remote control tab of an MFU 7.2 whose module answered the scan as the defined type (attribute bit 16):
+    ''' its timer reads the status, and the replies (FSP001 bit 21 "remote", FSP013 bit 0 "PSU remote control via PCA and
+    ''' USB") enable the command buttons on the next tick.
+    ''' </summary>
+    Private Function OpenRemoteControlInRemoteMode() As Form
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        mod_Variables.FriendGlobal_strctModuleInfo(0, 0).iAttributes = 1 Or &H10000
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFURemoteControl")
+        WaitFor(Function() lstRequests.Any(Function(r) r.sRDWR = "RD" And r.sFSPNr = "FSP013_PeripheralConfig"))
+        HandReply(&H1, "00200000")
+        HandReply(&HD, "01")
+        WaitFor(Function() Find(Of Button)(uc, "btn_RemoteControlPSU_ON").Enabled)
+        lstRequests.Clear()
+        Return frm
+    End Function
+
+    ''' <summary> The user clicks the button with the given mouse button (the set value buttons act on MouseDown). </summary>
+    Private Shared Sub MouseDownOn(ByVal ctl As Control, ByVal eButton As MouseButtons)
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, New Object() {New MouseEventArgs(eButton, 1, 2, 2, 0)})
+    End Sub
+
+    Private Function ModuleCommands() As List(Of String)
+        Return lstRequests.Where(Function(r) r.sFSPNr = "FSP010_ModuleCommands").Select(Function(r) r.sOptFSPData).ToList()
+    End Function
+
+    ' The timer reads the PSU status every second, and in remote mode ON asks first and then sends 0, 1, 0 as FSP010.
+    <Fact>
+    Public Sub RemoteControlONSendsTheSwitchOnCommandAfterYes()
+        Dim frm As Form = OpenRemoteControlInRemoteMode()
+
+        Dim lstCaptions As List(Of String) = Answering(DialogResult.Yes, Sub() Press(frm, "btn_RemoteControlPSU_ON"))
+
+        Assert.Contains("Switching ON?", lstCaptions)
+        Assert.Equal(New List(Of String) From {"00", "01", "00"}, ModuleCommands())
+    End Sub
+
+    ' OFF and RESET send their command word between two zeros, without asking.
+    <Theory>
+    <InlineData("btn_RemoteControlPSU_OFF", "02")>
+    <InlineData("btn_RemoteControlPSU_RESET", "03")>
+    Public Sub RemoteControlOFFAndRESETSendTheirCommand(ByVal sButton As String, ByVal sCommand As String)
+        Dim frm As Form = OpenRemoteControlInRemoteMode()
+
+        Press(frm, sButton)
+
+        Assert.Equal(New List(Of String) From {"00", sCommand, "00"}, ModuleCommands())
+    End Sub
+
+    ' "Set and send set value A" to "D" in volts: 1 V as 6 hex digits of 11 V / 2^23 steps.
+    <Theory>
+    <InlineData("A", "FSP030_SetValue_A")>
+    <InlineData("B", "FSP031_SetValue_B")>
+    <InlineData("C", "FSP032_SetValue_C")>
+    <InlineData("D", "FSP033_SetValue_D")>
+    Public Sub RemoteControlSetValueIsSent(ByVal sValue As String, ByVal sFSP As String)
+        Dim frm As Form = OpenRemoteControlInRemoteMode()
+        Find(Of TextBox)(frm, "tbo_RemoteControlSetValue_" & sValue).Text = "1"
+
+        MouseDownOn(Find(Of Button)(frm, "btn_RemoteControlSetAndSendSetValue" & sValue), MouseButtons.Left)
+
+        Assert.Equal("0BA2E8", Request("WR", sFSP).sOptFSPData)
+        Assert.Equal("1,00", Find(Of TextBox)(frm, "tbo_RemoteControlSetValue_" & sValue).Text)
+    End Sub
+
+    ' A set value in amperes is sent as its share of the PSU's Imax (PSU data tab) times 10 V: 50 A of 200 A is 2.5 V.
+    <Fact>
+    Public Sub RemoteControlSetValueInAmperesIsScaledByImax()
+        Dim frm As Form = OpenRemoteControlInRemoteMode()
+        Find(Of TextBox)(Find(Of Control)(frm, "UserControl_MFUPSUData"), "tbo_ImaxPositive").Text = "200"
+        Find(Of TextBox)(frm, "tbo_SetValue_PhysicalQuantity_A").Text = "A"
+        Find(Of TextBox)(frm, "tbo_RemoteControlSetValue_A").Text = "50"
+
+        MouseDownOn(Find(Of Button)(frm, "btn_RemoteControlSetAndSendSetValueA"), MouseButtons.Left)
+
+        Assert.Equal("1D1745", Request("WR", "FSP030_SetValue_A").sOptFSPData)
+    End Sub
+
+    ' "PSU remote control via PCA and USB": a click sets bit 0 of FSP013 through the bit manipulation FSP241.
+    <Fact>
+    Public Sub RemoteControlAccessCheckBoxSetsBit0OfFSP013()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFURemoteControl")
+        Dim chk As CheckBox = Find(Of CheckBox)(uc, "chk_PSURemoteControlViaPCAAndUSB")
+
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(chk, New Object() {EventArgs.Empty})
+
+        Assert.Equal("0D0001", Request("WR", "FSP241_SW_BitManipulation").sOptFSPData)
+        Assert.Equal("Changing remote access - please wait.", chk.Text)
+    End Sub
+
+    ' The status reply (FSP001) ends in the status labels: bit 21 remote, status nibble 5 "Unit is on", bit 5 tripline.
+    <Fact>
+    Public Sub RemoteControlStatusReplyEndsInItsLabels()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFURemoteControl")
+
+        HandReply(&H1, "00251020")
+
+        Assert.Equal("Remote operation", Find(Of Label)(uc, "lbl_RemoteControlRemoteLocalPSUStatus").Text)
+        Assert.Equal("Unit is on", Find(Of Label)(uc, "lbl_RemoteControlDisplayPSUStatus").Text)
+        Assert.Equal("Current Command: ON", Find(Of Label)(uc, "lbl_RemoteControlCommandOut").Text)
+        Assert.Equal("Tripline OK", Find(Of Label)(uc, "lbl_RemoteControlNoInterlocks").Text)
+    End Sub
+
+    ' The actual value A reply (FSP020, 24 bits) is shown scaled by Imax / 10 V: half scale (5.5 V) of 200 A is 110 A.
+    <Fact>
+    Public Sub RemoteControlActualValueReplyIsScaledByImax()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFURemoteControl")
+        Find(Of TextBox)(Find(Of Control)(frm, "UserControl_MFUPSUData"), "tbo_ImaxPositive").Text = "200"
+
+        HandReply(&H14, "400000")
+
+        Assert.Equal("110,000000V", Find(Of Label)(uc, "lbl_ActValueA_FSP020").Text)
+    End Sub
+#End Region
+
+#Region "Remote control: rules and error paths"
+    ' Without the PSU's remote access through PCA (FSP013 bit 0 clear) the command buttons stay disabled.
+    <Fact>
+    Public Sub RemoteControlCommandsStayDisabledWithoutRemoteAccess()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        mod_Variables.FriendGlobal_strctModuleInfo(0, 0).iAttributes = 1 Or &H10000
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFURemoteControl")
+        WaitFor(Function() lstRequests.Any(Function(r) r.sFSPNr = "FSP013_PeripheralConfig"))
+        HandReply(&H1, "00200000")
+        HandReply(&HD, "00")
+        lstRequests.Clear()
+        WaitFor(Function() lstRequests.Any(Function(r) r.sFSPNr = "FSP013_PeripheralConfig"))
+
+        Assert.False(Find(Of Button)(uc, "btn_RemoteControlPSU_ON").Enabled)
+        Assert.False(Find(Of Button)(uc, "btn_RemoteControlSetAndSendSetValueA").Enabled)
+        Assert.Equal("PSU remote control via backplane and external control system.", Find(Of CheckBox)(uc, "chk_PSURemoteControlViaPCAAndUSB").Text)
+    End Sub
+
+    ' ON answered with No sends nothing.
+    <Fact>
+    Public Sub RemoteControlONIsNotSentOnNo()
+        Dim frm As Form = OpenRemoteControlInRemoteMode()
+
+        Answering(DialogResult.No, Sub() Press(frm, "btn_RemoteControlPSU_ON"))
+
+        Assert.Empty(ModuleCommands())
+    End Sub
+
+    ' A set value in amperes is limited to Imax / 10 V x 11 V: 300 A with Imax 200 A becomes 220 A, sent as 11 V.
+    <Fact>
+    Public Sub RemoteControlSetValueAboveTheLimitIsClamped()
+        Dim frm As Form = OpenRemoteControlInRemoteMode()
+        Find(Of TextBox)(Find(Of Control)(frm, "UserControl_MFUPSUData"), "tbo_ImaxPositive").Text = "200"
+        Find(Of TextBox)(frm, "tbo_SetValue_PhysicalQuantity_B").Text = "A"
+        Dim tbo As TextBox = Find(Of TextBox)(frm, "tbo_RemoteControlSetValue_B")
+        tbo.Text = "300"
+
+        MouseDownOn(Find(Of Button)(frm, "btn_RemoteControlSetAndSendSetValueB"), MouseButtons.Left)
+
+        Assert.Equal("220,00", tbo.Text)
+        Assert.Equal("7FFFFF", Request("WR", "FSP031_SetValue_B").sOptFSPData)
+    End Sub
+
+    ' The unit box takes one of A, V, T, C, G; anything else is replaced by the unit of the PSU data tab.
+    <Fact>
+    Public Sub RemoteControlUnitOtherThanAVTCGIsReplacedByThePSUDataUnit()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFURemoteControl")
+        Find(Of ComboBox)(Find(Of Control)(frm, "UserControl_MFUPSUData"), "cbo_SetValue_PhysicalQuantity_C").SelectedItem = "Magnetfield in T"
+        Dim tbo As TextBox = Find(Of TextBox)(uc, "tbo_SetValue_PhysicalQuantity_C")
+        tbo.Text = "X"
+
+        Answering(DialogResult.OK, Sub() LeaveBox(tbo))
+
+        Assert.Equal("T", tbo.Text)
+    End Sub
+#End Region
+
+End Class
