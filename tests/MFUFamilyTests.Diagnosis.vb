@@ -248,6 +248,27 @@ Partial Public Class MFUFamilyTests
         Assert.DoesNotContain(lstRequests, Function(r) r.sFSPNr = "FSP064_USIMultiplexer")
     End Sub
 
+    ' frm_Setup's update (after a USI scan) lists the module on each USI slot in the "USI to system" multiplexers.
+    <Fact>
+    Public Sub USIToSystemMultiplexersListTheModulesFrmSetupFound()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFUUSIHighSpeedConfiguration")
+        Try
+            mod_Variables.FriendGlobal_strctModuleInfo(6, 1).iAttributes = 1
+            mod_Variables.FriendGlobal_strctModuleInfo(6, 1).MinRequirementsForPCA.sPCADescriptionShort = "ADC24 Class 1"
+
+            mod_Events.mod_Events_frmSetup_to_frmMFU_UpdateUSIToSystemComboBoxes(Nothing, EventArgs.Empty)
+
+            Dim cboItems = Find(Of ACU_Controls.MuxControl)(uc, "USIToSystemMuxControl04").pcboMuxItems
+            Assert.Equal(10, cboItems.Count)
+            Assert.Equal("USI No.06 ADC24 Class 1", cboItems(5).ToString())
+            Assert.Equal("USI No.07 Unused", cboItems(6).ToString())
+        Finally
+            mod_Variables.FriendGlobal_strctModuleInfo(6, 1).iAttributes = 0
+            mod_Variables.FriendGlobal_strctModuleInfo(6, 1).MinRequirementsForPCA.sPCADescriptionShort = Nothing
+        End Try
+    End Sub
+
     ' The module's FSP064 reply sets the multiplexers, one hex digit each in the written order.
     <Fact>
     Public Sub USIHighSpeedConfigurationReplyEndsInTheMultiplexers()
@@ -378,6 +399,21 @@ Partial Public Class MFUFamilyTests
 
         Assert.Equal("110,000000V", Find(Of Label)(uc, "lbl_ActValueA_FSP020").Text)
     End Sub
+    ' "Prepare module for reset" asks first; on OK every open PSM II / SCM III form prepares its module (PSM II 7.0:
+    ' FSP010 slave command 5000 at its own slot).
+    <Fact>
+    Public Sub RemoteControlPrepareForResetPreparesTheOpenPowerModules()
+        OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_PSMIIPortA_7_0, 1, 2)
+        Dim frm As Form = OpenRemoteControlInRemoteMode()
+
+        Dim lstCaptions As List(Of String) = Answering(DialogResult.OK, Sub() Press(frm, "btn_PrepareModuleForReset"))
+
+        Assert.Contains("Prepare for reset", lstCaptions)
+        Dim r = Request("WR", "FSP010_ModuleCommands_Slave")
+        Assert.Equal(1, r.iUSINr)
+        Assert.Equal(2, r.iModuleNr)
+        Assert.Equal("5000", r.sOptFSPData)
+    End Sub
 #End Region
 
 #Region "Remote control: rules and error paths"
@@ -396,6 +432,23 @@ Partial Public Class MFUFamilyTests
         Assert.False(Find(Of Button)(uc, "btn_RemoteControlPSU_ON").Enabled)
         Assert.False(Find(Of Button)(uc, "btn_RemoteControlSetAndSendSetValueA").Enabled)
         Assert.Equal("PSU remote control via backplane and external control system.", Find(Of CheckBox)(uc, "chk_PSURemoteControlViaPCAAndUSB").Text)
+    End Sub
+
+    ' An interlock pending on another open module (PSM II at USI 1, module 3: FSP004 memorized and pending masks, bit 5
+    ' pending) is listed on the next tick, and ON is refused while the list holds it.
+    <Fact>
+    Public Sub RemoteControlONIsRefusedWhileAnInterlockIsPending()
+        OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_PSMIIPortA_7_0, 1, 3)
+        Dim frm As Form = OpenRemoteControlInRemoteMode()
+        mod_USIDecoder.DecodeUSIString("#1304" & "FFFFFFFF" & "FFFFFFDF" & "###")
+        Dim lb As ListBox = Find(Of ListBox)(frm, "lb_RemoteControl_InterlockList")
+        WaitFor(Function() lb.Items.Count = 1)
+        Assert.StartsWith("Interlock005USI01Module03", lb.Items(0).ToString())
+
+        Dim lstCaptions As List(Of String) = Answering(DialogResult.Yes, Sub() Press(frm, "btn_RemoteControlPSU_ON"))
+
+        Assert.Contains("Pending interlocks", lstCaptions)
+        Assert.Empty(ModuleCommands())
     End Sub
 
     ' ON answered with No sends nothing.
@@ -435,6 +488,98 @@ Partial Public Class MFUFamilyTests
         Answering(DialogResult.OK, Sub() LeaveBox(tbo))
 
         Assert.Equal("T", tbo.Text)
+    End Sub
+#End Region
+
+#Region "Convenient DAC setting"
+    ''' <summary>
+    ''' Opens the MFU form (with a TFT 7.1 at USI 4, module 1) and its "Convenient DAC setting" window the user's way,
+    ''' the DAC offsets (sOffset) and gains (1) entered on the MFU first.
+    ''' </summary>
+    Private Function OpenConvenientDACSetting(ByVal sType As String, ByRef frmMFU As Form, Optional ByVal sOffset As String = "0,0000") As Form
+        frmMFU = OpenMFUForm(sType)
+        OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_TFT_7_1, 4, 1)
+        For i As Integer = 1 To 4
+            Find(Of TextBox)(frmMFU, "tbo_DACOffset_" & i).Text = sOffset
+            Find(Of TextBox)(frmMFU, "tbo_DACGain_" & i).Text = "1,0000"
+        Next
+        Press(frmMFU, "btn_ConvenientDACSetting")
+        Dim frmDAC As Form = Application.OpenForms("frm_ConvenientDACSetting")
+        Assert.NotNull(frmDAC)
+        lstOpenedForms.Add(frmDAC)
+        Application.DoEvents()
+        lstRequests.Clear()
+        Return frmDAC
+    End Function
+
+    ' While the window is open the MFU's DAC boxes are locked; a step of DAC 1's offset (+0.1 V) lands in the MFU's box
+    ' and is sent at once: the DAC multiplexers (FSP110) from the MFU and offsets and gains from the TFT at its own slot
+    ' (FSP065, DAC4 first, 0.1 V as 6 hex digits of 11 V / 2^23). Closing the window unlocks the boxes.
+    <Theory>
+    <InlineData("cPCAModuleType_MFU_LWL_7_0")>
+    <InlineData("cPCAModuleType_MFU_LWL_7_1")>
+    <InlineData("cPCAModuleType_MFU_SE_7_5")>
+    <InlineData("cPCAModuleType_MFU_SE_7_6")>
+    Public Sub ConvenientDACSettingSendsEachStepThroughTheMFUAndTheTFT(ByVal sType As String)
+        Dim frmMFU As Form = Nothing
+        Dim frmDAC As Form = OpenConvenientDACSetting(sType, frmMFU)
+        Assert.False(Find(Of TextBox)(frmMFU, "tbo_DACOffset_1").Enabled)
+
+        Find(Of Button)(frmDAC, "btn_FirstDecimalPlaceUp_OffsetDAC1").PerformClick()
+
+        Assert.Equal("0,1000", Find(Of TextBox)(frmMFU, "tbo_DACOffset_1").Text)
+        Request("WR", "FSP110_DACxSourceSelectionMultiplexer")
+        Dim r = Request("WR", "FSP065_DACGain_Offset")
+        Assert.Equal(4, r.iUSINr)
+        Assert.Equal(1, r.iModuleNr)
+        Assert.Equal(String.Concat(Enumerable.Repeat("400000000000", 3)) & "4000000129E4", r.sOptFSPData)
+
+        frmDAC.Close()
+        Application.DoEvents()
+        Assert.True(Find(Of TextBox)(frmMFU, "tbo_DACOffset_1").Enabled)
+        Assert.Equal("0,1000", Find(Of TextBox)(frmMFU, "tbo_DACOffset_1").Text)
+    End Sub
+#End Region
+
+#Region "Convenient DAC setting: rules and error paths"
+    ' With "auto adopt changes" unticked, closing the window puts the values back that it was opened with.
+    <Fact>
+    Public Sub ConvenientDACSettingWithoutAutoAdoptRestoresTheOriginalValues()
+        Dim frmMFU As Form = Nothing
+        Dim frmDAC As Form = OpenConvenientDACSetting("cPCAModuleType_MFU_SE_7_6", frmMFU)
+        Find(Of Button)(frmDAC, "btn_UnitPositionUp_OffsetDAC2").PerformClick()
+        Assert.Equal("1,0000", Find(Of TextBox)(frmMFU, "tbo_DACOffset_2").Text)
+        Find(Of CheckBox)(frmDAC, "chk_AutoAdoptChanges").Checked = False
+
+        frmDAC.Close()
+        Application.DoEvents()
+
+        Assert.Equal("0,0000", Find(Of TextBox)(frmMFU, "tbo_DACOffset_2").Text)
+    End Sub
+
+    ' The offset goes no higher than 10 V: 9.9999 steps to 10.0000, and the next step is ignored.
+    <Fact>
+    Public Sub ConvenientDACSettingOffsetStopsAt10V()
+        Dim frmMFU As Form = Nothing
+        Dim frmDAC As Form = OpenConvenientDACSetting("cPCAModuleType_MFU_LWL_7_0", frmMFU, "9,9999")
+
+        Find(Of Button)(frmDAC, "btn_FourthDecimalPlaceUp_OffsetDAC3").PerformClick()
+        Assert.Equal("10,0000", Find(Of TextBox)(frmMFU, "tbo_DACOffset_3").Text)
+        Find(Of Button)(frmDAC, "btn_FourthDecimalPlaceUp_OffsetDAC3").PerformClick()
+        Assert.Equal("10,0000", Find(Of TextBox)(frmMFU, "tbo_DACOffset_3").Text)
+    End Sub
+
+    ' A digit box takes one digit, 0 to 9: 12 typed into a gain decimal place is refused and set to 9.
+    <Fact>
+    Public Sub ConvenientDACSettingDigitAboveNineIsClamped()
+        Dim frmMFU As Form = Nothing
+        Dim frmDAC As Form = OpenConvenientDACSetting("cPCAModuleType_MFU_LWL_7_1", frmMFU)
+        Dim tbo As TextBox = Find(Of TextBox)(frmDAC, "tbo_FirstDecimalPlace_GainDAC4")
+
+        Answering(DialogResult.OK, Sub() tbo.Text = "12")
+
+        Assert.Equal("9", tbo.Text)
+        Assert.Equal("1,9000", Find(Of TextBox)(frmMFU, "tbo_DACGain_4").Text)
     End Sub
 #End Region
 
