@@ -260,6 +260,8 @@ Partial Friend Class uc_MFURemoteControl
 							' The format always gives at least two integer digits and six
 							' decimals. The unit is taken from the A set-value box.
 							lbl_ActValueA_FSP020.Text = dValue.ToString("00.000000") & tbo_SetValue_PhysicalQuantity_A.Text
+							' Kept for the data logger's "ActualValue A" channel (pdPSUActualValueA).
+							dPSUActualValueA = dValue
 						Else
 							' The label text is replaced even when a number was shown before, so
 							' an old value never stays visible after the scale box is emptied.
@@ -280,6 +282,7 @@ Partial Friend Class uc_MFURemoteControl
 							dValue = (dConversionFactor / 10.0 * mod_Convert.mod_Convert_IntegerToDouble32BitScale(Convert.ToInt32(e.sData.Substring(0, 6) & "00", 16)))
 							' Channel B takes its unit from the B set-value box.
 							lbl_ActValueB_FSP021.Text = dValue.ToString("00.000000") & tbo_SetValue_PhysicalQuantity_B.Text
+							dPSUActualValueB = dValue
 						Else
 							lbl_ActValueB_FSP021.Text = ".n.a."
 						End If

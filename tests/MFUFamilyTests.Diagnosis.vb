@@ -205,6 +205,20 @@ Partial Public Class MFUFamilyTests
         Assert.Equal("012", cbo.Text)
     End Sub
 
+    ' The count of external RAM values is limited to &H5FFFFF (6291455), checked as it is typed.
+    <Fact>
+    Public Sub ExternalRAMCountAboveTheLimitIsClamped()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFUConfigurationDiagnosis")
+        Dim tbo As TextBox = Find(Of TextBox)(uc, "tbo_ExtRAMCountOfValues")
+
+        Answering(DialogResult.OK, Sub() tbo.Text = "7000000")
+        Press(frm, "btn_StartMeasureValues")
+
+        Assert.Equal("6291455", tbo.Text)
+        Assert.Equal("600001", Request("WR", "FSP248_SW_ReadExtRAMData").sOptFSPData)
+    End Sub
+
     ' The FSP number is limited to 255.
     <Fact>
     Public Sub RawFSPNumberAboveTheLimitIsClamped()
@@ -388,16 +402,22 @@ Partial Public Class MFUFamilyTests
         Assert.Equal("Tripline OK", Find(Of Label)(uc, "lbl_RemoteControlNoInterlocks").Text)
     End Sub
 
-    ' The actual value A reply (FSP020, 24 bits) is shown scaled by Imax / 10 V: half scale (5.5 V) of 200 A is 110 A.
+    ' The actual value A reply (FSP020, 24 bits) is shown scaled by Imax / 10 V: half scale (5.5 V) of 200 A is 110 A;
+    ' the data logger's "ActualValue A" channel of this form records the same value.
     <Fact>
     Public Sub RemoteControlActualValueReplyIsScaledByImax()
         Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
         Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFURemoteControl")
         Find(Of TextBox)(Find(Of Control)(frm, "UserControl_MFUPSUData"), "tbo_ImaxPositive").Text = "200"
+        mod_Variables.FriendGlobal_strctDataLogger(1).bDLChannelInUse = True
+        mod_Variables.FriendGlobal_strctDataLogger(1).sDLChannelInUseByThisForm = frm.Name
+        mod_Variables.FriendGlobal_strctDataLogger(1).sDLCurrentChannelName = "ActualValue A"
 
         HandReply(&H14, "400000")
 
         Assert.Equal("110,000000V", Find(Of Label)(uc, "lbl_ActValueA_FSP020").Text)
+        Assert.Equal(110.0, mod_Variables.FriendGlobal_strctDataLogger(1).dDLCurrentChannelValue, 6)
+        mod_Functions.mod_Functions_InitDataLoggerArray()
     End Sub
     ' "Prepare module for reset" asks first; on OK every open PSM II / SCM III form prepares its module (PSM II 7.0:
     ' FSP010 slave command 5000 at its own slot).
