@@ -283,6 +283,29 @@ Partial Public Class MFUFamilyTests
         End Try
     End Sub
 
+    ' As the form opens, "USI to system" 01 takes the first ICM III / ADIOM slot and 02 the first 18 bit ADC II / ADC24
+    ' slot found on the USIs.
+    <Fact>
+    Public Sub USIToSystemMultiplexersStartOnTheModulesFound()
+        Try
+            mod_Variables.FriendGlobal_strctModuleInfo(6, 1).iAttributes = 1
+            mod_Variables.FriendGlobal_strctModuleInfo(6, 1).MinRequirementsForPCA.sPCADescriptionShort = "ADC24 Class 1"
+            mod_Variables.FriendGlobal_strctModuleInfo(7, 1).iAttributes = 1
+            mod_Variables.FriendGlobal_strctModuleInfo(7, 1).MinRequirementsForPCA.sPCADescriptionShort = "ICM III 7.0"
+
+            Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+            Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFUUSIHighSpeedConfiguration")
+
+            Assert.Equal(6, Find(Of ACU_Controls.MuxControl)(uc, "USIToSystemMuxControl01").piMuxSelectedIndex)
+            Assert.Equal(5, Find(Of ACU_Controls.MuxControl)(uc, "USIToSystemMuxControl02").piMuxSelectedIndex)
+        Finally
+            For iUSINr As Integer = 6 To 7
+                mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, 1).iAttributes = 0
+                mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, 1).MinRequirementsForPCA.sPCADescriptionShort = Nothing
+            Next
+        End Try
+    End Sub
+
     ' The module's FSP064 reply sets the multiplexers, one hex digit each in the written order.
     <Fact>
     Public Sub USIHighSpeedConfigurationReplyEndsInTheMultiplexers()
@@ -434,6 +457,21 @@ Partial Public Class MFUFamilyTests
         Assert.Equal(2, r.iModuleNr)
         Assert.Equal("5000", r.sOptFSPData)
     End Sub
+    ' A double click on the unit box switches between V and the set value's unit on the PSU data tab.
+    <Fact>
+    Public Sub RemoteControlUnitDoubleClickSwitchesToThePSUDataUnit()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFURemoteControl")
+        Find(Of ComboBox)(Find(Of Control)(frm, "UserControl_MFUPSUData"), "cbo_SetValue_PhysicalQuantity_D").SelectedItem = "Current in A"
+        Dim tbo As TextBox = Find(Of TextBox)(uc, "tbo_SetValue_PhysicalQuantity_D")
+        Dim miDoubleClick As MethodInfo = GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic)
+
+        miDoubleClick.Invoke(tbo, New Object() {EventArgs.Empty})
+        Assert.Equal("A", tbo.Text)
+        miDoubleClick.Invoke(tbo, New Object() {EventArgs.Empty})
+        Assert.Equal("V", tbo.Text)
+    End Sub
+
 #End Region
 
 #Region "Remote control: rules and error paths"
@@ -494,6 +532,23 @@ Partial Public Class MFUFamilyTests
 
         Assert.Equal("220,00", tbo.Text)
         Assert.Equal("7FFFFF", Request("WR", "FSP031_SetValue_B").sOptFSPData)
+    End Sub
+
+    ' Without the USB connection the next tick blanks the status and disables the commands.
+    <Fact>
+    Public Sub RemoteControlBlanksWhenTheUSBConnectionIsClosed()
+        Dim frm As Form = OpenRemoteControlInRemoteMode()
+        Dim lbl As Label = Find(Of Label)(frm, "lbl_RemoteControlRemoteLocalPSUStatus")
+        Assert.Equal("Remote operation", lbl.Text)
+
+        mod_Variables.ProjectWideVariables.bFT_DeviceOpen = False
+        Try
+            WaitFor(Function() lbl.Text = "- - -")
+            Assert.Equal("- - -", lbl.Text)
+            Assert.False(Find(Of Button)(frm, "btn_RemoteControlPSU_ON").Enabled)
+        Finally
+            mod_Variables.ProjectWideVariables.bFT_DeviceOpen = True
+        End Try
     End Sub
 
     ' The unit box takes one of A, V, T, C, G; anything else is replaced by the unit of the PSU data tab.
