@@ -425,6 +425,19 @@ Partial Public Class MFUFamilyTests
         Assert.Equal("Tripline OK", Find(Of Label)(uc, "lbl_RemoteControlNoInterlocks").Text)
     End Sub
 
+    ' The external tripline reply (FSP069) colours tripline label n by bit n-1: set is green, clear is coral.
+    <Fact>
+    Public Sub RemoteControlTriplineReplyColoursTheTriplineLabels()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFURemoteControl")
+
+        HandReply(&H45, "0201")
+
+        Assert.Equal(ProjectWideConstants.cColorLightGreen, Find(Of Label)(uc, "lbl_RemoteControlUSITripline01").BackColor)
+        Assert.Equal(ProjectWideConstants.cColorLightCoral, Find(Of Label)(uc, "lbl_RemoteControlUSITripline02").BackColor)
+        Assert.Equal(ProjectWideConstants.cColorLightGreen, Find(Of Label)(uc, "lbl_RemoteControlUSITripline10").BackColor)
+    End Sub
+
     ' The actual value A reply (FSP020, 24 bits) is shown scaled by Imax / 10 V: half scale (5.5 V) of 200 A is 110 A;
     ' the data logger's "ActualValue A" channel of this form records the same value.
     <Fact>
