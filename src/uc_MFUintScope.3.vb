@@ -114,6 +114,8 @@ Partial Public Class uc_MFUintScope
             bParentFormCompletelyLoaded = True
             ' Both flags become True only on this path; a failed check leaves them as they were.
             bUserControlCompletelyLoaded = True
+            ' The sample time's unit and steps are worked out only once both flags are set: take over the one shown.
+            cbo_SampleTime_SelectedIndexChanged(Nothing, Nothing)
 
         End If
 

@@ -210,6 +210,8 @@ Partial Public Class uc_MFUintScope_4ch
         lbl_TimerNotRuning.Visible = False
         bParentFormCompletelyLoaded = True
         bUserControlCompletelyLoaded = True
+        ' The sample time's unit and steps are worked out only once both flags are set: take over the one shown.
+        cbo_SampleTime_SelectedIndexChanged(Nothing, Nothing)
 
     End Sub
 
