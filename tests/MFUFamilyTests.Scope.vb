@@ -150,13 +150,16 @@ Partial Public Class MFUFamilyTests
         Assert.Equal("2", r116.sOptFSPData.Substring(16, 1))
     End Sub
 
-    ' The trigger position goes out when the user lets go of its slider: FSP114, then FSP116 with the position (250).
+    ' Dragging the trigger position slider moves the trigger mark (sample 250 of 2 us each at 100 us/DIV: -500us); letting
+    ' go writes it: FSP114, then FSP116 with the position.
     <Fact>
     Public Sub TriggerPositionIsWrittenWhenTheSliderIsReleased()
         Dim frm As frm_MFU_7_2 = DirectCast(OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2), frm_MFU_7_2)
         Dim tba As TrackBar = OnItsTab(frm.UserControl_MFUintScope.tba_ScopeTriggerPositionSlider)
 
         tba.Value = 250
+        GetType(TrackBar).GetMethod("OnScroll", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tba, New Object() {EventArgs.Empty})
+        Assert.Equal("-500us", frm.UserControl_MFUintScope.lbl_TriggerPosition.Text)
         GetType(Control).GetMethod("OnMouseUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tba, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
 
         Request("WR", "FSP114_intScopeTFTSettings")
@@ -181,14 +184,53 @@ Partial Public Class MFUFamilyTests
         Assert.Equal(-dBand, uc.zgc_ScopeWindow.GraphPane.CurveList("Delta I NEG").Points(499).Y, 6)
     End Sub
 
-    ' The header reply (FSP230) carries the time base the MFU samples with; unit 2 and 10 steps select 500 ms/DIV.
-    <Fact>
-    Public Sub HeaderReplySelectsTheSampleTime()
-        Dim frm As frm_MFU_7_2 = DirectCast(OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2), frm_MFU_7_2)
+    ' The header reply (FSP230) carries the time base the MFU samples with; unit 2 and 10 steps select 500 ms/DIV. The 8-
+    ' and the 4-channel scope.
+    <Theory>
+    <InlineData("cPCAModuleType_MFU_7_2", 8)>
+    <InlineData("cPCAModuleType_MFU_SE_7_6", 4)>
+    Public Sub HeaderReplySelectsTheSampleTime(ByVal sType As String, ByVal iChannels As Integer)
+        Dim uc As Control = ScopeOf(OpenMFUForm(sType), iChannels)
 
         HandReply(&HE6, "02000A")
 
-        Assert.Equal("500ms/DIV", frm.UserControl_MFUintScope.cbo_SampleTime.Text)
+        Assert.Equal("500ms/DIV", Find(Of ComboBox)(uc, "cbo_SampleTime").Text)
+    End Sub
+
+    ' The digital channels show the controller status bits that channel 8 carries: the first source (bit 31 of the sample)
+    ' set draws digital channel 1 high (0,5 V above its offset), the second source (bit 30) clear draws channel 2 low.
+    <Fact>
+    Public Sub DigitalChannelsShowTheStatusBits()
+        Dim frm As frm_MFU_7_2 = DirectCast(OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2), frm_MFU_7_2)
+        ModuleIsUpToDate()
+        Dim uc As uc_MFUintScope = frm.UserControl_MFUintScope
+        OnItsTab(uc.chk_ScopeDigitalChannel_1_Active).Checked = True
+        uc.chk_ScopeDigitalChannel_2_Active.Checked = True
+        uc.cbo_ScopeDigitalChannel_2_Mux.SelectedIndex = 1
+        StartCapturing(uc)
+
+        CaptureOf(uc, "800" & String.Concat(Enumerable.Repeat("000", 7)))
+
+        Assert.Equal(0.5, uc.zgc_ScopeWindow.GraphPane.CurveList("CH8D1: Controller1_I_Part_Disable").Points(0).Y)
+        Assert.Equal(0, uc.zgc_ScopeWindow.GraphPane.CurveList("CH8D2: Controller2_I_Part_Disable").Points(0).Y)
+    End Sub
+
+    ' On the 4-channel scope the status bits come on channel 4 once DAC4's source is "Controller_Status_Bits" and the DAC
+    ' configuration is written: the digital channels are offered then, and channel 1's bit set draws it high.
+    <Fact>
+    Public Sub FourChannelDigitalChannelsShowTheStatusBitsOfDAC4()
+        Dim frm As frm_MFU_SE_7_6 = DirectCast(OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_6), frm_MFU_SE_7_6)
+        ModuleIsUpToDate()
+        Dim uc As uc_MFUintScope_4ch = frm.UserControl_MFUintScope_4ch
+        OnItsTab(frm.MuxControlDAC4.Controls.OfType(Of ComboBox)().Single()).SelectedItem = "Controller_Status_Bits"
+        Press(frm, "btn_MFUModuleWriteDACConfiguartionIntoMFURAM")
+        Assert.True(uc.chk_ScopeDigitalChannel_1_Active.Enabled)
+        OnItsTab(uc.chk_ScopeDigitalChannel_1_Active).Checked = True
+        StartCapturing(uc)
+
+        CaptureOf(uc, "800" & "000" & "000" & "000")
+
+        Assert.Equal(0.5, uc.zgc.GraphPane.CurveList("CH4D1: Controller1_I_Part_Disable").Points(0).Y)
     End Sub
 
     ' The source of channel 5 goes out in FSP115's lowest digit.
@@ -258,6 +300,20 @@ Partial Public Class MFUFamilyTests
         uc.chk_ScopeAnalogChannel_4_Active.Checked = False
 
         Assert.Equal("0,00", uc.tbo_ScopeAnalogChannel_3_Offset.Text)
+    End Sub
+
+    ' Without a USB connection the scope cannot be started: its next tick disables the start and the trigger settings.
+    <Fact>
+    Public Sub WithoutAConnectionTheScopeCannotBeStarted()
+        Dim frm As frm_MFU_7_2 = DirectCast(OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2), frm_MFU_7_2)
+        ModuleIsUpToDate()
+        Dim uc As uc_MFUintScope = frm.UserControl_MFUintScope
+        mod_Variables.ProjectWideVariables.bFT_DeviceOpen = False
+
+        TicksUntil(OnItsTab(uc), Function() Not uc.chk_StartStopInternalScope.Enabled)
+
+        Assert.False(uc.cbo_ScopeTriggerType.Enabled)
+        Assert.False(uc.tbo_ScopeTriggerLevel.Enabled)
     End Sub
 
     ' The scope waits for the trigger as long as the MFU reports another trigger state than 8: no download is asked for.
