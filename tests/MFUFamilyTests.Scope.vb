@@ -47,11 +47,11 @@ Partial Public Class MFUFamilyTests
         TicksUntil(uc, Function() Requested("RD", "FSP117_intScopeTriggerReadOut"))
     End Sub
 
-    ''' <summary> The MFU reports the trigger (state 8) and answers the download with 500 samples of sSample. </summary>
-    Private Sub CaptureOf(ByVal uc As Control, ByVal sSample As String)
+    ''' <summary> The MFU reports the trigger (state 8) and answers the download with sSamples, iTimes over (500 samples). </summary>
+    Private Sub CaptureOf(ByVal uc As Control, ByVal sSamples As String, Optional ByVal iTimes As Integer = 500)
         HandReply(&H75, "08000000")
         TicksUntil(uc, Function() Requested("RD", "FSP245_SW_intScopeDataStreamReadOut"))
-        HandReply(&HF5, String.Concat(Enumerable.Repeat(sSample, 500)))
+        HandReply(&HF5, String.Concat(Enumerable.Repeat(sSamples, iTimes)))
         TicksUntil(uc, AddressOf DisarmedAfterTheDownload)
     End Sub
 
@@ -182,6 +182,25 @@ Partial Public Class MFUFamilyTests
         Dim dBand As Double = frm.DifferenceMultiplierControl1.piMultiplierSelectedValue * 5 * 0.001 * 20
         Assert.Equal(dBand, uc.zgc_ScopeWindow.GraphPane.CurveList("Delta I MAX").Points(0).Y, 6)
         Assert.Equal(-dBand, uc.zgc_ScopeWindow.GraphPane.CurveList("Delta I NEG").Points(499).Y, 6)
+    End Sub
+
+    ' "Average" over channel 3 takes the mean of the next samples (the slider's count, 2): samples of 1,375 V and 0 V in
+    ' turn average to 0,6875 V.
+    <Fact>
+    Public Sub AverageOverChannel3TakesTheMeanOfTheNextSamples()
+        Dim frm As frm_MFU_7_2 = DirectCast(OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2), frm_MFU_7_2)
+        ModuleIsUpToDate()
+        Dim uc As uc_MFUintScope = frm.UserControl_MFUintScope
+        OnItsTab(uc.chk_Delta_I_AverrageActive).Checked = True
+        uc.tba_Delta_I_AverrageValueSlider.Value = 2
+        StartCapturing(uc)
+
+        Dim sZeros As String = String.Concat(Enumerable.Repeat("000", 5))
+        CaptureOf(uc, sZeros & "100" & "000" & "000" & sZeros & "000" & "000" & "000", 250)
+
+        Dim crvAverage As CurveItem = uc.zgc_ScopeWindow.GraphPane.CurveList.First(Function(c) c.Label.Text.StartsWith("Average 2 times"))
+        Assert.Equal(0.6875, crvAverage.Points(0).Y, 6)
+        Assert.Equal(0.6875, crvAverage.Points(1).Y, 6)
     End Sub
 
     ' The header reply (FSP230) carries the time base the MFU samples with; unit 2 and 10 steps select 500 ms/DIV. The 8-
