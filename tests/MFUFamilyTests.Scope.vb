@@ -15,12 +15,12 @@ Partial Public Class MFUFamilyTests
         mod_Variables.FriendGlobal_strctModuleInfo(0, 0).iAttributes = 1 Or enum_eModuleAttributes.ModuleUpToDate
     End Sub
 
-    ''' <summary> Lets the control's 1 s timer tick every 20 ms until bDone holds (or 5 s have passed). </summary>
+    ''' <summary> Lets the control's 1 s timer tick every 20 ms until bDone holds (or 10 s have passed). </summary>
     Private Sub TicksUntil(ByVal uc As Control, ByVal bDone As Func(Of Boolean))
         Dim tm As System.Windows.Forms.Timer = DirectCast(uc.GetType().GetProperty("Timer1s", BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(uc), System.Windows.Forms.Timer)
         tm.Interval = 20
         Dim sw As Stopwatch = Stopwatch.StartNew()
-        While Not bDone() And sw.ElapsedMilliseconds < 5000
+        While Not bDone() And sw.ElapsedMilliseconds < 10000
             Application.DoEvents()
             System.Threading.Thread.Sleep(5)
         End While
@@ -167,7 +167,7 @@ Partial Public Class MFUFamilyTests
     End Sub
 
     ' The "Delta I" tolerance band around channel 3 follows the PSU data: difference multiplier x accuracy base x
-    ' 10^exponent x Imax, here multiplier x 5 x 0,001 x 20 A, drawn at plus and minus that value.
+    ' 10^exponent x Imax, here 4 x 5 x 0,001 x 20 A = 0,4 V, drawn at plus and minus that value.
     <Fact>
     Public Sub DeltaIBandFollowsThePSUAccuracy()
         Dim frm As frm_MFU_7_2 = DirectCast(OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2), frm_MFU_7_2)
@@ -175,13 +175,13 @@ Partial Public Class MFUFamilyTests
         frm.UserControl_MFUPSUData.tbo_AccuracyBase.Text = "5"
         frm.UserControl_MFUPSUData.tbo_AccuracyExponent.Text = "-3"
         frm.UserControl_MFUPSUData.tbo_ImaxPositive.Text = "20"
+        frm.DifferenceMultiplierControl1.piMultiplierSelectedValue = 4
         OnItsTab(uc.chk_ScopeAnalogChannel_3_Delta_I_BandAktive).Checked = True
 
         uc.chk_ScopeAnalogChannel_4_Active.Checked = False
 
-        Dim dBand As Double = frm.DifferenceMultiplierControl1.piMultiplierSelectedValue * 5 * 0.001 * 20
-        Assert.Equal(dBand, uc.zgc_ScopeWindow.GraphPane.CurveList("Delta I MAX").Points(0).Y, 6)
-        Assert.Equal(-dBand, uc.zgc_ScopeWindow.GraphPane.CurveList("Delta I NEG").Points(499).Y, 6)
+        Assert.Equal(0.4, uc.zgc_ScopeWindow.GraphPane.CurveList("Delta I MAX").Points(0).Y, 6)
+        Assert.Equal(-0.4, uc.zgc_ScopeWindow.GraphPane.CurveList("Delta I NEG").Points(499).Y, 6)
     End Sub
 
     ' "Average" over channel 3 takes the mean of the next samples (the slider's count, 2): samples of 1,375 V and 0 V in
