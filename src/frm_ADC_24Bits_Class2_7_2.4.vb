@@ -294,7 +294,7 @@ Partial Class frm_ADC_24Bits_Class2_7_2
         UserControl_SerialCom_2x.pcboMco_SerialCom_2_SerialComSendMuxItems.Add("Counter incremented at 250KHz")
         UserControl_SerialCom_2x.pcboMco_SerialCom_2_SerialComSendMuxItems.Add("ADC_CorrectedValue[23..0]")
         UserControl_SerialCom_2x.pcboMco_SerialCom_2_SerialComSendMuxItems.Add("PayloadRx_2_data[23..0]")
-        UserControl_SerialCom_2x.piMco_SerialCom_2_SerialComRcvdMuxSelectedIndex = 0
+        UserControl_SerialCom_2x.piMco_SerialCom_2_SerialComSendMuxSelectedIndex = 0
 
         UserControl_SerialCom_2x.pcboMco_SerialCom_2_SerialComRcvdMuxItems.Clear()
         UserControl_SerialCom_2x.pcboMco_SerialCom_2_SerialComRcvdMuxItems.Add("Disabled")

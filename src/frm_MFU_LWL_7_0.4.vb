@@ -156,7 +156,7 @@ Partial Friend Class frm_MFU_LWL_7_0
             "Internal function generator")
         UserControl_SerialCom_4x.pcboMco_SerialCom_2_SerialComSendMuxItems.Add(
             "ERLOutValue")
-        UserControl_SerialCom_4x.piMco_SerialCom_2_SerialComRcvdMuxSelectedIndex = 0
+        UserControl_SerialCom_4x.piMco_SerialCom_2_SerialComSendMuxSelectedIndex = 0
 
         'Enable visualization of fault generation
         UserControl_SerialCom_4x.psFSPXXX_SerialCom_2_ErrorGenCfg = "FSP111_SerialCom_2_ErrorGenCfg"

@@ -939,7 +939,8 @@ Partial Class frm_Main
 
     ''' <summary>
     ''' frm_Main's part of the answers: the CPU status of the MFU (FSP242), for SendParameters and every other
-    ''' waiter on ProjectWideVariables.bFSP242_CPUStatus_Received.
+    ''' waiter on ProjectWideVariables.bFSP242_CPUStatus_Received, and its Nios software version (FSP250), for the
+    ''' waiters on ProjectWideVariables.bFSP250_NiosII_SW_Version_Received.
     ''' </summary>
     Private Sub EvaluateResponseOfReadFSPxx_Event(ByVal sender As Object, ByVal e As MyUSIDataEventArgs)
         If e.iUSINr = 0 And e.iModuleNr = 0 And e.iFSP = mod_Convert_FSPStringIntoInteger("FSP242_CPU_Status") Then
@@ -947,6 +948,11 @@ Partial Class frm_Main
             bFSP242_CPUStatus_PSU_IsOn = mod_Functions_CheckIfSpecificBitIsSet(ulFSP242_CPUStatus_Received, enumCpuStatusBitDef.posMaskPwSupplyState)
             bFSP242_CPUStatus_Received = True
             bWaitForResponse = False
+        ElseIf e.iUSINr = 0 And e.iModuleNr = 0 And e.iFSP = mod_Convert_FSPStringIntoInteger("FSP250_NIOS_SW_Version") Then
+            ' Only digits and dots count, as frm_ExciteSPIModules reads the version.
+            sNiosII_SW_Version = System.Text.RegularExpressions.Regex.Replace(e.sData, "[^\d.]+", String.Empty)
+            Double.TryParse(sNiosII_SW_Version, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, dNiosII_SW_Version)
+            bFSP250_NiosII_SW_Version_Received = True
         End If
     End Sub
 #End Region ' USB part
