@@ -106,6 +106,19 @@ Partial Public Class MFUFamilyTests
         Return ucDS
     End Function
 
+    ''' <summary> Opens the ICM III 7.6 form at USI 6, module 2 with its data storage tab up, chooses the data source,
+    ''' records and downloads the given stream; returns the data storage control. </summary>
+    Private Function DownloadFromICMIIISource(ByVal iSource As Integer, ByVal sValues As String) As uc_DataStorage
+        Dim frm As Form = OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_ICMIII_7_6, 6, 2)
+        Dim ucDS As uc_DataStorage = OnItsTab(Find(Of uc_DataStorage)(frm, "UserControl_DataStorage"))
+        BringUp(frm, 6, 2)
+        ucDS.mxc_DataSource.piMuxSelectedIndex = iSource
+        sStorageValues = sValues
+        MeasureUntilTheDownloadIsOffered(ucDS)
+        PressAndRunDataStorageToIdle(ucDS, ucDS.btn_DownloadMeasurements)
+        Return ucDS
+    End Function
+
     ''' <summary> Runs the action while the test answers the modal forms itself: a file dialog gets the name the program
     ''' suggests (Save), any other (a message) is closed; returns the captions of the messages. </summary>
     Private Shared Function AnsweringMessages(ByVal action As Action) As List(Of String)
@@ -327,6 +340,31 @@ Partial Public Class MFUFamilyTests
 
         Dim asLines() As String = File.ReadAllLines(Directory.GetFiles(sFolder, "DataStorage_*.csv").Single())
         Assert.Equal({"0;00000010H;00,000021", "1;00000020H;00,000042"}, asLines.Skip(2).ToArray())
+    End Sub
+
+    ' Downloaded into a four-channel source (ICM III 7.6 "ExtSPI_3_ADC_Ch_1/2/3/4", uc_DS_Filter_2): each stream value
+    ' holds two signed 16 bit channels, CH1/CH2 then CH3/CH4; each channel's histogram tells its average (counts times
+    ' the IO hub's LSB), and the tabs carry the channels' names.
+    <Fact>
+    Public Sub DataStorageDownloadSortsFourChannelsIntoTheirHistograms()
+        Dim ucDS As uc_DataStorage = DownloadFromICMIIISource(1, "7FFF8000" & "00010002")
+
+        Dim ucFilter As uc_DS_Filter_2 = ucDS.Controls.OfType(Of uc_DS_Filter_2)().Single()
+        Assert.Equal("ExtSPI_3 Ch1", ucFilter.tp1.Text)
+        Assert.Equal({"Average value: 10,999664V", "Average value: -11,000000V", "Average value: 00,000336V", "Average value: 00,000671V"},
+                     {ucFilter.zgc_CH1, ucFilter.zgc_CH2, ucFilter.zgc_CH3, ucFilter.zgc_CH4}.Select(Function(z) z.GraphPane.GraphObjList.OfType(Of ZedGraph.TextObj)().First().Text))
+    End Sub
+
+    ' Downloaded into the water flow source (uc_DS_Filter_3), the four channels are listed as raw counts, one row per two
+    ' stream values, under the channels' names.
+    <Fact>
+    Public Sub DataStorageDownloadListsTheWaterFlowChannels()
+        Dim ucDS As uc_DataStorage = DownloadFromICMIIISource(3, "7FFF8000" & "00010002")
+
+        Dim dt As DataTable = DirectCast(ucDS.Controls.OfType(Of uc_DS_Filter_3)().Single().dgv.DataSource, DataTable)
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal(New Object() {0, 32767L, 32768L, 1L, 2L}, dt.Rows(0).ItemArray)
+        Assert.Equal("WaterFlow2 ICM", dt.Columns(1).ColumnName)
     End Sub
 
     ' "Read data storage settings" (ICM III 7.6, 64 bits an address): FSP017 gives the number of values (2^10 x 32 / 64),
