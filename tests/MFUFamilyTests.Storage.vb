@@ -19,6 +19,7 @@ Partial Public Class MFUFamilyTests
     Private sStorageConfiguration As String = "000000000000"
     Private sStorageValues As String = "00000010" & "00000020"
     Private bStorageTriggered As Boolean
+    Private bStorageRecorderTriggers As Boolean = True          ' False: the recorder never sees its trigger
     Private iStorageRequestsAnswered As Integer
 
     ''' <summary> Hands one reply of module iModuleNr at USI iUSINr to the program's decoder. </summary>
@@ -58,7 +59,7 @@ Partial Public Class MFUFamilyTests
                                 If r.sRDWR = "WR" And r.sFSPNr.StartsWith("FSP018") Then
                                     Dim ulConfig As ULong = Convert.ToUInt64(r.sOptFSPData, 16)
                                     If (ulConfig And 1UL) <> 0 Then bStorageTriggered = False
-                                    If (ulConfig And &H100UL) <> 0 Then bStorageTriggered = True
+                                    If (ulConfig And &H100UL) <> 0 Then bStorageTriggered = bStorageRecorderTriggers
                                 ElseIf r.sRDWR = "RD" Then
                                     Select Case r.sFSPNr.Substring(0, 6)
                                         Case "FSP250" : HandReply(&HFA, sStorageNiosVersion)
@@ -397,6 +398,24 @@ Partial Public Class MFUFamilyTests
         ucDS.mxc_DataSource.piMuxSelectedIndex = 0
 
         Assert.False(ucDS.btn_StartStopMeasurement.Enabled)
+    End Sub
+
+    ' "Stop measurement" while the recorder waits for its trigger: the user is told, the recorder's configuration is
+    ' written again without the trigger and reset commands, and no download is offered.
+    <Fact>
+    Public Sub DataStorageMeasurementStoppedByTheUserIsAborted()
+        Dim ucDS As uc_DataStorage = OpenDataStorage()
+        bStorageRecorderTriggers = False
+        ucDS.btn_StartStopMeasurement.PerformClick()
+        RunDataStorageUntil(ucDS, Function() lstRequests.Any(Function(r) r.sFSPNr = "FSP018_DataStorageCfg" And r.sOptFSPData = "000000000100"), "the recorder was not triggered")
+        Assert.Equal("Stop measurement", ucDS.btn_StartStopMeasurement.Text)
+
+        Dim lstCaptions As List(Of String) = PressAndRunDataStorageToIdle(ucDS, ucDS.btn_StartStopMeasurement)
+
+        Assert.Equal({"Stopped manually"}, lstCaptions)
+        Assert.Equal("000000000000", Request("WR", "FSP018_DataStorageCfg").sOptFSPData)
+        Assert.False(ucDS.btn_DownloadMeasurements.Enabled)
+        Assert.Equal("Start measurement", ucDS.btn_StartStopMeasurement.Text)
     End Sub
 
     ' A measurement stops with a message where the MFU's state forbids it: Nios software older than 7.00007 (before the
