@@ -107,6 +107,16 @@ Partial Public Class MFUFamilyTests
         Return ucDS
     End Function
 
+    ''' <summary> Records and downloads the given stream on the ADC 24 bits class 2 7.1 form (OpenDataStorage); returns
+    ''' the data storage control. </summary>
+    Private Function DownloadFromADC(ByVal sValues As String) As uc_DataStorage
+        Dim ucDS As uc_DataStorage = OpenDataStorage()
+        sStorageValues = sValues
+        MeasureUntilTheDownloadIsOffered(ucDS)
+        PressAndRunDataStorageToIdle(ucDS, ucDS.btn_DownloadMeasurements)
+        Return ucDS
+    End Function
+
     ''' <summary> Opens the ICM III 7.6 form at USI 6, module 2 with its data storage tab up, chooses the data source,
     ''' records and downloads the given stream; returns the data storage control. </summary>
     Private Function DownloadFromICMIIISource(ByVal iSource As Integer, ByVal sValues As String) As uc_DataStorage
@@ -323,9 +333,7 @@ Partial Public Class MFUFamilyTests
     ' times 11 V / 2^23).
     <Fact>
     Public Sub DataStorageDownloadHandsTheValuesToTheFilterAndItsCSVFile()
-        Dim ucDS As uc_DataStorage = OpenDataStorage()
-        MeasureUntilTheDownloadIsOffered(ucDS)
-        PressAndRunDataStorageToIdle(ucDS, ucDS.btn_DownloadMeasurements)
+        Dim ucDS As uc_DataStorage = DownloadFromADC("00000010" & "00000020")
 
         Assert.Equal("000000000010", lstRequests.First(Function(r) r.sRDWR = "WR" And r.sFSPNr = "FSP018_DataStorageCfg").sOptFSPData)
         Assert.Equal("04", Request("WR", "FSP225_SW_HighSpeedStream_Synchronized").sOptFSPData)
@@ -341,6 +349,34 @@ Partial Public Class MFUFamilyTests
 
         Dim asLines() As String = File.ReadAllLines(Directory.GetFiles(sFolder, "DataStorage_*.csv").Single())
         Assert.Equal({"0;00000010H;00,000021", "1;00000020H;00,000042"}, asLines.Skip(2).ToArray())
+    End Sub
+
+    ' The ADC filter's histogram leaves out the values seen fewer times than the user asks ("Update histogram"): of
+    ' 16, 16 and 32 counts both bars show at 1, only the bar of 16 at 2.
+    <Fact>
+    Public Sub DataStorageHistogramHidesRareValues()
+        Dim ucFilter As uc_DS_Filter_1 = Find(Of uc_DS_Filter_1)(DownloadFromADC("00000010" & "00000010" & "00000020"), "uc_DS_Filter_1")
+        ucFilter.tbo_DontShowBarsWithLessThanXValues.Text = "1"
+        ucFilter.btn_UpdateHistogram.PerformClick()
+        Assert.Equal(2, ucFilter.zgc_ZedGraphControl.GraphPane.CurveList(0).Points.Count)
+
+        ucFilter.tbo_DontShowBarsWithLessThanXValues.Text = "2"
+        ucFilter.btn_UpdateHistogram.PerformClick()
+
+        Assert.Equal(1, ucFilter.zgc_ZedGraphControl.GraphPane.CurveList(0).Points.Count)
+        Assert.Equal(2.0, ucFilter.zgc_ZedGraphControl.GraphPane.CurveList(0).Points(0).Y)
+    End Sub
+
+    ' No more values can be asked for than were downloaded: 5 of 3 is set back to 3, with a message.
+    <Fact>
+    Public Sub DataStorageHistogramLimitIsTheNumberOfValues()
+        Dim ucFilter As uc_DS_Filter_1 = Find(Of uc_DS_Filter_1)(DownloadFromADC("00000010" & "00000010" & "00000020"), "uc_DS_Filter_1")
+        ucFilter.tbo_DontShowBarsWithLessThanXValues.Text = "5"
+
+        Dim lstCaptions As List(Of String) = AnsweringMessages(Sub() LeaveBox(ucFilter.tbo_DontShowBarsWithLessThanXValues))
+
+        Assert.Equal("3", ucFilter.tbo_DontShowBarsWithLessThanXValues.Text)
+        Assert.Single(lstCaptions)
     End Sub
 
     ' Downloaded into a four-channel source (ICM III 7.6 "ExtSPI_3_ADC_Ch_1/2/3/4", uc_DS_Filter_2): each stream value
