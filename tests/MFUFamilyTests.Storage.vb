@@ -157,9 +157,6 @@ Partial Public Class MFUFamilyTests
         Return lstCaptions
     End Function
 
-    Private Shared Function AllControls(ByVal ctl As Control) As IEnumerable(Of Control)
-        Return ctl.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
-    End Function
 #End Region
 
 #Region "Serial communication"
