@@ -14,52 +14,6 @@ Partial Public Class MFUFamilyTests
         Return OnItsTab(Find(Of Control)(frm, sName))
     End Function
 
-    ''' <summary>
-    ''' Runs the action while the test answers the program's messages itself: each gets the button of eAnswer (closed
-    ''' where it has none); returns the captions of the messages shown.
-    ''' </summary>
-    Private Shared Function Answering(ByVal eAnswer As DialogResult, ByVal actUser As Action) As List(Of String)
-        Dim lstCaptions As New List(Of String)
-        TestProgram.bTestAnswersMessages = True
-        Using tmAnswer As New System.Windows.Forms.Timer With {.Interval = 100}
-            AddHandler tmAnswer.Tick, Sub()
-                                          For Each frmModal As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                                              lstCaptions.Add(frmModal.Text)
-                                              Dim btn As Button = FindAnswer(frmModal, eAnswer)
-                                              If btn IsNot Nothing Then btn.PerformClick() Else frmModal.Close()
-                                          Next
-                                      End Sub
-            tmAnswer.Start()
-            Try
-                actUser()
-            Finally
-                TestProgram.bTestAnswersMessages = False
-            End Try
-        End Using
-        Return lstCaptions
-    End Function
-
-    Private Shared Function FindAnswer(ByVal ctlParent As Control, ByVal eAnswer As DialogResult) As Button
-        For Each ctl As Control In ctlParent.Controls
-            Dim btn As Button = TryCast(ctl, Button)
-            ' OK takes a file dialog's Save button too.
-            If btn IsNot Nothing AndAlso (btn.DialogResult = eAnswer Or btn.Text.Replace("&", "") = eAnswer.ToString() Or
-                                          (eAnswer = DialogResult.OK And btn.Text.Replace("&", "") = "Save")) Then Return btn
-            Dim btnFound As Button = FindAnswer(ctl, eAnswer)
-            If btnFound IsNot Nothing Then Return btnFound
-        Next
-        Return Nothing
-    End Function
-
-    ''' <summary> Pumps the message loop (the controls' timers tick) until the condition holds, 5 s at most. </summary>
-    Private Shared Sub WaitFor(ByVal fnCondition As Func(Of Boolean))
-        Dim swWaited As Stopwatch = Stopwatch.StartNew()
-        While Not fnCondition() And swWaited.ElapsedMilliseconds < 5000
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        End While
-    End Sub
-
 #Region "System configuration and diagnosis"
     ' Raw FSP write: USI 0, module 0, FSP 30, three bytes of hex data go out as they were typed (upper case).
     <Fact>
@@ -329,10 +283,10 @@ Partial Public Class MFUFamilyTests
         Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
         mod_Variables.FriendGlobal_strctModuleInfo(0, 0).iAttributes = 1 Or &H10000
         Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFURemoteControl")
-        WaitFor(Function() lstRequests.Any(Function(r) r.sRDWR = "RD" And r.sFSPNr = "FSP013_PeripheralConfig"))
+        RunProgramUntil(Function() lstRequests.Any(Function(r) r.sRDWR = "RD" And r.sFSPNr = "FSP013_PeripheralConfig"), "the remote control did not read FSP013")
         HandReply(&H1, "00200000")
         HandReply(&HD, "01")
-        WaitFor(Function() Find(Of Button)(uc, "btn_RemoteControlPSU_ON").Enabled)
+        RunProgramUntil(Function() Find(Of Button)(uc, "btn_RemoteControlPSU_ON").Enabled, "ON was not enabled")
         lstRequests.Clear()
         Return frm
     End Function
@@ -494,11 +448,11 @@ Partial Public Class MFUFamilyTests
         Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
         mod_Variables.FriendGlobal_strctModuleInfo(0, 0).iAttributes = 1 Or &H10000
         Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFURemoteControl")
-        WaitFor(Function() lstRequests.Any(Function(r) r.sFSPNr = "FSP013_PeripheralConfig"))
+        RunProgramUntil(Function() lstRequests.Any(Function(r) r.sFSPNr = "FSP013_PeripheralConfig"), "the remote control did not read FSP013")
         HandReply(&H1, "00200000")
         HandReply(&HD, "00")
         lstRequests.Clear()
-        WaitFor(Function() lstRequests.Any(Function(r) r.sFSPNr = "FSP013_PeripheralConfig"))
+        RunProgramUntil(Function() lstRequests.Any(Function(r) r.sFSPNr = "FSP013_PeripheralConfig"), "the remote control did not read FSP013")
 
         Assert.False(Find(Of Button)(uc, "btn_RemoteControlPSU_ON").Enabled)
         Assert.False(Find(Of Button)(uc, "btn_RemoteControlSetAndSendSetValueA").Enabled)
@@ -513,7 +467,7 @@ Partial Public Class MFUFamilyTests
         Dim frm As Form = OpenRemoteControlInRemoteMode()
         mod_USIDecoder.DecodeUSIString("#1304" & "FFFFFFFF" & "FFFFFFDF" & "###")
         Dim lb As ListBox = Find(Of ListBox)(frm, "lb_RemoteControl_InterlockList")
-        WaitFor(Function() lb.Items.Count = 1)
+        RunProgramUntil(Function() lb.Items.Count = 1, "the interlock was not listed")
         Assert.StartsWith("Interlock005USI01Module03", lb.Items(0).ToString())
 
         Dim lstCaptions As List(Of String) = Answering(DialogResult.Yes, Sub() Press(frm, "btn_RemoteControlPSU_ON"))
@@ -556,7 +510,7 @@ Partial Public Class MFUFamilyTests
 
         mod_Variables.ProjectWideVariables.bFT_DeviceOpen = False
         Try
-            WaitFor(Function() lbl.Text = "- - -")
+            RunProgramUntil(Function() lbl.Text = "- - -", "the labels were not cleared")
             Assert.Equal("- - -", lbl.Text)
             Assert.False(Find(Of Button)(frm, "btn_RemoteControlPSU_ON").Enabled)
         Finally

@@ -24,40 +24,6 @@ Partial Public Class MFUFamilyTests
         End Get
     End Property
 
-    ''' <summary>
-    ''' Runs the job while the user answers what it shows: a file dialog gets sFile typed into its name box and its
-    ''' Save/Open button pressed, a message gets eAnswer. Returns the captions of the messages.
-    ''' </summary>
-    Private Shared Function AnsweredBy(ByVal eAnswer As DialogResult, ByVal actJob As Action, Optional ByVal sFile As String = Nothing) As List(Of String)
-        Dim lstCaptions As New List(Of String)
-        TestProgram.bTestAnswersMessages = True
-        Using tmAnswer As New System.Windows.Forms.Timer With {.Interval = 100}
-            AddHandler tmAnswer.Tick, Sub()
-                                          For Each frmModal As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                                              Dim btnAccept As Button = AllControls(frmModal).OfType(Of Button)().FirstOrDefault(Function(b) {"&Save", "Save", "&Open", "Open"}.Contains(b.Text))
-                                              If btnAccept IsNot Nothing And sFile IsNot Nothing Then
-                                                  AllControls(frmModal).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = sFile
-                                                  btnAccept.PerformClick()
-                                              Else
-                                                  lstCaptions.Add(frmModal.Text)
-                                                  frmModal.DialogResult = eAnswer
-                                              End If
-                                          Next
-                                      End Sub
-            tmAnswer.Start()
-            Try
-                actJob()
-            Finally
-                TestProgram.bTestAnswersMessages = False
-            End Try
-        End Using
-        Return lstCaptions
-    End Function
-
-    Private Shared Function AllControls(ByVal ctl As Control) As IEnumerable(Of Control)
-        Return ctl.Controls.Cast(Of Control)().SelectMany(Function(c) (New Control() {c}).Concat(AllControls(c)))
-    End Function
-
     ''' <summary> The entries the logbook list shows (indices into the decoded list, newest first). </summary>
     Private Shared Function LogbookList(ByVal frm As Form) As ListBox
         Return Find(Of ListBox)(Find(Of Control)(frm, "UserControl_MFULogbook"), "fflb_LogbookEntries")
@@ -78,7 +44,7 @@ Partial Public Class MFUFamilyTests
         HandReply(&HEB, sEntries)
         Dim sFile As String = Path.Combine(NewTempFolder(), "saved.xlog")
         ProjectWideVariables.sMFULogBookFile_PathAndName = sFile     ' the save dialog starts in the folder of the last file
-        lstCaptions = AnsweredBy(eAnswer, Sub() Press(frm, "btn_SaveLogbookToFile"), sFile)
+        lstCaptions = Answering(eAnswer, Sub() Press(frm, "btn_SaveLogbookToFile"), sFile)
         Return sFile
     End Function
 
@@ -133,7 +99,7 @@ Partial Public Class MFUFamilyTests
         Dim sFile As String = SaveLogbook(frm, csLogbookEntryNormal & csLogbookEntryInterlock, DialogResult.No)
         HandReply(&HEB, csLogbookEntryNormal)       ' the MFU's logbook holds one entry now
 
-        AnsweredBy(DialogResult.No, Sub() Press(frm, "btn_OpenLogbookFromFile"), sFile)
+        Answering(DialogResult.No, Sub() Press(frm, "btn_OpenLogbookFromFile"), sFile)
 
         Dim lb As ListBox = OnItsTab(LogbookList(frm))
         Assert.Equal(2, lb.Items.Count)
@@ -199,7 +165,7 @@ Partial Public Class MFUFamilyTests
     Public Sub CorruptedLogbookEntryIsReportedAndListed()
         Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
 
-        Dim lstCaptions = AnsweredBy(DialogResult.No, Sub() HandReply(&HEB, "069A40A000" & "01" & "2101"))
+        Dim lstCaptions = Answering(DialogResult.No, Sub() HandReply(&HEB, "069A40A000" & "01" & "2101"))
 
         Assert.Equal(New String() {"Corrupted logbook entry", "Curruptes logbook entries"}, lstCaptions.ToArray())
         Assert.Equal(New Object() {0}, LogbookList(frm).Items.Cast(Of Object)().ToArray())
@@ -225,7 +191,7 @@ Partial Public Class MFUFamilyTests
     Public Sub SetRealTimeClockWritesThePCTimeOnYes(ByVal sType As String)
         Dim frm As Form = OpenMFUForm(sType)
 
-        Dim lstCaptions = AnsweredBy(DialogResult.Yes, Sub() Press(frm, "btn_SetMFURealTimeClock"))
+        Dim lstCaptions = Answering(DialogResult.Yes, Sub() Press(frm, "btn_SetMFURealTimeClock"))
 
         Assert.Equal(New String() {"Set MFU real time clock"}, lstCaptions.ToArray())
         Dim r = Request("WR", "FSP240_SW_RealTimeClock")
@@ -241,7 +207,7 @@ Partial Public Class MFUFamilyTests
     Public Sub SetRealTimeClockAnsweredNoSendsNothing()
         Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_SE_7_6)
 
-        AnsweredBy(DialogResult.No, Sub() Press(frm, "btn_SetMFURealTimeClock"))
+        Answering(DialogResult.No, Sub() Press(frm, "btn_SetMFURealTimeClock"))
 
         Assert.Empty(lstRequests)
     End Sub

@@ -22,26 +22,11 @@ Partial Public Class MFUFamilyTests
     Private bStorageRecorderTriggers As Boolean = True          ' False: the recorder never sees its trigger
     Private iStorageRequestsAnswered As Integer
 
-    ''' <summary> Hands one reply of module iModuleNr at USI iUSINr to the program's decoder. </summary>
-    Private Shared Sub HandReplyOf(ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal iFSP As Integer, ByVal sData As String)
-        mod_USIDecoder.DecodeUSIString("#" & iUSINr.ToString("X") & iModuleNr.ToString("X") & iFSP.ToString("X2") & sData & "###")
-    End Sub
-
     ''' <summary> The user restores the (minimized) module form, with the module online (attribute bit 16), so that the
     ''' tab's timer works. </summary>
     Private Shared Sub BringUp(ByVal frm As Form, ByVal iUSINr As Integer, ByVal iModuleNr As Integer)
         frm.WindowState = FormWindowState.Normal
         mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).iAttributes = mod_Variables.FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).iAttributes Or &H10000
-    End Sub
-
-    ''' <summary> Lets the program (its timers) run until the condition holds, 10 s at most. </summary>
-    Private Shared Sub RunProgramUntil(ByVal bCondition As Func(Of Boolean), ByVal sWhat As String)
-        Dim sw As Stopwatch = Stopwatch.StartNew()
-        While Not bCondition() And sw.ElapsedMilliseconds < 10000
-            Application.DoEvents()
-            Thread.Sleep(10)
-        End While
-        Assert.True(bCondition(), sWhat)
     End Sub
 
     ''' <summary>
@@ -91,7 +76,7 @@ Partial Public Class MFUFamilyTests
     Private Function PressAndRunDataStorageToIdle(ByVal ucDS As uc_DataStorage, ByVal btn As Button) As List(Of String)
         lstRequests.Clear()
         iStorageRequestsAnswered = 0
-        Return AnsweringMessages(Sub()
+        Return Answering(DialogResult.Cancel, Sub()
                                      btn.PerformClick()
                                      RunDataStorageUntil(ucDS, AddressOf DataStorageBackToIdle, "the data storage did not go back to idle")
                                  End Sub)
@@ -128,33 +113,6 @@ Partial Public Class MFUFamilyTests
         MeasureUntilTheDownloadIsOffered(ucDS)
         PressAndRunDataStorageToIdle(ucDS, ucDS.btn_DownloadMeasurements)
         Return ucDS
-    End Function
-
-    ''' <summary> Runs the action while the test answers the modal forms itself: a file dialog gets the name the program
-    ''' suggests (Save), any other (a message) is closed; returns the captions of the messages. </summary>
-    Private Shared Function AnsweringMessages(ByVal action As Action) As List(Of String)
-        Dim lstCaptions As New List(Of String)
-        TestProgram.bTestAnswersMessages = True
-        Using tmAnswer As New System.Windows.Forms.Timer With {.Interval = 100}
-            AddHandler tmAnswer.Tick, Sub()
-                                          For Each frmModal As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                                              Dim btnSave As Button = AllControls(frmModal).OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "Save" Or b.Text = "&Save")
-                                              If btnSave IsNot Nothing Then
-                                                  btnSave.PerformClick()
-                                              Else
-                                                  lstCaptions.Add(frmModal.Text)
-                                                  frmModal.Close()
-                                              End If
-                                          Next
-                                      End Sub
-            tmAnswer.Start()
-            Try
-                action()
-            Finally
-                TestProgram.bTestAnswersMessages = False
-            End Try
-        End Using
-        Return lstCaptions
     End Function
 
 #End Region
@@ -340,7 +298,7 @@ Partial Public Class MFUFamilyTests
         Directory.CreateDirectory(sFolder)
         mod_Variables.ProjectWideVariables.sDataStorageValuesFile_Path = sFolder
         Dim ucFilter As uc_DS_Filter_1 = Find(Of uc_DS_Filter_1)(ucDS, "uc_DS_Filter_1")
-        AnsweringMessages(Sub()
+        Answering(DialogResult.Cancel, Sub()
                               ucFilter.btn_WriteMeasuredValuesIntoCSVFile.PerformClick()
                           End Sub)
 
@@ -370,7 +328,7 @@ Partial Public Class MFUFamilyTests
         Dim ucFilter As uc_DS_Filter_1 = Find(Of uc_DS_Filter_1)(DownloadFromADC("00000010" & "00000010" & "00000020"), "uc_DS_Filter_1")
         ucFilter.tbo_DontShowBarsWithLessThanXValues.Text = "5"
 
-        Dim lstCaptions As List(Of String) = AnsweringMessages(Sub() LeaveBox(ucFilter.tbo_DontShowBarsWithLessThanXValues))
+        Dim lstCaptions As List(Of String) = Answering(DialogResult.Cancel, Sub() LeaveBox(ucFilter.tbo_DontShowBarsWithLessThanXValues))
 
         Assert.Equal("3", ucFilter.tbo_DontShowBarsWithLessThanXValues.Text)
         Assert.Single(lstCaptions)

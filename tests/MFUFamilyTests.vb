@@ -113,9 +113,61 @@ Partial Public Class MFUFamilyTests
         Return lst.Last()
     End Function
 
-    ''' <summary> Hands one MFU reply to the program's decoder: "#", USI 0 and module 0, FSP as two hex digits, data, 3 trailing characters. </summary>
+    ''' <summary> Hands one MFU reply to the program's decoder (USI 0, module 0). </summary>
     Private Shared Sub HandReply(ByVal iFSP As Integer, ByVal sData As String)
-        mod_USIDecoder.DecodeUSIString("#00" & iFSP.ToString("X2") & sData & "###")
+        HandReplyOf(0, 0, iFSP, sData)
+    End Sub
+
+    ''' <summary> Hands one reply of module iModuleNr at USI iUSINr to the program's decoder: "#", USI and module as one
+    ''' hex digit each, FSP as two, data, 3 trailing characters. </summary>
+    Private Shared Sub HandReplyOf(ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal iFSP As Integer, ByVal sData As String)
+        mod_USIDecoder.DecodeUSIString("#" & iUSINr.ToString("X") & iModuleNr.ToString("X") & iFSP.ToString("X2") & sData & "###")
+    End Sub
+
+    ''' <summary>
+    ''' Runs the user's action while the test answers what the program shows: a file dialog gets sFile (where given) typed
+    ''' into its name box and its Save/Open button pressed; a message gets the button of eAnswer, and is closed where it
+    ''' has none. Returns the captions of the messages.
+    ''' </summary>
+    Private Shared Function Answering(ByVal eAnswer As DialogResult, ByVal actUser As Action, Optional ByVal sFile As String = Nothing) As List(Of String)
+        Dim lstCaptions As New List(Of String)
+        TestProgram.bTestAnswersMessages = True
+        Using tmAnswer As New System.Windows.Forms.Timer With {.Interval = 100}
+            AddHandler tmAnswer.Tick, Sub()
+                                          For Each frmModal As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                              Dim btnFile As Button = AllControls(frmModal).OfType(Of Button)().FirstOrDefault(Function(b) {"Save", "Open"}.Contains(b.Text.Replace("&", "")))
+                                              If btnFile IsNot Nothing Then
+                                                  If sFile IsNot Nothing Then AllControls(frmModal).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = sFile
+                                                  btnFile.PerformClick()
+                                              Else
+                                                  lstCaptions.Add(frmModal.Text)
+                                                  Dim btnAnswer As Button = AllControls(frmModal).OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = eAnswer Or b.Text.Replace("&", "") = eAnswer.ToString())
+                                                  If btnAnswer IsNot Nothing Then btnAnswer.PerformClick() Else frmModal.Close()
+                                              End If
+                                          Next
+                                      End Sub
+            tmAnswer.Start()
+            Try
+                actUser()
+            Finally
+                TestProgram.bTestAnswersMessages = False
+            End Try
+        End Using
+        Return lstCaptions
+    End Function
+
+    Private Shared Function AllControls(ByVal ctl As Control) As IEnumerable(Of Control)
+        Return ctl.Controls.Cast(Of Control)().SelectMany(Function(c) (New Control() {c}).Concat(AllControls(c)))
+    End Function
+
+    ''' <summary> Lets the program (its timers) run until the condition holds, 10 s at most. </summary>
+    Private Shared Sub RunProgramUntil(ByVal bCondition As Func(Of Boolean), ByVal sWhat As String)
+        Dim sw As Stopwatch = Stopwatch.StartNew()
+        While Not bCondition() And sw.ElapsedMilliseconds < 10000
+            Application.DoEvents()
+            Thread.Sleep(10)
+        End While
+        Assert.True(bCondition(), sWhat)
     End Sub
 
 #Region "One write job a form"
@@ -271,21 +323,11 @@ Partial Public Class MFUFamilyTests
     ' program's way starts the internal scope's timer and shows no "variables not initialized - DEBUG" message.
     <Fact>
     Public Sub OpeningTheMFUFormStartsItsUserControls()
-        Dim lstCaptions As New List(Of String)
-        TestProgram.bTestAnswersMessages = True
-        Using tmAnswer As New System.Windows.Forms.Timer With {.Interval = 100}
-            AddHandler tmAnswer.Tick, Sub()
-                                          For Each frmModal As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                                              lstCaptions.Add(frmModal.Text)
-                                              frmModal.Close()
-                                          Next
-                                      End Sub
-            tmAnswer.Start()
-            Dim frm As frm_MFU_7_2 = DirectCast(OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2), frm_MFU_7_2)
-            TestProgram.bTestAnswersMessages = False
-            Assert.DoesNotContain("Debug", lstCaptions)
-            Assert.True(frm.UserControl_MFUintScope.Timer1s.Enabled)
-        End Using
+        Dim frm As frm_MFU_7_2 = Nothing
+        Dim lstCaptions As List(Of String) = Answering(DialogResult.OK, Sub() frm = DirectCast(OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2), frm_MFU_7_2))
+
+        Assert.DoesNotContain("Debug", lstCaptions)
+        Assert.True(frm.UserControl_MFUintScope.Timer1s.Enabled)
     End Sub
 
     ' The set value is limited to +-11 V: 20 V is refused on leaving the box and the limit is sent instead.
