@@ -413,7 +413,7 @@ Partial Class frm_MFU_SE_7_4
                     ' The first branch that matches wins, using InStr with the project's compare
                     ' mode. "Controller1 ActualValue" contains "ActualValue", so it takes that
                     ' branch and not the Controller1 one.
-                    If (InStr(FriendGlobal_strctDataLogger(i).sDLCurrentChannelName, "Supply") > 0) Then
+                    If (InStr(FriendGlobal_strctDataLogger(i).sDLCurrentChannelName, "supply") > 0) Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP050_SupplyMonitoring", "")
 
                     ElseIf (InStr(FriendGlobal_strctDataLogger(i).sDLCurrentChannelName, "Temperature") > 0) Then

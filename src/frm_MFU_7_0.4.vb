@@ -372,7 +372,7 @@ Partial Friend Class frm_MFU_7_0
                 'check if the channel belongs to this form
                 If FriendGlobal_strctDataLogger(iIndex).bDLChannelInUse And Me.Name.Contains(FriendGlobal_strctDataLogger(iIndex).sDLChannelInUseByThisForm) Then
                     'is the channel a supply? then set FSP050 for reading
-                    If InStr(FriendGlobal_strctDataLogger(iIndex).sDLCurrentChannelName, "Supply") > 0 Then
+                    If InStr(FriendGlobal_strctDataLogger(iIndex).sDLCurrentChannelName, "supply") > 0 Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP050_SupplyMonitoring", "")
                         'is the channel a temperature? then set FSP053 for reading
                     ElseIf InStr(FriendGlobal_strctDataLogger(iIndex).sDLCurrentChannelName, "Temperature") > 0 Then

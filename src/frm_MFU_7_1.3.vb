@@ -380,7 +380,7 @@ Partial Friend Class frm_MFU_7_1
                    Me.Name.Contains(FriendGlobal_strctDataLogger(ChannelNr).sDLChannelInUseByThisForm) Then
                     ' Channels are routed by case-sensitive substrings of the channel name
                     ' (vbBinaryCompare), tested in this order. The first match wins.
-                    If InStr(FriendGlobal_strctDataLogger(ChannelNr).sDLCurrentChannelName, "Supply", vbBinaryCompare) > 0 Then
+                    If InStr(FriendGlobal_strctDataLogger(ChannelNr).sDLCurrentChannelName, "supply", vbBinaryCompare) > 0 Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP050_SupplyMonitoring", "")
                     ElseIf InStr(FriendGlobal_strctDataLogger(ChannelNr).sDLCurrentChannelName, "Temperature", vbBinaryCompare) > 0 Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP053_ModuleTemperatures", "")

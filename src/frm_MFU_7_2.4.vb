@@ -410,7 +410,7 @@ Partial Class frm_MFU_7_2
         lstDL_Entries.Clear()
 
         ' The data logger gets these names in this order, with "Disabled" first. The recording
-        ' routine picks its reads by searching channel names for "Supply", "Temperature",
+        ' routine picks its reads by searching channel names for "supply", "Temperature",
         ' "ActualValue", "Controller1" and "Controller2", so renaming an entry can change which
         ' reads are sent.
         lstDL_Entries.Add("Disabled")
@@ -464,7 +464,7 @@ Partial Class frm_MFU_7_2
                     ' "Controller1 ActualValue" therefore lands in the ActualValue branch, not the
                     ' Controller 1 branch. A name that matches none, such as "AdderSumOut", sends
                     ' no read of its own; FSP092 is read only from the controller branches.
-                    If InStr(FriendGlobal_strctDataLogger(iDLChannel).sDLCurrentChannelName, "Supply") > 0 Then
+                    If InStr(FriendGlobal_strctDataLogger(iDLChannel).sDLCurrentChannelName, "supply") > 0 Then
 
                         ' Hier wird nur das Auslesekommando gesendet, die Auswertung erfolgt ereignisabhängig - siehe in USB_EventFunctions_Datatransfer
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP050_SupplyMonitoring", "")  ' ' ' Supplies Monitoring

@@ -410,7 +410,7 @@ Partial Class frm_MFU_SE_7_0
                 ' The first matching branch wins. A name that contains both "ActualValue" and
                 ' "Controller1" takes the ActualValue branch. The comparison follows the file's
                 ' Option Compare setting.
-                If InStr(FriendGlobal_strctDataLogger(dlIdx).sDLCurrentChannelName, "Supply") > 0 Then
+                If InStr(FriendGlobal_strctDataLogger(dlIdx).sDLCurrentChannelName, "supply") > 0 Then
                     mod_Events.mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP050_SupplyMonitoring", "")
 
                 ElseIf InStr(FriendGlobal_strctDataLogger(dlIdx).sDLCurrentChannelName, "Temperature") > 0 Then

@@ -412,7 +412,7 @@ Partial Friend Class frm_MFU_SE_7_2
         If ProjectWideVariables.bDataLoggerCapturesData Then
             For i As Integer = 1 To 20
                 If FriendGlobal_strctDataLogger(i).bDLChannelInUse And Me.Name.Contains(FriendGlobal_strctDataLogger(i).sDLChannelInUseByThisForm) Then
-                    If InStr(FriendGlobal_strctDataLogger(i).sDLCurrentChannelName, "Supply") > 0 Then
+                    If InStr(FriendGlobal_strctDataLogger(i).sDLCurrentChannelName, "supply") > 0 Then
                         mod_Events.mod_Events_WriteIntoUSBSendBuffer("RD", LONG_ZERO, LONG_ZERO, "FSP050_SupplyMonitoring", "")   'Firmwareanpassung 10-05-2013
                     ElseIf InStr(FriendGlobal_strctDataLogger(i).sDLCurrentChannelName, "Temperature") > 0 Then
                         mod_Events.mod_Events_WriteIntoUSBSendBuffer("RD", LONG_ZERO, LONG_ZERO, "FSP053_ModuleTemperatures", "")

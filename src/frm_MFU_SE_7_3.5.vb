@@ -625,7 +625,7 @@ Partial Class frm_MFU_SE_7_3
 
                     ' The first keyword that matches decides the group, so the order of these
                     ' branches matters for names containing more than one keyword.
-                    If InStr(FriendGlobal_strctDataLogger(iChannelCounter).sDLCurrentChannelName, "Supply") > 0 Then
+                    If InStr(FriendGlobal_strctDataLogger(iChannelCounter).sDLCurrentChannelName, "supply") > 0 Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP050_SupplyMonitoring", "")
                     ElseIf InStr(FriendGlobal_strctDataLogger(iChannelCounter).sDLCurrentChannelName, "Temperature") > 0 Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP053_ModuleTemperatures", "")

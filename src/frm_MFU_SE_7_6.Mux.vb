@@ -182,7 +182,7 @@ Partial Friend Class frm_MFU_SE_7_6
                         ' Four decimals, so 1.23456 is shown as 1.2346.
                         FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "0.0000"
 
-                    Case "ActualValue B"
+                    Case "ActualValue B "
                         FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = UserControl_MFURemoteControl.pdPSUActualValueB
                         FriendGlobal_strctDataLogger(i).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "0.0000"
@@ -218,18 +218,18 @@ Partial Friend Class frm_MFU_SE_7_6
                         FriendGlobal_strctDataLogger(i).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "0.00"
 
-                    Case "Temperature Environment"
+                    Case "Temperature environment"
                         FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = dEnvirementTemperatureValue
                         FriendGlobal_strctDataLogger(i).sDLChannelUnit = "°C"
                         ' Whole degrees with at least two digits, so 7.6 is shown as 08.
                         FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "00"
 
-                    Case "Temperature DCDC Conv."
+                    Case "Temperature DCDC conv."
                         FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = dDCDCConverterTemperatureValue
                         FriendGlobal_strctDataLogger(i).sDLChannelUnit = "°C"
                         FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "00"
 
-                    Case "Temperature Regulator"
+                    Case "Temperature regulator"
                         FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = dRegulatorTemperatureValue
                         FriendGlobal_strctDataLogger(i).sDLChannelUnit = "°C"
                         FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "00"
@@ -241,7 +241,7 @@ Partial Friend Class frm_MFU_SE_7_6
                         ' shown as 0.123.
                         FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "0.000"
 
-                    Case "Controller1 ActualValue"
+                    Case "Controller1 ActualValue "
                         FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = MuxControlActualValue1.pdValueToBeShownInLiveView
                         FriendGlobal_strctDataLogger(i).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "0.000"

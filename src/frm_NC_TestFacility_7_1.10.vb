@@ -235,19 +235,19 @@ Partial Friend Class frm_NC_TestFacility_7_1
                         ' The branches are tested in order, and only the first match queues its
                         ' reads. A name test must come before any broader test that would also
                         ' match the same name.
-                        If FriendGlobal_strctDataLogger(DataloggerChannel).sDLCurrentChannelName.Contains("Supply") Then
+                        If FriendGlobal_strctDataLogger(DataloggerChannel).sDLCurrentChannelName.Contains("supply") Then
                             mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP050_SupplyMonitoring", "")
                         ElseIf FriendGlobal_strctDataLogger(DataloggerChannel).sDLCurrentChannelName.Contains("Temperature") Then
                             mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP053_ModuleTemperatures", "")
-                        ElseIf FriendGlobal_strctDataLogger(DataloggerChannel).sDLCurrentChannelName.Contains("Int. CH") Then
-                            ' "Int. CH" channels queue two reads, FSP051 and then FSP052.
+                        ElseIf FriendGlobal_strctDataLogger(DataloggerChannel).sDLCurrentChannelName.Contains("Interl. CH") Then
+                            ' "Interl. CH" channels queue two reads, FSP051 and then FSP052.
                             mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP051_PotiValues", "")
                             mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP052_ComparatorValues", "")
                         ElseIf FriendGlobal_strctDataLogger(DataloggerChannel).sDLCurrentChannelName.Contains("Controller1") Then
                             mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP079_Controller_Values", "")
                         ElseIf FriendGlobal_strctDataLogger(DataloggerChannel).sDLCurrentChannelName.Contains("Controller2") Then
                             mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP089_Controller_Values", "")
-                        ElseIf FriendGlobal_strctDataLogger(DataloggerChannel).sDLCurrentChannelName.Contains("Temperature Ext. Sensor") Then
+                        ElseIf FriendGlobal_strctDataLogger(DataloggerChannel).sDLCurrentChannelName.Contains("Temperature ext. sensor") Then
                             mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP066_ADT7410Temperatures", "")
                         ElseIf FriendGlobal_strctDataLogger(DataloggerChannel).sDLCurrentChannelName.Contains("Waterflow") Then
                             mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP100_WaterFlowValues", "")

@@ -978,42 +978,42 @@ Partial Friend Class frm_NC_TestFacility_7_1
                 ' value, unit and format.
                 Select Case FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLCurrentChannelName ' look what channel to be refreshed
 
-                    Case Is = "+1,2V Supply"
+                    Case Is = "+1,2V supply"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = dModuleDigitalPowerPos1_2V
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "+2,5V Supply"
+                    Case Is = "+2,5V supply"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = dModuleDigitalPowerPos2_5V
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "+3,3V Supply"
+                    Case Is = "+3,3V supply"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = dModuleDigitalPowerPos3_3V
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "+5,0V Supply"
+                    Case Is = "+5,0V supply"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = dModuleDigitalPowerPos5_0V
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "+12,0V Supply"
+                    Case Is = "+12,0V supply"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = dModuleAnalogPowerPos12_0V
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "-12,0V Supply"
+                    Case Is = "-12,0V supply"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = dModuleAnalogPowerNeg12_0V
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "+2,75 Supply"
+                    Case Is = "+2,75 supply (Vref)"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = dModuleAnalogPowerPos2_75V
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "Temperature Envirement"
+                    Case Is = "Temperature environment"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = dEnvironmentTemperatureValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "°C"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "00"
@@ -1023,27 +1023,27 @@ Partial Friend Class frm_NC_TestFacility_7_1
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "°C"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "00"
 
-                    Case Is = "Temperature Regulator"
+                    Case Is = "Temperature regulator"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = dRegulatorTemperatureValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "°C"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "00"
 
-                    Case Is = "Temperature Ext. Sensor 1"
+                    Case Is = "Temperature ext. sensor 1"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = dExtTempSensor(0)
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "°C"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.00"
 
-                    Case Is = "Temperature Ext. Sensor 2"
+                    Case Is = "Temperature ext. sensor 2"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = dExtTempSensor(1)
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "°C"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.00"
 
-                    Case Is = "Temperature Ext. Sensor 3"
+                    Case Is = "Temperature ext. sensor 3"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = dExtTempSensor(2)
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "°C"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.00"
 
-                    Case Is = "Temperature Ext. Sensor 4"
+                    Case Is = "Temperature ext. sensor 4"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = dExtTempSensor(3)
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "°C"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.00"
@@ -1108,99 +1108,99 @@ Partial Friend Class frm_NC_TestFacility_7_1
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.00000"
 
-                    Case Is = "Int. CH1 Tresh. Pos. Value"
+                    Case Is = "Interl. CH1 tresh. value pos."
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = strctComparatorModule(0).dPosAdjustedThresholdValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "Int. CH2 Tresh. Pos. Value"
+                    Case Is = "Interl. CH2 tresh. value pos."
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = strctComparatorModule(1).dPosAdjustedThresholdValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "Int. CH3 Tresh. Pos. Value"
+                    Case Is = "Interl. CH3 tresh. value pos."
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = strctComparatorModule(2).dPosAdjustedThresholdValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "Int. CH4 Tresh. Pos. Value"
+                    Case Is = "Interl. CH4 tresh. value pos."
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = strctComparatorModule(3).dPosAdjustedThresholdValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "Int. CH5 Tresh. Pos. Value"
+                    Case Is = "Interl. CH5 tresh. value pos."
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = strctComparatorModule(4).dPosAdjustedThresholdValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "Int. CH1 Tresh. Neg. Value"
+                    Case Is = "Interl. CH1 tresh. value neg."
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = strctComparatorModule(0).dNegAdjustedThresholdValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "Int. CH2 Tresh. Neg. Value"
+                    Case Is = "Interl. CH2 tresh. value neg."
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = strctComparatorModule(1).dNegAdjustedThresholdValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "Int. CH3 Tresh. Neg. Value"
+                    Case Is = "Interl. CH3 tresh. value neg."
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = strctComparatorModule(2).dNegAdjustedThresholdValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "Int. CH4 Tresh. Neg. Value"
+                    Case Is = "Interl. CH4 tresh. value neg."
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = strctComparatorModule(3).dNegAdjustedThresholdValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
                     ' Direct comparator measurement value
-                    Case Is = "Int. CH1 Direct Value"
+                    Case Is = "Interl. CH1 direct value"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = strctComparatorModule(0).dDirectMeasuredValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "Int. CH2 Direct Value"
+                    Case Is = "Interl. CH2 direct value"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = strctComparatorModule(1).dDirectMeasuredValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "Int. CH3 Direct Value"
+                    Case Is = "Interl. CH3 direct value"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = strctComparatorModule(2).dDirectMeasuredValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "Int. CH4 Direct Value"
+                    Case Is = "Interl. CH4 direct value"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = strctComparatorModule(3).dDirectMeasuredValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "Int. CH5 Direct Value"
+                    Case Is = "Interl. CH5 direct value"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = strctComparatorModule(4).dDirectMeasuredValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
                     ' High frequent filtered comparator measurement value
-                    Case Is = "Int. CH1 Filter Value"
+                    Case Is = "Interl. CH1 filter value"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = strctComparatorModule(0).dFilteredMeasuredValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "Int. CH2 Filter Value"
+                    Case Is = "Interl. CH2 filter value"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = strctComparatorModule(1).dFilteredMeasuredValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "Int. CH3 Filter Value"
+                    Case Is = "Interl. CH3 filter value"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = strctComparatorModule(2).dFilteredMeasuredValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "Int. CH4 Filter Value"
+                    Case Is = "Interl. CH4 filter value"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = strctComparatorModule(3).dFilteredMeasuredValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"
 
-                    Case Is = "Int. CH5 Filter Value"
+                    Case Is = "Interl. CH5 filter value"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).dDLCurrentChannelValue = strctComparatorModule(4).dFilteredMeasuredValue
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(liDataLoggerLoopIndex).sDLChannelValueFormat = "0.000"

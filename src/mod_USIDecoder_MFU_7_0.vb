@@ -661,61 +661,61 @@ Namespace Power_Config_Advanced
                         ' Channel names must match exactly, including the comma used as decimal
                         ' separator in the supply names.
                         Select Case FriendGlobal_strctDataLogger(i).sDLCurrentChannelName
-                            Case "+1,2V Supply"
+                            Case "+1,2V supply"
                                 FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = frmMFU.FriendClass_dModuleDigitalPowerPos1_2V
                                 FriendGlobal_strctDataLogger(i).sDLChannelUnit = "V"
                                 FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "0.00"
 
-                            Case "+2,5V Supply"
+                            Case "+2,5V supply"
                                 FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = frmMFU.FriendClass_dModuleDigitalPowerPos2_5V
                                 FriendGlobal_strctDataLogger(i).sDLChannelUnit = "V"
                                 FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "0.00"
 
 
-                            Case "+3,3V Supply"
+                            Case "+3,3V supply"
                                 FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = frmMFU.FriendClass_dModuleDigitalPowerPos3_3V
                                 FriendGlobal_strctDataLogger(i).sDLChannelUnit = "V"
                                 FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "0.00"
 
-                            Case "+5,0V Supply"
+                            Case "+5,0V supply"
                                 FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = frmMFU.FriendClass_dModuleDigitalPowerPos5_0V
                                 FriendGlobal_strctDataLogger(i).sDLChannelUnit = "V"
                                 FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "0.00"
 
 
-                            Case "+12,0V Supply"
+                            Case "+12,0V supply"
                                 FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = frmMFU.FriendClass_dModuleAnalogPowerPos12_0V
                                 FriendGlobal_strctDataLogger(i).sDLChannelUnit = "V"
                                 FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "0.00"
 
-                            Case "-12,0V Supply"
+                            Case "-12,0V supply"
                                 FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = frmMFU.FriendClass_dModuleAnalogPowerNeg12_0V
                                 FriendGlobal_strctDataLogger(i).sDLChannelUnit = "V"
                                 FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "0.00"
 
-                            Case "PAD1 Supply"
+                            Case "PAD1 supply"
                                 FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = frmMFU.FriendClass_dModulePowerPad1
                                 FriendGlobal_strctDataLogger(i).sDLChannelUnit = "V"
                                 FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "0.00"
 
-                            Case "PAD2 Supply"
+                            Case "PAD2 supply"
                                 FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = frmMFU.FriendClass_dModulePowerPad2
                                 FriendGlobal_strctDataLogger(i).sDLChannelUnit = "V"
                                 FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "0.00"
 
                             ' Temperature channels use the "00" format, so they are shown as whole
                             ' numbers with at least two digits.
-                            Case "Temperature Environment"
+                            Case "Temperature environment"
                                 FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = frmMFU.FriendClass_dEnvirementTemperatureValue
                                 FriendGlobal_strctDataLogger(i).sDLChannelUnit = "°C"
                                 FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "00"
 
-                            Case "Temperature DCDC Conv."
+                            Case "Temperature DCDC conv."
                                 FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = frmMFU.FriendClass_dDCDCConverterTemperatureValue
                                 FriendGlobal_strctDataLogger(i).sDLChannelUnit = "°C"
                                 FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "00"
 
-                            Case "Temperature Regulator"
+                            Case "Temperature regulator"
                                 FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = frmMFU.FriendClass_dRegulatorTemperatureValue
                                 FriendGlobal_strctDataLogger(i).sDLChannelUnit = "°C"
                                 FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "00"
@@ -725,7 +725,7 @@ Namespace Power_Config_Advanced
                                 FriendGlobal_strctDataLogger(i).sDLChannelUnit = "V"
                                 FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "0.0000"
 
-                            Case "Controller1 ActualValue"
+                            Case "Controller1 ActualValue "
                                 FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = frmMFU.MuxControlActualValue1.pdValueToBeShownInLiveView
                                 FriendGlobal_strctDataLogger(i).sDLChannelUnit = "V"
                                 FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "0.0000"

@@ -741,67 +741,67 @@ Module mod_USIDecoder_MFU_7_1
                     ' unchanged.
                     Select Case FriendGlobal_strctDataLogger(lDecodingCounter).sDLCurrentChannelName
 
-                        Case "+1,2V Supply"
+                        Case "+1,2V supply"
 
                             FriendGlobal_strctDataLogger(lDecodingCounter).dDLCurrentChannelValue = form.FriendClass_dModuleDigitalPowerPos1_2V
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelValueFormat = "0.00"
 
-                        Case "+2,5V Supply"
+                        Case "+2,5V supply"
 
                             FriendGlobal_strctDataLogger(lDecodingCounter).dDLCurrentChannelValue = form.FriendClass_dModuleDigitalPowerPos2_5V
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelValueFormat = "0.00"
 
-                        Case "+3,3V Supply"
+                        Case "+3,3V supply"
 
                             FriendGlobal_strctDataLogger(lDecodingCounter).dDLCurrentChannelValue = form.FriendClass_dModuleDigitalPowerPos3_3V
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelValueFormat = "0.00"
 
-                        Case "+5,0V Supply"
+                        Case "+5,0V supply"
 
                             FriendGlobal_strctDataLogger(lDecodingCounter).dDLCurrentChannelValue = form.FriendClass_dModuleDigitalPowerPos5_0V
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelValueFormat = "0.00"
 
-                        Case "+12,0V Supply"
+                        Case "+12,0V supply"
 
                             FriendGlobal_strctDataLogger(lDecodingCounter).dDLCurrentChannelValue = form.FriendClass_dModuleAnalogPowerPos12_0V
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelValueFormat = "0.00"
 
-                        Case "-12,0V Supply"
+                        Case "-12,0V supply"
 
                             FriendGlobal_strctDataLogger(lDecodingCounter).dDLCurrentChannelValue = form.FriendClass_dModuleAnalogPowerNeg12_0V
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelValueFormat = "0.00"
 
-                        Case "PAD1 Supply"
+                        Case "PAD1 supply"
 
                             FriendGlobal_strctDataLogger(lDecodingCounter).dDLCurrentChannelValue = form.FriendClass_dModulePowerPad1
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelValueFormat = "0.00"
 
-                        Case "PAD2 Supply"
+                        Case "PAD2 supply"
 
                             FriendGlobal_strctDataLogger(lDecodingCounter).dDLCurrentChannelValue = form.FriendClass_dModulePowerPad2
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelValueFormat = "0.00"
 
-                        Case "Temperature Environment"
+                        Case "Temperature environment"
 
                             FriendGlobal_strctDataLogger(lDecodingCounter).dDLCurrentChannelValue = form.FriendClass_dEnvirementTemperatureValue
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelUnit = "°C"
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelValueFormat = "00"
 
-                        Case "Temperature DCDC Conv."
+                        Case "Temperature DCDC conv."
 
                             FriendGlobal_strctDataLogger(lDecodingCounter).dDLCurrentChannelValue = form.FriendClass_dDCDCConverterTemperatureValue
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelUnit = "°C"
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelValueFormat = "00"
 
-                        Case "Temperature Regulator"
+                        Case "Temperature regulator"
 
                             FriendGlobal_strctDataLogger(lDecodingCounter).dDLCurrentChannelValue = form.FriendClass_dRegulatorTemperatureValue
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelUnit = "°C"
@@ -817,7 +817,7 @@ Module mod_USIDecoder_MFU_7_1
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelValueFormat = "0.0000"
 
-                        Case "ActualValue B"
+                        Case "ActualValue B "
 
                             FriendGlobal_strctDataLogger(lDecodingCounter).dDLCurrentChannelValue = form.UserControl_MFURemoteControl.pdPSUActualValueB
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelUnit = "V"
@@ -831,7 +831,7 @@ Module mod_USIDecoder_MFU_7_1
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelValueFormat = "0.0000"
 
-                        Case "Controller1 ActualValue"
+                        Case "Controller1 ActualValue "
 
                             FriendGlobal_strctDataLogger(lDecodingCounter).dDLCurrentChannelValue = form.MuxControlActualValue1.pdValueToBeShownInLiveView
                             FriendGlobal_strctDataLogger(lDecodingCounter).sDLChannelUnit = "V"

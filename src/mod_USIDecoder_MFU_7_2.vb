@@ -659,48 +659,48 @@ Module mod_USIDecoder_MFU_7_2
                     ' channel's value, unit and format unchanged.
                     Select Case mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLCurrentChannelName
 
-                        Case "+1,2V Supply"
+                        Case "+1,2V supply"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dModuleDigitalPowerPos1_2V
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.00"
-                        Case "+2,5V Supply"
+                        Case "+2,5V supply"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dModuleDigitalPowerPos2_5V
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.00"
-                        Case "+3,3V Supply"
+                        Case "+3,3V supply"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dModuleDigitalPowerPos3_3V
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.00"
-                        Case "+5,0V Supply"
+                        Case "+5,0V supply"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dModuleDigitalPowerPos5_0V
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.00"
-                        Case "+12,0V Supply"
+                        Case "+12,0V supply"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dModuleAnalogPowerPos12_0V
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.00"
-                        Case "-12,0V Supply"
+                        Case "-12,0V supply"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dModuleAnalogPowerNeg12_0V
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.00"
-                        Case "PAD1 Supply"
+                        Case "PAD1 supply"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dModulePowerPad1
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.00"
-                        Case "PAD2 Supply"
+                        Case "PAD2 supply"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dModulePowerPad2
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.00"
                         ' The temperatures are logged as raw byte values with the format "00".
-                        Case "Temperature Environment"
+                        Case "Temperature environment"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dEnvirementTemperatureValue
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "°C"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "00"
-                        Case "Temperature DCDC Conv."
+                        Case "Temperature DCDC conv."
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dDCDCConverterTemperatureValue
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "°C"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "00"
-                        Case "Temperature Regulator"
+                        Case "Temperature regulator"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dRegulatorTemperatureValue
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "°C"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "00"
@@ -710,7 +710,7 @@ Module mod_USIDecoder_MFU_7_2
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.UserControl_MFURemoteControl.pdPSUActualValueA
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.0000"
-                        Case "ActualValue B"
+                        Case "ActualValue B "
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.UserControl_MFURemoteControl.pdPSUActualValueB
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.0000"
@@ -719,7 +719,7 @@ Module mod_USIDecoder_MFU_7_2
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.MuxControlSetValue1.pdValueToBeShownInLiveView
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.0000"
-                        Case "Controller1 ActualValue"
+                        Case "Controller1 ActualValue "
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.MuxControlActualValue1.pdValueToBeShownInLiveView
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.0000"

@@ -710,47 +710,47 @@ Module mod_USIDecoder_MFU_SE_7_0
                     ' spacing; an unknown name leaves the slot untouched. Supplies are formatted
                     ' "0.00", temperatures "00" and controller values "0.0000".
                     Select Case FriendGlobal_strctDataLogger(iTempLimit).sDLCurrentChannelName
-                        Case "+1,2V Supply"
+                        Case "+1,2V supply"
                             FriendGlobal_strctDataLogger(iTempLimit).dDLCurrentChannelValue = MFU_SE.FriendClass_dModuleDigitalPowerPos1_2V
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelValueFormat = "0.00"
-                        Case "+2,5V Supply"
+                        Case "+2,5V supply"
                             FriendGlobal_strctDataLogger(iTempLimit).dDLCurrentChannelValue = MFU_SE.FriendClass_dModuleDigitalPowerPos2_5V
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelValueFormat = "0.00"
-                        Case "+3,3V Supply"
+                        Case "+3,3V supply"
                             FriendGlobal_strctDataLogger(iTempLimit).dDLCurrentChannelValue = MFU_SE.FriendClass_dModuleDigitalPowerPos3_3V
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelValueFormat = "0.00"
-                        Case "+5,0V Supply"
+                        Case "+5,0V supply"
                             FriendGlobal_strctDataLogger(iTempLimit).dDLCurrentChannelValue = MFU_SE.FriendClass_dModuleDigitalPowerPos5_0V
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelValueFormat = "0.00"
-                        Case "+12,0V Supply"
+                        Case "+12,0V supply"
                             FriendGlobal_strctDataLogger(iTempLimit).dDLCurrentChannelValue = MFU_SE.FriendClass_dModuleAnalogPowerPos12_0V
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelValueFormat = "0.00"
-                        Case "-12,0V Supply"
+                        Case "-12,0V supply"
                             FriendGlobal_strctDataLogger(iTempLimit).dDLCurrentChannelValue = MFU_SE.FriendClass_dModuleAnalogPowerNeg12_0V
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelValueFormat = "0.00"
-                        Case "PAD1 Supply"
+                        Case "PAD1 supply"
                             FriendGlobal_strctDataLogger(iTempLimit).dDLCurrentChannelValue = MFU_SE.FriendClass_dModulePowerPad1
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelValueFormat = "0.00"
-                        Case "PAD2 Supply"
+                        Case "PAD2 supply"
                             FriendGlobal_strctDataLogger(iTempLimit).dDLCurrentChannelValue = MFU_SE.FriendClass_dModulePowerPad2
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelValueFormat = "0.00"
-                        Case "Temperature Environment"
+                        Case "Temperature environment"
                             FriendGlobal_strctDataLogger(iTempLimit).dDLCurrentChannelValue = MFU_SE.FriendClass_dEnvirementTemperatureValue
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelUnit = "°C"
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelValueFormat = "00"
-                        Case "Temperature DCDC Conv."
+                        Case "Temperature DCDC conv."
                             FriendGlobal_strctDataLogger(iTempLimit).dDLCurrentChannelValue = MFU_SE.FriendClass_dDCDCConverterTemperatureValue
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelUnit = "°C"
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelValueFormat = "00"
-                        Case "Temperature Regulator"
+                        Case "Temperature regulator"
                             FriendGlobal_strctDataLogger(iTempLimit).dDLCurrentChannelValue = MFU_SE.FriendClass_dRegulatorTemperatureValue
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelUnit = "°C"
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelValueFormat = "00"
@@ -760,7 +760,7 @@ Module mod_USIDecoder_MFU_SE_7_0
                             FriendGlobal_strctDataLogger(iTempLimit).dDLCurrentChannelValue = MFU_SE.UserControl_MFURemoteControl.pdPSUActualValueA
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelValueFormat = "0.0000"
-                        Case "ActualValue B"
+                        Case "ActualValue B "
                             FriendGlobal_strctDataLogger(iTempLimit).dDLCurrentChannelValue = MFU_SE.UserControl_MFURemoteControl.pdPSUActualValueB
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelValueFormat = "0.0000"
@@ -768,7 +768,7 @@ Module mod_USIDecoder_MFU_SE_7_0
                             FriendGlobal_strctDataLogger(iTempLimit).dDLCurrentChannelValue = MFU_SE.MuxControlSetValue1.pdValueToBeShownInLiveView
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelValueFormat = "0.0000"
-                        Case "Controller1 ActualValue"
+                        Case "Controller1 ActualValue "
                             FriendGlobal_strctDataLogger(iTempLimit).dDLCurrentChannelValue = MFU_SE.MuxControlActualValue1.pdValueToBeShownInLiveView
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iTempLimit).sDLChannelValueFormat = "0.0000"

@@ -885,7 +885,7 @@ Module mod_USIDecoder_MFU_SE_7_1
                             FriendGlobal_strctDataLogger(ia).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(ia).sDLChannelValueFormat = "0.00"
 
-                        Case "+2,5V Supply"
+                        Case "+2,5V Supply "
 
                             FriendGlobal_strctDataLogger(ia).dDLCurrentChannelValue = frmMFU.FriendClass_dModuleDigitalPowerPos2_5V
                             FriendGlobal_strctDataLogger(ia).sDLChannelUnit = "V"
@@ -909,7 +909,7 @@ Module mod_USIDecoder_MFU_SE_7_1
                             FriendGlobal_strctDataLogger(ia).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(ia).sDLChannelValueFormat = "0.00"
 
-                        Case "-12,0V Supply"
+                        Case "-12,0V Supply "
 
                             FriendGlobal_strctDataLogger(ia).dDLCurrentChannelValue = frmMFU.FriendClass_dModuleAnalogPowerNeg12_0V
                             FriendGlobal_strctDataLogger(ia).sDLChannelUnit = "V"
@@ -954,7 +954,7 @@ Module mod_USIDecoder_MFU_SE_7_1
                             FriendGlobal_strctDataLogger(ia).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(ia).sDLChannelValueFormat = "0.0000"
 
-                        Case "ActualValue B"
+                        Case "ActualValue B "
 
                             FriendGlobal_strctDataLogger(ia).dDLCurrentChannelValue = frmMFU.UserControl_MFURemoteControl.pdPSUActualValueB
                             FriendGlobal_strctDataLogger(ia).sDLChannelUnit = "V"
@@ -966,7 +966,7 @@ Module mod_USIDecoder_MFU_SE_7_1
                             FriendGlobal_strctDataLogger(ia).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(ia).sDLChannelValueFormat = "0.0000"
 
-                        Case "Controller1 ActualValue"
+                        Case "Controller1 ActualValue "
 
                             FriendGlobal_strctDataLogger(ia).dDLCurrentChannelValue = frmMFU.MuxControlActualValue1.pdValueToBeShownInLiveView
                             FriendGlobal_strctDataLogger(ia).sDLChannelUnit = "V"

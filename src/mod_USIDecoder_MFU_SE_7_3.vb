@@ -633,50 +633,50 @@ Module mod_USIDecoder_MFU_SE_7_3
                     ' A channel name must equal one of these literals, including the comma decimal
                     ' separators. A slot with any other name keeps its previous value.
                     Select Case FriendGlobal_strctDataLogger(iCounter).sDLCurrentChannelName
-                        Case = "+1,2V Supply"
+                        Case = "+1,2V supply"
                             FriendGlobal_strctDataLogger(iCounter).dDLCurrentChannelValue = frmModule.FriendClass_dModuleDigitalPowerPos1_2V
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelValueFormat = "0.00"
-                        Case = "+2,5V Supply"
+                        Case = "+2,5V supply"
                             FriendGlobal_strctDataLogger(iCounter).dDLCurrentChannelValue = frmModule.FriendClass_dModuleDigitalPowerPos2_5V
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelValueFormat = "0.00"
-                        Case = "+3,3V Supply"
+                        Case = "+3,3V supply"
                             FriendGlobal_strctDataLogger(iCounter).dDLCurrentChannelValue = frmModule.FriendClass_dModuleDigitalPowerPos3_3V
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelValueFormat = "0.00"
-                        Case = "+5,0V Supply"
+                        Case = "+5,0V supply"
                             FriendGlobal_strctDataLogger(iCounter).dDLCurrentChannelValue = frmModule.FriendClass_dModuleDigitalPowerPos5_0V
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelValueFormat = "0.00"
-                        Case = "+12,0V Supply"
+                        Case = "+12,0V supply"
                             FriendGlobal_strctDataLogger(iCounter).dDLCurrentChannelValue = frmModule.FriendClass_dModuleAnalogPowerPos12_0V
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelValueFormat = "0.00"
-                        Case = "-12,0V Supply"
+                        Case = "-12,0V supply"
                             FriendGlobal_strctDataLogger(iCounter).dDLCurrentChannelValue = frmModule.FriendClass_dModuleAnalogPowerNeg12_0V
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelValueFormat = "0.00"
-                        Case = "PAD1 Supply"
+                        Case = "PAD1 supply"
                             FriendGlobal_strctDataLogger(iCounter).dDLCurrentChannelValue = frmModule.FriendClass_dModulePowerPad1
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelValueFormat = "0.00"
-                        Case = "PAD2 Supply"
+                        Case = "PAD2 supply"
                             FriendGlobal_strctDataLogger(iCounter).dDLCurrentChannelValue = frmModule.FriendClass_dModulePowerPad2
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelValueFormat = "0.00"
 
                         ' Temperatures are whole numbers from a single byte, which is why the
                         ' format is "00".
-                        Case = "Temperature Environment"
+                        Case = "Temperature environment"
                             FriendGlobal_strctDataLogger(iCounter).dDLCurrentChannelValue = frmModule.FriendClass_dEnvirementTemperatureValue
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelUnit = "°C"
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelValueFormat = "00"
-                        Case = "Temperature DCDC Conv."
+                        Case = "Temperature DCDC conv."
                             FriendGlobal_strctDataLogger(iCounter).dDLCurrentChannelValue = frmModule.FriendClass_dDCDCConverterTemperatureValue
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelUnit = "°C"
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelValueFormat = "00"
-                        Case = "Temperature Regulator"
+                        Case = "Temperature regulator"
                             FriendGlobal_strctDataLogger(iCounter).dDLCurrentChannelValue = frmModule.FriendClass_dRegulatorTemperatureValue
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelUnit = "°C"
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelValueFormat = "00"
@@ -687,7 +687,7 @@ Module mod_USIDecoder_MFU_SE_7_3
                             FriendGlobal_strctDataLogger(iCounter).dDLCurrentChannelValue = frmModule.UserControl_MFURemoteControl.pdPSUActualValueA
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelValueFormat = "0.0000"
-                        Case = "ActualValue B"
+                        Case = "ActualValue B "
                             FriendGlobal_strctDataLogger(iCounter).dDLCurrentChannelValue = frmModule.UserControl_MFURemoteControl.pdPSUActualValueB
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelValueFormat = "0.0000"
@@ -696,7 +696,7 @@ Module mod_USIDecoder_MFU_SE_7_3
                             FriendGlobal_strctDataLogger(iCounter).dDLCurrentChannelValue = frmModule.MuxControlSetValue1.pdValueToBeShownInLiveView
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelValueFormat = "0.0000"
-                        Case = "Controller1 ActualValue"
+                        Case = "Controller1 ActualValue "
                             FriendGlobal_strctDataLogger(iCounter).dDLCurrentChannelValue = frmModule.MuxControlActualValue1.pdValueToBeShownInLiveView
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelUnit = "V"
                             FriendGlobal_strctDataLogger(iCounter).sDLChannelValueFormat = "0.0000"

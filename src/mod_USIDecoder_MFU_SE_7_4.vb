@@ -894,56 +894,56 @@ Module mod_USIDecoder_MFU_SE_7_4
                     ' the supply names. A channel whose name matches no Case keeps its previous
                     ' value, unit and format.
                     Select Case mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLCurrentChannelName
-                        Case "+1,2V Supply"
+                        Case "+1,2V supply"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).dDLCurrentChannelValue = frm_MFUSelectAFR_actual.FriendClass_dModuleDigitalPowerPos1_2V
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelValueFormat = "0.00"
-                        Case "+2,5V Supply"
+                        Case "+2,5V supply"
 
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).dDLCurrentChannelValue = frm_MFUSelectAFR_actual.FriendClass_dModuleDigitalPowerPos2_5V
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelValueFormat = "0.00"
-                        Case "+3,3V Supply"
+                        Case "+3,3V supply"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).dDLCurrentChannelValue = frm_MFUSelectAFR_actual.FriendClass_dModuleDigitalPowerPos3_3V
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelValueFormat = "0.00"
-                        Case "+5,0V Supply"
+                        Case "+5,0V supply"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).dDLCurrentChannelValue = frm_MFUSelectAFR_actual.FriendClass_dModuleDigitalPowerPos5_0V
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelValueFormat = "0.00"
-                        Case "+12,0V Supply"
+                        Case "+12,0V supply"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).dDLCurrentChannelValue = frm_MFUSelectAFR_actual.FriendClass_dModuleAnalogPowerPos12_0V
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelValueFormat = "0.00"
 
-                        Case "-12,0V Supply"
+                        Case "-12,0V supply"
                             ' The two 12 V channels carry the factor 11 applied at decode time.
                             ' The pad and digital supply channels are the unscaled 10/32768
                             ' conversion.
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).dDLCurrentChannelValue = frm_MFUSelectAFR_actual.FriendClass_dModuleAnalogPowerNeg12_0V
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelValueFormat = "0.00"
-                        Case "PAD1 Supply"
+                        Case "PAD1 supply"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).dDLCurrentChannelValue = frm_MFUSelectAFR_actual.FriendClass_dModulePowerPad1
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelValueFormat = "0.00"
-                        Case "PAD2 Supply"
+                        Case "PAD2 supply"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).dDLCurrentChannelValue = frm_MFUSelectAFR_actual.FriendClass_dModulePowerPad2
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelValueFormat = "0.00"
                         ' Each temperature comes from two hex digits of FSP053 with no conversion,
                         ' so it is a whole number from 0 to 255; &H1E is 30 °C. This is why the
                         ' format is "00".
-                        Case "Temperature Environment"
+                        Case "Temperature environment"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).dDLCurrentChannelValue = frm_MFUSelectAFR_actual.FriendClass_dEnvirementTemperatureValue
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelUnit = "°C"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelValueFormat = "00"
-                        Case "Temperature DCDC Conv."
+                        Case "Temperature DCDC conv."
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).dDLCurrentChannelValue = frm_MFUSelectAFR_actual.FriendClass_dDCDCConverterTemperatureValue
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelUnit = "°C"
 
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelValueFormat = "00"
-                        Case "Temperature Regulator"
+                        Case "Temperature regulator"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).dDLCurrentChannelValue = frm_MFUSelectAFR_actual.FriendClass_dRegulatorTemperatureValue
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelUnit = "°C"
 
@@ -957,7 +957,7 @@ Module mod_USIDecoder_MFU_SE_7_4
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).dDLCurrentChannelValue = frm_MFUSelectAFR_actual.UserControl_MFURemoteControl.pdPSUActualValueA
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelValueFormat = "0.0000"
-                        Case "ActualValue B"
+                        Case "ActualValue B "
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).dDLCurrentChannelValue = frm_MFUSelectAFR_actual.UserControl_MFURemoteControl.pdPSUActualValueB
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelValueFormat = "0.0000"
@@ -965,7 +965,7 @@ Module mod_USIDecoder_MFU_SE_7_4
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).dDLCurrentChannelValue = frm_MFUSelectAFR_actual.MuxControlSetValue1.pdValueToBeShownInLiveView
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelValueFormat = "0.0000"
-                        Case "Controller1 ActualValue"
+                        Case "Controller1 ActualValue "
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).dDLCurrentChannelValue = frm_MFUSelectAFR_actual.MuxControlActualValue1.pdValueToBeShownInLiveView
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(iColcount).sDLChannelValueFormat = "0.0000"
