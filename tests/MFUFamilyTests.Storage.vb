@@ -215,17 +215,9 @@ Partial Public Class MFUFamilyTests
     <Fact>
     Public Sub DataLoggerChannelChosenOnTheMFUIsReadAndFilled()
         Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_LWL_7_0)
-        Dim uc As uc_DataLogger = Find(Of uc_DataLogger)(frm, "UserControl_DataLogger")
-        OnItsTab(Find(Of ACU_Controls.MuxControl)(uc, "mxctrl_DataLogger04")).psMuxSelectedItem = "-12,0V supply"
+        ChooseAndFetch(frm, 4, "-12,0V supply")
         Assert.True(mod_Variables.FriendGlobal_strctDataLogger(4).bDLChannelInUse)
-        Assert.Equal(vbCrLf & vbCrLf & "This channel is used by this module.", Find(Of Label)(uc, "lbl_mxctrl_DataLogger04").Text)
-
-        mod_Variables.ProjectWideVariables.bDataLoggerCapturesData = True
-        Try
-            mod_Events.mod_Event_Induce_frm_xxx_ToFetchDataFor_frmDataLogger(Nothing, EventArgs.Empty)
-        Finally
-            mod_Variables.ProjectWideVariables.bDataLoggerCapturesData = False
-        End Try
+        Assert.Equal(vbCrLf & vbCrLf & "This channel is used by this module.", Find(Of Label)(Find(Of uc_DataLogger)(frm, "UserControl_DataLogger"), "lbl_mxctrl_DataLogger04").Text)
         Request("RD", "FSP050_SupplyMonitoring")
         HandReply(&H32, "F209" & New String("0"c, 28))
 
