@@ -237,6 +237,8 @@ Partial Friend Class frm_NC_TestFacility_7_1
                         ' match the same name.
                         If FriendGlobal_strctDataLogger(DataloggerChannel).sDLCurrentChannelName.Contains("supply") Then
                             mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP050_SupplyMonitoring", "")
+                        ElseIf FriendGlobal_strctDataLogger(DataloggerChannel).sDLCurrentChannelName.Contains("Temperature ext. sensor") Then
+                            mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP066_ADT7410Temperatures", "")
                         ElseIf FriendGlobal_strctDataLogger(DataloggerChannel).sDLCurrentChannelName.Contains("Temperature") Then
                             mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP053_ModuleTemperatures", "")
                         ElseIf FriendGlobal_strctDataLogger(DataloggerChannel).sDLCurrentChannelName.Contains("Interl. CH") Then
@@ -247,8 +249,6 @@ Partial Friend Class frm_NC_TestFacility_7_1
                             mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP079_Controller_Values", "")
                         ElseIf FriendGlobal_strctDataLogger(DataloggerChannel).sDLCurrentChannelName.Contains("Controller2") Then
                             mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP089_Controller_Values", "")
-                        ElseIf FriendGlobal_strctDataLogger(DataloggerChannel).sDLCurrentChannelName.Contains("Temperature ext. sensor") Then
-                            mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP066_ADT7410Temperatures", "")
                         ElseIf FriendGlobal_strctDataLogger(DataloggerChannel).sDLCurrentChannelName.Contains("Waterflow") Then
                             mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP100_WaterFlowValues", "")
                         End If

@@ -98,6 +98,17 @@ Partial Public Class MFUFamilyTests
         Assert.Equal("1,20", mod_Variables.FriendGlobal_strctDataLogger(2).dDLCurrentChannelValue.ToString("0.00"))
         Assert.Equal("V", mod_Variables.FriendGlobal_strctDataLogger(2).sDLChannelUnit)
     End Sub
+
+    ' An external temperature sensor channel of the NC test facility reads the sensors (FSP066), not the module
+    ' temperatures that the broader "Temperature" names read.
+    <Fact>
+    Public Sub NCTestFacilityExternalSensorChannelReadsTheSensors()
+        Dim frm As Form = OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_NC_TestFacility_7_1, 5, 5)
+        ChooseAndFetch(frm, 3, "Temperature ext. sensor 1")
+
+        Request("RD", "FSP066_ADT7410Temperatures")
+        Assert.DoesNotContain(lstRequests, Function(r) r.sFSPNr = "FSP053_ModuleTemperatures")
+    End Sub
 #End Region
 
 End Class
