@@ -19,6 +19,10 @@ Partial Class frm_WICM_7_0
             pbchk_AddConfigurationToParameters = chk_AddConfigurationToParameters.Checked
         End Get
     End Property
+
+    Private Sub chk_AddConfigurationToParameters_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_AddConfigurationToParameters.CheckedChanged
+        frm_Main.frm_Main_ChangeToolStripForModuleDirectAccessItemBackColor(strctModulePosition.iUSINr, strctModulePosition.iModuleNr, chk_AddConfigurationToParameters.Checked)
+    End Sub
   
     '*******************************************************************************
     Private Sub LoadThisForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) _
@@ -129,7 +133,33 @@ Partial Class frm_WICM_7_0
         Dim tmpChar As String = ""
         'first: Write water flow configuration.
         WriteFSP063_SetWaterFlowConfiguration()
+        SendControllerConfigTabParameters()
+        '****************************************************************************************************
+        ' FSP113, Level-1 -- USI High Speed Transfer Channel Config.
+        WriteFSP113_HS_TransferChannelCfg()
+        '****************************************************************************************************
+        ' FSP011 -- Interlock definition:
+        WriteFSP011_InterlockMasksConfiguration()
+    End Sub
 
+    Private Sub btn_WriteControllerConfigurationIntoRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteControllerConfigurationIntoRAM.Click
+        SendControllerConfigTabParameters()
+    End Sub
+
+    Private Sub btn_WriteSetValueA_Click() Handles btn_WriteSetValueA.Click
+        ' 5.122274161577754E-09 equals 11 / 2^31, the step of a signed 32-bit value spanning -11 to 11 V.
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueA.Text), 6, 11, -11, 32, 5.122274161577754E-09))
+    End Sub
+
+    Private Sub btn_WriteSetValueB_Click() Handles btn_WriteSetValueB.Click
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueB.Text), 6, 11, -11, 32, 5.122274161577754E-09))
+    End Sub
+
+    ''' <summary>
+    ''' Sends the controller tab: the multiplexers, multipliers, PI settings, limits and comparators of
+    ''' both controllers, the adder and the water valve.
+    ''' </summary>
+    Private Sub SendControllerConfigTabParameters()
         '****************************************************************************************************
         ' Def of FSP No 70 - Controller1_InputSourceSelection
         ' Mux0: set value.
@@ -222,12 +252,6 @@ Partial Class frm_WICM_7_0
                                           & mod_Convert_LongToHexString(Multiplexer, 1) _
                                           & MuxControlWaterValve.f_sMuxSelectedIndexAsHexValue _
                                           & Mid(WaterValveControl.f_sFSPxxx_WaterValveControlValues, 3, 28))
-        '****************************************************************************************************
-        ' FSP113, Level-1 -- USI High Speed Transfer Channel Config.
-        WriteFSP113_HS_TransferChannelCfg()
-        '****************************************************************************************************
-        ' FSP011 -- Interlock definition:
-        WriteFSP011_InterlockMasksConfiguration()
     End Sub
 
 #Region "Environment data, water flow and interlock list"
@@ -809,6 +833,44 @@ Partial Class frm_WICM_7_0
             End Select
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Queues the reads of the open tab's live view, as the other module forms do: not while the
+    ''' device is closed, the MFU flash is programmed or parameters are being written, skipping as
+    ''' many ticks as the send buffer is full in percent, and only while this form is the active, not
+    ''' minimized window of a connected module that matches its definition.
+    ''' </summary>
+    Private Sub Timer500ms_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer500ms.Tick
+        If ProjectWideVariables.bFT_DeviceOpen = True And FriendGlobal_bMFUFlashProgrammingActive = False And Not ProjectWideVariables.bCurrentlyWritingParametersIntoUSBSendBuffer Then
+            If iSkipTimerExecutionCounter >= FriendGlobal_iUSBSendingBufferFilledInPercent Then
+                iSkipTimerExecutionCounter = 0
+
+                If Me.WindowState <> FormWindowState.Minimized And GetActiveWindow() = Me.Handle And Convert.ToBoolean(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And enum_eModuleAttributes.ModuleUpToDate) Then
+                    Select Case Tab_Control_Select.SelectedTab.Name
+                        Case TabEnvironmentData.Name
+                            If chk_EnvironmentLiveView.Checked = True Then
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP001_ModuleStatus", "")
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP053_ModuleTemperatures", "")
+                            End If
+
+                        Case TabInterlockConfiguration.Name
+                            If InterlocklistControl.pbchk_LiveView_Checked = True Then
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP004_ModuleInterlocks", "")
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP005_InterlocksEnable", "")
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP064_WaterFlowValues", "")
+                            End If
+
+                        Case TabWaterflowConfigurationData.Name
+                            If chk_WaterFlowLiveView.Checked = True Then
+                                mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP064_WaterFlowValues", "")
+                            End If
+                    End Select
+                End If
+            Else
+                iSkipTimerExecutionCounter += 1
+            End If
+        End If
     End Sub
 
 #End Region

@@ -172,6 +172,26 @@ Public Class TS1ZFCFamilyTests
         ' water flow interlocks start out not captured.
         Assert.Equal("000000" & "0AAAAA" & "0AAAAA", Request("FSP011_ModuleInterlocksMask_n").sOptFSPData)
     End Sub
+
+    <Fact>
+    Public Sub WICM_WritesSetValuesAndTheControllerTab()
+        Dim frm As frm_WICM_7_0 = OpenForm(enum_PCAModuleTypeNumber.cPCAModuleType_WICM_7_0, 8, 1)
+        frm.tbo_SetValueA.Text = "5"
+        frm.tbo_SetValueB.Text = "-5"
+        frm.MuxControlActualValue1.piMuxSelectedIndex = 5
+        frm.MuxControlSetValue1.piMuxSelectedIndex = 2
+        Press(frm.btn_WriteSetValueA)
+        Press(frm.btn_WriteSetValueB)
+        Press(frm.btn_WriteControllerConfigurationIntoRAM)
+        ' 5 V and -5 V on the 32-bit scale of 11 V / 2^31 are 0x3A2E8BA3 and 0xC5D1745D; the top six digits go out.
+        Assert.Equal("3A2E8B", Request("FSP030_SetValue_A").sOptFSPData)
+        Assert.Equal("C5D174", Request("FSP031_SetValue_B").sOptFSPData)
+        ' No inversion, then the actual value's and the set value's source.
+        Assert.Equal("0052", Request("FSP070_Controller_1_InputSourceSelectionMultiplexer").sOptFSPData)
+        Assert.Equal("WR", Request("FSP102_WaterValve_Config").sRDWR)
+        ' The controller tab only: no interlock masks.
+        Assert.DoesNotContain(lstRequests, Function(r) r.sFSPNr.StartsWith("FSP011"))
+    End Sub
 #End Region
 
 #Region "decoders"
@@ -196,6 +216,26 @@ Public Class TS1ZFCFamilyTests
             Assert.Equal("0000X28A", frm.Controls.Find("lbl_ExtesionModuleID_X28", True)(0).Text)
             Assert.Equal("00000007", frm.Controls.Find("lbl_ComparatorModuleSN7", True)(0).Text)
         Next
+    End Sub
+
+    <Fact>
+    Public Sub WICM_LiveViewAsksForTheTemperaturesAndShowsThem()
+        Dim frm As frm_WICM_7_0 = OpenForm(enum_PCAModuleTypeNumber.cPCAModuleType_WICM_7_0, 8, 2)
+        ' Live view runs for a connected module that matches its definition, in a window that is not minimized.
+        FriendGlobal_strctModuleInfo(8, 2).iAttributes = enum_eModuleAttributes.ModuleUpToDate
+        FriendGlobal_iUSBSendingBufferFilledInPercent = 0
+        frm.WindowState = FormWindowState.Normal
+        frm.Tab_Control_Select.SelectedTab = frm.TabEnvironmentData
+        frm.chk_EnvironmentLiveView.Checked = True
+        Dim swWaited As Stopwatch = Stopwatch.StartNew()
+        While Not lstRequests.Exists(Function(r) r.sFSPNr = "FSP053_ModuleTemperatures") And swWaited.ElapsedMilliseconds < 3000
+            Application.DoEvents()
+        End While
+        Assert.Equal("RD", Request("FSP053_ModuleTemperatures").sRDWR)
+        ' Environment, FPGA and regulator temperature: 30, 40 and 50 °C.
+        DecodeUSIString(Frame(8, 2, 53, "001E2832"))
+        Assert.Equal("30°C", frm.lbl_EnvironmentTemperatureValue.Text)
+        Assert.Equal("50°C", frm.lbl_RegulatorTemperatureValue.Text)
     End Sub
 #End Region
 
