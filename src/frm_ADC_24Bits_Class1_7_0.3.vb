@@ -116,6 +116,11 @@ Partial Friend Class frm_ADC_24Bits_Class1_7_0
         Call mod_Functions_RemoveCommonHandlers(Me, _handler)
     End Sub
 
+    Private Sub evt_UserControl_ADCCalibration_evt_WriteIntoUSBSendBuffer(ByVal sender As Object, ByVal e As ACU_Controls.USICommunication) Handles UserControl_ADCCalibration.evt_WriteIntoUSBSendBuffer
+        ' Requests from the calibration control are passed on unchanged to the shared send buffer.
+        mod_Events.mod_Events_WriteIntoUSBSendBuffer(e.sRDWR, e.iUSINr, e.iModuleNr, e.sFSPNr, e.sOptFSPData)
+    End Sub
+
 
     '#######################################################################################################################
     '## Form completely loaded

@@ -712,7 +712,7 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_1
 
     End Sub
 
-    Private Sub btn_SetTempContrPIConfiguration_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_SetTempContrPIConfiguration.Click
+    Private Sub btn_SetTempContrPIConfiguration_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_SetTempContrPIConfiguration.Click, btn_SendTempContrConfig.Click
 
         ' Resends the setpoint from the text box first, so the set value is queued ahead of the
         ' limits and the PI settings. The handler ignores its sender and e arguments.

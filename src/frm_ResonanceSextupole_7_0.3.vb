@@ -407,6 +407,12 @@ Partial Class frm_ResonanceSextupole_7_0
         Next
     End Sub
 
+    ''' <summary>Writes the interlock masks (FSP011) of the interlock list.</summary>
+    Private Sub btn_WriteInterlockConfigurationIntoModuleRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteInterlockConfigurationIntoModuleRAM.Click
+        mod_Events_WriteIntoUSBSendBuffer(Me, New ACU_Controls.USICommunication("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP011_ModuleInterlocksMask_n", _
+                                                                               mod_Functions_GenerateCaptureInterlockMasks(InterlocklistControlVII_7_1, ciNumberOfModuleInterlocks)))
+    End Sub
+
 #End Region
 
 #Region "Power Stage Control"

@@ -382,6 +382,34 @@ Partial Module mod_Functions
         Return 0
     End Function
 
+    ''' <summary>
+    ''' The two capture masks of FSP011 for an interlock list longer than a Long holds, as the ADC 24 bits
+    ''' forms write them: memorized mask first, then pending mask, one bit an interlock and the highest
+    ''' interlock first; a set bit is an interlock whose capture is switched off.
+    ''' </summary>
+    Friend Function mod_Functions_GenerateCaptureInterlockMasks(ByVal InterlocklistControl As ACU_Controls.InterlocklistControlVII_7_1, _
+                                                                ByVal iNumberOfInterlocks As Integer) As String
+        Dim sCaptureMemorizedInterlockMask As String = ""
+        Dim sCapturePendingInterlockMask As String = ""
+        Dim lCaptureMemorizedInterlockNibble As Long = 0
+        Dim lCapturePendingInterlockNibble As Long = 0
+
+        For iInterlockBit As Integer = iNumberOfInterlocks - 1 To 0 Step -1
+            InterlocklistControl.piInterlockBitIndex = iInterlockBit
+            InterlocklistControl.ReadInterlockDataFromInterlockList(-1)
+            lCaptureMemorizedInterlockNibble += mod_Functions_GenerateBitValue(iInterlockBit Mod 4, Not InterlocklistControl.pbCaptureMemorizedInterlock)
+            lCapturePendingInterlockNibble += mod_Functions_GenerateBitValue(iInterlockBit Mod 4, Not InterlocklistControl.pbCapturePendingInterlock)
+            ' Four interlocks make one hex digit.
+            If iInterlockBit Mod 4 = 0 Then
+                sCaptureMemorizedInterlockMask &= mod_Convert_LongToHexString(lCaptureMemorizedInterlockNibble, 1)
+                sCapturePendingInterlockMask &= mod_Convert_LongToHexString(lCapturePendingInterlockNibble, 1)
+                lCaptureMemorizedInterlockNibble = 0
+                lCapturePendingInterlockNibble = 0
+            End If
+        Next
+        Return sCaptureMemorizedInterlockMask & sCapturePendingInterlockMask
+    End Function
+
 
     ''' <summary>
     ''' Extract 4bit value of higher value and convert it to the value

@@ -155,6 +155,47 @@ Public Class ADCFamilyTests
     End Sub
 #End Region
 
+#Region "Temperature controller, calibration control and interlock masks"
+    ' The temperature controller's send button sends what its PI configuration button sends, starting with the set
+    ' value: 25 °C is (25 + 40) / 165 * 65536 = 0x64D9.
+    <Fact>
+    Public Sub ADC24BitClass2_7_1_SendsTheTemperatureControllerConfiguration()
+        Dim frm As Form = OpenModuleForm("cPCAModuleType_ADC24BitsClass2_7_1", 6, 1)
+        Find(Of TextBox)(frm, "tbo_SetValue_A").Text = "25"
+        Press(frm, "btn_SendTempContrConfig")
+        Assert.Equal("64D900", Request("WR", "FSP030_SetValue_A").sOptFSPData)
+        Assert.Equal(6, Request("WR", "FSP073_Controller1_Limits").iUSINr)
+        Assert.Equal(1, Request("WR", "FSP074_Controller1_PI_Settings").iModuleNr)
+        Request("WR", "FSP075_Controller1_I_Part_ComparatorLimits")
+    End Sub
+
+    ' The calibration control's requests reach the send buffer: 8x average (3) with outliers removed (16) is 0x13.
+    <Fact>
+    Public Sub ADC24BitClass1CalibrationControlSendsItsAverageSettings()
+        Dim frm As Form = OpenModuleForm("cPCAModuleType_ADC24BitsClass1_7_0", 6, 2)
+        Find(Of ComboBox)(frm, "cbo_ADCAverageDetermination").SelectedIndex = 3
+        Find(Of CheckBox)(frm, "chk_RemoveOutliers").Checked = True
+        Press(frm, "btn_SetAverageDeterminationSettings")
+        Dim r = Request("WR", "FSP060_ADC_Configuration")
+        Assert.Equal("13", r.sOptFSPData)
+        Assert.Equal(2, r.iModuleNr)
+    End Sub
+
+    ' The interlock masks of the sextupole and gamma-t forms: memorized, then pending, one bit an interlock of the list
+    ' (192, 128 and 80); all interlocks are captured at the start, so no bit is set.
+    <Theory>
+    <InlineData("cPCAModuleType_ResonanceSextupole_7_1", 6, 3, 192)>
+    <InlineData("cPCAModuleType_ChromaticitySextupole_7_0", 6, 4, 128)>
+    <InlineData("cPCAModuleType_Gamma_t_Jump_7_0", 6, 5, 80)>
+    Public Sub SextupoleAndGammaFormsWriteTheirInterlockMasks(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal iInterlocks As Integer)
+        Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
+        Press(frm, "btn_WriteInterlockConfigurationIntoModuleRAM")
+        Dim r = Request("WR", "FSP011_ModuleInterlocksMask_n")
+        Assert.Equal(New String("0"c, 2 * iInterlocks \ 4), r.sOptFSPData)
+        Assert.Equal(iModuleNr, r.iModuleNr)
+    End Sub
+#End Region
+
 #Region "Decoders"
     ' mod_USIDecoder_FPGAQuD_7_0: FSP070 carries the DAC 1 threshold in 5 hex digits of 5 V / (2^20 - 1); &H80000 is 2.5 V.
     <Fact>
