@@ -106,7 +106,7 @@ Partial Class frm_NC_TestFacility_7_1
     ''' The comparator channels sit on the even bits 0, 2, 4, 6 and 8. This leaves
     ''' piInterlockBitIndex at 8, so callers must set it again before using the control.
     ''' </summary>
-    Private Sub InterlocklistUpdate()
+    Private Sub InterlocklistUpdate() Handles InterlocklistControl.UpdateInterlockList
         'Update the 5 comparator boxes
         InterlocklistControl.piInterlockBitIndex = 0
         InterlocklistControl.ReadInterlockDataFromInterlockList(-1)

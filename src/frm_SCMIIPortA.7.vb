@@ -19,6 +19,12 @@ Partial Friend Class frm_SCMIIPortA
         My.Forms.frm_Main.frm_Main_ChangeToolStripForModuleDirectAccessItemBackColor(strctModulePosition.iUSINr, strctModulePosition.iModuleNr, chk_AddConfigurationToParameters.Checked)
     End Sub
 
+    Private Sub tbo_ModuleName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbo_ModuleName.TextChanged
+        ' The prefix is the module name, a space, then the USI and module numbers in hex without
+        ' padding. Example: name "SCM", USI 10 and module 3 give "SCM A3".
+        InterlocklistControl.psInterlockNamePreFix = tbo_ModuleName.Text.ToString & " " & strctModulePosition.iUSINr.ToString("X0") & strctModulePosition.iModuleNr.ToString("X0")
+    End Sub
+
     Private Sub btn_WriteConfigurationIntoModuelRAM_Click() Handles btn_WriteConfigurationIntoModuelRAM.Click
         SendModuleParameters(False)
     End Sub

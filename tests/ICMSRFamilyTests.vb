@@ -194,6 +194,16 @@ Public Class ICMSRFamilyTests
         DecodeUSIString(Frame(6, 5, 66, "00" & "0000" & "0000" & "0000" & "0C80"))
         Assert.Equal("24,9°C", frm.lbl_ExtTempSensor_A.Text)
     End Sub
+
+    <Fact>
+    Public Sub NC_TestFacility_7_1_ComparatorNameFollowsARenamedInterlock()
+        Dim frm As frm_NC_TestFacility_7_1 = OpenForm(enum_PCAModuleTypeNumber.cPCAModuleType_NC_TestFacility_7_1, 7, 7)
+        BringToFront(frm.InterlocklistControl)
+        ' The user selects the first entry (comparator channel 1) and types its new displayed name.
+        frm.InterlocklistControl.Controls.OfType(Of ListView)().Single().Items(0).Selected = True
+        frm.InterlocklistControl.Controls.OfType(Of Panel)().SelectMany(Function(pnl) pnl.Controls.OfType(Of TextBox)()).First().Text = "Coolant in"
+        Assert.Equal("Coolant in", frm.lbl_ComparatorNameCH1.Text)
+    End Sub
 #End Region
 
 #Region "rules and error paths"

@@ -281,6 +281,14 @@ Public Class PSMSCMFamilyTests
         Assert.True(DirectCast(frm, Ichk_AddConfigurationToParameters).pbchk_AddConfigurationToParameters)
     End Sub
 
+    ' The interlock names start with the module name and the module's position (USI 10, module 3: "A3").
+    <Fact>
+    Public Sub SCMIIInterlockNamePrefixFollowsTheModuleName()
+        Dim frm As frm_SCMIIPortA = DirectCast(OpenModuleForm("cPCAModuleType_SCMIIPortA", 10, 3), frm_SCMIIPortA)
+        frm.tbo_ModuleName.Text = "Septum"
+        Assert.Equal("Septum A3", frm.InterlocklistControl.psInterlockNamePreFix)
+    End Sub
+
     ' SendModuleParameters writes the form's configuration, ending with the DAC settings.
     <Fact>
     Public Sub SendModuleParametersWritesTheConfiguration()
