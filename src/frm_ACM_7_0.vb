@@ -39,6 +39,7 @@ Friend Class frm_ACM_7_0
             InterlocklistControl.pbInterlockBitIsInUse = True
             InterlocklistControl.AddNewInterlockToInterlockList()
         Next iBit
+        InterlocklistControl.DrawInterlockListNew()
         chk_AddConfigurationToParameters.Checked = True
     End Sub
     Private Sub ShowThisFormForTheFirstTime_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown

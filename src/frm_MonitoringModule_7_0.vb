@@ -134,6 +134,7 @@ Partial Friend Class frm_MonitoringModule_7_0
             InterlocklistControl.pdInterlockComparatorThresholdSetValue = 0.0
             InterlocklistControl.AddNewInterlockToInterlockList()
         Next iBit
+        InterlocklistControl.DrawInterlockListNew()
         chk_AddConfigurationToParameters.Checked = True
         AddHandler mod_Events.evt_modEvents_ForwardReadFSPData, AddressOf EvaluateResponseOfReadFSPxx_Event
         mod_Functions.mod_Functions_AddCommonHandlers(Me, _handler)

@@ -40,6 +40,7 @@ Friend Class frm_WMEPSU
             InterlocklistControl.pbInterlockBitIsInUse = True
             InterlocklistControl.AddNewInterlockToInterlockList()
         Next iBit
+        InterlocklistControl.DrawInterlockListNew()
         chk_AddConfigurationToParameters.Checked = True
         TimerXXXms.Enabled = True
     End Sub

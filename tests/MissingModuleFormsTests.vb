@@ -74,6 +74,16 @@ Public Class MissingModuleFormsTests
     End Sub
 
     <Fact>
+    Public Sub InterlockListsShowTheirEntriesOnceOpened()
+        For Each iType As enum_PCAModuleTypeNumber In {enum_PCAModuleTypeNumber.cPCAModuleType_ACM_7_0, enum_PCAModuleTypeNumber.cPCAModuleType_WMEPSU, enum_PCAModuleTypeNumber.cPCAModuleType_SMM_7_0}
+            Dim frm As Form = OpenModuleForm(1, 6, iType)
+            Dim lvwInterlocks As ListView = frm.Controls.Find("InterlocklistControl", True)(0).Controls.OfType(Of ListView)().Single()
+            Assert.Equal("Interlock_05", lvwInterlocks.Items(5).SubItems(1).Text)
+            CloseModuleForm(frm)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub PlainModuleFormsNameThemselvesAsTheDispatchDoes()
         For Each iType As enum_PCAModuleTypeNumber In {enum_PCAModuleTypeNumber.cPCAModuleType_GE_SIS100, enum_PCAModuleTypeNumber.cPCAModuleType_HSDataChannel_7_0}
             Dim frm As Form = OpenModuleForm(1, 5, iType)
