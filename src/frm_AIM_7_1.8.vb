@@ -352,29 +352,6 @@ Partial Friend Class frm_AIM_7_1
 
     End Sub
 
-    ''' <summary>
-    ''' There is no Handles clause, but the signature fits an EventHandler, so it can be attached at
-    ''' run time. Each call only queues read requests, and replies come back through the USB buffer
-    ''' handling.
-    ''' </summary>
-    Private Sub ReadBackModuleConfiguration(ByVal sender As Object, ByVal e As EventArgs)
-
-        ' Reads pass an empty data string, and only writes carry a payload.
-        mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", "") 'Current ADC Measurement
-
-        mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP061_ADCCalibrationGAIN", "")
-        mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP062_ADCCalibrationOFFSET", "")
-        mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP060_AverageDetermination", "")
-
-        mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP073_Controller1_Limits", "")
-        mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP074_Controller1_PI_Settings", "")
-
-        mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP095_ComparatorControl", "")
-        mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP096_Comparator_HystersisValue", "")
-
-
-    End Sub
-
 Private Sub tbo_ModuleName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_ModuleName.TextChanged
     ' The prefix is the name, a space, then USI and module numbers as hex with no separator. For
     ' example, name "AIM", USI 1 and module 10 give "AIM 1A". Each number takes one digit only

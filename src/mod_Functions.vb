@@ -31,10 +31,6 @@ Partial Module mod_Functions
     End Function
 
     ' Short names, as the decoders and forms of the older module versions call these functions
-    Friend Function StringRight(ByVal sString As String, ByVal iLength As Integer) As String
-        Return mod_Functions_StringRight(sString, iLength)
-    End Function
-
     Friend Function CheckSmallerZero(ByVal Value As Integer) As Integer
         Return mod_Functions_CheckSmallerZero(Value)
     End Function
@@ -58,10 +54,6 @@ Partial Module mod_Functions
 
     Friend Function GenerateBitValue(ByVal sBitPosition As Integer, ByVal bBitValue As Boolean) As Long
         Return mod_Functions_GenerateBitValue(sBitPosition, bBitValue)
-    End Function
-
-    Friend Function ExtractNibbleAndGetItsValueAsInteger(ByVal ulInputValue As ULong, ByVal iPosOfFirstNibbleBit As Integer) As Integer
-        Return mod_Functions_ExtractNibbleAndGetItsValueAsInteger(ulInputValue, iPosOfFirstNibbleBit)
     End Function
 
     Friend Function FormSelect(ByVal iUSINr As Integer, ByVal iModuleNr As Integer) As Form
