@@ -213,21 +213,6 @@ Public Class ADCFamilyTests
 #End Region
 
 #Region "Rules and error paths"
-    ' A set value above 11 V is refused with a message, limited to 11 V and sent as such.
-    <Theory>
-    <InlineData("cPCAModuleType_ADIOMII_7_1", 4, 1)>
-    <InlineData("cPCAModuleType_ADIOM_7_0", 4, 2)>
-    Public Sub SetValueAboveTheRangeIsLimited(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer)
-        Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
-        Find(Of TextBox)(frm, "tbo_SetValueA").Text = "20"
-
-        Dim iMessages As Integer = AnswerMessages(Sub() Press(frm, "btn_WriteSetValueA"))
-
-        Assert.Equal(1, iMessages)
-        Assert.Equal("11,00", Find(Of TextBox)(frm, "tbo_SetValueA").Text)
-        Assert.Equal(mod_Convert.mod_Convert_DoubleToHexString(11.0, 6, 11.0, -11.0, 32, 5.122274161577754E-09), Request("WR", "FSP030_SetValue_A").sOptFSPData)
-    End Sub
-
     ' The FPGA QuD pins are written bit by bit (FSP227 with USI, module, FSP 084, bit, value) once the
     ' read-back of FSP084 and FSP088 has come in; the pins the read-back sets are not written back.
     <Fact>

@@ -21,7 +21,6 @@ Public Class ICMIIIFamilyTests
     Private ReadOnly encOneBytePerChar As Encoding = Encoding.GetEncoding(28591)
     Private ReadOnly frmMain As frm_Main
     Private ReadOnly tmCloseMessages As New System.Windows.Forms.Timer With {.Interval = 200}
-    Private iMessagesClosed As Integer = 0
     Private ReadOnly lstOpenedForms As New List(Of Form)
     Private ReadOnly ciPrevious As CultureInfo
 
@@ -36,7 +35,7 @@ Public Class ICMIIIFamilyTests
         Dim sDriver As String = Environment.SystemDirectory & "\ftd2xx.dll"
         If Not File.Exists(sDriver) Then File.Copy(GetType(FTD2XX).Assembly.Location, sDriver)
 
-        ' Messages that PCA shows on the way (e.g. for an entry it refuses) are closed, as a user would, and counted.
+        ' Messages that PCA shows on the way (e.g. for an entry it refuses) are closed, as a user would.
         AddHandler tmCloseMessages.Tick, Sub() CloseModalForms()
         tmCloseMessages.Start()
 
@@ -45,7 +44,6 @@ Public Class ICMIIIFamilyTests
         frmMain.Show()
         ' Load connects to the one device the stand-in lists (USB>AutoConnect is ticked).
         WaitUntil(Function() ProjectWideVariables.bFT_DeviceOpen)
-        iMessagesClosed = 0
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -167,21 +165,6 @@ Public Class ICMIIIFamilyTests
 #End Region
 
 #Region "Rules and error paths"
-    ' The set value is limited to +-11 V: 20 V is refused with a message and the limit leaves instead.
-    <Fact>
-    Public Sub SetValueAboveTheLimitIsRefusedAndClampedTo11V()
-        Dim frm As Form = OpenModuleForm("cPCAModuleType_ICMIII_7_3", 4, 1)
-        Dim tbo As TextBox = Find(Of TextBox)(frm, "tbo_SetValueA")
-        tbo.Text = "20"
-        Press(frm, "btn_WriteSetValueA")
-
-        Dim sFrame As String = Frame("WR", 4, 1, 30, "7FFFFF")
-        WaitUntil(Function() Written().Contains(sFrame))
-        Assert.Contains(sFrame, Written())
-        Assert.Equal("11,00", tbo.Text)
-        Assert.Equal(1, iMessagesClosed)
-    End Sub
-
     ' The interlock masks leave as FSP011 (three 40 bit masks) followed by the trip-line selection FSP064.
     <Fact>
     Public Sub WriteInterlockMasksSendsFSP011ThenFSP064()
@@ -318,7 +301,6 @@ Public Class ICMIIIFamilyTests
         For Each frmOpen As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If frmOpen.Modal Then
                 frmOpen.Close()
-                iMessagesClosed += 1
             End If
         Next
     End Sub

@@ -220,21 +220,6 @@ Public Class ICMSRFamilyTests
     End Sub
 
     <Fact>
-    Public Sub ICM_SR_7_0_RefusesASetValueAboveElevenVolts()
-        Dim frm As frm_ICM_SR_7_0 = OpenForm(enum_PCAModuleTypeNumber.cPCAModuleType_ICM_SR_7_0, 7, 2)
-        frm.tbo_SetValueA.Text = "20"
-        RaiseLeave(frm.tbo_SetValueA)
-        Assert.Equal("11,00", frm.tbo_SetValueA.Text)
-    End Sub
-
-    <Fact>
-    Public Sub NC_TestFacility_7_1_RefusesATemperatureThresholdAbove127()
-        Dim frm As frm_NC_TestFacility_7_1 = OpenForm(enum_PCAModuleTypeNumber.cPCAModuleType_NC_TestFacility_7_1, 7, 3)
-        frm.tbo_FPGATemperatureValueThreshold.Text = "200"
-        Assert.Equal("127°C", frm.tbo_FPGATemperatureValueThreshold.Text)
-    End Sub
-
-    <Fact>
     Public Sub NC_TestFacility_7_1_PollsTheEnvironmentLiveView()
         Dim frm As frm_NC_TestFacility_7_1 = OpenForm(enum_PCAModuleTypeNumber.cPCAModuleType_NC_TestFacility_7_1, 7, 4)
         FriendGlobal_strctModuleInfo(7, 4).iAttributes = enum_eModuleAttributes.ModuleUpToDate

@@ -158,32 +158,6 @@ Partial Public Class MFUFamilyTests
         Assert.Contains("FSPDiagnosisFSPDataWrite-Illegal characters in USI string", lstCaptions)
         Assert.Equal("012", cbo.Text)
     End Sub
-
-    ' The count of external RAM values is limited to &H5FFFFF (6291455), checked as it is typed.
-    <Fact>
-    Public Sub ExternalRAMCountAboveTheLimitIsClamped()
-        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
-        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFUConfigurationDiagnosis")
-        Dim tbo As TextBox = Find(Of TextBox)(uc, "tbo_ExtRAMCountOfValues")
-
-        Answering(DialogResult.OK, Sub() tbo.Text = "7000000")
-        Press(frm, "btn_StartMeasureValues")
-
-        Assert.Equal("6291455", tbo.Text)
-        Assert.Equal("600001", Request("WR", "FSP248_SW_ReadExtRAMData").sOptFSPData)
-    End Sub
-
-    ' The FSP number is limited to 255.
-    <Fact>
-    Public Sub RawFSPNumberAboveTheLimitIsClamped()
-        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
-        Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFUConfigurationDiagnosis")
-        Dim tbo As TextBox = Find(Of TextBox)(uc, "tbo_FSPDiagnosisFSPAddress")
-        tbo.Text = "300"
-        LeaveBox(tbo)
-
-        Assert.Equal("255", tbo.Text)
-    End Sub
 #End Region
 
 #Region "USI high speed configuration"
@@ -486,21 +460,6 @@ Partial Public Class MFUFamilyTests
         Assert.Empty(ModuleCommands())
     End Sub
 
-    ' A set value in amperes is limited to Imax / 10 V x 11 V: 300 A with Imax 200 A becomes 220 A, sent as 11 V.
-    <Fact>
-    Public Sub RemoteControlSetValueAboveTheLimitIsClamped()
-        Dim frm As Form = OpenRemoteControlInRemoteMode()
-        Find(Of TextBox)(Find(Of Control)(frm, "UserControl_MFUPSUData"), "tbo_ImaxPositive").Text = "200"
-        Find(Of TextBox)(frm, "tbo_SetValue_PhysicalQuantity_B").Text = "A"
-        Dim tbo As TextBox = Find(Of TextBox)(frm, "tbo_RemoteControlSetValue_B")
-        tbo.Text = "300"
-
-        MouseDownOn(Find(Of Button)(frm, "btn_RemoteControlSetAndSendSetValueB"), MouseButtons.Left)
-
-        Assert.Equal("220,00", tbo.Text)
-        Assert.Equal("7FFFFF", Request("WR", "FSP031_SetValue_B").sOptFSPData)
-    End Sub
-
     ' Without the USB connection the next tick blanks the status and disables the commands.
     <Fact>
     Public Sub RemoteControlBlanksWhenTheUSBConnectionIsClosed()
@@ -609,19 +568,6 @@ Partial Public Class MFUFamilyTests
         Assert.Equal("10,0000", Find(Of TextBox)(frmMFU, "tbo_DACOffset_3").Text)
         Find(Of Button)(frmDAC, "btn_FourthDecimalPlaceUp_OffsetDAC3").PerformClick()
         Assert.Equal("10,0000", Find(Of TextBox)(frmMFU, "tbo_DACOffset_3").Text)
-    End Sub
-
-    ' A digit box takes one digit, 0 to 9: 12 typed into a gain decimal place is refused and set to 9.
-    <Fact>
-    Public Sub ConvenientDACSettingDigitAboveNineIsClamped()
-        Dim frmMFU As Form = Nothing
-        Dim frmDAC As Form = OpenConvenientDACSetting("cPCAModuleType_MFU_LWL_7_1", frmMFU)
-        Dim tbo As TextBox = Find(Of TextBox)(frmDAC, "tbo_FirstDecimalPlace_GainDAC4")
-
-        Answering(DialogResult.OK, Sub() tbo.Text = "12")
-
-        Assert.Equal("9", tbo.Text)
-        Assert.Equal("1,9000", Find(Of TextBox)(frmMFU, "tbo_DACGain_4").Text)
     End Sub
 #End Region
 

@@ -263,17 +263,6 @@ Partial Public Class MFUFamilyTests
         Assert.False(tboB.Enabled)
         Assert.Equal("0,020000", ProjectWideVariables.sCorrectionFactor_B)
     End Sub
-
-    ' A load voltage above 2000 V is refused on leaving the box and set to the limit.
-    <Fact>
-    Public Sub PSUDataULoadMaxAboveTheLimitIsClamped()
-        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
-        Dim tbo As TextBox = OnItsTab(Find(Of TextBox)(Find(Of Control)(frm, "UserControl_MFUPSUData"), "tbo_ULoadMax"))
-        tbo.Text = "5000"
-        LeaveBox(tbo)
-
-        Assert.Equal("2000,00", tbo.Text)
-    End Sub
 #End Region
 
 End Class

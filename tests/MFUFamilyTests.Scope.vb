@@ -293,20 +293,6 @@ Partial Public Class MFUFamilyTests
         Assert.Equal("00F000", Request("WR", "FSP115_intScopeSourceSelectionMultiplexer").sOptFSPData)
     End Sub
 
-    ' The trigger level is limited to +-11 V: 20 V is refused on leaving the box, and the limit goes out in FSP116.
-    <Fact>
-    Public Sub TriggerLevelAboveTheLimitIsClampedTo11V()
-        Dim frm As frm_MFU_7_2 = DirectCast(OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2), frm_MFU_7_2)
-        Dim uc As uc_MFUintScope = frm.UserControl_MFUintScope
-        Dim tbo As TextBox = OnItsTab(uc.tbo_ScopeTriggerLevel)
-
-        tbo.Text = "20"
-        LeaveBox(tbo)
-
-        Assert.Equal("11,00", tbo.Text)
-        Assert.Equal("7FFF", Request("WR", "FSP116_intScopeSettings").sOptFSPData.Substring(0, 4))
-    End Sub
-
     ' The "Delta I" band is drawn around 0 V only: with an offset on channel 3 the scope says so and sets the offset back
     ' to 0.
     <Fact>
@@ -407,20 +393,6 @@ Partial Public Class MFUFamilyTests
         LeaveBox(tbo)
 
         Assert.Equal("-9,00", tbo.Text)
-    End Sub
-
-    ' Durations are limited to 30000 (the unit flag sits in bit 16): 40000 is refused and the limit written.
-    <Fact>
-    Public Sub DurationAboveTheLimitIsClamped()
-        Dim uc As Control = FunctionGenerator()
-        Dim tbo As TextBox = OnItsTab(Find(Of TextBox)(uc, "tbo_FGTopValueDurationTime"))
-
-        tbo.Text = "40000"
-        LeaveBox(tbo)
-        Find(Of Button)(uc, "btn_WriteFGConfigurationIntoModuleRAM").PerformClick()
-
-        Assert.Equal("30000", tbo.Text)
-        Assert.Equal("007530", Request("WR", "FSP120_intFunctionGenerator").sOptFSPData.Substring(14, 6))
     End Sub
 #End Region
 

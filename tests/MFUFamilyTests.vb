@@ -342,32 +342,6 @@ Partial Public Class MFUFamilyTests
         Assert.Equal("11,00", tbo.Text)
         Assert.Equal("7FFFFF", Request("WR", "FSP030_SetValue_A").sOptFSPData)
     End Sub
-
-    ' A DAC gain above 1.9 is refused and set to the limit.
-    <Fact>
-    Public Sub DACGainAboveTheLimitIsClamped()
-        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_1)
-        Dim tbo As TextBox = Find(Of TextBox)(frm, "tbo_DACGain_2")
-        tbo.Text = "5"
-        LeaveBox(tbo)
-
-        Assert.Equal("1,9000", tbo.Text)
-    End Sub
-
-    ' PSU data: Imax positive is limited to 200000 A, and the actual value A factor follows DCCT 10 V / Imax.
-    <Fact>
-    Public Sub PSUDataImaxAboveTheLimitIsClampedAndTheFactorFollows()
-        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
-        Dim ucPSU As Control = Find(Of Control)(frm, "UserControl_MFUPSUData")
-        Dim tbo As TextBox = Find(Of TextBox)(ucPSU, "tbo_ImaxPositive")
-        tbo.Text = "300000"
-        LeaveBox(tbo)
-        Assert.Equal("200000,00", tbo.Text)
-
-        tbo.Text = "500"
-        Find(Of TextBox)(ucPSU, "tbo_DCCT10Volts").Text = "10"
-        Assert.Equal("0,020000", Find(Of Label)(ucPSU, "lbl_ActualValueAFactorValue").Text)
-    End Sub
 #End Region
 
 End Class

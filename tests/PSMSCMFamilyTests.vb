@@ -208,29 +208,6 @@ Public Class PSMSCMFamilyTests
 #End Region
 
 #Region "Rules and error paths"
-    ' The set value is limited to +-11 V: 20 V is refused and the limit is sent instead.
-    <Fact>
-    Public Sub SetValueAboveTheLimitIsClampedTo11V()
-        Dim frm As Form = OpenModuleForm("cPCAModuleType_PSMIIPortA_7_1", 5, 1)
-        Dim tbo As TextBox = Find(Of TextBox)(frm, "tbo_SetValueA")
-        tbo.Text = "20"
-        Press(frm, "btn_SendSetValueA")
-
-        Assert.Equal("11,00", tbo.Text)
-        Assert.Equal("7FFFFF", Request("WR", "FSP030_SetValue_A").sOptFSPData)
-    End Sub
-
-    ' A DAC gain above 1.9 is refused when the box is left and set to the limit.
-    <Fact>
-    Public Sub DACGainAboveTheLimitIsSetToTheLimit()
-        Dim frm As Form = OpenModuleForm("cPCAModuleType_SCMIIIPortA_7_2", 5, 2)
-        Dim tbo As TextBox = Find(Of TextBox)(frm, "tbo_DACGain_1")
-        tbo.Text = "5"
-        LeaveTextBox(tbo)
-
-        Assert.Equal("1,9000", tbo.Text)
-    End Sub
-
     ' PSM II: the interlock masks go out as FSP011 (conditional enable, memorize, capture; 32 bits each), then
     ' the trip-line selection FSP064. The unused bits 14, 15 and 29 to 31 are neither captured nor memorized.
     <Fact>

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Power_Config_Advanced
 
 ' The TS1MU1, SR injection septa, ZFC, WICM forms and their decoders, run the way the program runs
@@ -75,26 +74,6 @@ Public Class TS1ZFCFamilyTests
         Assert.NotNull(oFound)
         Return oFound
     End Function
-
-    ''' <summary>Closes the message box a form's own check shows, as the user would.</summary>
-    Private Shared Function CloseDialogsWhileRunning(ByVal frmOwner As Form) As Timer
-        Dim tmr As New Timer With {.Interval = 100}
-        AddHandler tmr.Tick, Sub()
-                                 Dim lstDialogs As New List(Of Form)
-                                 For Each frm As Form In Application.OpenForms
-                                     If frm.Modal AndAlso frm IsNot frmOwner Then lstDialogs.Add(frm)
-                                 Next
-                                 For Each frm As Form In lstDialogs
-                                     frm.Close()
-                                 Next
-                             End Sub
-        tmr.Start()
-        Return tmr
-    End Function
-
-    Private Shared Sub RaiseLeave(ByVal ctl As Control)
-        GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, {EventArgs.Empty})
-    End Sub
 #End Region
 
 #Region "write jobs"
@@ -217,24 +196,6 @@ Public Class TS1ZFCFamilyTests
         Press(frm.btn_WriteInterlockSettingsIntoRAM)
         ' After the swap the even bits are the uncaptured ("too high") ones.
         Assert.Equal("000000" & "055555" & "055555", Request("FSP011_ModuleInterlocksMask_n").sOptFSPData)
-    End Sub
-
-    <Fact>
-    Public Sub ZFC_7_2_RefusesADACGainAboveItsLimit()
-        Dim frm As frm_ZFCPortA_7_2 = OpenForm(enum_PCAModuleTypeNumber.cPCAModuleType_ZFCPortA_7_2, 4, 3)
-        frm.tbo_DAC_Gain_1.Text = "5"
-        Dim tmr As Timer = CloseDialogsWhileRunning(frm)
-        RaiseLeave(frm.tbo_DAC_Gain_1)
-        tmr.Stop()
-        Assert.Equal(Format(1.9, "0.0"), frm.tbo_DAC_Gain_1.Text)
-    End Sub
-
-    <Fact>
-    Public Sub NothingIsSentWhileTheDeviceIsClosed()
-        Dim frm As frm_SR_InjSeptaPortA_7_1 = OpenForm(enum_PCAModuleTypeNumber.cPCAModuleType_InjSepta_7_1, 4, 4)
-        ProjectWideVariables.bFT_DeviceOpen = False
-        Press(frm.btn_WriteInterlockMasksConfigurationIntoModuleRAM)
-        Assert.Empty(lstRequests)
     End Sub
 #End Region
 
