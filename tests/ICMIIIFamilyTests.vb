@@ -192,18 +192,6 @@ Public Class ICMIIIFamilyTests
         Assert.Equal("87654321", Find(Of TextBox)(frm, "tbo_ExpectedICM_SN").Text)
     End Sub
 
-    ' "Add configuration to parameters" is what the parameter writer asks the form through Ichk_AddConfigurationToParameters.
-    <Fact>
-    Public Sub AddConfigurationToParametersFollowsTheCheckBox()
-        Dim frm As Form = OpenModuleForm("cPCAModuleType_ICMIII_7_4", 4, 4)
-        Dim chk As CheckBox = Find(Of CheckBox)(frm, "chk_AddConfigurationToParameters")
-        chk.Checked = False
-        Assert.False(DirectCast(frm, Ichk_AddConfigurationToParameters).pbchk_AddConfigurationToParameters)
-        Assert.Equal("Do not add ICMIII configuration to parameters", chk.Text)
-        chk.Checked = True
-        Assert.True(DirectCast(frm, Ichk_AddConfigurationToParameters).pbchk_AddConfigurationToParameters)
-    End Sub
-
     ' SendModuleParameters writes the form's configuration, the SPI extension registers included.
     <Fact>
     Public Sub SendModuleParametersWritesTheConfiguration()

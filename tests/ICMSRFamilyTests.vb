@@ -211,7 +211,6 @@ Public Class ICMSRFamilyTests
     Public Sub ICM_SR_7_2_AddsItsConfigurationToTheParameters()
         Dim frm As frm_ICM_SR_7_2 = OpenForm(enum_PCAModuleTypeNumber.cPCAModuleType_ICM_SR_7_2, 7, 6)
         frm.tbo_ChargingTimeForTheCapacitorBank.Text = "5"
-        Assert.True(frm.pbchk_AddConfigurationToParameters)
         frm.SendModuleParameters(False)
         Assert.Equal(36, Request("FSP011_ModuleInterlocksMask_n").sOptFSPData.Length)
         Assert.Equal(16, Request("FSP124_OnBoard_ADCUserOffset").sOptFSPData.Length)

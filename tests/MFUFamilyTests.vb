@@ -229,17 +229,31 @@ Partial Public Class MFUFamilyTests
         Request("WR", "FSP243_SW_VerifyHWConfig_ModuleClasses")
     End Sub
 
-    ' "Add configuration to parameters": the check box's text follows it, and the parameter writer asks the form through
-    ' Ichk_AddConfigurationToParameters.
+    ' Write to RAM (frm_Main's tool bar) sends the parameters of each open module form whose "Add configuration to
+    ' parameters" is ticked, once the MFU has reported the power converter off (FSP242); a form where it is unticked sends
+    ' none. Two SCM III 7.2 forms, modules 1 and 2 at USI 1.
     <Fact>
-    Public Sub AddConfigurationToParametersAnswersTheParameterWriter()
-        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_0)
-        Dim chk As CheckBox = Find(Of CheckBox)(frm, "chk_AddConfigurationToParameters")
-        chk.Checked = False
-        Assert.Equal("Do not add MFU configuration to parameters", chk.Text)
-        chk.Checked = True
-        Assert.Equal("Add MFU configuration to parameters", chk.Text)
-        Assert.True(DirectCast(frm, Ichk_AddConfigurationToParameters).pbchk_AddConfigurationToParameters)
+    Public Sub WriteToRAMSendsOnlyTheFormsThatAddTheirConfigurationToTheParameters()
+        OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_SCMIIIPortA_7_2, 1, 1)
+        Find(Of CheckBox)(OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_SCMIIIPortA_7_2, 1, 2), "chk_AddConfigurationToParameters").Checked = False
+        Dim frmMain As frm_Main = DirectCast(mod_Functions.mod_Functions_FormSelect("frm_Main"), frm_Main)
+        lstRequests.Clear()
+
+        AddHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, AddressOf AnswerCPUStatusOff
+        Try
+            frmMain.btn_WriteToRAM.Enabled = True           ' as frm_Setup enables it once modules are defined
+            frmMain.btn_WriteToRAM.PerformClick()
+        Finally
+            RemoveHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, AddressOf AnswerCPUStatusOff
+        End Try
+
+        Assert.Contains(lstRequests, Function(r) r.sRDWR = "WR" And r.iUSINr = 1 And r.iModuleNr = 1)
+        Assert.DoesNotContain(lstRequests, Function(r) r.sRDWR = "WR" And r.iUSINr = 1 And r.iModuleNr = 2)
+    End Sub
+
+    ''' <summary> The MFU's answer to the CPU status read: power converter off. </summary>
+    Private Shared Sub AnswerCPUStatusOff(ByVal sender As Object, ByVal e As ACU_Controls.USICommunication)
+        If e.sRDWR = "RD" And e.sFSPNr.StartsWith("FSP242") Then HandReply(&HF2, "00000000")
     End Sub
 
     ' The TFT module takes the MFU's DAC offsets and gains (mod_Events): writing the DAC configuration on the MFU SE 7.6

@@ -243,21 +243,6 @@ Public Class PSMSCMFamilyTests
         Request("WR", "FSP116_ModuleToModule_MasterToSlaveSourceSelectionMultiplexer")
     End Sub
 
-    ' "Add configuration to parameters" is what the parameter writer asks the form through Ichk_AddConfigurationToParameters.
-    <Theory>
-    <InlineData("cPCAModuleType_SCMIIPortA", 6, 1, "Do not add SCMII configuration to parameters")>
-    <InlineData("cPCAModuleType_PSMIIPortA_7_2", 6, 2, "Do not add PSMII configuration to parameters")>
-    <InlineData("cPCAModuleType_SCMIIIPortA_7_1", 6, 3, "Do not add SCMIII configuration to parameters")>
-    Public Sub AddConfigurationToParametersFollowsTheCheckBox(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal sUnchecked As String)
-        Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
-        Dim chk As CheckBox = Find(Of CheckBox)(frm, "chk_AddConfigurationToParameters")
-        chk.Checked = False
-        Assert.False(DirectCast(frm, Ichk_AddConfigurationToParameters).pbchk_AddConfigurationToParameters)
-        Assert.Equal(sUnchecked, chk.Text)
-        chk.Checked = True
-        Assert.True(DirectCast(frm, Ichk_AddConfigurationToParameters).pbchk_AddConfigurationToParameters)
-    End Sub
-
     ' SendModuleParameters writes the form's configuration, ending with the DAC settings.
     <Fact>
     Public Sub SendModuleParametersWritesTheConfiguration()
