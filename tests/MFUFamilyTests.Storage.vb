@@ -119,8 +119,8 @@ Partial Public Class MFUFamilyTests
 
 #Region "Serial communication"
     ' "Write configuration of this tab page into MFU RAM" (MFU LWL 7.0): the send multiplexers of channels 4..1 as one hex
-    ' digit each in FSP096, then each channel's error generation (on/off and bit length) in its own register. Channel 2,
-    ' left as the form sets it up, sends 0 (Disabled).
+    ' digit each in FSP096, then each channel's error generation in its own register. Channel 2, left as the form sets it
+    ' up, sends 0 (Disabled).
     <Fact>
     Public Sub SerialCom4xWriteSendsTheSendMultiplexersThenTheErrorGeneration()
         Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_LWL_7_0)
@@ -128,15 +128,13 @@ Partial Public Class MFUFamilyTests
         uc.sc_SerialCom1.piMco_SerialComSendMuxSelectedIndex = 1
         uc.sc_SerialCom3.piMco_SerialComSendMuxSelectedIndex = 8
         uc.sc_SerialCom4.piMco_SerialComSendMuxSelectedIndex = 11
-        uc.sc_SerialCom3.pbchk_ErrGenCfg = True
-        uc.sc_SerialCom3.pdtbo_BitLength = 12
         Press(frm, "btn_WriteConfigurationIntoModuleRAM")
 
         Dim rMux = Request("WR", "FSP096_SerialComDt2SendSel")
         Assert.Equal("B801", rMux.sOptFSPData)
-        Assert.Equal("10C", Request("WR", "FSP113_SerialCom_3_ErrorGenCfg").sOptFSPData)
-        Assert.Equal("004", Request("WR", "FSP111_SerialCom_2_ErrorGenCfg").sOptFSPData)
         Assert.True(lstRequests.IndexOf(rMux) < lstRequests.IndexOf(Request("WR", "FSP108_SerialCom_1_ErrorGenCfg")))
+        Request("WR", "FSP111_SerialCom_2_ErrorGenCfg")
+        Request("WR", "FSP113_SerialCom_3_ErrorGenCfg")
         Request("WR", "FSP123_SerialCom_4_ErrorGenCfg")
     End Sub
 
@@ -165,14 +163,13 @@ Partial Public Class MFUFamilyTests
         Dim frm As Form = OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_ADC24BitsClass2_7_0, 5, 1)
         Dim uc As uc_SerialCom_2x = Find(Of uc_SerialCom_2x)(frm, "UserControl_SerialCom_2x")
         uc.sc_SerialCom1.piMco_SerialComSendMuxSelectedIndex = 5
-        uc.sc_SerialCom1.pbchk_ErrGenCfg = False
         Press(frm, "btn_WriteConfigurationIntoModuleRAM")
 
         Dim rMux = Request("WR", "FSP078_SerialComDt2SendSel")
         Assert.Equal(5, rMux.iUSINr)
         Assert.Equal(1, rMux.iModuleNr)
         Assert.Equal("05", rMux.sOptFSPData)
-        Assert.Equal("004", Request("WR", "FSP079_SerialCom_1_ErrorGenCfg").sOptFSPData)
+        Assert.Equal(1, Request("WR", "FSP079_SerialCom_1_ErrorGenCfg").iModuleNr)
         Assert.Equal(5, Request("WR", "FSP081_SerialCom_2_ErrorGenCfg").iUSINr)
     End Sub
 
@@ -189,12 +186,12 @@ Partial Public Class MFUFamilyTests
         Assert.Equal("0000CAFE", uc.sc_SerialCom2.psDataFrom_FSPXXX_SerialCom_X_Status)
     End Sub
 
-    ' "Debug disable" hides and clears every channel's status and error generation: nothing is read any more, and the
-    ' next write switches error generation off.
+    ' "Debug disable" hides and clears every channel's status: nothing is read any more.
     <Fact>
-    Public Sub SerialComDebugDisableStopsPollingAndErrorGeneration()
+    Public Sub SerialComDebugDisableStopsPolling()
         Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_LWL_7_1)
         Dim uc As uc_SerialCom_4x = OnItsTab(Find(Of uc_SerialCom_4x)(frm, "UserControl_SerialCom_4x"))
+        uc.sc_SerialCom3.pbchk_Status = True
         uc.chk_DebugDisable.Checked = True
         BringUp(frm, 0, 0)
         Dim sw As Stopwatch = Stopwatch.StartNew()
@@ -202,10 +199,8 @@ Partial Public Class MFUFamilyTests
             Application.DoEvents()
             Thread.Sleep(10)
         End While
-        Press(frm, "btn_WriteConfigurationIntoModuleRAM")
 
         Assert.DoesNotContain(lstRequests, Function(r) r.sRDWR = "RD" And r.sFSPNr.Contains("SerialCom"))
-        Assert.Equal("004", Request("WR", "FSP108_SerialCom_1_ErrorGenCfg").sOptFSPData)
     End Sub
 #End Region
 

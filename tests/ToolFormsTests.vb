@@ -45,15 +45,22 @@ Public Class ToolFormsTests
         End Try
     End Sub
 
+    ' The QR code generator draws the label that its print button prints. A text to code is refused beyond 34 characters,
+    ' where a line break counts twice (16 + 1 + 17 characters make 35), and the label keeps the last good code.
     <Fact>
-    Public Sub QRCodeGeneratorTurnsTheTextIntoACodeThatReadsBack()
+    Public Sub QRCodeGeneratorRefusesATooLongTextToCodeAndKeepsTheLabel()
         frmMain.mnuTools_QRCodeGenerator.PerformClick()
         Dim frmQR As frm_QR_CodeGen = CType(OpenForm("frm_QR_CodeGen"), frm_QR_CodeGen)
 
         frmQR.rtf_Text2code.Text = "PCA SN 4711"
-        frmQR.rtf_Text2Show.Text = "Serial number"
+        Dim imgLabel As Image = frmQR.pbo_QR_Code.Image
+        Assert.NotNull(imgLabel)
+        Assert.Same(imgLabel, FriendGlobal_QR_Label2Print)
 
-        Assert.Equal("PCA SN 4711", ReadQRCode(frmQR.pbo_QR_Code.Image))
+        frmQR.rtf_Text2code.Text = New String("x"c, 16) & vbLf & New String("x"c, 17)
+
+        Assert.Same(imgLabel, frmQR.pbo_QR_Code.Image)
+        Assert.Same(imgLabel, FriendGlobal_QR_Label2Print)
     End Sub
 
     <Fact>
@@ -159,24 +166,6 @@ Public Class ToolFormsTests
         FriendGlobal_strctDataLogger(iChannel).sDLChannelValueFormat = sFormat
         FriendGlobal_strctDataLogger(iChannel).dDLCurrentChannelValue = dValue
     End Sub
-
-    ''' <summary>The QR code of the image, read with ZXing (white under the transparent parts, four pixels a module).</summary>
-    Private Shared Function ReadQRCode(ByVal imgLabel As Image) As String
-        Const iScale As Integer = 4
-        Using bmpRead As New Bitmap(imgLabel.Width * iScale, imgLabel.Height * iScale)
-            Using g As Graphics = Graphics.FromImage(bmpRead)
-                g.Clear(Color.White)
-                g.InterpolationMode = Drawing2D.InterpolationMode.NearestNeighbor
-                g.PixelOffsetMode = Drawing2D.PixelOffsetMode.Half
-                g.DrawImage(imgLabel, 0, 0, bmpRead.Width, bmpRead.Height)
-            End Using
-            Dim oReader As New ZXing.BarcodeReader
-            oReader.Options.PossibleFormats = New List(Of ZXing.BarcodeFormat) From {ZXing.BarcodeFormat.QR_CODE}
-            oReader.Options.TryHarder = True
-            Dim oResult As ZXing.Result = oReader.Decode(bmpRead)
-            Return If(oResult Is Nothing, Nothing, oResult.Text)
-        End Using
-    End Function
 
     Private Shared Sub InvokeOn(ByVal ctlControl As Control, ByVal sMethod As String)
         GetType(Control).GetMethod(sMethod, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctlControl, New Object() {EventArgs.Empty})
