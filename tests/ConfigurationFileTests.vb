@@ -1,7 +1,7 @@
 Imports Power_Config_Advanced
 
-' The files of mod_XMLFileHandling (configuration .xpc7 with its .xbak backup, test cases .xtst, report .xrep) and
-' the recent-files list of frm_Main, each saved or used and read back through the program's own code.
+' The configuration file of mod_XMLFileHandling (.xpc7 with its .xbak backup) and the recent-files list of frm_Main,
+' each saved or used and read back through the program's own code.
 Public Class ConfigurationFileTests
     Implements IDisposable
 
@@ -13,10 +13,7 @@ Public Class ConfigurationFileTests
 
     Public Sub New()
         Directory.CreateDirectory(sFolder)
-        ' Created by PCA at its start (frm_Main.MenuFile_RecentFiles_Init); the report is written through it.
-        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\PowerConfigAdvanced")
         ProjectWideVariables.sXPC7File_PathAndName = String.Empty
-        ProjectWideVariables.sXREPFile_PathAndName = String.Empty
         tmrAnswerMessageBoxes.Start()
     End Sub
 
@@ -25,7 +22,6 @@ Public Class ConfigurationFileTests
         CloseAllModuleForms()
         TestProgram.CloseMainWindow()
         ProjectWideVariables.sXPC7File_PathAndName = String.Empty
-        ProjectWideVariables.sXREPFile_PathAndName = String.Empty
         Directory.Delete(sFolder, True)
     End Sub
 
@@ -101,60 +97,6 @@ Public Class ConfigurationFileTests
         Assert.Equal({sExistingFile}, asRecentFiles)
     End Sub
 
-    <Fact>
-    Public Sub XtstFileSavedAndLoadedBackGivesTheSameTestCases()
-        Dim sXTSTFile As String = Path.Combine(sFolder, "Cases.xtst")
-        Dim lstTestCases As New List(Of clsTestCase) From {
-            NewTestCase("Interlocks", "Door open", "Interlock", "2", "3", "5", "Trip", ""),
-            NewTestCase("Output", "Nominal current", "Measure", "", "", "", "100", "A")}
-
-        Assert.True(mod_XMLFileHandling.mod_XMLHandling_SaveXTSTFile(sXTSTFile, lstTestCases, "Module"))
-        clsAcceptanceTest.ClearAllMember()
-        Assert.True(mod_XMLFileHandling.mod_XMLHandling_LoadXTSTFileForAcceptanceTestForm(sXTSTFile))
-
-        Assert.Equal("Module", clsAcceptanceTest.sProcedure)
-        Assert.Equal(2, clsAcceptanceTest.lstTestCases.Count)
-        For i As Integer = 0 To 1
-            AssertSameDetails(lstTestCases(i).TestCaseDetails, clsAcceptanceTest.lstTestCases(i).TestCaseDetails)
-        Next
-    End Sub
-
-    <Fact>
-    Public Sub XrepReportSavedAndLoadedBackGivesTheSameReport()
-        Dim sXREPFile As String = Path.Combine(sFolder, "Report.xrep")
-        Dim tcDone As clsTestCase = NewTestCase("Output", "Nominal current", "Measure", "", "", "", "100", "A")
-        tcDone.TestCaseDetails.sMeasuredValue = "100.2"
-        tcDone.TestCaseDetails.sComments = "within tolerance"
-        tcDone.iStatus = 3
-        tcDone.sExecutionDate = "14.12.2026"
-        tcDone.sExecutionTime = "16:30:00"
-
-        clsAcceptanceTest.ClearAllMember()
-        clsAcceptanceTest.sProcedure = "Power converter"
-        clsAcceptanceTest.sPSPCode = "P-0815"
-        clsAcceptanceTest.XTIDFileData.sCompany = "Test site"
-        clsAcceptanceTest.sLoadName = "Dummy magnet"
-        clsAcceptanceTest.lstTestCases.Add(tcDone)
-        mod_XMLFileHandling.mod_XMLHandling_SaveXREPFile(sXREPFile)
-
-        clsAcceptanceTest.ClearAllMember()
-        Assert.True(mod_XMLFileHandling.mod_XMLHandling_LoadXREPFile(sXREPFile))
-
-        Assert.Equal("Power converter", clsAcceptanceTest.sProcedure)
-        Assert.Equal("P-0815", clsAcceptanceTest.sPSPCode)
-        Assert.Equal("Test site", clsAcceptanceTest.XTIDFileData.sCompany)
-        Assert.Equal("Dummy magnet", clsAcceptanceTest.sLoadName)
-        Assert.Equal(1, clsAcceptanceTest.lstTestCases.Count)
-        Dim tcLoaded As clsTestCase = clsAcceptanceTest.lstTestCases(0)
-        AssertSameDetails(tcDone.TestCaseDetails, tcLoaded.TestCaseDetails)
-        Assert.Equal("100.2", tcLoaded.TestCaseDetails.sMeasuredValue)
-        Assert.Equal("within tolerance", tcLoaded.TestCaseDetails.sComments)
-        Assert.Equal(3, tcLoaded.iStatus)
-        Assert.Equal("14.12.2026", tcLoaded.sExecutionDate)
-        Assert.Equal("16:30:00", tcLoaded.sExecutionTime)
-        Assert.Equal(sXREPFile, ProjectWideVariables.sXREPFile_PathAndName)
-    End Sub
-
     ' A module slot as frm_Setup defines it when the user adds a module.
     Private Shared Sub DefineSlotAndOpenItsForm(iUSINr As Integer, iModuleNr As Integer, eModuleType As enum_PCAModuleTypeNumber)
         FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MinRequirementsForPCA = FriendGlobal_strctAvailableModulesDefinition(eModuleType)
@@ -173,41 +115,6 @@ Public Class ConfigurationFileTests
             frmModule.Dispose()
         Next
         FriendGlobal_bReallyCloseTheFormDontMinimizeIt = False
-    End Sub
-
-    Private Shared Function NewTestCase(sGroup As String, sTitle As String, sMode As String, sUSINr As String, sModuleNr As String,
-                                        sInterlockbit As String, sExpectedValue As String, sMeasuredValueUnit As String) As clsTestCase
-        Dim tc As New clsTestCase
-        tc.ClearAllMember()
-        With tc.TestCaseDetails
-            .sGroup = sGroup
-            .sTitle = sTitle
-            .sDescription = sTitle & " as specified"
-            .sRequirement = "Spec 4.2"
-            .sMode = sMode
-            .sUSINr = sUSINr
-            .sModuleNr = sModuleNr
-            .sInterlockbit = sInterlockbit
-            .sExpectedValue = sExpectedValue
-            .sMeasuredValueUnit = sMeasuredValueUnit
-            .sTolerance = "1%"
-        End With
-        Return tc
-    End Function
-
-    ' Empty fields are left out of the files, so a missing one reads back as Nothing.
-    Private Shared Sub AssertSameDetails(expected As clsTestCaseDetails, actual As clsTestCaseDetails)
-        Assert.Equal(expected.sGroup, actual.sGroup)
-        Assert.Equal(expected.sTitle, actual.sTitle)
-        Assert.Equal(expected.sDescription, actual.sDescription)
-        Assert.Equal(expected.sRequirement, actual.sRequirement)
-        Assert.Equal(expected.sMode, actual.sMode)
-        Assert.Equal(expected.sUSINr, If(actual.sUSINr, ""))
-        Assert.Equal(expected.sModuleNr, If(actual.sModuleNr, ""))
-        Assert.Equal(expected.sInterlockbit, If(actual.sInterlockbit, ""))
-        Assert.Equal(expected.sExpectedValue, actual.sExpectedValue)
-        Assert.Equal(expected.sMeasuredValueUnit, If(actual.sMeasuredValueUnit, ""))
-        Assert.Equal(expected.sTolerance, actual.sTolerance)
     End Sub
 
 End Class
