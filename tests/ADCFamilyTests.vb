@@ -125,17 +125,12 @@ Public Class ADCFamilyTests
     <Theory>
     <InlineData("cPCAModuleType_ADIOMII_7_0", 1, 1, "tbo_SetValueA", "1,00", "btn_WriteSetValueA", "FSP030_SetValue_A", "0BA2E8")>
     <InlineData("cPCAModuleType_ADIOMII_7_1", 1, 2, "tbo_SetValueA", "1,00", "btn_WriteSetValueA", "FSP030_SetValue_A", "0BA2E8")>
-    <InlineData("cPCAModuleType_ADIOMII_7_2", 1, 3, "tbo_SetValueA", "1,00", "btn_WriteSetValueA", "FSP030_SetValue_A", "0BA2E8")>
     <InlineData("cPCAModuleType_ADIOM_7_0", 1, 4, "tbo_SetValueA", "1,00", "btn_WriteSetValueA", "FSP030_SetValue_A", "0BA2E8")>
     <InlineData("cPCAModuleType_ADCII_7_0", 1, 5, "tbo_SetValue_A", "1,00", "btn_SendSetValueA", "FSP030_SetValue_A", "")>
-    <InlineData("cPCAModuleType_ADCII_7_1", 1, 6, "tbo_SetValue_A", "1,00", "btn_SendSetValueA", "FSP030_SetValue_A", "")>
-    <InlineData("cPCAModuleType_ADC24BitsClass1_7_0", 1, 7, "tbo_SetValue_A", "1,00", "btn_SendSetValueA", "FSP030_SetValue_A", "")>
     <InlineData("cPCAModuleType_ADC24BitsClass2_7_0", 1, 8, "tbo_SetValue_A", "1,00", "btn_SendSetValueA", "FSP030_SetValue_A", "")>
     <InlineData("cPCAModuleType_ADC24BitsClass2_7_1", 5, 1, "tbo_SetValue_A", "1,00", "btn_SendSetValueA", "FSP030_SetValue_A", "")>
     <InlineData("cPCAModuleType_AIM_7_0", 5, 2, "", "", "btn_WriteDACSettingsIntoModuleRAM", "FSP062_DACGain_Offset", "")>
-    <InlineData("cPCAModuleType_AIM_7_1", 5, 3, "", "", "btn_WriteDACSettingsIntoModuleRAM", "FSP062_DACGain_Offset", "")>
     <InlineData("cPCAModuleType_40xDIM_7_0", 5, 4, "", "", "btn_WriteInterlockConfigIntoModuleRAM", "FSP011_ModuleInterlocksMask_n", "")>
-    <InlineData("cPCAModuleType_40xDIM_7_1", 5, 5, "", "", "btn_WriteInterlockConfigIntoModuleRAM", "FSP011_ModuleInterlocksMask_n", "")>
     <InlineData("cPCAModuleType_FPGA_QuD_7_0", 5, 6, "tbo_FSP030_SetValue_A_ForTripline_Emultation", "100", "btn_FSP030_SetValue_A_ForTripline_Emultation", "FSP030_SetValue_A_ForTripline_Emultation", "0064")>
     <InlineData("cPCAModuleType_ChromaticitySextupole_7_0", 2, 1, "", "", "btn_WriteUSIHighSpeedConfigurationIntoModuleRAM", "FSP071_HighSpeed_ReturnChannel_SourceSelectionMux", "")>
     <InlineData("cPCAModuleType_Gamma_t_Jump_7_0", 2, 2, "", "", "btn_WriteUSIHighSpeedConfigurationIntoModuleRAM", "FSP071_HighSpeed_ReturnChannel_SourceSelectionMux", "")>

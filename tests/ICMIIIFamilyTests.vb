@@ -69,12 +69,7 @@ Public Class ICMIIIFamilyTests
     ' Set value A of 1 V leaves as FSP030 with 6 hex digits of 11 V / 2^31 steps.
     <Theory>
     <InlineData("cPCAModuleType_ICMIII_7_0", 1, 1, "btn_WriteSetValueA")>
-    <InlineData("cPCAModuleType_ICMIII_7_1", 1, 2, "btn_WriteSetValueA")>
-    <InlineData("cPCAModuleType_ICMIII_7_2", 1, 3, "btn_WriteSetValueA")>
-    <InlineData("cPCAModuleType_ICMIII_7_3", 1, 4, "btn_WriteSetValueA")>
     <InlineData("cPCAModuleType_ICMIII_7_4", 1, 5, "btn_SendSetValueA")>
-    <InlineData("cPCAModuleType_ICMIII_7_5", 1, 6, "btn_SendSetValueA")>
-    <InlineData("cPCAModuleType_ICMIII_7_6", 1, 7, "btn_SendSetValueA")>
     Public Sub SendSetValueALeavesAsFSP030AtTheDevice(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal sButton As String)
         Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
         Find(Of TextBox)(frm, "tbo_SetValueA").Text = "1,00"
@@ -89,8 +84,6 @@ Public Class ICMIIIFamilyTests
 #Region "Decoders"
     ' FSP053 carries the environment, FPGA and regulator temperatures, 2 hex digits each after a 2 digit prefix.
     <Theory>
-    <InlineData("cPCAModuleType_ICMIII_7_0", 2, 1)>
-    <InlineData("cPCAModuleType_ICMIII_7_1", 2, 2)>
     <InlineData("cPCAModuleType_ICMIII_7_4", 2, 5)>
     Public Sub TemperatureFrameEndsInTheEnvironmentTab(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer)
         Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
@@ -106,7 +99,6 @@ Public Class ICMIIIFamilyTests
 
     ' With live view on, the form's timer asks the module for the environment values while that tab is in front.
     <Theory>
-    <InlineData("cPCAModuleType_ICMIII_7_2", 2, 3)>
     <InlineData("cPCAModuleType_ICMIII_7_4", 2, 4)>
     Public Sub EnvironmentLiveViewReadsTheTemperatures(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer)
         Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)

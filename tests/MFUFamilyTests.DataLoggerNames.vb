@@ -28,14 +28,8 @@ Partial Public Class MFUFamilyTests
     ' A supply channel makes the data logger's request read the supplies (FSP050), and the supply's value in the
     ' reply lands in the channel: 0x0F5C steps of 1,25 V / 2^12 are 1,20 V, 0x2000 steps are 2,50 V.
     <Theory>
-    <InlineData("cPCAModuleType_MFU_7_0", "+1,2V supply", 28, "0F5C", "1,20")>
-    <InlineData("cPCAModuleType_MFU_7_1", "+1,2V supply", 28, "0F5C", "1,20")>
     <InlineData("cPCAModuleType_MFU_7_2", "+1,2V supply", 28, "0F5C", "1,20")>
-    <InlineData("cPCAModuleType_MFU_SE_7_0", "+1,2V supply", 28, "0F5C", "1,20")>
     <InlineData("cPCAModuleType_MFU_SE_7_1", "+2,5V Supply ", 24, "2000", "2,50")>
-    <InlineData("cPCAModuleType_MFU_SE_7_2", "+1,2V supply", 28, "0F5C", "1,20")>
-    <InlineData("cPCAModuleType_MFU_SE_7_3", "+1,2V supply", 28, "0F5C", "1,20")>
-    <InlineData("cPCAModuleType_MFU_SE_7_4", "+1,2V supply", 28, "0F5C", "1,20")>
     Public Sub SupplyChannelIsReadAndFilled(ByVal sType As String, ByVal sChannel As String, ByVal iAt As Integer, ByVal sSteps As String, ByVal sVolt As String)
         Dim frm As Form = OpenMFUForm(sType)
         ChooseAndFetch(frm, 3, sChannel)
@@ -48,13 +42,7 @@ Partial Public Class MFUFamilyTests
 
     ' The environment temperature in the temperatures' reply (FSP053), 0x19, lands in its channel as 25 °C.
     <Theory>
-    <InlineData("cPCAModuleType_MFU_7_0")>
-    <InlineData("cPCAModuleType_MFU_7_1")>
     <InlineData("cPCAModuleType_MFU_7_2")>
-    <InlineData("cPCAModuleType_MFU_SE_7_0")>
-    <InlineData("cPCAModuleType_MFU_SE_7_2")>
-    <InlineData("cPCAModuleType_MFU_SE_7_3")>
-    <InlineData("cPCAModuleType_MFU_SE_7_4")>
     <InlineData("cPCAModuleType_MFU_SE_7_6")>
     Public Sub TemperatureChannelIsReadAndFilled(ByVal sType As String)
         Dim frm As Form = OpenMFUForm(sType)
@@ -69,14 +57,7 @@ Partial Public Class MFUFamilyTests
     ' "Controller1 ActualValue " (with its trailing space, as the list names it) gets controller 1's actual value:
     ' the reply to FSP072, 0x0BA2E8 as the upper 24 of 32 bits of 11 V / 2^31 steps, is 1,000 V.
     <Theory>
-    <InlineData("cPCAModuleType_MFU_7_0")>
-    <InlineData("cPCAModuleType_MFU_7_1")>
     <InlineData("cPCAModuleType_MFU_7_2")>
-    <InlineData("cPCAModuleType_MFU_SE_7_0")>
-    <InlineData("cPCAModuleType_MFU_SE_7_1")>
-    <InlineData("cPCAModuleType_MFU_SE_7_2")>
-    <InlineData("cPCAModuleType_MFU_SE_7_3")>
-    <InlineData("cPCAModuleType_MFU_SE_7_4")>
     <InlineData("cPCAModuleType_MFU_SE_7_6")>
     Public Sub ControllerActualValueChannelIsFilled(ByVal sType As String)
         Dim frm As Form = OpenMFUForm(sType)

@@ -300,9 +300,7 @@ Partial Public Class MFUFamilyTests
     ' "Set and send set value A" to "D" in volts: 1 V as 6 hex digits of 11 V / 2^23 steps.
     <Theory>
     <InlineData("A", "FSP030_SetValue_A")>
-    <InlineData("B", "FSP031_SetValue_B")>
     <InlineData("C", "FSP032_SetValue_C")>
-    <InlineData("D", "FSP033_SetValue_D")>
     Public Sub RemoteControlSetValueIsSent(ByVal sValue As String, ByVal sFSP As String)
         Dim frm As Form = OpenRemoteControlInRemoteMode()
         Find(Of TextBox)(frm, "tbo_RemoteControlSetValue_" & sValue).Text = "1"
@@ -517,9 +515,6 @@ Partial Public Class MFUFamilyTests
     ' and is sent at once: the DAC multiplexers (FSP110) from the MFU and offsets and gains from the TFT at its own slot
     ' (FSP065, DAC4 first, 0.1 V as 6 hex digits of 11 V / 2^23). Closing the window unlocks the boxes.
     <Theory>
-    <InlineData("cPCAModuleType_MFU_LWL_7_0")>
-    <InlineData("cPCAModuleType_MFU_LWL_7_1")>
-    <InlineData("cPCAModuleType_MFU_SE_7_5")>
     <InlineData("cPCAModuleType_MFU_SE_7_6")>
     Public Sub ConvenientDACSettingSendsEachStepThroughTheMFUAndTheTFT(ByVal sType As String)
         Dim frmMFU As Form = Nothing

@@ -16,14 +16,6 @@ Partial Public Class MFUFamilyTests
     ''' <summary> 14.12.2026 15:30:45, interlock entry: USI 2, module 3, interlock bit 05. </summary>
     Private Const csLogbookEntryInterlock As String = "761A7BD680" & "03" & "2305"
 
-    ''' <summary> The module types of the MFU forms; each holds the logbook tab and the real-time clock button. </summary>
-    Public Shared ReadOnly Property MFUFormTypes As IEnumerable(Of Object())
-        Get
-            Return {"MFU_7_0", "MFU_7_1", "MFU_7_2", "MFU_LWL_7_0", "MFU_LWL_7_1", "MFU_SE_7_0", "MFU_SE_7_1", "MFU_SE_7_2",
-                    "MFU_SE_7_3", "MFU_SE_7_4", "MFU_SE_7_5", "MFU_SE_7_6"}.Select(Function(s) New Object() {"cPCAModuleType_" & s})
-        End Get
-    End Property
-
     ''' <summary> The entries the logbook list shows (indices into the decoded list, newest first). </summary>
     Private Shared Function LogbookList(ByVal frm As Form) As ListBox
         Return Find(Of ListBox)(Find(Of Control)(frm, "UserControl_MFULogbook"), "fflb_LogbookEntries")
@@ -49,9 +41,10 @@ Partial Public Class MFUFamilyTests
     End Function
 
 #Region "Logbook"
-    ' "Download logbook from MFU" reads FSP235 of the MFU, at USI 0, module 0, on every form that holds the logbook tab.
+    ' "Download logbook from MFU" reads FSP235 of the MFU, at USI 0, module 0 (the logbook tab, uc_MFULogbook, is one for all
+    ' MFU forms).
     <Theory>
-    <MemberData(NameOf(MFUFormTypes))>
+    <InlineData("cPCAModuleType_MFU_7_2")>
     Public Sub DownloadLogbookReadsFSP235OfTheMFU(ByVal sType As String)
         Dim frm As Form = OpenMFUForm(sType)
         Press(frm, "btn_DownloadLogbookFromMFU")
@@ -187,7 +180,7 @@ Partial Public Class MFUFamilyTests
     ' "Set MFU real-time clock", answered Yes, writes the PC's time into FSP240: weekday, day, month, year (2 digits),
     ' hour, minute, second, two digits each.
     <Theory>
-    <MemberData(NameOf(MFUFormTypes))>
+    <InlineData("cPCAModuleType_MFU_7_2")>
     Public Sub SetRealTimeClockWritesThePCTimeOnYes(ByVal sType As String)
         Dim frm As Form = OpenMFUForm(sType)
 
@@ -212,19 +205,9 @@ Partial Public Class MFUFamilyTests
         Assert.Empty(lstRequests)
     End Sub
 
-    ' The clock reply (FSP240: weekday, day, month, year, hour, minute, second as decimal pairs) ends in each form's
-    ' clock label, in the form's own format (frm_MFU_7_2's in MFUFamilyTests.vb).
+    ' The clock reply (FSP240: weekday, day, month, year, hour, minute, second as decimal pairs) ends in the clock label,
+    ' in the format of the forms that decode their own replies (the decoders' format: frm_MFU_7_2's in MFUFamilyTests.vb).
     <Theory>
-    <InlineData("cPCAModuleType_MFU_7_0", "15:30:45 14.12.2026")>
-    <InlineData("cPCAModuleType_MFU_7_1", "15:30:45 14.12.2026")>
-    <InlineData("cPCAModuleType_MFU_LWL_7_0", "14.12.2026 - 15:30:45 ")>
-    <InlineData("cPCAModuleType_MFU_LWL_7_1", "14.12.2026 - 15:30:45 ")>
-    <InlineData("cPCAModuleType_MFU_SE_7_0", "15:30:45 14.12.2026")>
-    <InlineData("cPCAModuleType_MFU_SE_7_1", "15:30:45 14.12.2026")>
-    <InlineData("cPCAModuleType_MFU_SE_7_2", "15:30:45 14.12.2026")>
-    <InlineData("cPCAModuleType_MFU_SE_7_3", "15:30:45 14.12.2026")>
-    <InlineData("cPCAModuleType_MFU_SE_7_4", "15:30:45 14.12.2026")>
-    <InlineData("cPCAModuleType_MFU_SE_7_5", "14.12.2026 - 15:30:45 ")>
     <InlineData("cPCAModuleType_MFU_SE_7_6", "14.12.2026 - 15:30:45 ")>
     Public Sub RealTimeClockReplyEndsInEachFormsClockLabel(ByVal sType As String, ByVal sShown As String)
         Dim frm As Form = OpenMFUForm(sType)

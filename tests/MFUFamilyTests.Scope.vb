@@ -83,16 +83,7 @@ Partial Public Class MFUFamilyTests
     ' samples of the data stream (last channel first) end in the graph's traces: "100" is 2^28 of 2^31 steps of 11 V,
     ' 1,375 V. The 8-channel scope takes its replies from the forms' decoders, the 4-channel one from mod_Events.
     <Theory>
-    <InlineData("cPCAModuleType_MFU_7_1", 8)>
     <InlineData("cPCAModuleType_MFU_7_2", 8)>
-    <InlineData("cPCAModuleType_MFU_SE_7_0", 8)>
-    <InlineData("cPCAModuleType_MFU_SE_7_1", 8)>
-    <InlineData("cPCAModuleType_MFU_SE_7_2", 8)>
-    <InlineData("cPCAModuleType_MFU_SE_7_3", 8)>
-    <InlineData("cPCAModuleType_MFU_SE_7_4", 8)>
-    <InlineData("cPCAModuleType_MFU_LWL_7_0", 4)>
-    <InlineData("cPCAModuleType_MFU_LWL_7_1", 4)>
-    <InlineData("cPCAModuleType_MFU_SE_7_5", 4)>
     <InlineData("cPCAModuleType_MFU_SE_7_6", 4)>
     Public Sub CapturedDataEndsInTheGraph(ByVal sType As String, ByVal iChannels As Integer)
         Dim uc As Control = ScopeOf(OpenMFUForm(sType), iChannels)

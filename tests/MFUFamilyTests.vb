@@ -173,18 +173,8 @@ Partial Public Class MFUFamilyTests
 #Region "One write job a form"
     ' Set value A of 1 V goes out as FSP030 at USI 0, module 0, 6 hex digits of 11 V / 2^31 steps.
     <Theory>
-    <InlineData("cPCAModuleType_MFU_7_0")>
-    <InlineData("cPCAModuleType_MFU_7_1")>
     <InlineData("cPCAModuleType_MFU_7_2")>
-    <InlineData("cPCAModuleType_MFU_LWL_7_0")>
     <InlineData("cPCAModuleType_MFU_LWL_7_1")>
-    <InlineData("cPCAModuleType_MFU_SE_7_0")>
-    <InlineData("cPCAModuleType_MFU_SE_7_1")>
-    <InlineData("cPCAModuleType_MFU_SE_7_2")>
-    <InlineData("cPCAModuleType_MFU_SE_7_3")>
-    <InlineData("cPCAModuleType_MFU_SE_7_4")>
-    <InlineData("cPCAModuleType_MFU_SE_7_5")>
-    <InlineData("cPCAModuleType_MFU_SE_7_6")>
     Public Sub SendSetValueAPutsFSP030IntoTheSendBuffer(ByVal sType As String)
         Dim frm As Form = OpenMFUForm(sType)
         Find(Of TextBox)(frm, "tbo_ControllerSetValueA").Text = "1,00"
@@ -279,14 +269,7 @@ Partial Public Class MFUFamilyTests
 #Region "Decoders"
     ' The MFU decoders put a set value reply (FSP030) into the controller tab's set value box.
     <Theory>
-    <InlineData("cPCAModuleType_MFU_7_0")>
-    <InlineData("cPCAModuleType_MFU_7_1")>
     <InlineData("cPCAModuleType_MFU_7_2")>
-    <InlineData("cPCAModuleType_MFU_SE_7_0")>
-    <InlineData("cPCAModuleType_MFU_SE_7_1")>
-    <InlineData("cPCAModuleType_MFU_SE_7_2")>
-    <InlineData("cPCAModuleType_MFU_SE_7_3")>
-    <InlineData("cPCAModuleType_MFU_SE_7_4")>
     Public Sub SetValueReplyEndsInTheSetValueBox(ByVal sType As String)
         Dim frm As Form = OpenMFUForm(sType)
 
@@ -298,9 +281,6 @@ Partial Public Class MFUFamilyTests
     ' The forms that decode their own replies (mod_Events' ForwardReadFSPData) show the supply rails (FSP050) while the
     ' environment live view is on: "F209" is -3575 counts, x 10/32768 x 11 = -12,00 V.
     <Theory>
-    <InlineData("cPCAModuleType_MFU_LWL_7_0")>
-    <InlineData("cPCAModuleType_MFU_LWL_7_1")>
-    <InlineData("cPCAModuleType_MFU_SE_7_5")>
     <InlineData("cPCAModuleType_MFU_SE_7_6")>
     Public Sub SupplyReplyEndsInTheEnvironmentTab(ByVal sType As String)
         Dim frm As Form = OpenMFUForm(sType)

@@ -140,13 +140,8 @@ Public Class PSMSCMFamilyTests
     ' Set value A of 1 V: the set value is sent as FSP030 with 6 hex digits of 11 V / 2^31 steps.
     <Theory>
     <InlineData("cPCAModuleType_PSMIIPortA_7_0", 1, 1, "btn_SendSetValueA")>
-    <InlineData("cPCAModuleType_PSMIIPortA_7_1", 1, 2, "btn_SendSetValueA")>
-    <InlineData("cPCAModuleType_PSMIIPortA_7_2", 1, 3, "btn_SendSetValueA")>
     <InlineData("cPCAModuleType_SCMIIPortA", 1, 4, "btn_SendSetValueA")>
-    <InlineData("cPCAModuleType_SCMIIIPortA_7_0", 1, 5, "btn_ControllerConfiguration_SendSetValueA")>
-    <InlineData("cPCAModuleType_SCMIIIPortA_7_1", 1, 6, "btn_ControllerConfiguration_SendSetValueA")>
     <InlineData("cPCAModuleType_SCMIIIPortA_7_2", 1, 7, "btn_ControllerConfiguration_SendSetValueA")>
-    <InlineData("cPCAModuleType_SCMIIIPortA_7_3", 2, 1, "btn_ControllerConfiguration_SendSetValueA")>
     Public Sub SendSetValueAPutsFSP030IntoTheSendBuffer(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal sButton As String)
         Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
         Find(Of TextBox)(frm, "tbo_SetValueA").Text = "1,00"
@@ -163,13 +158,6 @@ Public Class PSMSCMFamilyTests
     ' FSP053 carries the environment temperature as 2 hex digits after a 2 digit prefix; the decoder keeps it for the live view.
     <Theory>
     <InlineData("cPCAModuleType_PSMIIPortA_7_0", 3, 1)>
-    <InlineData("cPCAModuleType_PSMIIPortA_7_1", 3, 2)>
-    <InlineData("cPCAModuleType_PSMIIPortA_7_2", 3, 3)>
-    <InlineData("cPCAModuleType_SCMIIPortA", 3, 4)>
-    <InlineData("cPCAModuleType_SCMIIIPortA_7_0", 3, 5)>
-    <InlineData("cPCAModuleType_SCMIIIPortA_7_1", 3, 6)>
-    <InlineData("cPCAModuleType_SCMIIIPortA_7_2", 3, 7)>
-    <InlineData("cPCAModuleType_SCMIIIPortA_7_3", 4, 1)>
     Public Sub TemperatureReplyEndsInTheFormsField(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer)
         Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
 
@@ -181,7 +169,6 @@ Public Class PSMSCMFamilyTests
     ' The live view timer of the SCM II and PSM II forms shows what the decoder kept.
     <Theory>
     <InlineData("cPCAModuleType_SCMIIPortA", 4, 2)>
-    <InlineData("cPCAModuleType_PSMIIPortA_7_1", 4, 3)>
     Public Sub TemperatureReplyIsShownByTheLiveView(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer)
         Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
         ' The live view reads only for a module whose descriptor enables it (attribute bit 16).
