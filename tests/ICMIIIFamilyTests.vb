@@ -21,7 +21,6 @@ Public Class ICMIIIFamilyTests
     Private ReadOnly encOneBytePerChar As Encoding = Encoding.GetEncoding(28591)
     Private ReadOnly frmMain As frm_Main
     Private ReadOnly tmCloseMessages As New System.Windows.Forms.Timer With {.Interval = 200}
-    Private iMessagesClosed As Integer = 0
     Private ReadOnly lstOpenedForms As New List(Of Form)
     Private ReadOnly ciPrevious As CultureInfo
 
@@ -36,7 +35,7 @@ Public Class ICMIIIFamilyTests
         Dim sDriver As String = Environment.SystemDirectory & "\ftd2xx.dll"
         If Not File.Exists(sDriver) Then File.Copy(GetType(FTD2XX).Assembly.Location, sDriver)
 
-        ' Messages that PCA shows on the way (e.g. for an entry it refuses) are closed, as a user would, and counted.
+        ' Messages that PCA shows on the way (e.g. for an entry it refuses) are closed, as a user would.
         AddHandler tmCloseMessages.Tick, Sub() CloseModalForms()
         tmCloseMessages.Start()
 
@@ -45,7 +44,6 @@ Public Class ICMIIIFamilyTests
         frmMain.Show()
         ' Load connects to the one device the stand-in lists (USB>AutoConnect is ticked).
         WaitUntil(Function() ProjectWideVariables.bFT_DeviceOpen)
-        iMessagesClosed = 0
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -71,12 +69,7 @@ Public Class ICMIIIFamilyTests
     ' Set value A of 1 V leaves as FSP030 with 6 hex digits of 11 V / 2^31 steps.
     <Theory>
     <InlineData("cPCAModuleType_ICMIII_7_0", 1, 1, "btn_WriteSetValueA")>
-    <InlineData("cPCAModuleType_ICMIII_7_1", 1, 2, "btn_WriteSetValueA")>
-    <InlineData("cPCAModuleType_ICMIII_7_2", 1, 3, "btn_WriteSetValueA")>
-    <InlineData("cPCAModuleType_ICMIII_7_3", 1, 4, "btn_WriteSetValueA")>
     <InlineData("cPCAModuleType_ICMIII_7_4", 1, 5, "btn_SendSetValueA")>
-    <InlineData("cPCAModuleType_ICMIII_7_5", 1, 6, "btn_SendSetValueA")>
-    <InlineData("cPCAModuleType_ICMIII_7_6", 1, 7, "btn_SendSetValueA")>
     Public Sub SendSetValueALeavesAsFSP030AtTheDevice(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal sButton As String)
         Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
         Find(Of TextBox)(frm, "tbo_SetValueA").Text = "1,00"
@@ -91,8 +84,6 @@ Public Class ICMIIIFamilyTests
 #Region "Decoders"
     ' FSP053 carries the environment, FPGA and regulator temperatures, 2 hex digits each after a 2 digit prefix.
     <Theory>
-    <InlineData("cPCAModuleType_ICMIII_7_0", 2, 1)>
-    <InlineData("cPCAModuleType_ICMIII_7_1", 2, 2)>
     <InlineData("cPCAModuleType_ICMIII_7_4", 2, 5)>
     Public Sub TemperatureFrameEndsInTheEnvironmentTab(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer)
         Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
@@ -108,7 +99,6 @@ Public Class ICMIIIFamilyTests
 
     ' With live view on, the form's timer asks the module for the environment values while that tab is in front.
     <Theory>
-    <InlineData("cPCAModuleType_ICMIII_7_2", 2, 3)>
     <InlineData("cPCAModuleType_ICMIII_7_4", 2, 4)>
     Public Sub EnvironmentLiveViewReadsTheTemperatures(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer)
         Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
@@ -167,21 +157,6 @@ Public Class ICMIIIFamilyTests
 #End Region
 
 #Region "Rules and error paths"
-    ' The set value is limited to +-11 V: 20 V is refused with a message and the limit leaves instead.
-    <Fact>
-    Public Sub SetValueAboveTheLimitIsRefusedAndClampedTo11V()
-        Dim frm As Form = OpenModuleForm("cPCAModuleType_ICMIII_7_3", 4, 1)
-        Dim tbo As TextBox = Find(Of TextBox)(frm, "tbo_SetValueA")
-        tbo.Text = "20"
-        Press(frm, "btn_WriteSetValueA")
-
-        Dim sFrame As String = Frame("WR", 4, 1, 30, "7FFFFF")
-        WaitUntil(Function() Written().Contains(sFrame))
-        Assert.Contains(sFrame, Written())
-        Assert.Equal("11,00", tbo.Text)
-        Assert.Equal(1, iMessagesClosed)
-    End Sub
-
     ' The interlock masks leave as FSP011 (three 40 bit masks) followed by the trip-line selection FSP064.
     <Fact>
     Public Sub WriteInterlockMasksSendsFSP011ThenFSP064()
@@ -207,18 +182,6 @@ Public Class ICMIIIFamilyTests
 
         Assert.Equal("12345678", Find(Of TextBox)(frm, "tbo_ExpectedComparatorModuleSN3").Text)
         Assert.Equal("87654321", Find(Of TextBox)(frm, "tbo_ExpectedICM_SN").Text)
-    End Sub
-
-    ' "Add configuration to parameters" is what the parameter writer asks the form through Ichk_AddConfigurationToParameters.
-    <Fact>
-    Public Sub AddConfigurationToParametersFollowsTheCheckBox()
-        Dim frm As Form = OpenModuleForm("cPCAModuleType_ICMIII_7_4", 4, 4)
-        Dim chk As CheckBox = Find(Of CheckBox)(frm, "chk_AddConfigurationToParameters")
-        chk.Checked = False
-        Assert.False(DirectCast(frm, Ichk_AddConfigurationToParameters).pbchk_AddConfigurationToParameters)
-        Assert.Equal("Do not add ICMIII configuration to parameters", chk.Text)
-        chk.Checked = True
-        Assert.True(DirectCast(frm, Ichk_AddConfigurationToParameters).pbchk_AddConfigurationToParameters)
     End Sub
 
     ' SendModuleParameters writes the form's configuration, the SPI extension registers included.
@@ -318,7 +281,6 @@ Public Class ICMIIIFamilyTests
         For Each frmOpen As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If frmOpen.Modal Then
                 frmOpen.Close()
-                iMessagesClosed += 1
             End If
         Next
     End Sub

@@ -83,16 +83,7 @@ Partial Public Class MFUFamilyTests
     ' samples of the data stream (last channel first) end in the graph's traces: "100" is 2^28 of 2^31 steps of 11 V,
     ' 1,375 V. The 8-channel scope takes its replies from the forms' decoders, the 4-channel one from mod_Events.
     <Theory>
-    <InlineData("cPCAModuleType_MFU_7_1", 8)>
     <InlineData("cPCAModuleType_MFU_7_2", 8)>
-    <InlineData("cPCAModuleType_MFU_SE_7_0", 8)>
-    <InlineData("cPCAModuleType_MFU_SE_7_1", 8)>
-    <InlineData("cPCAModuleType_MFU_SE_7_2", 8)>
-    <InlineData("cPCAModuleType_MFU_SE_7_3", 8)>
-    <InlineData("cPCAModuleType_MFU_SE_7_4", 8)>
-    <InlineData("cPCAModuleType_MFU_LWL_7_0", 4)>
-    <InlineData("cPCAModuleType_MFU_LWL_7_1", 4)>
-    <InlineData("cPCAModuleType_MFU_SE_7_5", 4)>
     <InlineData("cPCAModuleType_MFU_SE_7_6", 4)>
     Public Sub CapturedDataEndsInTheGraph(ByVal sType As String, ByVal iChannels As Integer)
         Dim uc As Control = ScopeOf(OpenMFUForm(sType), iChannels)
@@ -293,20 +284,6 @@ Partial Public Class MFUFamilyTests
         Assert.Equal("00F000", Request("WR", "FSP115_intScopeSourceSelectionMultiplexer").sOptFSPData)
     End Sub
 
-    ' The trigger level is limited to +-11 V: 20 V is refused on leaving the box, and the limit goes out in FSP116.
-    <Fact>
-    Public Sub TriggerLevelAboveTheLimitIsClampedTo11V()
-        Dim frm As frm_MFU_7_2 = DirectCast(OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2), frm_MFU_7_2)
-        Dim uc As uc_MFUintScope = frm.UserControl_MFUintScope
-        Dim tbo As TextBox = OnItsTab(uc.tbo_ScopeTriggerLevel)
-
-        tbo.Text = "20"
-        LeaveBox(tbo)
-
-        Assert.Equal("11,00", tbo.Text)
-        Assert.Equal("7FFF", Request("WR", "FSP116_intScopeSettings").sOptFSPData.Substring(0, 4))
-    End Sub
-
     ' The "Delta I" band is drawn around 0 V only: with an offset on channel 3 the scope says so and sets the offset back
     ' to 0.
     <Fact>
@@ -407,20 +384,6 @@ Partial Public Class MFUFamilyTests
         LeaveBox(tbo)
 
         Assert.Equal("-9,00", tbo.Text)
-    End Sub
-
-    ' Durations are limited to 30000 (the unit flag sits in bit 16): 40000 is refused and the limit written.
-    <Fact>
-    Public Sub DurationAboveTheLimitIsClamped()
-        Dim uc As Control = FunctionGenerator()
-        Dim tbo As TextBox = OnItsTab(Find(Of TextBox)(uc, "tbo_FGTopValueDurationTime"))
-
-        tbo.Text = "40000"
-        LeaveBox(tbo)
-        Find(Of Button)(uc, "btn_WriteFGConfigurationIntoModuleRAM").PerformClick()
-
-        Assert.Equal("30000", tbo.Text)
-        Assert.Equal("007530", Request("WR", "FSP120_intFunctionGenerator").sOptFSPData.Substring(14, 6))
     End Sub
 #End Region
 

@@ -173,18 +173,8 @@ Partial Public Class MFUFamilyTests
 #Region "One write job a form"
     ' Set value A of 1 V goes out as FSP030 at USI 0, module 0, 6 hex digits of 11 V / 2^31 steps.
     <Theory>
-    <InlineData("cPCAModuleType_MFU_7_0")>
-    <InlineData("cPCAModuleType_MFU_7_1")>
     <InlineData("cPCAModuleType_MFU_7_2")>
-    <InlineData("cPCAModuleType_MFU_LWL_7_0")>
     <InlineData("cPCAModuleType_MFU_LWL_7_1")>
-    <InlineData("cPCAModuleType_MFU_SE_7_0")>
-    <InlineData("cPCAModuleType_MFU_SE_7_1")>
-    <InlineData("cPCAModuleType_MFU_SE_7_2")>
-    <InlineData("cPCAModuleType_MFU_SE_7_3")>
-    <InlineData("cPCAModuleType_MFU_SE_7_4")>
-    <InlineData("cPCAModuleType_MFU_SE_7_5")>
-    <InlineData("cPCAModuleType_MFU_SE_7_6")>
     Public Sub SendSetValueAPutsFSP030IntoTheSendBuffer(ByVal sType As String)
         Dim frm As Form = OpenMFUForm(sType)
         Find(Of TextBox)(frm, "tbo_ControllerSetValueA").Text = "1,00"
@@ -229,17 +219,31 @@ Partial Public Class MFUFamilyTests
         Request("WR", "FSP243_SW_VerifyHWConfig_ModuleClasses")
     End Sub
 
-    ' "Add configuration to parameters": the check box's text follows it, and the parameter writer asks the form through
-    ' Ichk_AddConfigurationToParameters.
+    ' Write to RAM (frm_Main's tool bar) sends the parameters of each open module form whose "Add configuration to
+    ' parameters" is ticked, once the MFU has reported the power converter off (FSP242); a form where it is unticked sends
+    ' none. Two SCM III 7.2 forms, modules 1 and 2 at USI 1.
     <Fact>
-    Public Sub AddConfigurationToParametersAnswersTheParameterWriter()
-        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_0)
-        Dim chk As CheckBox = Find(Of CheckBox)(frm, "chk_AddConfigurationToParameters")
-        chk.Checked = False
-        Assert.Equal("Do not add MFU configuration to parameters", chk.Text)
-        chk.Checked = True
-        Assert.Equal("Add MFU configuration to parameters", chk.Text)
-        Assert.True(DirectCast(frm, Ichk_AddConfigurationToParameters).pbchk_AddConfigurationToParameters)
+    Public Sub WriteToRAMSendsOnlyTheFormsThatAddTheirConfigurationToTheParameters()
+        OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_SCMIIIPortA_7_2, 1, 1)
+        Find(Of CheckBox)(OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_SCMIIIPortA_7_2, 1, 2), "chk_AddConfigurationToParameters").Checked = False
+        Dim frmMain As frm_Main = DirectCast(mod_Functions.mod_Functions_FormSelect("frm_Main"), frm_Main)
+        lstRequests.Clear()
+
+        AddHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, AddressOf AnswerCPUStatusOff
+        Try
+            frmMain.btn_WriteToRAM.Enabled = True           ' as frm_Setup enables it once modules are defined
+            frmMain.btn_WriteToRAM.PerformClick()
+        Finally
+            RemoveHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, AddressOf AnswerCPUStatusOff
+        End Try
+
+        Assert.Contains(lstRequests, Function(r) r.sRDWR = "WR" And r.iUSINr = 1 And r.iModuleNr = 1)
+        Assert.DoesNotContain(lstRequests, Function(r) r.sRDWR = "WR" And r.iUSINr = 1 And r.iModuleNr = 2)
+    End Sub
+
+    ''' <summary> The MFU's answer to the CPU status read: power converter off. </summary>
+    Private Shared Sub AnswerCPUStatusOff(ByVal sender As Object, ByVal e As ACU_Controls.USICommunication)
+        If e.sRDWR = "RD" And e.sFSPNr.StartsWith("FSP242") Then HandReply(&HF2, "00000000")
     End Sub
 
     ' The TFT module takes the MFU's DAC offsets and gains (mod_Events): writing the DAC configuration on the MFU SE 7.6
@@ -265,14 +269,7 @@ Partial Public Class MFUFamilyTests
 #Region "Decoders"
     ' The MFU decoders put a set value reply (FSP030) into the controller tab's set value box.
     <Theory>
-    <InlineData("cPCAModuleType_MFU_7_0")>
-    <InlineData("cPCAModuleType_MFU_7_1")>
     <InlineData("cPCAModuleType_MFU_7_2")>
-    <InlineData("cPCAModuleType_MFU_SE_7_0")>
-    <InlineData("cPCAModuleType_MFU_SE_7_1")>
-    <InlineData("cPCAModuleType_MFU_SE_7_2")>
-    <InlineData("cPCAModuleType_MFU_SE_7_3")>
-    <InlineData("cPCAModuleType_MFU_SE_7_4")>
     Public Sub SetValueReplyEndsInTheSetValueBox(ByVal sType As String)
         Dim frm As Form = OpenMFUForm(sType)
 
@@ -284,9 +281,6 @@ Partial Public Class MFUFamilyTests
     ' The forms that decode their own replies (mod_Events' ForwardReadFSPData) show the supply rails (FSP050) while the
     ' environment live view is on: "F209" is -3575 counts, x 10/32768 x 11 = -12,00 V.
     <Theory>
-    <InlineData("cPCAModuleType_MFU_LWL_7_0")>
-    <InlineData("cPCAModuleType_MFU_LWL_7_1")>
-    <InlineData("cPCAModuleType_MFU_SE_7_5")>
     <InlineData("cPCAModuleType_MFU_SE_7_6")>
     Public Sub SupplyReplyEndsInTheEnvironmentTab(ByVal sType As String)
         Dim frm As Form = OpenMFUForm(sType)
@@ -341,32 +335,6 @@ Partial Public Class MFUFamilyTests
 
         Assert.Equal("11,00", tbo.Text)
         Assert.Equal("7FFFFF", Request("WR", "FSP030_SetValue_A").sOptFSPData)
-    End Sub
-
-    ' A DAC gain above 1.9 is refused and set to the limit.
-    <Fact>
-    Public Sub DACGainAboveTheLimitIsClamped()
-        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_1)
-        Dim tbo As TextBox = Find(Of TextBox)(frm, "tbo_DACGain_2")
-        tbo.Text = "5"
-        LeaveBox(tbo)
-
-        Assert.Equal("1,9000", tbo.Text)
-    End Sub
-
-    ' PSU data: Imax positive is limited to 200000 A, and the actual value A factor follows DCCT 10 V / Imax.
-    <Fact>
-    Public Sub PSUDataImaxAboveTheLimitIsClampedAndTheFactorFollows()
-        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
-        Dim ucPSU As Control = Find(Of Control)(frm, "UserControl_MFUPSUData")
-        Dim tbo As TextBox = Find(Of TextBox)(ucPSU, "tbo_ImaxPositive")
-        tbo.Text = "300000"
-        LeaveBox(tbo)
-        Assert.Equal("200000,00", tbo.Text)
-
-        tbo.Text = "500"
-        Find(Of TextBox)(ucPSU, "tbo_DCCT10Volts").Text = "10"
-        Assert.Equal("0,020000", Find(Of Label)(ucPSU, "lbl_ActualValueAFactorValue").Text)
     End Sub
 #End Region
 

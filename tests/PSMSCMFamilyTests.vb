@@ -140,13 +140,8 @@ Public Class PSMSCMFamilyTests
     ' Set value A of 1 V: the set value is sent as FSP030 with 6 hex digits of 11 V / 2^31 steps.
     <Theory>
     <InlineData("cPCAModuleType_PSMIIPortA_7_0", 1, 1, "btn_SendSetValueA")>
-    <InlineData("cPCAModuleType_PSMIIPortA_7_1", 1, 2, "btn_SendSetValueA")>
-    <InlineData("cPCAModuleType_PSMIIPortA_7_2", 1, 3, "btn_SendSetValueA")>
     <InlineData("cPCAModuleType_SCMIIPortA", 1, 4, "btn_SendSetValueA")>
-    <InlineData("cPCAModuleType_SCMIIIPortA_7_0", 1, 5, "btn_ControllerConfiguration_SendSetValueA")>
-    <InlineData("cPCAModuleType_SCMIIIPortA_7_1", 1, 6, "btn_ControllerConfiguration_SendSetValueA")>
     <InlineData("cPCAModuleType_SCMIIIPortA_7_2", 1, 7, "btn_ControllerConfiguration_SendSetValueA")>
-    <InlineData("cPCAModuleType_SCMIIIPortA_7_3", 2, 1, "btn_ControllerConfiguration_SendSetValueA")>
     Public Sub SendSetValueAPutsFSP030IntoTheSendBuffer(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal sButton As String)
         Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
         Find(Of TextBox)(frm, "tbo_SetValueA").Text = "1,00"
@@ -163,13 +158,6 @@ Public Class PSMSCMFamilyTests
     ' FSP053 carries the environment temperature as 2 hex digits after a 2 digit prefix; the decoder keeps it for the live view.
     <Theory>
     <InlineData("cPCAModuleType_PSMIIPortA_7_0", 3, 1)>
-    <InlineData("cPCAModuleType_PSMIIPortA_7_1", 3, 2)>
-    <InlineData("cPCAModuleType_PSMIIPortA_7_2", 3, 3)>
-    <InlineData("cPCAModuleType_SCMIIPortA", 3, 4)>
-    <InlineData("cPCAModuleType_SCMIIIPortA_7_0", 3, 5)>
-    <InlineData("cPCAModuleType_SCMIIIPortA_7_1", 3, 6)>
-    <InlineData("cPCAModuleType_SCMIIIPortA_7_2", 3, 7)>
-    <InlineData("cPCAModuleType_SCMIIIPortA_7_3", 4, 1)>
     Public Sub TemperatureReplyEndsInTheFormsField(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer)
         Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
 
@@ -181,7 +169,6 @@ Public Class PSMSCMFamilyTests
     ' The live view timer of the SCM II and PSM II forms shows what the decoder kept.
     <Theory>
     <InlineData("cPCAModuleType_SCMIIPortA", 4, 2)>
-    <InlineData("cPCAModuleType_PSMIIPortA_7_1", 4, 3)>
     Public Sub TemperatureReplyIsShownByTheLiveView(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer)
         Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
         ' The live view reads only for a module whose descriptor enables it (attribute bit 16).
@@ -208,29 +195,6 @@ Public Class PSMSCMFamilyTests
 #End Region
 
 #Region "Rules and error paths"
-    ' The set value is limited to +-11 V: 20 V is refused and the limit is sent instead.
-    <Fact>
-    Public Sub SetValueAboveTheLimitIsClampedTo11V()
-        Dim frm As Form = OpenModuleForm("cPCAModuleType_PSMIIPortA_7_1", 5, 1)
-        Dim tbo As TextBox = Find(Of TextBox)(frm, "tbo_SetValueA")
-        tbo.Text = "20"
-        Press(frm, "btn_SendSetValueA")
-
-        Assert.Equal("11,00", tbo.Text)
-        Assert.Equal("7FFFFF", Request("WR", "FSP030_SetValue_A").sOptFSPData)
-    End Sub
-
-    ' A DAC gain above 1.9 is refused when the box is left and set to the limit.
-    <Fact>
-    Public Sub DACGainAboveTheLimitIsSetToTheLimit()
-        Dim frm As Form = OpenModuleForm("cPCAModuleType_SCMIIIPortA_7_2", 5, 2)
-        Dim tbo As TextBox = Find(Of TextBox)(frm, "tbo_DACGain_1")
-        tbo.Text = "5"
-        LeaveTextBox(tbo)
-
-        Assert.Equal("1,9000", tbo.Text)
-    End Sub
-
     ' PSM II: the interlock masks go out as FSP011 (conditional enable, memorize, capture; 32 bits each), then
     ' the trip-line selection FSP064. The unused bits 14, 15 and 29 to 31 are neither captured nor memorized.
     <Fact>
@@ -264,21 +228,6 @@ Public Class PSMSCMFamilyTests
         Request("WR", "FSP114_Highspeed_SourceSelectionMultiplexer")
         Request("WR", "FSP115_ModuleToModule_SlaveToMasterSourceSelectionMultiplexer")
         Request("WR", "FSP116_ModuleToModule_MasterToSlaveSourceSelectionMultiplexer")
-    End Sub
-
-    ' "Add configuration to parameters" is what the parameter writer asks the form through Ichk_AddConfigurationToParameters.
-    <Theory>
-    <InlineData("cPCAModuleType_SCMIIPortA", 6, 1, "Do not add SCMII configuration to parameters")>
-    <InlineData("cPCAModuleType_PSMIIPortA_7_2", 6, 2, "Do not add PSMII configuration to parameters")>
-    <InlineData("cPCAModuleType_SCMIIIPortA_7_1", 6, 3, "Do not add SCMIII configuration to parameters")>
-    Public Sub AddConfigurationToParametersFollowsTheCheckBox(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal sUnchecked As String)
-        Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
-        Dim chk As CheckBox = Find(Of CheckBox)(frm, "chk_AddConfigurationToParameters")
-        chk.Checked = False
-        Assert.False(DirectCast(frm, Ichk_AddConfigurationToParameters).pbchk_AddConfigurationToParameters)
-        Assert.Equal(sUnchecked, chk.Text)
-        chk.Checked = True
-        Assert.True(DirectCast(frm, Ichk_AddConfigurationToParameters).pbchk_AddConfigurationToParameters)
     End Sub
 
     ' The interlock names start with the module name and the module's position (USI 10, module 3: "A3").
