@@ -159,10 +159,12 @@ Friend Class uc_MFULogbook
 
         ' ----- Fill the list of logbook entries with the logbook content -----
         Cursor.Current = Cursors.WaitCursor
-        ' The listbox is rebuilt every time. With no data, only the placeholder below is added.
-        ' ----- Clear list -----
-        Me.fflb_LogbookEntries.Items.Clear()
+        ' The listbox is rebuilt only when data exists. With no data, the placeholder below is
+        ' added only if the listbox is already empty.
         If lstLogBookData.Count > 0 Then
+            ' ----- Clear list -----
+            Me.fflb_LogbookEntries.Items.Clear()
+
             ' ----- Add new data -----
             For iIterrator = lstLogBookData.Count - 1 To 0 Step -1
                 ' Entries whose data field is 0 are empty slots and are hidden no matter which
@@ -194,8 +196,8 @@ Friend Class uc_MFULogbook
             ' The empty string is a placeholder row so the owner-draw handler has an item 0 to
             ' draw the hint on. While bListBoxIsStillEmpty is True, item 0 is not an index into
             ' lstLogBookData.
-            Me.fflb_LogbookEntries.Items.Add(String.Empty)
             bListBoxIsStillEmpty = True
+            Me.fflb_LogbookEntries.Items.Add(String.Empty)
         End If
         Me.fflb_LogbookEntries.Invalidate()
         Cursor.Current = Cursors.Default
@@ -408,6 +410,7 @@ Friend Class uc_MFULogbook
 
         ' ----- Reset list to default value -----
         lstLogBookData.Clear()
+        Me.fflb_LogbookEntries.Items.Clear()
 
         ' ----- Decode the complete message -----
         Do Until sDataToBeDecoded.Length < 16

@@ -171,6 +171,20 @@ Partial Public Class MFUFamilyTests
         Assert.Equal(New Object() {0}, LogbookList(frm).Items.Cast(Of Object)().ToArray())
     End Sub
 
+    ' A second download whose reply holds an erased slot (all zero, so its date is not valid): the list, repainted under
+    ' the "corrupted entry" question, no longer names the entries of the first download, and only the two questions come.
+    <Fact>
+    Public Sub SecondDownloadWithAnErasedSlotEmptiesTheOldList()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_1)
+        HandReply(&HEB, csLogbookEntryNormal & csLogbookEntryInterlock)
+        Dim lb As ListBox = OnItsTab(LogbookList(frm))
+
+        Dim lstCaptions = Answering(DialogResult.No, Sub() HandReply(&HEB, New String("0"c, 16)))
+
+        Assert.Equal(New String() {"Corrupted logbook entry", "Curruptes logbook entries"}, lstCaptions.ToArray())
+        Assert.Equal(New Object() {String.Empty}, lb.Items.Cast(Of Object)().ToArray())
+    End Sub
+
     ' Saving the logbook without clearing it (No) sends nothing to the MFU.
     <Fact>
     Public Sub SaveLogbookSendsNothingOnNo()
