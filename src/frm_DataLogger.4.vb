@@ -571,14 +571,17 @@ Partial Class frm_DataLogger
 
         myPane = zgc_DataLogger.GraphPane
 
-        ' iIndex selects the channel checkbox, the point list and the curve at the same time.
+        ' iIndex selects the channel checkbox and the point list. Only channels in use have a
+        ' curve, so the curve is the one that draws that point list.
         For iIndex As Integer = 0 To zg_PointPairList.Count - 1
 
             If CType(Me.Controls("chk_DataLoggerChannelSelectCH" & (iIndex + 1).ToString("00")), CheckBox).Checked Then
 
                 If zg_PointPairList(iIndex).Count > 0 Then
 
-                    If zgc_DataLogger.GraphPane.CurveList(iIndex).IsY2Axis Then
+                    Dim crvChannel As CurveItem = myPane.CurveList.Find(Function(c) c.Points Is zg_PointPairList(iIndex))
+
+                    If crvChannel.IsY2Axis Then
 
                         yMinVisibleScrollRangeActuallyApplied = yMinVisibleScrollRange_Axis2
                         yMaxVisibleScrollRangeActuallyApplied = yMaxVisibleScrollRange_Axis2
@@ -604,7 +607,7 @@ Partial Class frm_DataLogger
                                 dt = New DataTable()
 
                                 dt.Columns.Add("Nr.", GetType(Integer))
-                                dt.Columns.Add(myPane.CurveList(iIndex).Label.Text, GetType(Double))
+                                dt.Columns.Add(crvChannel.Label.Text, GetType(Double))
                                 dt.Columns.Add("Normalized", GetType(Double))
 
                             End If
@@ -623,7 +626,7 @@ Partial Class frm_DataLogger
                             ' table.
                             Dim msUnitToBeAdded As String
 
-                            If zgc_DataLogger.GraphPane.CurveList(iIndex).IsY2Axis Then
+                            If crvChannel.IsY2Axis Then
 
                                 msUnitToBeAdded = tbo_Yaxis2Formatting.Text
 

@@ -85,6 +85,31 @@ Public Class ToolFormsTests
     End Sub
 
     <Fact>
+    Public Sub NormalizeToolShowsTheGraphsChannelsNormalized()
+        ' Channels 2 and 5 (the graph's first and second curve) in live view, two records: channel 2 doubles, channel 5
+        ' halves.
+        mod_Functions.mod_Functions_InitDataLoggerArray()
+        ChooseDataLoggerChannel(2, "Output current", "A", "0.00", 2.5)
+        ChooseDataLoggerChannel(5, "Output voltage", "V", "0.0", 8.4)
+        frmMain.mnuTools_DataLogger.PerformClick()
+        Dim frmDataLogger As frm_DataLogger = CType(OpenForm("frm_DataLogger"), frm_DataLogger)
+        frmDataLogger.chk_LiveView.Checked = True
+        For Each adValues As Double() In {New Double() {2.5, 8.4}, New Double() {5, 4.2}}
+            FriendGlobal_strctDataLogger(2).dDLCurrentChannelValue = adValues(0)
+            FriendGlobal_strctDataLogger(5).dDLCurrentChannelValue = adValues(1)
+            GetType(frm_DataLogger).GetMethod("Timer1000ms_Tick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frmDataLogger, New Object() {Nothing, EventArgs.Empty})
+        Next
+
+        frmDataLogger.btn_ShowDataOfCurrentGraphNormalized.PerformClick()
+
+        Dim chrtChart = CType(OpenForm("frm_DataLoggerNormalizeTool"), frm_DataLoggerNormalizeTool).chrt_Chart
+        Assert.Equal(New String() {"seg_0", "seg_1"}, {chrtChart.Series(0).Name, chrtChart.Series(1).Name})
+        ' The series' columns of the table the chart draws, first and last record.
+        Dim drRows As Object = chrtChart.DataSource.Rows
+        Assert.Equal(New Double() {0.5, 1, 1, 0.5}, {CDbl(drRows(0)("seg_0")), CDbl(drRows(drRows.Count - 1)("seg_0")), CDbl(drRows(0)("seg_1")), CDbl(drRows(drRows.Count - 1)("seg_1"))})
+    End Sub
+
+    <Fact>
     Public Sub InterlockListGeneratorWritesTheInterlocksOfAnOpenModuleForm()
         Dim frmADC As New frm_ADCII_7_0 With {.MdiParent = frmMain, .Name = "ADC II - USI No.:01 - Module No.:02"}
         frmADC.Show()
