@@ -125,6 +125,22 @@ Public Class ToolFormsTests
     End Sub
 
     <Fact>
+    Public Sub InterlockListGeneratorNamesTheComparatorAndOpticalTypes()
+        ' An SCM II port A put into slot USI 1, module 2 in frm_Setup: comparators (type 1) and optical interlocks (type 3).
+        Dim frmSetup As frm_Setup = CType(OpenForm("frm_Setup"), frm_Setup)
+        frmSetup.chk_EnableUSIConnectionSetup.Checked = True
+        frmSetup.lb_ModuleTypeSelection.SelectedItem = FriendGlobal_strctAvailableModulesDefinition(enum_PCAModuleTypeNumber.cPCAModuleType_SCMIIPortA).sPCADescriptionLong
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frmSetup.USI_01_02, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+        ProjectWideVariables.sInterlockListFile_Path = sFolder
+
+        frmMain.mnuTools_InterlockListGenerator.PerformClick()
+
+        Dim sList As String = File.ReadAllText(Directory.GetFiles(sFolder, "InterlockListFile_*.csv")(0))
+        Assert.Contains(";01;02;[0];ComparatorInterlock;", sList)
+        Assert.Contains(";01;02;[16];OpticalInterlock;", sList)
+    End Sub
+
+    <Fact>
     Public Sub SetupLeftClickWithSetupEnabledPutsTheChosenModuleTypeIntoTheSlot()
         Dim frmSetup As frm_Setup = CType(OpenForm("frm_Setup"), frm_Setup)
         Dim iModuleType As Integer = enum_PCAModuleTypeNumber.cPCAModuleType_ADCII_7_0
