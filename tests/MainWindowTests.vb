@@ -126,6 +126,28 @@ Public Class MainWindowTests
         Assert.Contains("WR120B", File.ReadAllText(sParaFile))
     End Sub
 
+    ' frm_Setup's automatic configuration (what its question's Yes starts) after the device's frames: no module on the
+    ' USIs (FSP234) and the MFU's descriptor (FSP000: class 00, sub class 00, HW 1.0, FW 7.1). A left click on the slot
+    ' then describes the definition PCA took for it, not "PCA doesn't support the module".
+    <Fact>
+    Public Sub LeftClickOnAnAutoConfiguredSlotDescribesItsDefinition()
+        Dim frmSetup As frm_Setup = DirectCast(mod_Functions.mod_Functions_FormSelect("frm_Setup"), frm_Setup)
+        Dim sDescriptor As String = "00" & "0000" & "0001" & "01" & "0001" & "01" & "0000" & "150326" & "07" & "0100" & "150326" & "00" & "1" & "00" & "0000" & "MFU       "
+        frmSetup.CreateAnAutomaticConfigurationUsingMDS()
+        WaitUntil(Function() Written().Contains(ChrW(2) & "RD00EA"))
+        HandToTheDevice(ChrW(2) & "00EA" & New String("0"c, 24) & mod_General.mod_General_GenerateChecksum(New String("0"c, 24)) & ChrW(3))
+        WaitUntil(Function() Written().Contains(ChrW(2) & "RD0000"))
+        HandToTheDevice(ChrW(2) & "0000" & sDescriptor & mod_General.mod_General_GenerateChecksum(sDescriptor) & ChrW(3))
+        WaitUntil(Function() mod_Functions.mod_Functions_FormSelect(0, 0) IsNot Nothing And ProjectWideVariables.iStatusFlags_ReadingMDS = 0)
+
+        Dim btnSlot As Control = frmSetup.Controls.Find("USI_00_00", True)(0)
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(btnSlot, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+
+        Assert.Contains("PCA defined module               : MFU 7.1", frmSetup.rtf_ModuleInfoAndMDSContent.Text)
+        FriendGlobal_bReallyCloseTheFormDontMinimizeIt = True
+        mod_Functions.mod_Functions_FormSelect(0, 0).Close()
+    End Sub
+
     Private Function OpenModuleForm() As frm_ADCII_7_0
         Dim frmADC As New frm_ADCII_7_0 With {.MdiParent = frmMain, .Name = "ADC II - USI No.:01 - Module No.:02"}
         frmADC.Show()
