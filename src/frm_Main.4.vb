@@ -306,7 +306,7 @@ Partial Class frm_Main
     End Sub
 
     ''' <summary>
-    ''' PCA writes and reads all values with a decimal point, whatever the culture of the PC; the status bar shows
+    ''' PCA writes and reads all values with a decimal comma (de-DE), whatever the culture of the PC; the status bar shows
     ''' the culture in use.
     ''' </summary>
     Private Sub ChangeCulture()
