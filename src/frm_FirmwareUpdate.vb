@@ -1463,9 +1463,10 @@ Public Class frm_FirmwareUpdate
     End Sub
 
     ''' <summary>
-    ''' This runs inside Timer_500ms_Tick. Entries go in list order, with the Nios entry first. USI
-    ''' 0 modules 0 and 1 use the master sequence and all others the slave sequence. The first
-    ''' failure stops the list, and sReturnState and sReturnString then describe that entry.
+    ''' Timer_500ms_Tick posts this, so it runs after that Tick has returned. Entries go in list
+    ''' order, with the Nios entry first. USI 0 modules 0 and 1 use the master sequence and all
+    ''' others the slave sequence. The first failure stops the list, and sReturnState and
+    ''' sReturnString then describe that entry.
     ''' </summary>
     Private Sub PerformUpdate(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim bSWUpdateSuccess As Boolean  'As Boolean
@@ -2706,20 +2707,17 @@ Public Class frm_FirmwareUpdate
                             "Microsoft Sans Serif", 8)
                     Timer_500ms.Enabled = True
                 Else
-                    ' The state moves to Done before the event is raised because PerformUpdate
-                    ' runs inside this Tick and pumps messages with Application.DoEvents, so more
-                    ' ticks arrive while it runs. If the state stayed at
-                    ' ProcessMFUFSP242ResponseStartUpdate, a nested tick would start the update a
-                    ' second time.
+                    ' The state moves to Done before the update starts, so that later ticks end
+                    ' the chain instead of starting the update a second time.
                     iTimerState = enum_TimerStates.Done
 
-                    ' RaiseEvent calls PerformUpdate synchronously, so this Tick handler does not
-                    ' return until every list entry has been processed or one has failed.
-                    RaiseEvent evt_frmFirmwareUpdate_PerformUpdate(Me, EventArgs.Empty)
+                    ' The event is posted, so PerformUpdate runs after this Tick has returned: the
+                    ' slave sequence waits (WaitForMFUFSP242Response) for further ticks of this
+                    ' timer, and a timer raises no Tick while its own Tick handler runs.
+                    Me.BeginInvoke(New MethodInvoker(Sub() RaiseEvent evt_frmFirmwareUpdate_PerformUpdate(Me, EventArgs.Empty)))
                 End If
                 ' This line is reached on both branches. After a PSU-on warning the chain ends
                 ' here too, so the operator must press Update again once the converter is off.
-                ' After a finished update it overwrites whatever state the nested ticks left.
                 iTimerState = enum_TimerStates.Done
 
             Case enum_TimerStates.ProcessMFUFSP242SendEraseSectorsCmd
