@@ -931,7 +931,7 @@ Friend Module mod_PDFGenerator
                 ' A serial number is written only when characters follow "SerialNo"; otherwise "-"
                 ' fills the column.
                 If iFrmIndex > -1 And sLine.Length > iFrmIndex + "SerialNo".Length Then
-                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(iFrmIndex + 8, ciCRLFTextSize10), 420, LineLine, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(iFrmIndex + 8), 420, LineLine, 0, 10, False, False)
                 Else
                     mod_PDFGenerator_WriteSingleTextLine("-", 420, LineLine, 0, 10, False, False)
                 End If 'If iFrmIndex > -1 And sLine.Length > iFrmIndex + "SerialNo".Length Then
@@ -1615,7 +1615,7 @@ Friend Module mod_PDFGenerator
                 iFrmIndex = sLine.IndexOf("SerialNo")
 
                 If iFrmIndex > -1 And sLine.Length > iFrmIndex + "SerialNo".Length Then
-                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(iFrmIndex + 8, ciCRLFTextSize10), 420, LineLine, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(iFrmIndex + 8), 420, LineLine, 0, 10, False, False)
                 Else
                     mod_PDFGenerator_WriteSingleTextLine("-", 420, LineLine, 0, 10, False, False)
                 End If 'If iFrmIndex > -1 And sLine.Length > iFrmIndex + "SerialNo".Length Then
