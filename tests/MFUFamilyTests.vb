@@ -120,7 +120,7 @@ Partial Public Class MFUFamilyTests
 
     ''' <summary> Hands one reply of module iModuleNr at USI iUSINr to the program's decoder: "#", USI and module as one
     ''' hex digit each, FSP as two, data, 3 trailing characters. </summary>
-    Private Shared Sub HandReplyOf(ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal iFSP As Integer, ByVal sData As String)
+    Friend Shared Sub HandReplyOf(ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal iFSP As Integer, ByVal sData As String)
         mod_USIDecoder.DecodeUSIString("#" & iUSINr.ToString("X") & iModuleNr.ToString("X") & iFSP.ToString("X2") & sData & "###")
     End Sub
 
@@ -129,7 +129,7 @@ Partial Public Class MFUFamilyTests
     ''' into its name box and its Save/Open button pressed; a message gets the button of eAnswer, and is closed where it
     ''' has none. Returns the captions of the messages.
     ''' </summary>
-    Private Shared Function Answering(ByVal eAnswer As DialogResult, ByVal actUser As Action, Optional ByVal sFile As String = Nothing) As List(Of String)
+    Friend Shared Function Answering(ByVal eAnswer As DialogResult, ByVal actUser As Action, Optional ByVal sFile As String = Nothing) As List(Of String)
         Dim lstCaptions As New List(Of String)
         TestProgram.bTestAnswersMessages = True
         Using tmAnswer As New System.Windows.Forms.Timer With {.Interval = 100}
