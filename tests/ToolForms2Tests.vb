@@ -110,7 +110,9 @@ Public Class ToolForms2Tests
             "<TestCases><TestCase_000><Group>Cooling</Group><Title>Fan runs</Title><Description>Look at the fan.</Description>" &
             "<Requirement>Must</Requirement><Mode>Manual</Mode><Status>3</Status><ExecutionDate>14.12.2026</ExecutionDate>" &
             "<ExecutionTime>10:00:00</ExecutionTime></TestCase_000></TestCases>" &
-            "<Defined_Module_List />" &
+            "<Defined_Module_List><ModuleType_Power_Config_Advanced.frm_ICMIII_7_0_TypeNo27_USINo01_ModuleNo01>" &
+            "<lSerial_MDS>0815</lSerial_MDS><wFWMajorRelease_MDS>07</wFWMajorRelease_MDS><wFWMinorRelease_MDS>0000</wFWMinorRelease_MDS>" &
+            "</ModuleType_Power_Config_Advanced.frm_ICMIII_7_0_TypeNo27_USINo01_ModuleNo01></Defined_Module_List>" &
             "<tbo_PSUName>PSU 1</tbo_PSUName><tbo_PSUManufacturerNumber>M-1</tbo_PSUManufacturerNumber><tbo_PSUDrawingNumber>D-1</tbo_PSUDrawingNumber>" &
             "<tbo_PSUSerialNumber>SN-4711</tbo_PSUSerialNumber><tbo_PSU_AID>A-1</tbo_PSU_AID><tbo_DCCT10Volts>100</tbo_DCCT10Volts>" &
             "<tbo_IminPositive>10</tbo_IminPositive><tbo_InominalPositive>80</tbo_InominalPositive><tbo_ImaxPositive>100</tbo_ImaxPositive>" &
@@ -121,6 +123,8 @@ Public Class ToolForms2Tests
             "<tbo_TransducerRatio>1000</tbo_TransducerRatio><tbo_IPBurden>10</tbo_IPBurden><tbo_IEarthBurden>10</tbo_IEarthBurden>" &
             "</PowerConfigAdvanced_ReportFile_XREP>").Replace("><", ">" & vbCrLf & "<"))
 
+        ' No MFU connected, so the report's module is not compared with the connected ones.
+        ProjectWideVariables.bFT_DeviceOpen = False
         Assert.True(mod_XMLFileHandling.mod_XMLHandling_LoadXREPFile(sXrepFile))
         ' The two passes of mod_PDFGenerator_cmdCreatePDF once its save dialog returns the file.
         Assert.True(mod_PDFGenerator.mod_PDFGenerator_Generate_PowerConverterTestPDFReport(sPdfFile, True))
@@ -133,6 +137,8 @@ Public Class ToolForms2Tests
         Next
         pdfReader.Close()
         Assert.Contains("(SN-4711", sbContent.ToString())
+        ' The module's serial number from its descriptor (FSP000), in the firmware table.
+        Assert.Contains("(0815", sbContent.ToString())
     End Sub
 
     <Fact>
