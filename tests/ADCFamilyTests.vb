@@ -84,30 +84,6 @@ Public Class ADCFamilyTests
         btn.PerformClick()
     End Sub
 
-    ''' <summary> Answers the message boxes the program shows while sAction runs, as a user would; returns how many there were. </summary>
-    Private Shared Function AnswerMessages(ByVal sAction As Action) As Integer
-        Dim iAnswered As Integer = 0
-        Dim tmrAnswer As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler tmrAnswer.Tick, Sub()
-                                       For Each frmOpen As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                           If frmOpen.Modal Then
-                                               frmOpen.Close()
-                                               iAnswered += 1
-                                           End If
-                                       Next
-                                   End Sub
-        tmrAnswer.Start()
-        TestProgram.bTestAnswersMessages = True
-        Try
-            sAction()
-        Finally
-            TestProgram.bTestAnswersMessages = False
-            tmrAnswer.Stop()
-            tmrAnswer.Dispose()
-        End Try
-        Return iAnswered
-    End Function
-
     Private Function Request(ByVal sRDWR As String, ByVal sFSP As String) As ACU_Controls.USICommunication
         Dim lst = lstRequests.Where(Function(r) r.sRDWR = sRDWR And r.sFSPNr = sFSP).ToList()
         Assert.True(lst.Count > 0, sRDWR & " " & sFSP & " was not put into the send buffer; got: " & String.Join(", ", lstRequests.Select(Function(r) r.sRDWR & " " & r.sFSPNr)))

@@ -87,10 +87,6 @@ Public Class ICMSRFamilyTests
         Return oFound
     End Function
 
-    Private Shared Sub RaiseLeave(ByVal ctl As Control)
-        GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, {EventArgs.Empty})
-    End Sub
-
     Private Shared Sub RaiseTick(ByVal tmr As System.Windows.Forms.Timer)
         GetType(System.Windows.Forms.Timer).GetMethod("OnTick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tmr, {EventArgs.Empty})
     End Sub

@@ -96,11 +96,6 @@ Public Class PSMSCMFamilyTests
         btn.PerformClick()
     End Sub
 
-    ''' <summary> The user leaves the text box (its Leave event, as moving the focus away raises it). </summary>
-    Private Shared Sub LeaveTextBox(ByVal tbo As TextBox)
-        GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tbo, New Object() {EventArgs.Empty})
-    End Sub
-
     Private Function Request(ByVal sRDWR As String, ByVal sFSP As String) As ACU_Controls.USICommunication
         Dim lst = lstRequests.Where(Function(r) r.sRDWR = sRDWR And r.sFSPNr = sFSP).ToList()
         Assert.True(lst.Count > 0, sRDWR & " " & sFSP & " was not put into the send buffer; got: " & String.Join(", ", lstRequests.Select(Function(r) r.sRDWR & " " & r.sFSPNr)))

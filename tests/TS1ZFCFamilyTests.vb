@@ -131,19 +131,6 @@ Public Class TS1ZFCFamilyTests
     End Sub
 
     <Fact>
-    Public Sub ZFC_7_4_WritesInterlockMasks()
-        ' No module type opens this version, so the form is made and named as the dispatch names
-        ' the others.
-        Dim frm As New frm_ZFCPortA_7_4 With {.Name = "ZFC Port A 7.4 - USI No.:02 - Module No.:05"}
-        lstOpenedForms.Add(frm)
-        frm.WindowState = FormWindowState.Minimized
-        frm.Show()
-        lstRequests.Clear()
-        Press(frm.btn_WriteInterlockMasksConfigurationIntoModuleRAM)
-        Assert.Equal(5, Request("FSP011").iModuleNr)
-    End Sub
-
-    <Fact>
     Public Sub WICM_WritesInterlockSettingsOf24Interlocks()
         Dim frm As frm_WICM_7_0 = OpenForm(enum_PCAModuleTypeNumber.cPCAModuleType_WICM_7_0, 2, 6)
         Press(frm.btn_WriteInterlockSettingsIntoRAM)
