@@ -310,9 +310,6 @@ Friend Module mod_PDFGenerator
 
             End If
 
-            'Open PDF file
-            Process.Start(dlgSaveFileDialog.FileName)
-
             'Only dispose if PDF report generated/completed fully
             If bProgressBarClosedManually = True Then
 
@@ -328,6 +325,9 @@ Friend Module mod_PDFGenerator
                 End If
 
             End If 'If bProgressBarClosedManually = True Then
+
+            'Open PDF file (after the progress bar is gone, as there may be no viewer to start)
+            Process.Start(dlgSaveFileDialog.FileName)
 
         End If 'if dialog ok
 
