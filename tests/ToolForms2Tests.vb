@@ -4,20 +4,16 @@ Imports System.Text
 Imports Power_Config_Advanced
 
 ' The tool forms' jobs on files the tests make: the .xtst editor, the acceptance test, the PDF report of a loaded
-' .xrep and the GPIB interface's .xgpb file, with the main window open as in the program (TestProgram); the messages
-' shown on the way are closed, which answers them with "no".
+' .xrep and the GPIB interface's .xgpb file, each form opened from the main window as the user opens it, with the main
+' window open as in the program (TestProgram); the messages shown on the way (e.g. "successfully saved") are closed,
+' which answers them with "no", unless a test answers them itself.
 Public Class ToolForms2Tests
     Implements IDisposable
 
     Private ReadOnly sFolder As String = Path.Combine(Path.GetTempPath(), "PCA_ToolForms2Tests_" & Guid.NewGuid().ToString("N"))
 
-    Private ReadOnly tmCloseMessages As New System.Windows.Forms.Timer With {.Interval = 200}
-
     Public Sub New()
         Directory.CreateDirectory(sFolder)
-        ' The messages the tool forms show on the way (e.g. "successfully saved") are closed for the whole test.
-        AddHandler tmCloseMessages.Tick, Sub() CloseModalForms()
-        tmCloseMessages.Start()
         TestProgram.OpenMainWindowOnce()
         clsAcceptanceTest.ClearAllMember()
     End Sub
@@ -27,7 +23,6 @@ Public Class ToolForms2Tests
         ProjectWideVariables.sXREPFile_PathAndName = String.Empty
         ProjectWideVariables.sXTSTFile_PathAndName = String.Empty
         TestProgram.CloseMainWindow()
-        tmCloseMessages.Dispose()
         Try
             Directory.Delete(sFolder, True)
         Catch ex As IOException
@@ -37,8 +32,8 @@ Public Class ToolForms2Tests
     <Fact>
     Public Sub XtstMadeInTheEditorLoadsBackWithTheSameCases()
         Dim sXtstFile As String = Path.Combine(sFolder, "cases.xtst")
-        Dim frmEditor As New frm_XTSTEditor With {.Name = "frm_XTSTEditor"}
-        frmEditor.Show()
+        OpenedForm(Of frm_Main)().mnuTools_GenerateModifyXTSTTestFile.PerformClick()
+        Dim frmEditor As frm_XTSTEditor = OpenedForm(Of frm_XTSTEditor)()
         frmEditor.NewXTSTFile.PerformClick()
         frmEditor.cbo_Procedure.SelectedItem = "SAT"
         AddTestCase(frmEditor, "Fan runs", "Manual", "Must", String.Empty)
@@ -59,19 +54,25 @@ Public Class ToolForms2Tests
 
     <Fact>
     Public Sub AcceptanceTestWritesTheResultsGivenIntoTheXrep()
-        Dim sXtstFile As String = Path.Combine(sFolder, "fat.xtst")
-        Dim lstCases As New List(Of clsTestCase) From {NewTestCase("Fan runs", "Must"), NewTestCase("Door closes", "Must"), NewTestCase("Lamp lights", "Optional")}
-        Assert.True(mod_XMLFileHandling.mod_XMLHandling_SaveXTSTFile(sXtstFile, lstCases, "FAT"))
-        Assert.True(mod_XMLFileHandling.mod_XMLHandling_LoadXTSTFileForAcceptanceTestForm(sXtstFile))
-        ' What frm_StartPowerConverterTest sets before it raises the event that opens the test.
-        clsAcceptanceTest.sTestDirectoryPathAndName = Path.Combine(sFolder, "Run")
-        Directory.CreateDirectory(clsAcceptanceTest.sTestDirectoryPathAndName)
-        ProjectWideVariables.sXREPFile_PathAndName = String.Empty
-        ' The name frm_AcceptanceTest gives the report in the test folder.
-        Dim sXrepFile As String = clsAcceptanceTest.sTestDirectoryPathAndName & "\" & "Run.xrep"
+        Dim sXrepFile As String = Path.Combine(sFolder, "fat.xrep")
+        WriteXrep(sXrepFile, NewTestCase(0, "Fan runs", "Must") & NewTestCase(1, "Door closes", "Must") & NewTestCase(2, "Lamp lights", "Optional"))
+        ' File>Open of the report (No to saving the configuration first) loads its configuration, the MFU's form among
+        ' it, and opens the start of the power converter test filled from the report; no MFU is connected while it
+        ' loads, so the report's modules are not compared with the connected ones.
+        ProjectWideVariables.bFT_DeviceOpen = False
+        MFUFamilyTests.Answering(DialogResult.No, Sub() OpenedForm(Of frm_Main)().mnuFile_Load.PerformClick(), sXrepFile)
+        Dim frmStart As frm_StartPowerConverterTest = OpenedForm(Of frm_StartPowerConverterTest)()
+        ' The PSU's data typed on the MFU's PSU data tab, and the start form's labels refreshed from it.
+        For Each sTextBox As String In {"tbo_LoadName", "tbo_PSUName", "tbo_PSUManufacturerNumber", "tbo_PSUDrawingNumber", "tbo_PSUSerialNumber", "tbo_PSU_AID"}
+            mod_Functions.mod_Functions_FormSelect(0, 0).Controls.Find(sTextBox, True).First().Text = "PSU 1"
+        Next
+        frmStart.btn_RefreshLablesWithPSUDataInfo.PerformClick()
+        ' Start the test with the MFU connected, and Yes to go on in the open report, where the results are written.
+        ProjectWideVariables.bFT_DeviceOpen = True
+        MFUFamilyTests.Answering(DialogResult.Yes, Sub() frmStart.btn_StartContinueTest_GenerateReportPDF.PerformClick())
+        ProjectWideVariables.bFT_DeviceOpen = False
 
-        Dim frmTest As New frm_AcceptanceTest With {.Name = "frm_AcceptanceTest"}
-        frmTest.Show()
+        Dim frmTest As frm_AcceptanceTest = OpenedForm(Of frm_AcceptanceTest)()
         ' The report is saved after each result, and the one before kept as a backup named by the second: the results
         ' come a second apart, as an operator gives them.
         frmTest.rdo_OK_Check.Checked = True
@@ -83,7 +84,6 @@ Public Class ToolForms2Tests
         ' The last case done, the test closes itself.
         WaitUntil(Function() frmTest.IsDisposed)
 
-        Assert.True(File.Exists(sXrepFile))
         Assert.True(mod_XMLFileHandling.mod_XMLHandling_LoadXREPFile(sXrepFile))
         Assert.Equal(New Integer() {mod_Constants.TestCaseStates.cPassed Or mod_Constants.TestCaseStates.cSuccessful,
                                     mod_Constants.TestCaseStates.cPassed Or mod_Constants.TestCaseStates.cFailed,
@@ -96,39 +96,20 @@ Public Class ToolForms2Tests
     Public Sub PDFReportOfALoadedXrepHoldsItsSerialNumber()
         Dim sXrepFile As String = Path.Combine(sFolder, "report.xrep")
         Dim sPdfFile As String = Path.Combine(sFolder, "report.pdf")
-        ' One element a line, as the program writes its reports.
-        File.WriteAllText(sXrepFile, (
-            "<?xml version=""1.0"" encoding=""utf-8""?>" & vbCrLf &
-            "<PowerConfigAdvanced_ReportFile_XREP>" &
-            "<FileDate>14.12.2026</FileDate><FileTime>10:00:00</FileTime><PCA_Version>7.9.8 / 04.09.2026</PCA_Version>" &
-            "<TypeOfProcedure><Procedure>FAT</Procedure></TypeOfProcedure>" &
-            "<Site><Company>Example Lab</Company><Location>Hall 1</Location><Street>Main Street 1</Street><ZIPCode>12345</ZIPCode><City>Example City</City></Site>" &
-            "<People><CustomerRepresentatives>C. Roe\</CustomerRepresentatives><ManufacturerRepresentatives>J. Doe\</ManufacturerRepresentatives></People>" &
-            "<InstrumentsList><Instruments>DMM 1 01.01.2026 01.01.2027</Instruments></InstrumentsList>" &
-            "<Load><LoadName>Magnet</LoadName><LoadInductance>10</LoadInductance><LoadResistor>1</LoadResistor></Load>" &
-            "<FilesAndDirectories><TestCasesFile>fat.xtst</TestCasesFile></FilesAndDirectories>" &
-            "<TestCases><TestCase_000><Group>Cooling</Group><Title>Fan runs</Title><Description>Look at the fan.</Description>" &
-            "<Requirement>Must</Requirement><Mode>Manual</Mode><Status>3</Status><ExecutionDate>14.12.2026</ExecutionDate>" &
-            "<ExecutionTime>10:00:00</ExecutionTime></TestCase_000></TestCases>" &
-            "<Defined_Module_List><ModuleType_Power_Config_Advanced.frm_ICMIII_7_0_TypeNo27_USINo01_ModuleNo01>" &
-            "<lSerial_MDS>0815</lSerial_MDS><wFWMajorRelease_MDS>07</wFWMajorRelease_MDS><wFWMinorRelease_MDS>0000</wFWMinorRelease_MDS>" &
-            "</ModuleType_Power_Config_Advanced.frm_ICMIII_7_0_TypeNo27_USINo01_ModuleNo01></Defined_Module_List>" &
-            "<tbo_PSUName>PSU 1</tbo_PSUName><tbo_PSUManufacturerNumber>M-1</tbo_PSUManufacturerNumber><tbo_PSUDrawingNumber>D-1</tbo_PSUDrawingNumber>" &
-            "<tbo_PSUSerialNumber>SN-4711</tbo_PSUSerialNumber><tbo_PSU_AID>A-1</tbo_PSU_AID><tbo_DCCT10Volts>100</tbo_DCCT10Volts>" &
-            "<tbo_IminPositive>10</tbo_IminPositive><tbo_InominalPositive>80</tbo_InominalPositive><tbo_ImaxPositive>100</tbo_ImaxPositive>" &
-            "<tbo_InominalNegative>0</tbo_InominalNegative><tbo_IminNegative>0</tbo_IminNegative><tbo_ImaxNegative>0</tbo_ImaxNegative>" &
-            "<tbo_AccuracyBase>5</tbo_AccuracyBase><tbo_AccuracyExponent>-5</tbo_AccuracyExponent><cbo_AccuracyCalculation>0</cbo_AccuracyCalculation>" &
-            "<tbo_MaxRampUp>10</tbo_MaxRampUp><tbo_MaxRampDown>10</tbo_MaxRampDown><tbo_MaxFlattop>1000</tbo_MaxFlattop><tbo_MaxRepetitionRate>1</tbo_MaxRepetitionRate>" &
-            "<tbo_Ud10VValue>50</tbo_Ud10VValue><tbo_UdOpenCircuit>60</tbo_UdOpenCircuit><tbo_H2OFlow>2</tbo_H2OFlow><tbo_Ip10VValue>100</tbo_Ip10VValue>" &
-            "<tbo_TransducerRatio>1000</tbo_TransducerRatio><tbo_IPBurden>10</tbo_IPBurden><tbo_IEarthBurden>10</tbo_IEarthBurden>" &
-            "</PowerConfigAdvanced_ReportFile_XREP>").Replace("><", ">" & vbCrLf & "<"))
+        WriteXrep(sXrepFile, "<TestCase_000><Group>Cooling</Group><Title>Fan runs</Title><Description>Look at the fan.</Description>" &
+                             "<Requirement>Must</Requirement><Mode>Manual</Mode><Status>3</Status><ExecutionDate>14.12.2026</ExecutionDate>" &
+                             "<ExecutionTime>10:00:00</ExecutionTime></TestCase_000>")
 
-        ' No MFU connected, so the report's module is not compared with the connected ones.
+        ' No MFU connected, so the report's modules are not compared with the connected ones.
         ProjectWideVariables.bFT_DeviceOpen = False
         Assert.True(mod_XMLFileHandling.mod_XMLHandling_LoadXREPFile(sXrepFile))
-        ' The two passes of mod_PDFGenerator_cmdCreatePDF once its save dialog returns the file.
-        Assert.True(mod_PDFGenerator.mod_PDFGenerator_Generate_PowerConverterTestPDFReport(sPdfFile, True))
-        Assert.True(mod_PDFGenerator.mod_PDFGenerator_Generate_PowerConverterTestPDFReport(sPdfFile, False))
+        ' Two reports in one session, each named in the save dialog. The PDF viewer that the program starts at the end
+        ' is missing here (Process.Start throws under Mono); the progress bar must be gone all the same, or the next
+        ' report waits for it for ever.
+        For Each sFile As String In {Path.Combine(sFolder, "first.pdf"), sPdfFile}
+            MFUFamilyTests.Answering(DialogResult.OK, Sub() Record.Exception(Sub() mod_PDFGenerator.mod_PDFGenerator_cmdCreatePDF(True)), sFile)
+            Assert.False(mod_Functions.mod_Functions_FormIsOpened("frm_ProgressBar"))
+        Next
 
         Dim pdfReader As New iTextSharp.text.pdf.PdfReader(sPdfFile)
         Dim sbContent As New StringBuilder
@@ -144,8 +125,8 @@ Public Class ToolForms2Tests
     <Fact>
     Public Sub XgpbFileSavedAndLoadedBackKeepsItsChannels()
         Dim sXgpbFile As String = Path.Combine(sFolder, "channels.xgpb")
-        Dim frmGPIB As New frm_GPIBInterface With {.Name = "frm_GPIBInterface"}
-        frmGPIB.Show()
+        OpenedForm(Of frm_Main)().mnuTools_GPIBInterface.PerformClick()
+        Dim frmGPIB As frm_GPIBInterface = OpenedForm(Of frm_GPIBInterface)()
         frmGPIB.tbo_ChannelName_3.Text = "DCCT output"
         frmGPIB.tbo_DeviceAddress_3.Text = "22"
         frmGPIB.cbo_DeviceTypeSelection_3.SelectedIndex = 5
@@ -155,8 +136,8 @@ Public Class ToolForms2Tests
         frmGPIB.SaveXGPBFile.PerformClick()
         frmGPIB.Close()
 
-        Dim frmGPIBLoaded As New frm_GPIBInterface With {.Name = "frm_GPIBInterface"}
-        frmGPIBLoaded.Show()
+        OpenedForm(Of frm_Main)().mnuTools_GPIBInterface.PerformClick()
+        Dim frmGPIBLoaded As frm_GPIBInterface = OpenedForm(Of frm_GPIBInterface)()
         Assert.True(CBool(GetType(frm_GPIBInterface).GetMethod("LoadXGPBFile_Function", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frmGPIBLoaded, New Object() {sXgpbFile})))
         Assert.Equal("DCCT output", frmGPIBLoaded.tbo_ChannelName_3.Text)
         Assert.Equal("22", frmGPIBLoaded.tbo_DeviceAddress_3.Text)
@@ -174,21 +155,46 @@ Public Class ToolForms2Tests
         frmEditor.btn_AddTestCase.PerformClick()
     End Sub
 
-    Private Shared Function NewTestCase(ByVal sTitle As String, ByVal sRequirement As String) As clsTestCase
-        Dim tcNew As New clsTestCase
-        tcNew.TestCaseDetails.sGroup = "Site"
-        tcNew.TestCaseDetails.sTitle = sTitle
-        tcNew.TestCaseDetails.sDescription = sTitle
-        tcNew.TestCaseDetails.sRequirement = sRequirement
-        tcNew.TestCaseDetails.sMode = "Manual"
-        Return tcNew
+    ''' <summary>A test case of a report, not tested yet.</summary>
+    Private Shared Function NewTestCase(ByVal iNumber As Integer, ByVal sTitle As String, ByVal sRequirement As String) As String
+        Return String.Format("<TestCase_{0:000}><Group>Site</Group><Title>{1}</Title><Description>{1}</Description><Requirement>{2}</Requirement>" &
+                             "<Mode>Manual</Mode><Status>0</Status></TestCase_{0:000}>", iNumber, sTitle, sRequirement)
     End Function
 
-    Private Shared Sub CloseModalForms()
-        For Each frmOpen As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If frmOpen.Modal Then frmOpen.Close()
-        Next
+    ''' <summary>A power converter test's report (.xrep) with the test cases given, one element a line as the program writes
+    ''' its reports: an MFU and an ICM III with their descriptors' serial numbers, and the PSU data of the MFU's form.</summary>
+    Private Shared Sub WriteXrep(ByVal sFile As String, ByVal sTestCases As String)
+        File.WriteAllText(sFile, (
+            "<?xml version=""1.0"" encoding=""utf-8""?>" & vbCrLf &
+            "<PowerConfigAdvanced_ReportFile_XREP>" &
+            "<FileDate>14.12.2026</FileDate><FileTime>10:00:00</FileTime><PCA_Version>7.9.8 / 04.09.2026</PCA_Version>" &
+            "<TypeOfProcedure><Procedure>FAT</Procedure></TypeOfProcedure><PSU><PSPCode>P-1</PSPCode><CID>C-1</CID></PSU>" &
+            "<Site><Company>Example Lab</Company><Location>Hall 1</Location><Street>Main Street 1</Street><ZIPCode>12345</ZIPCode><City>Example City</City></Site>" &
+            "<People><CustomerRepresentatives>C. Roe\</CustomerRepresentatives><ManufacturerRepresentatives>J. Doe\</ManufacturerRepresentatives></People>" &
+            "<InstrumentsList><Instruments>DMM 1 01.01.2026 01.01.2027</Instruments></InstrumentsList>" &
+            "<Load><LoadName>Magnet</LoadName><LoadInductance>10</LoadInductance><LoadResistor>1</LoadResistor></Load>" &
+            "<FilesAndDirectories><TestCasesFile>fat.xtst</TestCasesFile></FilesAndDirectories>" &
+            "<TestCases>" & sTestCases & "</TestCases>" &
+            "<Defined_Module_List><ModuleType_Power_Config_Advanced.frm_MFU_7_2_TypeNo36_USINo00_ModuleNo00>" &
+            "<lSerial_MDS>0001</lSerial_MDS><wFWMajorRelease_MDS>07</wFWMajorRelease_MDS><wFWMinorRelease_MDS>0000</wFWMinorRelease_MDS>" &
+            "</ModuleType_Power_Config_Advanced.frm_MFU_7_2_TypeNo36_USINo00_ModuleNo00><ModuleType_Power_Config_Advanced.frm_ICMIII_7_0_TypeNo27_USINo01_ModuleNo01>" &
+            "<lSerial_MDS>0815</lSerial_MDS><wFWMajorRelease_MDS>07</wFWMajorRelease_MDS><wFWMinorRelease_MDS>0000</wFWMinorRelease_MDS>" &
+            "</ModuleType_Power_Config_Advanced.frm_ICMIII_7_0_TypeNo27_USINo01_ModuleNo01></Defined_Module_List>" &
+            "<tbo_PSUName>PSU 1</tbo_PSUName><tbo_PSUManufacturerNumber>M-1</tbo_PSUManufacturerNumber><tbo_PSUDrawingNumber>D-1</tbo_PSUDrawingNumber>" &
+            "<tbo_PSUSerialNumber>SN-4711</tbo_PSUSerialNumber><tbo_PSU_AID>A-1</tbo_PSU_AID><tbo_DCCT10Volts>100</tbo_DCCT10Volts>" &
+            "<tbo_IminPositive>10</tbo_IminPositive><tbo_InominalPositive>80</tbo_InominalPositive><tbo_ImaxPositive>100</tbo_ImaxPositive>" &
+            "<tbo_InominalNegative>0</tbo_InominalNegative><tbo_IminNegative>0</tbo_IminNegative><tbo_ImaxNegative>0</tbo_ImaxNegative>" &
+            "<tbo_AccuracyBase>5</tbo_AccuracyBase><tbo_AccuracyExponent>-5</tbo_AccuracyExponent><cbo_AccuracyCalculation>0</cbo_AccuracyCalculation>" &
+            "<tbo_MaxRampUp>10</tbo_MaxRampUp><tbo_MaxRampDown>10</tbo_MaxRampDown><tbo_MaxFlattop>1000</tbo_MaxFlattop><tbo_MaxRepetitionRate>1</tbo_MaxRepetitionRate>" &
+            "<tbo_Ud10VValue>50</tbo_Ud10VValue><tbo_UdOpenCircuit>60</tbo_UdOpenCircuit><tbo_H2OFlow>2</tbo_H2OFlow><tbo_Ip10VValue>100</tbo_Ip10VValue>" &
+            "<tbo_TransducerRatio>1000</tbo_TransducerRatio><tbo_IPBurden>10</tbo_IPBurden><tbo_IEarthBurden>10</tbo_IEarthBurden>" &
+            "</PowerConfigAdvanced_ReportFile_XREP>").Replace("><", ">" & vbCrLf & "<"))
     End Sub
+
+    ''' <summary>The form that the program opened, under the name the main window gives it (its class name).</summary>
+    Private Shared Function OpenedForm(Of T As Form)() As T
+        Return DirectCast(mod_Functions.mod_Functions_FormSelect(GetType(T).Name), T)
+    End Function
 
     ''' <summary>Pumps the message loop until the condition holds, 10 s at most.</summary>
     Private Shared Sub WaitUntil(ByVal fnCondition As Func(Of Boolean))
