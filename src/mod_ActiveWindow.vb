@@ -12,6 +12,8 @@ Module mod_ActiveWindow
     ''' </summary>
     Friend Function GetActiveWindow() As IntPtr
         Dim frmActive As Form = Form.ActiveForm
+        ' The module forms are children of the main window: the window manager reports the main window, its child counts.
+        If frmActive IsNot Nothing AndAlso frmActive.ActiveMdiChild IsNot Nothing Then frmActive = frmActive.ActiveMdiChild
         If frmActive Is Nothing AndAlso Application.OpenForms.Count > 0 Then
             frmActive = Application.OpenForms(Application.OpenForms.Count - 1)
         End If

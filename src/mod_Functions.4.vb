@@ -348,6 +348,7 @@ Partial Module mod_Functions
                 ' The form is shown minimized. The user has to restore it, or open it again with
                 ' bBringToFront set, to see it at normal size.
                 frmCreatedForm.WindowState = FormWindowState.Minimized      'Must be set to "minimized" for saving resources
+                frmCreatedForm.MdiParent = mod_Functions_FormSelect("frm_Main")     ' a child of the main window, as frm_Setup is
                 ' The tab pages are visited as the form loads, so that their user controls are loaded before the form's
                 ' Shown routine starts them (Mono raises Shown inside Visible = True, not afterwards).
                 AddHandler frmCreatedForm.Load, AddressOf mod_Functions_VisitAllTabPages

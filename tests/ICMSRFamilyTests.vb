@@ -239,6 +239,7 @@ Public Class ICMSRFamilyTests
         Dim frm As frm_NC_TestFacility_7_1 = OpenForm(enum_PCAModuleTypeNumber.cPCAModuleType_NC_TestFacility_7_1, 7, 4)
         FriendGlobal_strctModuleInfo(7, 4).iAttributes = enum_eModuleAttributes.ModuleUpToDate
         FriendGlobal_iUSBSendingBufferFilledInPercent = 0
+        frm.WindowState = FormWindowState.Normal      ' the user restores the form, which opens minimized
         BringToFront(frm.chk_EnvironmentLiveView)
         frm.chk_EnvironmentLiveView.Checked = True
         RaiseTick(frm.Timer1000ms)

@@ -67,6 +67,7 @@ Partial Public Class MFUFamilyTests
         Assert.True(mod_Functions.mod_Functions_OpenSlaveModuleForm(iUSINr, iModuleNr, True))
         Dim frm As Form = mod_Functions.mod_Functions_FormSelect(iUSINr, iModuleNr)
         Assert.NotNull(frm)
+        frm.WindowState = FormWindowState.Normal      ' the user restores the form, which opens minimized
         lstOpenedForms.Add(frm)
         Application.DoEvents()          ' lets Shown run, after which the forms check their entries
         lstRequests.Clear()

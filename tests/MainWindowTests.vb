@@ -31,7 +31,9 @@ Public Class MainWindowTests
         tmCloseMessages.Start()
 
         ProjectWideVariables.bApplicationIsTerminated = False
-        frmMain = New frm_Main
+        ' The program's main window is frm_Main's default instance (the My application framework opens it), the one that
+        ' the module forms address as frm_Main.
+        frmMain = My.Forms.frm_Main
         frmMain.Show()
         ' Load connects to the one device the stand-in lists (USB>AutoConnect is ticked).
         WaitUntil(Function() ProjectWideVariables.bFT_DeviceOpen)
@@ -40,6 +42,8 @@ Public Class MainWindowTests
     Public Sub Dispose() Implements IDisposable.Dispose
         ProjectWideVariables.iUnsavedChanges = 0
         ProjectWideVariables.bGeneratingPARATextFile = False
+        ' The module forms let go of the program's events only when really closed, as File>New closes them.
+        GetType(frm_Main).GetMethod("CloseAndRemoveAllOpenedModuleForms", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frmMain, New Object() {Nothing, EventArgs.Empty})
         frmMain.Close()
         WaitUntil(Function() Not frmMain.BackGroundWorker.IsBusy)
         tmCloseMessages.Dispose()
@@ -63,7 +67,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub FrameFromTheDeviceReachesTheModuleForm()
-        Dim frmADC As frm_ADCII_7_0 = OpenModuleForm()
+        Dim frmADC As frm_ADCII_7_0 = CType(OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_ADCII_7_0, 1, 2), frm_ADCII_7_0)
         frmADC.chk_EnvironmentLiveView.Checked = True
 
         ' FSP001 (module status) of USI 1, module 2: bit 8 set means the USI runs in high speed.
@@ -113,7 +117,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub ACU_PARATextFileHoldsTheParametersOfAnOpenModuleForm()
         Dim sParaFile As String = Path.Combine(sFolder, "ACU_PARA.TXT")
-        OpenModuleForm()
+        OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_ADCII_7_0, 1, 2)
 
         ' What Tools>ACU_PARA.TXT File Generator does once its save dialog returns the file.
         ProjectWideVariables.bGeneratingPARATextFile = True
@@ -126,11 +130,23 @@ Public Class MainWindowTests
         Assert.Contains("WR120B", File.ReadAllText(sParaFile))
     End Sub
 
-    Private Function OpenModuleForm() As frm_ADCII_7_0
-        Dim frmADC As New frm_ADCII_7_0 With {.MdiParent = frmMain, .Name = "ADC II - USI No.:01 - Module No.:02"}
-        frmADC.Show()
+    <Fact>
+    Public Sub WindowsMenuNormalizesAndMinimizesTheModuleForms()
+        Dim frmModule As Form = OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_ADCII_7_0, 1, 2)
+
+        frmMain.mnuWindows_NormalizeAll.PerformClick()
+        Assert.Equal(FormWindowState.Normal, frmModule.WindowState)
+        frmMain.mnuWindows_MinimizeAll.PerformClick()
+
+        Assert.Equal(FormWindowState.Minimized, frmModule.WindowState)
+    End Sub
+
+    ''' <summary>Puts the module type into the USI slot and opens its form as frm_Setup does.</summary>
+    Private Function OpenModuleForm(ByVal eType As enum_PCAModuleTypeNumber, ByVal iUSINr As Integer, ByVal iModuleNr As Integer) As Form
+        FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MinRequirementsForPCA.iPCAModuleTypeNumber = eType
+        Assert.True(mod_Functions.mod_Functions_OpenSlaveModuleForm(iUSINr, iModuleNr, False))
         Application.DoEvents()
-        Return frmADC
+        Return mod_Functions.mod_Functions_FormSelect(iUSINr, iModuleNr)
     End Function
 
     Private Function Written() As String

@@ -86,9 +86,8 @@ Public Class ToolFormsTests
 
     <Fact>
     Public Sub InterlockListGeneratorWritesTheInterlocksOfAnOpenModuleForm()
-        Dim frmADC As New frm_ADCII_7_0 With {.MdiParent = frmMain, .Name = "ADC II - USI No.:01 - Module No.:02"}
-        frmADC.Show()
-        Application.DoEvents()
+        FriendGlobal_strctModuleInfo(1, 2).MinRequirementsForPCA.iPCAModuleTypeNumber = enum_PCAModuleTypeNumber.cPCAModuleType_ADCII_7_0
+        mod_Functions.mod_Functions_OpenSlaveModuleForm(1, 2, False)
         ProjectWideVariables.sInterlockListFile_Path = sFolder
 
         frmMain.mnuTools_InterlockListGenerator.PerformClick()
@@ -96,7 +95,7 @@ Public Class ToolFormsTests
         Dim asFiles() As String = Directory.GetFiles(sFolder, "InterlockListFile_*.csv")
         Assert.Single(asFiles)
         ' The first interlock row of the module carries its name, USI and module number.
-        Assert.Contains("[0];ADC II;01;02;[0];", File.ReadAllText(asFiles(0)))
+        Assert.Contains("[0];18BitADCII 7.0;01;02;[0];", File.ReadAllText(asFiles(0)))
     End Sub
 
     <Fact>
