@@ -688,6 +688,7 @@ Partial Friend Class frm_Main
         For Each frmModule As Form In lstModuleForms
             ' Module forms only minimize on a user close unless this flag is set; they clear it again.
             FriendGlobal_bReallyCloseTheFormDontMinimizeIt = True
+            frmModule.Enabled = True        ' the callers disable the forms first, and a disabled form ignores Close() under Mono
             frmModule.Close()
         Next
         FriendGlobal_bReallyCloseTheFormDontMinimizeIt = False

@@ -260,6 +260,7 @@ Partial Friend Class frm_Setup
                                                 If mod_Functions_FormIsOpened(99, 99) = True Then
                                                     ' Close the form that is no longer identified
                                                     FriendGlobal_bReallyCloseTheFormDontMinimizeIt = True
+                                                    mod_Functions_FormSelect(99, 99).Enabled = True      ' disabled above; a disabled form ignores Close() under Mono
                                                     mod_Functions_FormSelect(99, 99).Close()
                                                 End If
 
@@ -432,6 +433,7 @@ Partial Friend Class frm_Setup
                     ' Close, clear old module info and delete settings code!
                     FriendGlobal_bReallyCloseTheFormDontMinimizeIt = True
                     If mod_Functions_FormIsOpened(iUSINumber, iModuleNumber) = True Then
+                        mod_Functions_FormSelect(iUSINumber, iModuleNumber).Enabled = True      ' disabled above; a disabled form ignores Close() under Mono
                         mod_Functions_FormSelect(iUSINumber, iModuleNumber).Close()
                     End If
                     ' The old form is closed before its slot info is cleared, and the new

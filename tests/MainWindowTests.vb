@@ -131,6 +131,18 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub LoadingAFileClosesTheModuleFormsOfTheOpenConfiguration()
+        Dim sXPC7File As String = Path.Combine(sFolder, "NoModules.xpc7")
+        mod_XMLFileHandling.mod_XMLHandling_SaveXPC7File(sXPC7File)
+        Dim frmBeforeLoading As Form = OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_ADCII_7_0, 1, 2)
+
+        ' What File>Load does once its dialog returns the file.
+        frmMain.FileLoad_DoWork(sXPC7File)
+
+        Assert.True(frmBeforeLoading.IsDisposed)
+    End Sub
+
+    <Fact>
     Public Sub WindowsMenuNormalizesAndMinimizesTheModuleForms()
         Dim frmModule As Form = OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_ADCII_7_0, 1, 2)
 
