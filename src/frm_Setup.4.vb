@@ -46,7 +46,7 @@ Partial Friend Class frm_Setup
 
         frm_SetupProgressBar_evts = Nothing
 
-        ' Both buttons stay disabled until later code enables them.
+        ' Both buttons stay disabled until the USI connection tab is shown with the device open (frm_Setup_UpdateUSIConnection).
         btn_StartUSIRescan.Enabled = False
         Me.btn_CompareExpectedUSIModuleConnection.Enabled = False
 
@@ -704,6 +704,8 @@ Partial Friend Class frm_Setup
             End If
         Next
         Call CustomizeAppearanceRelatedToUSIGap()
+        btn_StartUSIRescan.Enabled = ProjectWideVariables.bFT_DeviceOpen
+        btn_CompareExpectedUSIModuleConnection.Enabled = ProjectWideVariables.bFT_DeviceOpen
         If bLoadActiveUSIModules Then
             Call frm_Setup_LoadActiveUSIModules()
         End If

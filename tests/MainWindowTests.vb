@@ -143,6 +143,27 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub SetupCompareReadsTheConnectedModulesAndColoursTheSlots()
+        Dim frmSetup As frm_Setup = CType(mod_Functions.mod_Functions_FormSelect("frm_Setup"), frm_Setup)
+        OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_ADCII_7_0, 1, 2)
+        frmSetup.tc_TabControl.SelectedTab = frmSetup.tp_USIConnections
+
+        frmSetup.btn_CompareExpectedUSIModuleConnection.PerformClick()
+
+        ' The MFU answers that no module answered its USI scan (FSP234), and its own descriptor (FSP000).
+        WaitUntil(Function() Written().Contains(ChrW(2) & "RD00EA" & ChrW(3)))
+        HandToTheDevice(ChrW(2) & "00EA" & New String("0"c, 24) & "00" & ChrW(3))
+        WaitUntil(Function() Written().Contains(ChrW(2) & "RD0000" & ChrW(3)))
+        Dim sMFUDescriptor As String = "00" & "00" & "00" & "0001" & "00" & "0000" & "00" & "0000" & "010120" & "07" & "0100" & "010120" & "00" & "0" & "00" & "0000" & "MFU       "
+        HandToTheDevice(ChrW(2) & "00" & "00" & sMFUDescriptor & mod_General.mod_General_GenerateChecksum(sMFUDescriptor) & ChrW(3))
+        ' The setup has gone through all its steps once the flag of the descriptor reading is clear again.
+        WaitUntil(Function() ProjectWideVariables.iStatusFlags_ReadingMDS = 0)
+
+        ' Defined at USI 1, module 2 but not connected.
+        Assert.Equal(mod_Constants.ProjectWideConstants.cColorLightCoral, frmSetup.USI_01_02.BackColor)
+    End Sub
+
+    <Fact>
     Public Sub WindowsMenuNormalizesAndMinimizesTheModuleForms()
         Dim frmModule As Form = OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_ADCII_7_0, 1, 2)
 
