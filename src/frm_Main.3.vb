@@ -107,7 +107,7 @@ Partial Friend Class frm_Main
             If frm_MainProgressBar_evts IsNot Nothing Then
                 Dim frmProgressBar As frm_ProgressBar = frm_MainProgressBar_evts
                 frm_MainProgressBar_evts = Nothing
-                frmProgressBar.Close()
+                frmProgressBar.Dispose()     ' not Close(): that is a user's close, which asks "Do you really want to abort?"
             End If
         End If
     End Sub

@@ -174,6 +174,19 @@ Public Class MainWindowTests
         Assert.Equal(FormWindowState.Minimized, frmModule.WindowState)
     End Sub
 
+    <Fact>
+    Public Sub WriteToRAMClosesItsProgressBarWithoutAskingToAbort()
+        ' The MFU form enables the write buttons; File>Settings lets the parameters go without asking for the CPU status.
+        OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_1, 0, 0)
+        SetField("bEnableParameterSendingEvenThoughDeviceIsSwitchedOn", True)
+
+        frmMain.btn_WriteToRAM.PerformClick()
+
+        ' A "Do you really want to abort?" question is closed unanswered here, which would keep the progress bar open.
+        WaitUntil(Function() Not Application.OpenForms.OfType(Of frm_ProgressBar)().Any())
+        Assert.Empty(Application.OpenForms.OfType(Of frm_ProgressBar)())
+    End Sub
+
     ''' <summary>Puts the module type into the USI slot and opens its form as frm_Setup does.</summary>
     Private Function OpenModuleForm(ByVal eType As enum_PCAModuleTypeNumber, ByVal iUSINr As Integer, ByVal iModuleNr As Integer) As Form
         FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MinRequirementsForPCA.iPCAModuleTypeNumber = eType
