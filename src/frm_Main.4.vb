@@ -368,6 +368,7 @@ Partial Class frm_Main
     ''' <summary>
     ''' One button for each open module form; a click brings the form to the front. The button's colour shows
     ''' whether the form's configuration is added to the parameters (frm_Main_ChangeToolStripForModuleDirectAccessItemBackColor).
+    ''' Named "<USI> <module>" and with the form's name after the tooltip's first line, as the SCM III forms read them.
     ''' </summary>
     Private Sub frm_Main_FillToolStripForModuleDirectAccessWithButtons(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim frmModule As Form
@@ -378,9 +379,9 @@ Partial Class frm_Main
             For iModuleNr As Integer = 0 To 8
                 frmModule = mod_Functions.mod_Functions_FormSelect(iUSINr, iModuleNr)
                 If frmModule IsNot Nothing Then
-                    btnModule = New ToolStripButton With {.Name = "btn_ModuleDirectAccess_" & iUSINr.ToString("00") & "_" & iModuleNr.ToString("00"),
+                    btnModule = New ToolStripButton With {.Name = iUSINr.ToString("00") & " " & iModuleNr.ToString(),
                                                           .Text = FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MinRequirementsForPCA.sPCADescriptionShort & " " & iUSINr.ToString("X") & iModuleNr.ToString("X"),
-                                                          .ToolTipText = frmModule.Name,
+                                                          .ToolTipText = "Brings the module form to the front." & vbNewLine & frmModule.Name,
                                                           .Tag = New Point(iUSINr, iModuleNr)}
                     AddHandler btnModule.Click, AddressOf ToolStripForModuleDirectAccessButton_Click
                     ToolStripForModuleDirectAccess.Items.Add(btnModule)
@@ -401,7 +402,7 @@ Partial Class frm_Main
     ''' Called by the module forms when their "add configuration to parameters" check box changes.
     ''' </summary>
     Friend Sub frm_Main_ChangeToolStripForModuleDirectAccessItemBackColor(ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal bAddConfigurationToParameters As Boolean)
-        Dim sButtonName As String = "btn_ModuleDirectAccess_" & iUSINr.ToString("00") & "_" & iModuleNr.ToString("00")
+        Dim sButtonName As String = iUSINr.ToString("00") & " " & iModuleNr.ToString()
 
         If ToolStripForModuleDirectAccess.Items.ContainsKey(sButtonName) Then
             If bAddConfigurationToParameters Then

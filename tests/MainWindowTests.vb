@@ -187,6 +187,16 @@ Public Class MainWindowTests
         Assert.Empty(Application.OpenForms.OfType(Of frm_ProgressBar)())
     End Sub
 
+    <Fact>
+    Public Sub SCMIIIFormOpensNextToAnotherModuleForm()
+        OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_ADCII_7_0, 1, 2)
+
+        ' Its Load reads the direct access tool strip, whose buttons the other form's opening put there.
+        Dim frmSCM As Form = OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_SCMIIIPortA_7_0, 1, 3)
+
+        Assert.False(frmSCM.IsDisposed)
+    End Sub
+
     ''' <summary>Puts the module type into the USI slot and opens its form as frm_Setup does.</summary>
     Private Function OpenModuleForm(ByVal eType As enum_PCAModuleTypeNumber, ByVal iUSINr As Integer, ByVal iModuleNr As Integer) As Form
         FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MinRequirementsForPCA.iPCAModuleTypeNumber = eType
