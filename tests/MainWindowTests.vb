@@ -31,7 +31,9 @@ Public Class MainWindowTests
         tmCloseMessages.Start()
 
         ProjectWideVariables.bApplicationIsTerminated = False
-        frmMain = New frm_Main
+        ' The program's main window is frm_Main's default instance (the My application framework opens it), the one that
+        ' the module forms address as frm_Main.
+        frmMain = My.Forms.frm_Main
         frmMain.Show()
         ' Load connects to the one device the stand-in lists (USB>AutoConnect is ticked).
         WaitUntil(Function() ProjectWideVariables.bFT_DeviceOpen)
@@ -40,6 +42,8 @@ Public Class MainWindowTests
     Public Sub Dispose() Implements IDisposable.Dispose
         ProjectWideVariables.iUnsavedChanges = 0
         ProjectWideVariables.bGeneratingPARATextFile = False
+        ' The module forms let go of the program's events only when really closed, as File>New closes them.
+        GetType(frm_Main).GetMethod("CloseAndRemoveAllOpenedModuleForms", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frmMain, New Object() {Nothing, EventArgs.Empty})
         frmMain.Close()
         WaitUntil(Function() Not frmMain.BackGroundWorker.IsBusy)
         tmCloseMessages.Dispose()
@@ -63,7 +67,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub FrameFromTheDeviceReachesTheModuleForm()
-        Dim frmADC As frm_ADCII_7_0 = OpenModuleForm()
+        Dim frmADC As frm_ADCII_7_0 = CType(OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_ADCII_7_0, 1, 2), frm_ADCII_7_0)
         frmADC.chk_EnvironmentLiveView.Checked = True
 
         ' FSP001 (module status) of USI 1, module 2: bit 8 set means the USI runs in high speed.
@@ -113,7 +117,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub ACU_PARATextFileHoldsTheParametersOfAnOpenModuleForm()
         Dim sParaFile As String = Path.Combine(sFolder, "ACU_PARA.TXT")
-        OpenModuleForm()
+        OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_ADCII_7_0, 1, 2)
 
         ' What Tools>ACU_PARA.TXT File Generator does once its save dialog returns the file.
         ProjectWideVariables.bGeneratingPARATextFile = True
@@ -144,15 +148,81 @@ Public Class MainWindowTests
         GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(btnSlot, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
 
         Assert.Contains("PCA defined module               : MFU 7.1", frmSetup.rtf_ModuleInfoAndMDSContent.Text)
-        FriendGlobal_bReallyCloseTheFormDontMinimizeIt = True
-        mod_Functions.mod_Functions_FormSelect(0, 0).Close()
     End Sub
 
-    Private Function OpenModuleForm() As frm_ADCII_7_0
-        Dim frmADC As New frm_ADCII_7_0 With {.MdiParent = frmMain, .Name = "ADC II - USI No.:01 - Module No.:02"}
-        frmADC.Show()
+    <Fact>
+    Public Sub LoadingAFileClosesTheModuleFormsOfTheOpenConfiguration()
+        Dim sXPC7File As String = Path.Combine(sFolder, "NoModules.xpc7")
+        mod_XMLFileHandling.mod_XMLHandling_SaveXPC7File(sXPC7File)
+        Dim frmBeforeLoading As Form = OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_ADCII_7_0, 1, 2)
+
+        ' What File>Load does once its dialog returns the file.
+        frmMain.FileLoad_DoWork(sXPC7File)
+
+        Assert.True(frmBeforeLoading.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub SetupCompareReadsTheConnectedModulesAndColoursTheSlots()
+        Dim frmSetup As frm_Setup = CType(mod_Functions.mod_Functions_FormSelect("frm_Setup"), frm_Setup)
+        OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_ADCII_7_0, 1, 2)
+        frmSetup.tc_TabControl.SelectedTab = frmSetup.tp_USIConnections
+
+        frmSetup.btn_CompareExpectedUSIModuleConnection.PerformClick()
+
+        ' The MFU answers that no module answered its USI scan (FSP234), and its own descriptor (FSP000).
+        WaitUntil(Function() Written().Contains(ChrW(2) & "RD00EA" & ChrW(3)))
+        HandToTheDevice(ChrW(2) & "00EA" & New String("0"c, 24) & "00" & ChrW(3))
+        WaitUntil(Function() Written().Contains(ChrW(2) & "RD0000" & ChrW(3)))
+        Dim sMFUDescriptor As String = "00" & "00" & "00" & "0001" & "00" & "0000" & "00" & "0000" & "010120" & "07" & "0100" & "010120" & "00" & "0" & "00" & "0000" & "MFU       "
+        HandToTheDevice(ChrW(2) & "00" & "00" & sMFUDescriptor & mod_General.mod_General_GenerateChecksum(sMFUDescriptor) & ChrW(3))
+        ' The setup has gone through all its steps once the flag of the descriptor reading is clear again.
+        WaitUntil(Function() ProjectWideVariables.iStatusFlags_ReadingMDS = 0)
+
+        ' Defined at USI 1, module 2 but not connected.
+        Assert.Equal(mod_Constants.ProjectWideConstants.cColorLightCoral, frmSetup.USI_01_02.BackColor)
+    End Sub
+
+    <Fact>
+    Public Sub WindowsMenuNormalizesAndMinimizesTheModuleForms()
+        Dim frmModule As Form = OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_ADCII_7_0, 1, 2)
+
+        frmMain.mnuWindows_NormalizeAll.PerformClick()
+        Assert.Equal(FormWindowState.Normal, frmModule.WindowState)
+        frmMain.mnuWindows_MinimizeAll.PerformClick()
+
+        Assert.Equal(FormWindowState.Minimized, frmModule.WindowState)
+    End Sub
+
+    <Fact>
+    Public Sub WriteToRAMClosesItsProgressBarWithoutAskingToAbort()
+        ' The MFU form enables the write buttons; File>Settings lets the parameters go without asking for the CPU status.
+        OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_1, 0, 0)
+        SetField("bEnableParameterSendingEvenThoughDeviceIsSwitchedOn", True)
+
+        frmMain.btn_WriteToRAM.PerformClick()
+
+        ' A "Do you really want to abort?" question is closed unanswered here, which would keep the progress bar open.
+        WaitUntil(Function() Not Application.OpenForms.OfType(Of frm_ProgressBar)().Any())
+        Assert.Empty(Application.OpenForms.OfType(Of frm_ProgressBar)())
+    End Sub
+
+    <Fact>
+    Public Sub SCMIIIFormOpensNextToAnotherModuleForm()
+        OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_ADCII_7_0, 1, 2)
+
+        ' Its Load reads the direct access tool strip, whose buttons the other form's opening put there.
+        Dim frmSCM As Form = OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_SCMIIIPortA_7_0, 1, 3)
+
+        Assert.False(frmSCM.IsDisposed)
+    End Sub
+
+    ''' <summary>Puts the module type into the USI slot and opens its form as frm_Setup does.</summary>
+    Private Function OpenModuleForm(ByVal eType As enum_PCAModuleTypeNumber, ByVal iUSINr As Integer, ByVal iModuleNr As Integer) As Form
+        FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MinRequirementsForPCA.iPCAModuleTypeNumber = eType
+        Assert.True(mod_Functions.mod_Functions_OpenSlaveModuleForm(iUSINr, iModuleNr, False))
         Application.DoEvents()
-        Return frmADC
+        Return mod_Functions.mod_Functions_FormSelect(iUSINr, iModuleNr)
     End Function
 
     Private Function Written() As String
