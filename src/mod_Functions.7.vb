@@ -309,6 +309,7 @@ Partial Module mod_Functions
                                 FriendGlobal_strctModuleInfo(USINr, ModuleNr).MinRequirementsForPCA = FriendGlobal_strctAvailableModulesDefinition(FriendGlobal_strctModuleInfo(USINr, ModuleNr).Connected.iPCAModuleTypeNumber)
                                 'Must copy the following variables from ModuleInfo_Connected
                                 FriendGlobal_strctModuleInfo(USINr, ModuleNr).iAttributes = FriendGlobal_strctModuleInfo(USINr, ModuleNr).iAttributes Or 32
+                                mod_Functions_CheckIfModuleClassAndModuleSUBClassFits(USINr, ModuleNr)      ' sets the class and sub-class flags the slot's description reads
                                 ' Bit 65536 is set here without the firmware, class and subclass
                                 ' comparison that the conversion function makes.
                                 FriendGlobal_strctModuleInfo(USINr, ModuleNr).iAttributes = FriendGlobal_strctModuleInfo(USINr, ModuleNr).iAttributes Or 65536

@@ -148,6 +148,7 @@ Public Class MainWindowTests
         GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(btnSlot, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
 
         Assert.Contains("PCA defined module               : MFU 7.1", frmSetup.rtf_ModuleInfoAndMDSContent.Text)
+        Assert.Contains("The connected and defined modules have the same class and sub-class.", frmSetup.rtf_ModuleInfoAndMDSContent.Text)
     End Sub
 
     <Fact>
