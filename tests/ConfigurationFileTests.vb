@@ -79,6 +79,8 @@ Public Class ConfigurationFileTests
     Public Sub RecentFileThatNoLongerExistsIsDroppedFromTheList()
         Dim sMissingFile As String = Path.Combine(sFolder, "Gone.xpc7")
         Dim sExistingFile As String = Path.Combine(sFolder, "Here.xpc7")
+        ' The main window's Load names PCA's own recent-files list, which the test puts aside.
+        Dim frmMain As frm_Main = TestProgram.OpenMainWindowOnce()
         Dim sRecentItemsFileOfPCA As String = ProjectWideVariables.sRecentItemsFile_PathAndName
         File.WriteAllText(sExistingFile, "")
         ProjectWideVariables.sRecentItemsFile_PathAndName = Path.Combine(sFolder, "recent.dat")
@@ -86,11 +88,9 @@ Public Class ConfigurationFileTests
         ' Nothing unsaved, so no "save first?" question comes before the click is handled.
         ProjectWideVariables.iUnsavedChanges = 0
 
-        Using frmMain As New frm_Main
-            ' The menu shows the list as "1.<path>", "2.<path>", ...
-            frmMain.mnuFileRecentDropDown01.Text = "1." & sMissingFile
-            frmMain.mnuFileRecentDropDown01.PerformClick()
-        End Using
+        ' The menu shows the list as "1.<path>", "2.<path>", ...
+        frmMain.mnuFileRecentDropDown01.Text = "1." & sMissingFile
+        frmMain.mnuFileRecentDropDown01.PerformClick()
 
         Dim asRecentFiles() As String = File.ReadAllLines(ProjectWideVariables.sRecentItemsFile_PathAndName)
         ProjectWideVariables.sRecentItemsFile_PathAndName = sRecentItemsFileOfPCA

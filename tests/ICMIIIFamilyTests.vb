@@ -19,9 +19,6 @@ Public Class ICMIIIFamilyTests
     Private ReadOnly sWrittenFile As String = Path.Combine(sFolder, "written.bin")
     Private ReadOnly sReadFile As String = Path.Combine(sFolder, "read.bin")
     Private ReadOnly encOneBytePerChar As Encoding = Encoding.GetEncoding(28591)
-    Private ReadOnly frmMain As frm_Main
-    Private ReadOnly tmCloseMessages As New System.Windows.Forms.Timer With {.Interval = 200}
-    Private ReadOnly lstOpenedForms As New List(Of Form)
     Private ReadOnly ciPrevious As CultureInfo
 
     Public Sub New()
@@ -31,30 +28,14 @@ Public Class ICMIIIFamilyTests
         File.WriteAllBytes(sReadFile, New Byte() {})
         Environment.SetEnvironmentVariable("FTD2XX_WRITTEN_FILE", sWrittenFile)
         Environment.SetEnvironmentVariable("FTD2XX_READ_FILE", sReadFile)
-        ' Load ends PCA when the D2XX driver is missing from the system directory; the stand-in goes there as in .ci/run.
-        Dim sDriver As String = Environment.SystemDirectory & "\ftd2xx.dll"
-        If Not File.Exists(sDriver) Then File.Copy(GetType(FTD2XX).Assembly.Location, sDriver)
-
         ' Messages that PCA shows on the way (e.g. for an entry it refuses) are closed, as a user would.
-        AddHandler tmCloseMessages.Tick, Sub() CloseModalForms()
-        tmCloseMessages.Start()
-
-        ProjectWideVariables.bApplicationIsTerminated = False
-        frmMain = New frm_Main
-        frmMain.Show()
+        TestProgram.OpenMainWindowOnce()
         ' Load connects to the one device the stand-in lists (USB>AutoConnect is ticked).
         WaitUntil(Function() ProjectWideVariables.bFT_DeviceOpen)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each frm As Form In lstOpenedForms
-            FriendGlobal_bReallyCloseTheFormDontMinimizeIt = True
-            frm.Close()
-        Next
-        ProjectWideVariables.iUnsavedChanges = 0
-        frmMain.Close()
-        WaitUntil(Function() Not frmMain.BackGroundWorker.IsBusy)
-        tmCloseMessages.Dispose()
+        TestProgram.CloseMainWindow()
         Environment.SetEnvironmentVariable("FTD2XX_WRITTEN_FILE", Nothing)
         Environment.SetEnvironmentVariable("FTD2XX_READ_FILE", Nothing)
         Try
@@ -224,7 +205,6 @@ Public Class ICMIIIFamilyTests
         Assert.True(mod_Functions.mod_Functions_OpenSlaveModuleForm(iUSINr, iModuleNr, True))
         Dim frm As Form = mod_Functions.mod_Functions_FormSelect(iUSINr, iModuleNr)
         Assert.NotNull(frm)
-        lstOpenedForms.Add(frm)
         Application.DoEvents()          ' lets Shown run, after which the forms check their entries
         Return frm
     End Function
@@ -276,14 +256,6 @@ Public Class ICMIIIFamilyTests
             End Using
         End Using
     End Function
-
-    Private Sub CloseModalForms()
-        For Each frmOpen As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If frmOpen.Modal Then
-                frmOpen.Close()
-            End If
-        Next
-    End Sub
 
     ''' <summary>Pumps the message loop (the USB loop's frames reach the forms through it) until the condition holds, 10 s at most.</summary>
     Private Shared Sub WaitUntil(ByVal fnCondition As Func(Of Boolean))

@@ -14,7 +14,6 @@ Public Class MainWindowTests
     Private ReadOnly sReadFile As String = Path.Combine(sFolder, "read.bin")
     Private ReadOnly encOneBytePerChar As Encoding = Encoding.GetEncoding(28591)
     Private ReadOnly frmMain As frm_Main
-    Private ReadOnly tmCloseMessages As New System.Windows.Forms.Timer With {.Interval = 200}
 
     Public Sub New()
         Directory.CreateDirectory(sFolder)
@@ -22,31 +21,15 @@ Public Class MainWindowTests
         Environment.SetEnvironmentVariable("FTD2XX_WRITTEN_FILE", sWrittenFile)
         Environment.SetEnvironmentVariable("FTD2XX_READ_FILE", sReadFile)
 
-        ' Load ends PCA when the D2XX driver is missing from the system directory; the stand-in goes there as in .ci/run.
-        Dim sDriver As String = Environment.SystemDirectory & "\ftd2xx.dll"
-        If Not File.Exists(sDriver) Then File.Copy(GetType(FTD2XX).Assembly.Location, sDriver)
-
         ' Messages that PCA shows on the way (e.g. the USB diagnostic log's "saved") are closed.
-        AddHandler tmCloseMessages.Tick, Sub() CloseModalForms()
-        tmCloseMessages.Start()
-
-        ProjectWideVariables.bApplicationIsTerminated = False
-        ' The program's main window is frm_Main's default instance (the My application framework opens it), the one that
-        ' the module forms address as frm_Main.
-        frmMain = My.Forms.frm_Main
-        frmMain.Show()
+        frmMain = TestProgram.OpenMainWindowOnce()
         ' Load connects to the one device the stand-in lists (USB>AutoConnect is ticked).
         WaitUntil(Function() ProjectWideVariables.bFT_DeviceOpen)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        ProjectWideVariables.iUnsavedChanges = 0
         ProjectWideVariables.bGeneratingPARATextFile = False
-        ' The module forms let go of the program's events only when really closed, as File>New closes them.
-        GetType(frm_Main).GetMethod("CloseAndRemoveAllOpenedModuleForms", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frmMain, New Object() {Nothing, EventArgs.Empty})
-        frmMain.Close()
-        WaitUntil(Function() Not frmMain.BackGroundWorker.IsBusy)
-        tmCloseMessages.Dispose()
+        TestProgram.CloseMainWindow()
         Environment.SetEnvironmentVariable("FTD2XX_WRITTEN_FILE", Nothing)
         Environment.SetEnvironmentVariable("FTD2XX_READ_FILE", Nothing)
         Try
@@ -243,16 +226,6 @@ Public Class MainWindowTests
 
     Private Sub SetField(ByVal sName As String, ByVal oValue As Object)
         GetType(frm_Main).GetField(sName, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(frmMain, oValue)
-    End Sub
-
-    Private Shared Sub CloseModalForms()
-        Dim lstOpenForms As New List(Of Form)
-        For Each frmOpen As Form In Application.OpenForms
-            lstOpenForms.Add(frmOpen)
-        Next
-        For Each frmOpen As Form In lstOpenForms
-            If frmOpen.Modal Then frmOpen.Close()
-        Next
     End Sub
 
     ''' <summary>Pumps the message loop (the USB loop's frames reach the forms through it) until the condition holds, 10 s at most.</summary>

@@ -258,8 +258,6 @@ Public Class PSMSCMDeviceTests
     Private ReadOnly sWrittenFile As String = IO.Path.Combine(sFolder, "written.bin")
     Private ReadOnly sReadFile As String = IO.Path.Combine(sFolder, "read.bin")
     Private ReadOnly encOneBytePerChar As Text.Encoding = Text.Encoding.GetEncoding(28591)
-    Private ReadOnly frmMain As frm_Main
-    Private ReadOnly tmCloseMessages As New System.Windows.Forms.Timer With {.Interval = 200}
     Private ReadOnly ciPrevious As CultureInfo
 
     Public Sub New()
@@ -269,24 +267,13 @@ Public Class PSMSCMDeviceTests
         IO.File.WriteAllBytes(sReadFile, New Byte() {})
         Environment.SetEnvironmentVariable("FTD2XX_WRITTEN_FILE", sWrittenFile)
         Environment.SetEnvironmentVariable("FTD2XX_READ_FILE", sReadFile)
-        ' Load ends PCA when the D2XX driver is missing from the system directory; the stand-in goes there as in .ci/run.
-        Dim sDriver As String = Environment.SystemDirectory & "\ftd2xx.dll"
-        If Not IO.File.Exists(sDriver) Then IO.File.Copy(GetType(FTD2XX).Assembly.Location, sDriver)
-        AddHandler tmCloseMessages.Tick, Sub() CloseModalForms()
-        tmCloseMessages.Start()
-
-        mod_Variables.ProjectWideVariables.bApplicationIsTerminated = False
-        frmMain = New frm_Main
-        frmMain.Show()
+        TestProgram.OpenMainWindowOnce()
         ' Load connects to the one device the stand-in lists (USB>AutoConnect is ticked).
         WaitUntil(Function() mod_Variables.ProjectWideVariables.bFT_DeviceOpen)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        mod_Variables.ProjectWideVariables.iUnsavedChanges = 0
-        frmMain.Close()
-        WaitUntil(Function() Not frmMain.BackGroundWorker.IsBusy)
-        tmCloseMessages.Dispose()
+        TestProgram.CloseMainWindow()
         Environment.SetEnvironmentVariable("FTD2XX_WRITTEN_FILE", Nothing)
         Environment.SetEnvironmentVariable("FTD2XX_READ_FILE", Nothing)
         Thread.CurrentThread.CurrentCulture = ciPrevious
@@ -329,16 +316,6 @@ Public Class PSMSCMDeviceTests
             Dim abFrame() As Byte = encOneBytePerChar.GetBytes(sFrame)
             fsRead.Write(abFrame, 0, abFrame.Length)
         End Using
-    End Sub
-
-    Private Shared Sub CloseModalForms()
-        Dim lstOpenForms As New List(Of Form)
-        For Each frmOpen As Form In Application.OpenForms
-            lstOpenForms.Add(frmOpen)
-        Next
-        For Each frmOpen As Form In lstOpenForms
-            If frmOpen.Modal Then frmOpen.Close()
-        Next
     End Sub
 
     ''' <summary> Pumps the message loop (the USB loop's frames reach the forms through it) until the condition holds, 10 s at most. </summary>

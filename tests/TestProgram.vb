@@ -1,6 +1,7 @@
+Imports System.Reflection
 Imports Power_Config_Advanced
 
-' What the family test classes share: the main window open as in the program while a test runs, and the messages that
+' What the test classes share: the program's main window open as in the program while a test runs, and the messages that
 ' PCA shows on the way closed as a user would close them (frm_Setup's automatic configuration finds no MFU answer while
 ' the main window loads; an entry that a form's own check refuses), unless a test answers them itself.
 Friend Module TestProgram
@@ -9,26 +10,38 @@ Friend Module TestProgram
     ''' <summary>Set while a test answers (and counts) the messages itself.</summary>
     <ThreadStatic> Friend bTestAnswersMessages As Boolean
 
-    ''' <summary>Opens frm_Main (minimized) unless it is open already.</summary>
-    Friend Sub OpenMainWindowOnce()
+    ''' <summary>Opens the program's main window (minimized) unless it is open already: frm_Main's default instance, as the
+    ''' My application framework opens it and as the module forms address it (My.Forms makes a new one once the last one
+    ''' is closed). Its Load connects to the device of the D2XX stand-in (the files its variables name).</summary>
+    Friend Function OpenMainWindowOnce() As frm_Main
         If tmCloseMessages Is Nothing Then
             tmCloseMessages = New Timer With {.Interval = 200}
             AddHandler tmCloseMessages.Tick, Sub() CloseMessages()
             tmCloseMessages.Start()
         End If
-        If mod_Functions.mod_Functions_FormSelect("frm_Main") IsNot Nothing Then Return
-        Dim frmMain As New frm_Main()
-        frmMain.Name = "frm_Main"
-        frmMain.WindowState = FormWindowState.Minimized
-        frmMain.Show()
-    End Sub
+        If mod_Functions.mod_Functions_FormSelect("frm_Main") Is Nothing Then
+            ' Load ends PCA when the D2XX driver is missing from the system directory; the stand-in goes there as in .ci/run.
+            Dim sDriver As String = Environment.SystemDirectory & "\ftd2xx.dll"
+            If Not File.Exists(sDriver) Then File.Copy(GetType(FTD2XX).Assembly.Location, sDriver)
+            ProjectWideVariables.bApplicationIsTerminated = False
+            My.Forms.frm_Main.WindowState = FormWindowState.Minimized
+            My.Forms.frm_Main.Show()
+        End If
+        Return My.Forms.frm_Main
+    End Function
 
-    ''' <summary>Closes the main window again, so that the next test (or test class) starts with one of its own; messages
-    ''' are no longer closed.</summary>
+    ''' <summary>Closes the main window again, so that the next test starts with one of its own, after the module forms
+    ''' (through the main window's own routine, as File>New closes them: only then they let go of the program's events),
+    ''' the tool forms and progress bars that a test left open; messages are no longer closed.</summary>
     Friend Sub CloseMainWindow()
         Dim frmMain As frm_Main = TryCast(mod_Functions.mod_Functions_FormSelect("frm_Main"), frm_Main)
         If frmMain IsNot Nothing Then
             ProjectWideVariables.iUnsavedChanges = 0
+            GetType(frm_Main).GetMethod("CloseAndRemoveAllOpenedModuleForms", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frmMain, New Object() {Nothing, EventArgs.Empty})
+            ' A progress bar goes as the program lets it go once its job is done; frm_Setup closes with the main window.
+            For Each frmOpen As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot frmMain And f.MdiParent IsNot frmMain).ToList()
+                If TypeOf frmOpen Is frm_ProgressBar Then frmOpen.Dispose() Else frmOpen.Close()
+            Next
             frmMain.Close()
             Dim swWaited As Stopwatch = Stopwatch.StartNew()
             While frmMain.BackGroundWorker.IsBusy And swWaited.ElapsedMilliseconds < 10000

@@ -19,23 +19,17 @@ Public Class ToolFormsTests
         Environment.SetEnvironmentVariable("FTD2XX_WRITTEN_FILE", Path.Combine(sFolder, "written.bin"))
         Environment.SetEnvironmentVariable("FTD2XX_READ_FILE", Path.Combine(sFolder, "read.bin"))
 
-        ' Load ends PCA when the D2XX driver is missing from the system directory; the stand-in goes there as in .ci/run.
-        Dim sDriver As String = Environment.SystemDirectory & "\ftd2xx.dll"
-        If Not File.Exists(sDriver) Then File.Copy(GetType(FTD2XX).Assembly.Location, sDriver)
-
         AddHandler tmAnswerDialogs.Tick, Sub() AnswerModalForms()
         tmAnswerDialogs.Start()
+        TestProgram.bTestAnswersMessages = True
 
-        ProjectWideVariables.bApplicationIsTerminated = False
-        frmMain = New frm_Main
-        frmMain.Show()
+        frmMain = TestProgram.OpenMainWindowOnce()
         WaitUntil(Function() ProjectWideVariables.bFT_DeviceOpen)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        ProjectWideVariables.iUnsavedChanges = 0
-        frmMain.Close()
-        WaitUntil(Function() Not frmMain.BackGroundWorker.IsBusy)
+        TestProgram.CloseMainWindow()
+        TestProgram.bTestAnswersMessages = False
         tmAnswerDialogs.Dispose()
         Environment.SetEnvironmentVariable("FTD2XX_WRITTEN_FILE", Nothing)
         Environment.SetEnvironmentVariable("FTD2XX_READ_FILE", Nothing)
