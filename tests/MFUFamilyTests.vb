@@ -128,22 +128,25 @@ Partial Public Class MFUFamilyTests
     ''' <summary>
     ''' Runs the user's action while the test answers what the program shows: a file dialog gets sFile (where given) typed
     ''' into its name box and its Save/Open button pressed; a message gets the button of eAnswer, and is closed where it
-    ''' has none. Returns the captions of the messages.
+    ''' has none. Returns the captions of the messages. Each is answered once, and the button pressed after the timer's
+    ''' tick, so that the timer also answers what the press shows (a dialog's own message) while the press waits for it.
     ''' </summary>
     Friend Shared Function Answering(ByVal eAnswer As DialogResult, ByVal actUser As Action, Optional ByVal sFile As String = Nothing) As List(Of String)
         Dim lstCaptions As New List(Of String)
+        Dim lstAnswered As New List(Of Form)
         TestProgram.bTestAnswersMessages = True
         Using tmAnswer As New System.Windows.Forms.Timer With {.Interval = 100}
             AddHandler tmAnswer.Tick, Sub()
-                                          For Each frmModal As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                          For Each frmModal As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal And Not lstAnswered.Contains(f)).ToList()
+                                              lstAnswered.Add(frmModal)
                                               Dim btnFile As Button = AllControls(frmModal).OfType(Of Button)().FirstOrDefault(Function(b) {"Save", "Open"}.Contains(b.Text.Replace("&", "")))
                                               If btnFile IsNot Nothing Then
                                                   If sFile IsNot Nothing Then AllControls(frmModal).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = sFile
-                                                  btnFile.PerformClick()
+                                                  frmModal.BeginInvoke(New Action(AddressOf btnFile.PerformClick))
                                               Else
                                                   lstCaptions.Add(frmModal.Text)
                                                   Dim btnAnswer As Button = AllControls(frmModal).OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = eAnswer Or b.Text.Replace("&", "") = eAnswer.ToString())
-                                                  If btnAnswer IsNot Nothing Then btnAnswer.PerformClick() Else frmModal.Close()
+                                                  frmModal.BeginInvoke(If(btnAnswer IsNot Nothing, New Action(AddressOf btnAnswer.PerformClick), New Action(AddressOf frmModal.Close)))
                                               End If
                                           Next
                                       End Sub
