@@ -32,11 +32,14 @@ Friend Module TestProgram
 
     ''' <summary>Closes the main window again, so that the next test starts with one of its own, after the module forms
     ''' (through the main window's own routine, as File>New closes them: only then they let go of the program's events),
-    ''' the tool forms and progress bars that a test left open; messages are no longer closed.</summary>
+    ''' the tool forms and progress bars that a test left open, and forgets the last configuration file; messages are no
+    ''' longer closed.</summary>
     Friend Sub CloseMainWindow()
         Dim frmMain As frm_Main = TryCast(mod_Functions.mod_Functions_FormSelect("frm_Main"), frm_Main)
         If frmMain IsNot Nothing Then
             ProjectWideVariables.iUnsavedChanges = 0
+            ' The next File dialog opens in the folder of the last configuration file, which the test that loaded it removed.
+            ProjectWideVariables.sXPC7File_PathAndName = String.Empty
             GetType(frm_Main).GetMethod("CloseAndRemoveAllOpenedModuleForms", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frmMain, New Object() {Nothing, EventArgs.Empty})
             ' A progress bar goes as the program lets it go once its job is done; frm_Setup closes with the main window.
             For Each frmOpen As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot frmMain And f.MdiParent IsNot frmMain).ToList()
