@@ -29,7 +29,7 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_0
 #Region "Temperature Controller Config"
     Private Sub btn_SetTempContrPIConfiguration_Click(ByVal sender As System.Object, _
      ByVal e As System.EventArgs) _
-     Handles btn_SetTempContrPIConfiguration.Click
+     Handles btn_SetTempContrPIConfiguration.Click, btn_SendTempContrConfig.Click
 
         ' The set value is divided by 23.181818181818183 before conversion, so 46.4 in the box
         ' passes about 2.0016 to mod_Convert_DoubleToHexString. btn_SendSetValueA_Click repeats
@@ -55,7 +55,7 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_0
 
     Private Sub btn_ReadTempContrPIConfiguration_Click(ByVal sender As System.Object, _
      ByVal e As System.EventArgs) _
-     Handles btn_ReadTempContrPIConfiguration.Click
+     Handles btn_ReadTempContrPIConfiguration.Click, btn_ReadTempContrConfig.Click
 
         mod_Events_WriteIntoUSBSendBuffer(Me, New USICommunication("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", ""))
         mod_Events_WriteIntoUSBSendBuffer(Me, New USICommunication("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP073_Controller1_Limits", ""))

@@ -15,9 +15,10 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_0
 
     Private Sub TimerXXXms_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerXXXms.Tick
 
-        ' The read button's visibility follows the project-wide flag on every tick, even when
+        ' The read buttons' visibility follows the project-wide flag on every tick, even when
         ' polling is blocked.
         Me.btn_ReadTempContrPIConfiguration.Visible = ProjectWideVariables.bReadButtonVisible
+        Me.btn_ReadTempContrConfig.Visible = ProjectWideVariables.bReadButtonVisible
 
         ' Nothing is queued and the skip counter stays unchanged while the device is closed, flash
         ' programming runs, or parameters are being written into the send buffer.

@@ -729,7 +729,7 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_1
 
     End Sub
 
-    Private Sub btn_ReadTempContrPIConfiguration_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ReadTempContrPIConfiguration.Click
+    Private Sub btn_ReadTempContrPIConfiguration_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ReadTempContrPIConfiguration.Click, btn_ReadTempContrConfig.Click
 
         'FSP030_SetValue_A
         mod_Events_WriteIntoUSBSendBuffer(Me, New USICommunication("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", ""))
@@ -1583,6 +1583,7 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_1
     Private Sub TimerXXXms_Tick(sender As Object, e As EventArgs) Handles TimerXXXms.Tick
         '13/11/2012 IF THE MFU IS IN BOOTLOADER MODE, NO DATA SHALL BE READ FROM THE USB PORT
         btn_ReadTempContrPIConfiguration.Visible = ProjectWideVariables.bReadButtonVisible
+        btn_ReadTempContrConfig.Visible = ProjectWideVariables.bReadButtonVisible
         ' Nothing is queued unless the device is open, no flash programming is active and
         ' parameters are not being written into the send buffer. When this guard fails, the skip
         ' counter is left unchanged.

@@ -148,6 +148,7 @@ Partial Class frm_ChromaticitySextupole_7_0
         Me.btn_ReadTempContrConfig.Name = "btn_ReadTempContrConfig"
         Me.btn_ReadTempContrConfig.Text = "btn_ReadTempContrConfig"
         Me.btn_ReadTempContrConfig.Location = New System.Drawing.Point(308, 34)
+        Me.btn_ReadTempContrConfig.Visible = False
         Me.Label32.Name = "Label32"
         Me.Label32.Location = New System.Drawing.Point(458, 34)
         Me.Label31.Name = "Label31"
@@ -159,6 +160,7 @@ Partial Class frm_ChromaticitySextupole_7_0
         Me.btn_SendTempContrConfig.Name = "btn_SendTempContrConfig"
         Me.btn_SendTempContrConfig.Text = "btn_SendTempContrConfig"
         Me.btn_SendTempContrConfig.Location = New System.Drawing.Point(158, 60)
+        Me.btn_SendTempContrConfig.Visible = False
         Me.Label19.Name = "Label19"
         Me.Label19.Location = New System.Drawing.Point(308, 60)
         Me.TabEnvironmentData.Name = "TabEnvironmentData"

@@ -321,6 +321,7 @@ Partial Class frm_ResonanceSextupole_7_0
         Me.btn_ReadTempContrConfig.Name = "btn_ReadTempContrConfig"
         Me.btn_ReadTempContrConfig.Text = "btn_ReadTempContrConfig"
         Me.btn_ReadTempContrConfig.Location = New System.Drawing.Point(158, 60)
+        Me.btn_ReadTempContrConfig.Visible = False
         Me.Label32.Name = "Label32"
         Me.Label32.Location = New System.Drawing.Point(308, 60)
         Me.Label31.Name = "Label31"
@@ -332,6 +333,7 @@ Partial Class frm_ResonanceSextupole_7_0
         Me.btn_SendTempContrConfig.Name = "btn_SendTempContrConfig"
         Me.btn_SendTempContrConfig.Text = "btn_SendTempContrConfig"
         Me.btn_SendTempContrConfig.Location = New System.Drawing.Point(8, 86)
+        Me.btn_SendTempContrConfig.Visible = False
         Me.Label19.Name = "Label19"
         Me.Label19.Location = New System.Drawing.Point(158, 86)
         Me.TabEnvironmentData.Name = "TabEnvironmentData"
