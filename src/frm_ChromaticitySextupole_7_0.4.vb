@@ -393,6 +393,7 @@ Partial Friend Class frm_ChromaticitySextupole_7_0
                 InterlocklistControlVII_7_1.AddNewInterlockToInterlockList()
             End If
         Next
+        InterlocklistControlVII_7_1.DrawInterlockListNew()
 
     End Sub
 

@@ -499,6 +499,7 @@ Partial Friend Class frm_Gamma_t_Jump_7_0
 
             End If
         Next
+        InterlocklistControlVII_7_1.DrawInterlockListNew()
 
     End Sub
 

@@ -405,6 +405,7 @@ Partial Class frm_ResonanceSextupole_7_0
                 InterlocklistControlVII_7_1.AddNewInterlockToInterlockList()
             End If
         Next
+        InterlocklistControlVII_7_1.DrawInterlockListNew()
     End Sub
 
     ''' <summary>Writes the interlock masks (FSP011) of the interlock list.</summary>

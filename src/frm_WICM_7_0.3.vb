@@ -390,6 +390,7 @@ Partial Class frm_WICM_7_0
             InterlocklistControl.pbInterlockConditionallyEnabled = False
             InterlocklistControl.AddNewInterlockToInterlockList()
         Next iIndex
+        InterlocklistControl.DrawInterlockListNew()
     End Sub
 
     Private Sub btn_WriteInterlockSettingsIntoRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteInterlockSettingsIntoRAM.Click
