@@ -788,7 +788,7 @@ Partial Friend Class frm_40xDIM_7_1
                             CType(TabWaterflowConfigurationData.Controls("WaterMeasurementControl" & iCount.ToString("00")), ACU_Controls.WaterMeasurementControl).chk_ExpandControl_DoWork()
                         End If
                         If InterlocklistControl.pbchk_LiveView_Checked = True Then
-                            InterlocklistControl.f_WriteComparatorActualValuesIntoInterlockList(iCount * 2, dWaterFlowMeasurement_ActValue(iCount)) 'Each water flow meter controls two interlocks.
+                            InterlocklistControl.f_WriteComparatorActualValuesIntoInterlockList(iCount * 2 - 2, dWaterFlowMeasurement_ActValue(iCount)) 'Each water flow meter controls two interlocks.
                         End If
                     Next
                     If InterlocklistControl.pbchk_LiveView_Checked = True Then

@@ -825,7 +825,7 @@ Partial Class frm_WICM_7_0
                             CType(TabWaterflowConfigurationData.Controls("WaterMeasurementControl" & iCount.ToString("00")), ACU_Controls.WaterMeasurementControl).chk_ExpandControl_DoWork()
                         End If
                         If InterlocklistControl.pbchk_LiveView_Checked = True Then
-                            InterlocklistControl.f_WriteComparatorActualValuesIntoInterlockList(iCount * 2, dWaterFlowMeasurement_ActValue(iCount)) 'Each water flow meter controls two interlocks.
+                            InterlocklistControl.f_WriteComparatorActualValuesIntoInterlockList(iCount * 2 - 2, dWaterFlowMeasurement_ActValue(iCount)) 'Each water flow meter controls two interlocks.
                         End If
                     Next
                     If InterlocklistControl.pbchk_LiveView_Checked = True Then
