@@ -212,6 +212,22 @@ Public Class ADCFamilyTests
         Assert.Equal("3,906A", Find(Of Label)(frm, "lbl_FSP060_CurrentPowerStage16").Text)
     End Sub
 
+    ' FSP064: meter 1 is the last 6 hex digits, its time between two pulses in µs; at 100 pulses per litre 1000 µs
+    ' is 600 l/min. Meter n's "too low" interlock is bit 2(n-1), so meter 1's value stands in row 0.
+    <Fact>
+    Public Sub FortyDIMShowsAWaterFlowInItsMetersInterlockRow()
+        Dim frm As Form = OpenModuleForm("cPCAModuleType_40xDIM_7_0", 6, 6)
+        Dim ctlMeter As ACU_Controls.WaterMeasurementControl = Find(Of ACU_Controls.WaterMeasurementControl)(frm, "WaterMeasurementControl01")
+        ctlMeter.piWaterFlowMeterType = ACU_Controls.WaterMeasurementControl.e_WaterFlowMeterType.PulseOutput
+        ctlMeter.pdPulsesPerLiter = 100
+        Dim ctlInterlocks As ACU_Controls.InterlocklistControlVII = Find(Of ACU_Controls.InterlocklistControlVII)(frm, "InterlocklistControl")
+        ctlInterlocks.pbchk_LiveView_Checked = True
+
+        HandReply(6, 6, 64, New String("0"c, 114) & "0003E8")
+
+        Assert.Equal("600,00", ctlInterlocks.Controls.OfType(Of ListView)().Single().Items(0).SubItems(13).Text)
+    End Sub
+
     ' A reply for another module position leaves the form's fields alone.
     <Fact>
     Public Sub ReplyForAnotherModuleIsNotShown()
