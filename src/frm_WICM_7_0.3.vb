@@ -390,6 +390,7 @@ Partial Class frm_WICM_7_0
             InterlocklistControl.pbInterlockConditionallyEnabled = False
             InterlocklistControl.AddNewInterlockToInterlockList()
         Next iIndex
+        InterlocklistControl.DrawInterlockListNew()
     End Sub
 
     Private Sub btn_WriteInterlockSettingsIntoRAM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteInterlockSettingsIntoRAM.Click
@@ -824,7 +825,7 @@ Partial Class frm_WICM_7_0
                             CType(TabWaterflowConfigurationData.Controls("WaterMeasurementControl" & iCount.ToString("00")), ACU_Controls.WaterMeasurementControl).chk_ExpandControl_DoWork()
                         End If
                         If InterlocklistControl.pbchk_LiveView_Checked = True Then
-                            InterlocklistControl.f_WriteComparatorActualValuesIntoInterlockList(iCount * 2, dWaterFlowMeasurement_ActValue(iCount)) 'Each water flow meter controls two interlocks.
+                            InterlocklistControl.f_WriteComparatorActualValuesIntoInterlockList(iCount * 2 - 2, dWaterFlowMeasurement_ActValue(iCount)) 'Each water flow meter controls two interlocks.
                         End If
                     Next
                     If InterlocklistControl.pbchk_LiveView_Checked = True Then
