@@ -356,6 +356,7 @@ Friend Class frm_40xDIM_7_0
             InterlocklistControl.pbInterlockConditionallyEnabled = False
             InterlocklistControl.AddNewInterlockToInterlockList()
         Next iIndex
+        InterlocklistControl.DrawInterlockListNew()
     End Sub
     Private Sub tbo_InterlockBlockTime_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_InterlockBlockTime.Leave
         ' Dropping the first four characters ("tbo_") gives "InterlockBlockTime" for the message

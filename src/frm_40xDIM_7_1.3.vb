@@ -296,6 +296,7 @@ Partial Friend Class frm_40xDIM_7_1
             InterlocklistControl.pbInterlockConditionallyEnabled = False
             InterlocklistControl.AddNewInterlockToInterlockList()
         Next iIndex
+        InterlocklistControl.DrawInterlockListNew()
     End Sub
 
     Private Sub tbo_InterlockBlockTime_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_InterlockBlockTime.Leave

@@ -78,7 +78,8 @@ Public Class MissingModuleFormsTests
         ' Each module type with the name its list gives interlock 5.
         For Each oType In {(enum_PCAModuleTypeNumber.cPCAModuleType_ACM_7_0, "Interlock_05"), (enum_PCAModuleTypeNumber.cPCAModuleType_WMEPSU, "Interlock_05"), (enum_PCAModuleTypeNumber.cPCAModuleType_SMM_7_0, "Interlock_05"),
                            (enum_PCAModuleTypeNumber.cPCAModuleType_ResonanceSextupole_7_1, "Load over temperature"), (enum_PCAModuleTypeNumber.cPCAModuleType_ChromaticitySextupole_7_0, "Load over temperature"),
-                           (enum_PCAModuleTypeNumber.cPCAModuleType_Gamma_t_Jump_7_0, "Load over temperature"), (enum_PCAModuleTypeNumber.cPCAModuleType_WICM_7_0, "H2OFlowRateIsTooHigh_05")}
+                           (enum_PCAModuleTypeNumber.cPCAModuleType_Gamma_t_Jump_7_0, "Load over temperature"), (enum_PCAModuleTypeNumber.cPCAModuleType_WICM_7_0, "H2OFlowRateIsTooHigh_05"),
+                           (enum_PCAModuleTypeNumber.cPCAModuleType_40xDIM_7_0, "H2OFlowRateIsTooHigh_05"), (enum_PCAModuleTypeNumber.cPCAModuleType_40xDIM_7_1, "H2OFlowRateIsTooHigh_05")}
             Dim frm As Form = OpenModuleForm(1, 6, oType.Item1)
             Dim ctlInterlocks As Control = frm.Controls.Find("InterlocklistControl", True).Concat(frm.Controls.Find("InterlocklistControlVII_7_1", True)).Single()
             Dim lvwInterlocks As ListView = ctlInterlocks.Controls.OfType(Of ListView)().Single()
