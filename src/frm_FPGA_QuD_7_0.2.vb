@@ -19,6 +19,7 @@ Partial Friend Class frm_FPGA_QuD_7_0
     Friend FriendClass_sFSP067_DataAcquisition_Status As String = ""
     Friend FriendClass_bFSP067WaitUntil_DataAcquisition_StatusRead As Boolean = False
     Friend FriendClass_bFSP068_RingBufferDataReceived As Boolean = False
+    Friend FriendClass_bFSP044_FSPImgReady As Boolean = False
     '2.4.8
     'private Boolean Variables
     Private bFormCompletelyLoaded As Boolean = False 'When the form has completely been loaded, at the end of the SubProcedure LoadThisForm, set this variable to true

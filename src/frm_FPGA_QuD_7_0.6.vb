@@ -47,6 +47,40 @@ Partial Friend Class frm_FPGA_QuD_7_0
                     mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP087_OnExternalBoard_DAC_Switches", "")
                 End If
             End If
+
+            ' EEPROM programming (btn_WriteEEPROM), as uc_ADCCalibration programs the module flash: each FSP043
+            ' step waits until FSP044 reports bit 0 (image ready), which the decoder hands to the form.
+            Select Case iWriteEEPROMState
+                Case enum_WriteEEPROMState.Idle
+                    ' Do not do anything
+                Case enum_WriteEEPROMState.Read_FSP044_FSP_Image_Status
+                    FriendClass_bFSP044_FSPImgReady = False
+                    mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP044_FSP_Image_Status", "")
+                    iWriteEEPROMState = enum_WriteEEPROMState.Is_FSP044_FSP_Image_Status_Bit0_FSPImgReady_Set
+                Case enum_WriteEEPROMState.Is_FSP044_FSP_Image_Status_Bit0_FSPImgReady_Set
+                    iWriteEEPROMState = If(FriendClass_bFSP044_FSPImgReady, iWriteEEPROMNextState, enum_WriteEEPROMState.Read_FSP044_FSP_Image_Status)
+                Case enum_WriteEEPROMState.InitFSPImgGen
+                    WriteFSP043_FSP_Image_Generator("000000", enum_WriteEEPROMState.BulkErase)
+                Case enum_WriteEEPROMState.BulkErase
+                    WriteFSP043_FSP_Image_Generator("000004", enum_WriteEEPROMState.InitWriteProcess)
+                Case enum_WriteEEPROMState.InitWriteProcess
+                    WriteFSP043_FSP_Image_Generator("00" & mod_Convert_LongToHexString(iWriteEEPROMFSPNr, 2) & "00", enum_WriteEEPROMState.WriteProcess_Set_FSPImgMakeImage_Bit)
+                Case enum_WriteEEPROMState.WriteProcess_Set_FSPImgMakeImage_Bit
+                    WriteFSP043_FSP_Image_Generator("00" & mod_Convert_LongToHexString(iWriteEEPROMFSPNr, 2) & "02", enum_WriteEEPROMState.WriteProcess_Clr_FSPImgMakeImage_Bit)
+                Case enum_WriteEEPROMState.WriteProcess_Clr_FSPImgMakeImage_Bit
+                    ' FSP070 to FSP073 one after the other, then the image is loaded into the EEPROM.
+                    WriteFSP043_FSP_Image_Generator("00" & mod_Convert_LongToHexString(iWriteEEPROMFSPNr, 2) & "00", If(iWriteEEPROMFSPNr < 73, enum_WriteEEPROMState.InitWriteProcess, enum_WriteEEPROMState.LoadFlashData))
+                    iWriteEEPROMFSPNr = iWriteEEPROMFSPNr + 1
+                Case enum_WriteEEPROMState.LoadFlashData
+                    WriteFSP043_FSP_Image_Generator("000001", enum_WriteEEPROMState.Done)
+                Case enum_WriteEEPROMState.Done
+                    mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP043_FSP_Image_Generator", "000000")
+                    iWriteEEPROMState = enum_WriteEEPROMState.Idle
+                    ' The timer is off while the message box is open, so that no tick comes in meanwhile.
+                    Timer100ms.Enabled = False
+                    ShowMessage.ShowMessage.ShowMsg("The FSP070 to FSP073 image was successfully saved inside the module EEPROM.", ShowMessage.ShowMsgImage.Info, "Write EEPROM")
+                    Timer100ms.Enabled = True
+            End Select
         End If
     End Sub
 
@@ -143,6 +177,46 @@ Partial Friend Class frm_FPGA_QuD_7_0
     Private Sub chk_Write_FSP083_Bit0_OnCarrierBoard_DACThrsConfig_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk_Write_FSP083_Bit0_OnCarrierBoard_DACThrsConfig.CheckedChanged
         mod_General_GenericFSP_BitManipulation(strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP083_Bit0_OnBoardDACThrsConfig", 0, chk_Write_FSP083_Bit0_OnCarrierBoard_DACThrsConfig.Checked)
         chk_Write_FSP083_Bit0_OnCarrierBoard_DACThrsConfig.BackColor = If(chk_Write_FSP083_Bit0_OnCarrierBoard_DACThrsConfig.Checked, Color.LightGreen, Color.LightCoral)
+    End Sub
+
+#End Region
+
+#Region "EEPROM"
+
+    ''' <summary>
+    ''' The steps of the EEPROM programming in Timer100ms_Tick, in the order of uc_ADCCalibration's flash
+    ''' programming: InitFSPImgGen (000000), BulkErase (000004), for each of FSP070 to FSP073 "00" + its number
+    ''' in two hex digits + 00, 02, 00, LoadFlashData (000001), then Done (000000).
+    ''' </summary>
+    Private Enum enum_WriteEEPROMState
+        Idle
+        Read_FSP044_FSP_Image_Status
+        Is_FSP044_FSP_Image_Status_Bit0_FSPImgReady_Set
+        InitFSPImgGen
+        BulkErase
+        InitWriteProcess
+        WriteProcess_Set_FSPImgMakeImage_Bit
+        WriteProcess_Clr_FSPImgMakeImage_Bit
+        LoadFlashData
+        Done
+    End Enum
+
+    Private iWriteEEPROMState As Integer = 0
+    Private iWriteEEPROMNextState As Integer = 0
+    Private iWriteEEPROMFSPNr As Integer = 0
+
+    Private Sub btn_WriteEEPROM_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_WriteEEPROM.Click
+        iWriteEEPROMFSPNr = 70
+        iWriteEEPROMState = enum_WriteEEPROMState.InitFSPImgGen
+    End Sub
+
+    ''' <summary>
+    ''' Writes one step into FSP043 and waits for the image ready bit before going on with iNextState.
+    ''' </summary>
+    Private Sub WriteFSP043_FSP_Image_Generator(ByVal sData As String, ByVal iNextState As Integer)
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP043_FSP_Image_Generator", sData)
+        iWriteEEPROMState = enum_WriteEEPROMState.Read_FSP044_FSP_Image_Status
+        iWriteEEPROMNextState = iNextState
     End Sub
 
 #End Region

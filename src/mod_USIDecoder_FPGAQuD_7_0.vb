@@ -52,7 +52,8 @@ Module mod_USIDecoder_FPGAQuD_7_0
                 'Do nothing
 
             Case mod_Convert_FSPStringIntoInteger("FSP044_FSP_Image_Status")
-                'Do nothing
+                ' Bit 0 (image ready) lets the form's EEPROM programming go on with its next step.
+                IncomingCallTypeForm.FriendClass_bFSP044_FSPImgReady = mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 0)
 
             Case mod_Convert_FSPStringIntoInteger("FSP050_SupplyMonitoring")
                 'Do nothing
