@@ -238,6 +238,29 @@ Public Class ADCFamilyTests
 
         Assert.Equal("4354011", Request("WR", "FSP227_SW_BitManipulationEnhanced").sOptFSPData)
     End Sub
+
+    ' The EEPROM button programs FSP070 to FSP073 as uc_ADCCalibration programs the module flash: FSP043 takes 000000,
+    ' 000004, "00" + the FSP number in hex + 00, 02, 00 for each, 000001 and 000000, each after FSP044 has reported bit 0.
+    <Fact>
+    Public Sub FPGAQuDWritesTheDACThresholdsIntoTheEEPROM()
+        Dim frm As Form = OpenModuleForm("cPCAModuleType_FPGA_QuD_7_0", 4, 4)
+        Dim fnSteps As Func(Of List(Of ACU_Controls.USICommunication)) = Function() lstRequests.Where(Function(r) r.sFSPNr.StartsWith("FSP04")).ToList()
+
+        Dim lstCaptions As List(Of String) = MFUFamilyTests.Answering(DialogResult.OK,
+            Sub()
+                Press(frm, "btn_WriteEEPROM")
+                Dim sw As Stopwatch = Stopwatch.StartNew()
+                While fnSteps().Count < 31 And sw.ElapsedMilliseconds < 20000
+                    If fnSteps().Count > 0 AndAlso fnSteps().Last().sRDWR = "RD" Then HandReply(4, 4, 44, "01")
+                    Application.DoEvents()
+                End While
+            End Sub)
+
+        Assert.Equal("000000 FSP044 000004 FSP044 004600 FSP044 004602 FSP044 004600 FSP044 004700 FSP044 004702 FSP044 004700 FSP044 " &
+                     "004800 FSP044 004802 FSP044 004800 FSP044 004900 FSP044 004902 FSP044 004900 FSP044 000001 FSP044 000000",
+                     String.Join(" ", fnSteps().Select(Function(r) If(r.sRDWR = "RD", r.sFSPNr.Substring(0, 6), r.sOptFSPData))))
+        Assert.Equal("Write EEPROM", Assert.Single(lstCaptions))
+    End Sub
 #End Region
 
 End Class
