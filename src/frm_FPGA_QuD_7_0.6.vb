@@ -54,7 +54,6 @@ Partial Friend Class frm_FPGA_QuD_7_0
                 Case enum_WriteEEPROMState.Idle
                     ' Do not do anything
                 Case enum_WriteEEPROMState.Read_FSP044_FSP_Image_Status
-                    FriendClass_bFSP044_FSPImgReady = False
                     mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP044_FSP_Image_Status", "")
                     iWriteEEPROMState = enum_WriteEEPROMState.Is_FSP044_FSP_Image_Status_Bit0_FSPImgReady_Set
                 Case enum_WriteEEPROMState.Is_FSP044_FSP_Image_Status_Bit0_FSPImgReady_Set
@@ -211,10 +210,12 @@ Partial Friend Class frm_FPGA_QuD_7_0
     End Sub
 
     ''' <summary>
-    ''' Writes one step into FSP043 and waits for the image ready bit before going on with iNextState.
+    ''' Writes one step into FSP043 and waits for the image ready bit (cleared here, once a step, as uc_ADCCalibration
+    ''' does) before going on with iNextState.
     ''' </summary>
     Private Sub WriteFSP043_FSP_Image_Generator(ByVal sData As String, ByVal iNextState As Integer)
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP043_FSP_Image_Generator", sData)
+        FriendClass_bFSP044_FSPImgReady = False
         iWriteEEPROMState = enum_WriteEEPROMState.Read_FSP044_FSP_Image_Status
         iWriteEEPROMNextState = iNextState
     End Sub
