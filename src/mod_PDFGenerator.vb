@@ -327,7 +327,12 @@ Friend Module mod_PDFGenerator
             End If 'If bProgressBarClosedManually = True Then
 
             'Open PDF file (after the progress bar is gone, as there may be no viewer to start)
-            Process.Start(dlgSaveFileDialog.FileName)
+            Try
+                Process.Start(dlgSaveFileDialog.FileName)
+            Catch exc As System.ComponentModel.Win32Exception
+                ' No viewer could be started (always so under Mono): say where the PDF was saved.
+                ShowMsg("The PDF report was saved as " & dlgSaveFileDialog.FileName & "." & vbCrLf & "No PDF viewer could be started (" & exc.Message & ").", ShowMsgImage.Information, "PDF report saved")
+            End Try
 
         End If 'if dialog ok
 
@@ -1678,9 +1683,8 @@ Friend Module mod_PDFGenerator
                 End Select
 
                 mod_PDFGenerator_WriteSingleTextLine("Description:", ciYPosTestCasesHeadLines, X, ciCRLFTextSize10, 10, True, False)
-                ' The description is passed as it stands, and WriteMultiTextLines reads its
-                ' Length, so it must not be Nothing.
-                mod_PDFGenerator_WriteMultiTextLines(clsAcceptanceTest.lstTestCases(iIndex).TestCaseDetails.sDescription, ciMaxCharPerLine, X, sPDFPathAndFileName)
+                ' A missing or empty description prints "-", as in the power converter report.
+                mod_PDFGenerator_WriteMultiTextLines(If(String.IsNullOrEmpty(clsAcceptanceTest.lstTestCases(iIndex).TestCaseDetails.sDescription), "-", clsAcceptanceTest.lstTestCases(iIndex).TestCaseDetails.sDescription), ciMaxCharPerLine, X, sPDFPathAndFileName)
                 mod_PDFGenerator_WriteSingleTextLine("Comments:", ciYPosTestCasesHeadLines, X, ciCRLFTextSize10, 10, True, False)
 
                 ' In VB a Nothing string compares equal to "", so missing comments are skipped

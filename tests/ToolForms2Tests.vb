@@ -104,10 +104,10 @@ Public Class ToolForms2Tests
         ProjectWideVariables.bFT_DeviceOpen = False
         Assert.True(mod_XMLFileHandling.mod_XMLHandling_LoadXREPFile(sXrepFile))
         ' Two reports in one session, each named in the save dialog. The PDF viewer that the program starts at the end
-        ' is missing here (Process.Start throws under Mono); the progress bar must be gone all the same, or the next
-        ' report waits for it for ever.
+        ' is missing here (PCA says where the PDF was saved instead); the progress bar must be gone all the same, or the
+        ' next report waits for it for ever.
         For Each sFile As String In {Path.Combine(sFolder, "first.pdf"), sPdfFile}
-            MFUFamilyTests.Answering(DialogResult.OK, Sub() Record.Exception(Sub() mod_PDFGenerator.mod_PDFGenerator_cmdCreatePDF(True)), sFile)
+            MFUFamilyTests.Answering(DialogResult.OK, Sub() mod_PDFGenerator.mod_PDFGenerator_cmdCreatePDF(True), sFile)
             Assert.False(mod_Functions.mod_Functions_FormIsOpened("frm_ProgressBar"))
         Next
 
@@ -120,6 +120,20 @@ Public Class ToolForms2Tests
         Assert.Contains("(SN-4711", sbContent.ToString())
         ' The module's serial number from its descriptor (FSP000), in the firmware table.
         Assert.Contains("(0815", sbContent.ToString())
+    End Sub
+
+    <Fact>
+    Public Sub ModuleTestPDFReportWithoutDescriptionOfTheFirstCaseIsWritten()
+        ' The .xtst editor leaves an empty description out of the file, so the first case is loaded without one.
+        Dim sXrepFile As String = Path.Combine(sFolder, "module.xrep")
+        Dim sPdfFile As String = Path.Combine(sFolder, "module.pdf")
+        WriteXrep(sXrepFile, "<TestCase_000><Title>Fan runs</Title><Requirement>Must</Requirement><Mode>Manual</Mode><Status>3</Status></TestCase_000>", "Module")
+
+        ProjectWideVariables.bFT_DeviceOpen = False
+        Assert.True(mod_XMLFileHandling.mod_XMLHandling_LoadXREPFile(sXrepFile))
+        MFUFamilyTests.Answering(DialogResult.OK, Sub() mod_PDFGenerator.mod_PDFGenerator_cmdCreatePDF(True), sPdfFile)
+
+        Assert.True(New FileInfo(sPdfFile).Length > 0)
     End Sub
 
     <Fact>
@@ -163,12 +177,12 @@ Public Class ToolForms2Tests
 
     ''' <summary>A power converter test's report (.xrep) with the test cases given, one element a line as the program writes
     ''' its reports: an MFU and an ICM III with their descriptors' serial numbers, and the PSU data of the MFU's form.</summary>
-    Private Shared Sub WriteXrep(ByVal sFile As String, ByVal sTestCases As String)
+    Private Shared Sub WriteXrep(ByVal sFile As String, ByVal sTestCases As String, Optional ByVal sProcedure As String = "FAT")
         File.WriteAllText(sFile, (
             "<?xml version=""1.0"" encoding=""utf-8""?>" & vbCrLf &
             "<PowerConfigAdvanced_ReportFile_XREP>" &
             "<FileDate>14.12.2026</FileDate><FileTime>10:00:00</FileTime><PCA_Version>7.9.8 / 04.09.2026</PCA_Version>" &
-            "<TypeOfProcedure><Procedure>FAT</Procedure></TypeOfProcedure><PSU><PSPCode>P-1</PSPCode><CID>C-1</CID></PSU>" &
+            "<TypeOfProcedure><Procedure>" & sProcedure & "</Procedure></TypeOfProcedure><PSU><PSPCode>P-1</PSPCode><CID>C-1</CID></PSU>" &
             "<Site><Company>Example Lab</Company><Location>Hall 1</Location><Street>Main Street 1</Street><ZIPCode>12345</ZIPCode><City>Example City</City></Site>" &
             "<People><CustomerRepresentatives>C. Roe\</CustomerRepresentatives><ManufacturerRepresentatives>J. Doe\</ManufacturerRepresentatives></People>" &
             "<InstrumentsList><Instruments>DMM 1 01.01.2026 01.01.2027</Instruments></InstrumentsList>" &
