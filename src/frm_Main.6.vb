@@ -601,6 +601,8 @@ Partial Class frm_Main
                     mnuUSB_ConnectUSBDevice.Text = "No USB Device connected (click to connect)"
                     USBAutoConnect()
                 End If
+                ' frm_Setup's (re)scan and compare buttons follow the connection, as it is now.
+                If mod_Functions.mod_Functions_FormIsOpened("frm_Setup") Then frm_Setup_evts.frm_Setup_UpdateUSIConnection(False)
             End If
         End If
     End Sub
@@ -910,6 +912,7 @@ Partial Class frm_Main
             mnuUSB_ConnectUSBDevice.Checked = False
             mnuUSBcbo_USBFoundDevicesList.Enabled = True
             mnuUSB_ConnectUSBDevice.Text = "No USB Device connected (click to connect)"
+            If mod_Functions.mod_Functions_FormIsOpened("frm_Setup") Then frm_Setup_evts.frm_Setup_UpdateUSIConnection(False)
             ShowMessage.ShowMessage.ShowMsg(sFT_Message, ShowMessage.ShowMsgImage.Error, "USB connection lost", "Microsoft Sans Serif", 8)
         End If
     End Sub
