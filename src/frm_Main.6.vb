@@ -743,6 +743,11 @@ Partial Class frm_Main
 
         mnuUSBcbo_USBFoundDevicesList.Enabled = False
         mnuUSB_ConnectUSBDevice.Text = "USB Device connected: " & FT_Description & " <-> " & FT_Serial_Number & " (click to disconnect)"
+        ' The worker sets bFT_DeviceOpen as it starts; then frm_Setup's (re)scan and compare buttons follow it.
+        While Not bFT_DeviceOpen
+            System.Threading.Thread.Sleep(1)
+        End While
+        If mod_Functions.mod_Functions_FormIsOpened("frm_Setup") Then frm_Setup_evts.frm_Setup_UpdateUSIConnection(False)
         Return True
     End Function
 
@@ -896,7 +901,7 @@ Partial Class frm_Main
 
     ''' <summary>
     ''' The USB loop has ended: cancelled (disconnect, ReadCfgFromMFUFlash, closing PCA) or by an FT error, in
-    ''' which case the device is closed and the USB menu shows that no device is connected.
+    ''' which case the device is closed and the USB menu and frm_Setup's (re)scan and compare buttons show that no device is connected.
     ''' </summary>
     Private Sub BackGroundWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackGroundWorker.RunWorkerCompleted
         bFT_DeviceOpen = False

@@ -168,6 +168,23 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub SetupRescanAndCompareFollowTheUSBConnection()
+        Dim frmSetup As frm_Setup = CType(mod_Functions.mod_Functions_FormSelect("frm_Setup"), frm_Setup)
+        ' Without AutoConnect the disconnect leaves the device closed.
+        frmMain.mnuUSB_AutoConnect.PerformClick()
+
+        frmMain.mnuUSB_ConnectUSBDevice.PerformClick()
+        Assert.False(frmSetup.btn_StartUSIRescan.Enabled)
+        Assert.False(frmSetup.btn_CompareExpectedUSIModuleConnection.Enabled)
+        frmMain.mnuUSB_ConnectUSBDevice.PerformClick()
+        Assert.True(frmSetup.btn_CompareExpectedUSIModuleConnection.Enabled)
+
+        ' The USB loop the connect started ends again: xunit waits for it after the test (the next test's main window
+        ' connects in its Load).
+        frmMain.mnuUSB_ConnectUSBDevice.PerformClick()
+    End Sub
+
+    <Fact>
     Public Sub WindowsMenuNormalizesAndMinimizesTheModuleForms()
         Dim frmModule As Form = OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_ADCII_7_0, 1, 2)
 
