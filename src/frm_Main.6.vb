@@ -743,10 +743,8 @@ Partial Class frm_Main
 
         mnuUSBcbo_USBFoundDevicesList.Enabled = False
         mnuUSB_ConnectUSBDevice.Text = "USB Device connected: " & FT_Description & " <-> " & FT_Serial_Number & " (click to disconnect)"
-        ' The worker sets bFT_DeviceOpen as it starts; then frm_Setup's (re)scan and compare buttons follow it.
-        While Not bFT_DeviceOpen
-            System.Threading.Thread.Sleep(1)
-        End While
+        ' The device is open (the worker sets bFT_DeviceOpen too as it starts): frm_Setup's (re)scan and compare buttons follow it.
+        bFT_DeviceOpen = True
         If mod_Functions.mod_Functions_FormIsOpened("frm_Setup") Then frm_Setup_evts.frm_Setup_UpdateUSIConnection(False)
         Return True
     End Function
