@@ -411,8 +411,8 @@ Partial Class frm_MFU_SE_7_4
             For i = 1 To 20
                 If (FriendGlobal_strctDataLogger(i).bDLChannelInUse = True And Me.Name.Contains(FriendGlobal_strctDataLogger(i).sDLChannelInUseByThisForm) = True) Then
                     ' The first branch that matches wins, using InStr with the project's compare
-                    ' mode. "Controller1 ActualValue" contains "ActualValue", so it takes that
-                    ' branch and not the Controller1 one.
+                    ' mode. "Controller1 ActualValue" contains "Controller", so it skips the
+                    ' ActualValue branch and takes the Controller1 one.
                     If (InStr(FriendGlobal_strctDataLogger(i).sDLCurrentChannelName, "supply") > 0) Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP050_SupplyMonitoring", "")
 
@@ -420,7 +420,7 @@ Partial Class frm_MFU_SE_7_4
 
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP053_ModuleTemperatures", "")
 
-                    ElseIf (InStr(FriendGlobal_strctDataLogger(i).sDLCurrentChannelName, "ActualValue") > 0) Then
+                    ElseIf (InStr(FriendGlobal_strctDataLogger(i).sDLCurrentChannelName, "ActualValue") > 0 And InStr(FriendGlobal_strctDataLogger(i).sDLCurrentChannelName, "Controller") = 0) Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP020_ActualValue_A", "")
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP021_ActualValue_B", "")
 
