@@ -93,10 +93,9 @@ Partial Module mod_XMLFileHandling
         'Here we are copying the ComboBox items to the array
         cboObjCollection.CopyTo(sTempComboBoxArray, 0)
 
-        ' The selected-index check below reads sTempComboBoxArray(iControlSelectedIndex), so the
-        ' index from the .mpa file must lie in 0 to Count - 1. An empty item list leaves no valid
-        ' index at all. CopyTo into a String array also requires every ComboBox item to be a
-        ' String.
+        ' The selected-index check below reads sTempComboBoxArray(iControlSelectedIndex) only for
+        ' an index from 0 to Count - 1; any other index is searched by item text. CopyTo into a
+        ' String array requires every ComboBox item to be a String.
         Dim sTempComboBoxStucture As String = String.Empty
 
         'Here is a list of the original items of the ComboBox
@@ -112,7 +111,7 @@ Partial Module mod_XMLFileHandling
         Dim iReturnIndex As Integer = 0
 
         'First check if ther is no change or not
-        If sXPC7MuxItem = sTempComboBoxArray(iControlSelectedIndex) Then
+        If iControlSelectedIndex >= 0 AndAlso iControlSelectedIndex < sTempComboBoxArray.Length AndAlso sXPC7MuxItem = sTempComboBoxArray(iControlSelectedIndex) Then
 
             'if there is no change, the caller code will change the index of the ComboBox not 
             'here but in the caller code, so just return the index again.
@@ -309,9 +308,11 @@ Partial Module mod_XMLFileHandling
                 'Then read the XML file definitions
                 With LoXmlRead
 
+                    Dim bElementWasRead As Boolean = False
                     Do Until .EOF
 
-                        .Read()
+                        If Not bElementWasRead Then .Read()
+                        bElementWasRead = False
 
                         ' The name is migrated for every node, not only for elements. The
                         ' extension (for example ".xtid") changes the result only for Test_Date
@@ -330,6 +331,7 @@ Partial Module mod_XMLFileHandling
                             ' migration, both "log_TesterName" and "Tester_Name" end up in
                             ' sResponsiblePerson. Every other element, such as "Procedure", is
                             ' passed over.
+                            bElementWasRead = True
                             If sCurrentElementName = "ResponsiblePerson" Then
                                 clsTIDFileData.sResponsiblePerson = .ReadElementString()
 
@@ -354,6 +356,9 @@ Partial Module mod_XMLFileHandling
                             ElseIf sCurrentElementName = "Instruments" Then
                                 clsTIDFileData.sInstruments = .ReadElementString()
 
+                            Else
+                                bElementWasRead = False
+
                             End If
 
                         End With
@@ -370,6 +375,10 @@ Partial Module mod_XMLFileHandling
             Catch ex As Exception
 
                 ShowMsg(ex)
+
+            Finally
+
+                LoXmlRead.Close()
 
             End Try
 
