@@ -184,14 +184,16 @@ Partial Public Class uc_MFUintScope_4ch
     Private Sub tbo_ScopeTriggerLevel_TextChanged(sender As Object, e As EventArgs) Handles tbo_ScopeTriggerLevel.Leave
         ' The name is built before the load check, so it is computed even when nothing else runs.
         Dim tbo_Name_Text As String = mod_Functions_StringRight(tbo_ScopeTriggerLevel.Name, tbo_ScopeTriggerLevel.Name.Length - "tbo_".Length)
-        If bParentFormCompletelyLoaded And bUserControlCompletelyLoaded And ProjectWideVariables.bFT_DeviceOpen Then
+        If bParentFormCompletelyLoaded And bUserControlCompletelyLoaded Then
             ' The trigger level uses the same -11.00 V to +11.00 V range and format as the channel
             ' offsets.
             tbo_ScopeTriggerLevel.Text = mod_Strings_CheckAndFormatValue(tbo_ScopeTriggerLevel.Text, 11.0, -11.0, "The """ + tbo_Name_Text + """ value may not", "V", "0.00", tbo_Name_Text, False)
             GenerateGraph()
             ZGC_FillMeasurementTraces()
-            fFSP114_WriteTFTSettings()
-            fFSP116_WriteConfiguration()
+            If ProjectWideVariables.bFT_DeviceOpen Then
+                fFSP114_WriteTFTSettings()
+                fFSP116_WriteConfiguration()
+            End If
         End If
     End Sub
 
