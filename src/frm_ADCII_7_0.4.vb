@@ -253,7 +253,7 @@ Partial Class frm_ADCII_7_0
         InterlocklistControl.pdInterlockFilterRValue = 0 '0Ohm
         InterlocklistControl.pdInterlockFilterCValue = 0 '0 µF
         InterlocklistControl.pbInterlockComparatorValuePositive = True
-        InterlocklistControl.pdInterlockComparatorThresholdSetValue = -10.2
+        InterlocklistControl.pdInterlockComparatorThresholdSetValue = 10.2
         InterlocklistControl.plInterlockComparatorFilterModuleID = 0
         InterlocklistControl.pbInterlockToTriplineConnectionIsEditable = False
         InterlocklistControl.pbInterlockIsConnectableToTripline1 = True
