@@ -327,6 +327,7 @@ Partial Friend Class frm_ADCII_7_0
                     Else
                         lTemperatureControllerValuesMax = lTemperatureControllerValuesMax + 100
                         ReDim Preserve strctTemperatureControllerValues(lTemperatureControllerValuesMax)
+                        iTemperatureGraphCounter = iTemperatureGraphCounter + 1
                     End If
                     strctTemperatureControllerValues(iTemperatureGraphCounter).dTemperature = strctTemperaturControlPIController.dTCPICReadBackActValue * 23.181818181818183
                     strctTemperatureControllerValues(iTemperatureGraphCounter).dControllerP = strctTemperaturControlPIController.dTCPICPPartOutValue
