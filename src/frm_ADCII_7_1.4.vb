@@ -318,7 +318,7 @@ Partial Friend Class frm_ADCII_7_1
         '1. Comp Neg 2 Average (Channel 4)	-10.2 Trip if value is lower
         '2. Comp Neg 1 (Channel 3)	-10.2 Trip if value is lower
         '3. Comp Pos 2 Average (Channel 2)	10.2 Trip if value is higher
-        '4. Comp Pos 1 (Channel 1)	-10.2 Trip if value is lower
+        '4. Comp Pos 1 (Channel 1)	10.2 Trip if value is higher
 
         InterlocklistControl.piInterlockType = 1
         ' Five interlocks are added in this method. WriteFSP011_InterlockMasksConfiguration reads
@@ -425,7 +425,7 @@ Partial Friend Class frm_ADCII_7_1
         InterlocklistControl.pdInterlockFilterRValue = 0
         InterlocklistControl.pdInterlockFilterCValue = 0
         InterlocklistControl.pbInterlockComparatorValuePositive = True
-        InterlocklistControl.pdInterlockComparatorThresholdSetValue = -10.2
+        InterlocklistControl.pdInterlockComparatorThresholdSetValue = 10.2
         InterlocklistControl.plInterlockComparatorFilterModuleID = 0
         InterlocklistControl.pbInterlockToTriplineConnectionIsEditable = False
         InterlocklistControl.pbInterlockIsConnectableToTripline1 = True
