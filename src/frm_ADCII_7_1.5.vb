@@ -393,6 +393,7 @@ Partial Class frm_ADCII_7_1
             If iTemperatureGraphCounter >= lTemperatureControllerValuesMax Then
                 lTemperatureControllerValuesMax += 100
                 ReDim Preserve strctTemperatureControllerValues(Convert.ToInt32(lTemperatureControllerValuesMax))
+                iTemperatureGraphCounter += 1
             Else
                 iTemperatureGraphCounter += 1
             End If
