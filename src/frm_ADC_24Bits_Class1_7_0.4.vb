@@ -143,7 +143,7 @@ Partial Class frm_ADC_24Bits_Class1_7_0
             .pdInterlockFilterRValue = 0
             .pdInterlockFilterCValue = 0
             .pbInterlockComparatorValuePositive = True
-            .pdInterlockComparatorThresholdSetValue = -10.2
+            .pdInterlockComparatorThresholdSetValue = 10.2
             .plInterlockComparatorFilterModuleID = 0
             .pbInterlockToTriplineConnectionIsEditable = False
             .pbInterlockIsConnectableToTripline1 = True
