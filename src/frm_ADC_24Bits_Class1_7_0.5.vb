@@ -189,7 +189,7 @@ Partial Friend Class frm_ADC_24Bits_Class1_7_0
                                 Call mod_Functions_FormatAndColorLabel(lbl_InputVoltagePosUnfiltered, FriendClass_cInputAnIntlkPosDirect, Color.Black, Color.Blue, "0.00", "V")
                                 Call mod_Functions_FormatAndColorLabel(lbl_InputValuePosFiltered, FriendClass_dInputAnIntlkPosFilter, Color.Black, Color.Blue, "0.00", "V")
                                 Call mod_Functions_FormatAndColorLabel(lbl_InputValueNegUnfiltered, FriendClass_dInputAnIntlkNegDirect, Color.Black, Color.Blue, "0.00", "V")
-                                Call mod_Functions_FormatAndColorLabel(lbl_InputValueNegFiltered, FriendClass_cInputAnIntlkPosDirect, Color.Black, Color.Blue, "0.00", "V")
+                                Call mod_Functions_FormatAndColorLabel(lbl_InputValueNegFiltered, FriendClass_dInputAnIntlkNegFilter, Color.Black, Color.Blue, "0.00", "V")
 
                                 ' Comparator Threshold Values 
                                 Call mod_Functions_FormatAndColorLabel(lbl_ThresholdPosUnfiltered, FriendClass_dThresholdAnIntlkPosDirect, Color.Black, Color.Blue, "0.00", "V")
