@@ -264,6 +264,7 @@ Partial Class frm_ADIOMII_7_0
             "WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP109_PWM_PhaseShift_Reconf", _
             PwmControl1.f_sPWM_PLLPhaseShift_ReConfig & "00")
 
+        FSPLong = 0
         If PwmControl1.pbHighPresicionModeActive = True Then
             FSPLong += 1
         End If
