@@ -33,13 +33,6 @@ Partial Friend Class frm_ADIOM_7_0
         Dim lSendDataValue As Long = 0
         Dim sSendDataValue As String = ""
 
-        'Prepare the blocking counter values
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP066_ValCounter", _
-                                          mod_Convert_LongToHexString(mod_Convert_StringToInteger(tbo_BlockingTimeForReclosing.Text), 2) & _
-                                          mod_Convert_LongToHexString(mod_Convert_StringToInteger(tbo_BlockingTimeBeforeControllerEnables.Text), 2) & _
-                                          mod_Convert_LongToHexString(Convert.ToInt32(0), 2) & _
-                                          mod_Convert_LongToHexString(mod_Convert_StringToInteger(tbo_ChargingTimeForTheCapacitorBank.Text), 2))
-
         If mod_Convert_StringToInteger(tbo_ChargingTimeForTheCapacitorBank.Text) <= 0 Then
             ' The default button is No, so pressing Enter keeps the zero or negative charging
             ' time.
@@ -52,6 +45,13 @@ Partial Friend Class frm_ADIOM_7_0
                 tbo_ChargingTimeForTheCapacitorBank.Text = 5
             End If
         End If
+
+        'Prepare the blocking counter values
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP066_ValCounter", _
+                                          mod_Convert_LongToHexString(mod_Convert_StringToInteger(tbo_BlockingTimeForReclosing.Text), 2) & _
+                                          mod_Convert_LongToHexString(mod_Convert_StringToInteger(tbo_BlockingTimeBeforeControllerEnables.Text), 2) & _
+                                          mod_Convert_LongToHexString(Convert.ToInt32(0), 2) & _
+                                          mod_Convert_LongToHexString(mod_Convert_StringToInteger(tbo_ChargingTimeForTheCapacitorBank.Text), 2))
 
         'Prepare the ADC - Average determination
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP060_AverageDetermination", _
