@@ -395,6 +395,7 @@ End Sub
         ' InterlocklistUpdate reads these exact bit indices back, so changing this layout means
         ' changing it there too.
         For index As Integer = 0 To 13
+            InterlocklistControl.pdInterlockComparatorThresholdSetValue = 0
             If index < 8 Then
                 InterlocklistControl.piInterlockType = 1
             Else
@@ -444,7 +445,6 @@ End Sub
 
             InterlocklistControl.pdInterlockFilterRValue = 0
             InterlocklistControl.pdInterlockFilterCValue = 0
-            InterlocklistControl.pdInterlockComparatorThresholdSetValue = 0
             InterlocklistControl.plInterlockComparatorFilterModuleID = 0
 
             InterlocklistControl.pbInterlockIsConnectableToTripline1 = True
