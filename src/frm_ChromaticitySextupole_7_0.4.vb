@@ -450,13 +450,11 @@ Partial Friend Class frm_ChromaticitySextupole_7_0
 #Region "Power Stage"
     Private Sub PowerStage_Init()
         chk_FSP060_CurrentPowerStages_LiveView.Checked = False
-        ' Only the colour and text are set here. None of the name branches in
-        ' chk_EnvironmentDataLiveView_CheckedChanged match the FSP060 and FSP061 boxes. Their
-        ' labels are blanked only by chk_PowerStagesLiveView_CheckedChanged when Checked actually
-        ' changes.
-        Call Me.chk_EnvironmentDataLiveView_CheckedChanged(chk_FSP060_CurrentPowerStages_LiveView, Nothing)
+        ' The direct call sets the colour and text and blanks the FSP060 and FSP061 labels even
+        ' when Checked was already False, so no CheckedChanged event was raised.
+        Call Me.chk_PowerStagesLiveView_CheckedChanged(chk_FSP060_CurrentPowerStages_LiveView, Nothing)
         chk_FSP061_OffsetCorrectionPowerStages_LiveView.Checked = False
-        Call Me.chk_EnvironmentDataLiveView_CheckedChanged(chk_FSP061_OffsetCorrectionPowerStages_LiveView, Nothing)
+        Call Me.chk_PowerStagesLiveView_CheckedChanged(chk_FSP061_OffsetCorrectionPowerStages_LiveView, Nothing)
     End Sub
 
     Private Sub chk_PowerStagesLiveView_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk_FSP060_CurrentPowerStages_LiveView.CheckedChanged, chk_FSP061_OffsetCorrectionPowerStages_LiveView.CheckedChanged
