@@ -148,7 +148,8 @@ Partial Public Class frm_ConvenientDACSetting
                     If Convert.ToInt32(CType(Me.Controls("tbo_UnitPosition_OffsetDAC" & i), System.Windows.Forms.TextBox).Text) = 0 Then
                         CType(Me.Controls("tbo_UnitPosition_OffsetDAC" & i), System.Windows.Forms.TextBox).Text = 9.ToString()
                         If Convert.ToInt32(CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text) = 0 Then
-                            CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text = CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text
+                            ' The size was below the step, so the value crosses zero.
+                            ComplementFromTen_OffsetDAC(i)
                         Else
                             CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text = (Convert.ToInt32(CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text) - 1).ToString
                         End If
@@ -194,7 +195,8 @@ Partial Public Class frm_ConvenientDACSetting
                     If Convert.ToInt32(CType(Me.Controls("tbo_UnitPosition_OffsetDAC" & i), System.Windows.Forms.TextBox).Text) = 0 Then
                         CType(Me.Controls("tbo_UnitPosition_OffsetDAC" & i), System.Windows.Forms.TextBox).Text = 9.ToString()
                         If Convert.ToInt32(CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text) = 0 Then
-                            CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text = CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text
+                            ' The size was below the step, so the value crosses zero.
+                            ComplementFromTen_OffsetDAC(i)
                         Else
                             CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text = (Convert.ToInt32(CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text) - 1).ToString
                         End If
@@ -271,7 +273,8 @@ Partial Public Class frm_ConvenientDACSetting
                 If Convert.ToInt32(CType(Me.Controls("tbo_UnitPosition_OffsetDAC" & i), System.Windows.Forms.TextBox).Text) = 0 Then
                     CType(Me.Controls("tbo_UnitPosition_OffsetDAC" & i), System.Windows.Forms.TextBox).Text = 9.ToString()
                     If Convert.ToInt32(CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text) = 0 Then
-                        CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text = CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text
+                        ' The size was below the step, so the value crosses zero.
+                        ComplementFromTen_OffsetDAC(i)
                     Else
                         CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text = (Convert.ToInt32(CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text) - 1).ToString
                     End If
@@ -286,6 +289,28 @@ Partial Public Class frm_ConvenientDACSetting
             If CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text = "0" And CType(Me.Controls("tbo_UnitPosition_OffsetDAC" & i), System.Windows.Forms.TextBox).Text = "0" And CType(Me.Controls("tbo_FirstDecimalPlace_OffsetDAC" & i), System.Windows.Forms.TextBox).Text = "0" And CType(Me.Controls("tbo_SecondDecimalPlace_OffsetDAC" & i), System.Windows.Forms.TextBox).Text = "0" And CType(Me.Controls("tbo_ThirdDecimalPlace_OffsetDAC" & i), System.Windows.Forms.TextBox).Text = "0" And CType(Me.Controls("tbo_FourthDecimalPlace_OffsetDAC" & i), System.Windows.Forms.TextBox).Text = "0" Then
                 CType(Me.Controls("tbo_Sign_OffsetDAC" & i), System.Windows.Forms.TextBox).Text = ""
             End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Replaces a wrapped digit set D (decade 0) by 10 - D and flips the sign of the channel.
+    ''' </summary>
+    Private Sub ComplementFromTen_OffsetDAC(ByVal i As String)
+        Dim boxNames() As String = {"tbo_Decade_OffsetDAC", "tbo_UnitPosition_OffsetDAC", "tbo_FirstDecimalPlace_OffsetDAC", "tbo_SecondDecimalPlace_OffsetDAC", "tbo_ThirdDecimalPlace_OffsetDAC", "tbo_FourthDecimalPlace_OffsetDAC"}
+        Dim value As Integer = 0
+        For Each boxName As String In boxNames
+            value = value * 10 + Convert.ToInt32(CType(Me.Controls(boxName & i), System.Windows.Forms.TextBox).Text)
+        Next
+        value = 100000 - value
+        For k As Integer = boxNames.Length - 1 To 0 Step -1
+            CType(Me.Controls(boxNames(k) & i), System.Windows.Forms.TextBox).Text = (value Mod 10).ToString()
+            value = value \ 10
+        Next
+        Dim signBox As System.Windows.Forms.TextBox = CType(Me.Controls("tbo_Sign_OffsetDAC" & i), System.Windows.Forms.TextBox)
+        If signBox.Text = "-" Then
+            signBox.Text = ""
+        Else
+            signBox.Text = "-"
         End If
     End Sub
 
