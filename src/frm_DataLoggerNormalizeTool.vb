@@ -333,8 +333,10 @@ Friend Class frm_DataLoggerNormalizeTool
                     ' The lower bound keeps zero out of the "/" divisor. Unparsable or
                     ' out-of-range text leaves the last interval in place.
                     If dval >= 0.0001 And dval <= 1000 Then
-                        chrt_Chart.ChartAreas(AreaName).AxisY.Interval = CalcChartInterval()
-                        chrt_Chart.Invalidate() 'this repaints the chart to show the changes
+                        If chrt_Chart.ChartAreas.IndexOf(AreaName) >= 0 Then
+                            chrt_Chart.ChartAreas(AreaName).AxisY.Interval = CalcChartInterval()
+                            chrt_Chart.Invalidate() 'this repaints the chart to show the changes
+                        End If
                     End If
                 End If
             End If

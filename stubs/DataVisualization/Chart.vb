@@ -50,6 +50,14 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             End Get
         End Property
 
+        ''' <summary>The index of the element of that name, or -1.</summary>
+        Public Overloads Function IndexOf(ByVal sName As String) As Integer
+            For i As Integer = 0 To Count - 1
+                If Me(i).Name = sName Then Return i
+            Next
+            Return -1
+        End Function
+
         ''' <summary>Adds a new element of that name and returns it.</summary>
         Public Overloads Function Add(ByVal sName As String) As T
             Dim oElement As New T With {.Name = sName}
