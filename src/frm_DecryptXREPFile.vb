@@ -70,7 +70,7 @@ Public Class frm_DecryptXREPFile
             ' Decrypt is only enabled here, after strFileToDecrypt has been set.
             btn_Decrypt.Enabled = True
             btn_ChangeDecrypt.Enabled = True
-            ProjectWideVariables.sExtRAMDataFile_Path = Path.GetDirectoryName(ProjectWideVariables.sDecryptedXREPFiles_Path)
+            ProjectWideVariables.sDecryptedXREPFiles_Path = Path.GetDirectoryName(strFileToDecrypt)
         End If
 
     End Sub
