@@ -21,7 +21,7 @@ Public Class frm_Directories
 
         tbo = Nothing
 
-        ' Browse stays disabled until a box is clicked, because tbo is Nothing until then.
+        ' Browse stays disabled until a box is clicked or entered, because tbo is Nothing until then.
         btn_Bowse.Enabled = False
 
         ' The boxes are filled before any handler is attached.
@@ -61,6 +61,7 @@ Public Class frm_Directories
             If TypeOf ctrl Is TextBox Then
 
                 AddHandler ctrl.Click, AddressOf GenericTextBoxClickHandler
+                AddHandler ctrl.Enter, AddressOf GenericTextBoxClickHandler
                 AddHandler ctrl.Leave, AddressOf GenericTextBoxLeaveHandler
             End If
         Next
@@ -98,8 +99,8 @@ Public Class frm_Directories
 
     Private Sub GenericTextBoxLeaveHandler(ByVal sender As Object, e As EventArgs)
 
-        ' tbo is the box clicked last, not necessarily the sender. Only that box's text is
-        ' checked, yet a pass writes every field back to the shared settings.
+        ' tbo is the box clicked or entered last, which is the box being left. Only that box's
+        ' text is checked, yet a pass writes every field back to the shared settings.
         If tbo IsNot Nothing AndAlso CheckIfDirectoryExists(tbo.Text) Then Call UpdateProjectWideVariables()
 
     End Sub
@@ -147,6 +148,7 @@ Public Class frm_Directories
                 ' Path.GetDirectoryName("C:\Data\") gives "C:\Data", but without the backslash,
                 ' "C:\Data" would give "C:\".
                 tbo.Text = fbd_FolderBrowserDialog.SelectedPath + "\"
+                Call UpdateProjectWideVariables()
             End If
         Else
 
@@ -161,17 +163,17 @@ Public Class frm_Directories
 
         ProjectWideVariables.sxxxFile_RootPath = tbo_xxxFile_RootPath.Text
 
-        ' From here on, the _PathAndName settings receive the box text, which is a folder rather
-        ' than a file name.
-        ProjectWideVariables.sXGPBFile_PathAndName = tbo_XGPBFile_PathAndName.Text
-        ProjectWideVariables.sXPC7File_PathAndName = tbo_XPC7File_PathAndName.Text
-        ProjectWideVariables.sXREPFile_PathAndName = tbo_XREPFile_PathAndName.Text
-        ProjectWideVariables.sXTIDFile_PathAndName = tbo_XTIDFile_PathAndName.Text
-        ProjectWideVariables.sXTSTFile_PathAndName = tbo_XTSTFile_PathAndName.Text
-        ProjectWideVariables.sXUDTFile_PathAndName = tbo_XUDTFile_PathAndName.Text
-        ProjectWideVariables.sUSBDiagnosticLogFile_PathAndName = tbo_USBDiagnosticLogFile_PathAndName.Text
-        ProjectWideVariables.sDataLoggerLogFile_PathAndName = tbo_DataLoggerLogFile_PathAndName.Text
-        ProjectWideVariables.sMFULogBookFile_PathAndName = tbo_MFULogBookFile_PathAndName.Text
+        ' From here on, the _PathAndName settings receive the box folder joined with the file
+        ' name already stored in the setting.
+        ProjectWideVariables.sXGPBFile_PathAndName = CombineFolderAndFileName(tbo_XGPBFile_PathAndName.Text, ProjectWideVariables.sXGPBFile_PathAndName)
+        ProjectWideVariables.sXPC7File_PathAndName = CombineFolderAndFileName(tbo_XPC7File_PathAndName.Text, ProjectWideVariables.sXPC7File_PathAndName)
+        ProjectWideVariables.sXREPFile_PathAndName = CombineFolderAndFileName(tbo_XREPFile_PathAndName.Text, ProjectWideVariables.sXREPFile_PathAndName)
+        ProjectWideVariables.sXTIDFile_PathAndName = CombineFolderAndFileName(tbo_XTIDFile_PathAndName.Text, ProjectWideVariables.sXTIDFile_PathAndName)
+        ProjectWideVariables.sXTSTFile_PathAndName = CombineFolderAndFileName(tbo_XTSTFile_PathAndName.Text, ProjectWideVariables.sXTSTFile_PathAndName)
+        ProjectWideVariables.sXUDTFile_PathAndName = CombineFolderAndFileName(tbo_XUDTFile_PathAndName.Text, ProjectWideVariables.sXUDTFile_PathAndName)
+        ProjectWideVariables.sUSBDiagnosticLogFile_PathAndName = CombineFolderAndFileName(tbo_USBDiagnosticLogFile_PathAndName.Text, ProjectWideVariables.sUSBDiagnosticLogFile_PathAndName)
+        ProjectWideVariables.sDataLoggerLogFile_PathAndName = CombineFolderAndFileName(tbo_DataLoggerLogFile_PathAndName.Text, ProjectWideVariables.sDataLoggerLogFile_PathAndName)
+        ProjectWideVariables.sMFULogBookFile_PathAndName = CombineFolderAndFileName(tbo_MFULogBookFile_PathAndName.Text, ProjectWideVariables.sMFULogBookFile_PathAndName)
 
         ProjectWideVariables.sDataStorageValuesFile_Path = tbo_DataStorageValuesFile_Path.Text
         ProjectWideVariables.sMeasuredADCValuesFile_Path = tbo_MeasuredADCValuesFile_Path.Text
@@ -186,6 +188,11 @@ Public Class frm_Directories
         ProjectWideVariables.sExtRAMDataFile_Path = tbo_ExtRAMDataFile_Path.Text
 
     End Sub
+
+    Private Function CombineFolderAndFileName(folder As String, pathAndName As String) As String
+
+        Return Path.Combine(If(folder, ""), Path.GetFileName(If(pathAndName, "")))
+    End Function
 
     Private Function CheckIfDirectoryExists(path As String) As Boolean
 
