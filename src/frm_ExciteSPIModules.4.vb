@@ -25,8 +25,8 @@ Partial Public Class frm_ExciteSPIModules
                 Case 18
                     sFSP018_DataStorageCfg_Data = e.sData
                 Case 86                             'FSP 086
-                    Dim sFSP086_ADCControlStatus_Data As UInt64 = Convert.ToUInt64(e.sData.Substring(1, 1), 16)
-                    chk_16xAverage_ADC.Checked = mod_Functions_CheckIfSpecificBitIsSet(Convert.ToUInt64(sFSP086_ADCControlStatus_Data), cbo_SPIPort.SelectedIndex + 15)
+                    Dim sFSP086_ADCControlStatus_Data As UInt64 = Convert.ToUInt64(e.sData, 16)
+                    chk_16xAverage_ADC.Checked = mod_Functions_CheckIfSpecificBitIsSet(Convert.ToUInt64(sFSP086_ADCControlStatus_Data), cbo_SPIPort.SelectedIndex + 16)
                 Case 95
                     sFSP095_ExtSPIEEPROMCfg_Data = e.sData
                 Case 96
