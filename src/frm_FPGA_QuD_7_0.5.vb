@@ -162,7 +162,7 @@ Partial Friend Class frm_FPGA_QuD_7_0
         btn_OnCarrierBoardDAC1Source.Text = "EEPROM_DAC1ThrsVal"
         btn_OnCarrierBoardDAC2Source.Text = "EEPROM_DAC2ThrsVal"
         btn_OnCarrierBoardDAC3Source.Text = "EEPROM_DAC3ThrsVal"
-        btn_OnCarrierBoardDAC3Source.Text = "EEPROM_DAC4ThrsVal"
+        btn_OnCarrierBoardDAC4Source.Text = "EEPROM_DAC4ThrsVal"
 
     End Sub
 
