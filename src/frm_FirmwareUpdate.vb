@@ -430,7 +430,8 @@ Public Class frm_FirmwareUpdate
                 sSelectedFilePathAndName = ofdOpenFile.FileName
 
                 ' Only the last three characters of the name are compared.
-                If (mod_Functions_StringRight(sSelectedFilePathAndName, 3).ToUpper <> "RBF") And (mod_Functions_StringRight(sSelectedFilePathAndName, 3).ToUpper <> "S19") Then
+                If ((mod_Functions_StringRight(sSelectedFilePathAndName, 3).ToUpper <> "RBF") And (mod_Functions_StringRight(sSelectedFilePathAndName, 3).ToUpper <> "S19")) Or
+                   (MyRecentTreeNode.Name <> "0-0" And mod_Functions_StringRight(sSelectedFilePathAndName, 3).ToUpper = "S19") Then
                     ShowMsg("Please select a .rbf or a .s19 (for the NIOS only) file",
                             ShowMsgImage.Err,
                             "Wrong file type selected",
@@ -733,8 +734,8 @@ Public Class frm_FirmwareUpdate
             Dim DroppedFilesNameAndPath() As String = DirectCast(e.Data.GetData(DataFormats.FileDrop, True), String())
 
             ' The same rules apply to a file dragged in from outside, judged by the extension of
-            ' the dropped path; the effect is set to Move, not Copy.
-            If DroppedFilesNameAndPath.Length = 1 Then
+            ' the dropped path; the effect is set to Copy.
+            If DroppedFilesNameAndPath IsNot Nothing AndAlso DroppedFilesNameAndPath.Length = 1 Then
                 Dim sDroppedFileExtension As String
 
                 sDroppedFileExtension = IO.Path.GetExtension(DroppedFilesNameAndPath(0))
@@ -755,7 +756,7 @@ Public Class frm_FirmwareUpdate
                 Else
                     'Item can be drag&dropped on to this (with no data) node
                     Call MarkTreeNode(tnDrop)
-                    e.Effect = DragDropEffects.Move
+                    e.Effect = DragDropEffects.Copy
                 End If
             End If
 
@@ -1205,7 +1206,7 @@ Public Class frm_FirmwareUpdate
                                 'Create module subnode if not existing
                                 If vNodes_USI(0).Nodes.Find(UpdateList_Member.sNodeKey.Substring(0, iPCAindex_2), False).Count = 0 Then
                                     'Create module node if not existing
-                                    If UpdateList_Member.iUSINr = 0 And UpdateList_Member.iModuleNr = 0 And UpdateList_Member.sNodeKey = "0-1-0" Then
+                                    If UpdateList_Member.iUSINr = 0 And UpdateList_Member.iModuleNr = 0 And UpdateList_Member.sNodeKey = "0-0-0" Then
                                         vNodes_USI(0).Nodes.Add(UpdateList_Member.sNodeKey.Substring(0, UpdateList_Member.sNodeKey.Length - 2), "Nios software")
                                     Else
                                         vNodes_USI(0).Nodes.Add(UpdateList_Member.sNodeKey.Substring(0, UpdateList_Member.sNodeKey.Length - 2), "Mod." & UpdateList_Member.iModuleNr.ToString)
@@ -1858,7 +1859,7 @@ Public Class frm_FirmwareUpdate
                             'Now read the data from the selcted file
                             'and update the image
                             '----------------------------------------------------------------------------------------
-                            br = New BinaryReader(New FileStream(sFileNameAndPath, FileMode.Open))
+                            br = New BinaryReader(New FileStream(sFileNameAndPath, FileMode.Open, FileAccess.Read))
                             Do While (lFSP42ByteFIleLength > 0)
 
                                 ' iNrBytes2Rd already holds the exact remainder for the last
@@ -2293,7 +2294,7 @@ Public Class frm_FirmwareUpdate
 
                         If iCounter = 10 Then
                             sReturnString = "Reading module FSP045 probably not executed."
-                            iReturnState = iSlaveFW_UpdateState
+                            iReturnState = iUpdateState_Current
                             iUpdateState_Current = enum_MasterFW_SW_UpdateStates.ErrorOccured
                         Else
                             'Reset FSP045 flag
@@ -2332,7 +2333,7 @@ Public Class frm_FirmwareUpdate
                         ElseIf sMasterFileSize.Length > 8 Then
                             sMasterFileSize8Symbols = "00000000"
                             sReturnString = "File size too big!"
-                            iReturnState = iSlaveFW_UpdateState
+                            iReturnState = iUpdateState_Current
                             iUpdateState_Current = enum_MasterFW_SW_UpdateStates.ErrorOccured
                             ' Exit Do skips every remaining state, and the caller gets the error
                             ' text set here.
@@ -2369,6 +2370,7 @@ Public Class frm_FirmwareUpdate
 
                         'prepare file reading
                         br = New BinaryReader(New FileStream(sFileNameAndPath, FileMode.Open))
+                        Try
 
                         ' The whole file goes out in one FT_Write_Bytes call on FT_Handle rather
                         ' than through mod_Events_WriteIntoUSBSendBuffer; a status other than 0
@@ -2385,12 +2387,14 @@ Public Class frm_FirmwareUpdate
                         'Check if writing failed and take action
                         If FT_Status <> 0 Then
                             sReturnString = "Failed to update the MFU FW/SW."
-                            iReturnState = iSlaveFW_UpdateState
+                            iReturnState = iUpdateState_Current
                             iUpdateState_Current = enum_MasterFW_SW_UpdateStates.ErrorOccured
                         Else
                             iUpdateState_Current = enum_MasterFW_SW_UpdateStates.WaitForProgrammingFW_SWDone
                         End If
-                        br.Close()
+                        Finally
+                            br.Close()
+                        End Try
 
                     Case enum_MasterFW_SW_UpdateStates.WaitForProgrammingFW_SWDone
                         ' There is no wait in this state; the next one drains the send buffer and
@@ -2403,7 +2407,7 @@ Public Class frm_FirmwareUpdate
 
                         If Not FindOutCurrentlyLoadedImageType(0, 0, iImageType) Then
                             sReturnString = "It was not possible to determine the image type of the MFU."
-                            iReturnState = iSlaveFW_UpdateState
+                            iReturnState = iUpdateState_Current
                             iUpdateState_Current = enum_MasterFW_SW_UpdateStates.ErrorOccured
                         ElseIf (iImageType = 0 And iTimerStarted < 2) Or (iImageType = 3 And iTimerStarted < 1) Then
                             'The MFU has to be rebooted (a factory image may need a second reboot)
@@ -2412,7 +2416,7 @@ Public Class frm_FirmwareUpdate
                             iUpdateState_Current = enum_MasterFW_SW_UpdateStates.Done
                         Else
                             sReturnString = "It was not possible to start the MFU application image.."
-                            iReturnState = iSlaveFW_UpdateState
+                            iReturnState = iUpdateState_Current
                             iUpdateState_Current = enum_MasterFW_SW_UpdateStates.ErrorOccured
                         End If
 
