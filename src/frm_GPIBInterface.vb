@@ -484,7 +484,7 @@ Friend Class frm_GPIBInterface
                 End If
             Else
                 chk.Text = "Disabled"
-                GPIB_Device(iGPIBDeviceNumber - 1).Device.GoToLocal()
+                If GPIB_Device(iGPIBDeviceNumber - 1).Device IsNot Nothing Then GPIB_Device(iGPIBDeviceNumber - 1).Device.GoToLocal()
                 GPIB_Device(iGPIBDeviceNumber - 1).bDeviceReadable = False
             End If
         Catch ex As Exception
@@ -892,6 +892,8 @@ Friend Class frm_GPIBInterface
                                 ' A file refused by the version check jumps to LoadingFinished
                                 ' before anything is applied.
                                 If mod_Functions_CheckIfItIsAllowedToOpenThisFile(.ReadElementContentAsString) = False Then
+                                    bLoadingSuccessful = False
+                                    .Close()
                                     GoTo LoadingFinished
                                 End If
                             End If
@@ -1077,8 +1079,8 @@ LoadingFinished:
         Call mod_Functions_Form_EnableTrue_DisableFalse(False)
         xwsXmlWriterSettings = New XmlWriterSettings
         xwsXmlWriterSettings.Indent = True
-        xtwXmlTextWriter = New XmlTextWriter(sXGPB_PathAndName, clsUniCodeEncoding)
         Try
+            xtwXmlTextWriter = New XmlTextWriter(sXGPB_PathAndName, clsUniCodeEncoding)
 #Region "Writing Input channel data into Xml file"
             With xtwXmlTextWriter
                 .Formatting = Formatting.Indented
@@ -1159,7 +1161,7 @@ LoadingFinished:
             bSavingSuccessful = True
 
         Catch ex As Exception
-            If xtwXmlTextWriter.WriteState <> WriteState.Closed Then xtwXmlTextWriter.Close()
+            If xtwXmlTextWriter IsNot Nothing AndAlso xtwXmlTextWriter.WriteState <> WriteState.Closed Then xtwXmlTextWriter.Close()
             ShowMessage.ShowMessage.ShowMsg(ex, "frm_GPIBInterface - SaveXGPBFile_Function", ShowMsgImage.image_error)
         End Try
 
