@@ -519,10 +519,10 @@ Partial Friend Class frm_Gamma_t_Jump_7_0
         '******************************************************************************************
 
         chk_FSP060_CurrentPowerStages_LiveView.Checked = False
-        chk_EnvironmentDataLiveView_CheckedChanged(chk_FSP060_CurrentPowerStages_LiveView, Nothing)
+        chk_PowerStagesLiveView_CheckedChanged(chk_FSP060_CurrentPowerStages_LiveView, Nothing)
 
         chk_FSP061_OffsetCorrectionPowerStages_LiveView.Checked = False
-        chk_EnvironmentDataLiveView_CheckedChanged(chk_FSP061_OffsetCorrectionPowerStages_LiveView, Nothing)
+        chk_PowerStagesLiveView_CheckedChanged(chk_FSP061_OffsetCorrectionPowerStages_LiveView, Nothing)
 
 
     End Sub
