@@ -401,7 +401,7 @@ Partial Friend Class frm_ICMIII_7_0
                                                                strctModulePosition.iUSINr,
                                                                strctModulePosition.iModuleNr,
                                                                "FSP053_ModuleTemperatures", "")
-                        ElseIf FriendGlobal_strctDataLogger(iDataLoggerLoop).sDLCurrentChannelName.Contains("Tempera. ext. sensor 1") Then
+                        ElseIf FriendGlobal_strctDataLogger(iDataLoggerLoop).sDLCurrentChannelName.Contains("Tempera. ext. sensor") Then
                             mod_Events_WriteIntoUSBSendBuffer("RD",
                                                                strctModulePosition.iUSINr,
                                                                strctModulePosition.iModuleNr,
