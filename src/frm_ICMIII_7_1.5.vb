@@ -307,7 +307,7 @@ Partial Class frm_ICMIII_7_1
             .pcboMuxItems.Add("ADC_4_Direct")
             .pcboMuxItems.Add("ADC_4_Filter")
             .pcboMuxItems.Add("ADC_5_Direct")
-            .pcboMuxItems.Add("ADC_5_Direct")
+            .pcboMuxItems.Add("ADC_5_Filter")
             .pcboMuxItems.Add("FSP_030_SetValue_A")
             .pcboMuxItems.Add("FSP_031_SetValue_B")
             .pcboMuxItems.Add("AdderSumOut")
