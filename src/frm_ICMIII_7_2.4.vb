@@ -73,6 +73,7 @@ Partial Friend Class frm_ICMIII_7_2
             InterlocklistControl.pdInterlockFilterCValue = 1
             'Threshhold
             ' Positive value
+            InterlocklistControl.pdInterlockComparatorThresholdSetValue = 0
             If (i Mod 2 = 0) Then
                 ' Polarity alternates with i: even i (Comparator 01, 03, ...) is positive and odd
                 ' i is negative.
@@ -82,7 +83,6 @@ Partial Friend Class frm_ICMIII_7_2
                 InterlocklistControl.pbInterlockComparatorValuePositive = False
                 InterlocklistControl.pdInterlockComparatorThresholdSetValue = -10
             End If
-            InterlocklistControl.pdInterlockComparatorThresholdSetValue = 0
             InterlocklistControl.plInterlockComparatorFilterModuleID = 0
             InterlocklistControl.pbInterlockToTriplineConnectionIsEditable = True
             InterlocklistControl.pbInterlockIsConnectableToTripline1 = True
