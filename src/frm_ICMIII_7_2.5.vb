@@ -285,7 +285,7 @@ Partial Friend Class frm_ICMIII_7_2
         muxc_UdCorrection_0_ActualValue.pcboMuxItems.Add("ADC_4_Direct")
         muxc_UdCorrection_0_ActualValue.pcboMuxItems.Add("ADC_4_Filter")
         muxc_UdCorrection_0_ActualValue.pcboMuxItems.Add("ADC_5_Direct")
-        muxc_UdCorrection_0_ActualValue.pcboMuxItems.Add("ADC_5_Direct")
+        muxc_UdCorrection_0_ActualValue.pcboMuxItems.Add("ADC_5_Filter")
         muxc_UdCorrection_0_ActualValue.pcboMuxItems.Add("FSP_030_SetValue_A")
         muxc_UdCorrection_0_ActualValue.pcboMuxItems.Add("FSP_031_SetValue_B")
         muxc_UdCorrection_0_ActualValue.pcboMuxItems.Add("AdderSumOut")
