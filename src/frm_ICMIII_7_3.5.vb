@@ -61,7 +61,6 @@ Partial Class frm_ICMIII_7_3
                 InterlocklistControl.pbInterlockComparatorValuePositive = False
                 InterlocklistControl.pdInterlockComparatorThresholdSetValue = -10.0
             End If
-            InterlocklistControl.pdInterlockComparatorThresholdSetValue = 0.0
 
             InterlocklistControl.plInterlockComparatorFilterModuleID = 0
 
