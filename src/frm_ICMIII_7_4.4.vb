@@ -364,7 +364,7 @@ Partial Friend Class frm_ICMIII_7_4
             .pcboMuxItems.Add("ADC_4_Direct")                  ' ADC 4 Direct
             .pcboMuxItems.Add("ADC_4_Filter")                  ' ADC 4 Filter
             .pcboMuxItems.Add("ADC_5_Direct")                  ' ADC 5 Direct
-            .pcboMuxItems.Add("ADC_5_Direct")                  ' ADC 5 Direct
+            .pcboMuxItems.Add("ADC_5_Filter")                  ' ADC 5 Filter
             .pcboMuxItems.Add("FSP_030_SetValue_A")            ' FSP Value A
             .pcboMuxItems.Add("FSP_031_SetValue_B")            ' FSP Value B
             .pcboMuxItems.Add("AdderSumOut")                   ' Adder Block
