@@ -279,7 +279,7 @@ Partial Class frm_ICMIII_7_5
                         FriendGlobal_strctDataLogger(iNumberOfChannelRows).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(iNumberOfChannelRows).sDLChannelValueFormat = "0.0000"
                     Case "Adder2SumOut"
-                        FriendGlobal_strctDataLogger(iNumberOfChannelRows).dDLCurrentChannelValue = mmc_Adder1.pdValueToBeShownInLiveView
+                        FriendGlobal_strctDataLogger(iNumberOfChannelRows).dDLCurrentChannelValue = mmc_Adder2.pdValueToBeShownInLiveView
                         FriendGlobal_strctDataLogger(iNumberOfChannelRows).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(iNumberOfChannelRows).sDLChannelValueFormat = "0.0000"
 
