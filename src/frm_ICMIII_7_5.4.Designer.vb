@@ -298,7 +298,7 @@ Partial Class frm_ICMIII_7_5
         Me.lbl_DeltaC2.Image = CType(resources.GetObject("lbl_DeltaC2.Image"), System.Drawing.Image)
         Me.lbl_DeltaC2.Location = New System.Drawing.Point(295, 215)
         Me.lbl_DeltaC2.Name = "lbl_DeltaC2"
-        Me.lbl_DeltaC2.Size = New System.Drawing.Size(ciNumberOfModuleInterlocks, 25)
+        Me.lbl_DeltaC2.Size = New System.Drawing.Size(40, 25)
         Me.lbl_DeltaC2.TabIndex = 454
         '
         'lbl_DeltaC1
