@@ -537,7 +537,9 @@ Partial Friend Class frm_ICMIII_7_5
         iTabIndex = tabctl_FunctionalityCollection.TabPages.IndexOfKey((CType(sender, TextBox).Parent.Name))
         cboElectricalInterlockDigitalFilterDelayValueTimeUnit = "cbo_" & strDFSetting & "TimeUnit"
         'Convert string into a double
-        dDFSettingValue = Convert.ToDouble(tboElectricalInterlockDigitalFilterDelayValue.Text)
+        If Not Double.TryParse(tboElectricalInterlockDigitalFilterDelayValue.Text, dDFSettingValue) Then
+            Exit Sub
+        End If
         ' Rounding happens only when the first unit (us) is selected; ms and s values keep their
         ' decimals here.
         If CType(tabctl_FunctionalityCollection.TabPages(iTabIndex).Controls(cboElectricalInterlockDigitalFilterDelayValueTimeUnit), ComboBox).SelectedIndex = 0 Then
