@@ -312,7 +312,7 @@ Partial Friend Class frm_ICMIII_7_6
                         FriendGlobal_strctDataLogger(u16DLUnitCount).sDLChannelValueFormat = "0.0000"
 
                     Case "Adder2SumOut"
-                        FriendGlobal_strctDataLogger(u16DLUnitCount).dDLCurrentChannelValue = mmc_Adder1.pdValueToBeShownInLiveView
+                        FriendGlobal_strctDataLogger(u16DLUnitCount).dDLCurrentChannelValue = mmc_Adder2.pdValueToBeShownInLiveView
                         FriendGlobal_strctDataLogger(u16DLUnitCount).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(u16DLUnitCount).sDLChannelValueFormat = "0.0000"
 
