@@ -39,7 +39,7 @@ Partial Friend Class frm_ICMIII_7_6
                     CType(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleNegThresholdSetValue" & i.ToString("0")), Label).Text = "- - -"
                     CType(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleNegThresholdSetValue" & i.ToString("0")), Label).BackColor = System.Drawing.Color.FromArgb(255, 255, 255)
                     CType(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleFilterMeasValueCompensatedAndAveraged" & i.ToString("0")), Label).Text = "- - -"
-                    CType(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleFilterMeasValueCompensatedAndAveraged" & i.ToString("0")), Label).BackColor = System.Drawing.Color.FromArgb(255, 255, 255)
+                    CType(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleFilterMeasValueCompensatedAndAveraged" & i.ToString("0")), Label).BackColor = System.Drawing.Color.FromArgb(224, 224, 224)
                 End If
                 CType(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleDirectMeasValue" & i.ToString("0")), Label).Text = "- - -"
                 CType(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleDirectMeasValue" & i.ToString("0")), Label).BackColor = System.Drawing.Color.FromArgb(224, 224, 224)
