@@ -596,7 +596,7 @@ Partial Friend Class frm_ICMIII_7_6
 
         ' DO Rounding off the TimedValue if Selectedindex = 0 [us]
 
-        dTextBoxCntrlValue = Convert.ToDouble(ctrlTextBoxControl.Text)
+        If Not Double.TryParse(ctrlTextBoxControl.Text, dTextBoxCntrlValue) Then Exit Sub
         If DirectCast(tabctl_FunctionalityCollection.TabPages(iCurrentlySelectedTab).Controls(sCntrlComboBoxSelectedValueTimeUnit), Windows.Forms.ComboBox).SelectedIndex = 0 Then
             Dim sCntrlComboBoxValueTimeUnit As String = DirectCast(tabctl_FunctionalityCollection.TabPages(iCurrentlySelectedTab).Controls(sCntrlComboBoxSelectedValueTimeUnit), Windows.Forms.ComboBox).SelectedItem.ToString
             Dim dTextBoxCntrlValueRounded As Double
