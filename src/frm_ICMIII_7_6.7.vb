@@ -454,7 +454,7 @@ Partial Friend Class frm_ICMIII_7_6
             .pcboMuxItems.Add("Disabled")
             .pcboMuxItems.Add("HSPort_USI_Slve_1[31..12]")
             .pcboMuxItems.Add("HSPort_USI_Slve_1[17...5],GND[6..0]")
-            .pcboMuxItems.Add("HSPort_USI_Slve_1[17...5],GND[6..0]")
+            .pcboMuxItems.Add("HSPort_USI_Slve_1[31..18],GND[5..0]")
             .pcboMuxItems.Add("HSPort_USI_Slve_2[31..12]")
             .pcboMuxItems.Add("HSPort_USI_Slve_2[17...5],GND[6..0]")
             .pcboMuxItems.Add("HSPort_USI_Slve_2[31..18],GND[5..0]")
