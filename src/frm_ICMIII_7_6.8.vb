@@ -359,7 +359,8 @@ Partial Friend Class frm_ICMIII_7_6
 		Dim dTmp As Double
 		Dim infoString As String = "Value is rounded "
 
-		Dim dValue As Double = Convert.ToDouble(tbo_CtrlEnDelay.Text)
+		Dim dValue As Double = 0
+		Double.TryParse(tbo_CtrlEnDelay.Text, dValue)
 
 		' Math.Round rounds halves to even, so 15 us becomes 20 and 25 us also becomes 20.
 		dTmp = Math.Round(dValue / 10, 0) * 10
