@@ -508,9 +508,10 @@ Partial Friend Class frm_ICMIII_7_7
         ' "cbo_WaterFlowInterlockDigitalFilterDelayValueTimeUnit", so the text box and combo box
         ' names must stay in step.
         sComboBoxName = "cbo_" & sCalledTBOPrefix & "TimeUnit"
-        ' Throws on empty or non-numeric text, because this handler does not check
-        ' bFormCompletelyLoaded or the input first.
-        dValue = Convert.ToDouble(tboCalledTBO.Text)
+        ' Empty or non-numeric text is left to the range check handler for the same event.
+        If Not Double.TryParse(tboCalledTBO.Text, dValue) Then
+            Exit Sub
+        End If
 
         ' Unit index 0 is us in both combo boxes. In ms or s no rounding is applied here, and the
         ' conversion in FSP094 rounds the value instead.
