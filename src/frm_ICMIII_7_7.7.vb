@@ -458,7 +458,7 @@ Partial Friend Class frm_ICMIII_7_7
         muxc_ZeroCrossModulation_ActivationValue.pcboMuxItems.Add("Disabled")
         muxc_ZeroCrossModulation_ActivationValue.pcboMuxItems.Add("HSPort_USI_Slve_1[31..12]")
         muxc_ZeroCrossModulation_ActivationValue.pcboMuxItems.Add("HSPort_USI_Slve_1[17...5],GND[6..0]")
-        muxc_ZeroCrossModulation_ActivationValue.pcboMuxItems.Add("HSPort_USI_Slve_1[17...5],GND[6..0]")
+        muxc_ZeroCrossModulation_ActivationValue.pcboMuxItems.Add("HSPort_USI_Slve_1[31..18],GND[5..0]")
         muxc_ZeroCrossModulation_ActivationValue.pcboMuxItems.Add("HSPort_USI_Slve_2[31..12]")
         muxc_ZeroCrossModulation_ActivationValue.pcboMuxItems.Add("HSPort_USI_Slve_2[17...5],GND[6..0]")
         muxc_ZeroCrossModulation_ActivationValue.pcboMuxItems.Add("HSPort_USI_Slve_2[31..18],GND[5..0]")
