@@ -554,22 +554,23 @@ Partial Friend Class frm_ICMIII_7_7
         Dim dValue As Double
         Dim dValueMultiself As Double
 
-        dValue = Convert.ToDouble(tbo_CtrlEnDelay.Text)
-        ' Math.Round rounds halves to even: 15 gives 20, 25 gives 20, 35 gives 40.
-        dValueMultiself = Math.Round(dValue / 10, 0) * 10
+        If Double.TryParse(tbo_CtrlEnDelay.Text, dValue) Then
+            ' Math.Round rounds halves to even: 15 gives 20, 25 gives 20, 35 gives 40.
+            dValueMultiself = Math.Round(dValue / 10, 0) * 10
 
-        ' A non-zero remainder converts to True, so the notice shows for any value off a 10 us
-        ' step, including fractions such as 12.5.
-        If Convert.ToBoolean(dValue Mod 10) Then
-            ShowMessage.ShowMessage.ShowMsg("Only multiples of 10us are allowed as a selection.", _
-                    ShowMessage.ShowMsgImage.InfoImage, _
-                    "Value is rounded ", _
-                    "Microsoft Sans Serif", _
-                    8)
+            ' A non-zero remainder converts to True, so the notice shows for any value off a 10 us
+            ' step, including fractions such as 12.5.
+            If Convert.ToBoolean(dValue Mod 10) Then
+                ShowMessage.ShowMessage.ShowMsg("Only multiples of 10us are allowed as a selection.", _
+                        ShowMessage.ShowMsgImage.InfoImage, _
+                        "Value is rounded ", _
+                        "Microsoft Sans Serif", _
+                        8)
+            End If
+            ' Rounding applies even before the form is completely loaded, while the 0..150 check below
+            ' applies only once it is. 155 first rounds to 160 and only then fails the range check.
+            tbo_CtrlEnDelay.Text = dValueMultiself.ToString
         End If
-        ' Rounding applies even before the form is completely loaded, while the 0..150 check below
-        ' applies only once it is. 155 first rounds to 160 and only then fails the range check.
-        tbo_CtrlEnDelay.Text = dValueMultiself.ToString
 
         If bFormCompletelyLoaded = True Then
 
