@@ -320,7 +320,7 @@ Partial Friend Class frm_ICM_PrimCtrl_7_0
                         FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "0.0000"
 
                     Case "Adder2SumOut"
-                        FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = mmc_Adder1.pdValueToBeShownInLiveView
+                        FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = mmc_Adder2.pdValueToBeShownInLiveView
                         FriendGlobal_strctDataLogger(i).sDLChannelUnit = "V"
                         FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "0.0000"
 
