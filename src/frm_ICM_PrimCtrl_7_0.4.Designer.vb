@@ -116,7 +116,7 @@ Partial Class frm_ICM_PrimCtrl_7_0
         Me.lbl_DeltaC2.Image = CType(resources.GetObject("lbl_DeltaC2.Image"), System.Drawing.Image)
         Me.lbl_DeltaC2.Location = New System.Drawing.Point(295, 215)
         Me.lbl_DeltaC2.Name = "lbl_DeltaC2"
-        Me.lbl_DeltaC2.Size = New System.Drawing.Size(ciNumberOfModuleInterlocks, 25)
+        Me.lbl_DeltaC2.Size = New System.Drawing.Size(40, 25)
         Me.lbl_DeltaC2.TabIndex = 454
         '
         'lbl_DeltaC1
@@ -124,7 +124,7 @@ Partial Class frm_ICM_PrimCtrl_7_0
         Me.lbl_DeltaC1.Image = CType(resources.GetObject("lbl_DeltaC1.Image"), System.Drawing.Image)
         Me.lbl_DeltaC1.Location = New System.Drawing.Point(295, 67)
         Me.lbl_DeltaC1.Name = "lbl_DeltaC1"
-        Me.lbl_DeltaC1.Size = New System.Drawing.Size(ciNumberOfModuleInterlocks, 25)
+        Me.lbl_DeltaC1.Size = New System.Drawing.Size(40, 25)
         Me.lbl_DeltaC1.TabIndex = 453
         '
         'lbl_ToFSP069_71_48_2
