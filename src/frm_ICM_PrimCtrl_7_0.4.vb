@@ -22,10 +22,13 @@ Partial Friend Class frm_ICM_PrimCtrl_7_0
             chk_ControllerLiveView.BackColor = mod_Constants.ProjectWideConstants.cColorLightGreen
             chk_ControllerLiveView.Text = "Live View Enabled"
             muxc_SetValueC1.pbLiveViewEnabled = True
+            muxc_ADCSelectActualValueC1.pbLiveViewEnabled = True
             muxc_ActualValueC1.pbLiveViewEnabled = True
             muxc_SetValueC2.pbLiveViewEnabled = True
+            muxc_ADCSelectActualValueC2.pbLiveViewEnabled = True
             muxc_ActualValueC2.pbLiveViewEnabled = True
             muxc_SetValueC3.pbLiveViewEnabled = True
+            muxc_ADCSelectActualValueC3.pbLiveViewEnabled = True
             muxc_ActualValueC3.pbLiveViewEnabled = True
             dmc_DifferenceMultiplierControl1.pbLiveViewEnabled = True
             dmc_DifferenceMultiplierControl2.pbLiveViewEnabled = True
