@@ -454,8 +454,9 @@ Partial Friend Class frm_ICM_PrimCtrl_7_0
         ' moving the combo box to another container, makes this lookup throw.
         Dim iTabIndex As Integer = tabctl_FunctionalityCollection.TabPages.IndexOfKey(CType(sender, System.Windows.Forms.TextBox).Parent.Name)
         Dim ComboboxName As String = "cbo_" & sFieldName & "TimeUnit"
-        ' CDbl throws on text that is not a number. Unlike the field-specific Leave handlers, this
-        ' one runs whether or not bFormCompletelyLoaded is set.
+        ' Text that is not a number is left for the field-specific Leave handlers to correct. Unlike
+        ' them, this one runs whether or not bFormCompletelyLoaded is set.
+        If Not IsNumeric(tb.Text) Then Exit Sub
         Dim dTextBoxValue As Double = CDbl(tb.Text)
         If CType(tabctl_FunctionalityCollection.TabPages.Item(iTabIndex).Controls(ComboboxName), System.Windows.Forms.ComboBox).SelectedIndex = 0 Then
             Dim sSelectedItem As String = CType(tabctl_FunctionalityCollection.TabPages.Item(iTabIndex).Controls(ComboboxName), System.Windows.Forms.ComboBox).SelectedItem.ToString
