@@ -55,7 +55,7 @@ Partial Class frm_ICM_PrimCtrl_7_0
         WriteFSP066_CtrlEnable_Delay()
         '-----------------------------------------------------------------------------------------------------
         'Config FSP067_Controller_3_ComparatorLimits
-        mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP067_Controller_3_ComparatorLimits", picc_PIController1.f_sI_DisableComparatorThresholds() + picc_PIController1.f_sP2_EnableComparatorThresholds())
+        mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP067_Controller_3_ComparatorLimits", picc_PIController3.f_sI_DisableComparatorThresholds() + picc_PIController3.f_sP2_EnableComparatorThresholds())
         '-----------------------------------------------------------------------------------------------------
         'Config FSP070_Controller_1_InputSourceSelectionMultiplexer
         lTemp = mod_Functions.mod_Functions_GenerateBitValue(0, muxc_SetValueC1.pbInvertedOutput)
