@@ -36,7 +36,8 @@ Partial Friend Class frm_ICM_SR_7_0
 
         ' Copy the values into a temp value which gets rounded to multiple of 10
         Dim sCBOName As String = "cbo_" + strWFDF + "TimeUnit"
-        Dim dTmpValue As Double = Convert.ToDouble(CurrentTextBox.Text)
+        Dim dTmpValue As Double
+        If Not Double.TryParse(CurrentTextBox.Text, dTmpValue) Then Exit Sub
         If CType(Me.tabctl_FunctionalityCollection.TabPages.Item(TabPageIndex).Controls.Item(sCBOName), System.Windows.Forms.ComboBox).SelectedIndex = 0 Then    ' only for us values!
             Dim sTmpTimeUnit As String = CType(Me.tabctl_FunctionalityCollection.TabPages.Item(TabPageIndex).Controls.Item(sCBOName), System.Windows.Forms.ComboBox).SelectedItem.ToString
             ' value has to be multiple of 10 us
