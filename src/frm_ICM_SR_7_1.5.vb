@@ -31,7 +31,8 @@ Partial Friend Class frm_ICM_SR_7_1
         ' Otherwise IndexOfKey returns -1 and the TabPages lookup throws.
         Dim TabPageNumber As Integer = tabctl_FunctionalityCollection.TabPages.IndexOfKey(CType(sender, System.Windows.Forms.Control).Parent.Name)
         Dim TimeUnitComboBoxName As String = "cbo_" & xxxDigitalFilterDelayValue & "TimeUnit"
-        Dim DigFilterValue As Double = Convert.ToDouble(tbo_xxxDigitalFilterDelayValue.Text)
+        Dim DigFilterValue As Double
+        If Not Double.TryParse(tbo_xxxDigitalFilterDelayValue.Text, DigFilterValue) Then Exit Sub
 
         ' Only the "us" unit is rounded here. The ms and s entries get their resolution from the
         ' format strings in the unit-specific Leave handlers.
