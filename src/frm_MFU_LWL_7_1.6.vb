@@ -411,10 +411,10 @@ Partial Friend Class frm_MFU_LWL_7_1
         tbo_DACOffset_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(1), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
         tbo_DACOffset_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(2), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
         tbo_DACOffset_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(3), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACGain_1.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(4), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACGain_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(5), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACGain_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(6), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACGain_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(7), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACGain_1.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(4), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
+        tbo_DACGain_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(5), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
+        tbo_DACGain_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(6), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
+        tbo_DACGain_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(7), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
 
         ' Every change in the helper window writes the DAC configuration at once with the flag
         ' True.
