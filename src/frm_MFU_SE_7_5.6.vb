@@ -589,10 +589,10 @@ Partial Friend Class frm_MFU_SE_7_5
         tbo_DACOffset_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(1), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
         tbo_DACOffset_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(2), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
         tbo_DACOffset_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(3), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACGain_1.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(4), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACGain_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(5), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACGain_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(6), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACGain_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(7), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACGain_1.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(4), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
+        tbo_DACGain_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(5), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
+        tbo_DACGain_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(6), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
+        tbo_DACGain_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(7), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
 
         SendMFUFSP110_DACMuxSelection_And_TFTFSPxxx_DACOffsetAndGAIN(True)
     End Sub
