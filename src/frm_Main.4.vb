@@ -119,8 +119,12 @@ Partial Class frm_Main
 
         ' Cuts the base directory just before the first "bin", which also drops the separator. For
         ' example, "C:\Tools\PCA\bin\Release\" becomes "C:\Tools\PCA". If the base directory
-        ' contains no "bin", IndexOf returns -1 and Substring throws.
-        FriendGlobal_sApplicationPath = FriendGlobal_sApplicationPath.Substring(0, FriendGlobal_sApplicationPath.IndexOf("bin") - 1)
+        ' contains no "bin", only the trailing separator is removed.
+        If FriendGlobal_sApplicationPath.IndexOf("bin") > 0 Then
+            FriendGlobal_sApplicationPath = FriendGlobal_sApplicationPath.Substring(0, FriendGlobal_sApplicationPath.IndexOf("bin") - 1)
+        Else
+            FriendGlobal_sApplicationPath = FriendGlobal_sApplicationPath.TrimEnd("\"c)
+        End If
 
 
 
@@ -276,7 +280,8 @@ Partial Class frm_Main
 
         ' The resource name must match the assembly's default namespace and the embedded file
         ' name. The image is read again on every paint.
-        BackgroundFormImage = Bitmap.FromStream(Me.GetType().Assembly.GetManifestResourceStream("Power_Config_Advanced.PCA7BackGroundLogo.gif"))
+        Using ResourceStream As System.IO.Stream = Me.GetType().Assembly.GetManifestResourceStream("Power_Config_Advanced.PCA7BackGroundLogo.gif")
+        BackgroundFormImage = Bitmap.FromStream(ResourceStream)
 
         'Default location
         Dim ptX As Integer = 0
@@ -294,7 +299,9 @@ Partial Class frm_Main
         End If
 
         'Draw background image
-        e.Graphics.DrawImage(Bitmap.FromStream(Me.GetType().Assembly.GetManifestResourceStream("Power_Config_Advanced.PCA7BackGroundLogo.gif")), ptX, ptY)
+        e.Graphics.DrawImage(BackgroundFormImage, ptX, ptY)
+        BackgroundFormImage.Dispose()
+        End Using
     End Sub
 
     Private Sub MDIControlResize(ByVal sender As Object, ByVal e As System.EventArgs)
