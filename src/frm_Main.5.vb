@@ -187,6 +187,9 @@ Partial Friend Class frm_Main
                         ' configuration from the connected modules.
                         CloseAndRemoveAllOpenedModuleForms(Me, EventArgs.Empty)
                         frm_Setup_evts.UpdateUSIConnectionTab(Me, EventArgs.Empty)
+                        ProjectWideVariables.sXPC7File_PathAndName = String.Empty
+                        ProjectWideVariables.sXREPFile_PathAndName = String.Empty
+                        ProjectWideVariables.sOnlyTheFolderNameThatContainsEverythingThatBelongsToTheCurrentPowerSupplyUnit = String.Empty
                         btn_WriteToFlash.Enabled = False
                         btn_WriteToRAM.Enabled = False
                         btn_WR_IntTxt_ToFlash.Enabled = False
