@@ -467,7 +467,9 @@ Partial Friend Class frm_NC_TestFacility_7_1
         'Build the name of the wished corresponding combobox
         sTargetComboxName = "cbo_" + sCallingTextboxName + "TimeUnit"
         'Convert value of calling textbox into double format
-        dValue_Text = Convert.ToDouble(tboCallingTextbox.Text)
+        If Not Double.TryParse(tboCallingTextbox.Text, dValue_Text) Then
+            Exit Sub
+        End If
 
         'Check if target is in "us" (first entry of combobox)
         If CType(tabctl_FunctionalityCollection.TabPages(iTabPageNr).Controls.Item(sTargetComboxName), ComboBox).SelectedIndex = 0 Then
