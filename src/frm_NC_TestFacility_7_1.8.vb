@@ -250,7 +250,7 @@ Partial Class frm_NC_TestFacility_7_1
             .pcboMuxItems.Add("FSP_030_SetValue_A")
             .pcboMuxItems.Add("FSP_031_SetValue_B")
             .pcboMuxItems.Add("UdCorrValue_C2")
-            .pcboMuxItems.Add("Feed Forward Adder C3 Output")
+            .pcboMuxItems.Add("Feed Forward Adder C2 Output")
             .pbExpandControlButtonVisible = True
             .pbchk_ExpandControl = False
             .pbInvertedOutputCheckBoxVisible = False
