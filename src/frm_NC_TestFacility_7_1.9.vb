@@ -487,8 +487,8 @@ Partial Class frm_NC_TestFacility_7_1
 
 
                 sTimeUnit = Me.cbo_CrowBarPulsePeriodValueTimeUnit.SelectedItem.ToString
-                ' Convert.ToInt32 on the text throws if it is not a whole number.
-                iPulsePeriodValueRounded = Convert.ToInt32(Me.tbo_CrowBarPulsePeriodValue.Text)
+                ' The text is read as a Double and rounded to a whole number.
+                iPulsePeriodValueRounded = Convert.ToInt32(Convert.ToDouble(Me.tbo_CrowBarPulsePeriodValue.Text))
                 ' 20 µs gives 2000 ticks.
                 iCrowBar_PulsePeriodValue_In10ns = Convert.ToInt32((iPulsePeriodValueRounded * 100))
 
@@ -530,7 +530,7 @@ Partial Class frm_NC_TestFacility_7_1
                 End If
 
                 sTimeUnit = Me.cbo_CrowBarPulsePeriodValueTimeUnit.SelectedItem.ToString
-                iPulsePeriodValueRounded = Convert.ToInt32(Me.tbo_CrowBarPulsePeriodValue.Text)
+                iPulsePeriodValueRounded = Convert.ToInt32(Convert.ToDouble(Me.tbo_CrowBarPulsePeriodValue.Text))
                 iCrowBar_PulsePeriodValue_In10ns = Convert.ToInt32((iPulsePeriodValueRounded * 100000))
 
 
@@ -628,7 +628,7 @@ Partial Class frm_NC_TestFacility_7_1
                             sTemp, _
                             False)
                 End If
-                sTimeUnit = Me.cbo_CrowBarPulsePeriodValueTimeUnit.SelectedItem.ToString
+                sTimeUnit = Me.cbo_CrowBarT_OnValueTimeUnit.SelectedItem.ToString
                 '* Round the value if necessary *****************************************************************************
                 '* First get the Unit into a local variable first*******************************************************************
 
@@ -693,9 +693,12 @@ Partial Class frm_NC_TestFacility_7_1
                     If Me.cbo_CrowBarPulsePeriodValueTimeUnit.SelectedIndex = 0 Then
                         ' Period in ns: Ton becomes one 10 ns step below it, in ns.
                         Me.tbo_CrowBarT_OnValue.Text = ((iPulsePeriodValueIn10ns - 1) * 10).ToString("0")
-                    Else
+                    ElseIf Me.cbo_CrowBarPulsePeriodValueTimeUnit.SelectedIndex = 1 Then
                         ' For a period in µs, 5000 ticks (50 µs) gives Ton 49 µs.
                         If Not iCrowBar_TonValue_In10ns < iPulsePeriodValueIn10ns Then Me.tbo_CrowBarT_OnValue.Text = ((iPulsePeriodValueIn10ns / 100) - 1).ToString("0")
+                    Else
+                        ' Period 500000 ticks (5 ms) gives Ton 4 ms.
+                        Me.tbo_CrowBarT_OnValue.Text = ((iPulsePeriodValueIn10ns / 100000) - 1).ToString("0")
 
                     End If
                     '* Raise an internal Warning ************************************************************************
@@ -801,9 +804,9 @@ Partial Class frm_NC_TestFacility_7_1
         Dim lValue As Int64
 
         dValue = mod_Convert_StringToInteger(Me.tbo_CrowBarPulsePeriodValue.Text)
-        ' Dividing by 0.01 multiplies by 100, so "5" gives 500. Convert.ToInt64 rounds to the
-        ' nearest integer, so a quotient like 499.99999 from floating-point error still gives 500.
-        lValue = Convert.ToInt64(Convert.ToDouble((dValue / 0.01)))
+        ' The value is scaled to 10 ns ticks for its selected unit, so "5" µs gives 500. Convert.ToInt64 rounds to the
+        ' nearest integer, so a product like 499.99999 from floating-point error still gives 500.
+        lValue = Convert.ToInt64(Convert.ToDouble((dValue * CrowBarTicksPerUnit(Me.cbo_CrowBarPulsePeriodValueTimeUnit.SelectedIndex))))
         mod_Events_WriteIntoUSBSendBuffer _
                 ("WR", _
                  strctModulePosition.iUSINr, _
@@ -812,8 +815,8 @@ Partial Class frm_NC_TestFacility_7_1
                  mod_Convert_LongToHexString(lValue, 6))
 
         dValue = mod_Convert_StringToInteger(Me.tbo_CrowBarT_OnValue.Text)
-        ' Same scaling as the period: "3" gives 300.
-        lValue = Convert.ToInt64(dValue / 0.01)
+        ' Same scaling as the period, using the Ton unit: "3" µs gives 300.
+        lValue = Convert.ToInt64(dValue * CrowBarTicksPerUnit(Me.cbo_CrowBarT_OnValueTimeUnit.SelectedIndex))
         mod_Events_WriteIntoUSBSendBuffer _
             ("WR", _
              strctModulePosition.iUSINr, _
@@ -832,6 +835,17 @@ Partial Class frm_NC_TestFacility_7_1
              "FSP069_Crowbar_BurstLength", _
              mod_Convert_LongToHexString(lValue, 2))
     End Sub
+
+    Private Function CrowBarTicksPerUnit(ByVal _iUnitIndex As Integer) As Double
+        Select Case _iUnitIndex
+            Case 0
+                Return 0.1
+            Case 2
+                Return 100000
+            Case Else
+                Return 100
+        End Select
+    End Function
 
 
 End Class
