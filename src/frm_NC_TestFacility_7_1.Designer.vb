@@ -827,7 +827,7 @@ Partial Class frm_NC_TestFacility_7_1
         'lbl_FlowMeterSettingsRect
         '
         Me.lbl_FlowMeterSettingsRect.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lbl_FlowMeterSettingsRect.Location = New System.Drawing.Point(ciNumberOfModuleInterlocks, 33)
+        Me.lbl_FlowMeterSettingsRect.Location = New System.Drawing.Point(40, 33)
         Me.lbl_FlowMeterSettingsRect.Name = "lbl_FlowMeterSettingsRect"
         Me.lbl_FlowMeterSettingsRect.Size = New System.Drawing.Size(416, 424)
         Me.lbl_FlowMeterSettingsRect.TabIndex = 658
