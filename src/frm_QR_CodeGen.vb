@@ -93,8 +93,12 @@ Friend Class frm_QR_CodeGen
             End If
             ' Reached only when the limit checks pass, so on a too-long entry the preview and
             ' print label keep the last good code.
+            Dim oldImage As Image = pbo_QR_Code.Image
             pbo_QR_Code.Image = mod_Functions_GenQR(rtf_Text2Show.Text, str2Code, pbo_QR_Code.Width, pbo_QR_Code.Height)
             FriendGlobal_QR_Label2Print = pbo_QR_Code.Image
+            If oldImage IsNot Nothing Then
+                oldImage.Dispose()
+            End If
 
         Catch DataEX As StringTooLong
 
