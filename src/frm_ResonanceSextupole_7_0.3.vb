@@ -428,11 +428,11 @@ Partial Class frm_ResonanceSextupole_7_0
         chk_FSP060_CurrentPowerStages_LiveView.Checked = False
         ' The shared handler does not use e, so passing Nothing is fine. sender must be a CheckBox
         ' because the handler casts it.
-        chk_EnvironmentDataLiveView_CheckedChanged(chk_FSP060_CurrentPowerStages_LiveView, Nothing)
+        chk_PowerStagesLiveView_CheckedChanged(chk_FSP060_CurrentPowerStages_LiveView, Nothing)
 
         ' Same forced refresh for the offset correction checkbox.
         chk_FSP061_OffsetCorrectionPowerStages_LiveView.Checked = False
-        chk_EnvironmentDataLiveView_CheckedChanged(chk_FSP061_OffsetCorrectionPowerStages_LiveView, Nothing)
+        chk_PowerStagesLiveView_CheckedChanged(chk_FSP061_OffsetCorrectionPowerStages_LiveView, Nothing)
     End Sub
 
     ''' <summary>
