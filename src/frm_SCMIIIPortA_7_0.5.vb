@@ -107,7 +107,7 @@ Partial Friend Class frm_SCMIIIPortA_7_0
         For iInterlockCounter As Integer = 14 To 15
 
             InterlocklistControl.piInterlockType = enumInterlockType.NotUsed
-            InterlocklistControl.psInterlockName = "Unused" & Format(iInterlockCounter - 15, "00")
+            InterlocklistControl.psInterlockName = "Unused" & Format(iInterlockCounter - 13, "00")
             InterlocklistControl.psInterlockTFTDisplayedName = InterlocklistControl.psInterlockName
 
             InterlocklistControl.pbInterlockBitIsInUse = False
