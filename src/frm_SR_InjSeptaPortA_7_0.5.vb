@@ -5,7 +5,7 @@ Partial Class frm_SR_InjSeptaPortA_7_0
     ''' <summary>
     ''' Fills every signal selector on this screen with its list of sources and resets it to entry
     ''' 0, "Disabled". Items are picked by position in the list, so the order of the Add calls fixes
-    ''' each source's index. Most blocks then clear the changed-field marking, so a freshly filled
+    ''' each source's index. Each block then clears the changed-field marking, so a freshly filled
     ''' selector starts out as unchanged content.
     ''' </summary>
     Private Sub EnterAllCommonMultiplexerItems()
@@ -35,6 +35,7 @@ Partial Class frm_SR_InjSeptaPortA_7_0
         ' Index 0 points at the "Disabled" entry just added, so this assignment has to come after
         ' the list is filled.
         MuxControlADC_SetVal_C1.piMuxSelectedIndex = 0
+        MuxControlADC_SetVal_C1.ChangeAllFieldBackColorsToUnchangedFieldContent()
 
         ' The set-value source list runs 0 to 11. The FSP entries are at 1 to 4, the high-speed
         ' inputs A and B at 5 and 6, "ADC Mux Out" at 7, and the high-speed ADC channels 1 to 4 at
@@ -53,6 +54,7 @@ Partial Class frm_SR_InjSeptaPortA_7_0
         MuxControl_SetVal_C1.pcboMuxItems.Add("HighSpeed ADC Ch3")
         MuxControl_SetVal_C1.pcboMuxItems.Add("HighSpeed ADC Ch4")
         MuxControl_SetVal_C1.piMuxSelectedIndex = 0
+        MuxControl_SetVal_C1.ChangeAllFieldBackColorsToUnchangedFieldContent()
 
 
         ' This list matches the ADC set-value list entry for entry, so the same index names the
