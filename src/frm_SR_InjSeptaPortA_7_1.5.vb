@@ -45,6 +45,7 @@ Partial Class frm_SR_InjSeptaPortA_7_1
         ' Set after the Adds, so that index 0 refers to the "Disabled" entry just added and not to
         ' an empty list.
         MuxControlADC_SetVal_C1.piMuxSelectedIndex = 0
+        MuxControlADC_SetVal_C1.ChangeAllFieldBackColorsToUnchangedFieldContent()
 
         'SetVal_C1 = GMA_PI_Inputs
         ' RegMux
@@ -66,6 +67,7 @@ Partial Class frm_SR_InjSeptaPortA_7_1
         MuxControl_SetVal_C1.pcboMuxItems.Add("HighSpeed ADC Ch3")
         MuxControl_SetVal_C1.pcboMuxItems.Add("HighSpeed ADC Ch4")
         MuxControl_SetVal_C1.piMuxSelectedIndex = 0
+        MuxControl_SetVal_C1.ChangeAllFieldBackColorsToUnchangedFieldContent()
 
         'ADC_ActVal_Inv_C1 = GMA_PI_EXT_Inputs
         ' RegMux
