@@ -356,9 +356,9 @@ Partial Friend Class frm_SR_InjSeptaPortA_7_1
 
         'Optical interlocks X28 Extension board
         For Index = 32 To 35
-            ' This block and the block for bits 36 to 39 do not assign
-            ' pbInterlockSupportsDigitalFilter. The last value assigned before them is False, for
-            ' Unused Bit31.
+            ' This block and the block for bits 36 to 39 each assign
+            ' pbInterlockSupportsDigitalFilter, so neither keeps the value left by an earlier
+            ' entry.
             InterlocklistControl.piInterlockType = 3
             ' Index 32 gives "X28 Extension Interlock 01" and Index 35 gives "04".
             InterlocklistControl.psInterlockName = "X28 Extension Interlock " & Format((Index - 31), "00")
@@ -386,6 +386,7 @@ Partial Friend Class frm_SR_InjSeptaPortA_7_1
             InterlocklistControl.pbCaptureMemorizedInterlock = True
             InterlocklistControl.pbInterlockSupportsConditonalEnable = True
             InterlocklistControl.pbInterlockConditionallyEnabled = False
+            InterlocklistControl.pbInterlockSupportsDigitalFilter = True
             InterlocklistControl.AddNewInterlockToAllLists()
         Next
 
@@ -417,6 +418,7 @@ Partial Friend Class frm_SR_InjSeptaPortA_7_1
             InterlocklistControl.pbCaptureMemorizedInterlock = False
             InterlocklistControl.pbInterlockSupportsConditonalEnable = False
             InterlocklistControl.pbInterlockConditionallyEnabled = False
+            InterlocklistControl.pbInterlockSupportsDigitalFilter = False
             InterlocklistControl.AddNewInterlockToAllLists()
         Next
 
