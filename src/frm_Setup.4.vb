@@ -134,6 +134,8 @@ Partial Friend Class frm_Setup
         RemoveHandler evt_modXMLFileHandling_To_frmSetup_UpdateUSIConnectionTabHandler, AddressOf UpdateUSIConnectionTab
         RemoveHandler evthdl_mod_XMLFileHandling_frm_Setup_CompareExpectedUSIModuleConnection_Click, AddressOf frm_Setup_btn_CompareExpectedUSIModuleConnection_Click
 
+        RemoveHandler evt_modEvents_ModuleCallToEnableDummyModuleUSIConnectionOnFrmSetup, AddressOf ManageDummyHSForms
+
         ' Remove handler to the tab pages USI Configuration to display the assigned module.
         For Each objTabPage As TabPage In tc_TabControl.TabPages
             For Each objControl As Control In objTabPage.Controls
@@ -307,9 +309,10 @@ Partial Friend Class frm_Setup
                             ' Note: it was changed from 2 to 64
                             ProjectWideVariables.iStatusFlags_ReadingMDS = 64
                             Call CreateAnAutomaticConfigurationUsingMDS()
+                        Else
+                            ' The form is re-enabled only if the user cancels; the MDS read keeps it disabled.
+                            Call mod_Functions_Form_EnableTrue_DisableFalse(True)
                         End If
-                        ' The form is re-enabled whether or not the user chose to continue.
-                        Call mod_Functions_Form_EnableTrue_DisableFalse(True)
                     Else
                         ProjectWideVariables.iStatusFlags_ReadingMDS = 128 ' This means run at the end 2 and sets the unsave changes flag
                         Dim bGetSuccessFull As Boolean = False
@@ -436,11 +439,22 @@ Partial Friend Class frm_Setup
         '###############################################
         ProjectWideVariables.bFSP242_CPUStatus_Received = False
         ' The flag was cleared before this request, so only the reply to it ends the loop. This
-        ' wait has no tick counter, unlike the version request.
+        ' wait uses the same tick counter and limit as the version request.
         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP242_CPU_Status", "")
+        iDeadManCounter = 0
+        tm_DeadManTimeOutTimer.Enabled = True
         Do Until ProjectWideVariables.bFSP242_CPUStatus_Received = True
+            If iDeadManCounter >= ciProgressBarType_USIRescanTimerMax Then
+                Exit Do
+            End If
             Application.DoEvents()
         Loop
+        tm_DeadManTimeOutTimer.Enabled = False
+        If Not ProjectWideVariables.bFSP242_CPUStatus_Received Then
+            ' Without a reply the state is unknown and is treated as switched on.
+            CheckIfPSuIsSwitchedON = True
+            Exit Function
+        End If
         CheckIfPSuIsSwitchedON = ProjectWideVariables.bFSP242_CPUStatus_PSU_IsOn
     End Function
 
