@@ -66,7 +66,7 @@ Partial Friend Class frm_Setup
                                  "Microsoft Sans Serif", _
                                  8 _
                                  )
-                    ElseIf iUSINumber <> 0 And iModuleNumber <> 0 And FriendGlobal_strctAvailableModulesDefinition(iModuleTypeNumberToSearchFor).iModuleClass = 0 Then
+                    ElseIf (iUSINumber <> 0 Or iModuleNumber <> 0) And FriendGlobal_strctAvailableModulesDefinition(iModuleTypeNumberToSearchFor).iModuleClass = 0 Then
                         ' Second protection: An MFU can only be connected at the MFU position
                         Call ShowMessage.ShowMessage.ShowMsg( _
                                         "It is neither possible nor allowed to connect an MFU to this position.", _
