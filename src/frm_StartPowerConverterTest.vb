@@ -45,7 +45,7 @@ Friend Class frm_StartPowerConverterTest
             End If
 
             If TypeOf tbo_X Is ListBox Then
-                tbo_X.Controls.Clear()
+                CType(tbo_X, ListBox).Items.Clear()
             End If
         Next
         '-------------------------------------------------------------
@@ -168,6 +168,7 @@ Friend Class frm_StartPowerConverterTest
             ' stays loaded.
             If Result = Windows.Forms.DialogResult.OK Then 'user clicked the continue button
                 clsAcceptanceTest.ClearAllMember()
+                btn_StartContinueTest_GenerateReportPDF.Enabled = False
                 ProjectWideVariables.sXREPFile_PathAndName = String.Empty
             End If
         End If
@@ -240,10 +241,10 @@ Friend Class frm_StartPowerConverterTest
                         '
                         lbo_Instruments.Items.Clear()
                         ' Instruments are stored as one "\"-separated string: "DMM 1 x x\Scope 2 x
-                        ' x" gives two items. An empty string splits into one empty item, which is
-                        ' still added to the list.
+                        ' x" gives two items. An empty string gives no item, so nothing is
+                        ' added to the list.
                         Dim sInstruments() As String = _
-                            clsAcceptanceTest.XTIDFileData.sInstruments.Split("\"c)
+                            clsAcceptanceTest.XTIDFileData.sInstruments.Split(New Char() {"\"c}, StringSplitOptions.RemoveEmptyEntries)
                         Dim iNumberOfInstruments As Integer = sInstruments.Count - 1
                         For i = 0 To iNumberOfInstruments
                             lbo_Instruments.Items.Add(sInstruments(i))
@@ -527,7 +528,7 @@ Friend Class frm_StartPowerConverterTest
             lbl_LoadResistance_.Text = clsAcceptanceTest.sLoadResistance
             '
             lbo_Instruments.Items.Clear()
-            Dim sInstruments() As String = clsAcceptanceTest.XTIDFileData.sInstruments.Split("\"c)
+            Dim sInstruments() As String = clsAcceptanceTest.XTIDFileData.sInstruments.Split(New Char() {"\"c}, StringSplitOptions.RemoveEmptyEntries)
 
             Dim iNumberOfInstruments As Integer = sInstruments.Count - 1
             For i = 0 To iNumberOfInstruments
@@ -720,14 +721,14 @@ Friend Class frm_StartPowerConverterTest
                     ' the .Text access throws.
                     sMRtextBox = CType(Me.Controls("tbo_ManufacturerRepresentatives_" & i.ToString), TextBox).Text
                     If sMRtextBox <> String.Empty Then
-                        ' Each non-empty name goes in front of what is already stored, followed by
-                        ' "\". Example: box 0 "A" and box 2 "C" give "C\A\". Loading that back
-                        ' fills box 0 with "C", box 1 with "A" and box 2 with an empty string.
-                        clsAcceptanceTest.sManufacturerRepresentatives = sMRtextBox & "\" & clsAcceptanceTest.sManufacturerRepresentatives
+                        ' Each non-empty name goes after what is already stored, followed by
+                        ' "\". Example: box 0 "A" and box 2 "C" give "A\C\". Loading that back
+                        ' fills box 0 with "A", box 1 with "C" and box 2 with an empty string.
+                        clsAcceptanceTest.sManufacturerRepresentatives &= sMRtextBox & "\"
                     End If
                     sCRtextBox = CType(Me.Controls("tbo_CustomerRepresentatives_" & i.ToString), TextBox).Text
                     If sCRtextBox <> String.Empty Then
-                        clsAcceptanceTest.sCustomerRepresentatives = sCRtextBox & "\" & clsAcceptanceTest.sCustomerRepresentatives
+                        clsAcceptanceTest.sCustomerRepresentatives &= sCRtextBox & "\"
                     End If
                 Next
                 '---------------------------------------
@@ -863,8 +864,8 @@ Friend Class frm_StartPowerConverterTest
         Dim sCharactersInString() As Char = actualTextBox.Text.ToCharArray
         Dim iNumberOfCharacters As Integer = sCharactersInString.Length - 1
         For i As Integer = 0 To iNumberOfCharacters
-            ' Convert.ToInt16 throws OverflowException for a character above U+7FFF.
-            Dim iCharacterValue As Int16 = Convert.ToInt16(sCharactersInString(i))
+            ' Convert.ToInt32 accepts every character value.
+            Dim iCharacterValue As Integer = Convert.ToInt32(sCharactersInString(i))
             If iCharacterValue = 92 Then
                 ' There is one message per "\": pasting "a\b\c" shows two messages and leaves
                 ' "abc". The title drops "tbo_", so "tbo_InstrumentID" gives "InstrumentID-Illegal
