@@ -33,16 +33,6 @@ Partial Friend Class frm_TS1MU1PortA_7_0
         Dim lFSP_Parameter As Long = 0
         Dim sPWM_ConfigAs24BitString As String = ""
 
-        ''' <remarks>
-        ''' FSP060: "_BlockingTimeForReclosing, _BlockingTimeBeforeControllerEnables, 1," +
-        ''' "_ChargingTimeForTheCapacitorBank"
-        ''' </remarks>
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP060_ValCounter_USI_Slave_1", _
-                                          mod_Convert_LongToHexString(mod_Convert_StringToInteger(tbo_BlockingTimeForReclosing.Text), 2) & _
-                                          mod_Convert_LongToHexString(mod_Convert_StringToInteger(tbo_BlockingTimeBeforeControllerEnables.Text), 2) & _
-                                          mod_Convert_LongToHexString(Convert.ToInt32(1), 2) & _
-                                          mod_Convert_LongToHexString(mod_Convert_StringToInteger(tbo_ChargingTimeForTheCapacitorBank.Text), 2))
-
         ' A charging time of zero or below prompts the user. Answering No leaves the field
         ' unchanged, and sending continues either way.
         If mod_Convert_StringToInteger(tbo_ChargingTimeForTheCapacitorBank.Text) <= 0 Then
@@ -56,11 +46,20 @@ Partial Friend Class frm_TS1MU1PortA_7_0
                    "No charging time is defined", _
                    "Microsoft Sans Serif", _
                    8) = System.Windows.Forms.DialogResult.Yes Then
-                ' Only the text box changes here. FSP060 was already queued above with the value
-                ' read before this check, and nothing is resent in this call.
+                ' The check runs before the FSP060 write below, so the new charging time goes out.
                 tbo_ChargingTimeForTheCapacitorBank.Text = CStr(5)
             End If
         End If
+
+        ''' <remarks>
+        ''' FSP060: "_BlockingTimeForReclosing, _BlockingTimeBeforeControllerEnables, 1," +
+        ''' "_ChargingTimeForTheCapacitorBank"
+        ''' </remarks>
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP060_ValCounter_USI_Slave_1", _
+                                          mod_Convert_LongToHexString(mod_Convert_StringToInteger(tbo_BlockingTimeForReclosing.Text), 2) & _
+                                          mod_Convert_LongToHexString(mod_Convert_StringToInteger(tbo_BlockingTimeBeforeControllerEnables.Text), 2) & _
+                                          mod_Convert_LongToHexString(Convert.ToInt32(1), 2) & _
+                                          mod_Convert_LongToHexString(mod_Convert_StringToInteger(tbo_ChargingTimeForTheCapacitorBank.Text), 2))
 
         ''' <remarks>"FSP061_HS_ComparatorThrs_USI_Slave_1"</remarks>
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP061_HS_ComparatorThrs_USI_Slave_1", _
