@@ -361,11 +361,11 @@ Friend Class frm_XTSTEditor
             fdlg.Filter = "XML test files (*.xtst)|*.xtst|(*.XTST)|*.XTST|all files (*.*)|*.*"
 
             If (fdlg.ShowDialog(Me) = Windows.Forms.DialogResult.OK) Then
-                'Store the selected .xtst file full path
-                ProjectWideVariables.sXTSTFile_PathAndName = fdlg.FileName
                 ' Only a name ending in "XTST", in any case, clears the editor and is loaded. The
                 ' filter also offers all files.
-                If mod_Functions_StringRight(ProjectWideVariables.sXTSTFile_PathAndName, 4).ToUpper = "XTST" Then
+                If mod_Functions_StringRight(fdlg.FileName, 4).ToUpper = "XTST" Then
+                    'Store the selected .xtst file full path
+                    ProjectWideVariables.sXTSTFile_PathAndName = fdlg.FileName
                     ClearAllControls()
                     'If result is positive get the path and rename the form title with the file name
                     If LoadXTSTFile_Function() Then
@@ -384,14 +384,17 @@ Friend Class frm_XTSTEditor
             Next o
 
             'Create list Test Case Numbers
-            For i As Integer = 0 To lstTestCases.Count - 1
-                ' The display text "Group/Title" must match what btn_AddTestCase_Click and
-                ' btn_SaveChanges_DoWork write.
-                lbo_TestCase.Items.Add(lstTestCases(i).TestCaseDetails.sGroup & "/" & lstTestCases(i).TestCaseDetails.sTitle)
-                'Add the new test case group to the group combobox, if already present add only if not already present
-                AddNewItemTo_cbo_Group(lstTestCases(i).TestCaseDetails.sGroup)
+            ' Only an editor cleared for loading has an empty list box here.
+            If lbo_TestCase.Items.Count = 0 Then
+                For i As Integer = 0 To lstTestCases.Count - 1
+                    ' The display text "Group/Title" must match what btn_AddTestCase_Click and
+                    ' btn_SaveChanges_DoWork write.
+                    lbo_TestCase.Items.Add(lstTestCases(i).TestCaseDetails.sGroup & "/" & lstTestCases(i).TestCaseDetails.sTitle)
+                    'Add the new test case group to the group combobox, if already present add only if not already present
+                    AddNewItemTo_cbo_Group(lstTestCases(i).TestCaseDetails.sGroup)
 
-            Next
+                Next
+            End If
             'Hide the save changes button
             btn_SaveChanges.Visible = False
 
@@ -448,6 +451,7 @@ Friend Class frm_XTSTEditor
             bProgressBarClosedManually = False
             ' The Using disposes the progress bar form even when loading stops early.
             Using frm_ProgressBar_LoadSettingsFile As New frm_ProgressBar(New ProgressBarEventArgs(2, "Please wait while loading .xtst file. This may take several seconds.", 0, 0, "elements", True, True), 0, 0)
+                frm_ProgressBar_evts = frm_ProgressBar_LoadSettingsFile
                 Try
                     'Disable all Form Controls during the while command
                     mod_Functions_Form_EnableTrue_DisableFalse(False)
@@ -464,7 +468,12 @@ Friend Class frm_XTSTEditor
                             If .Name = "PCA_Version" Then
                                 ' A file whose PCA_Version is refused ends the load here, before
                                 ' any case is read.
-                                If Not mod_XMLFileHandling.mod_Functions_CheckIfItIsAllowedToOpenThisFile(.ReadElementContentAsString) Then Exit Try
+                                If Not mod_XMLFileHandling.mod_Functions_CheckIfItIsAllowedToOpenThisFile(.ReadElementContentAsString) Then
+                                    bValidFileImported = False
+                                    ProjectWideVariables.sXTSTFile_PathAndName = String.Empty
+                                    .Close()
+                                    Exit Try
+                                End If
                             End If
 
                         End While
@@ -616,10 +625,11 @@ Friend Class frm_XTSTEditor
                     ShowMessage.ShowMessage.ShowMsg(ex, String.Empty, ShowMessage.ShowMsgImage.Error)
                     bValidFileImported = False
 
-                    my_xmlR.Close()
+                    If my_xmlR IsNot Nothing Then my_xmlR.Close()
                 End Try
 
                 ProjectWideVariables.bCurrentlyLoadingFile = False
+                frm_ProgressBar_evts = Nothing
             End Using
         Else
             ShowMessage.ShowMessage.ShowMsg("The .xtst file (" & Path.GetFileName(ProjectWideVariables.sXTSTFile_PathAndName) & ") is not available.", ShowMessage.ShowMsgImage.Exclamation, "File not available.", "Microsoft Sans Serif", 8)
@@ -722,7 +732,7 @@ Friend Class frm_XTSTEditor
                     Exit Sub
                 ElseIf dlgResult = Windows.Forms.DialogResult.Yes Then
                     'Save the current test case changes
-                    btn_SaveChanges_DoWork(lbo_TestCaseNr.SelectedIndex)
+                    If lbo_TestCaseNr.SelectedIndex >= 0 Then btn_SaveChanges_DoWork(lbo_TestCaseNr.SelectedIndex)
                 End If
             End If
             'Change the selected index of lbo_TestCaseNr
@@ -1053,7 +1063,7 @@ Friend Class frm_XTSTEditor
         Else
             clstc.TestCaseDetails.sUSINr = cbo_USINumber.SelectedItem.ToString
         End If
-        If cbo_USINumber.SelectedIndex < 0 Then
+        If cbo_ModuleNumber.SelectedIndex < 0 Then
             clstc.TestCaseDetails.sModuleNr = ""
         Else
             clstc.TestCaseDetails.sModuleNr = cbo_ModuleNumber.SelectedItem.ToString
