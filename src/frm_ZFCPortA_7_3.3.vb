@@ -223,9 +223,8 @@ Partial Friend Class frm_ZFCPortA_7_3
         chk_ControllerLiveView.Checked = False
         chk_DigitalComparatorsLiveView.Checked = False
         chk_EnvironmentLiveView.Checked = False
-        ' Setting Checked to False when it is already False raises no CheckedChanged, and only
-        ' chk_EnvironmentLiveView is wired by Handles, so the handler is called directly to set
-        ' the colour and text of all three boxes.
+        ' Setting Checked to False when it is already False raises no CheckedChanged, so the
+        ' handler is called directly to set the colour and text of all three boxes.
         chk_LiveView_CheckedChanged(chk_ControllerLiveView, Nothing)
         chk_LiveView_CheckedChanged(chk_DigitalComparatorsLiveView, Nothing)
         chk_LiveView_CheckedChanged(chk_EnvironmentLiveView, Nothing)
@@ -336,11 +335,11 @@ Partial Friend Class frm_ZFCPortA_7_3
 
 #Region "Specific Procedures"
     ''' <summary>
-    ''' Only chk_EnvironmentLiveView raises this by event. The other two boxes get their look only
-    ''' from the direct calls at load.
+    ''' The digital comparators and environment boxes raise this by event (the controller box also
+    ''' has its own handler), and it is also called directly at load for all three.
     ''' </summary>
     Private Sub chk_LiveView_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
-        chk_EnvironmentLiveView.CheckedChanged
+        chk_DigitalComparatorsLiveView.CheckedChanged, chk_EnvironmentLiveView.CheckedChanged
 
         ' The cast throws if a caller passes a sender that is not a CheckBox.
         With CType(sender, CheckBox)
