@@ -342,7 +342,7 @@ Partial Friend Class frm_ZFCPortA_7_4
         '------------------------------------
         InterlocklistControl.pdInterlockFilterRValue = 0 'Currently this value is erased when the interlock is converted into a tripline
         InterlocklistControl.pdInterlockFilterCValue = 0 'Currently this value is erased when the interlock is converted into a tripline
-        InterlocklistControl.pbInterlockComparatorValuePositive = True
+        InterlocklistControl.pbInterlockComparatorValuePositive = False
         InterlocklistControl.pdInterlockComparatorThresholdSetValue = -11
         InterlocklistControl.plInterlockComparatorFilterModuleID = 0
         '-------------------------------------------------------------------------------------------------------
