@@ -242,11 +242,11 @@ Module mod_Convert
       Return 0.0
     End If
 
-    ' Double.TryParse uses the current culture, so the comma acts as decimal mark only where that
-    ' culture uses one.
-    sStringValue = sStringValue.Replace(".", ",")
-    ' Unit letters and x/X are stripped, so "12.5V" becomes "12,5". Unparsable text returns 0, the
-    ' same as a real zero.
+    ' Double.TryParse uses the current culture, so the dot is replaced by that culture's decimal
+    ' mark.
+    sStringValue = sStringValue.Replace(".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
+    ' Unit letters and x/X are stripped, so "12.5V" becomes "12,5" under a comma culture. Unparsable
+    ' text returns 0, the same as a real zero.
     sStringValue = sStringValue.Replace("V", "")
     sStringValue = sStringValue.Replace("A", "")
     sStringValue = sStringValue.Replace("x", "")
