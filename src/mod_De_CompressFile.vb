@@ -147,7 +147,7 @@ Module mod_De_CompressFile
             ' The frame is 5 header bytes (STX, USI, module and two more), the data, two ASCII hex
             ' checksum digits and ETX. With 20 bytes received, data sits at indices 5 to 16, the
             ' checksum digits at 17 and 18, and ETX at 19.
-            ReDim FT_Request_Array_Data_Field(FT_RxQ_Bytes - 8)
+            ReDim FT_Request_Array_Data_Field(FT_RxQ_Bytes - 8 - 1)
             For Index = 0 To FT_RxQ_Bytes - 8 - 1
                 FT_Request_Array_Data_Field(Index) = FT_Request_Array(Index + 5)
                 ' The checksum is the XOR of every data byte, starting from 0. It is compared as
