@@ -167,7 +167,7 @@ Partial Module mod_Functions
         Next
 
         ' The Substring cuts the trailing ", " left by the loop.
-        Return "Entry corrupted! {" & s.Substring(0, (s.Length - 2)) & "}"
+        Return "Entry corrupted! {" & s.Substring(0, Math.Max(0, s.Length - 2)) & "}"
 
     End Function
 
@@ -490,6 +490,11 @@ Partial Module mod_Functions
         End If
 
         g.Dispose()
+        oFont.Dispose()
+        bRect.Dispose()
+        If Not imgQR Is Nothing Then
+            imgQR.Dispose()
+        End If
 
         Return img
     End Function
