@@ -43,11 +43,11 @@ Partial Module mod_Functions
         ' just before the first dash is cut off as well, so "ADCs USI[2] - Module[1]" gives "ADCs
         ' USI[2]".
         sOLDFormNameBeforeUSI2_Module = sOLDFormName.Substring(0, sOLDFormName.IndexOf("-") - 1)                          'e.g "ADCs USI[2]-Module[1]"
-        sNEWFormNameBeforeUSI2_Module = sNEWFormName.Substring(0, sOLDFormName.IndexOf("-") - 1)                          'e.g "ADCs USI[2]-Module[1]"
+        sNEWFormNameBeforeUSI2_Module = sNEWFormName.Substring(0, sNEWFormName.IndexOf("-") - 1)                          'e.g "ADCs USI[2]-Module[1]"
         ' 8 and 11 are the lengths of "USI No.:" and "Module No.:". The two characters after each
         ' marker are kept as text, e.g. "USI No.:02" gives "02".
-        USI_No = sNEWFormName.Substring(sOLDFormName.IndexOf("USI No.:") + 8, 2)
-        Module_No = sNEWFormName.Substring(sOLDFormName.IndexOf("Module No.:") + 11, 2)
+        USI_No = sNEWFormName.Substring(sNEWFormName.IndexOf("USI No.:") + 8, 2)
+        Module_No = sNEWFormName.Substring(sNEWFormName.IndexOf("Module No.:") + 11, 2)
 
         ' Both collections are copied into String arrays, so every item must be a String. Any
         ' other item type fails at run time with an array type mismatch. An empty collection gives
