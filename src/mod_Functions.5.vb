@@ -53,8 +53,8 @@ Partial Module mod_Functions
 
                             End If
 
-                            ' Only one level inside a GroupBox is searched, and CheckBoxes inside
-                            ' a group box are not hooked. Of the ACU controls, only MuxControl and
+                            ' Only one level inside a GroupBox is searched.
+                            ' Of the ACU controls, only MuxControl and
                             ' ComparatorControl are hooked here.
                             If (TypeOf subCtrl Is System.Windows.Forms.GroupBox) Then
 
@@ -79,6 +79,11 @@ Partial Module mod_Functions
                                     ' Type = TextBox
                                     If (TypeOf subCtrlInGroup Is System.Windows.Forms.TextBox) Then
                                         AddHandler DirectCast(subCtrlInGroup, TextBox).TextChanged, _handler
+                                    End If
+
+                                    ' Type = CheckBox (Expand Controls ignored)
+                                    If (TypeOf subCtrlInGroup Is System.Windows.Forms.CheckBox) AndAlso Not subCtrlInGroup.Name.Contains("ExpandControl") Then
+                                        AddHandler DirectCast(subCtrlInGroup, CheckBox).CheckedChanged, _handler
                                     End If
 
                                 Next

@@ -45,10 +45,11 @@ Partial Module mod_Functions
                                 For Each xCtrlInUserControl As Control In ctrlInUserControl.Controls
                                     ' Custom controls inside a GroupBox lose the title-asterisk
                                     ' handler, not _handler. Other control types in the GroupBox,
-                                    ' apart from ComboBox, are left as they are.
+                                    ' apart from ComboBox and CheckBox, are left as they are.
                                     If TypeOf (xCtrlInUserControl) Is MuxControl Then RemoveHandler DirectCast(xCtrlInUserControl, MuxControl).evt_UserChangedControlSettings, AddressOf mod_Functions_SetAsteriskInFormTitelText
                                     If TypeOf (xCtrlInUserControl) Is ComparatorControl Then RemoveHandler DirectCast(xCtrlInUserControl, ComparatorControl).evt_UserChangedControlSettings, AddressOf mod_Functions_SetAsteriskInFormTitelText
                                     If TypeOf (xCtrlInUserControl) Is ComboBox Then RemoveHandler DirectCast(xCtrlInUserControl, ComboBox).SelectedIndexChanged, _handler
+                                    If TypeOf (xCtrlInUserControl) Is CheckBox Then If xCtrlInUserControl.Name.Contains("ExpandControl") = False Then RemoveHandler DirectCast(xCtrlInUserControl, CheckBox).CheckedChanged, _handler
 
                                     'Workaround für ungewollte Änderungen beim Laden der Controls
                                     '############################################################
