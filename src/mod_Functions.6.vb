@@ -257,7 +257,6 @@ Partial Module mod_Functions
                         Else
                             Frm.Enabled = bEnableTrue_DisableFalse
                         End If
-                        Frm.Enabled = bEnableTrue_DisableFalse
 
                         ' The cursor is set only once, at the first form that is not skipped. If
                         ' every open form is skipped, the cursor is not changed.
