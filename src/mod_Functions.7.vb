@@ -179,18 +179,17 @@ Partial Module mod_Functions
                     sModuleDayStringXX = "01"
                 End If
                 sModuleMonthStringXX = FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.sHWDate.Substring(2, 2)
-                ' The month uses the same bound as the day, 0 or above 31. Any value from 1 to 31
-                ' is passed on to Convert.ToDateTime.
-                If (Convert.ToInt32(sModuleMonthStringXX) = 0) Or (Convert.ToInt32(sModuleMonthStringXX) > 31) Then
+                ' A month of 0 or above 12 becomes "01". Any value from 1 to 12 is passed on to
+                ' the date.
+                If (Convert.ToInt32(sModuleMonthStringXX) = 0) Or (Convert.ToInt32(sModuleMonthStringXX) > 12) Then
                     sModuleMonthStringXX = "01"
                 End If
                 ' Only the last two characters are kept and prefixed with "20", so the year is
                 ' always 2000 to 2099. For example "15031999" gives 2099.
                 sModuleYearStringXX = csYearSeparator & mod_Functions_StringRight(FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.sHWDate, 2)
-                ' Convert.ToDateTime reads the string with the current culture's date order,
-                ' though it is built day first. For example "15/03/2012" parses as 15 March only
-                ' where the culture puts the day first.
-                FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).Connected.dtHWReleaseDate = Convert.ToDateTime(sModuleDayStringXX & csDaySeparator & sModuleMonthStringXX & csDaySeparator & sModuleYearStringXX)
+                ' The date is built from the numeric day, month and year, so "15032012" gives
+                ' 15 March 2012 whatever the current culture's date order.
+                FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).Connected.dtHWReleaseDate = New DateTime(Convert.ToInt32(sModuleYearStringXX), Convert.ToInt32(sModuleMonthStringXX), Convert.ToInt32(sModuleDayStringXX))
                 FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).Connected.iFWMajorRelease = Convert.ToInt32(FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_wFWMajorRelease, 16)
                 FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).Connected.iFWMinorRelease = Convert.ToInt32(FWMinor)
                 ' The FW major is written in decimal, followed by FWMinor. For example "05" with
@@ -205,11 +204,11 @@ Partial Module mod_Functions
                     sModuleDayStringXX = "01"
                 End If
                 sModuleMonthStringXX = FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.sFWDate.Substring(2, 2)
-                If (Convert.ToInt32(sModuleMonthStringXX) = 0) Or (Convert.ToInt32(sModuleMonthStringXX) > 31) Then
+                If (Convert.ToInt32(sModuleMonthStringXX) = 0) Or (Convert.ToInt32(sModuleMonthStringXX) > 12) Then
                     sModuleMonthStringXX = "01"
                 End If
                 sModuleYearStringXX = csYearSeparator & mod_Functions_StringRight(FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.sFWDate, 2)
-                FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).Connected.dtFWReleaseDate = Convert.ToDateTime(sModuleDayStringXX & csDaySeparator & sModuleMonthStringXX & csDaySeparator & sModuleYearStringXX)
+                FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).Connected.dtFWReleaseDate = New DateTime(Convert.ToInt32(sModuleYearStringXX), Convert.ToInt32(sModuleMonthStringXX), Convert.ToInt32(sModuleDayStringXX))
                 ' True means class, subclass and hardware matched some entry, even if the firmware
                 ' did not. Only the first such entry i drives this block; later entries are
                 ' reached only through the inner loops. With no match the function returns False
