@@ -66,7 +66,7 @@ Partial Module mod_Functions
                 sRichTextBoxMDSContent = sRichTextBoxMDSContent & "---------------------------------------------" & vbNewLine
 
                 sRichTextBoxMDSContent = sRichTextBoxMDSContent & "User/PCA required sub class                 : " & FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MinRequirementsForPCA.iModuleSubClass.ToString("00") & vbNewLine
-                sRichTextBoxMDSContent = sRichTextBoxMDSContent & "Configuration file required module class    : " & FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).RequirementsByConfigFile.iModuleSubClass.ToString("00") & vbNewLine
+                sRichTextBoxMDSContent = sRichTextBoxMDSContent & "Configuration file required sub class       : " & FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).RequirementsByConfigFile.iModuleSubClass.ToString("00") & vbNewLine
                 sRichTextBoxMDSContent = sRichTextBoxMDSContent & "---------------------------------------------" & vbNewLine
 
                 ' ToString("0.0") follows the current culture, so a comma separator is replaced.
@@ -390,11 +390,11 @@ Partial Module mod_Functions
             ' dot. An empty string throws from Substring.
             sTextboxContent = sTextboxContent & "USI             (h): " & FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_wUSI.Substring(0, 1) &
                               "." & mod_Functions_StringRight(FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_wUSI, 1) & sNewline
-            ' The raw string is printed first, then converted with Convert.ToInt32 without a base,
-            ' which parses it as base 10, before the lookup.
+            ' The raw string is printed first, then converted with Convert.ToInt32 from base 16,
+            ' like the release fields above, before the lookup.
             sTextboxContent = sTextboxContent & "DeviceMaxSpeed  (h): " & FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_bDeviceMaxSpeed & " => max. bit rate : " &
                               mod_Functions_DefinitionDeviceMaxSpeed(
-                                  System.Convert.ToInt32(FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_bDeviceMaxSpeed)) &
+                                  System.Convert.ToInt32(FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_bDeviceMaxSpeed, 16)) &
                               sNewline
             ' This shows the raw MDS attribute word, which is distinct from the iAttributes flags
             ' used for the report text.
