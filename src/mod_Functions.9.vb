@@ -218,8 +218,6 @@ Partial Module mod_Functions
         FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.sDescription = ""
         FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.s_INmbsOfFSPs = ""
 
-        FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).iAttributes = 0
-
     End Sub
 
 #End Region
