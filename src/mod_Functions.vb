@@ -115,7 +115,7 @@ Partial Module mod_Functions
         Dim controlHost As Control
         Dim controlDescendant As Control
 
-        bReturnValue = False
+        bReturnValue = True
 
         tabSlave = mod_Functions_FormSelect(iUSINr, iModuleNr)
 
@@ -187,9 +187,9 @@ Partial Module mod_Functions
                 Next
             End If
         Next
-        ' The returned value comes from this call alone. The SPI pass result is overwritten, and
+        ' The returned value combines this call with the SPI pass result, and
         ' this call still runs when the SPI list is empty.
-        bReturnValue = mod_Functions_PerformTheActualModuleMigration(ModuleListWhichMustBeTreatedNormally, tabMaster, tabSlave, frmProgressBar, sReturnMsg)
+        bReturnValue = mod_Functions_PerformTheActualModuleMigration(ModuleListWhichMustBeTreatedNormally, tabMaster, tabSlave, frmProgressBar, sReturnMsg) And bReturnValue
 
         Return bReturnValue
     End Function
