@@ -89,6 +89,7 @@ Module mod_General
 
             ' The handle from ToHfont must be freed with DeleteObject, and the DC is released
             ' before the Graphics is disposed.
+            SelectObject(dc, oldFont)
             DeleteObject(pFont)
             g.ReleaseHdc(dc)
             g.Dispose()
