@@ -24,7 +24,7 @@ Module mod_Strings
     Friend Function mod_Strings_CheckAndFormatValue(ByVal sText As String,
                                             ByVal dMaxValue As Double, ByVal dMinValue As Double,
                                             Optional ByVal sErrorText As String = "The value must not",
-                                            Optional ByVal sUnit As String = "V", Optional ByVal sNumberFormat As String = "0,00",
+                                            Optional ByVal sUnit As String = "V", Optional ByVal sNumberFormat As String = "0.00",
                                             Optional ByVal sControlName As String = "Value check failed",
                                             Optional ByVal bSuppressShowMsg As Boolean = False) As String
 
@@ -32,9 +32,9 @@ Module mod_Strings
         ' formatted, with no message and no check against dMinValue.
         If sText <> String.Empty Then
             Dim dValue As Double
-            ' Parsing uses the current culture, so this only yields the intended value where ","
-            ' is the decimal separator. For example, "1.5" becomes "1,5", which reads as 1.5.
-            sText = sText.Replace(".", ",") 'replace windows regional settings
+            ' Parsing uses the current culture, so both "." and "," are mapped to its decimal
+            ' separator first. For example, "1.5" and "1,5" both read as 1.5.
+            sText = sText.Replace(".", ",").Replace(",", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator) 'replace windows regional settings
             If Double.TryParse(sText, dValue) Then
                 If Convert.ToDouble(sText) > dMaxValue Then 'value exceeds maximum value
                     If Not bSuppressShowMsg Then
