@@ -22,7 +22,7 @@ Module mod_USIDecoder
             ' USI and module are each one hex digit (0 to 15), taken from characters 2 and 3.
             iUSI = CType(Val("&H" & Mid(sDataToBeDecoded, 2, 1)), Int16)
             iModule = CType(Val("&H" & Mid(sDataToBeDecoded, 3, 1)), Int16)
-            ' In ACK and NAK replies the opcode is characters 5-6. For example, "0A" gives 10.
+            ' In ACK replies the opcode is characters 5-6. For example, "0A" gives 10.
             iOPCode = CType(Val("&H" & Mid(sDataToBeDecoded, 5, 2)), Int32)
             ' Only an ACK for USI 0, module 0, opcode 10 settles a pending command.
             If iUSI = 0 And iModule = 0 And iOPCode = 10 Then
@@ -34,11 +34,12 @@ Module mod_USIDecoder
                 End If
             End If
         ElseIf InStr(Left(sDataToBeDecoded, 6), ChrW(21)) >= 1 Then
-            ' NAK reply: characters 5-6 carry the error code rather than an opcode.
+            ' NAK reply: characters 5-6 carry the error code rather than an opcode, so a NAK from
+            ' USI 0, module 0 is taken as the answer to the pending command.
             iUSI = CType(Val("&H" & Mid(sDataToBeDecoded, 2, 1)), Int16)
             iModule = CType(Val("&H" & Mid(sDataToBeDecoded, 3, 1)), Int16)
             Dim iValue As Int32 = CType(Val("&H" & Mid(sDataToBeDecoded, 5, 2)), Int32)
-            If iUSI = 0 And iModule = 0 And iOPCode = 10 Then
+            If iUSI = 0 And iModule = 0 Then
                 If ProjectWideVariables.iSendingCommmandToMFU And 16 Then
                     ProjectWideVariables.iSendingCommmandToMFU = ProjectWideVariables.iSendingCommmandToMFU And Not 16
                     ProjectWideVariables.iSendingCommmandToMFU = ProjectWideVariables.iSendingCommmandToMFU Or 64
