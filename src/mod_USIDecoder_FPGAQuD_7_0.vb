@@ -87,27 +87,27 @@ Module mod_USIDecoder_FPGAQuD_7_0
                 ' 32768, and 32768 * 20 / 65535 gives 10.000 V. A message shorter than 21
                 ' characters leaves an empty or truncated field here, which Val reads as a smaller
                 ' number instead of raising an error.
-                dSubString_Value = Val("&H" & Mid(sDataToBeDecoded, 6, 4)) * (20 / (2 ^ 16 - 1))
+                dSubString_Value = (CLng(Val("&H" & Mid(sDataToBeDecoded, 6, 4))) And &HFFFFL) * (20 / (2 ^ 16 - 1))
                 ' The first field holds the highest channel, so CH4 is filled first and CH1 last.
                 ' FSP063 uses the same order for CH8 down to CH5.
                 IncomingCallTypeForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH4.Text = Format(dSubString_Value, "0.000") & "V"
-                dSubString_Value = Val("&H" & Mid(sDataToBeDecoded, 10, 4)) * (20 / (2 ^ 16 - 1))
+                dSubString_Value = (CLng(Val("&H" & Mid(sDataToBeDecoded, 10, 4))) And &HFFFFL) * (20 / (2 ^ 16 - 1))
                 IncomingCallTypeForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH3.Text = Format(dSubString_Value, "0.000") & "V"
-                dSubString_Value = Val("&H" & Mid(sDataToBeDecoded, 14, 4)) * (20 / (2 ^ 16 - 1))
+                dSubString_Value = (CLng(Val("&H" & Mid(sDataToBeDecoded, 14, 4))) And &HFFFFL) * (20 / (2 ^ 16 - 1))
                 IncomingCallTypeForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH2.Text = Format(dSubString_Value, "0.000") & "V"
-                dSubString_Value = Val("&H" & Mid(sDataToBeDecoded, 18, 4)) * (20 / (2 ^ 16 - 1))
+                dSubString_Value = (CLng(Val("&H" & Mid(sDataToBeDecoded, 18, 4))) And &HFFFFL) * (20 / (2 ^ 16 - 1))
                 IncomingCallTypeForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH1.Text = Format(dSubString_Value, "0.000") & "V"
 
 
             Case mod_Convert_FSPStringIntoInteger("FSP063_OnBoard_ADC7606_CH5_CH8")
 
-                dSubString_Value = Val("&H" & Mid(sDataToBeDecoded, 6, 4)) * (20 / (2 ^ 16 - 1))
+                dSubString_Value = (CLng(Val("&H" & Mid(sDataToBeDecoded, 6, 4))) And &HFFFFL) * (20 / (2 ^ 16 - 1))
                 IncomingCallTypeForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH8.Text = Format(dSubString_Value, "0.000") & "V"
-                dSubString_Value = Val("&H" & Mid(sDataToBeDecoded, 10, 4)) * (20 / (2 ^ 16 - 1))
+                dSubString_Value = (CLng(Val("&H" & Mid(sDataToBeDecoded, 10, 4))) And &HFFFFL) * (20 / (2 ^ 16 - 1))
                 IncomingCallTypeForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH7.Text = Format(dSubString_Value, "0.000") & "V"
-                dSubString_Value = Val("&H" & Mid(sDataToBeDecoded, 14, 4)) * (20 / (2 ^ 16 - 1))
+                dSubString_Value = (CLng(Val("&H" & Mid(sDataToBeDecoded, 14, 4))) And &HFFFFL) * (20 / (2 ^ 16 - 1))
                 IncomingCallTypeForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH6.Text = Format(dSubString_Value, "0.000") & "V"
-                dSubString_Value = Val("&H" & Mid(sDataToBeDecoded, 18, 4)) * (20 / (2 ^ 16 - 1))
+                dSubString_Value = (CLng(Val("&H" & Mid(sDataToBeDecoded, 18, 4))) And &HFFFFL) * (20 / (2 ^ 16 - 1))
                 IncomingCallTypeForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH5.Text = Format(dSubString_Value, "0.000") & "V"
 
             Case mod_Convert_FSPStringIntoInteger("FSP064_ADC128S022_CH0_CH3")
