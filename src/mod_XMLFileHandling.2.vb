@@ -35,6 +35,9 @@ Partial Module mod_XMLFileHandling
 
         'Save a current backup file
         If mod_XMLHandling_BackupFile(sXREPFile_PathAndName) = False Then
+            If (ProjectWideVariables.iStatusFlags_ReadingMDS And 64) = 0 Then
+                mod_Functions_Form_EnableTrue_DisableFalse(True)
+            End If
             Return
         End If
 
@@ -315,7 +318,7 @@ Partial Module mod_XMLFileHandling
         ' A legacy extension is converted so the file is saved in the new format. For example,
         ' "Unit.XPC3" becomes "Unit.xpc7".
         If sXPC7File_PathAndName.ToLower.Contains(".xpc3") Then
-            sXPC7File_PathAndName = Regex.Replace(sXPC7File_PathAndName, ".xpc3", ".xpc7", RegexOptions.IgnoreCase)
+            sXPC7File_PathAndName = Regex.Replace(sXPC7File_PathAndName, "\.xpc3$", ".xpc7", RegexOptions.IgnoreCase)
         End If
 
         ' A backup is made only for .xpc7 paths, and this includes converted .xpc3 paths. Any
