@@ -1445,13 +1445,13 @@ Partial Module mod_XMLFileHandling
                                             If (CType(c1, ACU_Controls.SerialCom).piMco_SerialComSendMuxSelectedIndex >= 0) Then
                                                 mod_XMLHandling_Write_STRING_ValueIntoXMLFile("psMco_SerialComSendMuxSelectedItem", CType(c1, ACU_Controls.SerialCom).psMco_SerialComSendMuxSelectedItem.ToString)
                                             Else
-                                                mod_XMLHandling_Write_STRING_ValueIntoXMLFile("psMcuo_SerialComSendMuxSelectedItem", "")
+                                                mod_XMLHandling_Write_STRING_ValueIntoXMLFile("psMco_SerialComSendMuxSelectedItem", "")
                                             End If
                                             mod_XMLHandling_Write_INT____ValueIntoXMLFile("piMco_SerialComRcvdMuxSelectedIndex", CType(c1, ACU_Controls.SerialCom).piMco_SerialComRcvdMuxSelectedIndex)
                                             If (CType(c1, ACU_Controls.SerialCom).piMco_SerialComRcvdMuxSelectedIndex >= 0) Then
                                                 mod_XMLHandling_Write_STRING_ValueIntoXMLFile("psMco_SerialComRcvdMuxSelectedItem", CType(c1, ACU_Controls.SerialCom).psMco_SerialComRcvdMuxSelectedItem.ToString)
                                             Else
-                                                mod_XMLHandling_Write_STRING_ValueIntoXMLFile("psMcuo_SerialComRcvdMuxSelectedItem", "")
+                                                mod_XMLHandling_Write_STRING_ValueIntoXMLFile("psMco_SerialComRcvdMuxSelectedItem", "")
                                             End If
                                             mod_XMLHandling_Write_DBL____ValueIntoXMLFile("pdtbo_BitLength", CType(c1, ACU_Controls.SerialCom).pdtbo_BitLength)
                                             .WriteEndElement()
