@@ -116,7 +116,8 @@ Partial Module mod_XMLFileHandling
 
         If File.Exists(sXTSTFile_PathAndName) Then
             bProgressBarClosedManually = False
-            Using frm_ProgressBar_evts As New frm_ProgressBar(New ProgressBarEventArgs(2, "Please wait while loading .xtst file. This may take several seconds.", 0, 0, "elements", True, True), 0, 0)
+            frm_ProgressBar_evts = New frm_ProgressBar(New ProgressBarEventArgs(2, "Please wait while loading .xtst file. This may take several seconds.", 0, 0, "elements", True, True), 0, 0)
+            Using frm_ProgressBar_evts
 
                 ' Re-enabled at Quick_Exit on every path.
                 mod_Functions.mod_Functions_Form_EnableTrue_DisableFalse(False)
@@ -143,6 +144,7 @@ Partial Module mod_XMLFileHandling
                                     ' The reader is not part of the Using, so it is closed here.
                                     ' Leaving the Using by GoTo still disposes the progress form.
                                     .Close()
+                                    bLoadCorrectly = False
                                     GoTo Quick_Exit
                                 End If
                             End If
@@ -308,6 +310,10 @@ Quick_Exit:
                 Else
                     ' Something went wrong, do not load the file
                     sTempFilePathAndName = String.Empty
+                    mod_Variables.ProjectWideVariables.bCurrentlyLoadingFile = False
+                    Dim sMessage As String = "The .xrep file (" & Path.GetFileName(sXREPFile_PathAndName) & ") could not be read." & vbNewLine
+                    sMessage &= "The currently open configuration has not been changed."
+                    ShowMessage.ShowMessage.ShowMsg(sMessage, ShowMessage.ShowMsgImage.mcCRITICAL, "File not readable", "Microsoft Sans Serif", 8)
                     ' The path is cleared so nothing is deleted later. The jump also skips the
                     ' progress form, which does not exist yet.
                     GoTo Quick_Exit_Without_Deletion_Of_The_Temp_File
