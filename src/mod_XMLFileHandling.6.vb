@@ -74,10 +74,9 @@ Partial Module mod_XMLFileHandling
         ElseIf sOldControlName = "cbo_ADCAvererageDetermination" Then
             Return "cbo_ADCAverageDetermination"
         ElseIf sOldControlName = "chk_ADCRefreshGaugeableValues" Then
-            ' A single call applies only one rename. The result here is itself matched by the
-            ' Contains branch above, so a second call would turn it into
-            ' "chk_ADCCalibrationLiveView".
-            Return "chk_ADCCalibrationRefreshGaugeableValues"
+            ' This earlier name goes straight to the current name, as the Contains branch above
+            ' does for "chk_ADCCalibrationRefreshGaugeableValues".
+            Return "chk_ADCCalibrationLiveView"
         ElseIf sOldControlName = "chk_RefreshGaugeableValues" Then
             Return "chk_LiveView"
         ElseIf sOldControlName = "EnvironmentRefresh" Or sOldControlName = "chk_EnvironmentRefreshGaugeableValues" Or sOldControlName = "chk_EnvironmentData_RefreshGaugeableValues" Then
@@ -93,10 +92,8 @@ Partial Module mod_XMLFileHandling
         ElseIf sOldControlName = "WaterFlowRefresh" Or sOldControlName = "chk_WaterFlowRefreshGaugeableValues" Then
             Return "chk_WaterFlowLiveView"
         ElseIf sOldControlName = "ADCRefreshActive" Then
-            ' This chains the same way. "ADCRefreshActive" gives "chk_ADCRefreshGaugeableValues"
-            ' on the first call, "chk_ADCCalibrationRefreshGaugeableValues" on a second and
-            ' "chk_ADCCalibrationLiveView" on a third.
-            Return "chk_ADCRefreshGaugeableValues"
+            ' This oldest name also goes straight to "chk_ADCCalibrationLiveView" in one call.
+            Return "chk_ADCCalibrationLiveView"
         ElseIf sOldControlName = "TempControlRefresh" Or sOldControlName = "chk_TemperaturesRefreshGaugeableValues" Then
             Return "chk_TemperaturesLiveView"
         ElseIf sOldControlName = "IC_Haus_Refresh" Or sOldControlName = "chk_ICJXRefreshGaugeableValues" Then
