@@ -51,9 +51,10 @@ Partial Module mod_XMLFileHandling
         Dim bFileIsDecrypted As Boolean = False
         Dim sDecryptedFilePathAndName As String = String.Empty
         Dim sPartOfDecryptedFile As String = String.Empty
+        Dim bElementContentRead As Boolean = False
 
         If System.IO.File.Exists(sXREPPathAndFileName) Then
-            For Each sLineReadXREP As String In System.IO.File.ReadAllLines(ProjectWideVariables.sXREPFile_PathAndName)
+            For Each sLineReadXREP As String In System.IO.File.ReadAllLines(sXREPPathAndFileName)
                 If sLineReadXREP.Contains("PowerConfigAdvanced_ReportFile_XREP") Or sLineReadXREP.Contains("Power_Config_Advanced_Configuration_Report_File") Then
                     bXREPFromApplicationOrNot = False
                     'It's a decrypted File!
@@ -101,7 +102,10 @@ Partial Module mod_XMLFileHandling
                 With xmlReader_local
                     Do While Not .EOF
 
-                        .Read()
+                        If Not bElementContentRead Then
+                            .Read()
+                        End If
+                        bElementContentRead = False
                         ' Matching uses the name returned by
                         ' mod_XMLHandling_MigrateControlAndOrElementNames, not the raw .Name.
                         sCurrentXMLElementName = mod_XMLHandling_MigrateControlAndOrElementNames(.Name, 0)
@@ -112,8 +116,10 @@ Partial Module mod_XMLFileHandling
                                 ' Any element whose name contains "ModuleType_" counts as a
                                 ' module. Its position in order of appearance is the index that
                                 ' pairs it with the release and serial lists below.
+                                bElementContentRead = True
                                 If sCurrentXMLElementName.Contains("ModuleType_") Then
                                     lstOfAllFoundModules.Add(sCurrentXMLElementName)
+                                    bElementContentRead = False
                                 ElseIf sCurrentXMLElementName = "wFWMajorRelease_MDS" Or (sCurrentXMLElementName = "iFWMajorRelease" And Not bXREPFromPCAPPortalExportOrNot) Then
                                     lstOfAllFoundModulesMajorReleaseNumbers.Add(.ReadElementContentAsString)
 
@@ -182,6 +188,8 @@ Partial Module mod_XMLFileHandling
                                     strctAdditonalInfoFromXREPFileForPDFReport.sFileDate = .ReadElementContentAsString
                                 ElseIf sCurrentXMLElementName = "FileTime" Then
                                     strctAdditonalInfoFromXREPFileForPDFReport.sFileTime = .ReadElementContentAsString
+                                Else
+                                    bElementContentRead = False
                                 End If
                         End Select
                     Loop
@@ -193,6 +201,12 @@ Partial Module mod_XMLFileHandling
                     xmlReader_local = Nothing
                 End With
             Catch eException As Exception
+                If xmlReader_local IsNot Nothing Then
+                    xmlReader_local.Close()
+                End If
+                If sPartOfDecryptedFile <> String.Empty Then
+                    System.IO.File.Delete(sPartOfDecryptedFile)
+                End If
                 ShowMsg(eException, String.Empty, msgtyp_Critical)
                 Return False
             End Try
