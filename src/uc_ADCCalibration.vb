@@ -686,7 +686,7 @@ Friend Class uc_ADCCalibration
             oStreamWriter.Write("ValueInV" + vbNewLine)
             For i = 0 To MyListOfValues.Count - 1
                 oStreamWriter.Write(i.ToString("000000") + ";")
-                oStreamWriter.Write(mod_Convert_LongToHexString(Convert.ToInt64(i), 8) + "H;")
+                oStreamWriter.Write(mod_Convert_LongToHexString(MyListOfValues(i), 8) + "H;")
                 ' The voltage column is the count times the LSB. Example: 7626007 counts is
                 ' written as 10.000000.
                 oStreamWriter.Write((MyListOfValues(i) * cdAD7634LSB_24Bits22V).ToString("00.000000") + vbNewLine)
@@ -974,7 +974,7 @@ Friend Class uc_ADCCalibration
                     ' The ready flag is bit 0 of the second character of the reply.
                     Case mod_Convert_FSPStringIntoInteger(Me.sFSPxxx_FSPImageStatus)
                         'Check whether bit0 is set
-                        bFSPxxx_FSPImageStatus_Bit0_FSPImgReady = mod_Functions_CheckIfSpecificBitIsSet(Convert.ToUInt64(e.sData.Substring(1, 1)), 0)
+                        bFSPxxx_FSPImageStatus_Bit0_FSPImgReady = mod_Functions_CheckIfSpecificBitIsSet(Convert.ToUInt64(e.sData.Substring(1, 1), 16), 0)
 
                     Case mod_Convert_FSPStringIntoInteger(Me.sFSPxxx_ADCConfiguration)
                         ' This reverses ADCConfiguration_SetGet_AverageDeterminationInfo. The
@@ -1804,6 +1804,8 @@ Friend Class uc_ADCCalibration
                             ' Done and ReturnToIdle, one tick each.
                             Case enum_ADCCalibrationState.Aborted
                                 iProgramFlashState = enum_ProgFlashState.Idle
+                                iProgramFlashWriteContentState = enum_ProgFlashWriteContentState.Idle
+                                iProgramFlashWriteContentNextState = enum_ProgFlashWriteContentState.Idle
 
                                 iADCCalibrationState = enum_ADCCalibrationState.Done
                             Case enum_ADCCalibrationState.Done
