@@ -458,7 +458,7 @@ Partial Class uc_ADCCalibration_16Bits
     Private Sub tbo_ReferenceVoltage_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbo_ReferenceVoltage.Leave
         If bParentFormCompletelyLoaded And bUserControlCompletelyLoaded Then
             ' Limits are 2 and -2 V, formatted to two decimals.
-            tbo_ReferenceVoltage.Text = mod_Strings_CheckAndFormatValue(tbo_ReferenceVoltage.Text, 2, -2, "The ""Reference voltage"" must not", "V", "0.00", tbo_CurrentOffset.Name & "-" & mod_Functions_StringRight(tbo_ReferenceVoltage.Name, tbo_ReferenceVoltage.Name.Length - 4), False)
+            tbo_ReferenceVoltage.Text = mod_Strings_CheckAndFormatValue(tbo_ReferenceVoltage.Text, 2, -2, "The ""Reference voltage"" must not", "V", "0.00", Me.Name & "-" & mod_Functions_StringRight(tbo_ReferenceVoltage.Name, tbo_ReferenceVoltage.Name.Length - 4), False)
         End If
     End Sub
 
