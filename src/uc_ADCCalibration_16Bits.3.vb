@@ -168,7 +168,7 @@ Partial Class uc_ADCCalibration_16Bits
 
             For iCounter As Integer = 0 To lst_lMeassuredValuesToSaven.Count - 1
                 streamFileWriter.Write(iCounter.ToString("000000") & ";")
-                streamFileWriter.Write(mod_Convert_LongToHexString(CLng(iCounter), 8) & "H;")
+                streamFileWriter.Write(mod_Convert_LongToHexString(CLng(lst_lMeassuredValuesToSaven.Item(iCounter)), 8) & "H;")
                 ' Stored counts times LSB. Example: 3277 counts is written as "01.000061".
                 streamFileWriter.Write((lst_lMeassuredValuesToSaven.Item(iCounter) * cdADC_LSB).ToString("00.000000") & vbNewLine)
             Next iCounter
@@ -452,7 +452,7 @@ Partial Class uc_ADCCalibration_16Bits
                         tbo_CurrentGain.Text = dTmpGain.ToString("00.000000")
                         tbo_CurrentGain.BackColor = ProjectWideConstants.cColorBackUnchanged
 
-                        dTmpGain = Convert.ToInt32(e.sData.Substring(4, 4), 16) * cdADC_LSB
+                        dTmpGain = Convert.ToInt16(e.sData.Substring(4, 4), 16) * cdADC_LSB
                         tbo_CurrentOffset.Text = dTmpGain.ToString("00.000000")
                         tbo_CurrentOffset.BackColor = ProjectWideConstants.cColorBackUnchanged
 
