@@ -71,6 +71,9 @@ Namespace Power_Config_Advanced
                             ' Keeps the state that timed out so the abort message can name it.
                             iSomethingWentWrongInADCCalibrationState = iADCCalibrationState
 
+                            ' Restores the limit doubled when the stream was requested.
+                            If iADCCalibrationState = enum_ADCCalibrationState.mHighSpeedStream_Wait Then iSomethingWrongTimerMax >>= 1
+
                             ' Something went wrong
                             iADCCalibrationState = enum_ADCCalibrationState.mEnd_SomethingWentWrong
 
