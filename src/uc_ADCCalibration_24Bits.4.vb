@@ -156,9 +156,9 @@ Partial Class uc_ADCCalibration_24Bits
     End Sub
 
     Private Sub tbo_ChipAveragingDetermination_Leave(sender As Object, e As EventArgs) Handles tbo_ChipAveragingDetermination.Leave
-        Dim d As Double = Convert.ToDouble(tbo_ChipAveragingDetermination.Text)
         tbo_ChipAveragingDetermination.Text = mod_Strings_CheckAndFormatValue(tbo_ChipAveragingDetermination.Text, 65535, 1, _
                                                                              "The chip averaging must not", "", "0", mod_Functions_StringRight(tbo_ChipAveragingDetermination.Name, tbo_ChipAveragingDetermination.Name.Length - 4), False)
+        Dim d As Double = Convert.ToDouble(tbo_ChipAveragingDetermination.Text)
 
         If CheckRatioOfExtTimeBasePeriodToChipAveragingDetermination(tbo_ChipAveragingDetermination) Then
             sMem_tbo_ChipAveragingDetermination = tbo_ChipAveragingDetermination.Text
@@ -286,7 +286,7 @@ Partial Class uc_ADCCalibration_24Bits
             sWriter.Write("ValueInV" & vbNewLine)
             For i As Integer = 0 To lst.Count - 1
                 sWriter.Write(i.ToString("000000") & ";")
-                sWriter.Write(mod_Convert_LongToHexString(CLng(i), 8) & "H;")
+                sWriter.Write(mod_Convert_LongToHexString(lst(i), 8) & "H;")
                 ' Each value is scaled by the LSB constant and formatted with the current
                 ' culture's decimal separator.
                 sWriter.Write((lst(i) * cdLTC2380LSB_24Bits22V).ToString("00.000000") & vbNewLine)
@@ -387,10 +387,9 @@ Partial Class uc_ADCCalibration_24Bits
                 End If
             ElseIf tbo.Name = "tbo_ExtTimeBasePeriod" Then
                 If d < Convert.ToInt32(tbo_ChipAveragingDetermination.Text) * 100 Then
-                    ' Integer division rounds half to even before subtracting 1. A period of 350
-                    ' gives 3, 500 gives 4 and 100 gives 0. The result 0 makes
-                    ' FSPxxx_OnChipADCScale_Calc show "0" and return 0.
-                    Dim dTarget As Integer = (CInt(CInt(d) / 100) - 1)
+                    ' Integer division truncates, so the result is the largest averaging that
+                    ' fits the period. A period of 350 gives 3, 500 gives 5 and 100 gives 1.
+                    Dim dTarget As Integer = (CInt(d) \ 100)
                     If Not Parent Is Nothing Then
                         If TypeOf Parent Is TabPage Then
                             Dim sParent As String = Parent.Name
