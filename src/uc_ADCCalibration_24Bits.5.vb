@@ -190,7 +190,7 @@ Partial Class uc_ADCCalibration_24Bits
 
                 ' The span is shown in µV and in LSB steps. Two LSB gives about 2.62 µV, shown as
                 ' "03", and "2.0".
-                Dim DiffTextObj As New TextObj("Difference: " + ((dMax - dMin) * 1000000).ToString("00") + "µV " + ((dMax - dMin) / cdLTC2380LSB_24Bits22V).ToString("0.0") + "24 bits lsb", 0.01, 0.17, CoordType.ChartFraction)
+                Dim DiffTextObj As New TextObj("Difference: " + ((dMax - dMin) * 1000000).ToString("00") + "µV " + ((dMax - dMin) / cdLTC2380LSB_24Bits22V).ToString("0.0") + " 24 bits lsb", 0.01, 0.17, CoordType.ChartFraction)
 
                 DiffTextObj.Location.AlignH = AlignH.Left  'left justify the text
                 DiffTextObj.Location.AlignV = AlignV.Bottom     'bottom align the text
@@ -311,7 +311,7 @@ Partial Class uc_ADCCalibration_24Bits
                     Case 18
                         Me.sFSP018_DataStorageCfg_Data = e.sData
                     Case mod_Convert_FSPStringIntoInteger(sFSPxxx_FSPImageStatus)
-                        Me.bFSPxxx_FSPImageStatus_Bit0_FSPImgReady = mod_Functions_CheckIfSpecificBitIsSet(Convert.ToUInt64(e.sData.Substring(1, 1)), 0) 'Check if Bit 0 =1 (0 = invalid; 1 = ready)
+                        Me.bFSPxxx_FSPImageStatus_Bit0_FSPImgReady = mod_Functions_CheckIfSpecificBitIsSet(Convert.ToUInt64(e.sData.Substring(1, 1), 16), 0) 'Check if Bit 0 =1 (0 = invalid; 1 = ready)
 
                     Case mod_Convert_FSPStringIntoInteger(Me.sFSPxxx_ADCConfiguration)
                         ' This is the layout built in
