@@ -227,7 +227,7 @@ Partial Class uc_ADCCalibration_24Bits
                                 ' set write mode {NOTHING} - otherwise the FLASH will be overwritten!!!
                                 RaiseEvent evt_WriteIntoUSBSendBuffer(Me, New USICommunication("WR", iParentUSINr, iParentModuleNr, sFSPxxx_FSPImageGenerator, "000001"))
 
-                                iProgramFlashState = enum_ProgFlashState.stProgFlash_WaitForToggleBit
+                                iProgramFlashState = enum_ProgFlashState.stProgFlash_ReadInToggleBitForImageReadiness
                                 iProgramFlashNextState = enum_ProgFlashState.stProgFlash_FinalSetImgGeneratorToZero
 
                             ' The timer is stopped around every modal message box. A Windows Forms
@@ -263,6 +263,7 @@ Partial Class uc_ADCCalibration_24Bits
 
                             Case enum_ProgFlashState.stProgFlash_Abort
 
+                                iProgramFlashWriteContentState = enum_ProgFlashWriteContentState.stIdle
                                 iProgramFlashState = enum_ProgFlashState.stProgFlash_Init
 
                             Case enum_ProgFlashState.stProgFlash_FinalSetImgGeneratorToZero
@@ -908,6 +909,8 @@ Color.Black, Color.Blue, "00.000000", "V")
 
                             Case enum_ADCCalibrationState.ADCCal_DecodeAndStoreOffsetMeasurement
 
+                                lADCOffset = 0
+
                                 ' here we get the high speed stream and extract it into a long list. The list represents the individual data points.
                                 Do Until sMFU_FSP225_SWHighSpeedStreamSynchronized_Data.Length < 8
 
@@ -1045,6 +1048,8 @@ Color.Black, Color.Blue, "00.000000", "V")
                                 ' value), and the reference is divided by 11 before scaling.
                                 ' Example: a reference of 5.5 V gives 4194303.5 expected counts.
                                 Dim dReferenceVoltageExpectedValue As Double = (mod_Convert_StringToDouble(tbo_ReferenceVoltage.Text) / 11) * 8388607
+
+                                lADCGain = 0
 
                                 Do Until sMFU_FSP225_SWHighSpeedStreamSynchronized_Data.Length < 8
 
@@ -1397,6 +1402,7 @@ Color.Black, Color.Blue, "00.000000", "V")
 
                                 ' set programming flash state to init
                                 iProgramFlashState = enum_ProgFlashState.stIdle
+                                iProgramFlashWriteContentState = enum_ProgFlashWriteContentState.stIdle
                                 iADCCalibrationState = enum_ADCCalibrationState.ADCCal_ReadConfigurationAndClearSelectionBits_Init
                                 iADCCalibrationState = enum_ADCCalibrationState.ADCCal_StopADCCalibration
 
