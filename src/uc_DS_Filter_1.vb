@@ -272,8 +272,11 @@ Partial Public Class uc_DS_Filter_1
             End If
 
         Catch ex As Exception
-            ' Any failure while building the graph ends with this same message.
-            Call ShowMsg("No measurement has yet been carried out for the selection made.")
+            ' Any failure while building the graph clears the pane and shows the error.
+            zgc_ZedGraphControl.GraphPane.CurveList.Clear()
+            zgc_ZedGraphControl.GraphPane.GraphObjList.Clear()
+            zgc_ZedGraphControl.Invalidate()
+            Call ShowMsg(ex)
         End Try
 
     End Sub
@@ -311,7 +314,7 @@ Partial Public Class uc_DS_Filter_1
 
     Private Sub btn_WriteMeasuredValuesIntoCSVFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_WriteMeasuredValuesIntoCSVFile.Click
         Dim sfd As New SaveFileDialog()
-        Dim sw As System.IO.StreamWriter
+        Dim sw As System.IO.StreamWriter = Nothing
 
         Try
             ' Default folder under the user's Documents folder, created on first use.
@@ -354,7 +357,7 @@ Partial Public Class uc_DS_Filter_1
                 sw.Flush()
                 sw.Close()
 
-                mod_Variables.ProjectWideVariables.sMeasuredADCValuesFile_Path = IO.Path.GetDirectoryName(sfd.FileName)
+                mod_Variables.ProjectWideVariables.sDataStorageValuesFile_Path = IO.Path.GetDirectoryName(sfd.FileName)
 
                 Call ShowMsg("The data has been saved successfully.", ShowMsgImage.Information, "Data saved in file")
             End If
@@ -362,6 +365,8 @@ Partial Public Class uc_DS_Filter_1
         Catch ex As Exception
             Call ShowMsg(ex)
 
+        Finally
+            If sw IsNot Nothing Then sw.Dispose()
         End Try
 
     End Sub
