@@ -345,9 +345,9 @@ Partial Friend Class uc_DS_Filter_2
             Next
 
         Catch ex As Exception
-            ' Any exception while building the charts ends the loop and shows this one message.
+            ' Any exception while building the charts ends the loop and shows its error message.
             ' Channels not yet drawn keep their old charts.
-            ShowMessage.ShowMessage.ShowMsg("No measurement has yet been carried out for the selection made.", ShowMessage.ShowMsgImage.Info)
+            ShowMessage.ShowMessage.ShowMsg(ex)
 
         End Try
 
@@ -410,15 +410,15 @@ Partial Friend Class uc_DS_Filter_2
                 End If
 
                 'Write the values currently shown in the histograms into a CSV file.
-                Dim myFile As IO.StreamWriter = IO.File.CreateText(SaveFD.FileName)
+                Using myFile As IO.StreamWriter = IO.File.CreateText(SaveFD.FileName)
 
                 ' Fields are separated by ";". Voltages use the current culture's decimal
                 ' separator.
                 myFile.Write("Export: " & lst_Labeling(0) & ", " & lst_Labeling(1) & ", " & lst_Labeling(2) & ", " & lst_Labeling(3) & ";;LSB for voltage calculation: " & dLSBSignificance.ToString & vbCrLf)
                 myFile.Write("Number;" & lst_Labeling(0) & " (hex);" & lst_Labeling(0) & " (volt);" & lst_Labeling(1) & " (hex);" & lst_Labeling(1) & " (volt);" & lst_Labeling(2) & " (hex);" & lst_Labeling(2) & " (volt);" & lst_Labeling(3) & " (hex);" & lst_Labeling(3) & " (volt);" & vbCrLf)
 
-                ' The row count follows CH1. The other three lists are read with the same index,
-                ' so each must hold at least as many values.
+                ' The row count follows CH1. CH3 and CH4 may hold one value fewer; their fields
+                ' stay empty in that row.
                 For i As Integer = 0 To lst_lMeassuredValuesCH(0).Count - 1
                     myFile.Write(i.ToString("000000") & ";")
                     myFile.Write(mod_Convert_LongToHexString(lst_lMeassuredValuesCH(0)(i), 8) & "H;")
@@ -427,18 +427,23 @@ Partial Friend Class uc_DS_Filter_2
                     myFile.Write(mod_Convert_LongToHexString(lst_lMeassuredValuesCH(1)(i), 8) & "H;")
                     myFile.Write(lst_dMeassuredValuesCH(1)(i).ToString("00.000000") & ";")
 
+                    If i < lst_lMeassuredValuesCH(2).Count Then
                     myFile.Write(mod_Convert_LongToHexString(lst_lMeassuredValuesCH(2)(i), 8) & "H;")
                     myFile.Write(lst_dMeassuredValuesCH(2)(i).ToString("00.000000") & ";")
 
                     myFile.Write(mod_Convert_LongToHexString(lst_lMeassuredValuesCH(3)(i), 8) & "H;")
                     myFile.Write(lst_dMeassuredValuesCH(3)(i).ToString("00.000000") & vbCrLf)
+                    Else
+                        myFile.Write(";;;" & vbCrLf)
+                    End If
                 Next
 
                 myFile.Flush()
                 myFile.Close()
+                End Using
 
                 ' Only the folder is remembered, not the file name.
-                ProjectWideVariables.sMeasuredADCValuesFile_Path = IO.Path.GetDirectoryName(SaveFD.FileName)
+                ProjectWideVariables.sDataStorageValuesFile_Path = IO.Path.GetDirectoryName(SaveFD.FileName)
 
                 ShowMessage.ShowMessage.ShowMsg("The data has been saved successfully.", ShowMessage.ShowMsgImage.Info, "Data saved in file", "Microsoft Sans Serif", 8)
 
