@@ -187,7 +187,7 @@ Partial Class uc_DS_Filter_3
 
         Dim saveFileDialog As New SaveFileDialog
 
-        Dim writer As StreamWriter
+        Dim writer As StreamWriter = Nothing
         Dim iIndex As Integer
 
         Try
@@ -279,7 +279,7 @@ Partial Class uc_DS_Filter_3
                 writer.Close()
 
                 'write path back to global variable, so taht it can be stored
-                ProjectWideVariables.sMeasuredADCValuesFile_Path = Path.GetDirectoryName(saveFileDialog.FileName)
+                ProjectWideVariables.sDataStorageValuesFile_Path = Path.GetDirectoryName(saveFileDialog.FileName)
 
                 ShowMessage.ShowMessage.ShowMsg("The data has been saved successfully.", ShowMessage.ShowMsgImage.Information, "Data saved in file")
             End If
@@ -288,6 +288,11 @@ Partial Class uc_DS_Filter_3
             ' Any failure, from the folder setup through to the write, is shown to the user and
             ' not rethrown.
             ShowMessage.ShowMessage.ShowMsg(ex)
+        Finally
+            If writer IsNot Nothing Then
+                writer.Dispose()
+            End If
+            saveFileDialog.Dispose()
         End Try
 
     End Sub
