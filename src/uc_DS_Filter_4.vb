@@ -392,6 +392,7 @@ Class uc_DS_Filter_4
                     System.IO.File.Delete(saveFileDialog1.FileName)
                 End If
                 sw = System.IO.File.CreateText(saveFileDialog1.FileName)
+                Try
 
                 ' Header line: the four labels, then the LSB used for the volt columns.
                 ' lst_Labeling must hold at least four entries.
@@ -418,9 +419,11 @@ Class uc_DS_Filter_4
                 Next
 
                 sw.Flush()
+                Finally
                 sw.Close()
+                End Try
 
-                ProjectWideVariables.sMeasuredADCValuesFile_Path = System.IO.Path.GetDirectoryName(saveFileDialog1.FileName)
+                ProjectWideVariables.sDataStorageValuesFile_Path = System.IO.Path.GetDirectoryName(saveFileDialog1.FileName)
                 ShowMessage.ShowMessage.ShowMsg("The data has been saved successfully.", ShowMessage.ShowMsgImage.OK, "Data saved in file", "Microsoft Sans Serif", 8)
             End If
         Catch ex As Exception
