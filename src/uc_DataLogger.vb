@@ -156,7 +156,7 @@ Public Class uc_DataLogger
 
                 'Checks if the datalogger was in use by this form.
                 If FriendGlobal_strctDataLogger(iMuxControlNumber).bDLChannelInUse = True _
-                And (FriendGlobal_strctDataLogger(iMuxControlNumber).sDLChannelInUseByThisForm = sParentFORMName.Substring(0, sParentFORMName.IndexOf("Module No.:") + 13) _
+                And ((sParentFORMName.IndexOf("Module No.:") + 13 <= sParentFORMName.Length AndAlso FriendGlobal_strctDataLogger(iMuxControlNumber).sDLChannelInUseByThisForm = sParentFORMName.Substring(0, sParentFORMName.IndexOf("Module No.:") + 13)) _
                 Or FriendGlobal_strctDataLogger(iMuxControlNumber).sDLChannelInUseByThisForm = sParentFORMName.Substring(4, sParentFORMName.Length - 4)) Then    'It was in use by this form.
 
                     'Sets the channel to a free channel.
@@ -246,8 +246,8 @@ Public Class uc_DataLogger
     ''' </summary>
     Friend Sub CheckIfDataLoggerChannelAlreadyUsedByOtherModule(ByVal sender As Object, ByVal e As EventArgs)
 
-        ' Both key forms are built for every channel. A form name shorter than 4 characters, or
-        ' one without "Module No.:" and shorter than 12, makes Substring throw. The remaining
+        ' Both key forms are built for every channel when the name is long enough for them. A form
+        ' name shorter than 4 characters makes Substring throw. The remaining
         ' channels are then left unchanged.
         Try
 
@@ -260,7 +260,7 @@ Public Class uc_DataLogger
 
                     'If the channel is in use but from another module, disables the MuxControl and signals it on the modChBoxText.
                     If FriendGlobal_strctDataLogger(i).bDLChannelInUse _
-                    And FriendGlobal_strctDataLogger(i).sDLChannelInUseByThisForm <> sParentFORMName.Substring(0, sParentFORMName.IndexOf("Module No.:") + 13) _
+                    And (sParentFORMName.IndexOf("Module No.:") + 13 > sParentFORMName.Length OrElse FriendGlobal_strctDataLogger(i).sDLChannelInUseByThisForm <> sParentFORMName.Substring(0, sParentFORMName.IndexOf("Module No.:") + 13)) _
                     And FriendGlobal_strctDataLogger(i).sDLChannelInUseByThisForm <> sParentFORMName.Substring(4, sParentFORMName.Length - 4) Then
 
                         'Disables the control.
@@ -302,7 +302,7 @@ Public Class uc_DataLogger
 
                         'If it was in use by this form.
                         If FriendGlobal_strctDataLogger(i).bDLChannelInUse _
-                        And (FriendGlobal_strctDataLogger(i).sDLChannelInUseByThisForm = sParentFORMName.Substring(0, sParentFORMName.IndexOf("Module No.:") + 13) _
+                        And ((sParentFORMName.IndexOf("Module No.:") + 13 <= sParentFORMName.Length AndAlso FriendGlobal_strctDataLogger(i).sDLChannelInUseByThisForm = sParentFORMName.Substring(0, sParentFORMName.IndexOf("Module No.:") + 13)) _
                         Or FriendGlobal_strctDataLogger(i).sDLChannelInUseByThisForm = sParentFORMName.Substring(4, sParentFORMName.Length - 4)) Then
                             ' The channel belongs to this form, so it stays editable and is marked
                             ' green.
