@@ -300,7 +300,7 @@ Friend Class uc_DataStorage
             ShowMsgImage.MsgWarning, ShowMsgButtons.MsgOK, ShowMsgDefaultButton.ButtonCancel, "WARNING", "Microsoft Sans Serif", 8)
             ' With recorded data available, allowing a download with the PSU on enables the
             ' download button right away.
-            If bDataReadyToDownload Then btn_DownloadMeasurements.Enabled = True
+            If bDataReadyToDownload And bDataNotDownloadedYet Then btn_DownloadMeasurements.Enabled = True
         Else
             ' Suppresses the lock warning while the lock checkbox is cleared together with this
             ' one below.
@@ -333,6 +333,7 @@ Friend Class uc_DataStorage
             RaiseEvent evt_uc_StartOrEndOfDataMeasurementDetected(Me, New MyGenericEventArgs(True, 0, String.Empty, Nothing))
             iDataStorageState = enum_DataStorageState.MeasureValues
         Else
+            iSomethingWentWrongInADCCalibrationState = iDataStorageState
             iDataStorageState = enum_DataStorageState.DataMeasurementWasStoppedManually
         End If
     End Sub
@@ -343,6 +344,7 @@ Friend Class uc_DataStorage
     ''' </summary>
     Private Sub btn_DownloadMeasurements_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_DownloadMeasurements.Click
         btn_DownloadMeasurements.Enabled = False
+        btn_ReadDataStorageSettings.Enabled = False
         ' Must be done here to suppress errors coming from the LeCroy
         RaiseEvent evt_uc_StartOrEndOfDataDownloadDetected(Me, New MyGenericEventArgs(True, 0, String.Empty, Nothing))
         iDataStorageState = enum_DataStorageState.ReadMFUFSP001
@@ -439,6 +441,7 @@ Friend Class uc_DataStorage
                                 If bDataNotDownloadedYet And Not bDataStorageAborted Then btn_DownloadMeasurements.Enabled = True
                                 If bDataNotDownloadedYet And bDataStorageAborted Then bDataNotDownloadedYet = False
                                 bDataStorageAborted = False
+                                If iSomethingWrongTimerMaxMem > 0 Then iSomethingWrongTimerMax = iSomethingWrongTimerMaxMem
                                 ' Both end events are raised on every return to idle, whichever
                                 ' process was running.
                                 RaiseEvent evt_uc_StartOrEndOfDataMeasurementDetected(Me, New MyGenericEventArgs(False, 0, String.Empty, Nothing))
@@ -781,6 +784,7 @@ Friend Class uc_DataStorage
                                 ' The FSP225 stream carries all recorded values and takes longer
                                 ' than an ordinary reply, so the limit is doubled (40 -> 80 ticks,
                                 ' about 8 s) while waiting.
+                                iSomethingWrongTimerMaxMem = iSomethingWrongTimerMax
                                 iSomethingWrongTimerMax <<= 1
                                 iSomethingWentWrongTimer = 0
                                 iDataStorageState = enum_DataStorageState.WaitForResultMFUFSP225
