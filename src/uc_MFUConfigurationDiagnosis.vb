@@ -602,11 +602,11 @@ Public Class uc_MFUConfigurationDiagnosis
 
                         Case 0 'HEX
 
-                            ' Compares the length of the input before illegal characters were
+                            ' Compares the length of the input after illegal characters were
                             ' removed. For example "ABCDE" with length 2 gives 5 > 4, and the
                             ' length becomes 3.
-                            If abFSPDataWrite.Length > Convert.ToInt32(Me.tbo_FSPDiagnosisFSPDataWriteLengthInByte.Text) * 2 Then
-                                Me.tbo_FSPDiagnosisFSPDataWriteLengthInByte.Text = Convert.ToInt32(Math.Ceiling(abFSPDataWrite.Length / 2)).ToString()
+                            If sCheckedFSPDataWrite.Length > Convert.ToInt32(Me.tbo_FSPDiagnosisFSPDataWriteLengthInByte.Text) * 2 Then
+                                Me.tbo_FSPDiagnosisFSPDataWriteLengthInByte.Text = Convert.ToInt32(Math.Ceiling(sCheckedFSPDataWrite.Length / 2)).ToString()
                                 ShowMsg("The entered string is longer than the setting ""Data length in bytes"" allows. ""Data length in bytes"" is increased accordingly.", 1, mod_Functions_StringRight(Me.cbo_FSPDiagnosisFSPDataWrite.Name, Me.cbo_FSPDiagnosisFSPDataWrite.Name.Length - 4) + "-Length missmatch in USI string", "Microsoft Sans Serif", 8)
                             End If
 
@@ -632,9 +632,9 @@ Public Class uc_MFUConfigurationDiagnosis
 
                         Case 2 'BIN
 
-                            If abFSPDataWrite.Length > Convert.ToInt32(Me.tbo_FSPDiagnosisFSPDataWriteLengthInByte.Text) * 8 Then
+                            If sCheckedFSPDataWrite.Length > Convert.ToInt32(Me.tbo_FSPDiagnosisFSPDataWriteLengthInByte.Text) * 8 Then
                                 ' For example 10 binary digits give 2 bytes.
-                                Me.tbo_FSPDiagnosisFSPDataWriteLengthInByte.Text = Convert.ToInt32(Math.Ceiling(abFSPDataWrite.Length / 8)).ToString()
+                                Me.tbo_FSPDiagnosisFSPDataWriteLengthInByte.Text = Convert.ToInt32(Math.Ceiling(sCheckedFSPDataWrite.Length / 8)).ToString()
                                 ShowMsg("The entered string is longer than the setting ""Data length in bytes"" allows. ""Data length in bytes"" is increased accordingly.", 1, mod_Functions_StringRight(Me.cbo_FSPDiagnosisFSPDataWrite.Name, Me.cbo_FSPDiagnosisFSPDataWrite.Name.Length - 4) + "-Length missmatch in USI string", "Microsoft Sans Serif", 8)
                             End If
 
@@ -854,10 +854,10 @@ Public Class uc_MFUConfigurationDiagnosis
 
             End If
 
-            ' Release the graphic class
-            g.Dispose()
-
         End If
+
+        ' Release the graphic class
+        g.Dispose()
 
     End Sub
 
