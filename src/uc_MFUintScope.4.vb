@@ -333,18 +333,20 @@ Partial Public Class uc_MFUintScope
 
     ''' <summary>
     ''' Handles Leave, not each keystroke, so the value is checked once when the field loses focus.
-    ''' Unlike the offset boxes, nothing happens here while the device is closed, not even
-    ''' formatting. The text is formatted first so the graph and the device both get the formatted
-    ''' value.
+    ''' Like the offset boxes, it is checked and formatted while the device is closed too; only the
+    ''' writes need the device. The text is formatted first so the graph and the device both get the
+    ''' formatted value.
     ''' </summary>
     Private Sub tbo_ScopeTriggerLevel_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbo_ScopeTriggerLevel.Leave
         Dim sChannelName As String = mod_Functions_StringRight(tbo_ScopeTriggerLevel.Name, tbo_ScopeTriggerLevel.Name.Length - 4)
-        If bParentFormCompletelyLoaded And bUserControlCompletelyLoaded And bFT_DeviceOpen Then
+        If bParentFormCompletelyLoaded And bUserControlCompletelyLoaded Then
             tbo_ScopeTriggerLevel.Text = mod_Strings_CheckAndFormatValue(tbo_ScopeTriggerLevel.Text, 11, -11, "The """ & sChannelName & """ value may not", "V", "0.00", sChannelName, False)
             ZGC_Generate()
             ZGC_FillMeasurementTraces()
-            FSP114_WriteTFTSettings()
-            FSP116_WriteConfiguration()
+            If bFT_DeviceOpen Then
+                FSP114_WriteTFTSettings()
+                FSP116_WriteConfiguration()
+            End If
         End If
     End Sub
 
