@@ -357,8 +357,8 @@ Partial Friend Class frm_MFU_7_0
     ''' <summary>
     ''' Runs only while the logger is capturing. For each of the 20 channels that is in use and
     ''' owned by this form, it queues the reads for that channel's group. Keywords are tested in the
-    ''' order shown and only the first match counts. So a name containing "ActualValue", including
-    ''' "Controller1 ActualValue", reads FSP020/FSP021 instead of the controller registers. Each
+    ''' order shown and only the first match counts. A name that also holds "Controller", such as
+    ''' "Controller1 ActualValue", reads the controller registers, not FSP020/FSP021. Each
     ''' matching channel queues its own reads, so two channels of one group request the same
     ''' registers twice per call.
     ''' </summary>
@@ -378,7 +378,7 @@ Partial Friend Class frm_MFU_7_0
                     ElseIf InStr(FriendGlobal_strctDataLogger(iIndex).sDLCurrentChannelName, "Temperature") > 0 Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP053_ModuleTemperatures", "")
                         'is the channel a ActualValue? then set FSP020 & FSP021 for reading
-                    ElseIf InStr(FriendGlobal_strctDataLogger(iIndex).sDLCurrentChannelName, "ActualValue") > 0 Then
+                    ElseIf InStr(FriendGlobal_strctDataLogger(iIndex).sDLCurrentChannelName, "ActualValue") > 0 And InStr(FriendGlobal_strctDataLogger(iIndex).sDLCurrentChannelName, "Controller") = 0 Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP020_ActualValue_A", "")
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP021_ActualValue_B", "")
                         'is the channel a Controller1? then read the controller values
