@@ -384,7 +384,7 @@ Partial Friend Class frm_MFU_7_1
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP050_SupplyMonitoring", "")
                     ElseIf InStr(FriendGlobal_strctDataLogger(ChannelNr).sDLCurrentChannelName, "Temperature", vbBinaryCompare) > 0 Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP053_ModuleTemperatures", "")
-                    ElseIf InStr(FriendGlobal_strctDataLogger(ChannelNr).sDLCurrentChannelName, "ActualValue", vbBinaryCompare) > 0 Then
+                    ElseIf InStr(FriendGlobal_strctDataLogger(ChannelNr).sDLCurrentChannelName, "ActualValue", vbBinaryCompare) > 0 And InStr(FriendGlobal_strctDataLogger(ChannelNr).sDLCurrentChannelName, "Controller", vbBinaryCompare) = 0 Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP020_ActualValue_A", "")
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP021_ActualValue_B", "")
                     ElseIf InStr(FriendGlobal_strctDataLogger(ChannelNr).sDLCurrentChannelName, "Controller1", vbBinaryCompare) > 0 Then
