@@ -461,8 +461,8 @@ Partial Class frm_MFU_7_2
                 If FriendGlobal_strctDataLogger(iDLChannel).bDLChannelInUse = True And Me.Name.Contains(FriendGlobal_strctDataLogger(iDLChannel).sDLChannelInUseByThisForm) Then
 
                     ' The branches are tried in order and only the first match sends reads.
-                    ' "Controller1 ActualValue" therefore lands in the ActualValue branch, not the
-                    ' Controller 1 branch. A name that matches none, such as "AdderSumOut", sends
+                    ' "Controller1 ActualValue" skips the ActualValue branch, as it names a
+                    ' controller, and lands in the Controller 1 branch. A name that matches none, such as "AdderSumOut", sends
                     ' no read of its own; FSP092 is read only from the controller branches.
                     If InStr(FriendGlobal_strctDataLogger(iDLChannel).sDLCurrentChannelName, "supply") > 0 Then
 
@@ -474,7 +474,7 @@ Partial Class frm_MFU_7_2
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP053_ModuleTemperatures", "")  ' ' ' Temperatures
 
 
-                    ElseIf InStr(FriendGlobal_strctDataLogger(iDLChannel).sDLCurrentChannelName, "ActualValue") > 0 Then
+                    ElseIf InStr(FriendGlobal_strctDataLogger(iDLChannel).sDLCurrentChannelName, "ActualValue") > 0 And InStr(FriendGlobal_strctDataLogger(iDLChannel).sDLCurrentChannelName, "Controller") = 0 Then
                         ' ActualValue A & B
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP020_ActualValue_A", "")
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP021_ActualValue_B", "")
