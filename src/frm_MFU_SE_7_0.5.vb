@@ -408,7 +408,7 @@ Partial Class frm_MFU_SE_7_0
             If FriendGlobal_strctDataLogger(dlIdx).bDLChannelInUse = True And Me.Name.Contains(FriendGlobal_strctDataLogger(dlIdx).sDLChannelInUseByThisForm) Then
 
                 ' The first matching branch wins. A name that contains both "ActualValue" and
-                ' "Controller1" takes the ActualValue branch. The comparison follows the file's
+                ' "Controller1" skips the ActualValue branch and takes the Controller1 one. The comparison follows the file's
                 ' Option Compare setting.
                 If InStr(FriendGlobal_strctDataLogger(dlIdx).sDLCurrentChannelName, "supply") > 0 Then
                     mod_Events.mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP050_SupplyMonitoring", "")
@@ -416,7 +416,7 @@ Partial Class frm_MFU_SE_7_0
                 ElseIf InStr(FriendGlobal_strctDataLogger(dlIdx).sDLCurrentChannelName, "Temperature") > 0 Then
                     mod_Events.mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP053_ModuleTemperatures", "")
 
-                ElseIf InStr(FriendGlobal_strctDataLogger(dlIdx).sDLCurrentChannelName, "ActualValue") > 0 Then
+                ElseIf InStr(FriendGlobal_strctDataLogger(dlIdx).sDLCurrentChannelName, "ActualValue") > 0 And InStr(FriendGlobal_strctDataLogger(dlIdx).sDLCurrentChannelName, "Controller") = 0 Then
 
                     mod_Events.mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP020_ActualValue_A", "")
                     mod_Events.mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP021_ActualValue_B", "")
