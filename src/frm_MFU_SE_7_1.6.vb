@@ -471,15 +471,15 @@ Partial Friend Class frm_MFU_SE_7_1
                 ' are not in use.
                 If FriendGlobal_strctDataLogger(plDLChannelCount).bDLChannelInUse = True And Me.Name.Contains(FriendGlobal_strctDataLogger(plDLChannelCount).sDLChannelInUseByThisForm) Then
                     ' The first matching word decides the reads, tested in the order Supply,
-                    ' Temperature, ActualValue, Controller1, Controller2. So "Controller1
-                    ' ActualValue" and "Controller2 ActualValue" take the ActualValue branch and
-                    ' queue FSP020 and FSP021, not the controller reads. Changing this order or a
+                    ' Temperature, ActualValue, Controller1, Controller2. "Controller1
+                    ' ActualValue" and "Controller2 ActualValue" skip the ActualValue branch and
+                    ' queue the controller reads, not FSP020 and FSP021. Changing this order or a
                     ' channel name changes which registers are read.
                     If InStr(FriendGlobal_strctDataLogger(plDLChannelCount).sDLCurrentChannelName, "Supply") > 0 Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP050_SupplyMonitoring", "")
                     ElseIf InStr(FriendGlobal_strctDataLogger(plDLChannelCount).sDLCurrentChannelName, "Temperature") > 0 Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP053_ModuleTemperatures", "")
-                    ElseIf InStr(FriendGlobal_strctDataLogger(plDLChannelCount).sDLCurrentChannelName, "ActualValue") > 0 Then
+                    ElseIf InStr(FriendGlobal_strctDataLogger(plDLChannelCount).sDLCurrentChannelName, "ActualValue") > 0 And InStr(FriendGlobal_strctDataLogger(plDLChannelCount).sDLCurrentChannelName, "Controller") = 0 Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP020_ActualValue_A", "")
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP021_ActualValue_B", "")
                     ElseIf InStr(FriendGlobal_strctDataLogger(plDLChannelCount).sDLCurrentChannelName, "Controller1") > 0 Then
