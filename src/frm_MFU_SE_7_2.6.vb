@@ -416,7 +416,7 @@ Partial Friend Class frm_MFU_SE_7_2
                         mod_Events.mod_Events_WriteIntoUSBSendBuffer("RD", LONG_ZERO, LONG_ZERO, "FSP050_SupplyMonitoring", "")   'Firmwareanpassung 10-05-2013
                     ElseIf InStr(FriendGlobal_strctDataLogger(i).sDLCurrentChannelName, "Temperature") > 0 Then
                         mod_Events.mod_Events_WriteIntoUSBSendBuffer("RD", LONG_ZERO, LONG_ZERO, "FSP053_ModuleTemperatures", "")
-                    ElseIf InStr(FriendGlobal_strctDataLogger(i).sDLCurrentChannelName, "ActualValue") > 0 Then
+                    ElseIf InStr(FriendGlobal_strctDataLogger(i).sDLCurrentChannelName, "ActualValue") > 0 And InStr(FriendGlobal_strctDataLogger(i).sDLCurrentChannelName, "Controller") = 0 Then
                         mod_Events.mod_Events_WriteIntoUSBSendBuffer("RD", LONG_ZERO, LONG_ZERO, "FSP020_ActualValue_A", "")
                         mod_Events.mod_Events_WriteIntoUSBSendBuffer("RD", LONG_ZERO, LONG_ZERO, "FSP021_ActualValue_B", "")
                     ElseIf InStr(FriendGlobal_strctDataLogger(i).sDLCurrentChannelName, "Controller1") > 0 Then
