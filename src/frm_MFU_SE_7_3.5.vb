@@ -629,7 +629,7 @@ Partial Class frm_MFU_SE_7_3
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP050_SupplyMonitoring", "")
                     ElseIf InStr(FriendGlobal_strctDataLogger(iChannelCounter).sDLCurrentChannelName, "Temperature") > 0 Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP053_ModuleTemperatures", "")
-                    ElseIf InStr(FriendGlobal_strctDataLogger(iChannelCounter).sDLCurrentChannelName, "ActualValue") > 0 Then
+                    ElseIf InStr(FriendGlobal_strctDataLogger(iChannelCounter).sDLCurrentChannelName, "ActualValue") > 0 And InStr(FriendGlobal_strctDataLogger(iChannelCounter).sDLCurrentChannelName, "Controller") = 0 Then
                         'FSP20_ActualValueA
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP020_ActualValue_A", "")
                         'FSP21_ActualValueB
