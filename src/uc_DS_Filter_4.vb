@@ -355,7 +355,7 @@ Class uc_DS_Filter_4
             Next
 
         Catch ex As Exception
-            ShowMessage.ShowMessage.ShowMsg("No measurement has yet been carried out for the selection made.", ShowMessage.ShowMsgImage.OK)
+            ShowMessage.ShowMessage.ShowMsg(ex)
         End Try
 
 
