@@ -68,6 +68,18 @@ Partial Public Class MFUFamilyTests
         Assert.Equal("V", mod_Variables.FriendGlobal_strctDataLogger(11).sDLChannelUnit)
     End Sub
 
+    ' "Controller1 ActualValue " names a controller, so the data logger's request reads controller 1's actual value
+    ' (FSP072), not the module's actual values A and B (FSP020/FSP021).
+    <Theory>
+    <InlineData("cPCAModuleType_MFU_SE_7_4")>
+    <InlineData("cPCAModuleType_MFU_7_2")>
+    Public Sub ControllerActualValueChannelReadsTheController(ByVal sType As String)
+        ChooseAndFetch(OpenMFUForm(sType), 11, "Controller1 ActualValue ")
+
+        Request("RD", "FSP072_Controller1_ActualValue")
+        Assert.DoesNotContain(lstRequests, Function(r) r.sFSPNr = "FSP020_ActualValue_A")
+    End Sub
+
     ' The NC test facility (USI 5, module 5) reads its supplies for a supply channel and fills the channel.
     <Fact>
     Public Sub NCTestFacilitySupplyChannelIsReadAndFilled()
