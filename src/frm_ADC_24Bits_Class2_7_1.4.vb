@@ -176,9 +176,9 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_1
         Me.chk_AddConfigurationToParameters.Checked = True
         chk_AddConfigurationToParameters_CheckedChanged(chk_AddConfigurationToParameters, Nothing)
 
-        ' Formatted with one decimal, this shows 255.9. Then 255.9 / 0.125 = 2047.2, which
-        ' converts to 2047, the same as 255.875.
-        Me.tbo_INA237TempSensThresholdValue.Text = (255.875).ToString("0.0") 'On power ON set maximum TempSensorDomainValue
+        ' Formatted with three decimals, this shows 255.875. Then 255.875 / 0.125 = 2047, and
+        ' the text stays within the limit used by the Leave check.
+        Me.tbo_INA237TempSensThresholdValue.Text = (255.875).ToString("0.000") 'On power ON set maximum TempSensorDomainValue
         Me.MuxCorrFactorInitAndEnterItems()
 
     End Sub
@@ -395,7 +395,7 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_1
         ' Drops the "tbo_" prefix, giving "INA237TempSensThresholdValue" for the message text.
         Dim Name = mod_Functions_StringRight(tbo_INA237TempSensThresholdValue.Name, tbo_INA237TempSensThresholdValue.Name.Length - 4)
         If Me.bFormCompletelyLoaded Then
-            tbo_INA237TempSensThresholdValue.Text = mod_Strings_CheckAndFormatValue(tbo_INA237TempSensThresholdValue.Text, 255.875, 0.0, "The " & Name & " must not", "C°", "0.0", Name, False)
+            tbo_INA237TempSensThresholdValue.Text = mod_Strings_CheckAndFormatValue(tbo_INA237TempSensThresholdValue.Text, 255.875, 0.0, "The " & Name & " must not", "C°", "0.000", Name, False)
         End If
     End Sub
 
