@@ -313,19 +313,20 @@ Partial Friend Class frm_ADC_24Bits_Class1_7_0
 
                                 ''Graph Temperature start
                                 If iTemperatureGraphCounter < lTemperatureControllerValuesMax Then
-                                    ' The counter only advances while it is below
-                                    ' lTemperatureControllerValuesMax. This assumes the array's
+                                    ' Below lTemperatureControllerValuesMax the array has room
+                                    ' for the next sample. This assumes the array's
                                     ' upper bound is already at least that value before the first
                                     ' sample.
                                     iTemperatureGraphCounter = iTemperatureGraphCounter + 1
                                 Else
                                     ' When the counter reaches the limit, the limit grows by 100
-                                    ' and the counter does not advance on this tick.
+                                    ' and the counter advances into the new room.
                                     lTemperatureControllerValuesMax = lTemperatureControllerValuesMax + 100
                                     ' ReDim Preserve keeps the samples already stored. CInt throws
                                     ' an OverflowException if the limit ever passes the Integer
                                     ' range.
                                     ReDim Preserve strctTemperatureControllerValues(CInt(lTemperatureControllerValuesMax))
+                                    iTemperatureGraphCounter = iTemperatureGraphCounter + 1
                                 End If
                                 strctTemperatureControllerValues(iTemperatureGraphCounter).dTemperatur = FriendClass_strctTemperaturControlPIController.dTCPICReadBackActValue * 23.181818181818183
                                 strctTemperatureControllerValues(iTemperatureGraphCounter).dControllerP = FriendClass_strctTemperaturControlPIController.dTCPICPPartOutValue

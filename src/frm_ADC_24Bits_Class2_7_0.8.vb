@@ -309,6 +309,7 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_0
                     Else
                         lTemperatureControllerValuesMax = lTemperatureControllerValuesMax + 100
                         ReDim Preserve strctTemperatureControllerValues(lTemperatureControllerValuesMax)
+                        iTemperatureGraphCounter = iTemperatureGraphCounter + 1
                     End If
                     strctTemperatureControllerValues(iTemperatureGraphCounter).dTemperature = strctTemperaturControlPIController.dTCPICReadBackActValue * 23.181818181818183
                     strctTemperatureControllerValues(iTemperatureGraphCounter).dControllerP = strctTemperaturControlPIController.dTCPICPPartOutValue

@@ -1524,6 +1524,7 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_1
                     Else
                         lTemperatureControllerValuesMax += 100
                         ReDim Preserve strctTemperatureControllerValues(Convert.ToInt32(lTemperatureControllerValuesMax))
+                        iTemperatureGraphCounter += 1
                     End If
 
                     ' Multiplying by 23.181818181818183 undoes the division made when
