@@ -536,7 +536,6 @@ End Sub
 
             InterlocklistControl.pdInterlockFilterRValue = 0
             InterlocklistControl.pdInterlockFilterCValue = 0
-            InterlocklistControl.pdInterlockComparatorThresholdSetValue = 0
             InterlocklistControl.plInterlockComparatorFilterModuleID = 0
 
             InterlocklistControl.pbInterlockIsConnectableToTripline1 = True
