@@ -279,4 +279,40 @@ Public Class ADCFamilyTests
     End Sub
 #End Region
 
+#Region "Interlock thresholds and sent configuration"
+    ' The interlock list's thresholds: the positive comparator of channel 1 (bit 3) trips above +10.2 V like channel 2's;
+    ' the AIM's comparator 0 negative threshold (bit 1) is -10 V.
+    <Theory>
+    <InlineData("cPCAModuleType_ADCII_7_0", 7, 1, 3, 10.2)>
+    <InlineData("cPCAModuleType_ADCII_7_1", 7, 2, 3, 10.2)>
+    <InlineData("cPCAModuleType_ADC24BitsClass1_7_0", 7, 3, 3, 10.2)>
+    <InlineData("cPCAModuleType_AIM_7_0", 7, 4, 1, -10.0)>
+    <InlineData("cPCAModuleType_AIM_7_1", 7, 5, 1, -10.0)>
+    Public Sub InterlockListShowsTheComparatorThreshold(ByVal sType As String, ByVal iUSINr As Integer, ByVal iModuleNr As Integer, ByVal iBit As Integer, ByVal dThreshold As Double)
+        Dim frm As Form = OpenModuleForm(sType, iUSINr, iModuleNr)
+        Dim ctl As ACU_Controls.InterlocklistControlBase = Find(Of ACU_Controls.InterlocklistControlBase)(frm, "InterlocklistControl")
+        Assert.Equal(dThreshold, ctl.f_dReadInterlockComparatorThresholdSetValueFromInterlockList(iBit), 6)
+    End Sub
+
+    ' The second FSP109 write ends in &H10 outside high-precision mode, whatever controller 2's mux inversion is.
+    <Fact>
+    Public Sub ADIOMII_7_0_SecondPhaseShiftWriteIgnoresTheMuxInversion()
+        Dim frm As frm_ADIOMII_7_0 = DirectCast(OpenModuleForm("cPCAModuleType_ADIOMII_7_0", 7, 6), frm_ADIOMII_7_0)
+        Find(Of TextBox)(frm, "tbo_ChargingTimeForTheCapacitorBank").Text = "5"
+        frm.MuxControlSetValue2.pbInvertedOutput = True
+        frm.PwmControl1.pbHighPresicionModeActive = False
+        Press(frm, "btn_WriteConfigurationIntoModuleRAM")
+        Assert.EndsWith("10", Request("WR", "FSP109_PWM_PhaseShift_Reconf").sOptFSPData)
+    End Sub
+
+    ' With no charging time, answering Yes to the standard 5 seconds sends 5 (the last field of FSP066).
+    <Fact>
+    Public Sub ADIOM_7_0_SendsTheStandardChargingTimeTheUserAccepts()
+        Dim frm As Form = OpenModuleForm("cPCAModuleType_ADIOM_7_0", 7, 7)
+        Find(Of TextBox)(frm, "tbo_ChargingTimeForTheCapacitorBank").Text = "0"
+        MFUFamilyTests.Answering(DialogResult.Yes, Sub() Press(frm, "btn_WriteConfigurationIntoModuleRAM"))
+        Assert.EndsWith("05", Request("WR", "FSP066_ValCounter").sOptFSPData)
+    End Sub
+#End Region
+
 End Class
