@@ -64,6 +64,8 @@ Partial Class uc_ADCCalibration_24Bits
                             iSomethingWentWrongInProgramFlashWriteContentState = iProgramFlashWriteContentState
                             iSomethingWentWrongInProgFlashState = iProgramFlashState
                             iSomethingWentWrongInADCCalibrationState = iADCCalibrationState
+                            ' Restores the limit doubled when the stream was requested.
+                            If iADCCalibrationState = enum_ADCCalibrationState.ADCCal_WaitTillHighSpeedStreamIsInReadMode Then iSomethingWrongTimerMax = iSomethingWrongTimerMax >> 1
                             iADCCalibrationState = enum_ADCCalibrationState.SomethingWentWrong_Init
                         End If
 
