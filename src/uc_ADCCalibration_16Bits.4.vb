@@ -669,6 +669,8 @@ Namespace Power_Config_Advanced
                             ' otherwise Substring throws.
                             Case enum_ADCCalibrationState.mADCCalibration_OffsetMeasurement_Decode
 
+                                lADCOffset = 0
+
                                 ' Extract the values of the used channel
                                 Do While sMFU_FSP225_SWHighSpeedStreamSynchronized_Data.Length >= 16
 
@@ -779,6 +781,8 @@ Namespace Power_Config_Advanced
                                 ' Converts the reference voltage to expected counts, with 10 volts
                                 ' as 32767. For example, 5 volts gives 16383.5.
                                 Dim dExpectedValue As Double = mod_Convert_StringToDouble(tbo_ReferenceVoltage.Text) / 10 * 32767
+
+                                lADCGain = 0
 
                                 ' Extract the values of the used channel
                                 Do While sMFU_FSP225_SWHighSpeedStreamSynchronized_Data.Length >= 16
