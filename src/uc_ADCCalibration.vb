@@ -910,7 +910,7 @@ Friend Class uc_ADCCalibration
                     oBarsPPLTextMax.FontSpec.Fill = New ZedGraph.Fill(Color.White)
                     .GraphObjList.Add(oBarsPPLTextMax)
 
-                    oBarsPPLTextDiff = New ZedGraph.TextObj("Difference: " + ((mylst_dADCValue_HighestValue - mylst_dADCValue_LowestValue) * 1000000).ToString("00") + "µV " + ((mylst_dADCValue_HighestValue - mylst_dADCValue_LowestValue) / cdAD7634LSB_24Bits22V).ToString("0.0") + "18 bits lsb", 0.01, 0.17, ZedGraph.CoordType.ChartFraction)
+                    oBarsPPLTextDiff = New ZedGraph.TextObj("Difference: " + ((mylst_dADCValue_HighestValue - mylst_dADCValue_LowestValue) * 1000000).ToString("00") + "µV " + ((mylst_dADCValue_HighestValue - mylst_dADCValue_LowestValue) / cdAD7634LSB_24Bits22V).ToString("0.0") + " 18 bits lsb", 0.01, 0.17, ZedGraph.CoordType.ChartFraction)
                     oBarsPPLTextDiff.Location.AlignH = ZedGraph.AlignH.Left
                     oBarsPPLTextDiff.Location.AlignV = ZedGraph.AlignV.Bottom
                     oBarsPPLTextDiff.FontSpec.Border.IsVisible = False
