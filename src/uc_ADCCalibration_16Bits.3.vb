@@ -372,7 +372,7 @@ Partial Class uc_ADCCalibration_16Bits
                     .GraphObjList.Add(txtMaxValue)
 
                     ' Example: max - min = 0.00091553 V shows as "916µV 3.0".
-                    Dim txtDifference As New TextObj("Difference: " & ((cdADCCalibration_dDefaultMax - cdADCCalibration_dDefaultMin) * 1000000).ToString("00") & "µV " & ((cdADCCalibration_dDefaultMax - cdADCCalibration_dDefaultMin) / cdADC_LSB).ToString("0.0") & "24 bits lsb", 0.01, 0.17, CoordType.ChartFraction)
+                    Dim txtDifference As New TextObj("Difference: " & ((cdADCCalibration_dDefaultMax - cdADCCalibration_dDefaultMin) * 1000000).ToString("00") & "µV " & ((cdADCCalibration_dDefaultMax - cdADCCalibration_dDefaultMin) / cdADC_LSB).ToString("0.0") & " 24 bits lsb", 0.01, 0.17, CoordType.ChartFraction)
                     ' Die Position des Textr1 festlegen
                     txtDifference.Location.AlignH = AlignH.Left
                     txtDifference.Location.AlignV = AlignV.Bottom
