@@ -182,8 +182,8 @@ Partial Public Class frm_ConvenientDACSetting
     End Sub
 
     ''' <summary>
-    ''' Steps one channel up by 0.001. Neither branch touches the fourth decimal box, so its digit
-    ''' passes through unchanged, e.g. 1.2345 becomes 1.2355.
+    ''' Steps one channel up by 0.001. Unless the value crosses zero, the fourth decimal digit
+    ''' passes through unchanged, e.g. 1.2345 becomes 1.2355, while -0.0003 becomes 0.0007.
     ''' </summary>
     Private Sub btn_ThirdDecimalPlaceUp_OffsetDACx_Click(sender As Object, e As EventArgs) Handles btn_ThirdDecimalPlaceUp_OffsetDAC4.Click, btn_ThirdDecimalPlaceUp_OffsetDAC3.Click, btn_ThirdDecimalPlaceUp_OffsetDAC2.Click, btn_ThirdDecimalPlaceUp_OffsetDAC1.Click
         Dim _btn As Button = CType(sender, Button)
@@ -230,7 +230,7 @@ Partial Public Class frm_ConvenientDACSetting
                         If Convert.ToInt32(CType(Controls("tbo_UnitPosition_OffsetDAC" & SelectedDAC), TextBox).Text) = 0 Then
                             CType(Controls("tbo_UnitPosition_OffsetDAC" & SelectedDAC), TextBox).Text = (9).ToString
                             If Convert.ToInt32(CType(Controls("tbo_Decade_OffsetDAC" & SelectedDAC), TextBox).Text) = 0 Then
-                                CType(Controls("tbo_Decade_OffsetDAC" & SelectedDAC), TextBox).Text = CType(Controls("tbo_Decade_OffsetDAC" & SelectedDAC), TextBox).Text
+                                ComplementFromTen_OffsetDAC(SelectedDAC)
                             Else
                                 CType(Controls("tbo_Decade_OffsetDAC" & SelectedDAC), TextBox).Text = (Convert.ToInt32(TryCast(Controls("tbo_Decade_OffsetDAC" & SelectedDAC), TextBox).Text) - 1).ToString
                             End If
