@@ -19,7 +19,7 @@ Partial Public Class frm_ConvenientDACSetting
     ''' Steps one channel's offset down by 0.001. A positive value shrinks, borrowing from higher
     ''' digits. A negative value (sign box "-") grows in size, carrying into higher digits. Either
     ''' way the value moves toward more negative. Each box holds one digit, from Decade down to
-    ''' FourthDecimalPlace. FourthDecimalPlace is read for the zero test but never changed here.
+    ''' FourthDecimalPlace. FourthDecimalPlace changes only when the value crosses zero.
     ''' </summary>
     Private Sub btn_ThirdDecimalPlaceDown_OffsetDACx_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ThirdDecimalPlaceDown_OffsetDAC1.Click, btn_ThirdDecimalPlaceDown_OffsetDAC2.Click, btn_ThirdDecimalPlaceDown_OffsetDAC3.Click, btn_ThirdDecimalPlaceDown_OffsetDAC4.Click
         Dim selectedButton As Button = sender
@@ -50,9 +50,9 @@ Partial Public Class frm_ConvenientDACSetting
                         CType(Me.Controls("tbo_FirstDecimalPlace_OffsetDAC" & i), System.Windows.Forms.TextBox).Text = 9.ToString()
                         If Convert.ToInt32(CType(Me.Controls("tbo_UnitPosition_OffsetDAC" & i), System.Windows.Forms.TextBox).Text) = 0 Then
                             CType(Me.Controls("tbo_UnitPosition_OffsetDAC" & i), System.Windows.Forms.TextBox).Text = 9.ToString()
-                            ' The decade is not taken below 0; at 0 it is left unchanged.
+                            ' The size was below the step, so the value crosses zero.
                             If Convert.ToInt32(CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text) = 0 Then
-                                CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text = CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text
+                                ComplementFromTen_OffsetDAC(i)
                             Else
                                 CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text = (Convert.ToInt32(CType(Me.Controls("tbo_Decade_OffsetDAC" & i), System.Windows.Forms.TextBox).Text) - 1).ToString
                             End If
