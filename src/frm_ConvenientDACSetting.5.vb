@@ -115,7 +115,7 @@ Partial Public Class frm_ConvenientDACSetting
                 'Change the signs 
                 CType(Controls.Item("tbo_UnitPosition_OffsetDAC" & curDACColumn), TextBox).Text = 9.ToString
                 If Convert.ToInt32(CType(Controls.Item("tbo_Decade_OffsetDAC" & curDACColumn), TextBox).Text) = 0 Then
-                    CType(Controls.Item("tbo_Decade_OffsetDAC" & curDACColumn), TextBox).Text = CType(Controls.Item("tbo_Decade_OffsetDAC" & curDACColumn), TextBox).Text 'Do not change the digit if it is the lowest allowed 
+                    ComplementFromTen_OffsetDAC(curDACColumn)
                 Else
                     CType(Controls.Item("tbo_Decade_OffsetDAC" & curDACColumn), TextBox).Text = (Convert.ToInt32(CType(Controls.Item("tbo_Decade_OffsetDAC" & curDACColumn), TextBox).Text) - 1).ToString
                 End If
