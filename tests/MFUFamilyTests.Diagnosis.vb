@@ -564,6 +564,17 @@ Partial Public Class MFUFamilyTests
         Find(Of Button)(frmDAC, "btn_FourthDecimalPlaceUp_OffsetDAC3").PerformClick()
         Assert.Equal("10,0000", Find(Of TextBox)(frmMFU, "tbo_DACOffset_3").Text)
     End Sub
+
+    ' An offset smaller than the step crosses zero: 0.005 V stepped down by 0.01 V is -0.005 V.
+    <Fact>
+    Public Sub ConvenientDACSettingOffsetStepCrossesZero()
+        Dim frmMFU As Form = Nothing
+        Dim frmDAC As Form = OpenConvenientDACSetting("cPCAModuleType_MFU_SE_7_6", frmMFU, "0,0050")
+
+        Find(Of Button)(frmDAC, "btn_SecondDecimalPlaceDown_OffsetDAC1").PerformClick()
+
+        Assert.Equal("-0,0050", Find(Of TextBox)(frmMFU, "tbo_DACOffset_1").Text)
+    End Sub
 #End Region
 
 End Class
