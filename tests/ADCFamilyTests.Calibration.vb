@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports Power_Config_Advanced
 
 ' Further cases of the ADC family: what the forms show once opened or once a reply has come in.
@@ -22,6 +23,17 @@ Partial Public Class ADCFamilyTests
         HandReply(7, 4, 62, "8000" & "0000" & "0000" & "0000")
 
         Assert.Equal("10,000V", Find(Of Label)(frm, "lbl_OnCarrierBoard_ADC7606_ActualValue_CH4").Text)
+    End Sub
+
+    ' A cleared chip averaging box is corrected when the user leaves it, as the other boxes are.
+    <Fact>
+    Public Sub ADC24BitClass2CalibrationTakesAClearedChipAveragingBox()
+        Dim tbo As TextBox = Find(Of TextBox)(OpenModuleForm("cPCAModuleType_ADC24BitsClass2_7_0", 7, 5), "tbo_ChipAveragingDetermination")
+        tbo.Text = ""
+
+        GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tbo, New Object() {EventArgs.Empty})
+
+        Assert.Equal("0", tbo.Text)
     End Sub
 
 End Class
