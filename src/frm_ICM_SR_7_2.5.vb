@@ -36,9 +36,10 @@ Partial Friend Class frm_ICM_SR_7_2
         ' tabctl_FunctionalityCollection, and TabPages(-1) then throws.
         Dim iTabNr As Integer = tabctl_FunctionalityCollection.TabPages.IndexOfKey(CType(sender, TextBox).Parent.Name)
         Dim sTimeUnitBoxName As String = "cbo_" & ValueName & "TimeUnit"
-        ' Empty or non-numeric text throws FormatException here. Unlike the range checks, this
+        ' Empty or non-numeric text is left for the range checks to correct. Unlike them, this
         ' handler runs even before bFormCompletelyLoaded is set.
-        Dim dValue As Double = Convert.ToDouble(box.Text)
+        Dim dValue As Double
+        If Not Double.TryParse(box.Text, dValue) Then Exit Sub
 
         ' Only the us unit (index 0) is forced to multiples of 10us, because the module counts
         ' this delay in 10us steps. Values in ms pass through unchanged.
