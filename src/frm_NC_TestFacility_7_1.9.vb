@@ -675,7 +675,7 @@ Partial Class frm_NC_TestFacility_7_1
                 ' The period's unit is used for the message because, on a correction, the Ton unit
                 ' is switched to it below.
                 sTimeUnit = Me.cbo_CrowBarPulsePeriodValueTimeUnit.SelectedItem.ToString
-                iTonValueRounded = Convert.ToInt32(Me.tbo_CrowBarT_OnValue.Text)
+                iTonValueRounded = Convert.ToInt32(Convert.ToDouble(Me.tbo_CrowBarT_OnValue.Text))
                 iCrowBar_TonValue_In10ns = Convert.ToInt32((iTonValueRounded * 100))
 
                 If iCrowBar_TonValue_In10ns < iPulsePeriodValueIn10ns Then
@@ -729,7 +729,7 @@ Partial Class frm_NC_TestFacility_7_1
                 ' The period's unit is used for the message because, on a correction, the Ton unit
                 ' is switched to it below.
                 sTimeUnit = Me.cbo_CrowBarPulsePeriodValueTimeUnit.SelectedItem.ToString
-                iTonValueRounded = Convert.ToInt32(Me.tbo_CrowBarT_OnValue.Text)
+                iTonValueRounded = Convert.ToInt32(Convert.ToDouble(Me.tbo_CrowBarT_OnValue.Text))
                 iCrowBar_TonValue_In10ns = Convert.ToInt32((iTonValueRounded * 100000))
 
 
