@@ -153,6 +153,20 @@ Public Class ICMSRFamilyTests
         Assert.Equal("555A64", Request("FSP054_ModuleTemperaturesComparationThresholds").sOptFSPData)
         Assert.True(frm.chk_AddConfigurationToParameters.Enabled)
     End Sub
+
+    <Fact>
+    Public Sub NC_TestFacility_7_1_WritesCrowBarTimesInTheirUnits()
+        Dim frm As frm_NC_TestFacility_7_1 = OpenForm(enum_PCAModuleTypeNumber.cPCAModuleType_NC_TestFacility_7_1, 5, 6)
+        BringToFront(frm.tbo_CrowBarPulsePeriodValue)
+        frm.tbo_CrowBarPulsePeriodValue.Text = "5"
+        frm.tbo_CrowBarT_OnValue.Text = "2"
+        frm.cbo_CrowBarPulsePeriodValueTimeUnit.SelectedIndex = 2     ' ms
+        frm.cbo_CrowBarT_OnValueTimeUnit.SelectedIndex = 2
+        Press(frm.bnt_WriteCrowBarSettingsIntoModuleRAM)
+        ' In 10 ns ticks: 5 ms is 500000 (0x07A120), 2 ms is 200000 (0x030D40).
+        Assert.Equal("07A120", Request("FSP067_Crowbar_PulsePeriod").sOptFSPData)
+        Assert.Equal("030D40", Request("FSP068_Crowbar_T_on").sOptFSPData)
+    End Sub
 #End Region
 
 #Region "decoders"
