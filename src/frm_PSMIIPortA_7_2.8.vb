@@ -396,7 +396,7 @@ Partial Friend Class frm_PSMIIPortA_7_2
 
         For i As Integer = 14 To 15
             InterlocklistControl.piInterlockType = 0
-            InterlocklistControl.psInterlockName = "Unused " & Format(i - 15, "00")
+            InterlocklistControl.psInterlockName = "Unused " & Format(i - 13, "00")
             InterlocklistControl.psInterlockTFTDisplayedName = InterlocklistControl.psInterlockName
             InterlocklistControl.pbInterlockBitIsInUse = False
             InterlocklistControl.pbHWDisableJumperAvailable = False
