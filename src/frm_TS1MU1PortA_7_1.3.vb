@@ -30,18 +30,16 @@ Partial Class frm_TS1MU1PortA_7_1
         ''
         Dim sPwmValue As String = ""
 
+        If mod_Convert_StringToInteger(tbo_ChargingTimeForTheCapacitorBank.Text) <= 0 Then
+            If ShowMessage.ShowMessage.ShowMsg("No charging time is defined for the capacitor bank. The power supply can not be switched on.", "Should a standard charging time of 5 seconds be entered?", ShowMessage.ShowMsgImage.iImage_Warning, ShowMessage.ShowMsgButtons.iButtons_YesNo, ShowMessage.ShowMsgDefaultButton.iDefaultButton_Yes, "No charging time is defined", "Microsoft Sans Serif", 8) = Windows.Forms.DialogResult.Yes Then tbo_ChargingTimeForTheCapacitorBank.Text = 5
+        End If
+
         ' FSP060 is four two-digit hex fields in this order: reclosing block time,
         ' controller-enable block time, a constant 1, then capacitor charging time. With 10, 20
         ' and 5 the payload reads 0A140105.
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP060_ValCounter_USI_Slave_1", _
                                           mod_Convert_LongToHexString(mod_Convert_StringToInteger(tbo_BlockingTimeForReclosing.Text), 2) + mod_Convert_LongToHexString(mod_Convert_StringToInteger(tbo_BlockingTimeBeforeControllerEnables.Text), 2) + _
                                           mod_Convert_LongToHexString(Convert.ToInt32(1), 2) + mod_Convert_LongToHexString(mod_Convert_StringToInteger(tbo_ChargingTimeForTheCapacitorBank.Text), 2))
-
-        ' This check runs after FSP060 is already in the send buffer. A charging time of 5 entered
-        ' here goes out only with the next send, not this one.
-        If mod_Convert_StringToInteger(tbo_ChargingTimeForTheCapacitorBank.Text) <= 0 Then
-            If ShowMessage.ShowMessage.ShowMsg("No charging time is defined for the capacitor bank. The power supply can not be switched on.", "Should a standard charging time of 5 seconds be entered?", ShowMessage.ShowMsgImage.iImage_Warning, ShowMessage.ShowMsgButtons.iButtons_YesNo, ShowMessage.ShowMsgDefaultButton.iDefaultButton_Yes, "No charging time is defined", "Microsoft Sans Serif", 8) = Windows.Forms.DialogResult.Yes Then tbo_ChargingTimeForTheCapacitorBank.Text = 5
-        End If
 
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP061_HS_ComparatorThrs_USI_Slave_1", Me.TS1MU1SetValGenControl.f_sS_H_CompThrs)
         ' Each selector index goes out as one hex digit, so only indexes 0 to 15 fit in FSP062.
