@@ -243,7 +243,7 @@ Partial Friend Class frm_ZFCPortA_7_0
         InterlocklistControl.pbInterlockArmedByHWJumperActualValue = False
         InterlocklistControl.pdInterlockFilterRValue = 0
         InterlocklistControl.pdInterlockFilterCValue = 0
-        InterlocklistControl.pbInterlockComparatorValuePositive = True
+        InterlocklistControl.pbInterlockComparatorValuePositive = False
         InterlocklistControl.pdInterlockComparatorThresholdSetValue = -11
         InterlocklistControl.plInterlockComparatorFilterModuleID = 0
         InterlocklistControl.pbInterlockToTriplineConnectionIsEditable = True
