@@ -223,7 +223,7 @@ Partial Friend Class frm_ZFCPortA_7_1
             .pdInterlockFilterRValue = 0
             .pdInterlockFilterCValue = 0
             ' pbInterlockComparatorValuePositive is set only for bits 20 and 21. It is never
-            ' reset, so it stays True for the later unused entries.
+            ' reset, so the later unused entries keep bit 21's False.
             .pbInterlockComparatorValuePositive = True
             ' The thresholds of ±11 match the limits used for the set values and DAC offsets on
             ' this form.
@@ -260,7 +260,7 @@ Partial Friend Class frm_ZFCPortA_7_1
             .pbInterlockArmedByHWJumperActualValue = False
             .pdInterlockFilterRValue = 0
             .pdInterlockFilterCValue = 0
-            .pbInterlockComparatorValuePositive = True
+            .pbInterlockComparatorValuePositive = False
             .pdInterlockComparatorThresholdSetValue = -11
             .plInterlockComparatorFilterModuleID = 0
 
