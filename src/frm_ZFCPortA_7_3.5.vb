@@ -264,7 +264,7 @@ Partial Friend Class frm_ZFCPortA_7_3
             .pdInterlockFilterCValue = 0
             ' Properties stay on the control between AddNewInterlockToAllLists calls.
             ' pbInterlockComparatorValuePositive is set only for bits 20 and 21, and no later
-            ' block resets it, so bits 22 and 23 are added with it still True.
+            ' block resets it, so bits 22 and 23 are added with bit 21's False.
             .pbInterlockComparatorValuePositive = True
             ' Bit 20 takes the positive bound, +11, of the ±11 range used for set values and DAC
             ' offsets on this form.
@@ -297,7 +297,7 @@ Partial Friend Class frm_ZFCPortA_7_3
             .pbInterlockArmedByHWJumperActualValue = False
             .pdInterlockFilterRValue = 0
             .pdInterlockFilterCValue = 0
-            .pbInterlockComparatorValuePositive = True
+            .pbInterlockComparatorValuePositive = False
             ' Bit 21 is the negative-threshold counterpart of bit 20, so its threshold is the
             ' opposite bound, -11.
             .pdInterlockComparatorThresholdSetValue = -11 'Changed from 11 to -11 18.10.2016
