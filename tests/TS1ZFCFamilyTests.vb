@@ -224,6 +224,28 @@ Public Class TS1ZFCFamilyTests
         ' After the swap the even bits are the uncaptured ("too high") ones.
         Assert.Equal("000000" & "055555" & "055555", Request("FSP011_ModuleInterlocksMask_n").sOptFSPData)
     End Sub
+
+    ' A charging time of 0 that the user lets the prompt replace by 5 s goes out with FSP060; 00 keeps the module off.
+    <Fact>
+    Public Sub TS1MU1_AcceptedChargingTimeGoesOutWithFSP060()
+        Dim aeTypes() As enum_PCAModuleTypeNumber = {enum_PCAModuleTypeNumber.cPCAModuleType_TS1MU1PortA_7_0, enum_PCAModuleTypeNumber.cPCAModuleType_TS1MU1PortA_7_1,
+                                                     enum_PCAModuleTypeNumber.cPCAModuleType_TS1MU1PortA_7_2}
+        For i As Integer = 0 To aeTypes.Length - 1
+            Dim frm As Form = OpenForm(aeTypes(i), 5, i + 1)
+            frm.Controls.Find("tbo_ChargingTimeForTheCapacitorBank", True)(0).Text = "0"
+            MFUFamilyTests.Answering(DialogResult.Yes, Sub() DirectCast(frm, ISendModuleConfiguration).SendModuleParameters(False))
+            Dim lstFSP060 As List(Of ACU_Controls.USICommunication) = lstRequests.FindAll(Function(r) r.sFSPNr.StartsWith("FSP060"))
+            Assert.NotEmpty(lstFSP060)
+            Assert.All(lstFSP060, Sub(r) Assert.EndsWith("05", r.sOptFSPData))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ZFC_7_3_DigitalComparatorsLiveViewBoxShowsItIsOn()
+        Dim frm As frm_ZFCPortA_7_3 = OpenForm(enum_PCAModuleTypeNumber.cPCAModuleType_ZFCPortA_7_3, 5, 4)
+        frm.chk_DigitalComparatorsLiveView.Checked = True
+        Assert.Equal("Live View Enabled", frm.chk_DigitalComparatorsLiveView.Text)
+    End Sub
 #End Region
 
 End Class
