@@ -2369,7 +2369,7 @@ Public Class frm_FirmwareUpdate
                         frm_ProgressBarMaster_evts.psElementNameOrText = "Sending programming file: " & uiFileSize.ToString & " bytes. Please wait!"
 
                         'prepare file reading
-                        br = New BinaryReader(New FileStream(sFileNameAndPath, FileMode.Open))
+                        br = New BinaryReader(New FileStream(sFileNameAndPath, FileMode.Open, FileAccess.Read))
                         Try
 
                         ' The whole file goes out in one FT_Write_Bytes call on FT_Handle rather
