@@ -330,9 +330,10 @@ Partial Friend Class frm_Setup
 
                             If dlgResult = Windows.Forms.DialogResult.Yes Then
                                 Call CreateAnAutomaticConfigurationUsingMDS()
+                            Else
+                                ' The form is re-enabled only if the user answers No; the MDS read keeps it disabled.
+                                Call mod_Functions_Form_EnableTrue_DisableFalse(True)
                             End If
-                            ' The form is re-enabled whether the user answered Yes or No.
-                            Call mod_Functions_Form_EnableTrue_DisableFalse(True)
                         Else
                             ' ReadCfgFromMFUFlash can return True while the read itself failed.
                             ' Rescan or compare only runs when bGetSuccessFull is True.
