@@ -761,10 +761,10 @@ Friend Class frm_GPIBInterface
             fdOpenFileDialog.FileName = ".XGPB"
             fdOpenFileDialog.Filter = "XML test files (*.xgpb)|*.xgpb|(*.XGPB)|*.XGPB|all files (*.*)|*.*"
             If fdOpenFileDialog.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                ' The chosen name is kept even when the extension check or loading fails. Names
-                ' not ending in "XGPB" (any case) are skipped without a message.
-                sXGPBFile_PathAndName = fdOpenFileDialog.FileName
-                If mod_Functions_StringRight(sXGPBFile_PathAndName, 4).ToUpper = "XGPB" Then
+                ' Only a name ending in "XGPB" (any case) becomes the file to save to; other
+                ' names are skipped without a message.
+                If mod_Functions_StringRight(fdOpenFileDialog.FileName, 4).ToUpper = "XGPB" Then
+                    sXGPBFile_PathAndName = fdOpenFileDialog.FileName
                     If LoadXGPBFile_Function(sXGPBFile_PathAndName) Then
                         tssl.Text = "Opened file (XGPB): " + System.IO.Path.GetFileName(sXGPBFile_PathAndName)
                         ProjectWideVariables.sXGPBFile_PathAndName = sXGPBFile_PathAndName
