@@ -101,4 +101,21 @@ Public Class FirmwareUpdateTests
                      lstRequests.Where(Function(r) r.sFSPNr.StartsWith("FSP042")).Select(Function(r) r.sOptFSPData).ToArray())
     End Sub
 
+    ' An .s19 file is for the Nios software only: picked (via All files) for a module, it is refused.
+    <Fact>
+    Public Sub S19FilePickedForAModuleIsRefused()
+        Dim sS19File As String = Path.Combine(sFolder, "nios.s19")
+        File.WriteAllText(sS19File, "S00600004844521B")
+        FriendGlobal_strctModuleInfo(1, 1).Connected.iPCAModuleTypeNumber = enum_PCAModuleTypeNumber.cPCAModuleType_ICMIII_7_0
+        FriendGlobal_strctModuleInfo(1, 1).Connected.sPCADescriptionLong = "ICM III 7.0"
+
+        DirectCast(mod_Functions.mod_Functions_FormSelect("frm_Main"), frm_Main).mnuTools_FWUpdate.PerformClick()
+        Dim frmUpdate As frm_FirmwareUpdate = DirectCast(mod_Functions.mod_Functions_FormSelect("frm_FirmwareUpdate"), frm_FirmwareUpdate)
+        Dim tnModule As TreeNode = frmUpdate.tv_ConectedModules.Nodes.Find("1-1", True).Single()
+        frmUpdate.tv_ConectedModules.SelectedNode = tnModule
+        MFUFamilyTests.Answering(DialogResult.OK, Sub() GetType(TreeView).GetMethod("OnNodeMouseDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frmUpdate.tv_ConectedModules, New Object() {New TreeNodeMouseClickEventArgs(tnModule, MouseButtons.Left, 2, 0, 0)}), sS19File)
+
+        Assert.Empty(tnModule.Nodes)
+    End Sub
+
 End Class

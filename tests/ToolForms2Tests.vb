@@ -93,6 +93,19 @@ Public Class ToolForms2Tests
     End Sub
 
     <Fact>
+    Public Sub StartFormTakesAKoreanRepresentativeName()
+        Dim sXrepFile As String = Path.Combine(sFolder, "fat.xrep")
+        WriteXrep(sXrepFile, NewTestCase(0, "Fan runs", "Must"))
+        ProjectWideVariables.bFT_DeviceOpen = False
+        MFUFamilyTests.Answering(DialogResult.No, Sub() OpenedForm(Of frm_Main)().mnuFile_Load.PerformClick(), sXrepFile)
+        Dim frmStart As frm_StartPowerConverterTest = OpenedForm(Of frm_StartPowerConverterTest)()
+
+        frmStart.tbo_ManufacturerRepresentatives_1.Text = "김민준"
+
+        Assert.Equal("김민준", frmStart.tbo_ManufacturerRepresentatives_1.Text)
+    End Sub
+
+    <Fact>
     Public Sub PDFReportOfALoadedXrepHoldsItsSerialNumber()
         Dim sXrepFile As String = Path.Combine(sFolder, "report.xrep")
         Dim sPdfFile As String = Path.Combine(sFolder, "report.pdf")

@@ -171,6 +171,24 @@ Public Class ToolFormsTests
         Assert.Equal(sFolder, CType(OpenForm("frm_Directories_evts"), frm_Directories).tbo_InterlockListFile_Path.Text)
     End Sub
 
+    ' Leaving a box writes every setting back; one holding a file (the open report) keeps its file name.
+    <Fact>
+    Public Sub DirectoriesFormKeepsTheFileOfAPathAndNameSetting()
+        Dim sReportFile As String = Path.Combine(sFolder, "report.xrep")
+        ProjectWideVariables.sXREPFile_PathAndName = sReportFile
+        Try
+            frmMain.PathToolStripMenuItem.PerformClick()
+            Dim frmDirectories As frm_Directories = CType(OpenForm("frm_Directories_evts"), frm_Directories)
+            InvokeOn(frmDirectories.tbo_XREPFile_PathAndName, "OnClick")
+            InvokeOn(frmDirectories.tbo_XREPFile_PathAndName, "OnLeave")
+            frmDirectories.Close()
+
+            Assert.Equal(sReportFile, ProjectWideVariables.sXREPFile_PathAndName)
+        Finally
+            ProjectWideVariables.sXREPFile_PathAndName = String.Empty
+        End Try
+    End Sub
+
     <Fact>
     Public Sub DecryptFormRefusesAWrongSecondPassword()
         Dim sReportFile As String = Path.Combine(sFolder, "report.xrep")
