@@ -1611,7 +1611,7 @@ Partial Class frm_ICMIII_7_2
         Me.Label28.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.Label28.Location = New System.Drawing.Point(519, 145)
         Me.Label28.Name = "Label28"
-        Me.Label28.Size = New System.Drawing.Size(ciNumberOfModuleInterlocks, 15)
+        Me.Label28.Size = New System.Drawing.Size(40, 15)
         Me.Label28.TabIndex = 52
         Me.Label28.Text = "-12,0V"
         '
