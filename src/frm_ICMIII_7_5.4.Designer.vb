@@ -306,7 +306,7 @@ Partial Class frm_ICMIII_7_5
         Me.lbl_DeltaC1.Image = CType(resources.GetObject("lbl_DeltaC1.Image"), System.Drawing.Image)
         Me.lbl_DeltaC1.Location = New System.Drawing.Point(295, 67)
         Me.lbl_DeltaC1.Name = "lbl_DeltaC1"
-        Me.lbl_DeltaC1.Size = New System.Drawing.Size(ciNumberOfModuleInterlocks, 25)
+        Me.lbl_DeltaC1.Size = New System.Drawing.Size(40, 25)
         Me.lbl_DeltaC1.TabIndex = 453
         '
         'lbl_ToFSP069_71_48_2
