@@ -64,7 +64,6 @@ Partial Class frm_ICMIII_7_0
                 InterlocklistControl.pbInterlockComparatorValuePositive = False
                 InterlocklistControl.pdInterlockComparatorThresholdSetValue = -10D
             End If
-            InterlocklistControl.pdInterlockComparatorThresholdSetValue = 0D
             InterlocklistControl.plInterlockComparatorFilterModuleID = 0
             InterlocklistControl.pbInterlockToTriplineConnectionIsEditable = True
             InterlocklistControl.pbInterlockIsConnectableToTripline1 = True
