@@ -62,7 +62,6 @@ Partial Class frm_ICMIII_7_4
                 InterlocklistControl.pbInterlockComparatorValuePositive = False
                 InterlocklistControl.pdInterlockComparatorThresholdSetValue = -10.0
             End If
-            InterlocklistControl.pdInterlockComparatorThresholdSetValue = 0.0
 
             InterlocklistControl.plInterlockComparatorFilterModuleID = 0
 
