@@ -38,7 +38,7 @@ Partial Friend Class frm_ICMIII_7_5
                     CType(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleNegThresholdSetValue" & iCounter.ToString("0")), Label).Text = "- - -"
                     CType(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleNegThresholdSetValue" & iCounter.ToString("0")), Label).BackColor = Color.FromArgb(255, 255, 255)
                     CType(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleFilterMeasValueCompensatedAndAveraged" & iCounter.ToString("0")), Label).Text = "- - -"
-                    CType(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleFilterMeasValueCompensatedAndAveraged" & iCounter.ToString("0")), Label).BackColor = Color.FromArgb(255, 255, 255)
+                    CType(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleFilterMeasValueCompensatedAndAveraged" & iCounter.ToString("0")), Label).BackColor = Color.FromArgb(224, 224, 224)
                 End If
                 CType(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleDirectMeasValue" & iCounter.ToString("0")), Label).Text = "- - -"
                 CType(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleDirectMeasValue" & iCounter.ToString("0")), Label).BackColor = Color.FromArgb(224, 224, 224)
