@@ -226,7 +226,7 @@ Partial Friend Class frm_ICMIII_7_7
                         CType(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleNegThresholdSetValue" + i.ToString("0")), System.Windows.Forms.Label).BackColor = Color.FromArgb(255, 255, 255)
 
                         CType(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleFilterMeasValueCompensatedAndAveraged" + i.ToString("0")), System.Windows.Forms.Label).Text = "- - -"
-                        CType(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleFilterMeasValueCompensatedAndAveraged" + i.ToString("0")), System.Windows.Forms.Label).BackColor = Color.FromArgb(255, 255, 255)
+                        CType(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleFilterMeasValueCompensatedAndAveraged" + i.ToString("0")), System.Windows.Forms.Label).BackColor = Color.FromArgb(224, 224, 224)
                     End If
 
                     CType(tabpg_EnvironmentData.Controls("lbl_ComparatorModuleDirectMeasValue" + i.ToString("0")), System.Windows.Forms.Label).Text = "- - -"
