@@ -188,6 +188,40 @@ Public Class ICMIIIFamilyTests
         WaitUntil(Function() FrameData("WR", 5, 1, 86).Count > 0)
         Assert.NotEmpty(FrameData("WR", 5, 1, 86))
     End Sub
+
+    ' The interlock list starts the comparators at +10 V (even bits) and -10 V (odd bits); with live view on, an
+    ' FSP051 reply shows these set values.
+    <Theory>
+    <InlineData("cPCAModuleType_ICMIII_7_0", 1, "lbl_ComparatorModuleSet")>
+    <InlineData("cPCAModuleType_ICMIII_7_1", 2, "lbl_ComparatorModuleSet")>
+    <InlineData("cPCAModuleType_ICMIII_7_2", 3, "lbl_ComparatorModuleSet")>
+    <InlineData("cPCAModuleType_ICMIII_7_3", 4, "lbl_ComparatorModuleSet")>
+    <InlineData("cPCAModuleType_ICMIII_7_4", 5, "lbl_ComparatorModuleAdj")>
+    Public Sub ComparatorSetThresholdsStartAtTenVolts(ByVal sType As String, ByVal iModuleNr As Integer, ByVal sLabel As String)
+        Dim frm As Form = OpenModuleForm(sType, 6, iModuleNr)
+        Find(Of CheckBox)(frm, "chk_EnvironmentLiveView").Checked = True
+
+        HandToTheDevice(6, iModuleNr, 51, New String("0"c, 40))
+
+        Dim lblPos As Label = Find(Of Label)(frm, sLabel & "PosThresholdValue1")
+        WaitUntil(Function() lblPos.Text.EndsWith("V"))
+        Assert.Equal("10,00V", lblPos.Text)
+        Assert.Equal("-10,00V", Find(Of Label)(frm, sLabel & "NegThresholdValue1").Text)
+    End Sub
+
+    ' Leaving an emptied delay box reads as 0, as the range check takes an empty entry.
+    <Theory>
+    <InlineData("cPCAModuleType_ICMIII_7_5", 1, "tbo_ElectricalInterlockDigitalFilterDelayValue")>
+    <InlineData("cPCAModuleType_ICMIII_7_6", 2, "tbo_WaterFlowInterlockDigitalFilterDelayValue")>
+    <InlineData("cPCAModuleType_ICMIII_7_6", 3, "tbo_CtrlEnDelay")>
+    Public Sub LeavingAnEmptiedDelayBoxGivesZero(ByVal sType As String, ByVal iModuleNr As Integer, ByVal sBox As String)
+        Dim frm As Form = OpenModuleForm(sType, 7, iModuleNr)
+        Dim tbo As TextBox = Find(Of TextBox)(frm, sBox)
+        tbo.Text = ""
+        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(tbo, New Object() {EventArgs.Empty})
+
+        Assert.Equal("0", tbo.Text)
+    End Sub
 #End Region
 
 #Region "Helpers"
