@@ -222,6 +222,19 @@ Public Class ICMIIIFamilyTests
 
         Assert.Equal("0", tbo.Text)
     End Sub
+
+    ' A data logger channel set to "Adder2SumOut" records the second adder's output (FSP089, 1 V), not the first's.
+    <Fact>
+    Public Sub DataLoggerRecordsTheSecondAdderSum()
+        Dim frm As Form = OpenModuleForm("cPCAModuleType_ICMIII_7_6", 8, 1)
+        Find(Of ACU_Controls.MuxControl)(frm, "mxctrl_DataLogger01").psMuxSelectedItem = "Adder2SumOut"
+
+        HandToTheDevice(8, 1, 79, New String("0"c, 54))
+        HandToTheDevice(8, 1, 89, "0BA2E8" & New String("0"c, 48))
+
+        WaitUntil(Function() FriendGlobal_strctDataLogger(1).dDLCurrentChannelValue > 0.5)
+        Assert.Equal("1,00", FriendGlobal_strctDataLogger(1).dDLCurrentChannelValue.ToString("0.00"))
+    End Sub
 #End Region
 
 #Region "Helpers"
