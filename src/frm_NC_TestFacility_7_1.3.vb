@@ -354,7 +354,7 @@ Partial Class frm_NC_TestFacility_7_1
     Me.lbl_DeltaC2.Image = CType(resources.GetObject("lbl_DeltaC2.Image"), System.Drawing.Image)
     Me.lbl_DeltaC2.Location = New System.Drawing.Point(213, 220)
     Me.lbl_DeltaC2.Name = "lbl_DeltaC2"
-    Me.lbl_DeltaC2.Size = New System.Drawing.Size(ciNumberOfModuleInterlocks, 25)
+    Me.lbl_DeltaC2.Size = New System.Drawing.Size(40, 25)
     Me.lbl_DeltaC2.TabIndex = 415
     '
     'lbl_DeltaC1
@@ -362,7 +362,7 @@ Partial Class frm_NC_TestFacility_7_1
     Me.lbl_DeltaC1.Image = CType(resources.GetObject("lbl_DeltaC1.Image"), System.Drawing.Image)
     Me.lbl_DeltaC1.Location = New System.Drawing.Point(213, 72)
     Me.lbl_DeltaC1.Name = "lbl_DeltaC1"
-    Me.lbl_DeltaC1.Size = New System.Drawing.Size(ciNumberOfModuleInterlocks, 25)
+    Me.lbl_DeltaC1.Size = New System.Drawing.Size(40, 25)
     Me.lbl_DeltaC1.TabIndex = 415
     '
     'lbl_USI2HighSpeedRcvdAddr3
