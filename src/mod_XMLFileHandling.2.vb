@@ -326,6 +326,9 @@ Partial Module mod_XMLFileHandling
         If sXPC7File_PathAndName.ToLower.Contains(".xpc7") Then
             'Save a working backup file
             If mod_XMLHandling_BackupFile(sXPC7File_PathAndName) = False Then
+                If (ProjectWideVariables.iStatusFlags_ReadingMDS And 64) = 0 Then
+                    mod_Functions_Form_EnableTrue_DisableFalse(True)
+                End If
                 Return
             End If
         End If
