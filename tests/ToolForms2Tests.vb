@@ -53,6 +53,16 @@ Public Class ToolForms2Tests
     End Sub
 
     <Fact>
+    Public Sub XtstOfANewerPCAVersionIsNotLoaded()
+        Dim sXtstFile As String = Path.Combine(sFolder, "newer.xtst")
+        File.WriteAllText(sXtstFile, "<?xml version=""1.0""?>" & vbCrLf & "<PowerConfigAdvanced_AcceptanceTest_TestCasesFile_XTST>" & vbCrLf &
+                                     "<PCA_Version>9.9.9 / 01.01.2030</PCA_Version>" & vbCrLf & "</PowerConfigAdvanced_AcceptanceTest_TestCasesFile_XTST>")
+
+        ' PCA refuses the file (the message is closed); the start forms fill their controls only on True.
+        Assert.False(mod_XMLFileHandling.mod_XMLHandling_LoadXTSTFileForAcceptanceTestForm(sXtstFile))
+    End Sub
+
+    <Fact>
     Public Sub AcceptanceTestWritesTheResultsGivenIntoTheXrep()
         Dim sXrepFile As String = Path.Combine(sFolder, "fat.xrep")
         WriteXrep(sXrepFile, NewTestCase(0, "Fan runs", "Must") & NewTestCase(1, "Door closes", "Must") & NewTestCase(2, "Lamp lights", "Optional"))
