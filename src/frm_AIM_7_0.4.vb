@@ -395,7 +395,6 @@ End Sub
         ' InterlocklistUpdate reads these exact bit indices back, so changing this layout means
         ' changing it there too.
         For index As Integer = 0 To 13
-            InterlocklistControl.pdInterlockComparatorThresholdSetValue = 0
             If index < 8 Then
                 InterlocklistControl.piInterlockType = 1
             Else

@@ -56,7 +56,6 @@ Partial Class frm_ICMIII_7_1
             ' Comparators alternate polarity: even bits (Comparator 01, 03 ... 09) are positive
             ' and odd bits are negative. InterlocklistUpdate labels the five channels from the
             ' even bits 0-8.
-            InterlocklistControl.pdInterlockComparatorThresholdSetValue = 0D
             If (iCnt Mod 2 = 0) Then
                 InterlocklistControl.pbInterlockComparatorValuePositive = True
                 InterlocklistControl.pdInterlockComparatorThresholdSetValue = 10D

@@ -73,7 +73,6 @@ Partial Friend Class frm_ICMIII_7_2
             InterlocklistControl.pdInterlockFilterCValue = 1
             'Threshhold
             ' Positive value
-            InterlocklistControl.pdInterlockComparatorThresholdSetValue = 0
             If (i Mod 2 = 0) Then
                 ' Polarity alternates with i: even i (Comparator 01, 03, ...) is positive and odd
                 ' i is negative.
