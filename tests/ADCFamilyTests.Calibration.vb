@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Power_Config_Advanced
 
 ' Further cases of the ADC family: what the forms show once opened or once a reply has come in.
@@ -31,7 +30,7 @@ Partial Public Class ADCFamilyTests
         Dim tbo As TextBox = Find(Of TextBox)(OpenModuleForm("cPCAModuleType_ADC24BitsClass2_7_0", 7, 5), "tbo_ChipAveragingDetermination")
         tbo.Text = ""
 
-        GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tbo, New Object() {EventArgs.Empty})
+        MFUFamilyTests.LeaveBox(tbo)
 
         Assert.Equal("0", tbo.Text)
     End Sub

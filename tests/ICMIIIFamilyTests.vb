@@ -218,7 +218,7 @@ Public Class ICMIIIFamilyTests
         Dim frm As Form = OpenModuleForm(sType, 7, iModuleNr)
         Dim tbo As TextBox = Find(Of TextBox)(frm, sBox)
         tbo.Text = ""
-        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(tbo, New Object() {EventArgs.Empty})
+        MFUFamilyTests.LeaveBox(tbo)
 
         Assert.Equal("0", tbo.Text)
     End Sub

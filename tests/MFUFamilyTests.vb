@@ -104,7 +104,7 @@ Partial Public Class MFUFamilyTests
     End Sub
 
     ''' <summary> The user leaves the box (its Leave handlers run as on a focus change). </summary>
-    Private Shared Sub LeaveBox(ByVal ctl As Control)
+    Friend Shared Sub LeaveBox(ByVal ctl As Control)
         GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, New Object() {EventArgs.Empty})
     End Sub
 
