@@ -119,10 +119,14 @@ Friend Class uc_MFULogbook
         OpenLogbookFileDialog.InitialDirectory = SetGetPathForXLOGFileMaybeGenerateFolder()
         OpenLogbookFileDialog.Filter = "XLOG files (*.xlog)|*.xlog|All files (*.*)|*.*"
         OpenLogbookFileDialog.FileName = ".XLOG"
-        Me.fflb_LogbookEntries.Items.Clear()
         If OpenLogbookFileDialog.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+            Me.fflb_LogbookEntries.Items.Clear()
             ProjectWideVariables.sMFULogBookFile_PathAndName = OpenLogbookFileDialog.FileName
-            LoadLogbookFile(ProjectWideVariables.sMFULogBookFile_PathAndName)
+            Try
+                LoadLogbookFile(ProjectWideVariables.sMFULogBookFile_PathAndName)
+            Catch ex As Exception
+                ShowMessage.ShowMessage.ShowMsg(ex, "uc_MFULogbook - LoadLogbookFile", ShowMessage.ShowMsgImage.Image_Error)
+            End Try
             GenerateLogBookList()
         End If
 
@@ -240,6 +244,7 @@ Friend Class uc_MFULogbook
                                                ByVal e As System.Windows.Forms.DrawItemEventArgs) _
                                                Handles fflb_LogbookEntries.DrawItem
         Dim brushText As New System.Drawing.SolidBrush(System.Drawing.Color.Black)
+        Dim brushFore As New System.Drawing.SolidBrush(e.ForeColor)
         Dim iTempCounter As Integer
 
         Dim g As System.Drawing.Graphics = e.Graphics
@@ -252,15 +257,17 @@ Friend Class uc_MFULogbook
         If e.Index = 0 And bListBoxIsStillEmpty Then
             ' The hint text depends on whether there is no data at all or whether every entry is
             ' hidden by the filters.
+            Dim fontBold As New Font(e.Font, FontStyle.Bold)
             If lstLogBookData.Count = 0 Then
                 ' ----- No data present to display -----
                 g.DrawString("Click the ""Download logbook from MFU"" button or use ""Open logbook from file"" to open a logbook file.", _
-                             New Font(e.Font, FontStyle.Bold), New System.Drawing.SolidBrush(e.ForeColor), 0, e.Bounds.Top)
+                             fontBold, brushFore, 0, e.Bounds.Top)
             Else
                 ' ----- No data displayed due to filter/search options -----
                 g.DrawString("Due to filter settings, no entries are displayed.", _
-                             New Font(e.Font, FontStyle.Bold), New System.Drawing.SolidBrush(e.ForeColor), 0, e.Bounds.Top)
+                             fontBold, brushFore, 0, e.Bounds.Top)
             End If
+            fontBold.Dispose()
         Else
             ' ----- The entry is available - display for example the element -----
 
@@ -272,90 +279,91 @@ Friend Class uc_MFULogbook
                 ' These fill colours match the BackColor of the four filter check boxes in the
                 ' designer, so change them together.
                 Case 0 ' Normal
-                    e.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(255, 207, 237, 223)), e.Bounds)
+                    brushText.Color = Color.FromArgb(255, 207, 237, 223)
                 Case 1 ' Error
-                    e.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(255, 235, 240, 164)), e.Bounds)
+                    brushText.Color = Color.FromArgb(255, 235, 240, 164)
                 Case 2 ' Warning
-                    e.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(255, 193, 226, 253)), e.Bounds)
+                    brushText.Color = Color.FromArgb(255, 193, 226, 253)
                 Case 3 ' Interlock
-                    e.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(255, 255, 128, 128)), e.Bounds)
+                    brushText.Color = Color.FromArgb(255, 255, 128, 128)
                 Case Else
                     ' ----- Same color as unselected item -----
-                    e.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(255, 255, 255, 255)), e.Bounds)
+                    brushText.Color = Color.FromArgb(255, 255, 255, 255)
             End Select
+            e.Graphics.FillRectangle(brushText, e.Bounds)
 
             ' ----- Draw background accordingly to the status of the logbook entry -----
             If lstLogBookData.Item(iTempCounter).iEntryCorrupted <> 0 Then
                 ' ----- Problem found: Change logbook background and color -----
-                e.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(255, 255, 255, 255)), e.Bounds)
+                e.Graphics.FillRectangle(Brushes.White, e.Bounds)
             End If
 
             ' ----- Draw text of the item -----
             ' Entry-Number
-            g.DrawString((iTempCounter + 1).ToString("00000"), e.Font, New System.Drawing.SolidBrush(e.ForeColor), 5, e.Bounds.Top) ' For normal purposes
+            g.DrawString((iTempCounter + 1).ToString("00000"), e.Font, brushFore, 5, e.Bounds.Top) ' For normal purposes
             ' Type
             Select Case lstLogBookData(iTempCounter).iLB_EntryType
                 Case 0 ' Normal
-                    g.DrawString("0 / Normal", e.Font, New System.Drawing.SolidBrush(e.ForeColor), 55, e.Bounds.Top)
+                    g.DrawString("0 / Normal", e.Font, brushFore, 55, e.Bounds.Top)
                 Case 1 ' Error
-                    g.DrawString("1 / Error", e.Font, New System.Drawing.SolidBrush(e.ForeColor), 55, e.Bounds.Top)
+                    g.DrawString("1 / Error", e.Font, brushFore, 55, e.Bounds.Top)
                 Case 2 ' Warning
-                    g.DrawString("2 / Warning", e.Font, New System.Drawing.SolidBrush(e.ForeColor), 55, e.Bounds.Top)
+                    g.DrawString("2 / Warning", e.Font, brushFore, 55, e.Bounds.Top)
                 Case 3 ' Interlock
-                    g.DrawString("3 / Interlock", e.Font, New System.Drawing.SolidBrush(e.ForeColor), 55, e.Bounds.Top)
+                    g.DrawString("3 / Interlock", e.Font, brushFore, 55, e.Bounds.Top)
                 Case Else
-                    g.DrawString(lstLogBookData.Item(iTempCounter).iLB_EntryType.ToString("0") & " / unkown", e.Font, New System.Drawing.SolidBrush(e.ForeColor), 55, e.Bounds.Top)
+                    g.DrawString(lstLogBookData.Item(iTempCounter).iLB_EntryType.ToString("0") & " / unkown", e.Font, brushFore, 55, e.Bounds.Top)
             End Select
 
             ' Data
             g.DrawString(mod_Convert_LongToHexString(lstLogBookData.Item(iTempCounter).iLB_EntryData, 4) & "H", _
-                         e.Font, New System.Drawing.SolidBrush(e.ForeColor), 155, e.Bounds.Top)
+                         e.Font, brushFore, 155, e.Bounds.Top)
 
             ' Details
             If lstLogBookData.Item(iTempCounter).iLB_EntryType = 0 Then
                 ' NORMAL
                 If lstLogBookData.Item(iTempCounter).iEntryCorrupted = 256 Then
                     ' ----- The entry has not loaded properly -----
-                    g.DrawString(">> " & lstLogBookData.Item(iTempCounter).sLB_EntryText & " <<", e.Font, New System.Drawing.SolidBrush(e.ForeColor), 295, e.Bounds.Top)
+                    g.DrawString(">> " & lstLogBookData.Item(iTempCounter).sLB_EntryText & " <<", e.Font, brushFore, 295, e.Bounds.Top)
                 ElseIf lstLogBookData.Item(iTempCounter).iEntryCorrupted <> 0 Then
                     ' ----- The entry has data but also iEntryCorrupted <> 0 -----
-                    g.DrawString(">> " & mod_Functions_GenTextForCorruptedLogbookEntries(lstLogBookData.Item(iTempCounter).iEntryCorrupted) & " <<", e.Font, New System.Drawing.SolidBrush(e.ForeColor), 295, e.Bounds.Top)
+                    g.DrawString(">> " & mod_Functions_GenTextForCorruptedLogbookEntries(lstLogBookData.Item(iTempCounter).iEntryCorrupted) & " <<", e.Font, brushFore, 295, e.Bounds.Top)
                 Else
                     ' ----- The entry is proper -----
-                    g.DrawString(FriendGlobal_sLogBookEncoder(lstLogBookData.Item(iTempCounter).iLB_EntryType, (lstLogBookData.Item(iTempCounter).iLB_EntryData And &H7F)), e.Font, New System.Drawing.SolidBrush(e.ForeColor), 295, e.Bounds.Top)
+                    g.DrawString(FriendGlobal_sLogBookEncoder(lstLogBookData.Item(iTempCounter).iLB_EntryType, (lstLogBookData.Item(iTempCounter).iLB_EntryData And &H7F)), e.Font, brushFore, 295, e.Bounds.Top)
                 End If
             ElseIf lstLogBookData.Item(iTempCounter).iLB_EntryType = 1 Then
                 ' ERROR
                 If lstLogBookData.Item(iTempCounter).iEntryCorrupted = 256 Then
                     ' ----- The entry has not loaded properly -----
-                    g.DrawString(">> " & lstLogBookData.Item(iTempCounter).sLB_EntryText & " <<", e.Font, New System.Drawing.SolidBrush(e.ForeColor), 295, e.Bounds.Top)
+                    g.DrawString(">> " & lstLogBookData.Item(iTempCounter).sLB_EntryText & " <<", e.Font, brushFore, 295, e.Bounds.Top)
                 ElseIf lstLogBookData.Item(iTempCounter).iEntryCorrupted <> 0 Then
                     ' ----- The entry has data but also iEntryCorrupted <> 0 -----
-                    g.DrawString(">> " & mod_Functions_GenTextForCorruptedLogbookEntries(lstLogBookData.Item(iTempCounter).iEntryCorrupted) & " <<", e.Font, New System.Drawing.SolidBrush(e.ForeColor), 295, e.Bounds.Top)
+                    g.DrawString(">> " & mod_Functions_GenTextForCorruptedLogbookEntries(lstLogBookData.Item(iTempCounter).iEntryCorrupted) & " <<", e.Font, brushFore, 295, e.Bounds.Top)
                 Else
                     ' ----- The entry is proper -----
-                    g.DrawString(FriendGlobal_sLogBookEncoder(lstLogBookData.Item(iTempCounter).iLB_EntryType, (lstLogBookData.Item(iTempCounter).iLB_EntryData And &H7F)), e.Font, New System.Drawing.SolidBrush(e.ForeColor), 295, e.Bounds.Top)
+                    g.DrawString(FriendGlobal_sLogBookEncoder(lstLogBookData.Item(iTempCounter).iLB_EntryType, (lstLogBookData.Item(iTempCounter).iLB_EntryData And &H7F)), e.Font, brushFore, 295, e.Bounds.Top)
                 End If
             ElseIf lstLogBookData.Item(iTempCounter).iLB_EntryType = 2 Then
                 ' WARNING
                 If lstLogBookData.Item(iTempCounter).iEntryCorrupted = 256 Then
                     ' ----- The entry has not loaded properly -----
-                    g.DrawString(">> " & lstLogBookData.Item(iTempCounter).sLB_EntryText & " <<", e.Font, New System.Drawing.SolidBrush(e.ForeColor), 295, e.Bounds.Top)
+                    g.DrawString(">> " & lstLogBookData.Item(iTempCounter).sLB_EntryText & " <<", e.Font, brushFore, 295, e.Bounds.Top)
                 ElseIf lstLogBookData.Item(iTempCounter).iEntryCorrupted <> 0 Then
                     ' ----- The entry has data but also iEntryCorrupted <> 0 -----
-                    g.DrawString(">> " & mod_Functions_GenTextForCorruptedLogbookEntries(lstLogBookData.Item(iTempCounter).iEntryCorrupted) & " <<", e.Font, New System.Drawing.SolidBrush(e.ForeColor), 295, e.Bounds.Top)
+                    g.DrawString(">> " & mod_Functions_GenTextForCorruptedLogbookEntries(lstLogBookData.Item(iTempCounter).iEntryCorrupted) & " <<", e.Font, brushFore, 295, e.Bounds.Top)
                 Else
                     ' ----- The entry is proper -----
-                    g.DrawString(FriendGlobal_sLogBookEncoder(lstLogBookData.Item(iTempCounter).iLB_EntryType, (lstLogBookData.Item(iTempCounter).iLB_EntryData And &H7F)), e.Font, New System.Drawing.SolidBrush(e.ForeColor), 295, e.Bounds.Top)
+                    g.DrawString(FriendGlobal_sLogBookEncoder(lstLogBookData.Item(iTempCounter).iLB_EntryType, (lstLogBookData.Item(iTempCounter).iLB_EntryData And &H7F)), e.Font, brushFore, 295, e.Bounds.Top)
                 End If
             ElseIf lstLogBookData.Item(iTempCounter).iLB_EntryType = 3 Then
                 ' INTERLOCK
                 If lstLogBookData.Item(iTempCounter).iEntryCorrupted = 256 Then
                     ' ----- The entry has not loaded properly -----
-                    g.DrawString(">> " & lstLogBookData.Item(iTempCounter).sLB_EntryText & " <<", e.Font, New System.Drawing.SolidBrush(e.ForeColor), 295, e.Bounds.Top)
+                    g.DrawString(">> " & lstLogBookData.Item(iTempCounter).sLB_EntryText & " <<", e.Font, brushFore, 295, e.Bounds.Top)
                 ElseIf lstLogBookData.Item(iTempCounter).iEntryCorrupted <> 0 Then
                     ' ----- The entry has data but also iEntryCorrupted <> 0 -----
-                    g.DrawString(">> " & lstLogBookData.Item(iTempCounter).sLB_EntryText & " <<", e.Font, New System.Drawing.SolidBrush(e.ForeColor), 295, e.Bounds.Top)
+                    g.DrawString(">> " & mod_Functions_GenTextForCorruptedLogbookEntries(lstLogBookData.Item(iTempCounter).iEntryCorrupted) & " <<", e.Font, brushFore, 295, e.Bounds.Top)
                 Else
                     ' ----- The entry is proper -----
                     Dim sTempUSIModuleInterlock As String = String.Empty
@@ -371,28 +379,30 @@ Friend Class uc_MFULogbook
                     sTempUSIModuleInterlock = "USI:" & iTempUSINr.ToString("0") _
                                             & " Module:" & iTempModuleNr.ToString("0") _
                                             & " Interlock bit:" & iTempInterlockBitNr.ToString("00")
-                    g.DrawString("Interlock triggered " & sTempUSIModuleInterlock, e.Font, New System.Drawing.SolidBrush(e.ForeColor), 295, e.Bounds.Top)
+                    g.DrawString("Interlock triggered " & sTempUSIModuleInterlock, e.Font, brushFore, 295, e.Bounds.Top)
                 End If
             Else
                 ' UNKOWN EXEPTION
-                g.DrawString(">> Entry type undefined  <<", e.Font, New System.Drawing.SolidBrush(e.ForeColor), 295, e.Bounds.Top)
+                g.DrawString(">> Entry type undefined  <<", e.Font, brushFore, 295, e.Bounds.Top)
             End If
 
             ' Time & Date & Seperator
-            g.DrawString(lstLogBookData.Item(iTempCounter).dateLBD_EntryTime.ToString("HH:mm:ss") & " / " & lstLogBookData.Item(iTempCounter).dateLBD_EntryTime.ToString("dd.MM.yyyy"), e.Font, New System.Drawing.SolidBrush(e.ForeColor), 835, e.Bounds.Top)
+            g.DrawString(lstLogBookData.Item(iTempCounter).dateLBD_EntryTime.ToString("HH:mm:ss") & " / " & lstLogBookData.Item(iTempCounter).dateLBD_EntryTime.ToString("dd.MM.yyyy"), e.Font, brushFore, 835, e.Bounds.Top)
 
             ' Draw bottom line
-            g.DrawLine(New Pen(Color.LightGray), 1, e.Bounds.Bottom - 1, e.Bounds.Right, e.Bounds.Bottom - 1)
+            g.DrawLine(Pens.LightGray, 1, e.Bounds.Bottom - 1, e.Bounds.Right, e.Bounds.Bottom - 1)
 
             ' Seperator
-            g.DrawLine(New Pen(Color.Gray), 50, e.Bounds.Top, 50, e.Bounds.Bottom)
+            g.DrawLine(Pens.Gray, 50, e.Bounds.Top, 50, e.Bounds.Bottom)
             ' The column lines and text x positions must stay paired with the header labels and
             ' separators in the designer.
-            g.DrawLine(New Pen(Color.Gray), 150, e.Bounds.Top, 150, e.Bounds.Bottom)
-            g.DrawLine(New Pen(Color.Gray), 290, e.Bounds.Top, 290, e.Bounds.Bottom)
-            g.DrawLine(New Pen(Color.Gray), 830, e.Bounds.Top, 830, e.Bounds.Bottom)
+            g.DrawLine(Pens.Gray, 150, e.Bounds.Top, 150, e.Bounds.Bottom)
+            g.DrawLine(Pens.Gray, 290, e.Bounds.Top, 290, e.Bounds.Bottom)
+            g.DrawLine(Pens.Gray, 830, e.Bounds.Top, 830, e.Bounds.Bottom)
 
         End If
+        brushText.Dispose()
+        brushFore.Dispose()
         ' The Graphics belongs to the event args. This only clears the local reference, and the
         ' object is not disposed here.
         g = Nothing
@@ -508,7 +518,8 @@ Friend Class uc_MFULogbook
             ' ----- Preliminary check of data and time - Range check -----
             If iDayOfMonth < 1 Or iDayOfMonth > 31 Or _
                iMonthOfYear < 1 Or iMonthOfYear > 12 Or _
-               iYearOfDateAndTime < 2000 Or iYearOfDateAndTime > 2099 Then
+               iYearOfDateAndTime < 2000 Or iYearOfDateAndTime > 2099 OrElse _
+               iDayOfMonth > Date.DaysInMonth(iYearOfDateAndTime, iMonthOfYear) Then
                 ' Only the first flag raised for an entry increments the counter, so each
                 ' corrupted entry counts once no matter how many checks fail.
                 If iEntryCorrupted = 0 Then iNumberOfCurruptedEntries += 1
@@ -541,6 +552,7 @@ Friend Class uc_MFULogbook
                 ' still be stored with a date and listed.
                 If iMonthOfYear < 1 Or iMonthOfYear > 12 Then iMonthOfYear = 1
                 If iYearOfDateAndTime < 2000 Or iYearOfDateAndTime > 2099 Then iYearOfDateAndTime = 2000
+                If iDayOfMonth > Date.DaysInMonth(iYearOfDateAndTime, iMonthOfYear) Then iDayOfMonth = 1
 
                 ' ----- Correct the broken hour or minute or second -----
                 If iHourOfDay < 0 Or iHourOfDay > 23 Then iHourOfDay = 0
@@ -583,7 +595,8 @@ Friend Class uc_MFULogbook
         ' Fields accumulate into one reused structure. An entry is added only when
         ' LOGBOOK_ENTRY_TIME is read, so the date and other fields of an entry must come before
         ' its time. A field that is missing keeps the value from the previous entry.
-        With Xml.XmlReader.Create(sFilePathAndName)
+        Using xmlLogbookReader As Xml.XmlReader = Xml.XmlReader.Create(sFilePathAndName)
+        With xmlLogbookReader
             ' ----- Reset list to default value if not empty -----
             lstLogBookData.Clear()
 
@@ -624,6 +637,7 @@ Friend Class uc_MFULogbook
             End While
             .Close()
         End With
+        End Using
 
         ' ----- Reverse the data (newest first) -----
         lstLogBookData.Reverse()
