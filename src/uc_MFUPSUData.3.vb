@@ -277,10 +277,13 @@ Partial Public Class uc_MFUPSUData
         If bParentFormCompletelyLoaded Then
             Dim tbo As TextBox = CType(sender, TextBox)
             Dim sFieldName As String = mod_Functions_StringRight(tbo.Name, tbo.Name.Length - 4)
-            ' While B is independent, leaving any field routed here rewrites B with six decimals
-            ' and republishes it.
+            ' While B is independent, leaving any field routed here rewrites a numeric B with six
+            ' decimals and republishes it.
             If Not chk_CopyFactor.Checked Then
-                tbo_ActualValueBFactor.Text = CDbl(tbo_ActualValueBFactor.Text).ToString("0.000000")
+                Dim dBFactor As Double
+                If Double.TryParse(tbo_ActualValueBFactor.Text, dBFactor) Then
+                    tbo_ActualValueBFactor.Text = dBFactor.ToString("0.000000")
+                End If
                 ProjectWideVariables.sCorrectionFactor_B = tbo_ActualValueBFactor.Text
             End If
             If tbo.Name = "tbo_TransducerRatio" Then
