@@ -1254,7 +1254,7 @@ Partial Class uc_MFUPSUData
         Me.cbo_AccuracyCalculation.Name = "cbo_AccuracyCalculation"
         Me.cbo_AccuracyCalculation.Size = New System.Drawing.Size(106, 21)
         Me.cbo_AccuracyCalculation.TabIndex = 42
-        Me.cbo_AccuracyCalculation.Text = "Absolute"
+        Me.cbo_AccuracyCalculation.Text = "Absolut"
         '
         'lbl_AccuracyBasex10
         '
