@@ -113,6 +113,9 @@ Partial Friend Class uc_MFURemoteControl
     End Property
 
 
+    Private ReadOnly fntRemoteAccessRegular As New Font("Microsoft Sans Serif", 12, FontStyle.Regular)
+    Private ReadOnly fntRemoteAccessLocalWarning As New Font("Microsoft Sans Serif", 8, FontStyle.Bold)
+
     Protected Overrides ReadOnly Property CreateParams() As System.Windows.Forms.CreateParams
         Get
             Dim cp As System.Windows.Forms.CreateParams = MyBase.CreateParams
@@ -178,6 +181,10 @@ Partial Friend Class uc_MFURemoteControl
             End If
         Finally
             MyBase.Dispose(disposing)
+            If disposing Then
+                fntRemoteAccessRegular.Dispose()
+                fntRemoteAccessLocalWarning.Dispose()
+            End If
         End Try
     End Sub
 
@@ -222,7 +229,7 @@ Partial Friend Class uc_MFURemoteControl
 
         ' Font and colour are reset on every call, because the backplane/Local branch switches to
         ' 8 pt bold red. Without this reset, that look would stay in every other state.
-        chk_PSURemoteControlViaPCAAndUSB.Font = New Font(New FontFamily("Microsoft Sans Serif"), 12, FontStyle.Regular)
+        chk_PSURemoteControlViaPCAAndUSB.Font = fntRemoteAccessRegular
         chk_PSURemoteControlViaPCAAndUSB.ForeColor = System.Drawing.SystemColors.ControlText
 
         If ProjectWideVariables.bFT_DeviceOpen And Not ProjectWideVariables.bCurrentlyLoadingFile And bFSP013_PeripheralConfig_Bit0IsSet Then
@@ -301,7 +308,7 @@ Partial Friend Class uc_MFURemoteControl
                             chk_PSURemoteControlViaPCAAndUSB.Text = "PSU remote control via backplane and external control system."
                         Else
                             chk_PSURemoteControlViaPCAAndUSB.FlatAppearance.BorderColor = Color.Red
-                            chk_PSURemoteControlViaPCAAndUSB.Font = New Font(New FontFamily("Microsoft Sans Serif"), 8, FontStyle.Bold)
+                            chk_PSURemoteControlViaPCAAndUSB.Font = fntRemoteAccessLocalWarning
                             chk_PSURemoteControlViaPCAAndUSB.ForeColor = Color.Red
                             chk_PSURemoteControlViaPCAAndUSB.Text = "PSU remote control via backplane and external control system - but MFU is switched to ""Local"""
                         End If
