@@ -358,6 +358,8 @@ Partial Friend Class uc_MFURemoteControl
 
         Dim solidBrushBlack As System.Drawing.SolidBrush = _
             New System.Drawing.SolidBrush(System.Drawing.Color.Black)
+        Dim solidBrushFill As New System.Drawing.SolidBrush(System.Drawing.Color.Black)
+        Try
 
         Dim listBoxSender As ListBox = DirectCast(sender, ListBox)
 
@@ -373,7 +375,7 @@ Partial Friend Class uc_MFURemoteControl
             If (e.Index = 0) Then
                 ' Draw the background of the item
 
-                .FillRectangle(New System.Drawing.SolidBrush(System.Drawing.Color.AntiqueWhite), _
+                .FillRectangle(System.Drawing.Brushes.AntiqueWhite, _
                                0, _
                                0, _
                                listBoxSender.Width, _
@@ -406,32 +408,32 @@ Partial Friend Class uc_MFURemoteControl
                             530, _
                             3)
 
-                .DrawLine(New System.Drawing.Pen(Drawing.Color.Gray), _
+                .DrawLine(System.Drawing.Pens.Gray, _
                           95, _
                           e.Bounds.Top, _
                           95, _
                           e.Bounds.Bottom)
-                .DrawLine(New System.Drawing.Pen(Drawing.Color.Gray), _
+                .DrawLine(System.Drawing.Pens.Gray, _
                           385, _
                           e.Bounds.Top, _
                           385, _
                           e.Bounds.Bottom)
-                .DrawLine(New System.Drawing.Pen(Drawing.Color.Gray), _
+                .DrawLine(System.Drawing.Pens.Gray, _
                           475, _
                           e.Bounds.Top, _
                           475, _
                           e.Bounds.Bottom)
-                .DrawLine(New System.Drawing.Pen(Drawing.Color.Gray), _
+                .DrawLine(System.Drawing.Pens.Gray, _
                           530, _
                           e.Bounds.Top, _
                           530, _
                           e.Bounds.Bottom)
-                .DrawLine(New System.Drawing.Pen(Drawing.Color.Gray), _
+                .DrawLine(System.Drawing.Pens.Gray, _
                           600, _
                           e.Bounds.Top, _
                           600, _
                           e.Bounds.Bottom)
-                .DrawLine(New System.Drawing.Pen(System.Drawing.Color.LightGray), _
+                .DrawLine(System.Drawing.Pens.LightGray, _
                           0, _
                           e.Bounds.Top, _
                           e.Bounds.Width, _
@@ -486,7 +488,8 @@ Partial Friend Class uc_MFURemoteControl
 
                 ' This fill covers only the first three columns (0 to 475). The pending and
                 ' memorized columns get their own fills below.
-                .FillRectangle(New System.Drawing.SolidBrush(colorBackColor), _
+                solidBrushFill.Color = colorBackColor
+                .FillRectangle(solidBrushFill, _
                                0, _
                                iHeightDiv2, _
                                475, _
@@ -524,7 +527,8 @@ Partial Friend Class uc_MFURemoteControl
                 ' The flag is read inverted: "1" is drawn green as "no". Any other character,
                 ' including "0", is drawn coral as "yes".
                 If sTemp.Substring(iIndex, 1) = "1" Then
-                    .FillRectangle(New System.Drawing.SolidBrush(ProjectWideConstants.cColorLightGreen), _
+                    solidBrushFill.Color = ProjectWideConstants.cColorLightGreen
+                    .FillRectangle(solidBrushFill, _
                                    475, _
                                    iHeightDiv2, _
                                    55, _
@@ -537,7 +541,8 @@ Partial Friend Class uc_MFURemoteControl
                                 iDot)
 
                 Else
-                    .FillRectangle(New System.Drawing.SolidBrush(ProjectWideConstants.cColorLightCoral), _
+                    solidBrushFill.Color = ProjectWideConstants.cColorLightCoral
+                    .FillRectangle(solidBrushFill, _
                                    475, _
                                    iHeightDiv2, _
                                    55, _
@@ -555,7 +560,8 @@ Partial Friend Class uc_MFURemoteControl
                 iIndex = sTemp.IndexOf("Memorized") + 9
 
                 If sTemp.Substring(iIndex, 1) = "1" Then
-                    .FillRectangle(New System.Drawing.SolidBrush(ProjectWideConstants.cColorLightGreen), _
+                    solidBrushFill.Color = ProjectWideConstants.cColorLightGreen
+                    .FillRectangle(solidBrushFill, _
                                    530, _
                                    iHeightDiv2, _
                                    70, _
@@ -567,7 +573,8 @@ Partial Friend Class uc_MFURemoteControl
                                 530, _
                                 iDot)
                 Else
-                    .FillRectangle(New System.Drawing.SolidBrush(ProjectWideConstants.cColorLightCoral), _
+                    solidBrushFill.Color = ProjectWideConstants.cColorLightCoral
+                    .FillRectangle(solidBrushFill, _
                                    530, _
                                    iHeightDiv2, _
                                    70, _
@@ -584,7 +591,8 @@ Partial Friend Class uc_MFURemoteControl
             ElseIf sTemp.Contains("Failed") Then
                 ' Failed rows are filled coral across the full width and show "---" instead of an
                 ' interlock number. Only USI, Module and Name are read from them.
-                .FillRectangle(New System.Drawing.SolidBrush(ProjectWideConstants.cColorLightCoral), _
+                solidBrushFill.Color = ProjectWideConstants.cColorLightCoral
+                .FillRectangle(solidBrushFill, _
                                1, _
                                iHeightDiv2, _
                                e.Bounds.Width - 1, _
@@ -610,33 +618,33 @@ Partial Friend Class uc_MFURemoteControl
 
             End If
 
-            .DrawLine(New System.Drawing.Pen(System.Drawing.Color.Gray), _
+            .DrawLine(System.Drawing.Pens.Gray, _
                 95, _
                 e.Bounds.Top, _
                 95, _
                 iHeightTimes2)
-            .DrawLine(New System.Drawing.Pen(System.Drawing.Color.Gray), _
+            .DrawLine(System.Drawing.Pens.Gray, _
                 385, _
                 e.Bounds.Top, _
                 385, _
                 iHeightTimes2)
-            .DrawLine(New System.Drawing.Pen(System.Drawing.Color.Gray), _
+            .DrawLine(System.Drawing.Pens.Gray, _
                 475, _
                 e.Bounds.Top, _
                 475, _
                 iHeightTimes2)
-            .DrawLine(New System.Drawing.Pen(System.Drawing.Color.Gray), _
+            .DrawLine(System.Drawing.Pens.Gray, _
                 530, _
                 e.Bounds.Top, _
                 530, _
                 iHeightTimes2)
-            .DrawLine(New System.Drawing.Pen(System.Drawing.Color.Gray), _
+            .DrawLine(System.Drawing.Pens.Gray, _
                 600, _
                 e.Bounds.Top, _
                 600, _
                 iHeightTimes2)
             ' Draws the separator under the shifted content row.
-            .DrawLine(New System.Drawing.Pen(System.Drawing.Color.LightGray), _
+            .DrawLine(System.Drawing.Pens.LightGray, _
                       0, _
                       e.Bounds.Top + e.Bounds.Height, _
                       e.Bounds.Width, _
@@ -644,6 +652,11 @@ Partial Friend Class uc_MFURemoteControl
 
         End With
 
+        Finally
+            brushForegroundText.Dispose()
+            solidBrushBlack.Dispose()
+            solidBrushFill.Dispose()
+        End Try
     End Sub
 
 #End Region
