@@ -614,7 +614,7 @@ Partial Class uc_MFURemoteControl
         Me.tbo_SetValue_PhysicalQuantity_D.Location = New System.Drawing.Point(648, 496)
         Me.tbo_SetValue_PhysicalQuantity_D.Name = "tbo_SetValue_PhysicalQuantity_D"
         Me.tbo_SetValue_PhysicalQuantity_D.Size = New System.Drawing.Size(26, 20)
-        Me.tbo_SetValue_PhysicalQuantity_D.TabIndex = ciMFUCommandNOPTimerMax
+        Me.tbo_SetValue_PhysicalQuantity_D.TabIndex = 10
         Me.tbo_SetValue_PhysicalQuantity_D.Text = "V"
         Me.tbo_SetValue_PhysicalQuantity_D.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
