@@ -240,6 +240,7 @@ Partial Public Class uc_SPI_ADC_Module_03_00
                             lst_sEEPROMWriteData.Clear()
 
                             ' programm custom offset/gain for 4 channels (20V range)
+                            Try
                             For i As Integer = 1 To 4
                                 'gain
                                 lst_sEEPROMWriteAddress.Add(iAddress.ToString("X2"))
@@ -249,7 +250,7 @@ Partial Public Class uc_SPI_ADC_Module_03_00
                                 ' user gain 1.1 gives 1.0 / 11 x 10 x 1.1 x 16384 = 16384, so
                                 ' "4000" is written. The text boxes are parsed with the current
                                 ' culture, and non-numeric text throws FormatException.
-                                lst_sEEPROMWriteData.Add(Convert.ToInt64(dValue_Gain / 11 * 10 * (Convert.ToDouble(CType(Controls("tbo_UserGainCH" & i.ToString("0")), TextBox).Text) * Convert.ToDouble(16384))).ToString("X4"))
+                                lst_sEEPROMWriteData.Add(Convert.ToUInt16(dValue_Gain / 11 * 10 * (Convert.ToDouble(CType(Controls("tbo_UserGainCH" & i.ToString("0")), TextBox).Text) * Convert.ToDouble(16384))).ToString("X4"))
                                 'offset
                                 lst_sEEPROMWriteAddress.Add(iAddress.ToString("X2"))
                                 iAddress += 2
@@ -261,6 +262,17 @@ Partial Public Class uc_SPI_ADC_Module_03_00
                                 ' -32768..32767 makes Convert.ToInt16 throw OverflowException.
                                 lst_sEEPROMWriteData.Add(Convert.ToInt16(lValue_Offset + Convert.ToInt64(Convert.ToDouble(CType(Controls("tbo_UserOffsetCH" & i.ToString("0")), TextBox).Text) / cdADS8584SLSB_16Bits20V)).ToString("X4"))
                             Next i
+                            Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is OverflowException
+                                Timer750ms.Enabled = False
+                                ShowMsg("The user offset or gain values are not valid, the programming process is aborted.", _
+                                        ShowMsgImage.Exclamation, _
+                                        "Programming process is aborted", _
+                                        "Microsoft Sans Serif", _
+                                        8)
+                                Timer750ms.Enabled = True
+                                iProgramEEPROMState = enum_ProgEEPROMState.Done
+                                Exit Select
+                            End Try
                             iProgramEEPROMState = enum_ProgEEPROMState.ReadFSP095
                             iProgramEEPROMNextState = enum_ProgEEPROMState.ClrReadCmd
                         End If
