@@ -469,10 +469,10 @@ Partial Public Class uc_SPI_IO_Extension_Module_00_00
 
                     '--- Write the gap period into the register only if it is not loading a file ---
                     If ProjectWideVariables.bCurrentlyLoadingFile = False Then
-                        ' The count is the selected index plus two. Index 0 ("100ms") gives 2, the
-                        ' default index 2 ("300ms") gives 4, and index 4 ("500ms") gives 6.
+                        ' The count is the selected index plus one. Index 0 ("100ms") gives 1, the
+                        ' default index 2 ("300ms") gives 3, and index 4 ("500ms") gives 5.
                         ' Reordering the dropdown items changes this value.
-                        iNmbOf100msForGapBetweenTwoCommandsForLoadSwitch = cbo_TimeGapBetweenTwoCommands.SelectedIndex + 2
+                        iNmbOf100msForGapBetweenTwoCommandsForLoadSwitch = cbo_TimeGapBetweenTwoCommands.SelectedIndex + 1
 
                         '--- Write the 16 bit command into the first spi module FSP097_Addr_Status  ---
                         Dim inputValue As Long = 682
