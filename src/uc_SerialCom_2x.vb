@@ -468,10 +468,10 @@ Public Class uc_SerialCom_2x
                         End If
                     End If
                 End If
+            Else
+                ' increment skipping counter
+                iSkipTimerExecutionCounter += 1
             End If
-        Else
-            ' increment skipping counter
-            iSkipTimerExecutionCounter += 1
         End If
 
     End Sub
