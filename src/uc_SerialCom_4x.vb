@@ -595,9 +595,11 @@ Public Class uc_SerialCom_4x
                         End If
                     End If
                 End If
+            Else
+                iSkipTimerExecutionCounter += 1
             End If
         Else
-            ' The counter only advances on ticks where the device is closed, flash programming is
+            ' The counter also advances on ticks where the device is closed, flash programming is
             ' active or parameters are being written.
             iSkipTimerExecutionCounter += 1
         End If
