@@ -332,6 +332,7 @@ Partial Friend Class uc_intFunctionGenerator
                 Me.pbo_FunctionGenerator.Visible = True
                 Me.cbo_FGTriggerSource.Visible = True
                 Me.lbl_TriggerSource.Visible = True
+                Me.btn_HalfPeriodGeneration.Visible = (Me.cbo_FGTriggerSource.SelectedIndex = 1)
                 Me.lbl_ManualMode.Visible = False
             Case 1 'Ramp mode
                 Me.tbo_FGRampRiseTime.Visible = True
@@ -347,6 +348,7 @@ Partial Friend Class uc_intFunctionGenerator
                 Me.pbo_FunctionGenerator.Visible = False
                 Me.cbo_FGTriggerSource.Visible = True
                 Me.lbl_TriggerSource.Visible = True
+                Me.btn_HalfPeriodGeneration.Visible = (Me.cbo_FGTriggerSource.SelectedIndex = 1)
                 Me.lbl_ManualMode.Visible = False
             Case 2 'Lemo 1/2 mode
                 Me.tbo_FGRampRiseTime.Visible = False
@@ -426,9 +428,9 @@ Partial Friend Class uc_intFunctionGenerator
                     Me.cbo_FGModeSelection.SelectedIndex = 1
                 End If
 
-                ' The trigger letter is taken from character 6 of the reply. E and F both map to
+                ' The trigger letter is taken from character 1 of the reply. E and F both map to
                 ' "User button", so the edge chosen at write time is not restored.
-                Select Case sDataToBeDecoded.Substring(6, 1)
+                Select Case sDataToBeDecoded.Substring(1, 1)
                     Case "F", "E"
                         Me.cbo_FGTriggerSource.SelectedIndex = 1 'User button FallingEdge (x = 000F) or RisingEdge (x = 000E)
                     Case "D" 'Internal Oscilloscope, Trigger Quelle
