@@ -223,39 +223,45 @@ CancelClosing:
         ' Each row's color comes from the status bits of the test case with the same index, so the
         ' list order must match clsAcceptanceTest.lstTestCases.
         Dim textBrush As System.Drawing.Brush = Brushes.Black
+        Dim colorFill As Drawing.Color = Drawing.Color.Empty
         If e.Index > -1 Then
             ' The current test case is always drawn gray, whatever its status.
             If e.Index = clsAcceptanceTest.iCurrentTestCase Then
-                e.Graphics.FillRectangle(New SolidBrush(Drawing.Color.LightGray), e.Bounds)
+                colorFill = Drawing.Color.LightGray
             Else
                 ' cPostponed wins over every other bit, so a postponed case stays white even after
                 ' its cPassed bit is set.
                 If clsAcceptanceTest.lstTestCases.Item(e.Index).iStatus = 0 Or (clsAcceptanceTest.lstTestCases.Item(e.Index).iStatus And TestCaseStates.cPostponed) <> 0 Then
-                    e.Graphics.FillRectangle(New SolidBrush(Drawing.Color.White), e.Bounds)
+                    colorFill = Drawing.Color.White
                 Else
                     ' A nonzero status without cPassed is drawn red.
                     If (clsAcceptanceTest.lstTestCases.Item(e.Index).iStatus And TestCaseStates.cPassed) Then
                         'Overall passed (can be due to postponded test case passed or just passed).
                         If (clsAcceptanceTest.lstTestCases.Item(e.Index).iStatus And TestCaseStates.cPictureRequired) Then
                             If (clsAcceptanceTest.lstTestCases.Item(e.Index).iStatus And TestCaseStates.cPictureSelected) Then
-                                e.Graphics.FillRectangle(New SolidBrush(ProjectWideConstants.cColorLightGreen), e.Bounds)
+                                colorFill = ProjectWideConstants.cColorLightGreen
                             Else
-                                e.Graphics.FillRectangle(New SolidBrush(ProjectWideConstants.cColorLightCoral), e.Bounds)
+                                colorFill = ProjectWideConstants.cColorLightCoral
                             End If
                         Else
                             ' A passed case with none of these three bits gets no fill.
                             If (clsAcceptanceTest.lstTestCases.Item(e.Index).iStatus And TestCaseStates.cSuccessful) Then
-                                e.Graphics.FillRectangle(New SolidBrush(ProjectWideConstants.cColorLightGreen), e.Bounds)
+                                colorFill = ProjectWideConstants.cColorLightGreen
                             ElseIf (clsAcceptanceTest.lstTestCases.Item(e.Index).iStatus And TestCaseStates.cFailed) Then
-                                e.Graphics.FillRectangle(New SolidBrush(ProjectWideConstants.cColorLightCoral), e.Bounds)
+                                colorFill = ProjectWideConstants.cColorLightCoral
                             ElseIf (clsAcceptanceTest.lstTestCases.Item(e.Index).iStatus And TestCaseStates.cSkipped) Then
-                                e.Graphics.FillRectangle(New SolidBrush(ProjectWideConstants.cColorLightStrongYellow), e.Bounds)
+                                colorFill = ProjectWideConstants.cColorLightStrongYellow
                             End If
                         End If
                     Else
-                        e.Graphics.FillRectangle(New SolidBrush(ProjectWideConstants.cColorLightCoral), e.Bounds)
+                        colorFill = ProjectWideConstants.cColorLightCoral
                     End If
                 End If
+            End If
+            If Not colorFill.IsEmpty Then
+                Using brushFill As New SolidBrush(colorFill)
+                    e.Graphics.FillRectangle(brushFill, e.Bounds)
+                End Using
             End If
             ' The text is rebuilt here in the same format as LoadAcceptanceTestCasesIntoListBox;
             ' the item strings themselves are not drawn.
