@@ -164,6 +164,18 @@ Partial Public Class MFUFamilyTests
         Assert.Equal(New Object() {0}, LogbookList(frm).Items.Cast(Of Object)().ToArray())
     End Sub
 
+    ' An entry dated 31 April (a day its month does not have) is reported like the other corrupted dates, and the
+    ' download still ends in the list.
+    <Fact>
+    Public Sub LogbookEntryWithADayItsMonthLacksIsReportedAndListed()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+
+        Dim lstCaptions = Answering(DialogResult.No, Sub() HandReply(&HEB, "FA1A40A000" & "00" & "0012" & csLogbookEntryInterlock))
+
+        Assert.Equal(New String() {"Corrupted logbook entry", "Curruptes logbook entries"}, lstCaptions.ToArray())
+        Assert.Equal(New Object() {1, 0}, OnItsTab(LogbookList(frm)).Items.Cast(Of Object)().ToArray())
+    End Sub
+
     ' A second download whose reply holds an erased slot (all zero, so its date is not valid): the list, repainted under
     ' the "corrupted entry" question, no longer names the entries of the first download, and only the two questions come.
     <Fact>
