@@ -272,6 +272,25 @@ Partial Public Class MFUFamilyTests
         Assert.False(tboB.Enabled)
         Assert.Equal("0,020000", ProjectWideVariables.sCorrectionFactor_B)
     End Sub
+
+    ' "Don't adopt factor B from A": leaving a field of the tab while the user has emptied factor B leaves the box as it
+    ' is (and the form usable); a number typed there afterwards is written with six decimals as before.
+    <Fact>
+    Public Sub LeavingAFieldWithFactorBEmptiedKeepsTheBox()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+        Dim ucPSU As Control = Find(Of Control)(frm, "UserControl_MFUPSUData")
+        Dim tboB As TextBox = Find(Of TextBox)(ucPSU, "tbo_ActualValueBFactor")
+        OnItsTab(Find(Of CheckBox)(ucPSU, "chk_CopyFactor")).Checked = False
+
+        tboB.Text = ""
+        LeaveBox(tboB)
+        Assert.Equal("", tboB.Text)
+
+        tboB.Text = "1,5"
+        LeaveBox(tboB)
+        Assert.Equal("1,500000", tboB.Text)
+        Assert.Equal("1,500000", ProjectWideVariables.sCorrectionFactor_B)
+    End Sub
 #End Region
 
 End Class
