@@ -153,6 +153,35 @@ Public Class ICMIIIFamilyTests
         Assert.All({0, 10, 20}, Sub(i) Assert.Equal("FF", sMasks.Substring(i, 2)))
     End Sub
 
+    ' Writing the user gain 3,9 (the most the gain box takes) into the ADC module's EEPROM, on a module whose own gain is
+    ' 1,25 (FSP115 gain 5000 hex), needs a gain word above FFFF: the write stops with a message before FSP095 is touched.
+    <Fact>
+    Public Sub UserGainBeyondSixteenBitsStopsTheEEPROMWrite()
+        Dim frm As Form = OpenModuleForm("cPCAModuleType_ICMIII_7_5", 5, 3)
+        Find(Of ComboBox)(frm, "cbo_SelectConnectedModule_SPI_CH3").SelectedIndex = 4
+        Dim ucADC As uc_SPI_ADC_Module_03_00 = Find(Of TabPage)(frm, "tabpg_SPIHubCH3").Controls.OfType(Of uc_SPI_ADC_Module_03_00)().Single()
+        FriendGlobal_strctModuleInfo(5, 3).iAttributes = 1 Or &H10000
+        frm.WindowState = FormWindowState.Normal
+        Dim tbo As TextBox = DirectCast(ucADC.Controls.Find("tbo_UserGainCH1", True)(0), TextBox)
+        tbo.Text = "3,9"
+        MFUFamilyTests.LeaveBox(tbo)
+        Dim pbr As Control = ucADC.Controls.Find("MyOwnProgressBar", True)(0)
+
+        Dim lstCaptions As List(Of String) = MFUFamilyTests.Answering(DialogResult.OK,
+            Sub()
+                Press(frm, "btn_WriteUserOffsetUserGainIntoModuleEEPROM")
+                WaitUntil(Function() FrameData("RD", 5, 3, 115).Count > 0)
+                HandToTheDevice(5, 3, 115, "00005000")
+                WaitUntil(Function() pbr.Text = "Idle" Or FrameData("RD", 5, 3, 95).Count > 0)
+            End Sub)
+
+        FriendGlobal_strctModuleInfo(5, 3).iAttributes = 1
+        Assert.Equal("3,9000", tbo.Text)
+        Assert.Equal({"Programming process is aborted"}, lstCaptions)
+        Assert.Empty(FrameData("RD", 5, 3, 95))
+        Assert.Empty(FrameData("WR", 5, 3, 95))
+    End Sub
+
     ' "Migrate read module SN into expected SN" copies the read serial numbers into the expected ones.
     <Fact>
     Public Sub MigrateCopiesReadSerialNumbersIntoExpected()
