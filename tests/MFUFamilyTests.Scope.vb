@@ -359,6 +359,19 @@ Partial Public Class MFUFamilyTests
         Assert.Equal("5,00", Find(Of TextBox)(uc, "tbo_FGTopValue").Text)
     End Sub
 
+    ' A configuration written in the stop-oscilloscope mode 2 with trigger source "Internal Scope" (D) reads back with
+    ' that trigger source.
+    <Fact>
+    Public Sub FunctionGeneratorReplyRestoresTheTriggerSource()
+        Dim uc As Control = FunctionGenerator()
+        OnItsTab(Find(Of Button)(uc, "btn_ReadFGConfig")).PerformClick()
+        Request("RD", "FSP120_intFunctionGenerator")
+
+        HandReply(&H78, "2D" & "000000" & "0003E8" & "0003E8" & mod_Convert.mod_Convert_DoubleToHexString(-10, 6) & mod_Convert.mod_Convert_DoubleToHexString(10, 6))
+
+        Assert.Equal("Internal Scope", Find(Of ComboBox)(uc, "cbo_FGTriggerSource").Text)
+    End Sub
+
     ' "Half Period Generation" (trigger source "User button") writes the configuration twice, as rising edge (E) and then
     ' falling edge (F), in the stop-oscilloscope mode 2.
     <Fact>
