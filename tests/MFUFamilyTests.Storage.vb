@@ -156,6 +156,18 @@ Partial Public Class MFUFamilyTests
         Assert.Equal("", uc.sc_SerialCom1.psDataFrom_FSPXXX_SerialCom_X_Status)
     End Sub
 
+    ' With the device open and the send buffer partly filled (2 %), the status is still read: every 3rd tick.
+    <Fact>
+    Public Sub SerialCom4xPollsWhileTheSendBufferIsPartlyFilled()
+        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_LWL_7_1)
+        Dim uc As uc_SerialCom_4x = OnItsTab(Find(Of uc_SerialCom_4x)(frm, "UserControl_SerialCom_4x"))
+        uc.sc_SerialCom3.pbchk_Status = True
+        mod_Variables.FriendGlobal_iUSBSendingBufferFilledInPercent = 2
+        BringUp(frm, 0, 0)
+
+        RunProgramUntil(Function() lstRequests.Any(Function(r) r.sFSPNr = "FSP122_SerialCom_3_Status"), "FSP122 was not read")
+    End Sub
+
     ' The two-channel control (ADC 24 bits class 2 7.0 at USI 5, module 1): FSP078 holds channel 2's then channel 1's send
     ' multiplexer, then FSP079 and FSP081 the error generation, all at the form's own slot.
     <Fact>
@@ -184,6 +196,17 @@ Partial Public Class MFUFamilyTests
         HandReplyOf(4, 3, &H52, "0000CAFE")
 
         Assert.Equal("0000CAFE", uc.sc_SerialCom2.psDataFrom_FSPXXX_SerialCom_X_Status)
+    End Sub
+
+    ' The same for the two-channel control (ADC 24 bits class 2 7.1): channel 1, ticked as the form opens, is read.
+    <Fact>
+    Public Sub SerialCom2xPollsWhileTheSendBufferIsPartlyFilled()
+        Dim frm As Form = OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_ADC24BitsClass2_7_1, 4, 3)
+        OnItsTab(Find(Of uc_SerialCom_2x)(frm, "UserControl_SerialCom_2x"))
+        mod_Variables.FriendGlobal_iUSBSendingBufferFilledInPercent = 2
+        BringUp(frm, 4, 3)
+
+        RunProgramUntil(Function() lstRequests.Any(Function(r) r.sFSPNr = "FSP080_SerialCom_1_Status"), "FSP080 was not read")
     End Sub
 
     ' "Debug disable" hides and clears every channel's status: nothing is read any more.
