@@ -58,6 +58,11 @@ Partial Friend Class frm_AIM_7_0
 
 #End Region
 
+    Private ReadOnly fntComparatorInputValue As New Font("Microsoft Sans Serif", 9.75!, FontStyle.Regular)
+    Private ReadOnly fntComparatorInputValueHWDisabled As New Font("Microsoft Sans Serif", 6.75!, FontStyle.Regular)
+    Private ReadOnly fntComparatorThresholdSetValue As New Font("Microsoft Sans Serif", 9.75!, FontStyle.Italic)
+    Private ReadOnly fntComparatorThresholdSetValuePCADisabled As New Font("Microsoft Sans Serif", 6.75!, FontStyle.Italic)
+
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -70,6 +75,12 @@ Partial Friend Class frm_AIM_7_0
             If disposing AndAlso components IsNot Nothing Then components.Dispose()
         Finally
             MyBase.Dispose(disposing)
+            If disposing Then
+                fntComparatorInputValue.Dispose()
+                fntComparatorInputValueHWDisabled.Dispose()
+                fntComparatorThresholdSetValue.Dispose()
+                fntComparatorThresholdSetValuePCADisabled.Dispose()
+            End If
         End Try
     End Sub
 
