@@ -54,6 +54,11 @@ Partial Class frm_AIM_7_1
     Private dMinAnalogRegulatorTemperature As Double = 10
     Private dMinEnvironmentTemperatureValue As Double = 10
 
+    Private ReadOnly fntComparatorInputValue As New Font("Microsoft Sans Serif", 9.75!, FontStyle.Regular)
+    Private ReadOnly fntComparatorInputValueHWDisabled As New Font("Microsoft Sans Serif", 6.75!, FontStyle.Regular)
+    Private ReadOnly fntComparatorThresholdSetValue As New Font("Microsoft Sans Serif", 9.75!, FontStyle.Italic)
+    Private ReadOnly fntComparatorThresholdSetValuePCADisabled As New Font("Microsoft Sans Serif", 6.75!, FontStyle.Italic)
+
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -68,6 +73,12 @@ Partial Class frm_AIM_7_1
             End If
         Finally
             MyBase.Dispose(disposing)
+            If disposing Then
+                fntComparatorInputValue.Dispose()
+                fntComparatorInputValueHWDisabled.Dispose()
+                fntComparatorThresholdSetValue.Dispose()
+                fntComparatorThresholdSetValuePCADisabled.Dispose()
+            End If
         End Try
     End Sub
 

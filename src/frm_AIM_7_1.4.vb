@@ -336,22 +336,22 @@ Partial Friend Class frm_AIM_7_1
                                 dvalue = Convert.ToDouble(Convert.ToInt16((e.sData.Substring((40 - (i - 5) * 8), 4)), 16) * 0.000335693359375)  ' LSB = 0.000335693359375V  Comparator Analog Input Filtered
                                 ' The font is set back to 9.75 because the disabled branch shrinks
                                 ' it to 6.75 for the "HW disabled" text.
-                                CType(tab_EnvironmentData.Controls("lbl_ComparatorFilteredInputValue" & i.ToString("00")), Label).Font = New Font(New FontFamily("Microsoft Sans Serif"), 9.75!, FontStyle.Regular)
+                                CType(tab_EnvironmentData.Controls("lbl_ComparatorFilteredInputValue" & i.ToString("00")), Label).Font = fntComparatorInputValue
                                 CType(tab_EnvironmentData.Controls("lbl_ComparatorFilteredInputValue" & i.ToString("00")), Label).Text = dvalue.ToString("0.00") & "V"
                                 ' The limits are the measured OFF and ON thresholds that FSP070
                                 ' writes as label text, rounded to two decimals and followed by
                                 ' "V".
                                 CType(tab_EnvironmentData.Controls("lbl_ComparatorFilteredInputValue" & i.ToString("00")), Label).BackColor = mod_Functions_CheckValueSetColor(dvalue, mod_Convert_StringToDouble(CType(tab_EnvironmentData.Controls("lbl_ComparatorOFFThresholdMeasured" & i.ToString("00")), Label).Text), mod_Convert_StringToDouble(CType(tab_EnvironmentData.Controls("lbl_ComparatorONThresholdMeasured" & i.ToString("00")), Label).Text), cColorLightCoral, cColorLightGreen)
                                 dvalue = Convert.ToDouble(Convert.ToInt16((e.sData.Substring((44 - (i - 5) * 8), 4)), 16) * 0.000335693359375)     ' LSB = 0.000335693359375V  Comparator Analog Input Unfiltered
-                                CType(tab_EnvironmentData.Controls("lbl_ComparatorUnfilteredInputValue" & i.ToString("00")), Label).Font = New Font(New FontFamily("Microsoft Sans Serif"), 9.75!, FontStyle.Regular)
+                                CType(tab_EnvironmentData.Controls("lbl_ComparatorUnfilteredInputValue" & i.ToString("00")), Label).Font = fntComparatorInputValue
                                 CType(tab_EnvironmentData.Controls("lbl_ComparatorUnfilteredInputValue" & i.ToString("00")), Label).Text = dvalue.ToString("0.00") & "V"
                                 CType(tab_EnvironmentData.Controls("lbl_ComparatorUnfilteredInputValue" & i.ToString("00")), Label).BackColor = mod_Functions_CheckValueSetColor(dvalue, mod_Convert_StringToDouble(CType(tab_EnvironmentData.Controls("lbl_ComparatorOFFThresholdMeasured" & i.ToString("00")), Label).Text), mod_Convert_StringToDouble(CType(tab_EnvironmentData.Controls("lbl_ComparatorONThresholdMeasured" & i.ToString("00")), Label).Text), cColorLightCoral, cColorLightGreen)
 
                             Else
                                 ' While the stored state is disabled, the reply fields of this X
                                 ' are not read.
-                                CType(tab_EnvironmentData.Controls("lbl_ComparatorUnfilteredInputValue" & i.ToString("00")), Label).Font = New Font(New FontFamily("Microsoft Sans Serif"), 6.75!, FontStyle.Regular)
-                                CType(tab_EnvironmentData.Controls("lbl_ComparatorFilteredInputValue" & i.ToString("00")), Label).Font = New Font(New FontFamily("Microsoft Sans Serif"), 6.75!, FontStyle.Regular)
+                                CType(tab_EnvironmentData.Controls("lbl_ComparatorUnfilteredInputValue" & i.ToString("00")), Label).Font = fntComparatorInputValueHWDisabled
+                                CType(tab_EnvironmentData.Controls("lbl_ComparatorFilteredInputValue" & i.ToString("00")), Label).Font = fntComparatorInputValueHWDisabled
                                 CType(tab_EnvironmentData.Controls("lbl_ComparatorUnfilteredInputValue" & i.ToString("00")), Label).Text = "HW disabled"
                                 CType(tab_EnvironmentData.Controls("lbl_ComparatorFilteredInputValue" & i.ToString("00")), Label).Text = "HW disabled"
                                 CType(tab_EnvironmentData.Controls("lbl_ComparatorUnfilteredInputValue" & i.ToString("00")), Label).BackColor = cColorBackGray
@@ -389,13 +389,13 @@ Partial Friend Class frm_AIM_7_1
                             If CType(tab_ComparatorSettings.Controls("chk_ComparatorEnableX" & (i - 4).ToString("0")), CheckBox).Checked Then
                                 ' Italic marks values copied from the settings tab rather than
                                 ' read from the module.
-                                CType(tab_EnvironmentData.Controls("lbl_ComparatorONThresholdSetValue" & i.ToString("00")), Label).Font = New Font(New FontFamily("Microsoft Sans Serif"), 9.75!, FontStyle.Italic)
-                                CType(tab_EnvironmentData.Controls("lbl_ComparatorOFFThresholdSetValue" & i.ToString("00")), Label).Font = New Font(New FontFamily("Microsoft Sans Serif"), 9.75!, FontStyle.Italic)
+                                CType(tab_EnvironmentData.Controls("lbl_ComparatorONThresholdSetValue" & i.ToString("00")), Label).Font = fntComparatorThresholdSetValue
+                                CType(tab_EnvironmentData.Controls("lbl_ComparatorOFFThresholdSetValue" & i.ToString("00")), Label).Font = fntComparatorThresholdSetValue
                                 CType(tab_EnvironmentData.Controls("lbl_ComparatorONThresholdSetValue" & i.ToString("00")), Label).Text = CType(tab_ComparatorSettings.Controls("tbo_ComparatorPosThresholdSetValueX" & (i - 4).ToString("0")), TextBox).Text & "V"
                                 CType(tab_EnvironmentData.Controls("lbl_ComparatorOFFThresholdSetValue" & i.ToString("00")), Label).Text = CType(tab_ComparatorSettings.Controls("tbo_ComparatorNegThresholdSetValueX" & (i - 4).ToString("0")), TextBox).Text & "V"
                             Else
-                                CType(tab_EnvironmentData.Controls("lbl_ComparatorONThresholdSetValue" & i.ToString("00")), Label).Font = New Font(New FontFamily("Microsoft Sans Serif"), 6.75!, FontStyle.Italic)
-                                CType(tab_EnvironmentData.Controls("lbl_ComparatorOFFThresholdSetValue" & i.ToString("00")), Label).Font = New Font(New FontFamily("Microsoft Sans Serif"), 6.75!, FontStyle.Italic)
+                                CType(tab_EnvironmentData.Controls("lbl_ComparatorONThresholdSetValue" & i.ToString("00")), Label).Font = fntComparatorThresholdSetValuePCADisabled
+                                CType(tab_EnvironmentData.Controls("lbl_ComparatorOFFThresholdSetValue" & i.ToString("00")), Label).Font = fntComparatorThresholdSetValuePCADisabled
                                 CType(tab_EnvironmentData.Controls("lbl_ComparatorONThresholdSetValue" & i.ToString("00")), Label).Text = "PCA disabled"
                                 CType(tab_EnvironmentData.Controls("lbl_ComparatorOFFThresholdSetValue" & i.ToString("00")), Label).Text = "PCA disabled"
                             End If
