@@ -351,7 +351,7 @@ Partial Class frm_AIM_7_1
         Me.btn_WriteComparatorSettingsIntoModuleRAM.Location = New System.Drawing.Point(806, 185)
         Me.btn_WriteComparatorSettingsIntoModuleRAM.Name = "btn_WriteComparatorSettingsIntoModuleRAM"
         Me.btn_WriteComparatorSettingsIntoModuleRAM.Size = New System.Drawing.Size(131, 54)
-        Me.btn_WriteComparatorSettingsIntoModuleRAM.TabIndex = ciNumberOfModuleInterlocks
+        Me.btn_WriteComparatorSettingsIntoModuleRAM.TabIndex = 24
         Me.btn_WriteComparatorSettingsIntoModuleRAM.Text = "Write comparator settings into module RAM"
         Me.btn_WriteComparatorSettingsIntoModuleRAM.UseVisualStyleBackColor = True
         '
