@@ -781,7 +781,7 @@ Partial Class frm_Setup
         Me.USI_05_07.Location = New System.Drawing.Point(389, 297)
         Me.USI_05_07.Name = "USI_05_07"
         Me.USI_05_07.Size = New System.Drawing.Size(90, 35)
-        Me.USI_05_07.TabIndex = ciProgressBarType_USIRescanTimerMax
+        Me.USI_05_07.TabIndex = 100
         Me.USI_05_07.Tag = ""
         Me.USI_05_07.Text = " "
         Me.ToolTip_USIConfiguration.SetToolTip(Me.USI_05_07, "Right click to open the form")
