@@ -544,7 +544,7 @@ Partial Class uc_MFUintScope_4ch
         Me.chk_StartStopInternalScope.Location = New System.Drawing.Point(818, 590)
         Me.chk_StartStopInternalScope.Name = "chk_StartStopInternalScope"
         Me.chk_StartStopInternalScope.Size = New System.Drawing.Size(236, 39)
-        Me.chk_StartStopInternalScope.TabIndex = ciBitOffset
+        Me.chk_StartStopInternalScope.TabIndex = 20
         Me.chk_StartStopInternalScope.Text = "Oscilloscope capturing disabled"
         Me.chk_StartStopInternalScope.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.chk_StartStopInternalScope.UseVisualStyleBackColor = False
