@@ -173,10 +173,9 @@ Partial Friend Class frm_ICMIII_7_5
                         ' The conditionally-armed flag is passed first, the interlock flag second.
                         InterlocklistControl.f_WriteInterlockNotPendingNotMemorizedIntoInterlockList(
                             liInterlockCounter,
-                            CType(mod_Functions_CheckIfSpecificBitIsSet(luiModuleConditionallyArmed,
-                                                                        liInterlockCounter), Boolean),
-                            CType(mod_Functions_CheckIfSpecificBitIsSet(luiModuleInterlock, liInterlockCounter),
-                                  Boolean))
+                            mod_Functions_CheckIfSpecificBitIsSet(luiModuleConditionallyArmed,
+                                                                  liInterlockCounter),
+                            mod_Functions_CheckIfSpecificBitIsSet(luiModuleInterlock, liInterlockCounter))
                     Next
                     InterlocklistControl.RefreshInterlockList()
 
@@ -255,20 +254,16 @@ Partial Friend Class frm_ICMIII_7_5
 
                         '#### Now assigning the data of the interlocklist's column 3 to 5 into the interlock's variables
                         InterlocklistControl.pbInterlockConditionallyEnabled =
-                            CType(
-                                mod_Functions_CheckIfSpecificBitIsSet(luiICModuleInterlocksMaskAllowed, liInterlockCou),
-                                Boolean)
+                            mod_Functions_CheckIfSpecificBitIsSet(luiICModuleInterlocksMaskAllowed, liInterlockCou)
 
                         ' In the memorized and pending masks a set bit means the interlock is not
                         ' captured, hence the Not. The allowed mask is taken as is.
                         InterlocklistControl.pbCaptureMemorizedInterlock =
-                            Not CType(
-                                mod_Functions_CheckIfSpecificBitIsSet(luiInterlocksMaskEnableMemorizedInterlock,
-                                                                      liInterlockCou), Boolean)
+                            Not mod_Functions_CheckIfSpecificBitIsSet(luiInterlocksMaskEnableMemorizedInterlock,
+                                                                      liInterlockCou)
                         InterlocklistControl.pbCapturePendingInterlock =
-                            Not CType(
-                                mod_Functions_CheckIfSpecificBitIsSet(luiInterlocksMaskEnablePendingInterlock,
-                                                                      liInterlockCou), Boolean)
+                            Not mod_Functions_CheckIfSpecificBitIsSet(luiInterlocksMaskEnablePendingInterlock,
+                                                                      liInterlockCou)
 
                         ' Keep the read above before the three assignments. It refills the shared
                         ' interlock variables for this index, and the assignments then overwrite
