@@ -1080,7 +1080,7 @@ Partial Friend Class frm_ICMIII_7_5
                         ' "FFFF" gives -1 count, shown as "-0.0003".
                         Dim lADCMeasurementValue As Long = Convert.ToInt16(e.sData.Substring(12 - ((CurrentADCOffsetValueCounter - 1) * 4), 4), 16)
 
-                        Dim dADCMeasurementValue As Double = Convert.ToInt64(lADCMeasurementValue)
+                        Dim dADCMeasurementValue As Double = lADCMeasurementValue
 
                         Dim dADCMeasurementValueVoltage As Double = dADCMeasurementValue * 0.000335693359375
 
@@ -1100,7 +1100,7 @@ Partial Friend Class frm_ICMIII_7_5
                         ' offsets above.
                         Dim lADCMeasurementValue As Long = Convert.ToInt64(e.sData.Substring(12 - ((CurrentADCGainValueCounter - 1) * 4), 4), 16)
 
-                        Dim dADCMeasurementValue As Double = Convert.ToInt64(lADCMeasurementValue)
+                        Dim dADCMeasurementValue As Double = lADCMeasurementValue
 
                         ' 0x4000 counts equal a gain of 1. "4000" shows "1.0000", "6000" shows
                         ' "1.5000" and "FFFF" shows "3.9999".
