@@ -38,7 +38,7 @@ Partial Friend Class frm_ICMIII_7_7
             ' Needs tab pages named "tabpg_SPIHubCH1" to "tabpg_SPIHubCH4", each holding a combo
             ' box named with the same channel number. A missing page gives index -1 and the
             ' indexer throws.
-            iTabPageNbr = CType(Me.tabctl_FunctionalityCollection.TabPages.IndexOfKey("tabpg_SPIHubCH" + i.ToString), System.Int32)
+            iTabPageNbr = Me.tabctl_FunctionalityCollection.TabPages.IndexOfKey("tabpg_SPIHubCH" + i.ToString)
             CType(tabctl_FunctionalityCollection.TabPages(iTabPageNbr).Controls("cbo_SelectConnectedModule_SPI_CH" + i.ToString), System.Windows.Forms.ComboBox).Items.Clear()
 
             ' The order of these items fixes their SelectedIndex values, so add new entries at the
