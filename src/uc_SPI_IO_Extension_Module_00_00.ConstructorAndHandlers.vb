@@ -336,14 +336,14 @@ Partial Public Class uc_SPI_IO_Extension_Module_00_00
                                                                                                "If possible, this is read back from the associated output register and displayed here.")
         Next
 
-        ToolTip.SetToolTip(CType(Me.cbo_TimeGapBetweenTwoCommands, ComboBox), "Time between a load OFF and the next load ON command.")
-        ToolTip.SetToolTip(CType(Me.cbo_Functionality, ComboBox), "Selection of the SPI slave module connected to this SPI channel.")
-        ToolTip.SetToolTip(CType(Me.btn_DeselectRelease, Button), "Pressing this button switches off all outputs.")
-        ToolTip.SetToolTip(CType(Me.chk_Output10UsedAsPSS, CheckBox), "If this function is activated, output 10 is used as PSS information" & vbNewLine & _
-                                                                      "and the output status (active/inactive) set here is ignored.")
+        ToolTip.SetToolTip(Me.cbo_TimeGapBetweenTwoCommands, "Time between a load OFF and the next load ON command.")
+        ToolTip.SetToolTip(Me.cbo_Functionality, "Selection of the SPI slave module connected to this SPI channel.")
+        ToolTip.SetToolTip(Me.btn_DeselectRelease, "Pressing this button switches off all outputs.")
+        ToolTip.SetToolTip(Me.chk_Output10UsedAsPSS, "If this function is activated, output 10 is used as PSS information" & vbNewLine & _
+                                                      "and the output status (active/inactive) set here is ignored.")
         '--- NEW ---
-        ToolTip.SetToolTip(CType(Me.chk_EnableInputAsFlowMeterPWM1, CheckBox), "Activates input 1 to acquire a PWM signal (e.g. a flow monitor).")
-        ToolTip.SetToolTip(CType(Me.chk_EnableInputAsFlowMeterPWM2, CheckBox), "Activates input 2 to acquire a PWM signal (e.g. a flow monitor).")
+        ToolTip.SetToolTip(Me.chk_EnableInputAsFlowMeterPWM1, "Activates input 1 to acquire a PWM signal (e.g. a flow monitor).")
+        ToolTip.SetToolTip(Me.chk_EnableInputAsFlowMeterPWM2, "Activates input 2 to acquire a PWM signal (e.g. a flow monitor).")
     End Sub
 
     Private Sub InitLabels()
