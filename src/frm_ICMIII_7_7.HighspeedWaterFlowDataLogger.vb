@@ -129,8 +129,8 @@ Partial Friend Class frm_ICMIII_7_7
             ' earlier results.
             For Each UCtrl In tabctl_FunctionalityCollection.TabPages(iTabIndex).Controls.OfType(Of uc_SPI_IO_Extension_Module_00_00)()
                 If TypeOf UCtrl Is uc_SPI_IO_Extension_Module_00_00 Then
-                    SumOfAllValidMinTimeBetweenTwoPulses_in_us(UCtrlNr - 1) = CType(UCtrl, uc_SPI_IO_Extension_Module_00_00).fsGenerateFSP101Content
-                    SumAllScaleConstantsOf128bitValues(UCtrlNr - 1) = CType(UCtrl, uc_SPI_IO_Extension_Module_00_00).flGenerateFSP055Content
+                    SumOfAllValidMinTimeBetweenTwoPulses_in_us(UCtrlNr - 1) = UCtrl.fsGenerateFSP101Content
+                    SumAllScaleConstantsOf128bitValues(UCtrlNr - 1) = UCtrl.flGenerateFSP055Content
                 End If
             Next
         Next
