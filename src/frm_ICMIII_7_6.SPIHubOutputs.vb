@@ -43,10 +43,9 @@ Partial Class frm_ICMIII_7_6
 
                 ' FSP097RelCntctsCh() generation
                 If TypeOf (currentUC) Is uc_SPI_IO_Extension_Module_00_00 Then
-                    Dim SPI_IO_Extension_Module_00_00_UC As uc_SPI_IO_Extension_Module_00_00 = DirectCast(currentUC, uc_SPI_IO_Extension_Module_00_00)
                     ' If a page holds several such controls, the last one enumerated sets the
                     ' channel's value.
-                    FSP097RelCntctsCh(i_iCH_NO - 1) = SPI_IO_Extension_Module_00_00_UC.fsGenerateFSP097Content()
+                    FSP097RelCntctsCh(i_iCH_NO - 1) = currentUC.fsGenerateFSP097Content()
                 End If
             Next
         Next
