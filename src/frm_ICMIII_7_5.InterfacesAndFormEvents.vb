@@ -259,7 +259,7 @@ Partial Friend Class frm_ICMIII_7_5
 
         ' Position is appended in hex with no separator. For example, name "PS1", USI 10, module 3
         ' gives "PS1 A3".
-        InterlocklistControl.psInterlockNamePreFix = tbo_ModuleName.Text.ToString & " " & strctModulePosition.iUSINr.ToString("X0") & strctModulePosition.iModuleNr.ToString("X0")
+        InterlocklistControl.psInterlockNamePreFix = tbo_ModuleName.Text & " " & strctModulePosition.iUSINr.ToString("X0") & strctModulePosition.iModuleNr.ToString("X0")
 
     End Sub
 #End Region

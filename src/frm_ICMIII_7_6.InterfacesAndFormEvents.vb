@@ -339,7 +339,7 @@ Partial Friend Class frm_ICMIII_7_6
 
         '<020> 20110110
         'Only 4Char Modulname are permitted now - so correct numbering was corrected to USI 1 Module 2 = 12
-        InterlocklistControl.psInterlockNamePreFix = tbo_ModuleName.Text.ToString() + " " + strctModulePosition.iUSINr.ToString("X0") + strctModulePosition.iModuleNr.ToString("X0")
+        InterlocklistControl.psInterlockNamePreFix = tbo_ModuleName.Text + " " + strctModulePosition.iUSINr.ToString("X0") + strctModulePosition.iModuleNr.ToString("X0")
     End Sub
 
 End Class

@@ -195,7 +195,7 @@ Partial Friend Class frm_ICMIII_7_7
     ''' </summary>
     Private Sub tbo_ModuleName_TextChanged(sender As Object, e As EventArgs) Handles tbo_ModuleName.TextChanged
         'readout the interlock name and pass it to the interlock listcontrol
-        Me.InterlocklistControl.psInterlockNamePreFix = Me.tbo_ModuleName.Text.ToString & Space(1) & (strctModulePosition.iUSINr).ToString("X0") & (strctModulePosition.iModuleNr).ToString("X0")
+        Me.InterlocklistControl.psInterlockNamePreFix = Me.tbo_ModuleName.Text & Space(1) & (strctModulePosition.iUSINr).ToString("X0") & (strctModulePosition.iModuleNr).ToString("X0")
     End Sub
 
     Private Sub chk_EnvironmentLiveView_CheckedChanged(sender As Object, e As EventArgs) Handles chk_EnvironmentLiveView.CheckedChanged
