@@ -18,7 +18,7 @@ Partial Friend Class frm_ICMIII_7_5
             ' Requests the module's interlock data before the 40 list entries are scanned below.
             mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP004_ModuleInterlocks", String.Empty)
             ' The module has 40 interlocks, indices 0 to 39.
-            For iInterlockCounter = 0 To 39
+            For iInterlockCounter = 0 To ciNumberOfModuleInterlocks - 1
                 InterlocklistControl.ReadInterlockDataFromInterlockList(iInterlockCounter)
                 ' Collects an entry only when the interlock is pending or memorized. Both flags
                 ' are negative ("Not..."), so either one being False qualifies.
@@ -54,7 +54,7 @@ Partial Friend Class frm_ICMIII_7_5
             Dim iInterlockCounter As Integer
             ' Always returns exactly 40 entries, one per interlock index, so a caller can index
             ' the list by interlock number.
-            For iInterlockCounter = 0 To 39
+            For iInterlockCounter = 0 To ciNumberOfModuleInterlocks - 1
                 plst_AllInterlockTexts_Local.Add(InterlocklistControl.f_sReadInterlockTFTDisplayNameFromInterlockList(iInterlockCounter))
             Next iInterlockCounter
             Return plst_AllInterlockTexts_Local

@@ -25,7 +25,7 @@ Partial Class frm_ICMIII_7_5
 
         ' There are 40 interlock bits, more than 32, so the masks are Long. Each bit is added
         ' once, so the additions never carry and act like a bitwise OR.
-        For piInterlockBit = 0 To 39
+        For piInterlockBit = 0 To ciNumberOfModuleInterlocks - 1
             ' The index must be set before the read. The flags used below are taken after the
             ' read, for this bit.
             InterlocklistControl.piInterlockBitIndex = piInterlockBit

@@ -582,7 +582,7 @@ Partial Friend Class frm_ICMIII_7_5
 
         ' Bit indices 0 to 39 cover exactly the 40 interlocks added in InitInterlockListControl.
         ' Adding or removing an interlock there means changing this bound.
-        For iLoopcounter = 0 To 39
+        For iLoopcounter = 0 To ciNumberOfModuleInterlocks - 1
             'Writing Digital Filters Delays values:
 
             InterlocklistControl.piInterlockBitIndex = iLoopcounter

@@ -169,7 +169,7 @@ Partial Friend Class frm_ICMIII_7_5
                     ' conditionally-armed bits at chars 10-19. Bit n belongs to interlock n.
                     luiModuleInterlock = Convert.ToUInt64(e.sData.Substring(0, 10), 16)
                     luiModuleConditionallyArmed = Convert.ToUInt64(e.sData.Substring(10, 10), 16)
-                    For liInterlockCounter As Integer = 0 To 39
+                    For liInterlockCounter As Integer = 0 To ciNumberOfModuleInterlocks - 1
                         ' The conditionally-armed flag is passed first, the interlock flag second.
                         InterlocklistControl.f_WriteInterlockNotPendingNotMemorizedIntoInterlockList(
                             liInterlockCounter,
@@ -187,7 +187,7 @@ Partial Friend Class frm_ICMIII_7_5
                     ' inverted.
                     luiInterlocksNOTArmedByHWJumper = Convert.ToUInt64(e.sData, 16)
 
-                    For liInterlockCou As Integer = 0 To 39
+                    For liInterlockCou As Integer = 0 To ciNumberOfModuleInterlocks - 1
                         InterlocklistControl.f_WriteInterlockArmedByHWJumperActualValueIntoInterlockList(liInterlockCou,
                                                                                                          mod_Functions_CheckIfSpecificBitIsSet(
                                                                                                              luiInterlocksNOTArmedByHWJumper,
@@ -246,7 +246,7 @@ Partial Friend Class frm_ICMIII_7_5
                     luiInterlocksMaskEnableMemorizedInterlock = Convert.ToUInt64(e.sData.Substring(10, 10), 16)
                     luiInterlocksMaskEnablePendingInterlock = Convert.ToUInt64(e.sData.Substring(20, 10), 16)
 
-                    For liInterlockCou As Integer = 39 To 0 Step -1
+                    For liInterlockCou As Integer = ciNumberOfModuleInterlocks - 1 To 0 Step -1
                         '#### Assigning the interlock index of the still unknown interlock in the module depending on the module's position
                         InterlocklistControl.piInterlockBitIndex = liInterlockCou
                         '#### call to the procedure which reads all other column's data into the Interlockvariables - except liInterlockIndex!
@@ -401,7 +401,7 @@ Partial Friend Class frm_ICMIII_7_5
                         Next
 
                         '#### Writing this actual values into the Interlocklist
-                        For liCurrentCompThresholdCou As Integer = 0 To 39
+                        For liCurrentCompThresholdCou As Integer = 0 To ciNumberOfModuleInterlocks - 1
                             '#### assigning the correct interlock based on bits in the result very concretely really to
                             '#### the interlock index to position potentiometer mapping!!!
                             Select Case liCurrentCompThresholdCou
@@ -490,7 +490,7 @@ Partial Friend Class frm_ICMIII_7_5
                     ' This runs independently of the environment live view. With both checked, the
                     ' same values are written and the list refreshed twice.
                     If InterlocklistControl.pbchk_LiveView_Checked Then
-                        For liInterlockListCou As Integer = 0 To 39
+                        For liInterlockListCou As Integer = 0 To ciNumberOfModuleInterlocks - 1
                             '#### assigning the correct interlock based on bits in the result very concretely really to
                             '#### the interlock index to position potentiometer mapping!!!
                             Select Case liInterlockListCou
@@ -905,7 +905,7 @@ Partial Friend Class frm_ICMIII_7_5
                     '#### Writing this actual values into the Interlocklist
                     If (InterlocklistControl.pbchk_LiveView_Checked) Then
                         Dim iCounterForWaterFlowArray As Integer = 0
-                        For liInterlockListCou As Integer = 0 To 39
+                        For liInterlockListCou As Integer = 0 To ciNumberOfModuleInterlocks - 1
                             Select Case liInterlockListCou
                                 ' Interlocks 28, 29, 36, 37, 38 and 39 receive array elements 0 to
                                 ' 5 in that order. Interlock 28 gets chars 20-23 and 29 gets chars
