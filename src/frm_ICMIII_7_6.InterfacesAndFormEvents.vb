@@ -29,7 +29,7 @@ Partial Friend Class frm_ICMIII_7_6
             ' example, slot 3 at USI 1, module 2, type 5, pending and not memorized gives
             ' "Interlock003USI01Module02Type005Pending0Memorized1Name" plus the display name, with
             ' no separators.
-            For _iIndex As Integer = 0 To 39
+            For _iIndex As Integer = 0 To ciNumberOfModuleInterlocks - 1
                 InterlocklistControl.ReadInterlockDataFromInterlockList(_iIndex)
                 If (InterlocklistControl.pbInterlockNotPending = False Or InterlocklistControl.pbInterlockNotMemorized = False) Then
                     _plstAllCurrentlyPendingOrMemorizedInterlocks.Add("Interlock" + _iIndex.ToString("000") + _
@@ -62,7 +62,7 @@ Partial Friend Class frm_ICMIII_7_6
         Get
             Dim _plstAllInterlockTexts As New List(Of String)
             ' Always returns 40 entries, and the list index equals the interlock bit.
-            For _iIndex As Integer = 0 To 39
+            For _iIndex As Integer = 0 To ciNumberOfModuleInterlocks - 1
                 _plstAllInterlockTexts.Add(InterlocklistControl.f_sReadInterlockTFTDisplayNameFromInterlockList(_iIndex))
             Next
             Return _plstAllInterlockTexts

@@ -30,7 +30,7 @@ Partial Friend Class frm_ICMIII_7_6
 
         ' Each of the 40 interlock bits, 0 to 39, adds to all three masks; a Long is wide enough
         ' for bit 39.
-        For i = 0 To 39
+        For i = 0 To ciNumberOfModuleInterlocks - 1
             ' The index has to be set before the read, because the properties used below are read
             ' for that bit.
             InterlocklistControl.piInterlockBitIndex = i

@@ -635,7 +635,7 @@ Partial Friend Class frm_ICMIII_7_6
         lUnMaskedWaterFlowInterlocks = 0
 
         ' 1) Analyse existence of masked Interlocks on the Interlocklist control.
-        For iLoopCounter = 0 To 39
+        For iLoopCounter = 0 To ciNumberOfModuleInterlocks - 1
             ' Reads each of the 40 entries by bit index. Entry types decide which mask an
             ' interlock lands in, so the type values set in InitInterlockListControl must stay in
             ' step with this loop.
