@@ -34,7 +34,7 @@ Partial Friend Class frm_ICMIII_7_7
             ' The loop below reads InterlocklistControl, not the reply itself.
             Call mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP004_ModuleInterlocks", "")
             ' Covers interlock numbers 0 to 39, forty entries in all.
-            For iLoop = 0 To 39 'Limiter 39!!!
+            For iLoop = 0 To ciNumberOfModuleInterlocks - 1 'Limiter 39!!!
                 Call InterlocklistControl.ReadInterlockDataFromInterlockList(iLoop)
                 ' Both flags are negative ("Not..."). An entry is kept when either is False, so
                 ' one that is neither pending nor memorized is skipped.
@@ -76,7 +76,7 @@ Partial Friend Class frm_ICMIII_7_7
             Dim lst_InterlockTexts As New List(Of String)
             Dim iLoop As Integer
 
-            For iLoop = 0 To 39 'Limiter 39!!!
+            For iLoop = 0 To ciNumberOfModuleInterlocks - 1 'Limiter 39!!!
                 lst_InterlockTexts.Add(InterlocklistControl.f_sReadInterlockTFTDisplayNameFromInterlockList(iLoop))
             Next
 

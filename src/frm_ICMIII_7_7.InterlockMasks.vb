@@ -39,7 +39,7 @@ Partial Friend Class frm_ICMIII_7_7
         ' All 40 interlock bits (0 to 39) are read in turn, so the masks are kept in Long; bit 39
         ' alone gives &H8000000000, which does not fit in an Integer. Each pass overwrites the
         ' control's current interlock data, leaving bit 39 loaded afterwards.
-        For llLoopEnable As Integer = 0 To 39
+        For llLoopEnable As Integer = 0 To ciNumberOfModuleInterlocks - 1
 
             ' Select the interlock bit number:
             InterlocklistControl.piInterlockBitIndex = llLoopEnable

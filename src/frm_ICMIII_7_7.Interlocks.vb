@@ -565,7 +565,7 @@ Partial Friend Class frm_ICMIII_7_7
         ' Reads back the 40 entries added in InitInterlockListControl (9 + 8 + 1 + 1 + 4 + 5 + 2 +
         ' 1 + 1 + 4 + 4 = 40). If bits are added or removed there, this upper bound must change
         ' with them.
-        For iElectricalInterlockIteration = 0 To 39
+        For iElectricalInterlockIteration = 0 To ciNumberOfModuleInterlocks - 1
             InterlocklistControl.piInterlockBitIndex = iElectricalInterlockIteration
             ' piInterlockBitIndex has to be set before this read. The read then fills the control
             ' properties for that bit, and the type and filter checks below use those properties.

@@ -151,14 +151,14 @@ Partial Friend Class frm_ICMIII_7_7
                     ' the second argument.
                     Dim iDataStage As ULong = Convert.ToUInt64(e.sData.Substring(0, 10), 16)
                     Dim iDataPend As ULong = Convert.ToUInt64(e.sData.Substring(10, 10), 16)
-                    For iBit As Integer = 0 To 39
+                    For iBit As Integer = 0 To ciNumberOfModuleInterlocks - 1
                         InterlocklistControl.f_WriteInterlockNotPendingNotMemorizedIntoInterlockList(iBit, Convert.ToBoolean(mod_Functions_CheckIfSpecificBitIsSet(iDataPend, iBit)), Convert.ToBoolean(mod_Functions_CheckIfSpecificBitIsSet(iDataStage, iBit)))
                     Next
                     InterlocklistControl.RefreshInterlockList()
 
                 Case mod_Convert_FSPStringIntoInteger("FSP005_InterlocksEnable")
                     Dim iData As ULong = Convert.ToUInt64(e.sData, 16)
-                    For iBit As Integer = 0 To 39
+                    For iBit As Integer = 0 To ciNumberOfModuleInterlocks - 1
                         InterlocklistControl.f_WriteInterlockArmedByHWJumperActualValueIntoInterlockList(iBit, mod_Functions_CheckIfSpecificBitIsSet(iData, iBit))
                     Next
                     InterlocklistControl.RefreshInterlockList()
@@ -208,7 +208,7 @@ Partial Friend Class frm_ICMIII_7_7
                     Dim iDataMem As ULong = Convert.ToUInt64(e.sData.Substring(10, 10), 16)  'Second 10 digits of response contains the Interlock not memorized status
                     Dim iDataPen As ULong = Convert.ToUInt64(e.sData.Substring(20, 10), 16)  'Third 10 digits of response contains the Interlock not pending status
 
-                    For iBit As Integer = 39 To 0 Step -1 'Interlockbits in interlocklist go from 39 to 0 however through USB they are send 0 to 39. Thats why we have to invert the looping direction
+                    For iBit As Integer = ciNumberOfModuleInterlocks - 1 To 0 Step -1 'Interlockbits in interlocklist go from 39 to 0 however through USB they are send 0 to 39. Thats why we have to invert the looping direction
                         InterlocklistControl.piInterlockBitIndex = iBit
                         ' Keep the order for each bit: set the index, read the row, set the three
                         ' flags, then copy. The flags are applied between the read and the copy.
@@ -292,7 +292,7 @@ Partial Friend Class frm_ICMIII_7_7
                         Next
 
                         ' write threshold actual values into interlocklist
-                        For iBit As Integer = 0 To 39
+                        For iBit As Integer = 0 To ciNumberOfModuleInterlocks - 1
                             ' write scaled values into interlocklist. values will be shown as earliest when the analogrange uMof the interlock is determined    
                             ' we look at the interlocks bits 0 to 8, as long as the interlocks are containing the values from the comparator modules
                             ' get the values from the dedicated comparator and not the names of the interlocks
@@ -324,7 +324,7 @@ Partial Friend Class frm_ICMIII_7_7
                     ' ---------- Write Liveview into interlocklist, if Interlockstaus Tab page is open and liveview is checked ----------
                     If InterlocklistControl.pbchk_LiveView_Checked Then
                         ' write comparator values into interlocklist
-                        For iBit As Integer = 0 To 39
+                        For iBit As Integer = 0 To ciNumberOfModuleInterlocks - 1
                             ' write scaled values into interlocklist. values will be shown as earliest when the analogrange uMof the interlock is determined    
                             ' we look at the interlocks bits 0 to 8, as long as the interlocks are containing the values from the comparator modules
                             ' get the values from the dedicated comparator and not the names of the interlocks
@@ -553,7 +553,7 @@ Partial Friend Class frm_ICMIII_7_7
                     If InterlocklistControl.pbchk_LiveView_Checked Then
                         ' write water flow values into interlocklist
                         Dim iCMPActValue As Integer = 0
-                        For iBit As Integer = 0 To 39
+                        For iBit As Integer = 0 To ciNumberOfModuleInterlocks - 1
                             ' write the available waterflow data into interlocklist. Handle the analog ranges before the interlocks are initialized in the Comboboxes; Load projectfile. Dropdown will select analog ranges but not interlocks yet.
                             Select Case iBit
                                 ' Bits 28, 29, 36, 37, 38 and 39 take slots 0 to 5 in that order,
