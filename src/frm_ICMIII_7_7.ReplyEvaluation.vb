@@ -152,7 +152,7 @@ Partial Friend Class frm_ICMIII_7_7
                     Dim iDataStage As ULong = Convert.ToUInt64(e.sData.Substring(0, 10), 16)
                     Dim iDataPend As ULong = Convert.ToUInt64(e.sData.Substring(10, 10), 16)
                     For iBit As Integer = 0 To ciNumberOfModuleInterlocks - 1
-                        InterlocklistControl.f_WriteInterlockNotPendingNotMemorizedIntoInterlockList(iBit, Convert.ToBoolean(mod_Functions_CheckIfSpecificBitIsSet(iDataPend, iBit)), Convert.ToBoolean(mod_Functions_CheckIfSpecificBitIsSet(iDataStage, iBit)))
+                        InterlocklistControl.f_WriteInterlockNotPendingNotMemorizedIntoInterlockList(iBit, mod_Functions_CheckIfSpecificBitIsSet(iDataPend, iBit), mod_Functions_CheckIfSpecificBitIsSet(iDataStage, iBit))
                     Next
                     InterlocklistControl.RefreshInterlockList()
 
@@ -214,7 +214,7 @@ Partial Friend Class frm_ICMIII_7_7
                         ' flags, then copy. The flags are applied between the read and the copy.
                         InterlocklistControl.ReadInterlockDataFromInterlockList(-1)
                         ' The armed block is not inverted: a set bit means conditionally enabled.
-                        InterlocklistControl.pbInterlockConditionallyEnabled = Convert.ToBoolean(mod_Functions_CheckIfSpecificBitIsSet(iDataArm, iBit)) 'Save information into table
+                        InterlocklistControl.pbInterlockConditionallyEnabled = mod_Functions_CheckIfSpecificBitIsSet(iDataArm, iBit) 'Save information into table
                         ' A set bit in these two blocks means not memorized and not pending, so
                         ' capture is true when the bit is clear.
                         InterlocklistControl.pbCaptureMemorizedInterlock = Not mod_Functions_CheckIfSpecificBitIsSet(iDataMem, iBit)  'Filter the status of the bit (memorized / not memorized) or...
