@@ -648,14 +648,14 @@ Partial Friend Class frm_ICMIII_7_5
             ' The number of decimals matches a step of 10us: whole numbers in us, two decimals in
             ' ms (0.01ms = 10us) and, for the waterflow delay, five decimals in s (0.00001s =
             ' 10us).
-            Dim strIntervalForScaring As String = "0"
+            Dim strNumberFormat As String = "0"
 
             ' The electrical delay has only us and ms. Any index other than 1 keeps the us limit
             ' and format.
             If cbo_ElectricalInterlockDigitalFilterDelayValueTimeUnit.SelectedIndex = 1 Then
                 dMaximumValue = 655.35
                 strUnit = "ms"
-                strIntervalForScaring = "0.00"
+                strNumberFormat = "0.00"
             End If
 
             ' As in the shared Leave handler, dropping the "tbo_" prefix gives the name shown in
@@ -665,7 +665,7 @@ Partial Friend Class frm_ICMIII_7_5
             tbo_ElectricalInterlockDigitalFilterDelayValue.Text = _
                 mod_Strings_CheckAndFormatValue(tbo_ElectricalInterlockDigitalFilterDelayValue.Text, _
                 dMaximumValue, 0, "The """ & strInterlockFilterRName & """ must not", _
-                strUnit, strIntervalForScaring, strInterlockFilterRName, False)
+                strUnit, strNumberFormat, strInterlockFilterRName, False)
         End If
     End Sub
 
@@ -677,16 +677,16 @@ Partial Friend Class frm_ICMIII_7_5
             ' two.
             Dim dMaximumValue As Double = 2621430
             Dim strUnit As String = "us"
-            Dim strIntervalForScaring As String = "0"
+            Dim strNumberFormat As String = "0"
 
             If cbo_WaterFlowInterlockDigitalFilterDelayValueTimeUnit.SelectedIndex = 1 Then
                 dMaximumValue = 2621.43
                 strUnit = "ms"
-                strIntervalForScaring = "0.00"
+                strNumberFormat = "0.00"
             ElseIf cbo_WaterFlowInterlockDigitalFilterDelayValueTimeUnit.SelectedIndex = 2 Then
                 dMaximumValue = 2.62143
                 strUnit = "s"
-                strIntervalForScaring = "0.00000"
+                strNumberFormat = "0.00000"
             End If
 
             Dim strInterlockFilterRName As String = mod_Functions_StringRight(tbo_WaterFlowInterlockDigitalFilterDelayValue.Name, tbo_WaterFlowInterlockDigitalFilterDelayValue.Name.Length - 4)
@@ -694,7 +694,7 @@ Partial Friend Class frm_ICMIII_7_5
             tbo_WaterFlowInterlockDigitalFilterDelayValue.Text = _
                 mod_Strings_CheckAndFormatValue(tbo_WaterFlowInterlockDigitalFilterDelayValue.Text, _
                 dMaximumValue, 0, "The """ & strInterlockFilterRName & """ must not", _
-                strUnit, strIntervalForScaring, strInterlockFilterRName, False)
+                strUnit, strNumberFormat, strInterlockFilterRName, False)
         End If
     End Sub
 
