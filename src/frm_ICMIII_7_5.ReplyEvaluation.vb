@@ -23,7 +23,7 @@ Partial Friend Class frm_ICMIII_7_5
 
         ' Holds the direct reading of the current channel, used only in the
         ' FSP052_ComparatorValues branch.
-        Dim dTMPCalChannelModel_Eng0_5 As Double
+        Dim dDirectMeasValue As Double
 
         ' Replies from other USI cards or module slots are ignored, but DataLogger_Fill at the end
         ' still runs for them.
@@ -511,7 +511,7 @@ Partial Friend Class frm_ICMIII_7_5
                     End If
 
                 Case mod_Convert_FSPStringIntoInteger("FSP052_ComparatorValues")
-                    Dim dTMPCalFilteredMeasurementModel_Eng7_12 As Double
+                    Dim dFilterMeasValue As Double
 
                     'you are currently in FSP052_ComparatorValues
                     If chk_EnvironmentLiveView.Checked Then
@@ -520,16 +520,16 @@ Partial Friend Class frm_ICMIII_7_5
                         ' strctComparatorModule update only while environment live view is
                         ' checked.
                         For liMeasuredValuesCou As Integer = 0 To 4
-                            dTMPCalFilteredMeasurementModel_Eng7_12 = _
+                            dFilterMeasValue = _
                                 Convert.ToInt16(e.sData.Substring(liMeasuredValuesCou * 8, 4), 16) *
                                 0.000335693359375
 
                             CType(
                                 tabpg_EnvironmentData.Controls(
                                     "lbl_ComparatorModuleFilterMeasValue" & (liMeasuredValuesCou + 1).ToString("0")),
-                                Label).Text = dTMPCalFilteredMeasurementModel_Eng7_12.ToString("0.00") & "V"
+                                Label).Text = dFilterMeasValue.ToString("0.00") & "V"
                             strctComparatorModule(liMeasuredValuesCou).dFilteredMeasuredValue =
-                                dTMPCalFilteredMeasurementModel_Eng7_12
+                                dFilterMeasValue
 
                             If liMeasuredValuesCou < 4 Then
                                 ' The limits are read back from the measured-threshold label text
@@ -539,7 +539,7 @@ Partial Friend Class frm_ICMIII_7_5
                                     tabpg_EnvironmentData.Controls(
                                         "lbl_ComparatorModuleFilterMeasValue" & (liMeasuredValuesCou + 1).ToString("0")),
                                     Label).BackColor = _
-                                        mod_Functions_CheckValueSetColor(dTMPCalFilteredMeasurementModel_Eng7_12, _
+                                        mod_Functions_CheckValueSetColor(dFilterMeasValue, _
                                                                          mod_Convert_StringToDouble( _
                                                                              CType(
                                                                                  tabpg_EnvironmentData.Controls(
@@ -562,7 +562,7 @@ Partial Friend Class frm_ICMIII_7_5
                                     tabpg_EnvironmentData.Controls(
                                         "lbl_ComparatorModuleFilterMeasValue" & (liMeasuredValuesCou + 1).ToString("0")),
                                     Label).BackColor = _
-                                        mod_Functions_CheckValueSetColor(dTMPCalFilteredMeasurementModel_Eng7_12, _
+                                        mod_Functions_CheckValueSetColor(dFilterMeasValue, _
                                                                          mod_Convert_StringToDouble( _
                                                                              CType(
                                                                                  tabpg_EnvironmentData.Controls(
@@ -574,20 +574,20 @@ Partial Friend Class frm_ICMIII_7_5
                             End If
 
                             '#### Calculating the readings of the Direct-Measurement values and assigning them into the array containing direct value readings
-                            dTMPCalChannelModel_Eng0_5 = Convert.ToInt16(e.sData.Substring((liMeasuredValuesCou * 8 + 4), 4), 16) *
-                                                         0.000335693359375
+                            dDirectMeasValue = Convert.ToInt16(e.sData.Substring((liMeasuredValuesCou * 8 + 4), 4), 16) *
+                                               0.000335693359375
                             CType(
                                 tabpg_EnvironmentData.Controls(
                                     "lbl_ComparatorModuleDirectMeasValue" & (liMeasuredValuesCou + 1).ToString("0")),
-                                Label).Text = dTMPCalChannelModel_Eng0_5.ToString("0.00") & "V"
-                            strctComparatorModule(liMeasuredValuesCou).dDirectMeasuredValue = dTMPCalChannelModel_Eng0_5
+                                Label).Text = dDirectMeasValue.ToString("0.00") & "V"
+                            strctComparatorModule(liMeasuredValuesCou).dDirectMeasuredValue = dDirectMeasValue
 
                             If liMeasuredValuesCou < 4 Then
                                 CType(
                                     tabpg_EnvironmentData.Controls(
                                         "lbl_ComparatorModuleDirectMeasValue" & (liMeasuredValuesCou + 1).ToString("0")),
                                     Label).BackColor = _
-                                        mod_Functions_CheckValueSetColor(dTMPCalChannelModel_Eng0_5, _
+                                        mod_Functions_CheckValueSetColor(dDirectMeasValue, _
                                                                          mod_Convert_StringToDouble( _
                                                                              CType(
                                                                                  tabpg_EnvironmentData.Controls(
@@ -607,7 +607,7 @@ Partial Friend Class frm_ICMIII_7_5
                                     tabpg_EnvironmentData.Controls(
                                         "lbl_ComparatorModuleDirectMeasValue" & (liMeasuredValuesCou + 1).ToString("0")),
                                     Label).BackColor = _
-                                        mod_Functions_CheckValueSetColor(dTMPCalChannelModel_Eng0_5, _
+                                        mod_Functions_CheckValueSetColor(dDirectMeasValue, _
                                                                          mod_Convert_StringToDouble( _
                                                                              CType(
                                                                                  tabpg_EnvironmentData.Controls(
