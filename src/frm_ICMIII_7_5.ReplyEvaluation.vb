@@ -943,10 +943,10 @@ Partial Friend Class frm_ICMIII_7_5
                             If Not WaterFlowUControlInteraction.bFSP101InitializationDone Then
                                 ' The last character of the control's Name must be a digit, or
                                 ' Convert.ToInt32 throws. Only 1 and 2 lead to a write.
-                                Dim istrTMPCalUCName As Integer =
+                                Dim iControlNameDigit As Integer =
                                         Convert.ToInt32(mod_Functions_StringRight(WaterFlowUControlInteraction.Name, 1))
 
-                                Select Case istrTMPCalUCName
+                                Select Case iControlNameDigit
                                     Case 2
                                         ' A name ending in 2 zeros chars 0-7 and keeps chars 8-23.
                                         ' A name ending in 1 keeps chars 0-7 and 16-23 and zeros
@@ -964,7 +964,7 @@ Partial Friend Class frm_ICMIII_7_5
 
                                 ' The write goes out under FSP101_WaterFlow_Thresholds, not under
                                 ' the FSP name that raised this branch.
-                                If istrTMPCalUCName > 0 And istrTMPCalUCName < 3 Then
+                                If iControlNameDigit > 0 And iControlNameDigit < 3 Then
                                     '#### WaterFlowModule created in first channel with specified input channel data definition, capacitor Value and Measurement Unit
                                     mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr,
                                                                       strctModulePosition.iModuleNr,
