@@ -9,27 +9,27 @@ Partial Friend Class frm_ICMIII_7_6
     Implements IInterlockNotMemorized
 
     Private Sub btn_WriteWaterflowConfigurationIntoModuleRAM_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_WriteWaterflowConfigurationIntoModuleRAM.Click
-        ' These defaults are what gets written for a channel whose tab has no snippet.
+        ' These defaults are what gets written for a channel whose tab has no extension module.
         Dim strChFSP101Contents(1) As String
         strChFSP101Contents(0) = "00000000"
         strChFSP101Contents(1) = "00000000"
         Dim lngChFSP055Contents(1) As Long
         Dim cntCounter As Integer
-        Dim uScrHost_SPIConverterExtensionSnippets As uc_SPI_IO_Extension_Module_00_00
-        Dim iSnippetIndex As Integer
+        Dim ucSPI_IO_Extension_Module As uc_SPI_IO_Extension_Module_00_00
+        Dim iTabIndex As Integer
 
         For cntCounter = 1 To 2 Step 1
             ' The tabs must be keyed "tabpg_SPIHubCH1" and "tabpg_SPIHubCH2". IndexOfKey returns
             ' -1 for a missing key, and TabPages(-1) then throws.
-            iSnippetIndex = tabctl_FunctionalityCollection.TabPages.IndexOfKey("tabpg_SPIHubCH" & cntCounter.ToString)
-            ' If a tab holds no extension snippet, that channel keeps the "00000000" and 0
+            iTabIndex = tabctl_FunctionalityCollection.TabPages.IndexOfKey("tabpg_SPIHubCH" & cntCounter.ToString)
+            ' If a tab holds no extension module, that channel keeps the "00000000" and 0
             ' defaults. If it holds several, the last one found wins.
-            For Each uScrHost_SPIConverterExtensionSnippets In _
-                tabctl_FunctionalityCollection.TabPages(iSnippetIndex).Controls.OfType(Of uc_SPI_IO_Extension_Module_00_00)
-                If TypeOf uScrHost_SPIConverterExtensionSnippets Is uc_SPI_IO_Extension_Module_00_00 Then
+            For Each ucSPI_IO_Extension_Module In _
+                tabctl_FunctionalityCollection.TabPages(iTabIndex).Controls.OfType(Of uc_SPI_IO_Extension_Module_00_00)
+                If TypeOf ucSPI_IO_Extension_Module Is uc_SPI_IO_Extension_Module_00_00 Then
                     ' Loop counter 1..2 maps to array index 0..1.
-                    strChFSP101Contents(cntCounter - 1) = uScrHost_SPIConverterExtensionSnippets.fsGenerateFSP101Content
-                    lngChFSP055Contents(cntCounter - 1) = uScrHost_SPIConverterExtensionSnippets.flGenerateFSP055Content
+                    strChFSP101Contents(cntCounter - 1) = ucSPI_IO_Extension_Module.fsGenerateFSP101Content
+                    lngChFSP055Contents(cntCounter - 1) = ucSPI_IO_Extension_Module.flGenerateFSP055Content
                 End If
             Next
         Next
