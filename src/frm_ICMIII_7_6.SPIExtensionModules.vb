@@ -336,10 +336,10 @@ Partial Class frm_ICMIII_7_6
         Dim strParamTabName As String = e.sTabName
         Dim iSPI_CHx As Integer = Convert.ToInt32(mod_Functions_StringRight(strParamTabName, 1))
         Dim bParamInterlockIsActive As Boolean = e.clsOptMyGenericEventArg.bBooleanArg
-        Dim iID_0_1_2_3_3 As Integer = e.clsOptMyGenericEventArg.iIntegerArg
+        Dim iBitNbr As Integer = e.clsOptMyGenericEventArg.iIntegerArg
         ' Each channel owns two consecutive interlock bits starting at 36. For example, channel 1
         ' interlock 2 gives 36 + 0 + 1 = 37, and channel 2 interlock 1 gives 36 + 2 + 0 = 38.
-        Dim iInterlockBitIndex As Integer = 36 + ((iSPI_CHx - 1) * 2) + (iID_0_1_2_3_3 - 1)
+        Dim iInterlockBitIndex As Integer = 36 + ((iSPI_CHx - 1) * 2) + (iBitNbr - 1)
         ' Only channels 1 and 2, which are bits 36 to 39, reach the interlock list. Events from
         ' channels 3 and 4 are dropped here.
         If iSPI_CHx = 1 Or iSPI_CHx = 2 Then
