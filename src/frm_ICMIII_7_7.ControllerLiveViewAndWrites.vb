@@ -552,11 +552,11 @@ Partial Friend Class frm_ICMIII_7_7
     Private Sub tbo_CtrlEnDelay_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_CtrlEnDelay.Leave
 
         Dim dValue As Double
-        Dim dValueMultiself As Double
+        Dim dRoundedValue As Double
 
         If Double.TryParse(tbo_CtrlEnDelay.Text, dValue) Then
             ' Math.Round rounds halves to even: 15 gives 20, 25 gives 20, 35 gives 40.
-            dValueMultiself = Math.Round(dValue / 10, 0) * 10
+            dRoundedValue = Math.Round(dValue / 10, 0) * 10
 
             ' A non-zero remainder converts to True, so the notice shows for any value off a 10 us
             ' step, including fractions such as 12.5.
@@ -569,7 +569,7 @@ Partial Friend Class frm_ICMIII_7_7
             End If
             ' Rounding applies even before the form is completely loaded, while the 0..150 check below
             ' applies only once it is. 155 first rounds to 160 and only then fails the range check.
-            tbo_CtrlEnDelay.Text = dValueMultiself.ToString
+            tbo_CtrlEnDelay.Text = dRoundedValue.ToString
         End If
 
         If bFormCompletelyLoaded = True Then

@@ -495,7 +495,7 @@ Partial Friend Class frm_ICMIII_7_7
         Dim iSelectedIndex As Integer
         Dim sComboBoxName As String
         Dim dValue As Double
-        Dim dValueOverlapify As Double
+        Dim dRoundedValue As Double
         Dim sPreviousValue As String
 
         ' Extract the control pre- and suffix
@@ -521,16 +521,16 @@ Partial Friend Class frm_ICMIII_7_7
             ' overwritten even when no message was shown.
             sPreviousValue = DirectCast(Me.tabctl_FunctionalityCollection.TabPages.Item(iSelectedIndex).Controls.Item(sComboBoxName), ComboBox).SelectedItem.ToString
             ' Only values that are multiples of 10 are allowed.
-            dValueOverlapify = Math.Round(dValue / 10.0#, 0) * 10.0#
+            dRoundedValue = Math.Round(dValue / 10.0#, 0) * 10.0#
 
             ' Was the inital number no multiple of 10, then display a warning and automatically round it
             If Convert.ToBoolean(dValue Mod 10.0#) Then
                 ' Prompt an info if the value must be overwritten due to just allowed multiples of 10
-                ShowMessage.ShowMessage.ShowMsg("Only multiples of 10us are allowed as a selection." & vbCrLf & "Therefore the input value " & dValue.ToString & sPreviousValue & " is rounded to " & dValueOverlapify.ToString & sPreviousValue, ShowMessage.ShowMsgImage.zErrorExclamation, "Value is rounded ", "Microsoft Sans Serif", 8)
+                ShowMessage.ShowMessage.ShowMsg("Only multiples of 10us are allowed as a selection." & vbCrLf & "Therefore the input value " & dValue.ToString & sPreviousValue & " is rounded to " & dRoundedValue.ToString & sPreviousValue, ShowMessage.ShowMsgImage.zErrorExclamation, "Value is rounded ", "Microsoft Sans Serif", 8)
             End If
 
             ' Overwrite the value
-            tboCalledTBO.Text = dValueOverlapify.ToString
+            tboCalledTBO.Text = dRoundedValue.ToString
 
         End If
 
