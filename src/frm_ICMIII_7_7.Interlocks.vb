@@ -496,7 +496,7 @@ Partial Friend Class frm_ICMIII_7_7
         Dim sComboBoxName As String
         Dim dValue As Double
         Dim dRoundedValue As Double
-        Dim sPreviousValue As String
+        Dim sTimeUnit As String
 
         ' Extract the control pre- and suffix
         sCalledTBOPrefix = mod_Functions_StringRight(tboCalledTBO.Name, tboCalledTBO.Name.Length - 4)
@@ -519,14 +519,14 @@ Partial Friend Class frm_ICMIII_7_7
             ' The selected unit text is only used in the message. Math.Round rounds to the nearest
             ' even value, so 34 gives 30, 36 gives 40, 15 gives 20 and 25 gives 20. The text is
             ' overwritten even when no message was shown.
-            sPreviousValue = DirectCast(Me.tabctl_FunctionalityCollection.TabPages.Item(iSelectedIndex).Controls.Item(sComboBoxName), ComboBox).SelectedItem.ToString
+            sTimeUnit = DirectCast(Me.tabctl_FunctionalityCollection.TabPages.Item(iSelectedIndex).Controls.Item(sComboBoxName), ComboBox).SelectedItem.ToString
             ' Only values that are multiples of 10 are allowed.
             dRoundedValue = Math.Round(dValue / 10.0#, 0) * 10.0#
 
             ' Was the inital number no multiple of 10, then display a warning and automatically round it
             If Convert.ToBoolean(dValue Mod 10.0#) Then
                 ' Prompt an info if the value must be overwritten due to just allowed multiples of 10
-                ShowMessage.ShowMessage.ShowMsg("Only multiples of 10us are allowed as a selection." & vbCrLf & "Therefore the input value " & dValue.ToString & sPreviousValue & " is rounded to " & dRoundedValue.ToString & sPreviousValue, ShowMessage.ShowMsgImage.zErrorExclamation, "Value is rounded ", "Microsoft Sans Serif", 8)
+                ShowMessage.ShowMessage.ShowMsg("Only multiples of 10us are allowed as a selection." & vbCrLf & "Therefore the input value " & dValue.ToString & sTimeUnit & " is rounded to " & dRoundedValue.ToString & sTimeUnit, ShowMessage.ShowMsgImage.zErrorExclamation, "Value is rounded ", "Microsoft Sans Serif", 8)
             End If
 
             ' Overwrite the value
