@@ -563,7 +563,7 @@ Partial Class frm_ICM_SR_7_1
         Me.Label25.Size = New System.Drawing.Size(35, 13)
         Me.Label25.TabIndex = 61
         Me.Label25.Text = "+5,0V"
-        Me.btn_ReadOnBoardADCUserOffsetGain.Location = New System.Drawing.Point(ciNumberOfModuleInterlocks, 423)
+        Me.btn_ReadOnBoardADCUserOffsetGain.Location = New System.Drawing.Point(48, 423)
         Me.btn_ReadOnBoardADCUserOffsetGain.Name = "btn_ReadOnBoardADCUserOffsetGain"
         Me.btn_ReadOnBoardADCUserOffsetGain.Size = New System.Drawing.Size(121, 23)
         Me.btn_ReadOnBoardADCUserOffsetGain.TabIndex = 707
@@ -660,7 +660,7 @@ Partial Class frm_ICM_SR_7_1
         Me.lbl_UserGain.TabIndex = 677
         Me.lbl_UserGain.Text = "--- Gain ---"
         Me.lbl_UserGain.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.btn_WriteOnBoardADCUserOffsetGain.Location = New System.Drawing.Point(ciNumberOfModuleInterlocks, 397)
+        Me.btn_WriteOnBoardADCUserOffsetGain.Location = New System.Drawing.Point(48, 397)
         Me.btn_WriteOnBoardADCUserOffsetGain.Name = "btn_WriteOnBoardADCUserOffsetGain"
         Me.btn_WriteOnBoardADCUserOffsetGain.Size = New System.Drawing.Size(121, 23)
         Me.btn_WriteOnBoardADCUserOffsetGain.TabIndex = 676

@@ -757,7 +757,7 @@ Partial Class frm_ICM_SR_7_1
         '
         Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.Location = New System.Drawing.Point(780, 571)
         Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.Name = "btn_WriteUSIHighSpeedConfigurationIntoModuleRAM"
-        Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.Size = New System.Drawing.Size(158, ciNumberOfModuleInterlocks)
+        Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.Size = New System.Drawing.Size(158, 48)
         Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.TabIndex = 604
         Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.Text = "Write USI high speed configuration into module RAM"
         Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.UseVisualStyleBackColor = True
