@@ -781,7 +781,7 @@ Partial Class frm_ICM_SR_7_2
         '
         'btn_ReadOnBoardADCUserOffsetGain
         '
-        Me.btn_ReadOnBoardADCUserOffsetGain.Location = New System.Drawing.Point(ciNumberOfModuleInterlocks, 423)
+        Me.btn_ReadOnBoardADCUserOffsetGain.Location = New System.Drawing.Point(48, 423)
         Me.btn_ReadOnBoardADCUserOffsetGain.Name = "btn_ReadOnBoardADCUserOffsetGain"
         Me.btn_ReadOnBoardADCUserOffsetGain.Size = New System.Drawing.Size(121, 23)
         Me.btn_ReadOnBoardADCUserOffsetGain.TabIndex = 707
@@ -917,7 +917,7 @@ Partial Class frm_ICM_SR_7_2
         '
         'btn_WriteOnBoardADCUserOffsetGain
         '
-        Me.btn_WriteOnBoardADCUserOffsetGain.Location = New System.Drawing.Point(ciNumberOfModuleInterlocks, 397)
+        Me.btn_WriteOnBoardADCUserOffsetGain.Location = New System.Drawing.Point(48, 397)
         Me.btn_WriteOnBoardADCUserOffsetGain.Name = "btn_WriteOnBoardADCUserOffsetGain"
         Me.btn_WriteOnBoardADCUserOffsetGain.Size = New System.Drawing.Size(121, 23)
         Me.btn_WriteOnBoardADCUserOffsetGain.TabIndex = 676

@@ -576,7 +576,7 @@ Partial Class frm_ICM_SR_7_2
         Me.Label59.Enabled = False
         Me.Label59.Location = New System.Drawing.Point(702, 221)
         Me.Label59.Name = "Label59"
-        Me.Label59.Size = New System.Drawing.Size(ciNumberOfModuleInterlocks, 2)
+        Me.Label59.Size = New System.Drawing.Size(48, 2)
         Me.Label59.TabIndex = 666
         Me.Label59.Text = "Label37"
         Me.Label57.BackColor = System.Drawing.Color.Black
@@ -634,7 +634,7 @@ Partial Class frm_ICM_SR_7_2
         Me.lbl_USIHighSpeedChCfg.Text = "USI High Speed Channels Configuration"
         Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.Location = New System.Drawing.Point(922, 464)
         Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.Name = "btn_WriteUSIHighSpeedConfigurationIntoModuleRAM"
-        Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.Size = New System.Drawing.Size(158, ciNumberOfModuleInterlocks)
+        Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.Size = New System.Drawing.Size(158, 48)
         Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.TabIndex = 604
         Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.Text = "Write USI high speed configuration into module RAM"
         Me.btn_WriteUSIHighSpeedConfigurationIntoModuleRAM.UseVisualStyleBackColor = True
