@@ -176,7 +176,7 @@ Partial Class frm_SR_InjSeptaPortA_7_0
         Me.Label46.Enabled = False
         Me.Label46.Location = New System.Drawing.Point(306, 463)
         Me.Label46.Name = "Label46"
-        Me.Label46.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label46.Size = New System.Drawing.Size(32, 2)
         Me.Label46.TabIndex = 605
         Me.Label46.Text = "Label46"
         '
@@ -272,7 +272,7 @@ Partial Class frm_SR_InjSeptaPortA_7_0
         Me.Label35.Enabled = False
         Me.Label35.Location = New System.Drawing.Point(306, 321)
         Me.Label35.Name = "Label35"
-        Me.Label35.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label35.Size = New System.Drawing.Size(32, 2)
         Me.Label35.TabIndex = 591
         Me.Label35.Text = "Label35"
         '
@@ -427,7 +427,7 @@ Partial Class frm_SR_InjSeptaPortA_7_0
         Me.Label22.Enabled = False
         Me.Label22.Location = New System.Drawing.Point(306, 177)
         Me.Label22.Name = "Label22"
-        Me.Label22.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label22.Size = New System.Drawing.Size(32, 2)
         Me.Label22.TabIndex = 562
         Me.Label22.Text = "Label22"
         '
@@ -589,9 +589,9 @@ Partial Class frm_SR_InjSeptaPortA_7_0
         '
         Me.Label17.BackColor = System.Drawing.Color.Black
         Me.Label17.Enabled = False
-        Me.Label17.Location = New System.Drawing.Point(305, FriendClass_ciNumberOfModuleInterlocks)
+        Me.Label17.Location = New System.Drawing.Point(305, 32)
         Me.Label17.Name = "Label17"
-        Me.Label17.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label17.Size = New System.Drawing.Size(32, 2)
         Me.Label17.TabIndex = 409
         Me.Label17.Text = "Label17"
         '
