@@ -56,7 +56,7 @@ Partial Class frm_SR_InjSeptaPortA_7_1
         Me.Label15.Enabled = False
         Me.Label15.Location = New System.Drawing.Point(138, 178)
         Me.Label15.Name = "Label15"
-        Me.Label15.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label15.Size = New System.Drawing.Size(40, 2)
         Me.Label15.TabIndex = 566
         Me.Label15.Text = "Label15"
         '
@@ -124,7 +124,7 @@ Partial Class frm_SR_InjSeptaPortA_7_1
         Me.Label38.Enabled = False
         Me.Label38.Location = New System.Drawing.Point(139, 518)
         Me.Label38.Name = "Label38"
-        Me.Label38.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label38.Size = New System.Drawing.Size(40, 2)
         Me.Label38.TabIndex = 612
         Me.Label38.Text = "Label38"
         '
@@ -154,7 +154,7 @@ Partial Class frm_SR_InjSeptaPortA_7_1
         Me.Label42.Enabled = False
         Me.Label42.Location = New System.Drawing.Point(138, 464)
         Me.Label42.Name = "Label42"
-        Me.Label42.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label42.Size = New System.Drawing.Size(40, 2)
         Me.Label42.TabIndex = 609
         Me.Label42.Text = "Label42"
         '
@@ -220,7 +220,7 @@ Partial Class frm_SR_InjSeptaPortA_7_1
         Me.Label26.Enabled = False
         Me.Label26.Location = New System.Drawing.Point(139, 376)
         Me.Label26.Name = "Label26"
-        Me.Label26.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label26.Size = New System.Drawing.Size(40, 2)
         Me.Label26.TabIndex = 598
         Me.Label26.Text = "Label26"
         '
@@ -250,7 +250,7 @@ Partial Class frm_SR_InjSeptaPortA_7_1
         Me.Label30.Enabled = False
         Me.Label30.Location = New System.Drawing.Point(138, 322)
         Me.Label30.Name = "Label30"
-        Me.Label30.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label30.Size = New System.Drawing.Size(40, 2)
         Me.Label30.TabIndex = 595
         Me.Label30.Text = "Label30"
         '
@@ -385,7 +385,7 @@ Partial Class frm_SR_InjSeptaPortA_7_1
         Me.Label10.Enabled = False
         Me.Label10.Location = New System.Drawing.Point(139, 232)
         Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label10.Size = New System.Drawing.Size(40, 2)
         Me.Label10.TabIndex = 569
         Me.Label10.Text = "Label10"
         '
@@ -491,7 +491,7 @@ Partial Class frm_SR_InjSeptaPortA_7_1
         Me.Label4.Enabled = False
         Me.Label4.Location = New System.Drawing.Point(139, 87)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label4.Size = New System.Drawing.Size(40, 2)
         Me.Label4.TabIndex = 550
         Me.Label4.Text = "Label4"
         '
@@ -521,7 +521,7 @@ Partial Class frm_SR_InjSeptaPortA_7_1
         Me.Label39.Enabled = False
         Me.Label39.Location = New System.Drawing.Point(138, 33)
         Me.Label39.Name = "Label39"
-        Me.Label39.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label39.Size = New System.Drawing.Size(40, 2)
         Me.Label39.TabIndex = 547
         Me.Label39.Text = "Label39"
         '
@@ -577,7 +577,7 @@ Partial Class frm_SR_InjSeptaPortA_7_1
         '
         Me.Label34.BackColor = System.Drawing.Color.Black
         Me.Label34.Enabled = False
-        Me.Label34.Location = New System.Drawing.Point(317, FriendClass_ciNumberOfModuleInterlocks)
+        Me.Label34.Location = New System.Drawing.Point(317, 40)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(20, 2)
         Me.Label34.TabIndex = 441

@@ -120,7 +120,7 @@ Partial Class frm_SR_InjSeptaPortA_7_1
         Me.Label71.Enabled = False
         Me.Label71.Location = New System.Drawing.Point(971, 311)
         Me.Label71.Name = "Label71"
-        Me.Label71.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label71.Size = New System.Drawing.Size(40, 2)
         Me.Label71.TabIndex = 368
         Me.Label71.Text = "Label59"
         '
@@ -130,7 +130,7 @@ Partial Class frm_SR_InjSeptaPortA_7_1
         Me.Label59.Enabled = False
         Me.Label59.Location = New System.Drawing.Point(972, 226)
         Me.Label59.Name = "Label59"
-        Me.Label59.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label59.Size = New System.Drawing.Size(40, 2)
         Me.Label59.TabIndex = 370
         Me.Label59.Text = "Label59"
         '
@@ -160,7 +160,7 @@ Partial Class frm_SR_InjSeptaPortA_7_1
         Me.Label86.Enabled = False
         Me.Label86.Location = New System.Drawing.Point(808, 224)
         Me.Label86.Name = "Label86"
-        Me.Label86.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label86.Size = New System.Drawing.Size(40, 2)
         Me.Label86.TabIndex = 360
         Me.Label86.Text = "Label60"
         '
@@ -170,7 +170,7 @@ Partial Class frm_SR_InjSeptaPortA_7_1
         Me.Label70.Enabled = False
         Me.Label70.Location = New System.Drawing.Point(971, 266)
         Me.Label70.Name = "Label70"
-        Me.Label70.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label70.Size = New System.Drawing.Size(40, 2)
         Me.Label70.TabIndex = 367
         Me.Label70.Text = "Label60"
         '
@@ -180,7 +180,7 @@ Partial Class frm_SR_InjSeptaPortA_7_1
         Me.Label60.Enabled = False
         Me.Label60.Location = New System.Drawing.Point(972, 181)
         Me.Label60.Name = "Label60"
-        Me.Label60.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label60.Size = New System.Drawing.Size(40, 2)
         Me.Label60.TabIndex = 365
         Me.Label60.Text = "Label60"
         '
@@ -353,7 +353,7 @@ Partial Class frm_SR_InjSeptaPortA_7_1
         Me.Label98.Enabled = False
         Me.Label98.Location = New System.Drawing.Point(807, 180)
         Me.Label98.Name = "Label98"
-        Me.Label98.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label98.Size = New System.Drawing.Size(40, 2)
         Me.Label98.TabIndex = 378
         Me.Label98.Text = "Label60"
         '
