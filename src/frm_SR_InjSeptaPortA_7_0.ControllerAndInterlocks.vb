@@ -473,13 +473,13 @@ Partial Friend Class frm_SR_InjSeptaPortA_7_0
         '  FSP064_USI_Slave_1_DACGain_Offset
         mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP064_USI_Slave_1_DACGain_Offset", _
                                                mod_Convert.mod_Convert_LongToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_DACGain_4.Text) * 4194304, 6) & _
-                                               mod_Convert.mod_Convert_DoubleToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_DACOffset_4.Text), 6, 11.0#, -11.0#, FriendClass_ciNumberOfModuleInterlocks, 0.000000005122274161577754#) & _
+                                               mod_Convert.mod_Convert_DoubleToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_DACOffset_4.Text), 6, 11.0#, -11.0#, 32, 0.000000005122274161577754#) & _
                                                mod_Convert.mod_Convert_LongToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_DACGain_3.Text) * 4194304, 6) & _
-                                               mod_Convert.mod_Convert_DoubleToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_DACOffset_3.Text), 6, 11.0#, -11.0#, FriendClass_ciNumberOfModuleInterlocks, 0.000000005122274161577754#) & _
+                                               mod_Convert.mod_Convert_DoubleToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_DACOffset_3.Text), 6, 11.0#, -11.0#, 32, 0.000000005122274161577754#) & _
                                                mod_Convert.mod_Convert_LongToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_DACGain_2.Text) * 4194304, 6) & _
-                                               mod_Convert.mod_Convert_DoubleToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_DACOffset_2.Text), 6, 11.0#, -11.0#, FriendClass_ciNumberOfModuleInterlocks, 0.000000005122274161577754#) & _
+                                               mod_Convert.mod_Convert_DoubleToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_DACOffset_2.Text), 6, 11.0#, -11.0#, 32, 0.000000005122274161577754#) & _
                                                mod_Convert.mod_Convert_LongToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_DACGain_1.Text) * 4194304, 6) & _
-                                               mod_Convert.mod_Convert_DoubleToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_DACOffset_1.Text), 6, 11.0#, -11.0#, FriendClass_ciNumberOfModuleInterlocks, 0.000000005122274161577754#))
+                                               mod_Convert.mod_Convert_DoubleToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_DACOffset_1.Text), 6, 11.0#, -11.0#, 32, 0.000000005122274161577754#))
     End Sub
 
 #Region "Environment data and interlock list"
