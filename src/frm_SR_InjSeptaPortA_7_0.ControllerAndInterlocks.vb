@@ -373,7 +373,7 @@ Partial Friend Class frm_SR_InjSeptaPortA_7_0
         ' Call event for writing into send buffer
         mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", _
                                                      mod_Convert.mod_Convert_DoubleToHexString( _
-                                                         mod_Convert.mod_Convert_StringToDouble(tbo_SetValueA.Text), 6, 11.0#, -11.0#, FriendClass_ciNumberOfModuleInterlocks, 0.000000005122274161577754#))
+                                                         mod_Convert.mod_Convert_StringToDouble(tbo_SetValueA.Text), 6, 11.0#, -11.0#, 32, 0.000000005122274161577754#))
     End Sub
 
     ''' <summary>
@@ -385,7 +385,7 @@ Partial Friend Class frm_SR_InjSeptaPortA_7_0
         ' Call event for writing into send buffer
         mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", _
                                                      mod_Convert.mod_Convert_DoubleToHexString( _
-                                                         mod_Convert.mod_Convert_StringToDouble(tbo_SetValueB.Text), 6, 11.0#, -11.0#, FriendClass_ciNumberOfModuleInterlocks, 0.000000005122274161577754#))
+                                                         mod_Convert.mod_Convert_StringToDouble(tbo_SetValueB.Text), 6, 11.0#, -11.0#, 32, 0.000000005122274161577754#))
     End Sub
 
     Private Sub btn_WriteSetValueC_Click() Handles btn_SendSetValueC.Click
@@ -393,7 +393,7 @@ Partial Friend Class frm_SR_InjSeptaPortA_7_0
         ' Call event for writing into send buffer
         mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP032_SetValue_C", _
                                                      mod_Convert.mod_Convert_DoubleToHexString( _
-                                                         mod_Convert.mod_Convert_StringToDouble(tbo_SetValueC.Text), 6, 11.0#, -11.0#, FriendClass_ciNumberOfModuleInterlocks, 0.000000005122274161577754#))
+                                                         mod_Convert.mod_Convert_StringToDouble(tbo_SetValueC.Text), 6, 11.0#, -11.0#, 32, 0.000000005122274161577754#))
     End Sub
 
     Private Sub btn_WriteSetValueD_Click() Handles btn_SendSetValueD.Click
@@ -401,7 +401,7 @@ Partial Friend Class frm_SR_InjSeptaPortA_7_0
         ' Call event for writing into send buffer
         mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP033_SetValue_D", _
                                                      mod_Convert.mod_Convert_DoubleToHexString( _
-                                                         mod_Convert.mod_Convert_StringToDouble(tbo_SetValueD.Text), 6, 11.0#, -11.0#, FriendClass_ciNumberOfModuleInterlocks, 0.000000005122274161577754#))
+                                                         mod_Convert.mod_Convert_StringToDouble(tbo_SetValueD.Text), 6, 11.0#, -11.0#, 32, 0.000000005122274161577754#))
     End Sub
 
     ''' <summary>
