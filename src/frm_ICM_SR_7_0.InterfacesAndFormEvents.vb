@@ -38,7 +38,7 @@ Partial Friend Class frm_ICM_SR_7_0
 
 
                 ' Read all interlock statuses from the module
-                For piInterlockBit = 0 To 47
+                For piInterlockBit = 0 To ciNumberOfModuleInterlocks - 1
                     InterlocklistControl.ReadInterlockDataFromInterlockList(piInterlockBit)
 
                     ' Add the interlock to the List(Of String) variable if it is active
@@ -99,7 +99,7 @@ Partial Friend Class frm_ICM_SR_7_0
 
 
                 ' Read all interlock texts from the module
-                For piInterlockBit = 0 To 47
+                For piInterlockBit = 0 To ciNumberOfModuleInterlocks - 1
 
                     List_cstring.Add(InterlocklistControl.f_sReadInterlockTFTDisplayNameFromInterlockList(piInterlockBit))
 

@@ -77,7 +77,7 @@ Partial Friend Class frm_ICM_SR_7_0
         ' bit 1, and so on; type 4 is counted the same way for the electrical mask. A bit is set
         ' when that interlock's digital filter is disabled. Changing which interlocks carry a type
         ' therefore shifts the later bits.
-        For i As Integer = 0 To 47
+        For i As Integer = 0 To ciNumberOfModuleInterlocks - 1
             InterlocklistControl.piInterlockBitIndex = i
             InterlocklistControl.ReadInterlockDataFromInterlockList(-1)
             If InterlocklistControl.piInterlockType = 2 Then      ' Water Flow Interlocks
@@ -211,7 +211,7 @@ Partial Friend Class frm_ICM_SR_7_0
         Dim lInterlockDigitalFilterMask As Long = 0
         Dim lInterlockConditionallyMask As Long = 0
 
-        For i As Integer = 0 To 47
+        For i As Integer = 0 To ciNumberOfModuleInterlocks - 1
             InterlocklistControl.piInterlockBitIndex = i
             InterlocklistControl.ReadInterlockDataFromInterlockList(-1)
             ' Bits 32 to 35 are the optocoupler inputs. Without the extension module they are set

@@ -194,7 +194,7 @@ Partial Class frm_ICM_SR_7_0
                     dwTempLong = System.Convert.ToUInt64(e.sData.Substring(0, 12), 16)
                     'Interlocklist pending
                     fsTempLong = System.Convert.ToUInt64(e.sData.Substring(12, 12), 16)
-                    For piInterlockBitIdx = 0 To 47
+                    For piInterlockBitIdx = 0 To ciNumberOfModuleInterlocks - 1
                         InterlocklistControl.f_WriteInterlockNotPendingNotMemorizedIntoInterlockList(piInterlockBitIdx, mod_Functions_CheckIfSpecificBitIsSet(fsTempLong, piInterlockBitIdx), mod_Functions_CheckIfSpecificBitIsSet(dwTempLong, piInterlockBitIdx))
                     Next
                     ' The list is refreshed once, after all 48 entries are written.
@@ -204,7 +204,7 @@ Partial Class frm_ICM_SR_7_0
                 Case mod_Convert_FSPStringIntoInteger("FSP005_InterlocksEnable")
                     ' Only bits 0 to 47 are used; any higher bits in the reply are ignored.
                     iTemp_dwLong = System.Convert.ToUInt64(e.sData, 16)
-                    For piInterlockBitIdx = 0 To 47
+                    For piInterlockBitIdx = 0 To ciNumberOfModuleInterlocks - 1
                         InterlocklistControl.f_WriteInterlockArmedByHWJumperActualValueIntoInterlockList(piInterlockBitIdx, mod_Functions_CheckIfSpecificBitIsSet(iTemp_dwLong, piInterlockBitIdx))
                     Next
                     'An extended interlock list needs to be refreshed entirely
@@ -237,7 +237,7 @@ Partial Class frm_ICM_SR_7_0
                     iTemp_dwLong = System.Convert.ToUInt64(e.sData.Substring(0, 10), 16)
                     iTemp_dwLongUpper = System.Convert.ToUInt64(e.sData.Substring(10, 10), 16)
                     iTemp_dwLongLower = System.Convert.ToUInt64(e.sData.Substring(20, 10), 16)
-                    For piInterlockBitIdx = 47 To 0 Step (-1)
+                    For piInterlockBitIdx = ciNumberOfModuleInterlocks - 1 To 0 Step (-1)
                         ' Keep this order: select the index, read the entry, change the three
                         ' flags, then copy it back.
                         InterlocklistControl.piInterlockBitIndex = piInterlockBitIdx
@@ -334,7 +334,7 @@ Partial Class frm_ICM_SR_7_0
                         ' Only indices 0 to 8 match a case; 9 to 47 are passed over. The
                         ' interleave is the same as above, now using the values measured in this
                         ' reply.
-                        For iTemp4 = 0 To 47
+                        For iTemp4 = 0 To ciNumberOfModuleInterlocks - 1
                             Select Case iTemp4
                                 Case 0, 2, 4, 6, 8
                                     Call InterlocklistControl.f_WriteComparatorActualValuesIntoInterlockList(iTemp4, strctComparatorModule(CInt(iTemp4 / 2)).dPosAdjustedThresholdValue)
@@ -508,7 +508,7 @@ Partial Class frm_ICM_SR_7_0
                         ' filled in ascending order from adTempArray(0) to (5). So 28 and 29 get
                         ' the module's own two flows, 36 and 37 get hub channel 1, and 38 and 39
                         ' get hub channel 2. Adding or removing an index shifts this pairing.
-                        For iTemp17 = 0 To 47
+                        For iTemp17 = 0 To ciNumberOfModuleInterlocks - 1
                             Select Case iTemp17
                                 Case 28, 29, 36, 37, 38, 39
                                     Call InterlocklistControl.f_WriteComparatorActualValuesIntoInterlockList(iTemp17, adTempArray(iTemp18))
