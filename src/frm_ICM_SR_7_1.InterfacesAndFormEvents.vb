@@ -21,7 +21,7 @@ Partial Friend Class frm_ICM_SR_7_1
             mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP004_ModuleInterlocks")
 
             ' The 48 entries (0 to 47) match the count used in plst_AllInterlockTexts.
-            For iCount As Integer = 0 To 47
+            For iCount As Integer = 0 To ciNumberOfModuleInterlocks - 1
                 InterlocklistControl.ReadInterlockDataFromInterlockList(iCount)
                 ' The flags are negative ("Not pending", "Not memorized"), so an entry is listed
                 ' when either flag is False, meaning the interlock is pending, memorized or both.
@@ -61,7 +61,7 @@ Partial Friend Class frm_ICM_SR_7_1
             Dim Result As New List(Of String)
 
             ' The list always has 48 entries, indexed like the interlock bits.
-            For iCount As Integer = 0 To 47
+            For iCount As Integer = 0 To ciNumberOfModuleInterlocks - 1
                 Result.Add(InterlocklistControl.f_sReadInterlockTFTDisplayNameFromInterlockList(iCount))
             Next
             Return Result

@@ -83,7 +83,7 @@ Partial Friend Class frm_ICM_SR_7_1
         ' Bit positions are handed out in list order. The first type 2 interlock gets bit 0 of the
         ' primary mask, the next gets bit 1, and so on; type 4 interlocks fill the secondary mask
         ' the same way. Reordering the interlock list therefore moves the bits.
-        For idx = 0 To 47
+        For idx = 0 To ciNumberOfModuleInterlocks - 1
             ' The index must be set before each read because the p* properties reflect only the
             ' entry last read. The loop leaves the control on bit 47.
             InterlocklistControl.piInterlockBitIndex = idx
@@ -244,7 +244,7 @@ Partial Friend Class frm_ICM_SR_7_1
         Dim piInterruptConditionallyEnabledMask As Long = 0
         Dim idx As Integer = 0
 
-        For idx = 0 To 47
+        For idx = 0 To ciNumberOfModuleInterlocks - 1
             InterlocklistControl.piInterlockBitIndex = idx
             InterlocklistControl.ReadInterlockDataFromInterlockList(-1)
 

@@ -191,7 +191,7 @@ Partial Class frm_ICM_SR_7_1
                 Dim liBit As Integer
 
                 'Fill the values of all pending and memorized interlocks into the struct
-                For liBit = 0 To 47
+                For liBit = 0 To ciNumberOfModuleInterlocks - 1
                     ' The memorized flag is passed before the pending flag; swapping them swaps
                     ' their meaning in the list.
                     InterlocklistControl.f_WriteInterlockNotPendingNotMemorizedIntoInterlockList(liBit,
@@ -210,7 +210,7 @@ Partial Class frm_ICM_SR_7_1
                 Dim lul_ModuleInterlocksEnableMask As UInt64 = Convert.ToUInt64(e.sData, 16)
                 Dim liBit As Integer 'Counter variable
 
-                For liBit = 0 To 47
+                For liBit = 0 To ciNumberOfModuleInterlocks - 1
                     InterlocklistControl.f_WriteInterlockArmedByHWJumperActualValueIntoInterlockList(liBit, mod_Functions_CheckIfSpecificBitIsSet(lul_ModuleInterlocksEnableMask, liBit))
                 Next
 
@@ -373,7 +373,7 @@ Partial Class frm_ICM_SR_7_1
                 ' one.
                 If Me.InterlocklistControl.pbchk_LiveView_Checked = True Then
                     Dim lilooploopcounter As Integer
-                    For lilooploopcounter = 0 To 47
+                    For lilooploopcounter = 0 To ciNumberOfModuleInterlocks - 1
                         Select Case lilooploopcounter
                             Case 0, 2, 4, 6, 8
                                 ' Only indexes 0-8 match. Even k gets the positive threshold of
@@ -611,7 +611,7 @@ Partial Class frm_ICM_SR_7_1
                     ' index to the Case list shifts every later slot.
                     Dim liFlowNo As Integer = 0
                     'Loop for writing the Waterflows into the interlock indexes they belong to
-                    For liCurrentValueToBeEvaluated As Integer = 0 To 47
+                    For liCurrentValueToBeEvaluated As Integer = 0 To ciNumberOfModuleInterlocks - 1
                         Select Case liCurrentValueToBeEvaluated
                             Case 28, 29, 36 To 39 'Indexes of the water flows of the Icm 7.0 module and of the ADC channels connected to the water flow collectors
                                 Call Me.InterlocklistControl.f_WriteComparatorActualValuesIntoInterlockList(liCurrentValueToBeEvaluated, dThresholdValues(liFlowNo))
