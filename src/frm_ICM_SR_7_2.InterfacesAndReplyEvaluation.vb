@@ -21,7 +21,7 @@ Partial Friend Class frm_ICM_SR_7_2
             mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP004_ModuleInterlocks")
 
             ' The 48 entries (0 to 47) match the count used in plst_AllInterlockTexts.
-            For iCount As Integer = 0 To 47
+            For iCount As Integer = 0 To ciNumberOfModuleInterlocks - 1
                 InterlocklistControl.ReadInterlockDataFromInterlockList(iCount)
                 ' The flags are negative ("Not pending", "Not memorized"), so an entry is listed
                 ' when either flag is False, meaning the interlock is pending, memorized or both.
@@ -61,7 +61,7 @@ Partial Friend Class frm_ICM_SR_7_2
             Dim Result As New List(Of String)
 
             ' The list always has 48 entries, indexed like the interlock bits.
-            For iCount As Integer = 0 To 47
+            For iCount As Integer = 0 To ciNumberOfModuleInterlocks - 1
                 Result.Add(InterlocklistControl.f_sReadInterlockTFTDisplayNameFromInterlockList(iCount))
             Next
             Return Result
@@ -629,7 +629,7 @@ Partial Friend Class frm_ICM_SR_7_2
                 Dim liBit As Integer
 
                 'Fill the values of all pending and memorized interlocks into the struct
-                For liBit = 0 To 47
+                For liBit = 0 To ciNumberOfModuleInterlocks - 1
                     ' The memorized flag is passed before the pending flag; swapping them swaps
                     ' their meaning in the list.
                     InterlocklistControl.f_WriteInterlockNotPendingNotMemorizedIntoInterlockList(liBit,
@@ -648,7 +648,7 @@ Partial Friend Class frm_ICM_SR_7_2
                 Dim lul_ModuleInterlocksEnableMask As UInt64 = Convert.ToUInt64(e.sData, 16)
                 Dim liBit As Integer 'Counter variable
 
-                For liBit = 0 To 47
+                For liBit = 0 To ciNumberOfModuleInterlocks - 1
                     InterlocklistControl.f_WriteInterlockArmedByHWJumperActualValueIntoInterlockList(liBit, mod_Functions_CheckIfSpecificBitIsSet(lul_ModuleInterlocksEnableMask, liBit))
                 Next
 
@@ -811,7 +811,7 @@ Partial Friend Class frm_ICM_SR_7_2
                 ' one.
                 If Me.InterlocklistControl.pbchk_LiveView_Checked = True Then
                     Dim lilooploopcounter As Integer
-                    For lilooploopcounter = 0 To 47
+                    For lilooploopcounter = 0 To ciNumberOfModuleInterlocks - 1
                         Select Case lilooploopcounter
                             Case 0, 2, 4, 6, 8
                                 ' Only indexes 0-8 match. Even k gets the positive threshold of
@@ -1049,7 +1049,7 @@ Partial Friend Class frm_ICM_SR_7_2
                     ' index to the Case list shifts every later slot.
                     Dim liFlowNo As Integer = 0
                     'Loop for writing the Waterflows into the interlock indexes they belong to
-                    For liCurrentValueToBeEvaluated As Integer = 0 To 47
+                    For liCurrentValueToBeEvaluated As Integer = 0 To ciNumberOfModuleInterlocks - 1
                         Select Case liCurrentValueToBeEvaluated
                             Case 28, 29, 36 To 39 'Indexes of the water flows of the Icm 7.0 module and of the ADC channels connected to the water flow collectors
                                 Call Me.InterlocklistControl.f_WriteComparatorActualValuesIntoInterlockList(liCurrentValueToBeEvaluated, dThresholdValues(liFlowNo))

@@ -81,7 +81,7 @@ Partial Friend Class frm_ICM_SR_7_2
         Dim piNbr_3 As Integer
 
         'Check all types of interlocks and set the filtervalue to 0 (off) or 1 (on)
-        For piNbr_3 = 0 To 47
+        For piNbr_3 = 0 To ciNumberOfModuleInterlocks - 1
             InterlocklistControl.piInterlockBitIndex = piNbr_3
             InterlocklistControl.ReadInterlockDataFromInterlockList(-1)
             If InterlocklistControl.piInterlockType = 2 Then
@@ -201,7 +201,7 @@ Partial Friend Class frm_ICM_SR_7_2
         Dim plHWInterlockMask_Enable As Long
         Dim piNbr As Integer
 
-        For piNbr = 0 To 47
+        For piNbr = 0 To ciNumberOfModuleInterlocks - 1
             InterlocklistControl.piInterlockBitIndex = piNbr
             InterlocklistControl.ReadInterlockDataFromInterlockList(-1)
             ' Without the opto extension, bits 32 to 35 are set in all three masks whatever the
