@@ -276,7 +276,7 @@ Partial Friend Class frm_SR_InjSeptaPortA_7_1
 
                                 ' Interlock bits 0 to 39 are copied one at a time, so
                                 ' FriendClass_strctInterlockData must hold at least 40 entries.
-                                For iBitIndex As Integer = 0 To 39
+                                For iBitIndex As Integer = 0 To FriendClass_ciNumberOfModuleInterlocks - 1
                                     Select Case iBitIndex
                                         ' Even bits 0 to 12 take the positive threshold of
                                         ' comparator bit/2, so bit 12 uses comparator 6. Dividing

@@ -72,7 +72,7 @@ Partial Friend Class frm_SR_InjSeptaPortA_7_1
     Private Sub InitInterlockListControl()
         ' An upper bound of 40 gives 41 elements, 0 to 40. ReDim without Preserve drops any
         ' earlier contents. The blocks below add entries for bits 0 to 39.
-        ReDim FriendClass_strctInterlockData(40)
+        ReDim FriendClass_strctInterlockData(FriendClass_ciNumberOfModuleInterlocks)
 
         InterlocklistControl.pbcbo_PSSInterlockBit_Visible = False
         InterlocklistControl.pbcbo_ExternalControllerLockInterlockBit_Visible = False
@@ -445,7 +445,7 @@ Partial Friend Class frm_SR_InjSeptaPortA_7_1
         Dim localC As Long
         Dim Index As Integer
 
-        For Index = 0 To 39
+        For Index = 0 To FriendClass_ciNumberOfModuleInterlocks - 1
             ' Set the index before the read. The property used on the next line comes from the
             ' entry read for this index.
             InterlocklistControl.piInterlockBitIndex = Index
@@ -482,7 +482,7 @@ Partial Friend Class frm_SR_InjSeptaPortA_7_1
         Dim lMemorizedInterlockMaskValue As Int64 = 0
         Dim Index As Integer
 
-        For Index = 0 To 39
+        For Index = 0 To FriendClass_ciNumberOfModuleInterlocks - 1
             InterlocklistControl.piInterlockBitIndex = Index
             'Get interlock data and write it into the associated array
             InterlocklistControl.ReadInterlockDataFromInterlockList(-1)
