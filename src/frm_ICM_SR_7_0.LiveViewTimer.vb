@@ -52,7 +52,7 @@ Partial Friend Class frm_ICM_SR_7_0
                     ' VB "And" does not short-circuit, so all three conditions are evaluated on
                     ' every pass. Bit 16 (65536) of the module's attributes must be set for any
                     ' read to be queued.
-                    If (WindowState <> FormWindowState.Minimized) And (GetActiveWindow() = Handle) And (Convert.ToBoolean(FriendGlobal_strctModuleInfo(.iUSINr, .iModuleNr).iAttributes And 65536) = True) Then
+                    If (WindowState <> FormWindowState.Minimized) And (GetActiveWindow() = Handle) And (Convert.ToBoolean(FriendGlobal_strctModuleInfo(.iUSINr, .iModuleNr).iAttributes And bMIA_ConnectedAndDefinedModuleDoMatch) = True) Then
                         Dim strMyTabName As String = tabctl_FunctionalityCollection.SelectedTab.Name
                         ' Tabs are matched by name, so each tab page needs a distinct Name.
                         Select Case strMyTabName
