@@ -99,7 +99,7 @@ Private Sub Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArg
         ' Polls only when the form is not minimized, is the active window, and the module's
         ' attributes have bit &H10000 set. VB's And does not short-circuit, so every part is
         ' evaluated on each tick.
-        If Me.WindowState <> FormWindowState.Minimized And GetActiveWindow() = Me.Handle And CBool(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And &H10000) = True Then
+        If Me.WindowState <> FormWindowState.Minimized And GetActiveWindow() = Me.Handle And CBool(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And bMIA_ConnectedAndDefinedModuleDoMatch) = True Then
 
                 ' Pages are matched by tab name, so renaming a tab page changes which branch runs.
                 Select Case tabctl_FunctionalityCollection.SelectedTab.Name
