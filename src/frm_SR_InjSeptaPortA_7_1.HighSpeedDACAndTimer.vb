@@ -247,7 +247,7 @@ Partial Friend Class frm_SR_InjSeptaPortA_7_1
             ' even when minimized. Reads are queued only when the form is not minimized, is the
             ' active window of this thread, and bit 16 (value 65536) of the module's attributes is
             ' set.
-            If Me.WindowState <> FormWindowState.Minimized And GetActiveWindow = Me.Handle And CBool(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And 65536) Then
+            If Me.WindowState <> FormWindowState.Minimized And GetActiveWindow = Me.Handle And CBool(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And bMIA_ConnectedAndDefinedModuleDoMatch) Then
 
                 ' Only the data for the visible tab is requested, which keeps the send buffer
                 ' small.
