@@ -356,7 +356,7 @@ Partial Class frm_ICM_SR_7_0
                         For iTemp4 = 0 To 4
                             dTempVar = System.Convert.ToInt16(e.sData.Substring((iTemp4 * 8), 4), 16) * 0.000335693359375
                             CType(tabpg_EnvironmentData.Controls.Item("lbl_ComparatorModuleFilterMeasValue" & (iTemp4 + 1).ToString("0")), Label).Text = dTempVar.ToString("0.00") & "V"
-                            strctComparatorModule(iTemp4).dFilteredMeasuredValue = CDbl(dTempVar)
+                            strctComparatorModule(iTemp4).dFilteredMeasuredValue = dTempVar
                             If iTemp4 < 4 Then
                                 CType(tabpg_EnvironmentData.Controls.Item("lbl_ComparatorModuleFilterMeasValue" & (iTemp4 + 1).ToString("0")), Label).BackColor = mod_Functions_CheckValueSetColor(dTempVar, mod_Convert_StringToDouble(CType(tabpg_EnvironmentData.Controls.Item("lbl_ComparatorModuleMeasPosThresholdValue" & (iTemp4 + 1).ToString("0")), Label).Text), mod_Convert_StringToDouble(CType(tabpg_EnvironmentData.Controls.Item("lbl_ComparatorModuleMeasNegThresholdValue" & (iTemp4 + 1).ToString("0")), Label).Text), cColorLightCoral, cColorLightGreen)
                             Else
@@ -368,7 +368,7 @@ Partial Class frm_ICM_SR_7_0
 
                             dTempVar = System.Convert.ToInt16(e.sData.Substring(((iTemp4 * 8) + 4), 4), 16) * 0.000335693359375
                             CType(tabpg_EnvironmentData.Controls.Item("lbl_ComparatorModuleDirectMeasValue" & (iTemp4 + 1).ToString("0")), Label).Text = dTempVar.ToString("0.00") & "V"
-                            strctComparatorModule(iTemp4).dDirectMeasuredValue = CDbl(dTempVar)
+                            strctComparatorModule(iTemp4).dDirectMeasuredValue = dTempVar
                             If iTemp4 < 4 Then
                                 CType(tabpg_EnvironmentData.Controls.Item("lbl_ComparatorModuleDirectMeasValue" & (iTemp4 + 1).ToString("0")), Label).BackColor = mod_Functions_CheckValueSetColor(dTempVar, mod_Convert_StringToDouble(CType(tabpg_EnvironmentData.Controls.Item("lbl_ComparatorModuleMeasPosThresholdValue" & (iTemp4 + 1).ToString("0")), Label).Text), mod_Convert_StringToDouble(CType(tabpg_EnvironmentData.Controls.Item("lbl_ComparatorModuleMeasNegThresholdValue" & (iTemp4 + 1).ToString("0")), Label).Text), cColorLightCoral, cColorLightGreen)
                             Else
@@ -623,7 +623,7 @@ Partial Class frm_ICM_SR_7_0
                         ' and channel 4 the first. Values are signed 16-bit, scaled 11/32768 V per
                         ' count, and written whether or not live view is on.
                         lValue = Convert.ToInt16(e.sData.Substring((12 - ((iTemp2 - 1) * 4)), 4), 16)
-                        dTempVar = CDbl(CLng(lValue))
+                        dTempVar = CDbl(lValue)
                         dValue = dTempVar * 0.000335693359375
                         CType(tabctl_FunctionalityCollection.TabPages(iTemp18).Controls.Item("tbo_OnBoardADC_UserOffsetCH" & iTemp2.ToString("0")), TextBox).Text = dValue.ToString("0.0000")
                     Next
@@ -633,7 +633,7 @@ Partial Class frm_ICM_SR_7_0
                     iTemp18 = tabctl_FunctionalityCollection.TabPages.IndexOfKey("tabpg_EnvironmentData")
                     For iTemp2 = 1 To 4
                         lValue = System.Convert.ToInt64(e.sData.Substring((12 - ((iTemp2 - 1) * 4)), 4), 16)
-                        dTempVar = CDbl(CLng(lValue))
+                        dTempVar = CDbl(lValue)
                         ' Gain is unsigned, since ToInt64 on four hex digits gives 0 to 65535,
                         ' with 14 fractional bits. So &H4000 = 16384 gives 1.0000 and &HFFFF gives
                         ' 3.9999. The offset in FSP124 is parsed as signed instead.
