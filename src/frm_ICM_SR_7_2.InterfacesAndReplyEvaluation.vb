@@ -633,8 +633,8 @@ Partial Friend Class frm_ICM_SR_7_2
                     ' The memorized flag is passed before the pending flag; swapping them swaps
                     ' their meaning in the list.
                     InterlocklistControl.f_WriteInterlockNotPendingNotMemorizedIntoInterlockList(liBit,
-                                                                                               Convert.ToBoolean(mod_Functions_CheckIfSpecificBitIsSet(lulMemorizedInterlocks, liBit)),
-                                                                                               Convert.ToBoolean(mod_Functions_CheckIfSpecificBitIsSet(lulPendingInterlocks, liBit)))
+                                                                                               mod_Functions_CheckIfSpecificBitIsSet(lulMemorizedInterlocks, liBit),
+                                                                                               mod_Functions_CheckIfSpecificBitIsSet(lulPendingInterlocks, liBit))
                 Next
 
                 'Refresh the table and its texts
@@ -697,7 +697,7 @@ Partial Friend Class frm_ICM_SR_7_2
                     InterlocklistControl.piInterlockBitIndex = liInterlockBit
                     InterlocklistControl.ReadInterlockDataFromInterlockList(-1)
 
-                    InterlocklistControl.pbInterlockConditionallyEnabled = Convert.ToBoolean(mod_Functions_CheckIfSpecificBitIsSet(lulEnableMask, liInterlockBit))
+                    InterlocklistControl.pbInterlockConditionallyEnabled = mod_Functions_CheckIfSpecificBitIsSet(lulEnableMask, liInterlockBit)
                     ' A set mask bit means the interlock is not captured, hence the inversion; the
                     ' same applies to the pending mask.
                     InterlocklistControl.pbCaptureMemorizedInterlock = Not mod_Functions_CheckIfSpecificBitIsSet(lulMaskMask, liInterlockBit)
@@ -1185,7 +1185,7 @@ Partial Friend Class frm_ICM_SR_7_2
                     'Create a long variable and assign the decoded value of the string which is used to trasmit the value
                     Dim lOnBoardADCUserOffsetInSignedInt16 As Long = Convert.ToInt64(Convert.ToInt16(e.sData.Substring(12 - ((liCounter - 1) * 4), 4), 16))
                     'Create a double variable and assign the decoded value of the string which transmitted the value
-                    Dim dOnBoardADCUserOffsetInDouble As Double = Convert.ToDouble(Convert.ToInt64(lOnBoardADCUserOffsetInSignedInt16))
+                    Dim dOnBoardADCUserOffsetInDouble As Double = Convert.ToDouble(lOnBoardADCUserOffsetInSignedInt16)
                     'Calculate the decoded value of the string which is used to trasmit the value in Volts (V)
                     Dim dOnBoardADCUserOffsetValue As Double = dOnBoardADCUserOffsetInDouble * 0.000335693359375
                     'Show the value of the ADC user defined offset in the specific TextBox for the ADC channel
@@ -1201,7 +1201,7 @@ Partial Friend Class frm_ICM_SR_7_2
                     'Create a long variable and assign the decoded value of the string which is used to trasmit the value
                     Dim lOnBoardADCUserGainInUnsignedInt16 As Long = Convert.ToInt64(e.sData.Substring(12 - ((liCounter - 1) * 4), 4), 16)
                     'Create a double variable and assign the decoded value of the string which transmitted the value
-                    Dim dOnBoardADCUserGainInDouble As Double = Convert.ToDouble(Convert.ToInt64(lOnBoardADCUserGainInUnsignedInt16))
+                    Dim dOnBoardADCUserGainInDouble As Double = Convert.ToDouble(lOnBoardADCUserGainInUnsignedInt16)
                     'Calculate the gain factor from the decoded value
                     Dim dOnBoardADCUserGainValue As Double = dOnBoardADCUserGainInDouble / 16384
                     'Show the value of the ADC user defined gain in the specific TextBox for the ADC channel
