@@ -49,7 +49,7 @@ Partial Class frm_ICM_SR_7_2
             ' carries its own complete set of values.
             InterlocklistControl.piInterlockType = 1
             'Set +-10V for each monitor
-            If CBool(liCounter Mod 2 = 0) Then
+            If liCounter Mod 2 = 0 Then
                 InterlocklistControl.pbInterlockComparatorValuePositive = True 'Not editable
                 InterlocklistControl.psInterlockName = "Comparator pos. " & liSpecialCharCounter.ToString("00")
                 ' The threshold sign follows the comparator direction: +10 for positive monitors
