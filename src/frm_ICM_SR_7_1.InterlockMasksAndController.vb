@@ -239,9 +239,9 @@ Partial Friend Class frm_ICM_SR_7_1
 
 
     Private Sub WriteFSP011_InterlockMasksConfiguration()
-        Dim piInterruptCapturePendingMask As Long = 0
-        Dim piInterruptCaptureMemorizedMask As Long = 0
-        Dim piInterruptConditionallyEnabledMask As Long = 0
+        Dim piInterlockCapturePendingMask As Long = 0
+        Dim piInterlockCaptureMemorizedMask As Long = 0
+        Dim piInterlockConditionallyEnabledMask As Long = 0
         Dim idx As Integer = 0
 
         For idx = 0 To ciNumberOfModuleInterlocks - 1
@@ -252,16 +252,16 @@ Partial Friend Class frm_ICM_SR_7_1
             ' the list holds. The second test of the checkbox repeats the first and changes
             ' nothing.
             If chk_OptoExtensionModuleConnected.Checked = False And idx > 31 And chk_OptoExtensionModuleConnected.Checked = False And idx < 36 Then
-                piInterruptCapturePendingMask += mod_Functions_GenerateBitValue(idx, True) 'pbCapturePendingInterlock = True (thick)
-                piInterruptCaptureMemorizedMask += mod_Functions_GenerateBitValue(idx, True) 'pbCaptureMemorizedInterlock = True (thick)
-                piInterruptConditionallyEnabledMask += mod_Functions_GenerateBitValue(idx, True) 'pbInterlockConditionallyEnabled = True(thick)
+                piInterlockCapturePendingMask += mod_Functions_GenerateBitValue(idx, True) 'pbCapturePendingInterlock = True (thick)
+                piInterlockCaptureMemorizedMask += mod_Functions_GenerateBitValue(idx, True) 'pbCaptureMemorizedInterlock = True (thick)
+                piInterlockConditionallyEnabledMask += mod_Functions_GenerateBitValue(idx, True) 'pbInterlockConditionallyEnabled = True(thick)
 
             Else
                 ' Pending and memorized take the negated flags, while conditionally-enabled takes
                 ' the flag as is, so the three masks do not share one polarity.
-                piInterruptCapturePendingMask += mod_Functions_GenerateBitValue(idx, Not InterlocklistControl.pbCapturePendingInterlock)
-                piInterruptCaptureMemorizedMask += mod_Functions_GenerateBitValue(idx, Not InterlocklistControl.pbCaptureMemorizedInterlock)
-                piInterruptConditionallyEnabledMask += mod_Functions_GenerateBitValue(idx, InterlocklistControl.pbInterlockConditionallyEnabled)
+                piInterlockCapturePendingMask += mod_Functions_GenerateBitValue(idx, Not InterlocklistControl.pbCapturePendingInterlock)
+                piInterlockCaptureMemorizedMask += mod_Functions_GenerateBitValue(idx, Not InterlocklistControl.pbCaptureMemorizedInterlock)
+                piInterlockConditionallyEnabledMask += mod_Functions_GenerateBitValue(idx, InterlocklistControl.pbInterlockConditionallyEnabled)
 
             End If
         Next
@@ -272,14 +272,14 @@ Partial Friend Class frm_ICM_SR_7_1
         ' are sent.
         If InterlocklistControl.pbchk_NewInterlockModel_Checked Then
             mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, _
-                                              "FSP011_ModuleInterlocksMask_n", mod_Convert_LongToHexString(piInterruptConditionallyEnabledMask, 12) & _
-                                              mod_Convert_LongToHexString(piInterruptCaptureMemorizedMask, 12) & _
-                                              mod_Convert_LongToHexString(piInterruptCapturePendingMask, 12))
+                                              "FSP011_ModuleInterlocksMask_n", mod_Convert_LongToHexString(piInterlockConditionallyEnabledMask, 12) & _
+                                              mod_Convert_LongToHexString(piInterlockCaptureMemorizedMask, 12) & _
+                                              mod_Convert_LongToHexString(piInterlockCapturePendingMask, 12))
         Else
             mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, _
                                               "FSP011_ModuleInterlocksMask_n", _
-                                              mod_Convert_LongToHexString(piInterruptCaptureMemorizedMask, 12) & _
-                                              mod_Convert_LongToHexString(piInterruptCapturePendingMask, 12))
+                                              mod_Convert_LongToHexString(piInterlockCaptureMemorizedMask, 12) & _
+                                              mod_Convert_LongToHexString(piInterlockCapturePendingMask, 12))
         End If
 
     End Sub
