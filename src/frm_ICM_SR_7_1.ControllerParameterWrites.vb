@@ -178,15 +178,15 @@ Partial Class frm_ICM_SR_7_1
         Dim sFSP101_CommonConfigOfChannelNbr() As String = {"00000000", "00000000"}
         Dim flFSP055_CommonConfigOfChannelNbr(1) As Long
         Dim I = 1
-        Dim tbCH1Idx As Integer
+        Dim iIndexOfCorrespondingSubTab As Integer
 
         For I = 1 To 2 'Channel#1 (low byte); Channel#2 (high byte)
             ' Both tab pages "tabpg_SPIHubCH1" and "tabpg_SPIHubCH2" must exist. IndexOfKey
             ' returns -1 otherwise, and the TabPages indexer then throws.
-            tbCH1Idx = tabctl_FunctionalityCollection.TabPages.IndexOfKey("tabpg_SPIHubCH" & I.ToString)
+            iIndexOfCorrespondingSubTab = tabctl_FunctionalityCollection.TabPages.IndexOfKey("tabpg_SPIHubCH" & I.ToString)
             ' If a page holds more than one extension module, the last one found supplies the
             ' values.
-            For Each ctrl As uc_SPI_IO_Extension_Module_00_00 In tabctl_FunctionalityCollection.TabPages(tbCH1Idx).Controls.OfType(Of uc_SPI_IO_Extension_Module_00_00)()
+            For Each ctrl As uc_SPI_IO_Extension_Module_00_00 In tabctl_FunctionalityCollection.TabPages(iIndexOfCorrespondingSubTab).Controls.OfType(Of uc_SPI_IO_Extension_Module_00_00)()
                 If TypeOf (ctrl) Is uc_SPI_IO_Extension_Module_00_00 Then
                     sFSP101_CommonConfigOfChannelNbr(I - 1) = ctrl.fsGenerateFSP101Content
                     flFSP055_CommonConfigOfChannelNbr(I - 1) = ctrl.flGenerateFSP055Content
