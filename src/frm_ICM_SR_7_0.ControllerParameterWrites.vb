@@ -215,12 +215,12 @@ Partial Friend Class frm_ICM_SR_7_0
             sSubTabKeyToSearchFor = "tabpg_SPIHubCH" & iSubTabCount.ToString
             Dim iIndexOfCorrespondingSubTab As Integer = tabctl_FunctionalityCollection.TabPages.IndexOfKey(sSubTabKeyToSearchFor)
 
-            For Each MuxControl As uc_SPI_IO_Extension_Module_00_00 In
+            For Each ucIOExtension As uc_SPI_IO_Extension_Module_00_00 In
                 tabctl_FunctionalityCollection.TabPages(iIndexOfCorrespondingSubTab).Controls.OfType(Of uc_SPI_IO_Extension_Module_00_00)()
 
-                If TypeOf (MuxControl) Is uc_SPI_IO_Extension_Module_00_00 Then
-                    ValidTimeBetweenPulse(iSubTabCount - 1) = MuxControl.fsGenerateFSP101Content
-                    LatchByteControlIsActive(iSubTabCount - 1) = MuxControl.flGenerateFSP055Content
+                If TypeOf (ucIOExtension) Is uc_SPI_IO_Extension_Module_00_00 Then
+                    ValidTimeBetweenPulse(iSubTabCount - 1) = ucIOExtension.fsGenerateFSP101Content
+                    LatchByteControlIsActive(iSubTabCount - 1) = ucIOExtension.flGenerateFSP055Content
                 End If
             Next
         Next
