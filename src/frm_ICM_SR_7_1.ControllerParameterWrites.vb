@@ -141,7 +141,7 @@ Partial Class frm_ICM_SR_7_1
     ''' Despite its name, this runs on Leave, not on TextChanged. The range check is skipped until
     ''' the form is fully loaded.
     ''' </summary>
-    Private Sub tbo_USI1HS_DelayVal_TextChanged(sender As Object, e As EventArgs) Handles tbo_USI1HS_DelayVal.Leave
+    Private Sub tbo_USI1HS_DelayVal_Leave(sender As Object, e As EventArgs) Handles tbo_USI1HS_DelayVal.Leave
         Dim sTextBox As String
         ' Drops the "tbo_" prefix for the message text, e.g. "tbo_USI1HS_DelayVal" becomes
         ' "USI1HS_DelayVal".
