@@ -187,7 +187,7 @@ Partial Friend Class frm_ICM_SR_7_2
     ''' Despite the name, this handler runs on Leave. The delay is checked only when focus leaves
     ''' the box, not on each keystroke.
     ''' </summary>
-    Private Sub tbo_USI1HS_DelayVal_TextChanged(sender As Object, e As EventArgs) Handles tbo_USI1HS_DelayVal.Leave
+    Private Sub tbo_USI1HS_DelayVal_Leave(sender As Object, e As EventArgs) Handles tbo_USI1HS_DelayVal.Leave
         Dim sLabelName As String
 
         ' Removes the four-character "tbo_" prefix so the message names the field as
