@@ -342,7 +342,7 @@ Partial Friend Class frm_SCMIIIPortA_7_3
                 ' the module number. Only the single character after the first space is read as
                 ' the module number. A name without a space makes Left receive a negative length
                 ' and throw.
-                If Format(Convert.ToInt32(Microsoft.VisualBasic.Left(CType(Strip.Name, String), InStr(Strip.Name, " ") - 1)), "00") = Format(strctModulePosition.iUSINr, "00") And Convert.ToInt32(Mid(CType(Strip.Name, String), InStr(CType(Strip.Name, String), " ") + 1, 1)) = strctModulePosition.iModuleNr Then
+                If Format(Convert.ToInt32(Microsoft.VisualBasic.Left(Strip.Name, InStr(Strip.Name, " ") - 1)), "00") = Format(strctModulePosition.iUSINr, "00") And Convert.ToInt32(Mid(Strip.Name, InStr(Strip.Name, " ") + 1, 1)) = strctModulePosition.iModuleNr Then
                     ' This drops the first tooltip line and keeps the rest, starting at the LF of
                     ' the first CR LF pair. For "A" CR LF "B", the result is LF "B". If there is
                     ' no CR LF, the whole old tooltip is kept.
