@@ -76,7 +76,7 @@ Partial Friend Class frm_PSMIIPortA_7_0
 
         ' Gain is checked against 2.0 and 0.0, and the text is replaced by the returned value in
         ' "0.0000" format.
-        If bFormCompletelyLoaded Then tbo_DACGain.Text = mod_Strings_CheckAndFormatValue(tbo_DACGain.Text, 2.0, 0.0, "The " & sName & " value must not", "", "0.0000", "DAC " & sName, False)
+        If bFormCompletelyLoaded Then tbo_DACGain.Text = mod_Strings_CheckAndFormatValue(tbo_DACGain.Text, cdMaxDACGainValue, cdMinDACGainValue, "The " & sName & " value must not", "", "0.0000", "DAC " & sName, False)
 
     End Sub
     ''' <summary>

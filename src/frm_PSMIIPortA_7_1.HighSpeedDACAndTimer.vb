@@ -46,7 +46,7 @@ Partial Friend Class frm_PSMIIPortA_7_1
         If bFormCompletelyLoaded = True Then
             ' Gain is limited to 0.0 to 2.0, in the same max-then-min argument order as the offset
             ' handler, and reformatted to four decimals.
-            CurrentTextBox.Text = mod_Strings_CheckAndFormatValue(CurrentTextBox.Text, 2.0, 0.0, "The " & sGainNumeration & " value must not", "", "0.0000", "DAC " & sGainNumeration, False)
+            CurrentTextBox.Text = mod_Strings_CheckAndFormatValue(CurrentTextBox.Text, cdMaxDACGainValue, cdMinDACGainValue, "The " & sGainNumeration & " value must not", "", "0.0000", "DAC " & sGainNumeration, False)
         End If
     End Sub
 

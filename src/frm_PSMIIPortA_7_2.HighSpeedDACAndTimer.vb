@@ -106,7 +106,7 @@ Partial Friend Class frm_PSMIIPortA_7_2
             ' Bounds 2 and 0 are in the same positions as the offset handler's max and min. The
             ' upper bound of 2 is what keeps the gain written by btn_SetDACConfiguartion_Click
             ' within six hex digits.
-            tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, 2, 0, "The " & lsTemp & " value must not", "", "0.0000", "DAC " & lsTemp, False)
+            tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, cdMaxDACGainValue, cdMinDACGainValue, "The " & lsTemp & " value must not", "", "0.0000", "DAC " & lsTemp, False)
         End If
     End Sub
 
