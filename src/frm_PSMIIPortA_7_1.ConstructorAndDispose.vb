@@ -51,13 +51,12 @@ Partial Class frm_PSMIIPortA_7_1
     Friend FriendClass_dMaxEnvironmentTemperatureValue As Double = 50.0
     Friend FriendClass_dMaxADCTemperatureValue As Double = 50.0
     ''' <summary>
-    ''' These four minimum temperatures take their value from cdMaxDACOffsetValue, so changing that
-    ''' constant also moves them (10.0 to 50.0 window).
+    ''' The four lower temperature limits, giving a 10.0 to 50.0 window with the maximums above.
     ''' </summary>
-    Friend FriendClass_dMinFPGATemperatureValue As Double = cdMaxDACOffsetValue
-    Friend FriendClass_dMinRegulatorTemperatureValue As Double = cdMaxDACOffsetValue
-    Friend FriendClass_dMinEnvironmentTemperatureValue As Double = cdMaxDACOffsetValue
-    Friend FriendClass_dMinADCTemperatureValue As Double = cdMaxDACOffsetValue
+    Friend FriendClass_dMinFPGATemperatureValue As Double = 10.0
+    Friend FriendClass_dMinRegulatorTemperatureValue As Double = 10.0
+    Friend FriendClass_dMinEnvironmentTemperatureValue As Double = 10.0
+    Friend FriendClass_dMinADCTemperatureValue As Double = 10.0
 
     Private bFormCompletelyLoaded As Boolean = False
 

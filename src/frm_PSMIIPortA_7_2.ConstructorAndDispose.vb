@@ -66,13 +66,12 @@ Partial Friend Class frm_PSMIIPortA_7_2
     Friend FriendClass_dMaxADCTemperatureValue As Double = 50
 
     ''' <summary>
-    ''' The four minimum temperature limits take cdMaxDACOffsetValue, 10, so changing that constant
-    ''' also moves them, giving a 10 to 50 window.
+    ''' The four lower temperature limits, giving a 10 to 50 window with the maximums above.
     ''' </summary>
-    Friend FriendClass_dMinFPGATemperatureValue As Double = cdMaxDACOffsetValue
-    Friend FriendClass_dMinRegulatorTemperatureValue As Double = cdMaxDACOffsetValue
-    Friend FriendClass_dMinEnvironmentTemperatureValue As Double = cdMaxDACOffsetValue
-    Friend FriendClass_dMinADCTemperatureValue As Double = cdMaxDACOffsetValue
+    Friend FriendClass_dMinFPGATemperatureValue As Double = 10
+    Friend FriendClass_dMinRegulatorTemperatureValue As Double = 10
+    Friend FriendClass_dMinEnvironmentTemperatureValue As Double = 10
+    Friend FriendClass_dMinADCTemperatureValue As Double = 10
 
     Public Sub New()
         InitializeComponent()
