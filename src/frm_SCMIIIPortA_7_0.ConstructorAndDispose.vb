@@ -127,7 +127,7 @@ Partial Friend Class frm_SCMIIIPortA_7_0
     ''' The 12 V digital rail uses the same 11.7 V to 12.3 V window as the 12 V analog rail, which
     ''' is ±0.3 V.
     ''' </summary>
-    Private vMinModuleDigitalPowerPos12_0V As Double = 11.7
+    Private dMinModuleDigitalPowerPos12_0V As Double = 11.7
     Private dMinModuleAnalogPowerPos2_75V As Double = 2.55
     Private dMinModuleAnalogPowerPos5_0V As Double = 4.8
     Private dMinModuleAnalogPowerPos12_0V As Double = 11.7

@@ -137,12 +137,12 @@ Partial Friend Class frm_SCMIIIPortA_7_0
                                                                          mod_Constants.ProjectWideConstants.cColorLightCoral, _
                                                                          mod_Constants.ProjectWideConstants.cColorLightGreen)
                                     ' The lower limit for this rail is the field
-                                    ' vMinModuleDigitalPowerPos12_0V. Keep it paired with
+                                    ' dMinModuleDigitalPowerPos12_0V. Keep it paired with
                                     ' dMaxModuleDigitalPowerPos12_0V if either field is renamed.
                                     lbl_ModuleDigitalPowerPos12_0V.BackColor = _
                                         mod_Functions_CheckValueSetColor(FriendClass_dModuleDigitalPowerPos12_0V, _
                                                                          dMaxModuleDigitalPowerPos12_0V, _
-                                                                         vMinModuleDigitalPowerPos12_0V, _
+                                                                         dMinModuleDigitalPowerPos12_0V, _
                                                                          mod_Constants.ProjectWideConstants.cColorLightCoral, _
                                                                          mod_Constants.ProjectWideConstants.cColorLightGreen)
                                     lbl_ModuleAnalogPowerPos2_75V.BackColor = _

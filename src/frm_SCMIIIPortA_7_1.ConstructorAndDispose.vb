@@ -30,7 +30,7 @@ Partial Class frm_SCMIIIPortA_7_1
     Private dMinModuleDigitalPowerPos2_5V As Double = 2.3
     Private dMinModuleDigitalPowerPos3_3V As Double = 3.1
     Private dMinModuleDigitalPowerPos5_0V As Double = 4.8
-    Private vMinModuleDigitalPowerPos12_0V As Double = 11.7
+    Private dMinModuleDigitalPowerPos12_0V As Double = 11.7
     Private dMinModuleAnalogPowerPos2_75V As Double = 2.55
     Private dMinModuleAnalogPowerPos5_0V As Double = 4.8
     Private dMinModuleAnalogPowerPos12_0V As Double = 11.7

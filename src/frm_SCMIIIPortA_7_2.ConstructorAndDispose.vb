@@ -43,9 +43,9 @@ Partial Friend Class frm_SCMIIIPortA_7_2
     Private dMinModuleDigitalPowerPos3_3V As Double = 3.1
     Private dMinModuleDigitalPowerPos5_0V As Double = 4.8
     ''' <summary>
-    ''' Lower bound paired with dMaxModuleDigitalPowerPos12_0V, despite its different prefix.
+    ''' Lower bound paired with dMaxModuleDigitalPowerPos12_0V.
     ''' </summary>
-    Private vMinModuleDigitalPowerPos12_0V As Double = 11.7
+    Private dMinModuleDigitalPowerPos12_0V As Double = 11.7
     Private dMinModuleAnalogPowerPos2_75V As Double = 2.55
     Private dMinModuleAnalogPowerPos5_0V As Double = 4.8
     Private dMinModuleAnalogPowerPos12_0V As Double = 11.7

@@ -44,7 +44,7 @@ Partial Friend Class frm_SCMIIIPortA_7_3
     Dim dMinModuleDigitalPowerPos2_5V As Double = 2.3
     Dim dMinModuleDigitalPowerPos3_3V As Double = 3.1
     Dim dMinModuleDigitalPowerPos5_0V As Double = 4.8
-    Dim vMinModuleDigitalPowerPos12_0V As Double = 11.7
+    Dim dMinModuleDigitalPowerPos12_0V As Double = 11.7
 
     Dim dMinModuleAnalogPowerPos2_75V As Double = 2.55
     Dim dMinModuleAnalogPowerPos5_0V As Double = 4.8
