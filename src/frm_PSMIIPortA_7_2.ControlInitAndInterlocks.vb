@@ -770,7 +770,7 @@ Partial Friend Class frm_PSMIIPortA_7_2
 
 #Region "LiveView a,b,c,d and e"
 
-    Friend Sub btn_WriteConfigurationIntoModuleRAM_Slick() Handles btn_WriteConfigurationIntoModuleRAM.Click
+    Friend Sub btn_WriteConfigurationIntoModuleRAM_Click() Handles btn_WriteConfigurationIntoModuleRAM.Click
         Me.SendModuleParameters(False)
     End Sub
 
