@@ -405,22 +405,22 @@ Partial Friend Class frm_PSMIIPortA_7_0
         ' Runs the same check as leaving the box, so the sent value is limited to -11 to 11 V and
         ' formatted like the display. The check does nothing until bFormCompletelyLoaded is True.
         tbo_SetValueX_Leave(tbo_SetValueA, Nothing)
-        mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", mod_Convert.mod_Convert_DoubleToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_SetValueA.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09))
+        mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", mod_Convert.mod_Convert_DoubleToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_SetValueA.Text), 6, 11, -11, 32, 5.122274161577754E-09))
     End Sub
 
     Private Sub btn_SendSetValueB_Click() Handles btn_SendSetValueB.Click
         tbo_SetValueX_Leave(tbo_SetValueB, Nothing)
-        mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", mod_Convert.mod_Convert_DoubleToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_SetValueB.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09))
+        mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", mod_Convert.mod_Convert_DoubleToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_SetValueB.Text), 6, 11, -11, 32, 5.122274161577754E-09))
     End Sub
 
     Private Sub btn_SendSetValueC_Click() Handles btn_SendSetValueC.Click
         tbo_SetValueX_Leave(tbo_SetValueC, Nothing)
-        mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP032_SetValue_C", mod_Convert.mod_Convert_DoubleToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_SetValueC.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09))
+        mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP032_SetValue_C", mod_Convert.mod_Convert_DoubleToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_SetValueC.Text), 6, 11, -11, 32, 5.122274161577754E-09))
     End Sub
 
     Private Sub btn_SendSetValueD_Click() Handles btn_SendSetValueD.Click
         tbo_SetValueX_Leave(tbo_SetValueD, Nothing)
-        mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP033_SetValue_D", mod_Convert.mod_Convert_DoubleToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_SetValueD.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09))
+        mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP033_SetValue_D", mod_Convert.mod_Convert_DoubleToHexString(mod_Convert.mod_Convert_StringToDouble(tbo_SetValueD.Text), 6, 11, -11, 32, 5.122274161577754E-09))
     End Sub
 
     Private Sub tbo_SetValueX_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_SetValueA.Leave, tbo_SetValueB.Leave, tbo_SetValueC.Leave, tbo_SetValueD.Leave

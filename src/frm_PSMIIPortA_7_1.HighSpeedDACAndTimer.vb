@@ -78,13 +78,13 @@ Partial Friend Class frm_PSMIIPortA_7_1
         ' count. Fields run gain then offset for DAC 1 first up to DAC 4, the reverse of the
         ' multiplexer order in FSP110.
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP111_DACGain_Offset", mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain_1.Text) * (2 ^ 22)), 6) & _
-                                                                                                              mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_1.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, (11 / (2 ^ 31))) & _
+                                                                                                              mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_1.Text), 6, 11, -11, 32, (11 / (2 ^ 31))) & _
                                                                                                               mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain_2.Text) * (2 ^ 22)), 6) & _
-                                                                                                              mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_2.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, (11 / (2 ^ 31))) & _
+                                                                                                              mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_2.Text), 6, 11, -11, 32, (11 / (2 ^ 31))) & _
                                                                                                               mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain_3.Text) * (2 ^ 22)), 6) & _
-                                                                                                              mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_3.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, (11 / (2 ^ 31))) & _
+                                                                                                              mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_3.Text), 6, 11, -11, 32, (11 / (2 ^ 31))) & _
                                                                                                               mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain_4.Text) * (2 ^ 22)), 6) & _
-                                                                                                              mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_4.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, (11 / (2 ^ 31))))
+                                                                                                              mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_4.Text), 6, 11, -11, 32, (11 / (2 ^ 31))))
     End Sub
 
 #End Region

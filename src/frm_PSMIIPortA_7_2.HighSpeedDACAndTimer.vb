@@ -149,13 +149,13 @@ Partial Friend Class frm_PSMIIPortA_7_2
                                          strctModulePosition.iUSINr, strctModulePosition.iModuleNr, _
                                          "FSP111_DACGain_Offset", _
                                          mod_Convert_LongToHexString(mod_Convert_StringToDouble(tbo_DACGain_1.Text) * 2 ^ 22, 6) & _
-                                         mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_1.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09) & _
+                                         mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_1.Text), 6, 11, -11, 32, 5.122274161577754E-09) & _
                                          mod_Convert_LongToHexString(mod_Convert_StringToDouble(tbo_DACGain_2.Text) * 2 ^ 22, 6) & _
-                                         mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_2.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09) & _
+                                         mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_2.Text), 6, 11, -11, 32, 5.122274161577754E-09) & _
                                          mod_Convert_LongToHexString(mod_Convert_StringToDouble(tbo_DACGain_3.Text) * 2 ^ 22, 6) & _
-                                         mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_3.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09) & _
+                                         mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_3.Text), 6, 11, -11, 32, 5.122274161577754E-09) & _
                                          mod_Convert_LongToHexString(mod_Convert_StringToDouble(tbo_DACGain_4.Text) * 2 ^ 22, 6) & _
-                                         mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_4.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09))
+                                         mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_4.Text), 6, 11, -11, 32, 5.122274161577754E-09))
     End Sub
 
     Private Sub PrepareForReset_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btn_PrepareForReset.Click

@@ -714,22 +714,22 @@ Partial Class frm_SCMIIIPortA_7_0
                                         mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_4.Text), 6, _
                                                                       11.0#, _
                                                                       -11.0#, _
-                                                                      FriendClass_ciNumberOfModuleInterlocks, 22.0# / (2 ^ 32 - 1)) & _
+                                                                      32, 22.0# / (2 ^ 32 - 1)) & _
                                         mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain_3.Text) * 2 ^ 22), 6) & _
                                         mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_3.Text), 6, _
                                                                       11.0#, _
                                                                       -11.0#, _
-                                                                      FriendClass_ciNumberOfModuleInterlocks, 22.0# / (2 ^ 32 - 1)) & _
+                                                                      32, 22.0# / (2 ^ 32 - 1)) & _
                                         mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain_2.Text) * 2 ^ 22), 6) & _
                                         mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_2.Text), 6, _
                                                                       11.0#, _
                                                                       -11.0#, _
-                                                                      FriendClass_ciNumberOfModuleInterlocks, 22.0# / (2 ^ 32 - 1)) & _
+                                                                      32, 22.0# / (2 ^ 32 - 1)) & _
                                         mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain_1.Text) * 2 ^ 22), 6) & _
                                         mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_1.Text), 6, _
                                                                       11.0#, _
                                                                       -11.0#, _
-                                                                      FriendClass_ciNumberOfModuleInterlocks, 22.0# / (2 ^ 32 - 1)))
+                                                                      32, 22.0# / (2 ^ 32 - 1)))
 
 
     End Sub

@@ -432,7 +432,7 @@ Partial Friend Class frm_SCMIIIPortA_7_0
                                                                             6, _
                                                                             11, _
                                                                             -11, _
-                                                                            FriendClass_ciNumberOfModuleInterlocks, _
+                                                                            32, _
                                                                             5.122274161577754E-09))
 
     End Sub
@@ -446,7 +446,7 @@ Partial Friend Class frm_SCMIIIPortA_7_0
                                                                             6, _
                                                                             11, _
                                                                             -11, _
-                                                                            FriendClass_ciNumberOfModuleInterlocks, _
+                                                                            32, _
                                                                             5.122274161577754E-09))
 
     End Sub
@@ -460,7 +460,7 @@ Partial Friend Class frm_SCMIIIPortA_7_0
                                                                             6, _
                                                                             11, _
                                                                             -11, _
-                                                                            FriendClass_ciNumberOfModuleInterlocks, _
+                                                                            32, _
                                                                             5.122274161577754E-09))
 
     End Sub
@@ -474,7 +474,7 @@ Partial Friend Class frm_SCMIIIPortA_7_0
                                                                             6, _
                                                                             11, _
                                                                             -11, _
-                                                                            FriendClass_ciNumberOfModuleInterlocks, _
+                                                                            32, _
                                                                             5.122274161577754E-09))
 
     End Sub
