@@ -128,7 +128,7 @@ Partial Class frm_PSMIIPortA_7_0
         Me.HighspeedOutputMuxControl4.psControlName = "Multiplexer"
         Me.HighspeedOutputMuxControl4.Size = New System.Drawing.Size(190, 25)
         Me.HighspeedOutputMuxControl4.TabIndex = 444
-        Me.HighspeedInputMuxControl4.Location = New System.Drawing.Point(FriendClass_ciNumberOfModuleInterlocks, 248)
+        Me.HighspeedInputMuxControl4.Location = New System.Drawing.Point(32, 248)
         Me.HighspeedInputMuxControl4.Name = "HighspeedInputMuxControl4"
         Me.HighspeedInputMuxControl4.pbExpandControlButtonVisible = False
         Me.HighspeedInputMuxControl4.pbInvertedOutputCheckBoxVisible = False
@@ -148,7 +148,7 @@ Partial Class frm_PSMIIPortA_7_0
         Me.HighspeedOutputMuxControl3.psControlName = "Multiplexer"
         Me.HighspeedOutputMuxControl3.Size = New System.Drawing.Size(190, 25)
         Me.HighspeedOutputMuxControl3.TabIndex = 445
-        Me.HighspeedInputMuxControl3.Location = New System.Drawing.Point(FriendClass_ciNumberOfModuleInterlocks, 208)
+        Me.HighspeedInputMuxControl3.Location = New System.Drawing.Point(32, 208)
         Me.HighspeedInputMuxControl3.Name = "HighspeedInputMuxControl3"
         Me.HighspeedInputMuxControl3.pbExpandControlButtonVisible = False
         Me.HighspeedInputMuxControl3.pbInvertedOutputCheckBoxVisible = False
@@ -168,7 +168,7 @@ Partial Class frm_PSMIIPortA_7_0
         Me.HighspeedOutputMuxControl2.psControlName = "Multiplexer"
         Me.HighspeedOutputMuxControl2.Size = New System.Drawing.Size(190, 25)
         Me.HighspeedOutputMuxControl2.TabIndex = 447
-        Me.HighspeedInputMuxControl2.Location = New System.Drawing.Point(FriendClass_ciNumberOfModuleInterlocks, 168)
+        Me.HighspeedInputMuxControl2.Location = New System.Drawing.Point(32, 168)
         Me.HighspeedInputMuxControl2.Name = "HighspeedInputMuxControl2"
         Me.HighspeedInputMuxControl2.pbExpandControlButtonVisible = False
         Me.HighspeedInputMuxControl2.pbInvertedOutputCheckBoxVisible = False
@@ -208,7 +208,7 @@ Partial Class frm_PSMIIPortA_7_0
         Me.HighspeedOutputMuxControl1.psControlName = "Multiplexer"
         Me.HighspeedOutputMuxControl1.Size = New System.Drawing.Size(190, 25)
         Me.HighspeedOutputMuxControl1.TabIndex = 440
-        Me.HighspeedInputMuxControl1.Location = New System.Drawing.Point(FriendClass_ciNumberOfModuleInterlocks, 128)
+        Me.HighspeedInputMuxControl1.Location = New System.Drawing.Point(32, 128)
         Me.HighspeedInputMuxControl1.Name = "HighspeedInputMuxControl1"
         Me.HighspeedInputMuxControl1.pbExpandControlButtonVisible = False
         Me.HighspeedInputMuxControl1.pbInvertedOutputCheckBoxVisible = False

@@ -25,7 +25,7 @@ Partial Class frm_SCMIIIPortA_7_1
         Me.Label192.TabIndex = 561
         Me.Label192.Text = "X10"
         Me.Label219.AutoSize = True
-        Me.Label219.Location = New System.Drawing.Point(631, FriendClass_ciNumberOfModuleInterlocks)
+        Me.Label219.Location = New System.Drawing.Point(631, 32)
         Me.Label219.Name = "Label219"
         Me.Label219.Size = New System.Drawing.Size(428, 26)
         Me.Label219.TabIndex = 559
@@ -104,7 +104,7 @@ Partial Class frm_SCMIIIPortA_7_1
         Me.Label152.Enabled = False
         Me.Label152.Location = New System.Drawing.Point(809, 106)
         Me.Label152.Name = "Label152"
-        Me.Label152.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label152.Size = New System.Drawing.Size(32, 2)
         Me.Label152.TabIndex = 428
         Me.Label152.Text = "Label60"
         Me.Label153.BackColor = System.Drawing.Color.Black
@@ -146,7 +146,7 @@ Partial Class frm_SCMIIIPortA_7_1
         Me.Label158.Enabled = False
         Me.Label158.Location = New System.Drawing.Point(810, 150)
         Me.Label158.Name = "Label158"
-        Me.Label158.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label158.Size = New System.Drawing.Size(32, 2)
         Me.Label158.TabIndex = 423
         Me.Label158.Text = "Label60"
         Me.Label159.BackColor = System.Drawing.Color.Black
@@ -271,7 +271,7 @@ Partial Class frm_SCMIIIPortA_7_1
         Me.Label105.Enabled = False
         Me.Label105.Location = New System.Drawing.Point(809, 344)
         Me.Label105.Name = "Label105"
-        Me.Label105.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label105.Size = New System.Drawing.Size(32, 2)
         Me.Label105.TabIndex = 389
         Me.Label105.Text = "Label60"
         Me.Label92.BackColor = System.Drawing.Color.Black
@@ -313,14 +313,14 @@ Partial Class frm_SCMIIIPortA_7_1
         Me.Label97.Enabled = False
         Me.Label97.Location = New System.Drawing.Point(809, 388)
         Me.Label97.Name = "Label97"
-        Me.Label97.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label97.Size = New System.Drawing.Size(32, 2)
         Me.Label97.TabIndex = 377
         Me.Label97.Text = "Label60"
         Me.Label98.BackColor = System.Drawing.Color.Black
         Me.Label98.Enabled = False
         Me.Label98.Location = New System.Drawing.Point(210, 401)
         Me.Label98.Name = "Label98"
-        Me.Label98.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label98.Size = New System.Drawing.Size(32, 2)
         Me.Label98.TabIndex = 378
         Me.Label98.Text = "Label60"
         Me.Label99.BackColor = System.Drawing.Color.Black
@@ -397,7 +397,7 @@ Partial Class frm_SCMIIIPortA_7_1
         Me.Label86.Enabled = False
         Me.Label86.Location = New System.Drawing.Point(211, 445)
         Me.Label86.Name = "Label86"
-        Me.Label86.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label86.Size = New System.Drawing.Size(32, 2)
         Me.Label86.TabIndex = 360
         Me.Label86.Text = "Label60"
         Me.Label81.BackColor = System.Drawing.Color.Black

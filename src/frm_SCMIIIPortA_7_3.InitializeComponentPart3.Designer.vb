@@ -331,7 +331,7 @@ Partial Class frm_SCMIIIPortA_7_3
         Me.Label151.Enabled = False
         Me.Label151.Location = New System.Drawing.Point(610, 279)
         Me.Label151.Name = "Label151"
-        Me.Label151.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label151.Size = New System.Drawing.Size(40, 2)
         Me.Label151.TabIndex = 399
         Me.Label151.Text = "Label151"
         '
@@ -1066,7 +1066,7 @@ Partial Class frm_SCMIIIPortA_7_3
         Me.Label63.Enabled = False
         Me.Label63.Location = New System.Drawing.Point(611, 87)
         Me.Label63.Name = "Label63"
-        Me.Label63.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label63.Size = New System.Drawing.Size(40, 2)
         Me.Label63.TabIndex = 166
         Me.Label63.Text = "Label63"
         '
