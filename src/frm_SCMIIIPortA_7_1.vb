@@ -383,7 +383,7 @@ Partial Friend Class frm_SCMIIIPortA_7_1
     Private iSkipTimerExecutionCounter As Integer
 
     ''' <summary>
-    ''' The module's 32 interlock bits; also the word width the set value conversion is given.
+    ''' The module's 32 interlock bits.
     ''' </summary>
     Friend Const FriendClass_ciNumberOfModuleInterlocks As Integer = 32
 
