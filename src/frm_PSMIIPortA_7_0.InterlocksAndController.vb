@@ -23,7 +23,7 @@ Partial Friend Class frm_PSMIIPortA_7_0
     ''' </summary>
     Private Sub InitInterlockListControl(Optional ByVal OverrideValues As Boolean = True)
         ' Allocates 33 elements, indexes 0 to 32, and discards the previous array on every call.
-        FriendClass_strctInterlockData = New mod_Structs.strct_Interlock(32) {}
+        FriendClass_strctInterlockData = New mod_Structs.strct_Interlock(FriendClass_ciNumberOfModuleInterlocks) {}
 
         Dim iQpsiInterlockNamenCounter As Integer = 1
 

@@ -17,7 +17,7 @@ Partial Friend Class frm_SCMIIIPortA_7_2 : Inherits System.Windows.Forms.Form
     Private Sub InitInterlockListControl(Optional OverrideValues As Boolean = True)
         ' ReDim without Preserve throws away the earlier contents on every call and leaves 41
         ' elements, indices 0 to 40.
-        ReDim FriendClass_strctInterlockData(40)
+        ReDim FriendClass_strctInterlockData(FriendClass_ciNumberOfModuleInterlocks)
         Dim iCounter As Integer = 1
 
         ' Four trip lines match the four connectable and connected flags that each entry below

@@ -20,7 +20,7 @@ Partial Class frm_SCMIIIPortA_7_3
     ''' </summary>
     Private Sub InitInterlockListControl()
         ' An upper bound of 40 gives 41 elements, indices 0 to 40.
-        ReDim FriendClass_strctInterlockData(40)
+        ReDim FriendClass_strctInterlockData(FriendClass_ciNumberOfModuleInterlocks)
 
         ' Numbers the comparator pairs. It advances only after the negative half, so bits 0 and 1
         ' become pos. 01 and neg. 01, and bits 12 and 13 become pos. 07 and neg. 07.
