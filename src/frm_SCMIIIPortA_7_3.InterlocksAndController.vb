@@ -472,7 +472,7 @@ Partial Class frm_SCMIIIPortA_7_3
         ' converted. It receives the text box as sender because that handler casts sender to
         ' TextBox. While bFormCompletelyLoaded is False the check is skipped and the text is
         ' converted as typed.
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueA.Text), 6, 11, -11, 32, CDbl(0.0000000051222741615777541441973298387546321701075627780296753652)))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueA.Text), 6, 11, -11, 32, 0.0000000051222741615777541441973298387546321701075627780296753652))
 
     End Sub
 
@@ -480,19 +480,19 @@ Partial Class frm_SCMIIIPortA_7_3
         Set_Value_X_Leave(tbo_SetValueB, Nothing)
         ' Same steps as set value A: check and format the box, then convert it with the same ±11
         ' bounds and write it to its own parameter.
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueB.Text), 6, 11, -11, 32, CDbl(0.0000000051222741615777541441973298387546321701075627780296753652)))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueB.Text), 6, 11, -11, 32, 0.0000000051222741615777541441973298387546321701075627780296753652))
     End Sub
 
     Private Sub btn_ControllerConfiguration_SendSetValueC_Click() Handles btn_ControllerConfiguration_SendSetValueC.Click
         Set_Value_X_Leave(tbo_SetValueC, Nothing)
         ' Same steps as set value A, written to the set value C parameter.
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP032_SetValue_C", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueC.Text), 6, 11, -11, 32, CDbl(0.0000000051222741615777541441973298387546321701075627780296753652)))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP032_SetValue_C", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueC.Text), 6, 11, -11, 32, 0.0000000051222741615777541441973298387546321701075627780296753652))
     End Sub
 
     Private Sub btn_ControllerConfiguration_SendSetValueD_Click() Handles btn_ControllerConfiguration_SendSetValueD.Click
         Set_Value_X_Leave(tbo_SetValueD, Nothing)
         ' Same steps as set value A, written to the set value D parameter.
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP033_SetValue_D", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueD.Text), 6, 11, -11, 32, CDbl(0.0000000051222741615777541441973298387546321701075627780296753652)))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP033_SetValue_D", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueD.Text), 6, 11, -11, 32, 0.0000000051222741615777541441973298387546321701075627780296753652))
     End Sub
 
     Private Sub Set_Value_X_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
