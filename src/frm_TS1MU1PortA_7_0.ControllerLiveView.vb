@@ -82,19 +82,19 @@ Partial Class frm_TS1MU1PortA_7_0
         ' that handler.
         tbo_SetValueX_Leave(tbo_SetValueA, Nothing)
         ' The value is sent in a ±11 range. The last argument, 11 / 2^31, is about 5.12e-9.
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueA.Text), 6, 11.0R, -11.0R, FriendClass_ciNumberOfModuleInterlocks, 11 / 2 ^ 31))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueA.Text), 6, 11.0R, -11.0R, 32, 11 / 2 ^ 31))
     End Sub
     Private Sub btn_WriteSetValueB_Click() Handles btn_SendSetValueB.Click
         tbo_SetValueX_Leave(tbo_SetValueB, Nothing)
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueB.Text), 6, 11.0R, -11.0R, FriendClass_ciNumberOfModuleInterlocks, 11 / 2 ^ 31))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueB.Text), 6, 11.0R, -11.0R, 32, 11 / 2 ^ 31))
     End Sub
     Private Sub btn_WriteSetValueC_Click() Handles btn_SendSetValueC.Click
         tbo_SetValueX_Leave(tbo_SetValueC, Nothing)
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP032_SetValue_C", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueC.Text), 6, 11.0R, -11.0R, FriendClass_ciNumberOfModuleInterlocks, 11 / 2 ^ 31))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP032_SetValue_C", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueC.Text), 6, 11.0R, -11.0R, 32, 11 / 2 ^ 31))
     End Sub
     Private Sub btn_WriteSetValueD_Click() Handles btn_SendSetValueD.Click
         tbo_SetValueX_Leave(tbo_SetValueD, Nothing)
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP033_SetValue_D", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueD.Text), 6, 11.0R, -11.0R, FriendClass_ciNumberOfModuleInterlocks, 11 / 2 ^ 31))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP033_SetValue_D", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueD.Text), 6, 11.0R, -11.0R, 32, 11 / 2 ^ 31))
     End Sub
 
 
@@ -168,10 +168,10 @@ Partial Class frm_TS1MU1PortA_7_0
         ' (400000 hex). Six hex digits end at 16777215, which a gain of 4.0 already reaches.
         ' Offsets use the same ±11 conversion as the set values. Channels are packed in the order
         ' 4, 3, 2, 1.
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP101_USI_Slave_1_DACGain_Offset", mod_Convert_LongToHexString(mod_Convert_StringToDouble(tbo_DAC_Gain_4.Text) * 2 ^ 22, 6) & mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_4.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, 11 / 2 ^ 31) &
-        mod_Convert_LongToHexString(mod_Convert_StringToDouble(tbo_DAC_Gain_3.Text) * 2 ^ 22, 6) & mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_3.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, 11 / 2 ^ 31) &
-        mod_Convert_LongToHexString(mod_Convert_StringToDouble(tbo_DAC_Gain_2.Text) * 2 ^ 22, 6) & mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_2.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, 11 / 2 ^ 31) &
-        mod_Convert_LongToHexString(mod_Convert_StringToDouble(tbo_DAC_Gain_1.Text) * 2 ^ 22, 6) & mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_1.Text), 6, 11, -11, FriendClass_ciNumberOfModuleInterlocks, 11 / 2 ^ 31))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP101_USI_Slave_1_DACGain_Offset", mod_Convert_LongToHexString(mod_Convert_StringToDouble(tbo_DAC_Gain_4.Text) * 2 ^ 22, 6) & mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_4.Text), 6, 11, -11, 32, 11 / 2 ^ 31) &
+        mod_Convert_LongToHexString(mod_Convert_StringToDouble(tbo_DAC_Gain_3.Text) * 2 ^ 22, 6) & mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_3.Text), 6, 11, -11, 32, 11 / 2 ^ 31) &
+        mod_Convert_LongToHexString(mod_Convert_StringToDouble(tbo_DAC_Gain_2.Text) * 2 ^ 22, 6) & mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_2.Text), 6, 11, -11, 32, 11 / 2 ^ 31) &
+        mod_Convert_LongToHexString(mod_Convert_StringToDouble(tbo_DAC_Gain_1.Text) * 2 ^ 22, 6) & mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_1.Text), 6, 11, -11, 32, 11 / 2 ^ 31))
     End Sub
 
     Private Sub SetDACConfiguartion() Handles btn_SetDACConfiguartion.Click

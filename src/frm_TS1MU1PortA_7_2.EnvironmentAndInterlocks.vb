@@ -1162,25 +1162,25 @@ Partial Class frm_TS1MU1PortA_7_2
         ' The textbox is checked and rewritten first, so the number converted and sent is the
         ' value the box shows after checking. The same range and scaling arguments are used for
         ' all set values and DAC offsets, and they must be changed together.
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueA.Text), 6, 11.0, -11.0, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueA.Text), 6, 11.0, -11.0, 32, 5.122274161577754E-09))
     End Sub
 
     Private Sub btn_WriteSetValueB_Click() Handles btn_SendSetValueB.Click
         'check value first and save to module
         tbo_SetValueX_Leave(tbo_SetValueB, Nothing)
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueB.Text), 6, 11.0, -11.0, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueB.Text), 6, 11.0, -11.0, 32, 5.122274161577754E-09))
     End Sub
 
     Private Sub btn_WriteSetValueC_Click() Handles btn_SendSetValueC.Click
         'check value first and save to module
         tbo_SetValueX_Leave(tbo_SetValueC, Nothing)
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP032_SetValue_C", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueC.Text), 6, 11.0, -11.0, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP032_SetValue_C", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueC.Text), 6, 11.0, -11.0, 32, 5.122274161577754E-09))
     End Sub
 
     Private Sub btn_WriteSetValueD_Click() Handles btn_SendSetValueD.Click
         'check value first and save to module
         tbo_SetValueX_Leave(tbo_SetValueD, Nothing)
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP033_SetValue_D", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueD.Text), 6, 11.0, -11.0, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP033_SetValue_D", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueD.Text), 6, 11.0, -11.0, 32, 5.122274161577754E-09))
     End Sub
 
     Private Sub tbo_SetValueX_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbo_SetValueA.Leave, tbo_SetValueB.Leave
@@ -1249,13 +1249,13 @@ Partial Class frm_TS1MU1PortA_7_2
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP100_USI_Slave_1_DACSourceSelectMux", mod_Convert_LongToHexString(lBitValue, 2) & MuxControlDAC4.f_sMuxSelectedIndexAsHexValue & MuxControlDAC3.f_sMuxSelectedIndexAsHexValue & MuxControlDAC2.f_sMuxSelectedIndexAsHexValue & MuxControlDAC1.f_sMuxSelectedIndexAsHexValue)
         'write FSP101
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP101_USI_Slave_1_DACGain_Offset", mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DAC_Gain_4.Text) * 4194304), 6) & _
-                                                                                                            mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_4.Text), 6, 11.0, -11.0, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09) & _
+                                                                                                            mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_4.Text), 6, 11.0, -11.0, 32, 5.122274161577754E-09) & _
                                                                                                             mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DAC_Gain_3.Text) * 4194304), 6) & _
-                                                                                                            mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_3.Text), 6, 11.0, -11.0, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09) & _
+                                                                                                            mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_3.Text), 6, 11.0, -11.0, 32, 5.122274161577754E-09) & _
                                                                                                             mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DAC_Gain_2.Text) * 4194304), 6) & _
-                                                                                                            mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_2.Text), 6, 11.0, -11.0, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09) & _
+                                                                                                            mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_2.Text), 6, 11.0, -11.0, 32, 5.122274161577754E-09) & _
                                                                                                             mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DAC_Gain_1.Text) * 4194304), 6) & _
-                                                                                                            mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_1.Text), 6, 11.0, -11.0, FriendClass_ciNumberOfModuleInterlocks, 5.122274161577754E-09))
+                                                                                                            mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DAC_Offset_1.Text), 6, 11.0, -11.0, 32, 5.122274161577754E-09))
     End Sub
 
     Private Sub SetDACConfiguartion() Handles btn_SetDACConfiguartion.Click
