@@ -164,7 +164,7 @@ Partial Class frm_ZFCPortA_7_1
                         dModuleAnalogPowerPos5_0V = Convert.ToDouble(System.Convert.ToInt16(e.sData.Substring(12, 4), 16) * 0.000305175781250)
                         dModuleDigitalPowerPos5_0V = Convert.ToDouble(System.Convert.ToInt16(e.sData.Substring(16, 4), 16) * 0.000305175781250)
                         dModuleDigitalPowerPos3_3V = Convert.ToDouble(System.Convert.ToInt16(e.sData.Substring(20, 4), 16) * 0.000305175781250)
-                        dModuleDigitalPowerPos2_5V = Convert.ToDouble(System.Convert.ToInt16(e.sData.Substring(ciNumberOfModuleInterlocks, 4), 16) * 0.000305175781250)
+                        dModuleDigitalPowerPos2_5V = Convert.ToDouble(System.Convert.ToInt16(e.sData.Substring(24, 4), 16) * 0.000305175781250)
                         dModuleDigitalPowerPos1_2V = Convert.ToDouble(System.Convert.ToInt16(e.sData.Substring(28, 4), 16) * 0.000305175781250)
 
                         lbl_ModuleAnalogPowerPos2_75V_Value.Text = dModuleAnalogPowerPos2_75V.ToString("0.00") & "V"
@@ -267,7 +267,7 @@ Partial Class frm_ZFCPortA_7_1
 
                         ' All three PI outputs are set before the single DoWork call below.
                         PiControllerControl.pdPI_Out_PI_Value = mod_Convert.mod_Convert_IntegerToDouble32BitScale(System.Convert.ToInt32(e.sData.Substring(18, 6) & "00", 16))
-                        PiControllerControl.pdPI_Out_I_Value = mod_Convert.mod_Convert_IntegerToDouble32BitScale(System.Convert.ToInt32(e.sData.Substring(ciNumberOfModuleInterlocks, 6) & "00", 16))
+                        PiControllerControl.pdPI_Out_I_Value = mod_Convert.mod_Convert_IntegerToDouble32BitScale(System.Convert.ToInt32(e.sData.Substring(24, 6) & "00", 16))
                         PiControllerControl.pdPI_Out_P_Value = mod_Convert.mod_Convert_IntegerToDouble32BitScale(System.Convert.ToInt32(e.sData.Substring(30, 6) & "00", 16))
                         PiControllerControl.chk_ExpandControl_DoWork()
 

@@ -178,7 +178,7 @@ Partial Friend Class frm_ZFCPortA_7_2
 
                         dModuleDigitalPowerPos5_0V = System.Convert.ToDouble((System.Convert.ToInt16(e.sData.Substring(16, 4), 16) * 0.00030517578125))
                         dModuleDigitalPowerPos3_3V = System.Convert.ToDouble((System.Convert.ToInt16(e.sData.Substring(20, 4), 16) * 0.00030517578125))
-                        dModuleDigitalPowerPos2_5V = System.Convert.ToDouble((System.Convert.ToInt16(e.sData.Substring(ciNumberOfModuleInterlocks, 4), 16) * 0.00030517578125))
+                        dModuleDigitalPowerPos2_5V = System.Convert.ToDouble((System.Convert.ToInt16(e.sData.Substring(24, 4), 16) * 0.00030517578125))
                         dModuleDigitalPowerPos1_2V = System.Convert.ToDouble((System.Convert.ToInt16(e.sData.Substring(28, 4), 16) * 0.00030517578125))
 
                         lbl_ModuleAnalogPowerPos2_75V_Value.Text = dModuleAnalogPowerPos2_75V.ToString("0.00") & "V"
@@ -286,7 +286,7 @@ Partial Friend Class frm_ZFCPortA_7_2
 
                         'Set colors of PI Controller outputs
                         PiControllerControl.pdPI_Out_PI_Value = mod_Convert_IntegerToDouble32BitScale(Convert.ToInt32(e.sData.Substring(18, 6) & "00", 16))
-                        PiControllerControl.pdPI_Out_I_Value = mod_Convert_IntegerToDouble32BitScale(Convert.ToInt32(e.sData.Substring(ciNumberOfModuleInterlocks, 6) & "00", 16))
+                        PiControllerControl.pdPI_Out_I_Value = mod_Convert_IntegerToDouble32BitScale(Convert.ToInt32(e.sData.Substring(24, 6) & "00", 16))
                         PiControllerControl.pdPI_Out_P_Value = mod_Convert_IntegerToDouble32BitScale(Convert.ToInt32(e.sData.Substring(30, 6) & "00", 16))
                         PiControllerControl.chk_ExpandControl_DoWork()
 

@@ -212,7 +212,7 @@ Partial Class frm_ZFCPortA_7_3
                         'ZFC A Digital 3.3V Supply current value
                         dModuleDigitalPowerPos3_3V = Convert.ToDouble((Convert.ToInt16(e.sData.Substring(20, 4), 16) * 0.00030517578125))
                         'ZFC A Digital 2.5V Supply current value
-                        dModuleDigitalPowerPos2_5V = Convert.ToDouble((Convert.ToInt16(e.sData.Substring(ciNumberOfModuleInterlocks, 4), 16) * 0.00030517578125))
+                        dModuleDigitalPowerPos2_5V = Convert.ToDouble((Convert.ToInt16(e.sData.Substring(24, 4), 16) * 0.00030517578125))
                         'ZFC A Digital 1.2V Supply current value
                         dModuleDigitalPowerPos1_2V = Convert.ToDouble((Convert.ToInt16(e.sData.Substring(28, 4), 16) * 0.00030517578125))
 
@@ -430,7 +430,7 @@ Partial Class frm_ZFCPortA_7_3
                         ' All three PI outputs are set before the single DoWork call, so they are
                         ' shown together.
                         PiControllerControl.pdPI_Out_PI_Value = mod_Convert_IntegerToDouble32BitScale(Convert.ToInt32(e.sData.Substring(18, 6) + "00", 16))
-                        PiControllerControl.pdPI_Out_I_Value = mod_Convert_IntegerToDouble32BitScale(Convert.ToInt32(e.sData.Substring(ciNumberOfModuleInterlocks, 6) + "00", 16))
+                        PiControllerControl.pdPI_Out_I_Value = mod_Convert_IntegerToDouble32BitScale(Convert.ToInt32(e.sData.Substring(24, 6) + "00", 16))
                         PiControllerControl.pdPI_Out_P_Value = mod_Convert_IntegerToDouble32BitScale(Convert.ToInt32(e.sData.Substring(30, 6) + "00", 16))
                         PiControllerControl.chk_ExpandControl_DoWork()
 
