@@ -280,7 +280,7 @@ Partial Class frm_NC_TestFacility_7_1
     Me.lbl_OutputAdderC3_1.Enabled = False
     Me.lbl_OutputAdderC3_1.Location = New System.Drawing.Point(794, 344)
     Me.lbl_OutputAdderC3_1.Name = "lbl_OutputAdderC3_1"
-    Me.lbl_OutputAdderC3_1.Size = New System.Drawing.Size(ciNumberOfModuleInterlocks, 2)
+    Me.lbl_OutputAdderC3_1.Size = New System.Drawing.Size(40, 2)
     Me.lbl_OutputAdderC3_1.TabIndex = 427
     Me.lbl_OutputAdderC3_1.Text = "Label49"
     '
@@ -290,7 +290,7 @@ Partial Class frm_NC_TestFacility_7_1
     Me.lbl_OutputAdderC2_1.Enabled = False
     Me.lbl_OutputAdderC2_1.Location = New System.Drawing.Point(794, 197)
     Me.lbl_OutputAdderC2_1.Name = "lbl_OutputAdderC2_1"
-    Me.lbl_OutputAdderC2_1.Size = New System.Drawing.Size(ciNumberOfModuleInterlocks, 2)
+    Me.lbl_OutputAdderC2_1.Size = New System.Drawing.Size(40, 2)
     Me.lbl_OutputAdderC2_1.TabIndex = 427
     Me.lbl_OutputAdderC2_1.Text = "Label49"
     '
@@ -300,7 +300,7 @@ Partial Class frm_NC_TestFacility_7_1
     Me.lbl_OutputAdderC1_1.Enabled = False
     Me.lbl_OutputAdderC1_1.Location = New System.Drawing.Point(794, 49)
     Me.lbl_OutputAdderC1_1.Name = "lbl_OutputAdderC1_1"
-    Me.lbl_OutputAdderC1_1.Size = New System.Drawing.Size(ciNumberOfModuleInterlocks, 2)
+    Me.lbl_OutputAdderC1_1.Size = New System.Drawing.Size(40, 2)
     Me.lbl_OutputAdderC1_1.TabIndex = 427
     Me.lbl_OutputAdderC1_1.Text = "Label49"
     '

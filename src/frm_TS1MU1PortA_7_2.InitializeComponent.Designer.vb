@@ -720,7 +720,7 @@ Partial Class frm_TS1MU1PortA_7_2
         '
         'lbl_X28
         '
-        Me.lbl_X28.Location = New System.Drawing.Point(FriendClass_ciNumberOfModuleInterlocks, 237)
+        Me.lbl_X28.Location = New System.Drawing.Point(32, 237)
         Me.lbl_X28.Name = "lbl_X28"
         Me.lbl_X28.Size = New System.Drawing.Size(16, 47)
         Me.lbl_X28.TabIndex = 389

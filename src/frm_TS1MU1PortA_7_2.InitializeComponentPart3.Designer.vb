@@ -854,7 +854,7 @@ Partial Class frm_TS1MU1PortA_7_2
         Me.Label11.Enabled = False
         Me.Label11.Location = New System.Drawing.Point(477, 273)
         Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label11.Size = New System.Drawing.Size(32, 2)
         Me.Label11.TabIndex = 427
         Me.Label11.Text = "Label11"
         '
@@ -864,7 +864,7 @@ Partial Class frm_TS1MU1PortA_7_2
         Me.Label21.Enabled = False
         Me.Label21.Location = New System.Drawing.Point(477, 79)
         Me.Label21.Name = "Label21"
-        Me.Label21.Size = New System.Drawing.Size(FriendClass_ciNumberOfModuleInterlocks, 2)
+        Me.Label21.Size = New System.Drawing.Size(32, 2)
         Me.Label21.TabIndex = 413
         Me.Label21.Text = "Label21"
         '

@@ -1683,7 +1683,7 @@ Partial Class frm_ZFCPortA_7_1
         Me.lbl_FieldAct_Value_ADC_16b.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbl_FieldAct_Value_ADC_16b.Location = New System.Drawing.Point(221, 140)
         Me.lbl_FieldAct_Value_ADC_16b.Name = "lbl_FieldAct_Value_ADC_16b"
-        Me.lbl_FieldAct_Value_ADC_16b.Size = New System.Drawing.Size(109, ciNumberOfModuleInterlocks)
+        Me.lbl_FieldAct_Value_ADC_16b.Size = New System.Drawing.Size(109, 24)
         Me.lbl_FieldAct_Value_ADC_16b.TabIndex = 572
         Me.lbl_FieldAct_Value_ADC_16b.Text = "- - -"
         Me.lbl_FieldAct_Value_ADC_16b.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1695,7 +1695,7 @@ Partial Class frm_ZFCPortA_7_1
         Me.lbl_ExtADCVal_Value_ADC_16b.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbl_ExtADCVal_Value_ADC_16b.Location = New System.Drawing.Point(221, 192)
         Me.lbl_ExtADCVal_Value_ADC_16b.Name = "lbl_ExtADCVal_Value_ADC_16b"
-        Me.lbl_ExtADCVal_Value_ADC_16b.Size = New System.Drawing.Size(109, ciNumberOfModuleInterlocks)
+        Me.lbl_ExtADCVal_Value_ADC_16b.Size = New System.Drawing.Size(109, 24)
         Me.lbl_ExtADCVal_Value_ADC_16b.TabIndex = 571
         Me.lbl_ExtADCVal_Value_ADC_16b.Text = "- - -"
         Me.lbl_ExtADCVal_Value_ADC_16b.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1707,7 +1707,7 @@ Partial Class frm_ZFCPortA_7_1
         Me.lbl_I_Load_Value_ADC_16b.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbl_I_Load_Value_ADC_16b.Location = New System.Drawing.Point(221, 166)
         Me.lbl_I_Load_Value_ADC_16b.Name = "lbl_I_Load_Value_ADC_16b"
-        Me.lbl_I_Load_Value_ADC_16b.Size = New System.Drawing.Size(109, ciNumberOfModuleInterlocks)
+        Me.lbl_I_Load_Value_ADC_16b.Size = New System.Drawing.Size(109, 24)
         Me.lbl_I_Load_Value_ADC_16b.TabIndex = 570
         Me.lbl_I_Load_Value_ADC_16b.Text = "- - -"
         Me.lbl_I_Load_Value_ADC_16b.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1719,7 +1719,7 @@ Partial Class frm_ZFCPortA_7_1
         Me.lbl_U_ZW_Value_ADC_16b.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbl_U_ZW_Value_ADC_16b.Location = New System.Drawing.Point(221, 218)
         Me.lbl_U_ZW_Value_ADC_16b.Name = "lbl_U_ZW_Value_ADC_16b"
-        Me.lbl_U_ZW_Value_ADC_16b.Size = New System.Drawing.Size(109, ciNumberOfModuleInterlocks)
+        Me.lbl_U_ZW_Value_ADC_16b.Size = New System.Drawing.Size(109, 24)
         Me.lbl_U_ZW_Value_ADC_16b.TabIndex = 568
         Me.lbl_U_ZW_Value_ADC_16b.Text = "- - -"
         Me.lbl_U_ZW_Value_ADC_16b.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -2635,7 +2635,7 @@ Partial Class frm_ZFCPortA_7_1
         '
         Me.lbl_DigComparartors_DigComparators.BackColor = System.Drawing.Color.Transparent
         Me.lbl_DigComparartors_DigComparators.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lbl_DigComparartors_DigComparators.Location = New System.Drawing.Point(ciNumberOfModuleInterlocks, 32)
+        Me.lbl_DigComparartors_DigComparators.Location = New System.Drawing.Point(24, 32)
         Me.lbl_DigComparartors_DigComparators.Name = "lbl_DigComparartors_DigComparators"
         Me.lbl_DigComparartors_DigComparators.Size = New System.Drawing.Size(713, 123)
         Me.lbl_DigComparartors_DigComparators.TabIndex = 524

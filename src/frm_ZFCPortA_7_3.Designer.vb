@@ -3140,7 +3140,7 @@ Partial Friend Class frm_ZFCPortA_7_3
         '
         Me.lbl_DigComparartors_DigComparators.BackColor = System.Drawing.Color.Transparent
         Me.lbl_DigComparartors_DigComparators.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lbl_DigComparartors_DigComparators.Location = New System.Drawing.Point(ciNumberOfModuleInterlocks, 32)
+        Me.lbl_DigComparartors_DigComparators.Location = New System.Drawing.Point(24, 32)
         Me.lbl_DigComparartors_DigComparators.Name = "lbl_DigComparartors_DigComparators"
         Me.lbl_DigComparartors_DigComparators.Size = New System.Drawing.Size(984, 172)
         Me.lbl_DigComparartors_DigComparators.TabIndex = 524
