@@ -252,7 +252,7 @@ Partial Friend Class frm_TS1MU1PortA_7_1
                                     ' All properties for one interlock must be set before
                                     ' CopyInterlockActualValuesIntoInterlockList, which takes the
                                     ' values currently staged on the control.
-                                    InterlocklistControl.piInterlockBitIndex = CInt(iCounter)
+                                    InterlocklistControl.piInterlockBitIndex = iCounter
                                     InterlocklistControl.CopyInterlockActualValuesIntoInterlockList()
                                 Next iCounter
                                 ' The list is refreshed once, after all 32 interlocks have been

@@ -1331,7 +1331,7 @@ Partial Class frm_TS1MU1PortA_7_2
                                     ' All properties for one interlock must be set before
                                     ' CopyInterlockActualValuesIntoInterlockList, which takes the
                                     ' values currently staged on the control.
-                                    InterlocklistControl.piInterlockBitIndex = CInt(iCounter)
+                                    InterlocklistControl.piInterlockBitIndex = iCounter
                                     InterlocklistControl.CopyInterlockActualValuesIntoInterlockList()
                                 Next iCounter
                                 ' The list is refreshed once, after all 32 interlocks have been
