@@ -89,7 +89,7 @@ Partial Friend Class frm_ZFCPortA_7_4
 
         'Fill Interlock Names 0..23
         For li = 0 To 3
-            psInterlockArray(CType(li, Integer)) = "Unused Bit"
+            psInterlockArray(li) = "Unused Bit"
         Next
         psInterlockArray(CType(4, Integer)) = "Ext ActVal Comp Out"
         psInterlockArray(CType(5, Integer)) = "Freischaltung"
@@ -97,7 +97,7 @@ Partial Friend Class frm_ZFCPortA_7_4
         psInterlockArray(CType(7, Integer)) = "Optischer Eingang"
 
         For li = 8 To 11
-            psInterlockArray(CType(li, Integer)) = "Unused Bit"
+            psInterlockArray(li) = "Unused Bit"
         Next
 
         psInterlockArray(CType(12, Integer)) = "ExtTriplineIn_n"
@@ -163,7 +163,7 @@ Partial Friend Class frm_ZFCPortA_7_4
         For li = 4 To 7 'Bits 4..7
             '-------------------------------------------------------------------------------------------------------
             InterlocklistControl.piInterlockType = 2
-            InterlocklistControl.psInterlockName = psInterlockArray(CType(li, Integer))
+            InterlocklistControl.psInterlockName = psInterlockArray(li)
             InterlocklistControl.psInterlockTFTDisplayedName = InterlocklistControl.psInterlockName
             '-------------------------------------------------------------------------------------------------------
             InterlocklistControl.pbInterlockBitIsInUse = True
@@ -248,7 +248,7 @@ Partial Friend Class frm_ZFCPortA_7_4
         ' InterlocklistUpdate copies into the four comparator labels.
         For li = 12 To 19 ' Bits 12..19
             InterlocklistControl.piInterlockType = 7
-            InterlocklistControl.psInterlockName = psInterlockArray(CType(li, Integer))
+            InterlocklistControl.psInterlockName = psInterlockArray(li)
             InterlocklistControl.psInterlockTFTDisplayedName = InterlocklistControl.psInterlockName
             '-------------------------------------------------------------------------------------------------------
             InterlocklistControl.pbInterlockBitIsInUse = True
