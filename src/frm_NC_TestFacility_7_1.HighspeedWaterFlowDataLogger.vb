@@ -130,8 +130,8 @@ Partial Friend Class frm_NC_TestFacility_7_1
             ' overwrites the values of the earlier ones for that channel.
             For Each oObj As uc_SPI_IO_Extension_Module_00_00 In tabctl_FunctionalityCollection.TabPages.Item(piTabPageIndex).Controls.OfType(Of uc_SPI_IO_Extension_Module_00_00)
                 If TypeOf oObj Is uc_SPI_IO_Extension_Module_00_00 Then
-                    psFSP101DataVariable(iCounter - 1) = DirectCast(oObj, uc_SPI_IO_Extension_Module_00_00).fsGenerateFSP101Content
-                    plFSP055DataVariable(iCounter - 1) = DirectCast(oObj, uc_SPI_IO_Extension_Module_00_00).flGenerateFSP055Content
+                    psFSP101DataVariable(iCounter - 1) = oObj.fsGenerateFSP101Content
+                    plFSP055DataVariable(iCounter - 1) = oObj.flGenerateFSP055Content
                 End If
             Next
         Next iCounter
