@@ -205,8 +205,7 @@ Partial Friend Class frm_TS1MU1PortA_7_1
             If Me.WindowState <> FormWindowState.Minimized And GetActiveWindow() = Me.Handle And Convert.ToBoolean(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And 65536) Then
                 ' The open tab is matched by its Name, so renaming a tab page changes which case
                 ' runs.
-                Dim sSelectedTab As String = Tab_Control_Select.SelectedTab.Name
-                Select Case sSelectedTab
+                Select Case Tab_Control_Select.SelectedTab.Name
                     Case TabEnvironmentData.Name 'Environment Data
                         If chk_EnvironmentLiveView.Checked Then
                             ' These read requests are queued again on every round that is not
