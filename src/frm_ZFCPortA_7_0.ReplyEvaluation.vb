@@ -38,10 +38,9 @@ Partial Friend Class frm_ZFCPortA_7_0
 
     '**********PART 3 EVENTS ***********************************************************************************
     Private Sub EvaluateResponseOfReadFSPxx_Event(ByVal sender As Object, ByVal e As MyUSIDataEventArgs)
-        Dim iFSP As Integer = e.iFSP
         'Exit if response is not something you need. We already have the event in the gui of the subscriber
         If Not (e.iUSINr = strctModulePosition.iUSINr And e.iModuleNr = strctModulePosition.iModuleNr) Then Exit Sub
-        Select Case iFSP
+        Select Case e.iFSP
             Case mod_Convert_FSPStringIntoInteger("FSP001_ModuleStatus")
                 If chk_EnvironmentLiveView.Checked = True Then
                     ' The whole of sData is read as one hex number. More than 16 hex digits would

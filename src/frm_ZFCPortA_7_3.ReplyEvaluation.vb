@@ -49,12 +49,11 @@ Partial Class frm_ZFCPortA_7_3
         'Wird für jeden Prozessor dieses Frames aufgerufen, sofern der hier definierte 
         'Prozessor der Sender ist
         If e.iUSINr = strctModulePosition.iUSINr And e.iModuleNr = strctModulePosition.iModuleNr Then
-            Dim iUSIFSP As Integer = e.iFSP
 
             ' The Case values are not constants. VB evaluates mod_Convert_FSPStringIntoInteger for
             ' each arm in turn until one matches, so the first matching arm wins. An FSP that
             ' matches no arm passes through without effect.
-            Select Case iUSIFSP
+            Select Case e.iFSP
                 Case mod_Convert_FSPStringIntoInteger("FSP001_ModuleStatus")        'FSP folgt der Dokumentation
                     ' With live view off, the status frame is dropped entirely and nothing is
                     ' stored.
