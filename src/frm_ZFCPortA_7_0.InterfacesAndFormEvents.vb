@@ -30,7 +30,7 @@ Partial Class frm_ZFCPortA_7_0
             sFSPData:="")
 
          ' Bits 0 to 23 are scanned. This range must match the loop in plst_AllInterlockTexts.
-         For iCounter = 0 To 23
+         For iCounter = 0 To ciNumberOfModuleInterlocks - 1
 
             InterlocklistControl.ReadInterlockDataFromInterlockList(iInterlockBit:=iCounter)
 
@@ -76,7 +76,7 @@ Partial Class frm_ZFCPortA_7_0
          Dim lst_AllInterlockTexts As New List(Of String)
          Dim iCounter As Integer
          ' This always yields 24 entries, and the list index equals the interlock bit number.
-         For iCounter = 0 To 23
+         For iCounter = 0 To ciNumberOfModuleInterlocks - 1
             lst_AllInterlockTexts.Add(InterlocklistControl.f_sReadInterlockTFTDisplayNameFromInterlockList(iCounter))
          Next iCounter
          Return lst_AllInterlockTexts

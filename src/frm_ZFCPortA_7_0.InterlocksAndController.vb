@@ -366,7 +366,7 @@ Partial Friend Class frm_ZFCPortA_7_0
         Dim lMask_ConditionallyEnabledInterlock_InterlockValue As Long = 0
         Dim iInterlockBitIndex As Integer
 
-        For iInterlockBitIndex = 0 To 23
+        For iInterlockBitIndex = 0 To ciNumberOfModuleInterlocks - 1
             InterlocklistControl.piInterlockBitIndex = iInterlockBitIndex
             InterlocklistControl.ReadInterlockDataFromInterlockList(-1)
 

@@ -34,7 +34,7 @@ Partial Friend Class frm_ZFCPortA_7_1
             mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP004_ModuleInterlocks", "")
 
             'Read interlock settings from the interlock list
-            For iCounter = 0 To 23 '0 ... 23
+            For iCounter = 0 To ciNumberOfModuleInterlocks - 1 '0 ... 23
                 InterlocklistControl.ReadInterlockDataFromInterlockList(iCounter)
                 ' The flags have "Not" meaning, so an interlock is listed when it is pending or
                 ' memorized; one that is neither is skipped.
@@ -63,7 +63,7 @@ Partial Friend Class frm_ZFCPortA_7_1
             ' Always returns 24 entries, one per interlock, in bit order.
             plst_AllInterlockTexts = New List(Of String)
             'Fills the interlockList with the interlockText
-            For iCounter = 0 To 23  '0 ... 23
+            For iCounter = 0 To ciNumberOfModuleInterlocks - 1  '0 ... 23
                 plst_AllInterlockTexts.Add(InterlocklistControl.f_sReadInterlockTFTDisplayNameFromInterlockList(iCounter))
             Next
         End Get

@@ -368,7 +368,7 @@ Partial Friend Class frm_ZFCPortA_7_1
             ' Bits 0 to 23 must match the 24 entries added in InitInterlockListControl. Each index
             ' is added once per mask, so the sums fill 24 bits, which is what 6 hex digits can
             ' hold.
-            For i = 0 To 23
+            For i = 0 To ciNumberOfModuleInterlocks - 1
                 .piInterlockBitIndex = i
                 .ReadInterlockDataFromInterlockList(-1)
                 ' The masks hold the inverse of the capture flags, hence the Not: a bit is passed

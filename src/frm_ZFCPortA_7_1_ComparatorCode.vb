@@ -286,7 +286,7 @@ Partial Class frm_ZFCPortA_7_1
                     ' gives 24 bits each, which is why the loop runs from 0 to 23.
                     Dim UI64_ModuleInterlockActive_29_0 As UInt64 = System.Convert.ToUInt64(e.sData.Substring(0, 6), 16)
                     Dim UI64_ModuleInterlockPending_29_0 As UInt64 = System.Convert.ToUInt64(e.sData.Substring(6, 6), 16)
-                    For iIndex As Int32 = 0 To 23 Step 1
+                    For iIndex As Int32 = 0 To ciNumberOfModuleInterlocks - 1 Step 1
                         ' Bit iIndex of the pending word and bit iIndex of the active word go to
                         ' list entry iIndex, pending first.
                         Call InterlocklistControl.f_WriteInterlockNotPendingNotMemorizedIntoInterlockList(iIndex, mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(UI64_ModuleInterlockPending_29_0, iIndex), mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(UI64_ModuleInterlockActive_29_0, iIndex))

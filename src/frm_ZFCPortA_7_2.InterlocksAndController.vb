@@ -308,7 +308,7 @@ Partial Friend Class frm_ZFCPortA_7_2
                     Dim u64ModuleInterlocksPending As UInt64 = Convert.ToUInt64(e.sData.Substring(0, 6), 16)
                     Dim u64ModuleInterlocksMemorized As UInt64 = Convert.ToUInt64(e.sData.Substring(6, 6), 16)
 
-                    For k As Integer = 0 To 23
+                    For k As Integer = 0 To ciNumberOfModuleInterlocks - 1
                         ' The memorized flag is passed before the pending flag.
                         InterlocklistControl.f_WriteInterlockNotPendingNotMemorizedIntoInterlockList(k, Convert.ToBoolean(mod_Functions_CheckIfSpecificBitIsSet(u64ModuleInterlocksMemorized, k)), _
                                                                          Convert.ToBoolean(mod_Functions_CheckIfSpecificBitIsSet(u64ModuleInterlocksPending, k)))
@@ -710,7 +710,7 @@ Partial Friend Class frm_ZFCPortA_7_2
             ' Bits 0 to 23 must match the 24 entries added in InitInterlockListControl. Each index
             ' is added once per mask, so the sums fill 24 bits, which is what 6 hex digits can
             ' hold.
-            For i = 0 To 23
+            For i = 0 To ciNumberOfModuleInterlocks - 1
                 .piInterlockBitIndex = i
                 .ReadInterlockDataFromInterlockList(-1)
                 ' The masks hold the inverse of the capture flags, hence the Not: a bit is passed
@@ -738,7 +738,7 @@ Partial Friend Class frm_ZFCPortA_7_2
         Dim lDigitalFilter_Delay_mask As Long = 0
 
         ' One pass per interlock bit; 24 bits fill exactly the 6 hex digits sent for the mask.
-        For i As Integer = 0 To 23
+        For i As Integer = 0 To ciNumberOfModuleInterlocks - 1
             With InterlocklistControl
                 .piInterlockBitIndex = i
                 .ReadInterlockDataFromInterlockList(-1)

@@ -16,7 +16,7 @@ Partial Friend Class frm_ZFCPortA_7_3
             mod_Events_WriteIntoUSBSendBuffer("RD", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP004_ModuleInterlocks", "")
 
             ' Interlock bits run from 0 to 23, 24 in all.
-            For iint As Integer = 0 To 23
+            For iint As Integer = 0 To ciNumberOfModuleInterlocks - 1
                 InterlocklistControl.ReadInterlockDataFromInterlockList(iint)
 
                 ' An interlock is listed when it is pending or memorised, that is, when either of
@@ -57,7 +57,7 @@ Partial Friend Class frm_ZFCPortA_7_3
         Get
             Dim lsttext As New List(Of String)
 
-            For iint As Integer = 0 To 23
+            For iint As Integer = 0 To ciNumberOfModuleInterlocks - 1
                 lsttext.Add(InterlocklistControl.f_sReadInterlockTFTDisplayNameFromInterlockList(iint))
             Next iint
 

@@ -397,7 +397,7 @@ Partial Friend Class frm_ZFCPortA_7_3
         Dim lDigitalFilter_Delay_mask As Long = 0
 
         ' One pass per interlock bit; 24 bits fill exactly the 6 hex digits sent for the mask.
-        For i As Integer = 0 To 23
+        For i As Integer = 0 To ciNumberOfModuleInterlocks - 1
             With InterlocklistControl
                 .piInterlockBitIndex = i
                 .ReadInterlockDataFromInterlockList(-1)
@@ -430,7 +430,7 @@ Partial Friend Class frm_ZFCPortA_7_3
         Dim lSoftInterlockmask As Long = 0
         Dim lConditionalEnablemask As Long = 0
 
-        For i As Integer = 0 To 23
+        For i As Integer = 0 To ciNumberOfModuleInterlocks - 1
             With InterlocklistControl
                 .piInterlockBitIndex = i
                 .ReadInterlockDataFromInterlockList(-1)

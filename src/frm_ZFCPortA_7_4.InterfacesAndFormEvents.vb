@@ -28,7 +28,7 @@ Partial Friend Class frm_ZFCPortA_7_4
             ' "Not" flags, not the states. For example
             ' "Interlock005USI03Module12Type002Pending0Memorized1Name..." is pending but not
             ' memorized.
-            For i = 0 To 23
+            For i = 0 To ciNumberOfModuleInterlocks - 1
                 InterlocklistControl.ReadInterlockDataFromInterlockList(i)
                 If InterlocklistControl.pbInterlockNotPending = False Or _
                     InterlocklistControl.pbInterlockNotMemorized = False Then
@@ -68,7 +68,7 @@ Partial Friend Class frm_ZFCPortA_7_4
             Dim plst_Return As New List(Of String)
 
             ' Exactly 24 texts are returned, and the list index equals the interlock bit.
-            For i = 0 To 23
+            For i = 0 To ciNumberOfModuleInterlocks - 1
                 plst_Return.Add(InterlocklistControl.f_sReadInterlockTFTDisplayNameFromInterlockList(i))
             Next
 

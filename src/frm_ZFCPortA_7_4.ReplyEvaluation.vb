@@ -540,7 +540,7 @@ Partial Class frm_ZFCPortA_7_4
                         Dim iCounter As Integer
                         ' 0 To 23 covers exactly the 24 bits that 6 hex digits can carry. Widening
                         ' either field means widening this loop too.
-                        For iCounter = 0 To 23
+                        For iCounter = 0 To ciNumberOfModuleInterlocks - 1
                             ' The argument order is index, then memorized bit, then pending bit.
                             ' Swapping the two words would show pending interlocks as memorized
                             ' and memorized ones as pending.
