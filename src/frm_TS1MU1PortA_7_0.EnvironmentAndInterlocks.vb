@@ -452,7 +452,7 @@ Partial Friend Class frm_TS1MU1PortA_7_0
         Dim li_InterlockBitIndex As Integer
 
         'run through all bits
-        For li_InterlockBitIndex = 0 To 31
+        For li_InterlockBitIndex = 0 To FriendClass_ciNumberOfModuleInterlocks - 1
             ' The index must be set before the read, because the read loads that bit's data into
             ' the same shared properties the loop queries next. It also overwrites any values
             ' staged there for AddNewInterlockToAllLists.

@@ -422,7 +422,7 @@ Partial Class frm_TS1MU1PortA_7_1
         lbitMaskCaptureMemorizedInterlock = 0
         lbitMaskInterlockSupportsConditionalEnable = 0
 
-        For iInterlockBitIndex = 0 To 31
+        For iInterlockBitIndex = 0 To FriendClass_ciNumberOfModuleInterlocks - 1
 
             ' The index is set before the read so that the properties used below describe this
             ' bit. After the loop they hold bit 31.
