@@ -20,7 +20,7 @@ Partial Class frm_NC_TestFacility_7_1
 
             ' The interlock list has 40 entries, numbered 0 to 39. plst_AllInterlockTexts uses the
             ' same range, so its list index equals the interlock number.
-            For iInterlockNr = 0 To 39
+            For iInterlockNr = 0 To ciNumberOfModuleInterlocks - 1
                 InterlocklistControl.ReadInterlockDataFromInterlockList(iInterlockNr)
                 ' Both flags are negative. An interlock is listed when it is pending, memorized or
                 ' both. One that is neither is left out, so the list is empty when nothing is
@@ -56,7 +56,7 @@ Partial Class frm_NC_TestFacility_7_1
             Dim lst_AllInterlockTexts As New List(Of String)
             Dim iInterlockNr As Integer
 
-            For iInterlockNr = 0 To 39
+            For iInterlockNr = 0 To ciNumberOfModuleInterlocks - 1
                 lst_AllInterlockTexts.Add(InterlocklistControl.f_sReadInterlockTFTDisplayNameFromInterlockList(iInterlockNr))
             Next iInterlockNr
             Return lst_AllInterlockTexts

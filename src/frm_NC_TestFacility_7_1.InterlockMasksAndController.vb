@@ -35,7 +35,7 @@ Partial Class frm_NC_TestFacility_7_1
         Dim llChangedInterlockMaskConditionallyEnabled As Long = 0
         ' InterlocklistControl works on one current bit: set piInterlockBitIndex first, then read,
         ' or the properties below still hold the previous bit.
-        For liInterlockBitIndex As Integer = 0 To 39 ' Go thru all interlock bits in the list
+        For liInterlockBitIndex As Integer = 0 To ciNumberOfModuleInterlocks - 1 ' Go thru all interlock bits in the list
             InterlocklistControl.piInterlockBitIndex = liInterlockBitIndex
             InterlocklistControl.ReadInterlockDataFromInterlockList(-1)
 

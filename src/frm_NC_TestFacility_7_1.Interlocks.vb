@@ -511,7 +511,7 @@ Partial Friend Class frm_NC_TestFacility_7_1
 
 
         'Step 1: Read out the settings required for the digital enable mask
-        For iIndex As Integer = 0 To 39
+        For iIndex As Integer = 0 To ciNumberOfModuleInterlocks - 1
             'Load information from the interlock Lists
             InterlocklistControl.piInterlockBitIndex = iIndex
             ' The index is assigned before each read. The loop bound 39 matches the 40 entries

@@ -219,7 +219,7 @@ Partial Friend Class frm_NC_TestFacility_7_1
                     uiTempValue2 = Convert.ToUInt64(e.sData.Substring(10, 10), 16)
 
                     ' Bits 0 to 39 of each field map one-to-one to interlock list entries 0 to 39.
-                    For liLoopIndex = 0 To 39 Step 1
+                    For liLoopIndex = 0 To ciNumberOfModuleInterlocks - 1 Step 1
 
                         ' The list is only written inside the loop. A single RefreshInterlockList
                         ' call after it redraws all 40 entries at once.
@@ -238,7 +238,7 @@ Partial Friend Class frm_NC_TestFacility_7_1
                     ' OverflowException before any interlock is written.
                     lValueToConvert = Convert.ToUInt64(e.sData, 16)
 
-                    For liLoopIndex = 0 To 39 Step 1
+                    For liLoopIndex = 0 To ciNumberOfModuleInterlocks - 1 Step 1
 
                         Call InterlocklistControl.f_WriteInterlockArmedByHWJumperActualValueIntoInterlockList( _
                                      liLoopIndex, _
@@ -282,7 +282,7 @@ Partial Friend Class frm_NC_TestFacility_7_1
                     ' Each step is a read-modify-write of one list entry. It selects the entry by
                     ' bit index, loads it, replaces only the three mask flags and copies it back,
                     ' so every other field of the entry is kept.
-                    For liLoopIndex = 39 To 0 Step -1
+                    For liLoopIndex = ciNumberOfModuleInterlocks - 1 To 0 Step -1
 
                         InterlocklistControl.piInterlockBitIndex = liLoopIndex
                         Call InterlocklistControl.ReadInterlockDataFromInterlockList(-1)
