@@ -456,7 +456,7 @@ Partial Class frm_ZFCPortA_7_3
 
                     'Write lock values into the list control for all Controls knowing and able to
                     'handle interlocklists
-                    For indez = 0 To 24 - 1 Step 1
+                    For indez = 0 To ciNumberOfModuleInterlocks - 1 Step 1
                         ' The value bit is passed first and the mask bit second; each is converted
                         ' to Boolean from the bit test.
                         InterlocklistControl.f_WriteInterlockNotPendingNotMemorizedIntoInterlockList(indez, Convert.ToBoolean(mod_Functions_CheckIfSpecificBitIsSet(uInterlockBits_Values, indez)), Convert.ToBoolean(mod_Functions_CheckIfSpecificBitIsSet(uInterlockBits_Mask, indez)))
