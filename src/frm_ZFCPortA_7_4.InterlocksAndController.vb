@@ -449,36 +449,36 @@ Partial Friend Class frm_ZFCPortA_7_4
 
     End Sub
     Private Sub WriteFSP092_DigitalFilterSettings()
-        Dim lValue As Long
-        Dim llValue As Long
+        Dim lDigitalFilter_Disable_mask As Long
+        Dim lDigitalFilter_Delay_mask As Long
         Dim liBitIndex As Integer
 
-        lValue = 0
-        llValue = 0
+        lDigitalFilter_Disable_mask = 0
+        lDigitalFilter_Delay_mask = 0
         For liBitIndex = 0 To ciNumberOfModuleInterlocks - 1
             InterlocklistControl.piInterlockBitIndex = liBitIndex
             InterlocklistControl.ReadInterlockDataFromInterlockList(-1)
             ' A bit is set where the digital filter is disabled, so a list with every filter
             ' enabled gives a mask of 0. Each bit index is visited once, so adding the values acts
             ' as OR-ing the bits.
-            lValue = lValue + mod_Functions.mod_Functions_GenerateBitValue(liBitIndex, Not InterlocklistControl.pbInterlockDigitalFilterIsEnabled)
+            lDigitalFilter_Disable_mask = lDigitalFilter_Disable_mask + mod_Functions.mod_Functions_GenerateBitValue(liBitIndex, Not InterlocklistControl.pbInterlockDigitalFilterIsEnabled)
         Next liBitIndex
 
         Select Case cbo_DigFilterDelay.SelectedIndex
             Case 0
-                llValue = 0
+                lDigitalFilter_Delay_mask = 0
             Case Else
                 ' Index n above 0 selects a delay count of 10^(n-1): index 1 gives 1, 2 gives 10,
                 ' 4 gives 1000. With no selection the index is -1, so the power is 0.01, which
                 ' converts to a Long of 0, the same as index 0.
-                llValue = CType(10 ^ (cbo_DigFilterDelay.SelectedIndex - 1), Long)
+                lDigitalFilter_Delay_mask = CType(10 ^ (cbo_DigFilterDelay.SelectedIndex - 1), Long)
         End Select
 
         ' The payload is the 24-bit filter mask in 6 hex digits followed by the delay in 4 hex
         ' digits, 10 characters in all. Four hex digits reach 65535, so the largest delay that
         ' fits is 10^4, from index 5.
-        mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP092_InputFilterDelay", mod_Convert.mod_Convert_LongToHexString(lValue, 6) &
-                                                     mod_Convert.mod_Convert_LongToHexString(llValue, 4))
+        mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP092_InputFilterDelay", mod_Convert.mod_Convert_LongToHexString(lDigitalFilter_Disable_mask, 6) &
+                                                     mod_Convert.mod_Convert_LongToHexString(lDigitalFilter_Delay_mask, 4))
     End Sub
     ''' <summary>
     ''' Friend, so it can be called from outside this form as well as from the mask button. One pass
@@ -486,34 +486,34 @@ Partial Friend Class frm_ZFCPortA_7_4
     ''' </summary>
     Friend Sub WriteFSP011_InterlockMasksConfiguration()
 
-        Dim lValue As Long
-        Dim llValue As Long
-        Dim lllValue As Long
+        Dim lCaptureInNotPendingInterlocks As Long
+        Dim lCaptureInNotMemorizedInterlocks As Long
+        Dim lConditionalEnabledInterlocks As Long
         Dim liBitIndex As Integer
-        lValue = 0
-        llValue = 0
-        lllValue = 0
+        lCaptureInNotPendingInterlocks = 0
+        lCaptureInNotMemorizedInterlocks = 0
+        lConditionalEnabledInterlocks = 0
         For liBitIndex = 0 To ciNumberOfModuleInterlocks - 1
             InterlocklistControl.piInterlockBitIndex = liBitIndex
             InterlocklistControl.ReadInterlockDataFromInterlockList(-1)
             ' The pending and memorized masks are inverted: a set bit marks an interlock that is
             ' not captured. The conditional enable mask below is not inverted.
-            lValue = lValue + mod_Functions.mod_Functions_GenerateBitValue(liBitIndex, Not InterlocklistControl.pbCapturePendingInterlock)
-            llValue = llValue + mod_Functions.mod_Functions_GenerateBitValue(liBitIndex, Not InterlocklistControl.pbCaptureMemorizedInterlock)
-            lllValue = lllValue + mod_Functions.mod_Functions_GenerateBitValue(liBitIndex, InterlocklistControl.pbInterlockConditionallyEnabled)
+            lCaptureInNotPendingInterlocks = lCaptureInNotPendingInterlocks + mod_Functions.mod_Functions_GenerateBitValue(liBitIndex, Not InterlocklistControl.pbCapturePendingInterlock)
+            lCaptureInNotMemorizedInterlocks = lCaptureInNotMemorizedInterlocks + mod_Functions.mod_Functions_GenerateBitValue(liBitIndex, Not InterlocklistControl.pbCaptureMemorizedInterlock)
+            lConditionalEnabledInterlocks = lConditionalEnabledInterlocks + mod_Functions.mod_Functions_GenerateBitValue(liBitIndex, InterlocklistControl.pbInterlockConditionallyEnabled)
         Next liBitIndex
 
         If InterlocklistControl.pbchk_NewInterlockModel_Checked Then
             ' New model: three 6-hex-digit masks in the order conditional enable, memorized,
             ' pending, 18 characters in all.
-            mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP011_ModuleInterlocksMask_n", mod_Convert.mod_Convert_LongToHexString(lllValue, 6) &
-                                                                                                                                                             mod_Convert.mod_Convert_LongToHexString(llValue, 6) &
-                                                                                                                                                             mod_Convert.mod_Convert_LongToHexString(lValue, 6))
+            mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP011_ModuleInterlocksMask_n", mod_Convert.mod_Convert_LongToHexString(lConditionalEnabledInterlocks, 6) &
+                                                                                                                                                             mod_Convert.mod_Convert_LongToHexString(lCaptureInNotMemorizedInterlocks, 6) &
+                                                                                                                                                             mod_Convert.mod_Convert_LongToHexString(lCaptureInNotPendingInterlocks, 6))
         Else
             ' Old model: only the memorized and pending masks, 12 characters. The conditional
             ' enable mask is built but not sent.
-            mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP011_ModuleInterlocksMask_n", mod_Convert.mod_Convert_LongToHexString(llValue, 6) &
-                                                                                                                                                             mod_Convert.mod_Convert_LongToHexString(lValue, 6))
+            mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP011_ModuleInterlocksMask_n", mod_Convert.mod_Convert_LongToHexString(lCaptureInNotMemorizedInterlocks, 6) &
+                                                                                                                                                             mod_Convert.mod_Convert_LongToHexString(lCaptureInNotPendingInterlocks, 6))
         End If
     End Sub
 #End Region
