@@ -155,15 +155,15 @@ Partial Class frm_TS1MU1PortA_7_0
     ''' four DACs, in two requests.
     ''' </summary>
     Private Sub WriteDAC_Settings()
-        Dim ui64Temp As Long = 0
+        Dim lBitValue As Long = 0
         ' Each DAC's output inversion flag is given its own bit position, from 0 for DAC1 to 3 for
         ' DAC4. These bits form the two leading hex digits, and the mux indices follow from DAC4
         ' down to DAC1.
-        ui64Temp = mod_Functions_GenerateBitValue(0, MuxControlDAC1.pbInvertedOutput)
-        ui64Temp += mod_Functions_GenerateBitValue(1, MuxControlDAC2.pbInvertedOutput)
-        ui64Temp += mod_Functions_GenerateBitValue(2, MuxControlDAC3.pbInvertedOutput)
-        ui64Temp += mod_Functions_GenerateBitValue(3, MuxControlDAC4.pbInvertedOutput)
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP100_USI_Slave_1_DACSourceSelectMux", mod_Convert_LongToHexString(ui64Temp, 2) & MuxControlDAC4.f_sMuxSelectedIndexAsHexValue & MuxControlDAC3.f_sMuxSelectedIndexAsHexValue & MuxControlDAC2.f_sMuxSelectedIndexAsHexValue & MuxControlDAC1.f_sMuxSelectedIndexAsHexValue)
+        lBitValue = mod_Functions_GenerateBitValue(0, MuxControlDAC1.pbInvertedOutput)
+        lBitValue += mod_Functions_GenerateBitValue(1, MuxControlDAC2.pbInvertedOutput)
+        lBitValue += mod_Functions_GenerateBitValue(2, MuxControlDAC3.pbInvertedOutput)
+        lBitValue += mod_Functions_GenerateBitValue(3, MuxControlDAC4.pbInvertedOutput)
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP100_USI_Slave_1_DACSourceSelectMux", mod_Convert_LongToHexString(lBitValue, 2) & MuxControlDAC4.f_sMuxSelectedIndexAsHexValue & MuxControlDAC3.f_sMuxSelectedIndexAsHexValue & MuxControlDAC2.f_sMuxSelectedIndexAsHexValue & MuxControlDAC1.f_sMuxSelectedIndexAsHexValue)
         ' Gain is sent as a fixed-point number scaled by 2^22, so a gain of 1.0 becomes 4194304
         ' (400000 hex). Six hex digits end at 16777215, which a gain of 4.0 already reaches.
         ' Offsets use the same ±11 conversion as the set values. Channels are packed in the order

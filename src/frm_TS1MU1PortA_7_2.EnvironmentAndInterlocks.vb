@@ -1046,8 +1046,8 @@ Partial Class frm_TS1MU1PortA_7_2
     ''' </summary>
     Private Sub WriteFSP094_DigitalFilterSettings()
         ' Int64 is used because bit 31 alone is more than Integer.MaxValue.
-        Dim localValue As Int64 = 0
-        Dim localC As Long
+        Dim lDigitalFilter_Disable_mask As Int64 = 0
+        Dim lDigitalFilter_Delay_mask As Long
         Dim Index As Integer
 
         For Index = 0 To FriendClass_ciNumberOfModuleInterlocks - 1
@@ -1055,19 +1055,19 @@ Partial Class frm_TS1MU1PortA_7_2
             'Get interlock data and write it into the associated array
             InterlocklistControl.ReadInterlockDataFromInterlockList(-1)
             ' The flag is inverted, so this index's bit follows a disabled digital filter.
-            localValue = localValue + mod_Functions_GenerateBitValue(Index, Not (InterlocklistControl.pbInterlockDigitalFilterIsEnabled))
+            lDigitalFilter_Disable_mask = lDigitalFilter_Disable_mask + mod_Functions_GenerateBitValue(Index, Not (InterlocklistControl.pbInterlockDigitalFilterIsEnabled))
         Next
 
         Select Case cbo_DigFilterDelay.SelectedIndex
             Case 0
-                localC = 0
+                lDigitalFilter_Delay_mask = 0
             Case Else
                 ' Index 0 sends 0, and index n above 0 sends 10^(n-1), as four hex digits.
-                localC = 10 ^ (cbo_DigFilterDelay.SelectedIndex - 1)
+                lDigitalFilter_Delay_mask = 10 ^ (cbo_DigFilterDelay.SelectedIndex - 1)
         End Select
 
         ' The payload is the 32-bit mask as 8 hex digits followed by the delay as 4 hex digits.
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP065_InputFilterDelay_USI_Slave_1", mod_Convert_LongToHexString(localValue, 8) & mod_Convert_LongToHexString(localC, 4))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP065_InputFilterDelay_USI_Slave_1", mod_Convert_LongToHexString(lDigitalFilter_Disable_mask, 8) & mod_Convert_LongToHexString(lDigitalFilter_Delay_mask, 4))
     End Sub
 
     ''' <summary>
