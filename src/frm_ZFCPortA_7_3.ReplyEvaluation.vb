@@ -360,51 +360,51 @@ Partial Class frm_ZFCPortA_7_3
                         ' Each reading is rounded to two decimals as text and parsed back, so the
                         ' colour check compares the rounded value; both conversions use the
                         ' current culture.
-                        Dim dValueA_conv As String
+                        Dim sThresholdCurValue As String
 
                         '################### Block 1: 0xA and 0x9 ###################################
                         'ComparatorNegThresholdCurValue4 == 0xA. //Negative Threshold 0x0A
-                        dValueA_conv = Convert.ToDouble((Convert.ToInt16(e.sData.Substring(2, 4), 16)) * 0.000335693359375).ToString("0.00")
-                        lbl_ComparatorNegThresholdCurValue4.Text = dValueA_conv + "V"
-                        lbl_ComparatorNegThresholdCurValue4.BackColor = mod_Functions_CheckValueSetColor(Convert.ToDouble(dValueA_conv), Convert.ToDouble(tbo_ComparatorNegThresholdSetValue4.Text), Convert.ToDouble(tbo_ComparatorNegThresholdSetValue4.Text), ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        sThresholdCurValue = Convert.ToDouble((Convert.ToInt16(e.sData.Substring(2, 4), 16)) * 0.000335693359375).ToString("0.00")
+                        lbl_ComparatorNegThresholdCurValue4.Text = sThresholdCurValue + "V"
+                        lbl_ComparatorNegThresholdCurValue4.BackColor = mod_Functions_CheckValueSetColor(Convert.ToDouble(sThresholdCurValue), Convert.ToDouble(tbo_ComparatorNegThresholdSetValue4.Text), Convert.ToDouble(tbo_ComparatorNegThresholdSetValue4.Text), ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         'ComparatorPosThresholdCurValue4 == 0x9. //Positive Threshold 0x09
-                        dValueA_conv = Convert.ToDouble((Convert.ToInt16(e.sData.Substring(6, 4), 16)) * 0.000335693359375).ToString("0.00")
-                        lbl_ComparatorPosThresholdCurValue4.Text = dValueA_conv + "V"
-                        lbl_ComparatorPosThresholdCurValue4.BackColor = mod_Functions_CheckValueSetColor(Convert.ToDouble(dValueA_conv), Convert.ToDouble(tbo_ComparatorPosThresholdSetValue4.Text), Convert.ToDouble(tbo_ComparatorPosThresholdSetValue4.Text), ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        sThresholdCurValue = Convert.ToDouble((Convert.ToInt16(e.sData.Substring(6, 4), 16)) * 0.000335693359375).ToString("0.00")
+                        lbl_ComparatorPosThresholdCurValue4.Text = sThresholdCurValue + "V"
+                        lbl_ComparatorPosThresholdCurValue4.BackColor = mod_Functions_CheckValueSetColor(Convert.ToDouble(sThresholdCurValue), Convert.ToDouble(tbo_ComparatorPosThresholdSetValue4.Text), Convert.ToDouble(tbo_ComparatorPosThresholdSetValue4.Text), ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         '################### Block 2: 0x7 and 0x6 ###################################
                         'ComparatorNegThresholdCurValue3 == 0x7 //Negative Threshold 0x07
-                        dValueA_conv = Convert.ToDouble((Convert.ToInt16(e.sData.Substring(12, 4), 16)) * 0.000335693359375).ToString("0.00")
-                        lbl_ComparatorNegThresholdCurValue3.Text = dValueA_conv + "V"
-                        lbl_ComparatorNegThresholdCurValue3.BackColor = mod_Functions_CheckValueSetColor(Convert.ToDouble(dValueA_conv), Convert.ToDouble(tbo_ComparatorNegThresholdSetValue3.Text), Convert.ToDouble(tbo_ComparatorNegThresholdSetValue3.Text), ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        sThresholdCurValue = Convert.ToDouble((Convert.ToInt16(e.sData.Substring(12, 4), 16)) * 0.000335693359375).ToString("0.00")
+                        lbl_ComparatorNegThresholdCurValue3.Text = sThresholdCurValue + "V"
+                        lbl_ComparatorNegThresholdCurValue3.BackColor = mod_Functions_CheckValueSetColor(Convert.ToDouble(sThresholdCurValue), Convert.ToDouble(tbo_ComparatorNegThresholdSetValue3.Text), Convert.ToDouble(tbo_ComparatorNegThresholdSetValue3.Text), ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         'ComparatorPosThresholdCurValue3 == 0x6 //Positive Threshold 0x06
-                        dValueA_conv = Convert.ToDouble((Convert.ToInt16(e.sData.Substring(16, 4), 16)) * 0.000335693359375).ToString("0.00")
-                        lbl_ComparatorPosThresholdCurValue3.Text = dValueA_conv + "V"
-                        lbl_ComparatorPosThresholdCurValue3.BackColor = mod_Functions_CheckValueSetColor(Convert.ToDouble(dValueA_conv), Convert.ToDouble(tbo_ComparatorPosThresholdSetValue3.Text), Convert.ToDouble(tbo_ComparatorPosThresholdSetValue3.Text), ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        sThresholdCurValue = Convert.ToDouble((Convert.ToInt16(e.sData.Substring(16, 4), 16)) * 0.000335693359375).ToString("0.00")
+                        lbl_ComparatorPosThresholdCurValue3.Text = sThresholdCurValue + "V"
+                        lbl_ComparatorPosThresholdCurValue3.BackColor = mod_Functions_CheckValueSetColor(Convert.ToDouble(sThresholdCurValue), Convert.ToDouble(tbo_ComparatorPosThresholdSetValue3.Text), Convert.ToDouble(tbo_ComparatorPosThresholdSetValue3.Text), ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         '################### Block 3: 0x5 and 0x4 ###################################
                         'ComparatorNegThresholdCurValue2 == 0x5 //Negative Threshold 0x05
-                        dValueA_conv = Convert.ToDouble((Convert.ToInt16(e.sData.Substring(22, 4), 16)) * 0.000335693359375).ToString("0.00")
-                        lbl_ComparatorNegThresholdCurValue2.Text = dValueA_conv + "V"
-                        lbl_ComparatorNegThresholdCurValue2.BackColor = mod_Functions_CheckValueSetColor(Convert.ToDouble(dValueA_conv), Convert.ToDouble(tbo_ComparatorNegThresholdSetValue2.Text), Convert.ToDouble(tbo_ComparatorNegThresholdSetValue2.Text), ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        sThresholdCurValue = Convert.ToDouble((Convert.ToInt16(e.sData.Substring(22, 4), 16)) * 0.000335693359375).ToString("0.00")
+                        lbl_ComparatorNegThresholdCurValue2.Text = sThresholdCurValue + "V"
+                        lbl_ComparatorNegThresholdCurValue2.BackColor = mod_Functions_CheckValueSetColor(Convert.ToDouble(sThresholdCurValue), Convert.ToDouble(tbo_ComparatorNegThresholdSetValue2.Text), Convert.ToDouble(tbo_ComparatorNegThresholdSetValue2.Text), ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         'ComparatorPosThresholdCurValue2 == 0x4 //Positive Threshold 0x04
-                        dValueA_conv = Convert.ToDouble((Convert.ToInt16(e.sData.Substring(26, 4), 16)) * 0.000335693359375).ToString("0.00")
-                        lbl_ComparatorPosThresholdCurValue2.Text = dValueA_conv + "V"
-                        lbl_ComparatorPosThresholdCurValue2.BackColor = mod_Functions_CheckValueSetColor(Convert.ToDouble(dValueA_conv), Convert.ToDouble(tbo_ComparatorPosThresholdSetValue2.Text), Convert.ToDouble(tbo_ComparatorPosThresholdSetValue2.Text), ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        sThresholdCurValue = Convert.ToDouble((Convert.ToInt16(e.sData.Substring(26, 4), 16)) * 0.000335693359375).ToString("0.00")
+                        lbl_ComparatorPosThresholdCurValue2.Text = sThresholdCurValue + "V"
+                        lbl_ComparatorPosThresholdCurValue2.BackColor = mod_Functions_CheckValueSetColor(Convert.ToDouble(sThresholdCurValue), Convert.ToDouble(tbo_ComparatorPosThresholdSetValue2.Text), Convert.ToDouble(tbo_ComparatorPosThresholdSetValue2.Text), ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         '################### Block 4: 0x3 and 0x2 ###################################
                         'ComparatorNegThresholdCurValue1 == 0x3 //Negative Threshold 0x03
-                        dValueA_conv = Convert.ToDouble((Convert.ToInt16(e.sData.Substring(32, 4), 16)) * 0.000335693359375).ToString("0.00")
-                        lbl_ComparatorNegThresholdCurValue1.Text = dValueA_conv + "V"
-                        lbl_ComparatorNegThresholdCurValue1.BackColor = mod_Functions_CheckValueSetColor(Convert.ToDouble(dValueA_conv), Convert.ToDouble(tbo_ComparatorNegThresholdSetValue1.Text), Convert.ToDouble(tbo_ComparatorNegThresholdSetValue1.Text), ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        sThresholdCurValue = Convert.ToDouble((Convert.ToInt16(e.sData.Substring(32, 4), 16)) * 0.000335693359375).ToString("0.00")
+                        lbl_ComparatorNegThresholdCurValue1.Text = sThresholdCurValue + "V"
+                        lbl_ComparatorNegThresholdCurValue1.BackColor = mod_Functions_CheckValueSetColor(Convert.ToDouble(sThresholdCurValue), Convert.ToDouble(tbo_ComparatorNegThresholdSetValue1.Text), Convert.ToDouble(tbo_ComparatorNegThresholdSetValue1.Text), ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         'ComparatorPosThresholdCurValue1 == 0x2 //Positive Threshold 0x02
-                        dValueA_conv = Convert.ToDouble((Convert.ToInt16(e.sData.Substring(36, 4), 16)) * 0.000335693359375).ToString("0.00")
-                        lbl_ComparatorPosThresholdCurValue1.Text = dValueA_conv + "V"
-                        lbl_ComparatorPosThresholdCurValue1.BackColor = mod_Functions_CheckValueSetColor(Convert.ToDouble(dValueA_conv), Convert.ToDouble(tbo_ComparatorPosThresholdSetValue1.Text), Convert.ToDouble(tbo_ComparatorPosThresholdSetValue1.Text), ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        sThresholdCurValue = Convert.ToDouble((Convert.ToInt16(e.sData.Substring(36, 4), 16)) * 0.000335693359375).ToString("0.00")
+                        lbl_ComparatorPosThresholdCurValue1.Text = sThresholdCurValue + "V"
+                        lbl_ComparatorPosThresholdCurValue1.BackColor = mod_Functions_CheckValueSetColor(Convert.ToDouble(sThresholdCurValue), Convert.ToDouble(tbo_ComparatorPosThresholdSetValue1.Text), Convert.ToDouble(tbo_ComparatorPosThresholdSetValue1.Text), ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
                     End If
                 Case mod_Convert_FSPStringIntoInteger("FSP079_PI_Controller_Values")
                     'In FSP065_Generic_ADC_ComparatorThresholds werden ADC-Rohdaten irgendwelcher ADCs angezeigt,
