@@ -40,7 +40,7 @@ Partial Friend Class frm_NC_TestFacility_7_1
         Dim liCrumbSelectedModuleVersionAs As Integer
         Dim lsModuleIDDefinition As String
         Dim liIndexOfCurrentSPIHubDetailTabPage As Integer
-        Dim liDummy As Integer
+        Dim liFlowSlotIndex As Integer
         Dim loSPI_ADC_Module_03_00 As uc_SPI_ADC_Module_03_00
         Dim liModulePosnr As Integer
         Dim lbTempBoolean As Boolean
@@ -764,9 +764,9 @@ Partial Friend Class frm_NC_TestFacility_7_1
 
                     If InterlocklistControl.pbchk_LiveView_Checked = True Then
 
-                        ' liDummy walks the six flow slots in step with the matching interlock
+                        ' liFlowSlotIndex walks the six flow slots in step with the matching interlock
                         ' indices.
-                        liDummy = 0
+                        liFlowSlotIndex = 0
 
                         For liLoopIndex = 0 To 39 Step 1
 
@@ -782,8 +782,8 @@ Partial Friend Class frm_NC_TestFacility_7_1
                                liLoopIndex = 39 Then
 
                                 Call InterlocklistControl.f_WriteComparatorActualValuesIntoInterlockList(liLoopIndex, _
-                                                                                                         aldFlowValueInLiter(liDummy))
-                                liDummy += 1
+                                                                                                         aldFlowValueInLiter(liFlowSlotIndex))
+                                liFlowSlotIndex += 1
 
                             End If
 
