@@ -1185,7 +1185,7 @@ Partial Class frm_ADIOMII_7_1
         'lbl_ReceivedHighSpeedData
         '
         Me.lbl_ReceivedHighSpeedData.AutoSize = True
-        Me.lbl_ReceivedHighSpeedData.Location = New System.Drawing.Point(ciNumberOfModuleInterlocks, 204)
+        Me.lbl_ReceivedHighSpeedData.Location = New System.Drawing.Point(32, 204)
         Me.lbl_ReceivedHighSpeedData.Name = "lbl_ReceivedHighSpeedData"
         Me.lbl_ReceivedHighSpeedData.Size = New System.Drawing.Size(246, 39)
         Me.lbl_ReceivedHighSpeedData.TabIndex = 584
@@ -2157,7 +2157,7 @@ Partial Class frm_ADIOMII_7_1
         Me.lbl_ActualValueADC.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbl_ActualValueADC.Location = New System.Drawing.Point(113, 121)
         Me.lbl_ActualValueADC.Name = "lbl_ActualValueADC"
-        Me.lbl_ActualValueADC.Size = New System.Drawing.Size(161, ciNumberOfModuleInterlocks)
+        Me.lbl_ActualValueADC.Size = New System.Drawing.Size(161, 32)
         Me.lbl_ActualValueADC.TabIndex = 321
         Me.lbl_ActualValueADC.Text = "- - -"
         Me.lbl_ActualValueADC.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -2495,7 +2495,7 @@ Partial Class frm_ADIOMII_7_1
         Me.lbl_Environment_ModuleName.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lbl_Environment_ModuleName.Location = New System.Drawing.Point(822, 115)
         Me.lbl_Environment_ModuleName.Name = "lbl_Environment_ModuleName"
-        Me.lbl_Environment_ModuleName.Size = New System.Drawing.Size(163, ciNumberOfModuleInterlocks)
+        Me.lbl_Environment_ModuleName.Size = New System.Drawing.Size(163, 32)
         Me.lbl_Environment_ModuleName.TabIndex = 505
         '
         'lbl_Environment_AnalogSupplies
