@@ -654,7 +654,7 @@ Partial Class frm_ADIOMII_7_2
         'lbl_ConfigureICJXChipWithStaticDefaultValues
         '
         Me.lbl_ConfigureICJXChipWithStaticDefaultValues.AutoSize = True
-        Me.lbl_ConfigureICJXChipWithStaticDefaultValues.Location = New System.Drawing.Point(568, ciNumberOfModuleInterlocks)
+        Me.lbl_ConfigureICJXChipWithStaticDefaultValues.Location = New System.Drawing.Point(568, 32)
         Me.lbl_ConfigureICJXChipWithStaticDefaultValues.Name = "lbl_ConfigureICJXChipWithStaticDefaultValues"
         Me.lbl_ConfigureICJXChipWithStaticDefaultValues.Size = New System.Drawing.Size(433, 273)
         Me.lbl_ConfigureICJXChipWithStaticDefaultValues.TabIndex = 590
@@ -1613,7 +1613,7 @@ Partial Class frm_ADIOMII_7_2
         'lbl_ReceivedHighSpeedData
         '
         Me.lbl_ReceivedHighSpeedData.AutoSize = True
-        Me.lbl_ReceivedHighSpeedData.Location = New System.Drawing.Point(ciNumberOfModuleInterlocks, 204)
+        Me.lbl_ReceivedHighSpeedData.Location = New System.Drawing.Point(32, 204)
         Me.lbl_ReceivedHighSpeedData.Name = "lbl_ReceivedHighSpeedData"
         Me.lbl_ReceivedHighSpeedData.Size = New System.Drawing.Size(246, 39)
         Me.lbl_ReceivedHighSpeedData.TabIndex = 584
@@ -2498,7 +2498,7 @@ Partial Class frm_ADIOMII_7_2
         'lbl_ComparatorNegative
         '
         Me.lbl_ComparatorNegative.AutoSize = True
-        Me.lbl_ComparatorNegative.Location = New System.Drawing.Point(ciNumberOfModuleInterlocks, 239)
+        Me.lbl_ComparatorNegative.Location = New System.Drawing.Point(32, 239)
         Me.lbl_ComparatorNegative.Name = "lbl_ComparatorNegative"
         Me.lbl_ComparatorNegative.Size = New System.Drawing.Size(50, 13)
         Me.lbl_ComparatorNegative.TabIndex = 335
@@ -2507,7 +2507,7 @@ Partial Class frm_ADIOMII_7_2
         'lbl_ComparatorPositive
         '
         Me.lbl_ComparatorPositive.AutoSize = True
-        Me.lbl_ComparatorPositive.Location = New System.Drawing.Point(ciNumberOfModuleInterlocks, 217)
+        Me.lbl_ComparatorPositive.Location = New System.Drawing.Point(32, 217)
         Me.lbl_ComparatorPositive.Name = "lbl_ComparatorPositive"
         Me.lbl_ComparatorPositive.Size = New System.Drawing.Size(44, 13)
         Me.lbl_ComparatorPositive.TabIndex = 334
@@ -2573,9 +2573,9 @@ Partial Class frm_ADIOMII_7_2
         Me.lbl_ActualValueADC.BackColor = System.Drawing.Color.White
         Me.lbl_ActualValueADC.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl_ActualValueADC.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbl_ActualValueADC.Location = New System.Drawing.Point(ciNumberOfModuleInterlocks, 121)
+        Me.lbl_ActualValueADC.Location = New System.Drawing.Point(32, 121)
         Me.lbl_ActualValueADC.Name = "lbl_ActualValueADC"
-        Me.lbl_ActualValueADC.Size = New System.Drawing.Size(161, ciNumberOfModuleInterlocks)
+        Me.lbl_ActualValueADC.Size = New System.Drawing.Size(161, 32)
         Me.lbl_ActualValueADC.TabIndex = 321
         Me.lbl_ActualValueADC.Text = "- - -"
         Me.lbl_ActualValueADC.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -2895,7 +2895,7 @@ Partial Class frm_ADIOMII_7_2
         Me.lbl_Environment_ModuleName.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lbl_Environment_ModuleName.Location = New System.Drawing.Point(879, 115)
         Me.lbl_Environment_ModuleName.Name = "lbl_Environment_ModuleName"
-        Me.lbl_Environment_ModuleName.Size = New System.Drawing.Size(163, ciNumberOfModuleInterlocks)
+        Me.lbl_Environment_ModuleName.Size = New System.Drawing.Size(163, 32)
         Me.lbl_Environment_ModuleName.TabIndex = 505
         '
         'lbl_Environment_AnalogSupplies
