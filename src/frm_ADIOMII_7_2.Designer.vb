@@ -1246,7 +1246,7 @@ Partial Class frm_ADIOMII_7_2
         Me.PiControllerControl_7_1_C1.pdMaxVoltValue = 11.0R
         Me.PiControllerControl_7_1_C1.pdMinVoltValue = -11.0R
         Me.PiControllerControl_7_1_C1.pdUoMaxValue = 10.0R
-        Me.PiControllerControl_7_1_C1.pdUoMinValue = cdMinDACOffsetValue
+        Me.PiControllerControl_7_1_C1.pdUoMinValue = -10.0R
         Me.PiControllerControl_7_1_C1.pi_mco_P2EnCompInputSel_SelectedIndex = -1
         Me.PiControllerControl_7_1_C1.ps_mco_P2EnCompInputSel_SelectedItem = Nothing
         Me.PiControllerControl_7_1_C1.psControlName = "PI controller"
