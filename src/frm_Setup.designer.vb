@@ -367,7 +367,7 @@ Partial Class frm_Setup
         'lb_ModuleTypeSelection
         '
         Me.lb_ModuleTypeSelection.FormattingEnabled = True
-        Me.lb_ModuleTypeSelection.Location = New System.Drawing.Point(ciTimerExtensionCounterMax, 424)
+        Me.lb_ModuleTypeSelection.Location = New System.Drawing.Point(10, 424)
         Me.lb_ModuleTypeSelection.Name = "lb_ModuleTypeSelection"
         Me.lb_ModuleTypeSelection.Size = New System.Drawing.Size(377, 173)
         Me.lb_ModuleTypeSelection.Sorted = True
@@ -745,7 +745,7 @@ Partial Class frm_Setup
         'btn_CompareExpectedUSIModuleConnection
         '
         Me.btn_CompareExpectedUSIModuleConnection.Enabled = False
-        Me.btn_CompareExpectedUSIModuleConnection.Location = New System.Drawing.Point(ciTimerExtensionCounterMax, 599)
+        Me.btn_CompareExpectedUSIModuleConnection.Location = New System.Drawing.Point(10, 599)
         Me.btn_CompareExpectedUSIModuleConnection.Name = "btn_CompareExpectedUSIModuleConnection"
         Me.btn_CompareExpectedUSIModuleConnection.Size = New System.Drawing.Size(230, 35)
         Me.btn_CompareExpectedUSIModuleConnection.TabIndex = 111
