@@ -481,7 +481,7 @@ Partial Class frm_ExciteSPIModules
         Me.lbl_Offset_ADCx.AutoSize = True
         Me.lbl_Offset_ADCx.Location = New System.Drawing.Point(17, 469)
         Me.lbl_Offset_ADCx.Name = "lbl_Offset_ADCx"
-        Me.lbl_Offset_ADCx.Size = New System.Drawing.Size(ciSomethingWrongTimerMax, 13)
+        Me.lbl_Offset_ADCx.Size = New System.Drawing.Size(40, 13)
         Me.lbl_Offset_ADCx.TabIndex = 1
         Me.lbl_Offset_ADCx.Text = "Offsets"
         '
