@@ -35,14 +35,14 @@ Partial Class frm_ADIOMII_7_0
                                               strctModulePosition.iUSINr, _
                                               strctModulePosition.iModuleNr, _
                                               "FSP121_Generic_ADCs_ComparatorThresholds", _
-                                              mod_Convert_DoubleToHexString(pdArray(1), 18 \ 4, 11, -11, ciNumberOfModuleInterlocks, 5.122274161577754E-09) & _
-                                              mod_Convert_DoubleToHexString(pdArray(0), 18 \ 4, 11, -11, ciNumberOfModuleInterlocks, 5.122274161577754E-09) & _
-                                              mod_Convert_DoubleToHexString(pdArray(3), 18 \ 4, 11, -11, ciNumberOfModuleInterlocks, 5.122274161577754E-09) & _
-                                              mod_Convert_DoubleToHexString(pdArray(2), 18 \ 4, 11, -11, ciNumberOfModuleInterlocks, 5.122274161577754E-09) & _
-                                              mod_Convert_DoubleToHexString(pdArray(5), 18 \ 4, 11, -11, ciNumberOfModuleInterlocks, 5.122274161577754E-09) & _
-                                              mod_Convert_DoubleToHexString(pdArray(4), 18 \ 4, 11, -11, ciNumberOfModuleInterlocks, 5.122274161577754E-09) & _
-                                              mod_Convert_DoubleToHexString(pdArray(7), 18 \ 4, 11, -11, ciNumberOfModuleInterlocks, 5.122274161577754E-09) & _
-                                              mod_Convert_DoubleToHexString(pdArray(6), 18 \ 4, 11, -11, ciNumberOfModuleInterlocks, 5.122274161577754E-09))
+                                              mod_Convert_DoubleToHexString(pdArray(1), 18 \ 4, 11, -11, 32, 5.122274161577754E-09) & _
+                                              mod_Convert_DoubleToHexString(pdArray(0), 18 \ 4, 11, -11, 32, 5.122274161577754E-09) & _
+                                              mod_Convert_DoubleToHexString(pdArray(3), 18 \ 4, 11, -11, 32, 5.122274161577754E-09) & _
+                                              mod_Convert_DoubleToHexString(pdArray(2), 18 \ 4, 11, -11, 32, 5.122274161577754E-09) & _
+                                              mod_Convert_DoubleToHexString(pdArray(5), 18 \ 4, 11, -11, 32, 5.122274161577754E-09) & _
+                                              mod_Convert_DoubleToHexString(pdArray(4), 18 \ 4, 11, -11, 32, 5.122274161577754E-09) & _
+                                              mod_Convert_DoubleToHexString(pdArray(7), 18 \ 4, 11, -11, 32, 5.122274161577754E-09) & _
+                                              mod_Convert_DoubleToHexString(pdArray(6), 18 \ 4, 11, -11, 32, 5.122274161577754E-09))
 
         End Sub
 
@@ -69,25 +69,25 @@ Partial Class frm_ADIOMII_7_0
         tbo_SetValueX_Leave(tbo_SetValueA, Nothing)
 
         ' 24 \ 4 gives 6. The range -11..11 matches the limits used by tbo_SetValueX_Leave.
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueA.Text), 24 \ 4, 11, -11, ciNumberOfModuleInterlocks, 5.122274161577754E-09))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP030_SetValue_A", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueA.Text), 24 \ 4, 11, -11, 32, 5.122274161577754E-09))
     End Sub
 
     Private Sub btn_WriteSetValueB_Click() Handles btn_WriteSetValueB.Click
         tbo_SetValueX_Leave(tbo_SetValueB, Nothing)
 
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueB.Text), 24 \ 4, 11, -11, ciNumberOfModuleInterlocks, 5.122274161577754E-09))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP031_SetValue_B", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueB.Text), 24 \ 4, 11, -11, 32, 5.122274161577754E-09))
     End Sub
 
     Private Sub btn_WriteSetValueC_Click() Handles btn_WriteSetValueC.Click
         tbo_SetValueX_Leave(tbo_SetValueC, Nothing)
 
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP032_SetValue_C", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueC.Text), 24 \ 4, 11, -11, ciNumberOfModuleInterlocks, 5.122274161577754E-09))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP032_SetValue_C", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueC.Text), 24 \ 4, 11, -11, 32, 5.122274161577754E-09))
     End Sub
 
     Private Sub btn_WriteSetValueD_Click() Handles btn_WriteSetValueD.Click
         tbo_SetValueX_Leave(tbo_SetValueD, Nothing)
 
-        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP033_SetValue_D", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueD.Text), 24 \ 4, 11, -11, ciNumberOfModuleInterlocks, 5.122274161577754E-09))
+        mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP033_SetValue_D", mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_SetValueD.Text), 24 \ 4, 11, -11, 32, 5.122274161577754E-09))
     End Sub
 
     ''' <summary>
@@ -177,13 +177,13 @@ Partial Class frm_ADIOMII_7_0
         ' unchecked.
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP101_DACGain_Offset", _
                                             mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain_4.Text) * 2 ^ 22), 24 \ 4) & _
-                                            mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_4.Text), 24 \ 4, 11, -11, ciNumberOfModuleInterlocks, 5.122274161577754E-09) & _
+                                            mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_4.Text), 24 \ 4, 11, -11, 32, 5.122274161577754E-09) & _
                                             mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain_3.Text) * 2 ^ 22), 24 \ 4) & _
-                                            mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_3.Text), 24 \ 4, 11, -11, ciNumberOfModuleInterlocks, 5.122274161577754E-09) & _
+                                            mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_3.Text), 24 \ 4, 11, -11, 32, 5.122274161577754E-09) & _
                                             mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain_2.Text) * 2 ^ 22), 24 \ 4) & _
-                                            mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_2.Text), 24 \ 4, 11, -11, ciNumberOfModuleInterlocks, 5.122274161577754E-09) & _
+                                            mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_2.Text), 24 \ 4, 11, -11, 32, 5.122274161577754E-09) & _
                                             mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain_1.Text) * 2 ^ 22), 24 \ 4) & _
-                                            mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_1.Text), 24 \ 4, 11, -11, ciNumberOfModuleInterlocks, 5.122274161577754E-09))
+                                            mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset_1.Text), 24 \ 4, 11, -11, 32, 5.122274161577754E-09))
 
     End Sub
 
