@@ -344,9 +344,9 @@ Partial Class frm_ADIOM_7_0
             liIOConfigMask = liIOConfigMask Or CLng(&H200)
             liIOConfigMask = liIOConfigMask Or CLng(&H800)
 
-            ' The register address here is ciNumberOfModuleInterlocks, which is 24 = 0x18, so the
+            ' The register address here is 24 = 0x18, so the
             ' command byte is "58". The data is "0A00", from the two bits set above.
-            mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP090_ICJX_Port_Configword", GenICJXFSPConfig_RegAddr_RDnWR_nByteWord_Mode(lbRdnWrBit, lbNbyteWord, Me.chk_ICJXRunsIndependently.Checked, ciNumberOfModuleInterlocks) & mod_Convert_LongToHexString(liIOConfigMask, 4))
+            mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP090_ICJX_Port_Configword", GenICJXFSPConfig_RegAddr_RDnWR_nByteWord_Mode(lbRdnWrBit, lbNbyteWord, Me.chk_ICJXRunsIndependently.Checked, 24) & mod_Convert_LongToHexString(liIOConfigMask, 4))
             If chk_FlashingLEDs.Checked Then
                 liIOConfigMask = &HFFFF
             Else
