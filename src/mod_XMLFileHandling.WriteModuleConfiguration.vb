@@ -28,14 +28,13 @@ Partial Module mod_XMLFileHandling
 
         'Get the selected module
         myDevice = mod_Functions_FormSelect(_iUSINr, _iModuleNr)
-        Dim Writer As XmlTextWriter = XML_Writer
 
 
         ' The module element name joins the form's full type name (GetType.ToString includes the
         ' namespace), the type number, and the two numbers formatted with "00". USI 3 and module 7
         ' give "..._USINo03_ModuleNo07". "00" only pads, so 100 stays "100". Renaming or moving
         ' the form class changes this element name.
-        With Writer
+        With XML_Writer
 
             'Write Master-Tag with ModuleTypeInfo
             .WriteStartElement("ModuleType_" & mod_Functions_FormSelect(_iUSINr, _iModuleNr).GetType.ToString &
