@@ -52,8 +52,8 @@ Partial Module mod_Functions
         ' Both collections are copied into String arrays, so every item must be a String. Any
         ' other item type fails at run time with an array type mismatch. An empty collection gives
         ' an empty array.
-        Dim aOLDControl_CBO_StringCollection(CInt(cboObjColl_OLDControl.Count) - 1) As String
-        Dim aNEWControl_CBO_StringCollection(CInt(cboObjColl_NEWControl.Count) - 1) As String
+        Dim aOLDControl_CBO_StringCollection(cboObjColl_OLDControl.Count - 1) As String
+        Dim aNEWControl_CBO_StringCollection(cboObjColl_NEWControl.Count - 1) As String
 
         cboObjColl_OLDControl.CopyTo(aOLDControl_CBO_StringCollection, 0)
         cboObjColl_NEWControl.CopyTo(aNEWControl_CBO_StringCollection, 0)
