@@ -557,17 +557,17 @@ Partial Class frm_DataLogger
         Dim yMaxVisibleScrollRangeActuallyApplied As Double
         Dim myPane As GraphPane
 
-        xMinVisibleScrollRange = CType(zgc_DataLogger.GraphPane.XAxis, Axis).Scale.Min
-        xMaxVisibleScrollRange = CType(zgc_DataLogger.GraphPane.XAxis, Axis).Scale.Max
+        xMinVisibleScrollRange = zgc_DataLogger.GraphPane.XAxis.Scale.Min
+        xMaxVisibleScrollRange = zgc_DataLogger.GraphPane.XAxis.Scale.Max
 
         yMinVisibleScrollRangeActuallyApplied = 0
         yMaxVisibleScrollRangeActuallyApplied = 0
 
-        yMinVisibleScrollRange_Axis1 = CType(zgc_DataLogger.GraphPane.YAxis, Axis).Scale.Min
-        yMaxVisibleScrollRange_Axis1 = CType(zgc_DataLogger.GraphPane.YAxis, Axis).Scale.Max
+        yMinVisibleScrollRange_Axis1 = zgc_DataLogger.GraphPane.YAxis.Scale.Min
+        yMaxVisibleScrollRange_Axis1 = zgc_DataLogger.GraphPane.YAxis.Scale.Max
 
-        yMinVisibleScrollRange_Axis2 = CType(zgc_DataLogger.GraphPane.Y2Axis, Axis).Scale.Min
-        yMaxVisibleScrollRange_Axis2 = CType(zgc_DataLogger.GraphPane.Y2Axis, Axis).Scale.Max
+        yMinVisibleScrollRange_Axis2 = zgc_DataLogger.GraphPane.Y2Axis.Scale.Min
+        yMaxVisibleScrollRange_Axis2 = zgc_DataLogger.GraphPane.Y2Axis.Scale.Max
 
         myPane = zgc_DataLogger.GraphPane
 
