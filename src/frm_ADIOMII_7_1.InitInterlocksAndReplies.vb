@@ -805,7 +805,7 @@ Partial Friend Class frm_ADIOMII_7_1
                         ' Current status is passed before latch; swapping the two arguments swaps
                         ' the pending and memorized columns. Only bits 0 to 26 are listed, so bits
                         ' 27 to 31 of both words are never shown.
-                        InterlocklistControl.f_WriteInterlockNotPendingNotMemorizedIntoInterlockList(iCounter, Convert.ToBoolean(mod_Functions_CheckIfSpecificBitIsSet(cdHexCurrentStatus, iCounter)), Convert.ToBoolean(mod_Functions_CheckIfSpecificBitIsSet(cdHexValueLatch, iCounter)))
+                        InterlocklistControl.f_WriteInterlockNotPendingNotMemorizedIntoInterlockList(iCounter, mod_Functions_CheckIfSpecificBitIsSet(cdHexCurrentStatus, iCounter), mod_Functions_CheckIfSpecificBitIsSet(cdHexValueLatch, iCounter))
                     Next
 
 
