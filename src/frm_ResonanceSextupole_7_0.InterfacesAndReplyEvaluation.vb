@@ -302,7 +302,7 @@ Partial Friend Class frm_ResonanceSextupole_7_0
                                         ' sData is shorter than 64 chars, the Substring call
                                         ' throws part way through, and the interlocks already
                                         ' written keep their new state.
-                                        InterlocklistControlVII_7_1.f_WriteInterlockNotPendingNotMemorizedIntoInterlockList(i + j * 32, Convert.ToBoolean(mod_Functions_CheckIfSpecificBitIsSet(UINT32InterlockStatusMemorized, i)), Convert.ToBoolean(mod_Functions_CheckIfSpecificBitIsSet(UINT32InterlockStatusPending, i)))
+                                        InterlocklistControlVII_7_1.f_WriteInterlockNotPendingNotMemorizedIntoInterlockList(i + j * 32, mod_Functions_CheckIfSpecificBitIsSet(UINT32InterlockStatusMemorized, i), mod_Functions_CheckIfSpecificBitIsSet(UINT32InterlockStatusPending, i))
                                     Next
                                 Next
 
