@@ -418,7 +418,7 @@ Partial Class frm_Main
         End If
         GenericPCAClass.Class_Forms_BringFormToFront("frm_FieldCalibration")
     End Sub
-    Private Sub frm_DecryptXREPFile_evts_FormClosed_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles frm_FieldCalibration_evts.FormClosed
+    Private Sub frm_FieldCalibration_evts_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles frm_FieldCalibration_evts.FormClosed
         frm_FieldCalibration_evts = Nothing
     End Sub
     Private Sub mnuTools_DecryptXREPFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTools_DecryptXREPFile.Click
