@@ -70,7 +70,7 @@ Partial Class frm_Main
         mnuFile_SaveAs.Enabled = e.bBooleanArg
     End Sub
 
-    Private Sub evt_frmExciteSPIModules_To_frmMain_EnableDisableSaveButtons(ByVal sender As Object, ByVal e As ACU_Controls.USICommunication) Handles frm_ExciteSPIModules_evts.evt_WriteIntoUSBSendBuffer
+    Private Sub evt_frmExciteSPIModules_To_frmMain_WriteIntoUSBSendBuffer(ByVal sender As Object, ByVal e As ACU_Controls.USICommunication) Handles frm_ExciteSPIModules_evts.evt_WriteIntoUSBSendBuffer
         mod_Events.mod_Events_WriteIntoUSBSendBuffer(sender, e)
     End Sub
 
