@@ -151,7 +151,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerChannel01.BackColor = System.Drawing.Color.White
         Me.lbl_DataLoggerChannel01.Location = New System.Drawing.Point(8, 33)
         Me.lbl_DataLoggerChannel01.Name = "lbl_DataLoggerChannel01"
-        Me.lbl_DataLoggerChannel01.Size = New System.Drawing.Size(400, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerChannel01.Size = New System.Drawing.Size(400, 20)
         Me.lbl_DataLoggerChannel01.TabIndex = 28
         Me.lbl_DataLoggerChannel01.Text = "- - -"
         Me.lbl_DataLoggerChannel01.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -161,7 +161,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerChannel02.BackColor = System.Drawing.Color.White
         Me.lbl_DataLoggerChannel02.Location = New System.Drawing.Point(8, 58)
         Me.lbl_DataLoggerChannel02.Name = "lbl_DataLoggerChannel02"
-        Me.lbl_DataLoggerChannel02.Size = New System.Drawing.Size(400, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerChannel02.Size = New System.Drawing.Size(400, 20)
         Me.lbl_DataLoggerChannel02.TabIndex = 29
         Me.lbl_DataLoggerChannel02.Text = "- - -"
         Me.lbl_DataLoggerChannel02.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -171,7 +171,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerChannel03.BackColor = System.Drawing.Color.White
         Me.lbl_DataLoggerChannel03.Location = New System.Drawing.Point(8, 83)
         Me.lbl_DataLoggerChannel03.Name = "lbl_DataLoggerChannel03"
-        Me.lbl_DataLoggerChannel03.Size = New System.Drawing.Size(400, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerChannel03.Size = New System.Drawing.Size(400, 20)
         Me.lbl_DataLoggerChannel03.TabIndex = 30
         Me.lbl_DataLoggerChannel03.Text = "- - -"
         Me.lbl_DataLoggerChannel03.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -181,7 +181,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerChannel04.BackColor = System.Drawing.Color.White
         Me.lbl_DataLoggerChannel04.Location = New System.Drawing.Point(8, 108)
         Me.lbl_DataLoggerChannel04.Name = "lbl_DataLoggerChannel04"
-        Me.lbl_DataLoggerChannel04.Size = New System.Drawing.Size(400, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerChannel04.Size = New System.Drawing.Size(400, 20)
         Me.lbl_DataLoggerChannel04.TabIndex = 31
         Me.lbl_DataLoggerChannel04.Text = "- - -"
         Me.lbl_DataLoggerChannel04.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -191,7 +191,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerChannel05.BackColor = System.Drawing.Color.White
         Me.lbl_DataLoggerChannel05.Location = New System.Drawing.Point(8, 133)
         Me.lbl_DataLoggerChannel05.Name = "lbl_DataLoggerChannel05"
-        Me.lbl_DataLoggerChannel05.Size = New System.Drawing.Size(400, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerChannel05.Size = New System.Drawing.Size(400, 20)
         Me.lbl_DataLoggerChannel05.TabIndex = 32
         Me.lbl_DataLoggerChannel05.Text = "- - -"
         Me.lbl_DataLoggerChannel05.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -201,7 +201,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerChannel06.BackColor = System.Drawing.Color.White
         Me.lbl_DataLoggerChannel06.Location = New System.Drawing.Point(8, 158)
         Me.lbl_DataLoggerChannel06.Name = "lbl_DataLoggerChannel06"
-        Me.lbl_DataLoggerChannel06.Size = New System.Drawing.Size(400, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerChannel06.Size = New System.Drawing.Size(400, 20)
         Me.lbl_DataLoggerChannel06.TabIndex = 33
         Me.lbl_DataLoggerChannel06.Text = "- - -"
         Me.lbl_DataLoggerChannel06.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -211,7 +211,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerChannel07.BackColor = System.Drawing.Color.White
         Me.lbl_DataLoggerChannel07.Location = New System.Drawing.Point(8, 183)
         Me.lbl_DataLoggerChannel07.Name = "lbl_DataLoggerChannel07"
-        Me.lbl_DataLoggerChannel07.Size = New System.Drawing.Size(400, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerChannel07.Size = New System.Drawing.Size(400, 20)
         Me.lbl_DataLoggerChannel07.TabIndex = 34
         Me.lbl_DataLoggerChannel07.Text = "- - -"
         Me.lbl_DataLoggerChannel07.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -221,7 +221,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerChannel08.BackColor = System.Drawing.Color.White
         Me.lbl_DataLoggerChannel08.Location = New System.Drawing.Point(8, 208)
         Me.lbl_DataLoggerChannel08.Name = "lbl_DataLoggerChannel08"
-        Me.lbl_DataLoggerChannel08.Size = New System.Drawing.Size(400, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerChannel08.Size = New System.Drawing.Size(400, 20)
         Me.lbl_DataLoggerChannel08.TabIndex = 35
         Me.lbl_DataLoggerChannel08.Text = "- - -"
         Me.lbl_DataLoggerChannel08.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -231,7 +231,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerChannel16.BackColor = System.Drawing.Color.White
         Me.lbl_DataLoggerChannel16.Location = New System.Drawing.Point(8, 408)
         Me.lbl_DataLoggerChannel16.Name = "lbl_DataLoggerChannel16"
-        Me.lbl_DataLoggerChannel16.Size = New System.Drawing.Size(400, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerChannel16.Size = New System.Drawing.Size(400, 20)
         Me.lbl_DataLoggerChannel16.TabIndex = 43
         Me.lbl_DataLoggerChannel16.Text = "- - -"
         Me.lbl_DataLoggerChannel16.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -241,7 +241,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerChannel15.BackColor = System.Drawing.Color.White
         Me.lbl_DataLoggerChannel15.Location = New System.Drawing.Point(8, 383)
         Me.lbl_DataLoggerChannel15.Name = "lbl_DataLoggerChannel15"
-        Me.lbl_DataLoggerChannel15.Size = New System.Drawing.Size(400, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerChannel15.Size = New System.Drawing.Size(400, 20)
         Me.lbl_DataLoggerChannel15.TabIndex = 42
         Me.lbl_DataLoggerChannel15.Text = "- - -"
         Me.lbl_DataLoggerChannel15.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -251,7 +251,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerChannel14.BackColor = System.Drawing.Color.White
         Me.lbl_DataLoggerChannel14.Location = New System.Drawing.Point(8, 358)
         Me.lbl_DataLoggerChannel14.Name = "lbl_DataLoggerChannel14"
-        Me.lbl_DataLoggerChannel14.Size = New System.Drawing.Size(400, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerChannel14.Size = New System.Drawing.Size(400, 20)
         Me.lbl_DataLoggerChannel14.TabIndex = 41
         Me.lbl_DataLoggerChannel14.Text = "- - -"
         Me.lbl_DataLoggerChannel14.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -261,7 +261,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerChannel13.BackColor = System.Drawing.Color.White
         Me.lbl_DataLoggerChannel13.Location = New System.Drawing.Point(8, 333)
         Me.lbl_DataLoggerChannel13.Name = "lbl_DataLoggerChannel13"
-        Me.lbl_DataLoggerChannel13.Size = New System.Drawing.Size(400, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerChannel13.Size = New System.Drawing.Size(400, 20)
         Me.lbl_DataLoggerChannel13.TabIndex = 40
         Me.lbl_DataLoggerChannel13.Text = "- - -"
         Me.lbl_DataLoggerChannel13.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -271,7 +271,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerChannel12.BackColor = System.Drawing.Color.White
         Me.lbl_DataLoggerChannel12.Location = New System.Drawing.Point(8, 308)
         Me.lbl_DataLoggerChannel12.Name = "lbl_DataLoggerChannel12"
-        Me.lbl_DataLoggerChannel12.Size = New System.Drawing.Size(400, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerChannel12.Size = New System.Drawing.Size(400, 20)
         Me.lbl_DataLoggerChannel12.TabIndex = 39
         Me.lbl_DataLoggerChannel12.Text = "- - -"
         Me.lbl_DataLoggerChannel12.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -281,7 +281,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerChannel11.BackColor = System.Drawing.Color.White
         Me.lbl_DataLoggerChannel11.Location = New System.Drawing.Point(8, 283)
         Me.lbl_DataLoggerChannel11.Name = "lbl_DataLoggerChannel11"
-        Me.lbl_DataLoggerChannel11.Size = New System.Drawing.Size(400, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerChannel11.Size = New System.Drawing.Size(400, 20)
         Me.lbl_DataLoggerChannel11.TabIndex = 38
         Me.lbl_DataLoggerChannel11.Text = "- - -"
         Me.lbl_DataLoggerChannel11.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -291,7 +291,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerChannel10.BackColor = System.Drawing.Color.White
         Me.lbl_DataLoggerChannel10.Location = New System.Drawing.Point(8, 258)
         Me.lbl_DataLoggerChannel10.Name = "lbl_DataLoggerChannel10"
-        Me.lbl_DataLoggerChannel10.Size = New System.Drawing.Size(400, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerChannel10.Size = New System.Drawing.Size(400, 20)
         Me.lbl_DataLoggerChannel10.TabIndex = 37
         Me.lbl_DataLoggerChannel10.Text = "- - -"
         Me.lbl_DataLoggerChannel10.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -301,7 +301,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerChannel09.BackColor = System.Drawing.Color.White
         Me.lbl_DataLoggerChannel09.Location = New System.Drawing.Point(8, 233)
         Me.lbl_DataLoggerChannel09.Name = "lbl_DataLoggerChannel09"
-        Me.lbl_DataLoggerChannel09.Size = New System.Drawing.Size(400, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerChannel09.Size = New System.Drawing.Size(400, 20)
         Me.lbl_DataLoggerChannel09.TabIndex = 36
         Me.lbl_DataLoggerChannel09.Text = "- - -"
         Me.lbl_DataLoggerChannel09.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -311,7 +311,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerChannel20.BackColor = System.Drawing.Color.White
         Me.lbl_DataLoggerChannel20.Location = New System.Drawing.Point(8, 508)
         Me.lbl_DataLoggerChannel20.Name = "lbl_DataLoggerChannel20"
-        Me.lbl_DataLoggerChannel20.Size = New System.Drawing.Size(400, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerChannel20.Size = New System.Drawing.Size(400, 20)
         Me.lbl_DataLoggerChannel20.TabIndex = 47
         Me.lbl_DataLoggerChannel20.Text = "- - -"
         Me.lbl_DataLoggerChannel20.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -321,7 +321,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerChannel19.BackColor = System.Drawing.Color.White
         Me.lbl_DataLoggerChannel19.Location = New System.Drawing.Point(8, 483)
         Me.lbl_DataLoggerChannel19.Name = "lbl_DataLoggerChannel19"
-        Me.lbl_DataLoggerChannel19.Size = New System.Drawing.Size(400, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerChannel19.Size = New System.Drawing.Size(400, 20)
         Me.lbl_DataLoggerChannel19.TabIndex = 46
         Me.lbl_DataLoggerChannel19.Text = "- - -"
         Me.lbl_DataLoggerChannel19.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -331,7 +331,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerChannel18.BackColor = System.Drawing.Color.White
         Me.lbl_DataLoggerChannel18.Location = New System.Drawing.Point(8, 458)
         Me.lbl_DataLoggerChannel18.Name = "lbl_DataLoggerChannel18"
-        Me.lbl_DataLoggerChannel18.Size = New System.Drawing.Size(400, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerChannel18.Size = New System.Drawing.Size(400, 20)
         Me.lbl_DataLoggerChannel18.TabIndex = 45
         Me.lbl_DataLoggerChannel18.Text = "- - -"
         Me.lbl_DataLoggerChannel18.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -341,7 +341,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerChannel17.BackColor = System.Drawing.Color.White
         Me.lbl_DataLoggerChannel17.Location = New System.Drawing.Point(8, 433)
         Me.lbl_DataLoggerChannel17.Name = "lbl_DataLoggerChannel17"
-        Me.lbl_DataLoggerChannel17.Size = New System.Drawing.Size(400, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerChannel17.Size = New System.Drawing.Size(400, 20)
         Me.lbl_DataLoggerChannel17.TabIndex = 44
         Me.lbl_DataLoggerChannel17.Text = "- - -"
         Me.lbl_DataLoggerChannel17.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -407,7 +407,7 @@ Partial Class frm_DataLogger
         Me.lbl_NmbOfRecordsInsideGraph.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbl_NmbOfRecordsInsideGraph.Location = New System.Drawing.Point(1041, 589)
         Me.lbl_NmbOfRecordsInsideGraph.Name = "lbl_NmbOfRecordsInsideGraph"
-        Me.lbl_NmbOfRecordsInsideGraph.Size = New System.Drawing.Size(80, iNmbOfDataLoggerChannels)
+        Me.lbl_NmbOfRecordsInsideGraph.Size = New System.Drawing.Size(80, 20)
         Me.lbl_NmbOfRecordsInsideGraph.TabIndex = 59
         Me.lbl_NmbOfRecordsInsideGraph.Text = "0"
         Me.lbl_NmbOfRecordsInsideGraph.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -429,7 +429,7 @@ Partial Class frm_DataLogger
         Me.lbl_NmbOfRecordsInsideFile.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbl_NmbOfRecordsInsideFile.Location = New System.Drawing.Point(11, 626)
         Me.lbl_NmbOfRecordsInsideFile.Name = "lbl_NmbOfRecordsInsideFile"
-        Me.lbl_NmbOfRecordsInsideFile.Size = New System.Drawing.Size(70, iNmbOfDataLoggerChannels)
+        Me.lbl_NmbOfRecordsInsideFile.Size = New System.Drawing.Size(70, 20)
         Me.lbl_NmbOfRecordsInsideFile.TabIndex = 59
         Me.lbl_NmbOfRecordsInsideFile.Text = "0"
         Me.lbl_NmbOfRecordsInsideFile.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -452,7 +452,7 @@ Partial Class frm_DataLogger
         Me.lbl_TimeSpanUntilNextRecordIsSaved.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbl_TimeSpanUntilNextRecordIsSaved.Location = New System.Drawing.Point(11, 603)
         Me.lbl_TimeSpanUntilNextRecordIsSaved.Name = "lbl_TimeSpanUntilNextRecordIsSaved"
-        Me.lbl_TimeSpanUntilNextRecordIsSaved.Size = New System.Drawing.Size(70, iNmbOfDataLoggerChannels)
+        Me.lbl_TimeSpanUntilNextRecordIsSaved.Size = New System.Drawing.Size(70, 20)
         Me.lbl_TimeSpanUntilNextRecordIsSaved.TabIndex = 59
         Me.lbl_TimeSpanUntilNextRecordIsSaved.Text = "1"
         Me.lbl_TimeSpanUntilNextRecordIsSaved.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -490,7 +490,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerCurrentValueCH01.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lbl_DataLoggerCurrentValueCH01.Location = New System.Drawing.Point(412, 33)
         Me.lbl_DataLoggerCurrentValueCH01.Name = "lbl_DataLoggerCurrentValueCH01"
-        Me.lbl_DataLoggerCurrentValueCH01.Size = New System.Drawing.Size(90, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerCurrentValueCH01.Size = New System.Drawing.Size(90, 20)
         Me.lbl_DataLoggerCurrentValueCH01.TabIndex = 59
         Me.lbl_DataLoggerCurrentValueCH01.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -501,7 +501,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerCurrentValueCH02.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lbl_DataLoggerCurrentValueCH02.Location = New System.Drawing.Point(412, 58)
         Me.lbl_DataLoggerCurrentValueCH02.Name = "lbl_DataLoggerCurrentValueCH02"
-        Me.lbl_DataLoggerCurrentValueCH02.Size = New System.Drawing.Size(90, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerCurrentValueCH02.Size = New System.Drawing.Size(90, 20)
         Me.lbl_DataLoggerCurrentValueCH02.TabIndex = 59
         Me.lbl_DataLoggerCurrentValueCH02.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -512,7 +512,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerCurrentValueCH03.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lbl_DataLoggerCurrentValueCH03.Location = New System.Drawing.Point(412, 83)
         Me.lbl_DataLoggerCurrentValueCH03.Name = "lbl_DataLoggerCurrentValueCH03"
-        Me.lbl_DataLoggerCurrentValueCH03.Size = New System.Drawing.Size(90, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerCurrentValueCH03.Size = New System.Drawing.Size(90, 20)
         Me.lbl_DataLoggerCurrentValueCH03.TabIndex = 59
         Me.lbl_DataLoggerCurrentValueCH03.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -523,7 +523,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerCurrentValueCH04.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lbl_DataLoggerCurrentValueCH04.Location = New System.Drawing.Point(412, 108)
         Me.lbl_DataLoggerCurrentValueCH04.Name = "lbl_DataLoggerCurrentValueCH04"
-        Me.lbl_DataLoggerCurrentValueCH04.Size = New System.Drawing.Size(90, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerCurrentValueCH04.Size = New System.Drawing.Size(90, 20)
         Me.lbl_DataLoggerCurrentValueCH04.TabIndex = 59
         Me.lbl_DataLoggerCurrentValueCH04.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -534,7 +534,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerCurrentValueCH05.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lbl_DataLoggerCurrentValueCH05.Location = New System.Drawing.Point(412, 133)
         Me.lbl_DataLoggerCurrentValueCH05.Name = "lbl_DataLoggerCurrentValueCH05"
-        Me.lbl_DataLoggerCurrentValueCH05.Size = New System.Drawing.Size(90, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerCurrentValueCH05.Size = New System.Drawing.Size(90, 20)
         Me.lbl_DataLoggerCurrentValueCH05.TabIndex = 59
         Me.lbl_DataLoggerCurrentValueCH05.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -545,7 +545,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerCurrentValueCH06.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lbl_DataLoggerCurrentValueCH06.Location = New System.Drawing.Point(412, 158)
         Me.lbl_DataLoggerCurrentValueCH06.Name = "lbl_DataLoggerCurrentValueCH06"
-        Me.lbl_DataLoggerCurrentValueCH06.Size = New System.Drawing.Size(90, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerCurrentValueCH06.Size = New System.Drawing.Size(90, 20)
         Me.lbl_DataLoggerCurrentValueCH06.TabIndex = 59
         Me.lbl_DataLoggerCurrentValueCH06.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -556,7 +556,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerCurrentValueCH07.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lbl_DataLoggerCurrentValueCH07.Location = New System.Drawing.Point(412, 183)
         Me.lbl_DataLoggerCurrentValueCH07.Name = "lbl_DataLoggerCurrentValueCH07"
-        Me.lbl_DataLoggerCurrentValueCH07.Size = New System.Drawing.Size(90, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerCurrentValueCH07.Size = New System.Drawing.Size(90, 20)
         Me.lbl_DataLoggerCurrentValueCH07.TabIndex = 59
         Me.lbl_DataLoggerCurrentValueCH07.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -567,7 +567,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerCurrentValueCH08.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lbl_DataLoggerCurrentValueCH08.Location = New System.Drawing.Point(412, 208)
         Me.lbl_DataLoggerCurrentValueCH08.Name = "lbl_DataLoggerCurrentValueCH08"
-        Me.lbl_DataLoggerCurrentValueCH08.Size = New System.Drawing.Size(90, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerCurrentValueCH08.Size = New System.Drawing.Size(90, 20)
         Me.lbl_DataLoggerCurrentValueCH08.TabIndex = 59
         Me.lbl_DataLoggerCurrentValueCH08.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -578,7 +578,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerCurrentValueCH09.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lbl_DataLoggerCurrentValueCH09.Location = New System.Drawing.Point(412, 233)
         Me.lbl_DataLoggerCurrentValueCH09.Name = "lbl_DataLoggerCurrentValueCH09"
-        Me.lbl_DataLoggerCurrentValueCH09.Size = New System.Drawing.Size(90, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerCurrentValueCH09.Size = New System.Drawing.Size(90, 20)
         Me.lbl_DataLoggerCurrentValueCH09.TabIndex = 59
         Me.lbl_DataLoggerCurrentValueCH09.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -589,7 +589,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerCurrentValueCH10.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lbl_DataLoggerCurrentValueCH10.Location = New System.Drawing.Point(412, 258)
         Me.lbl_DataLoggerCurrentValueCH10.Name = "lbl_DataLoggerCurrentValueCH10"
-        Me.lbl_DataLoggerCurrentValueCH10.Size = New System.Drawing.Size(90, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerCurrentValueCH10.Size = New System.Drawing.Size(90, 20)
         Me.lbl_DataLoggerCurrentValueCH10.TabIndex = 59
         Me.lbl_DataLoggerCurrentValueCH10.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -600,7 +600,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerCurrentValueCH11.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lbl_DataLoggerCurrentValueCH11.Location = New System.Drawing.Point(412, 283)
         Me.lbl_DataLoggerCurrentValueCH11.Name = "lbl_DataLoggerCurrentValueCH11"
-        Me.lbl_DataLoggerCurrentValueCH11.Size = New System.Drawing.Size(90, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerCurrentValueCH11.Size = New System.Drawing.Size(90, 20)
         Me.lbl_DataLoggerCurrentValueCH11.TabIndex = 59
         Me.lbl_DataLoggerCurrentValueCH11.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -611,7 +611,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerCurrentValueCH12.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lbl_DataLoggerCurrentValueCH12.Location = New System.Drawing.Point(412, 308)
         Me.lbl_DataLoggerCurrentValueCH12.Name = "lbl_DataLoggerCurrentValueCH12"
-        Me.lbl_DataLoggerCurrentValueCH12.Size = New System.Drawing.Size(90, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerCurrentValueCH12.Size = New System.Drawing.Size(90, 20)
         Me.lbl_DataLoggerCurrentValueCH12.TabIndex = 59
         Me.lbl_DataLoggerCurrentValueCH12.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -622,7 +622,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerCurrentValueCH13.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lbl_DataLoggerCurrentValueCH13.Location = New System.Drawing.Point(412, 333)
         Me.lbl_DataLoggerCurrentValueCH13.Name = "lbl_DataLoggerCurrentValueCH13"
-        Me.lbl_DataLoggerCurrentValueCH13.Size = New System.Drawing.Size(90, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerCurrentValueCH13.Size = New System.Drawing.Size(90, 20)
         Me.lbl_DataLoggerCurrentValueCH13.TabIndex = 59
         Me.lbl_DataLoggerCurrentValueCH13.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -633,7 +633,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerCurrentValueCH14.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lbl_DataLoggerCurrentValueCH14.Location = New System.Drawing.Point(412, 358)
         Me.lbl_DataLoggerCurrentValueCH14.Name = "lbl_DataLoggerCurrentValueCH14"
-        Me.lbl_DataLoggerCurrentValueCH14.Size = New System.Drawing.Size(90, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerCurrentValueCH14.Size = New System.Drawing.Size(90, 20)
         Me.lbl_DataLoggerCurrentValueCH14.TabIndex = 59
         Me.lbl_DataLoggerCurrentValueCH14.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -644,7 +644,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerCurrentValueCH15.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lbl_DataLoggerCurrentValueCH15.Location = New System.Drawing.Point(412, 383)
         Me.lbl_DataLoggerCurrentValueCH15.Name = "lbl_DataLoggerCurrentValueCH15"
-        Me.lbl_DataLoggerCurrentValueCH15.Size = New System.Drawing.Size(90, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerCurrentValueCH15.Size = New System.Drawing.Size(90, 20)
         Me.lbl_DataLoggerCurrentValueCH15.TabIndex = 59
         Me.lbl_DataLoggerCurrentValueCH15.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -655,7 +655,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerCurrentValueCH16.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lbl_DataLoggerCurrentValueCH16.Location = New System.Drawing.Point(412, 408)
         Me.lbl_DataLoggerCurrentValueCH16.Name = "lbl_DataLoggerCurrentValueCH16"
-        Me.lbl_DataLoggerCurrentValueCH16.Size = New System.Drawing.Size(90, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerCurrentValueCH16.Size = New System.Drawing.Size(90, 20)
         Me.lbl_DataLoggerCurrentValueCH16.TabIndex = 59
         Me.lbl_DataLoggerCurrentValueCH16.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -666,7 +666,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerCurrentValueCH17.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lbl_DataLoggerCurrentValueCH17.Location = New System.Drawing.Point(412, 433)
         Me.lbl_DataLoggerCurrentValueCH17.Name = "lbl_DataLoggerCurrentValueCH17"
-        Me.lbl_DataLoggerCurrentValueCH17.Size = New System.Drawing.Size(90, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerCurrentValueCH17.Size = New System.Drawing.Size(90, 20)
         Me.lbl_DataLoggerCurrentValueCH17.TabIndex = 59
         Me.lbl_DataLoggerCurrentValueCH17.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -677,7 +677,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerCurrentValueCH18.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lbl_DataLoggerCurrentValueCH18.Location = New System.Drawing.Point(412, 458)
         Me.lbl_DataLoggerCurrentValueCH18.Name = "lbl_DataLoggerCurrentValueCH18"
-        Me.lbl_DataLoggerCurrentValueCH18.Size = New System.Drawing.Size(90, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerCurrentValueCH18.Size = New System.Drawing.Size(90, 20)
         Me.lbl_DataLoggerCurrentValueCH18.TabIndex = 59
         Me.lbl_DataLoggerCurrentValueCH18.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -688,7 +688,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerCurrentValueCH19.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lbl_DataLoggerCurrentValueCH19.Location = New System.Drawing.Point(412, 483)
         Me.lbl_DataLoggerCurrentValueCH19.Name = "lbl_DataLoggerCurrentValueCH19"
-        Me.lbl_DataLoggerCurrentValueCH19.Size = New System.Drawing.Size(90, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerCurrentValueCH19.Size = New System.Drawing.Size(90, 20)
         Me.lbl_DataLoggerCurrentValueCH19.TabIndex = 59
         Me.lbl_DataLoggerCurrentValueCH19.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -699,7 +699,7 @@ Partial Class frm_DataLogger
         Me.lbl_DataLoggerCurrentValueCH20.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lbl_DataLoggerCurrentValueCH20.Location = New System.Drawing.Point(412, 508)
         Me.lbl_DataLoggerCurrentValueCH20.Name = "lbl_DataLoggerCurrentValueCH20"
-        Me.lbl_DataLoggerCurrentValueCH20.Size = New System.Drawing.Size(90, iNmbOfDataLoggerChannels)
+        Me.lbl_DataLoggerCurrentValueCH20.Size = New System.Drawing.Size(90, 20)
         Me.lbl_DataLoggerCurrentValueCH20.TabIndex = 59
         Me.lbl_DataLoggerCurrentValueCH20.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -928,7 +928,7 @@ Partial Class frm_DataLogger
         Me.lbl_NmbOfRecordsLeft.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbl_NmbOfRecordsLeft.Location = New System.Drawing.Point(1215, 589)
         Me.lbl_NmbOfRecordsLeft.Name = "lbl_NmbOfRecordsLeft"
-        Me.lbl_NmbOfRecordsLeft.Size = New System.Drawing.Size(80, iNmbOfDataLoggerChannels)
+        Me.lbl_NmbOfRecordsLeft.Size = New System.Drawing.Size(80, 20)
         Me.lbl_NmbOfRecordsLeft.TabIndex = 59
         Me.lbl_NmbOfRecordsLeft.Text = "0"
         Me.lbl_NmbOfRecordsLeft.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -986,7 +986,7 @@ Partial Class frm_DataLogger
         '
         Me.tbo_TimeSpanBetweenSavedRecordsInSeconds.Location = New System.Drawing.Point(189, 557)
         Me.tbo_TimeSpanBetweenSavedRecordsInSeconds.Name = "tbo_TimeSpanBetweenSavedRecordsInSeconds"
-        Me.tbo_TimeSpanBetweenSavedRecordsInSeconds.Size = New System.Drawing.Size(70, iNmbOfDataLoggerChannels)
+        Me.tbo_TimeSpanBetweenSavedRecordsInSeconds.Size = New System.Drawing.Size(70, 20)
         Me.tbo_TimeSpanBetweenSavedRecordsInSeconds.TabIndex = 682
         Me.tbo_TimeSpanBetweenSavedRecordsInSeconds.Text = "1"
         Me.tbo_TimeSpanBetweenSavedRecordsInSeconds.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -1004,7 +1004,7 @@ Partial Class frm_DataLogger
         '
         Me.tbo_Yaxis2Formatting.Location = New System.Drawing.Point(1052, 661)
         Me.tbo_Yaxis2Formatting.Name = "tbo_Yaxis2Formatting"
-        Me.tbo_Yaxis2Formatting.Size = New System.Drawing.Size(243, iNmbOfDataLoggerChannels)
+        Me.tbo_Yaxis2Formatting.Size = New System.Drawing.Size(243, 20)
         Me.tbo_Yaxis2Formatting.TabIndex = 684
         Me.tbo_Yaxis2Formatting.Text = "#0.000;-#0.000"
         Me.tbo_Yaxis2Formatting.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -1040,7 +1040,7 @@ Partial Class frm_DataLogger
         '
         Me.tbo_Yaxis1Formatting.Location = New System.Drawing.Point(1052, 638)
         Me.tbo_Yaxis1Formatting.Name = "tbo_Yaxis1Formatting"
-        Me.tbo_Yaxis1Formatting.Size = New System.Drawing.Size(243, iNmbOfDataLoggerChannels)
+        Me.tbo_Yaxis1Formatting.Size = New System.Drawing.Size(243, 20)
         Me.tbo_Yaxis1Formatting.TabIndex = 684
         Me.tbo_Yaxis1Formatting.Text = "#0.000 000 000;-#0.000 000 000"
         Me.tbo_Yaxis1Formatting.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -1404,7 +1404,7 @@ Partial Class frm_DataLogger
         '
         Me.tbo_RecordingDuration.Location = New System.Drawing.Point(189, 580)
         Me.tbo_RecordingDuration.Name = "tbo_RecordingDuration"
-        Me.tbo_RecordingDuration.Size = New System.Drawing.Size(70, iNmbOfDataLoggerChannels)
+        Me.tbo_RecordingDuration.Size = New System.Drawing.Size(70, 20)
         Me.tbo_RecordingDuration.TabIndex = 690
         Me.tbo_RecordingDuration.Text = "0"
         Me.tbo_RecordingDuration.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
