@@ -218,7 +218,7 @@ Partial Class frm_ICMIII_7_0
                     sSN1 = e.sData.Substring(0 * 12 + 4, 8)
                     sSN2 = e.sData.Substring(1 * 12 + 4, 8)
                     sSN3 = e.sData.Substring(2 * 12 + 4, 8)
-                    sSN4 = e.sData.Substring(ciNumberOfModuleInterlocks, 8)
+                    sSN4 = e.sData.Substring(3 * 12 + 4, 8)
                     sSN5 = e.sData.Substring(4 * 12 + 4, 8)
                     sSN6 = e.sData.Substring(5 * 12 + 4, 8)
                     sSN7 = e.sData.Substring(6 * 12 + 4, 8)

@@ -200,7 +200,7 @@ Partial Class frm_ICMIII_7_2
                     Dim sExtensionModuleSN As String = e.sData.Substring(4, 8)
                     Dim sComparatorModuleSN5 As String = e.sData.Substring(16, 8)
                     Dim sComparatorModuleSN4 As String = e.sData.Substring(28, 8)
-                    Dim sComparatorModuleSN3 As String = e.sData.Substring(ciNumberOfModuleInterlocks, 8)
+                    Dim sComparatorModuleSN3 As String = e.sData.Substring(40, 8)
                     Dim sComparatorModuleSN2 As String = e.sData.Substring(52, 8)
                     Dim sComparatorModuleSN1 As String = e.sData.Substring(64, 8)
                     Dim sICMSN As String = e.sData.Substring(76, 8)

@@ -183,7 +183,7 @@ Partial Friend Class frm_ICMIII_7_4
                     Dim sExtensionModuleSN = e.sData.Substring(4, 8)
                     Dim sComparatorModuleReadSN5 = e.sData.Substring(16, 8)
                     Dim sComparatorModuleReadSN4 = e.sData.Substring(28, 8)
-                    Dim sComparatorModuleReadSN3 = e.sData.Substring(ciNumberOfModuleInterlocks, 8)
+                    Dim sComparatorModuleReadSN3 = e.sData.Substring(40, 8)
                     Dim sComparatorModuleReadSN2 = e.sData.Substring(52, 8)
                     Dim sComparatorModuleReadSN1 = e.sData.Substring(64, 8)
                     Dim sICM_SN = e.sData.Substring(76, 8)
