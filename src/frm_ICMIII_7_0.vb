@@ -31,11 +31,7 @@ Partial Friend Class frm_ICMIII_7_0
 
     'reading module power path 
     Const cdMaxModuleDigitalPowerPos1_2V As Double = 1.5
-    ''' <summary>
-    ''' The 2.5 V upper limit is derived from the 1.2 V upper limit: 1.5 + 1.2 = 2.7 V. Changing
-    ''' cdMaxModuleDigitalPowerPos1_2V moves this limit with it.
-    ''' </summary>
-    Const cdMaxModuleDigitalPowerPos2_5V As Double = cdMaxModuleDigitalPowerPos1_2V + 1.2
+    Const cdMaxModuleDigitalPowerPos2_5V As Double = 2.7
     ''' <summary>
     ''' The 3.3 V band is 3.1 to 3.5 V. The 5.0 V and 2.75 V rails use the same 0.2 V tolerance: 4.8
     ''' to 5.2 V and 2.55 to 2.95 V.
@@ -61,11 +57,9 @@ Partial Friend Class frm_ICMIII_7_0
     ''' </summary>
     Const cdMinModuleDigitalPowerPos1_2V As Double = 1.0
     ''' <summary>
-    ''' The 2.5 V lower limit is likewise derived from the 1.2 V lower limit: 1.0 + 1.3 = 2.3 V.
-    ''' Together with the line above, the 2.5 V rail has a band of 2.3 to 2.7 V, which is 0.2 V
-    ''' either side of nominal.
+    ''' The 2.5 V rail has a band of 2.3 to 2.7 V, which is 0.2 V either side of nominal.
     ''' </summary>
-    Const cdMinModuleDigitalPowerPos2_5V As Double = cdMinModuleDigitalPowerPos1_2V + 1.3
+    Const cdMinModuleDigitalPowerPos2_5V As Double = 2.3
     Const cdMinModuleDigitalPowerPos3_3V As Double = 3.1
     Const cdMinModuleDigitalPowerPos5_0V As Double = 4.8
     Const cdMinModuleAnalogPowerPos2_75V As Double = 2.55
