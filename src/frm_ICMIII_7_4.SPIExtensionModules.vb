@@ -364,11 +364,11 @@ Partial Friend Class frm_ICMIII_7_4
     ''' <param name="e"></param>
     Private Sub evt_uc_SPI_IO_Extension_AddOrRemoveInterlocksToOrFromInterlocklist(sender As Object, e As uc_SPI_ModuleEventArgs)
 
-        Dim sTabName As String = CStr(e.sTabName)
+        Dim sTabName As String = e.sTabName
         Dim iTabPageNr As Integer = CInt(mod_Functions_StringRight(sTabName, 1))
 
-        Dim bAddInterlock As Boolean = CBool(e.clsOptMyGenericEventArg.bBooleanArg)
-        Dim iIndexOfInterlockBitnumberWithinModule As Integer = CInt(e.clsOptMyGenericEventArg.iIntegerArg)
+        Dim bAddInterlock As Boolean = e.clsOptMyGenericEventArg.bBooleanArg
+        Dim iIndexOfInterlockBitnumberWithinModule As Integer = e.clsOptMyGenericEventArg.iIntegerArg
         ' The channel's two interlock bits follow each other from index 36 upward. For example,
         ' channel 2, bit 2 gives 36 + (2 - 1) * 2 + (2 - 1) = 39. Because only channels 1 and 2
         ' pass the check below, the index stays in the range 36 to 39.
