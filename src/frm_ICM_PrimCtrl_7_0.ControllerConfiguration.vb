@@ -455,17 +455,17 @@ Partial Friend Class frm_ICM_PrimCtrl_7_0
     ''' </summary>
     Private Sub tbo_SetValueX_Leave(sender As Object, e As System.EventArgs) Handles tbo_SetValueA.Leave, tbo_SetValueB.Leave
         '-Check range of textbox, January 28, 2013
-        Dim injoTextBox As TextBox = sender
+        Dim tboSetValue As TextBox = sender
         ' Drops the "tbo_" prefix by taking the rightmost Length − 4 characters. For example,
         ' "tbo_SetValueA" (13 characters) gives "SetValueA". Every textbox wired to this handler
         ' must keep that prefix, because the shortened name appears in the message.
-        Dim sTextBoxName_shortend As String = mod_Functions.mod_Functions_StringRight(injoTextBox.Name, injoTextBox.Name.Length - "tbo_".Length)
+        Dim sTextBoxName_shortend As String = mod_Functions.mod_Functions_StringRight(tboSetValue.Name, tboSetValue.Name.Length - "tbo_".Length)
         ' While the form is still loading, the text is neither checked nor formatted and stays as
         ' typed. A send during that time converts the raw text.
         If bFormCompletelyLoaded = True Then
             ' Upper limit 11 and lower limit -11, unit "V", format "0.00". The message prefix
             ' reads, for example, The "SetValueA" must not.
-            injoTextBox.Text = mod_Strings.mod_Strings_CheckAndFormatValue(injoTextBox.Text, _
+            tboSetValue.Text = mod_Strings.mod_Strings_CheckAndFormatValue(tboSetValue.Text, _
                                                              11, _
                                                              -11, _
                                                             "The """ & sTextBoxName_shortend & """ must not", "V", _
