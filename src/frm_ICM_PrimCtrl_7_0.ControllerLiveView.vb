@@ -199,29 +199,29 @@ Partial Friend Class frm_ICM_PrimCtrl_7_0
 
     Private Sub tbo_OnBoardADC_UserGainCHx_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) _
       Handles tbo_OnBoardADC_UserGainCH1.Leave, tbo_OnBoardADC_UserGainCH2.Leave, tbo_OnBoardADC_UserGainCH3.Leave, tbo_OnBoardADC_UserGainCH4.Leave
-        Dim None_TextBox As System.Windows.Forms.TextBox
+        Dim tboUserGain As System.Windows.Forms.TextBox
         ' DirectCast throws if the sender is not a TextBox. Every event this handles comes from a
         ' TextBox.
-        None_TextBox = DirectCast(sender, System.Windows.Forms.TextBox)
+        tboUserGain = DirectCast(sender, System.Windows.Forms.TextBox)
 
-        Dim tbo_Name As String = mod_Functions.mod_Functions_StringRight(None_TextBox.Name, None_TextBox.Name.Length - 4)
+        Dim tbo_Name As String = mod_Functions.mod_Functions_StringRight(tboUserGain.Name, tboUserGain.Name.Length - 4)
 
         ' Gains are limited to 0 to 3.9 and shown with four decimals. Unlike the tolerance band,
         ' this has no loaded-form guard, so it also runs during loading.
-        None_TextBox.Text = mod_Strings.mod_Strings_CheckAndFormatValue(None_TextBox.Text, 3.9, 0, "The """ & tbo_Name & """ must not", "", "0.0000", tbo_Name, False)
+        tboUserGain.Text = mod_Strings.mod_Strings_CheckAndFormatValue(tboUserGain.Text, 3.9, 0, "The """ & tbo_Name & """ must not", "", "0.0000", tbo_Name, False)
 
     End Sub
 
     Private Sub tbo_OnBoardADC_UserOffsetCHx_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) _
       Handles tbo_OnBoardADC_UserOffsetCH1.Leave, tbo_OnBoardADC_UserOffsetCH2.Leave, tbo_OnBoardADC_UserOffsetCH3.Leave, tbo_OnBoardADC_UserOffsetCH4.Leave
-        Dim None_TextBox As System.Windows.Forms.TextBox
-        None_TextBox = DirectCast(sender, System.Windows.Forms.TextBox)
+        Dim tboUserOffset As System.Windows.Forms.TextBox
+        tboUserOffset = DirectCast(sender, System.Windows.Forms.TextBox)
 
-        Dim tbo_Name As String = mod_Functions.mod_Functions_StringRight(None_TextBox.Name, None_TextBox.Name.Length - 4)
+        Dim tbo_Name As String = mod_Functions.mod_Functions_StringRight(tboUserOffset.Name, tboUserOffset.Name.Length - 4)
 
         ' Offsets are limited to -5.5 to 5.5 and shown with four decimals. This range is symmetric
         ' around zero, unlike the gain range.
-        None_TextBox.Text = mod_Strings.mod_Strings_CheckAndFormatValue(None_TextBox.Text, 5.5, -5.5, "The """ & tbo_Name & """ must not", "", "0.0000", tbo_Name, False)
+        tboUserOffset.Text = mod_Strings.mod_Strings_CheckAndFormatValue(tboUserOffset.Text, 5.5, -5.5, "The """ & tbo_Name & """ must not", "", "0.0000", tbo_Name, False)
 
     End Sub
 
