@@ -363,28 +363,28 @@ Partial Friend Class frm_ICMIII_7_2
 
     Private Sub btn_CopySerialNumbersAndModuleMDSToClipboard_Click() Handles btn_CopySerialNumbersAndModuleMDSToClipboard.Click
         'Definitions
-        Dim sWFC As String = ""
+        Dim sClipboardText As String = ""
         Dim iIter As Integer = 0
 
         'Get the ICM serial number
-        sWFC = "ICM Module S/N: " & Me.lbl_ICM_SN.Text & vbNewLine
+        sClipboardText = "ICM Module S/N: " & Me.lbl_ICM_SN.Text & vbNewLine
 
         'Do as much times as there are modules...
         Do
             ' Same lookup rule as the migrate button. The text has one line for the ICM, five
             ' comparator lines such as "Comparator module 1 S/N: " plus the label text, then the
             ' MDS string.
-            sWFC = sWFC & "Comparator module " & (iIter + 1).ToString("0") & " S/N: " & CType(Me.TabEnvironmentData.Controls("lbl_ComparatorModuleReadSN" & (iIter + 1).ToString("0")), Label).Text & vbNewLine
+            sClipboardText = sClipboardText & "Comparator module " & (iIter + 1).ToString("0") & " S/N: " & CType(Me.TabEnvironmentData.Controls("lbl_ComparatorModuleReadSN" & (iIter + 1).ToString("0")), Label).Text & vbNewLine
 
             'Increase count
             iIter = iIter + 1
         Loop While iIter <= 4
 
-        'Fill the MDS into the WFC...
-        sWFC = sWFC & mod_Functions.mod_Functions_GenerateStringFromMDSInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr, False)
+        'Fill the MDS into the clipboard text...
+        sClipboardText = sClipboardText & mod_Functions.mod_Functions_GenerateStringFromMDSInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr, False)
 
         'copy the data to the clipboard
-        My.Computer.Clipboard.SetText(sWFC)
+        My.Computer.Clipboard.SetText(sClipboardText)
     End Sub
 
     ''' <summary>
