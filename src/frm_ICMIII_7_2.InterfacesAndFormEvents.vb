@@ -329,7 +329,7 @@ Partial Friend Class frm_ICMIII_7_2
         'Check if the dialog is completely loaded before performing this part of the code
         If Me.bFormCompletelyLoaded = True Then
             'Check and correct the input format
-            Me.tbo_FieldToleranceBand.Text = mod_Strings.mod_Strings_CheckAndFormatValue(Me.tbo_FieldToleranceBand.Text, CDbl((1000 ^ 1)), CDbl(0), "The """ & sTemp & """ value must not", "mV", "0", sTemp, False)
+            Me.tbo_FieldToleranceBand.Text = mod_Strings.mod_Strings_CheckAndFormatValue(Me.tbo_FieldToleranceBand.Text, 1000, 0, "The """ & sTemp & """ value must not", "mV", "0", sTemp, False)
         End If
     End Sub
 
