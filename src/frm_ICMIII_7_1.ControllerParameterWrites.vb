@@ -39,7 +39,7 @@ Partial Class frm_ICMIII_7_1
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, "FSP060_ValCounter", _
             mod_Convert_LongToHexString(mod_Convert_StringToInteger(Me.tbo_BlockingTimeForReclosing.Text), 2) & _
             mod_Convert_LongToHexString(mod_Convert_StringToInteger(Me.tbo_BlockingTimeBeforeControllerEnables.Text), 2) & _
-            mod_Convert_LongToHexString(CInt(1), 2) & _
+            mod_Convert_LongToHexString(1, 2) & _
             mod_Convert_LongToHexString(mod_Convert_StringToInteger(Me.tbo_ChargingTimeForTheCapacitorBank.Text), 2))
 
         'FSP070_Controller_1_InputSourceSelectionMultiplexer
