@@ -22,7 +22,7 @@ Partial Class frm_ICMIII_7_0
     ''' The tolerance is relative to dInput. For 50000 and 0.1, True gives 49950. For a negative
     ''' input, False moves the value further from zero, so it gets smaller, not bigger.
     ''' </summary>
-    Private Function dCalcTresholdInPercentValue(dInput As [Double], dAccuracyInPercent As [Double], bSmallerBigger As Boolean) As [Double]
+    Private Function dCalcTresholdInPercentValue(dInput As Double, dAccuracyInPercent As Double, bSmallerBigger As Boolean) As Double
         'all input values should be in their 1:1 value, not multiplied or making it milli any other type of value
         'dInput = 50000,00 
         'dAccuracy = 0,1
@@ -43,7 +43,7 @@ Partial Class frm_ICMIII_7_0
     ''' 0.05 mV gives 0.20005 (False) or 0.19995 (True). The offset does not depend on the size or
     ''' sign of Input.
     ''' </summary>
-    Private Function CalcToleranceBandOfAccuracy(Input As [Double], AccuracyInmV As [Double], SmallerBigger As Boolean) As [Double]
+    Private Function CalcToleranceBandOfAccuracy(Input As Double, AccuracyInmV As Double, SmallerBigger As Boolean) As Double
         'calculates a tolerance band of a accuracy in mV
         'Input = 0.2
         'AccuracyInmV = 0.05 => ablesefehler
