@@ -92,7 +92,7 @@ Partial Friend Class frm_MFU_7_0
             ' while another window is the active one, including a dialog of this program, and
             ' whenever bit 65536 of the module's iAttributes is clear.
             If Not (Me.WindowState = FormWindowState.Minimized) And GetActiveWindow = Me.Handle _
-                And (System.Convert.ToBoolean(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And 65536)) Then
+                And (System.Convert.ToBoolean(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And bMIA_ConnectedAndDefinedModuleDoMatch)) Then
                 'Update Tabpage entries
                 TabControlTemp = TabControl.SelectedTab.Name
                 ' Pages are matched by Name, so every page needs a distinct Name. A page whose

@@ -49,7 +49,7 @@ Partial Friend Class frm_MFU_7_1
             End If
 
             'Check if window is in focus
-            If Me.WindowState <> FormWindowState.Minimized And GetActiveWindow() = Me.Handle And Convert.ToBoolean(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And 65536) Then
+            If Me.WindowState <> FormWindowState.Minimized And GetActiveWindow() = Me.Handle And Convert.ToBoolean(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And bMIA_ConnectedAndDefinedModuleDoMatch) Then
                 ' Polling happens only while the form is not minimised, is the active window of
                 ' this thread, and the module entry at strctModulePosition has the 65536 bit of
                 ' iAttributes set. Another window taking focus stops all reads. The plain And

@@ -46,7 +46,7 @@ Partial Friend Class frm_MFU_7_2
             End If
 
             'Rem Only going to call the functions to update the screen if the form is active.
-            If WindowState <> FormWindowState.Minimized And GetActiveWindow() = Handle And Convert.ToBoolean(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And 65536) Then
+            If WindowState <> FormWindowState.Minimized And GetActiveWindow() = Handle And Convert.ToBoolean(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And bMIA_ConnectedAndDefinedModuleDoMatch) Then
 
                 ' Reached only when the form is not minimized, this thread's active window is this
                 ' form, and bit 16 (value 65536) of the module's attributes is set. VB's And

@@ -66,7 +66,7 @@ Partial Class frm_MFU_SE_7_0
             'focus indicator -> active window
             '5.11: disable live view (and NOP command) if USI is minimzed
             'check module attribute: is module active (in installation?)
-            If Not WindowState = FormWindowState.Minimized And GetActiveWindow() = Me.Handle And System.Convert.ToBoolean(mod_Variables.FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And &H10000) Then
+            If Not WindowState = FormWindowState.Minimized And GetActiveWindow() = Me.Handle And System.Convert.ToBoolean(mod_Variables.FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And bMIA_ConnectedAndDefinedModuleDoMatch) Then
 
                 '---------------------------------------------------------------------------------------------------------------
                 'show module / environment live view ("show voltage and temperature values on form")

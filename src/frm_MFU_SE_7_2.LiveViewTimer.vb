@@ -41,7 +41,7 @@ Partial Friend Class frm_MFU_SE_7_2
             'currently selected page is a value page
 
             If Not Me.WindowState = FormWindowState.Minimized And GetActiveWindow() = Me.Handle And _
-            Convert.ToBoolean(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And 65536) Then
+            Convert.ToBoolean(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And bMIA_ConnectedAndDefinedModuleDoMatch) Then
                 ' This point is reached only when the form is not minimized, is the active window
                 ' of this thread, and the module attributes have bit 16 set (65536 = &H10000). VB
                 ' "And" does not short-circuit, so the module info lookup is evaluated even when

@@ -35,7 +35,7 @@ Partial Friend Class frm_MFU_SE_7_4
                 ' does not short-circuit, so the module info lookup runs even when the window
                 ' checks already fail. strctModulePosition must therefore index a valid entry on
                 ' every eleventh tick.
-                If Not (Me.WindowState = FormWindowState.Minimized) And GetActiveWindow = Me.Handle And Convert.ToBoolean(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And 65536) Then
+                If Not (Me.WindowState = FormWindowState.Minimized) And GetActiveWindow = Me.Handle And Convert.ToBoolean(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And bMIA_ConnectedAndDefinedModuleDoMatch) Then
 
                     Select Case (TabControl.SelectedTab.Name)
                         'FSP050

@@ -47,7 +47,7 @@ Partial Friend Class frm_MFU_SE_7_5
             ' thread, and its module entry has bit 16 (&H10000) of iAttributes set. If any of
             ' these fails, the labels are neither refreshed nor blanked, so they keep their last
             ' state.
-            If Not Me.WindowState = FormWindowState.Minimized And GetActiveWindow() = Me.Handle And CBool(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And 65536) Then
+            If Not Me.WindowState = FormWindowState.Minimized And GetActiveWindow() = Me.Handle And CBool(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And bMIA_ConnectedAndDefinedModuleDoMatch) Then
 
                 ' Cases are matched by the tab's Name, so tab names must stay unique; if two share
                 ' a name, the first matching case wins.

@@ -46,7 +46,7 @@ Partial Class frm_MFU_SE_7_6
                 ' pauses when any other window of the application is active, including dialogs
                 ' opened from this form. strctModulePosition selects which module's attribute
                 ' entry is tested.
-                If Me.WindowState <> System.Windows.Forms.FormWindowState.Minimized And GetActiveWindow() = Me.Handle And CBool(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And &H10000) Then
+                If Me.WindowState <> System.Windows.Forms.FormWindowState.Minimized And GetActiveWindow() = Me.Handle And CBool(FriendGlobal_strctModuleInfo(strctModulePosition.iUSINr, strctModulePosition.iModuleNr).iAttributes And bMIA_ConnectedAndDefinedModuleDoMatch) Then
                     ' Only the selected tab is polled, so each cycle sends requests for one page
                     ' only. Tabs are matched by their Name property, so two pages with the same
                     ' Name would both fall into the first matching Case.

@@ -224,7 +224,7 @@ Partial Public Class uc_MFUintScope
             If sParentName = tbTabControl.SelectedTab.Name And _
                 Me.ParentForm.WindowState <> System.Windows.Forms.FormWindowState.Minimized And _
                 GetActiveWindow() = Me.ParentForm.Handle And _
-                Convert.ToBoolean(FriendGlobal_strctModuleInfo(iParentUSINr, iParentModuleNr).iAttributes And 65536) Then
+                Convert.ToBoolean(FriendGlobal_strctModuleInfo(iParentUSINr, iParentModuleNr).iAttributes And bMIA_ConnectedAndDefinedModuleDoMatch) Then
 
                 'Used for updating the tracebar. Needed if e.g. one goes only to 
                 'the configuration into an other IB tab and back to the scope tab.

@@ -41,7 +41,7 @@ Partial Public Class uc_MFUintScope_4ch
             ' The scope only runs while this tab is selected, the form is not minimized, the form
             ' is the active window and attribute bit &H10000 of the module is set; otherwise the
             ' capture pauses in its current state.
-            If sParentName = tbc_TabControl.SelectedTab.Name And Not ParentForm.WindowState = FormWindowState.Minimized And GetActiveWindow() = ParentForm.Handle And CBool(FriendGlobal_strctModuleInfo(iParentUSINr, iParentModuleNr).iAttributes And &H10000) Then
+            If sParentName = tbc_TabControl.SelectedTab.Name And Not ParentForm.WindowState = FormWindowState.Minimized And GetActiveWindow() = ParentForm.Handle And CBool(FriendGlobal_strctModuleInfo(iParentUSINr, iParentModuleNr).iAttributes And bMIA_ConnectedAndDefinedModuleDoMatch) Then
 
                 ' Redraw after coming back, since the graph may not have been updated while
                 ' another tab or window was in front.
