@@ -168,7 +168,7 @@ Partial Class frm_MFU_SE_7_4
                                 If InStr(lbl.Name, "tbo_ControllerSetValue") <> 0 Then
                                     ' Format uses the current culture, so a comma culture shows
                                     ' "0,00".
-                                    lbl.Text = Format(CInt(0), "0.00")
+                                    lbl.Text = Format(0, "0.00")
                                 End If
                             End If
                         Next

@@ -141,7 +141,7 @@ Partial Friend Class uc_MFURemoteControl
                 If ctl.Name.Contains("tbo_RemoteControlSetValue") Then
                     ' The format uses the current culture, for example "0.00" with a dot separator
                     ' and "0,00" with a comma separator.
-                    ctl.Text = CStr(0.0.ToString("0.00"))
+                    ctl.Text = 0.0.ToString("0.00")
                     ctl.BackColor = ProjectWideConstants.cColorBackUnchanged
                 End If
             End If

@@ -272,7 +272,7 @@ Partial Public Class uc_MFUintScope_4ch
 
         If bParentFormCompletelyLoaded And ProjectWideVariables.bFT_DeviceOpen And Not ProjectWideVariables.bCurrentlyLoadingFile Or ProjectWideVariables.bGeneratingPARATextFile Then
             'NR05.03 BEGIN
-            Dim lConfiguration As Long = mod_Functions_GenerateBitValue(0, Not CBool(chk_Scope_ShowScopeOnTFT_Active.Checked))
+            Dim lConfiguration As Long = mod_Functions_GenerateBitValue(0, Not chk_Scope_ShowScopeOnTFT_Active.Checked)
             ' The configuration byte holds the inverse of the TFT checkbox. It is followed by one
             ' value each for TFT channel 3, 2 and 1 mux and then the Y scaling, in that order.
             mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP114_intScopeTFTSettings", mod_Convert_LongToHexString(lConfiguration, 2) & _
@@ -468,7 +468,7 @@ Partial Public Class uc_MFUintScope_4ch
             lActualValue = lActualValue + 1
             lNmbOfDownloadedValues += 1                                                         ' Increment the counter that counts how many values were effectivly downloaded.
 
-            sDataToBeDecoded = sDataToBeDecoded.Substring(12, CInt(sDataToBeDecoded.Length - 12))
+            sDataToBeDecoded = sDataToBeDecoded.Substring(12, sDataToBeDecoded.Length - 12)
 
         End While
 
