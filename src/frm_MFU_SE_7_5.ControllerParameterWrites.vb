@@ -340,18 +340,16 @@ Partial Friend Class frm_MFU_SE_7_5
     End Sub
     Private Sub MuxControlDACx_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles MuxControlDAC3.Leave, MuxControlDAC2.Leave, MuxControlDAC4.Leave, MuxControlDAC1.Leave
 
-        Dim cont As Control
         Dim s As String
         Dim muxc As MuxControl
 
 
         muxc = CType(sender, MuxControl)
-        cont = CType(muxc, Control)
 
         ' The channel number is the last character of the control name, so these controls must
         ' have names ending in 1 to 4. The number indexes iMuxControlDACx_Previous from zero and
         ' picks lbl_CHn_Selected.
-        s = Microsoft.VisualBasic.Right(cont.Name, 1)
+        s = Microsoft.VisualBasic.Right(muxc.Name, 1)
 
         If bFormCompletelyLoaded = True Then
             ' Only a selection that differs from the last recorded one marks the label. Storing it
