@@ -72,6 +72,6 @@ Partial Public Class uc_MFUintScope
 
     Private sFSP116_TriggerConfiguration As String = CType(((&H0%)), String)
     Private iScopeState As Integer = ((&H0%))
-    Private bd As Boolean = False
+    Private bGraphGenerated As Boolean = False
 End Class
 End Namespace

@@ -207,8 +207,8 @@ Partial Public Class uc_MFUintScope
 
         ' Runs once, on the first tick and before the visibility checks, so the graph is built
         ' even if this tab is not shown.
-        If bd = False Then
-            bd = True
+        If bGraphGenerated = False Then
+            bGraphGenerated = True
             ZGC_Generate()
             ZGC_FillMeasurementTraces()
         End If

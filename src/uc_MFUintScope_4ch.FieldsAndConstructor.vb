@@ -39,7 +39,7 @@ Partial Public Class uc_MFUintScope_4ch
     Private ppl_DeltaIneg As New ZedGraph.PointPairList()
     Private sFSP116_TriggerConfiguration As String = Chr(&H30)
     Private iScopeState As Int32 = 0
-    Private bd As Boolean = False
+    Private bGraphGenerated As Boolean = False
 #End Region
 
     ''' <summary>

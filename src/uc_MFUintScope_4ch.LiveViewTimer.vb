@@ -25,8 +25,8 @@ Partial Public Class uc_MFUintScope_4ch
     ''' </summary>
     Private Sub Timer1s_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1s.Tick
         ' On the first tick only, build the graph and draw the traces once before any other work.
-        If Not bd Then
-            bd = True
+        If Not bGraphGenerated Then
+            bGraphGenerated = True
             GenerateGraph()
             ZGC_FillMeasurementTraces()
         End If
