@@ -261,7 +261,7 @@ Partial Public Class uc_MFUintScope
             Dim iSamples As Integer
             Dim iTime As Integer
             Dim strTimeValue As String
-            Dim iSelf_Value As Double
+            Dim dXAxisMax As Double
 
             If chk_ScopeAnalogChannel_1_Active.Checked = True Then
                 Dim myCurve As LineItem
@@ -386,7 +386,7 @@ Partial Public Class uc_MFUintScope
             ' The axis maximum is the sample-time number times 10, for example 200 for "20ms".
             ' With MajorStep set to Max / 10, that gives gridlines every 20.
             myPane.XAxis.Scale.Max = iTime
-            iSelf_Value = myPane.XAxis.Scale.Max
+            dXAxisMax = myPane.XAxis.Scale.Max
 
             ' "us" and "ms" must be tested before "s", because every unit text contains "s". A
             ' sample time with no unit leaves the default format and an empty unit suffix.
@@ -449,7 +449,7 @@ Partial Public Class uc_MFUintScope
 
             ' The slider is marked as changed when the trigger lies beyond the X axis maximum,
             ' where the marker cannot be seen.
-            If dblTriggerPosition > iSelf_Value Then
+            If dblTriggerPosition > dXAxisMax Then
                 tba_ScopeTriggerPositionSlider.BackColor = cColorBackChanged
             Else
                 tba_ScopeTriggerPositionSlider.BackColor = Color.FromArgb(255, 211, 225, 250)
