@@ -337,7 +337,7 @@ Partial Public Class uc_MFUintScope
     ''' writes need the device. The text is formatted first so the graph and the device both get the
     ''' formatted value.
     ''' </summary>
-    Private Sub tbo_ScopeTriggerLevel_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbo_ScopeTriggerLevel.Leave
+    Private Sub tbo_ScopeTriggerLevel_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbo_ScopeTriggerLevel.Leave
         Dim sChannelName As String = mod_Functions_StringRight(tbo_ScopeTriggerLevel.Name, tbo_ScopeTriggerLevel.Name.Length - 4)
         If bParentFormCompletelyLoaded And bUserControlCompletelyLoaded Then
             tbo_ScopeTriggerLevel.Text = mod_Strings_CheckAndFormatValue(tbo_ScopeTriggerLevel.Text, 11, -11, "The """ & sChannelName & """ value may not", "V", "0.00", sChannelName, False)

@@ -181,7 +181,7 @@ Partial Public Class uc_MFUintScope_4ch
         End If
     End Sub
 
-    Private Sub tbo_ScopeTriggerLevel_TextChanged(sender As Object, e As EventArgs) Handles tbo_ScopeTriggerLevel.Leave
+    Private Sub tbo_ScopeTriggerLevel_Leave(sender As Object, e As EventArgs) Handles tbo_ScopeTriggerLevel.Leave
         ' The name is built before the load check, so it is computed even when nothing else runs.
         Dim tbo_Name_Text As String = mod_Functions_StringRight(tbo_ScopeTriggerLevel.Name, tbo_ScopeTriggerLevel.Name.Length - "tbo_".Length)
         If bParentFormCompletelyLoaded And bUserControlCompletelyLoaded Then
