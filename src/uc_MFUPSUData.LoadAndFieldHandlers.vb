@@ -224,7 +224,7 @@ Partial Public Class uc_MFUPSUData
                 End If
             End If
             If bCheckAndFormat Then
-                tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, 20000, 0, "The " & sFieldName & " value must not", "ms", "0", sFieldName, False)
+                tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, cdMilliSecondsMaxValue, 0, "The " & sFieldName & " value must not", "ms", "0", sFieldName, False)
             End If
         End If
     End Sub
@@ -237,9 +237,9 @@ Partial Public Class uc_MFUPSUData
             ' Burden fields are in Ω, all others here in mΩ. Both use the range 0..20000 and are
             ' shown as whole numbers.
             If tbo.Name.Contains("Burden") Then
-                tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, 20000, 0, "The " & sFieldName & " value must not", "Ω", "0", sFieldName, False)
+                tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, cdResistorsMaxValue, 0, "The " & sFieldName & " value must not", "Ω", "0", sFieldName, False)
             Else
-                tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, 20000, 0, "The " & sFieldName & " value must not", "mΩ", "0", sFieldName, False)
+                tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, cdResistorsMaxValue, 0, "The " & sFieldName & " value must not", "mΩ", "0", sFieldName, False)
             End If
         End If
     End Sub
@@ -249,7 +249,7 @@ Partial Public Class uc_MFUPSUData
         If bParentFormCompletelyLoaded Then
             Dim tbo As TextBox = CType(sender, TextBox)
             Dim sFieldName As String = mod_Functions_StringRight(tbo.Name, tbo.Name.Length - 4)
-            tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, 20000, 0, "The " & sFieldName & " value must not", "mH", "0.0", sFieldName, False)
+            tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, ciInductanceMaxValue, 0, "The " & sFieldName & " value must not", "mH", "0.0", sFieldName, False)
         End If
     End Sub
 
@@ -258,7 +258,7 @@ Partial Public Class uc_MFUPSUData
         If bParentFormCompletelyLoaded Then
             Dim tbo As TextBox = CType(sender, TextBox)
             Dim sFieldName As String = mod_Functions_StringRight(tbo.Name, tbo.Name.Length - 4)
-            tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, 20000, 0, "The " & sFieldName & " value must not", "Hz", "0.0", sFieldName, False)
+            tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, ciHertzMaxValue, 0, "The " & sFieldName & " value must not", "Hz", "0.0", sFieldName, False)
         End If
     End Sub
 
@@ -267,7 +267,7 @@ Partial Public Class uc_MFUPSUData
         If bParentFormCompletelyLoaded Then
             Dim tbo As TextBox = CType(sender, TextBox)
             Dim sFieldName As String = mod_Functions_StringRight(tbo.Name, tbo.Name.Length - 4)
-            tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, 20000, 0, "The " & sFieldName & " value must not", "l/min", csStandardFormatForLiterPerMinute_0_00_, sFieldName, False)
+            tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, ciLitersPerMinuteMaxValue, 0, "The " & sFieldName & " value must not", "l/min", csStandardFormatForLiterPerMinute_0_00_, sFieldName, False)
         End If
     End Sub
 
