@@ -224,7 +224,7 @@ Partial Public Class uc_MFUPSUData
                 End If
             End If
             If bCheckAndFormat Then
-                tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, cdMilliSecondsMaxValue, 0, "The " & sFieldName & " value must not", "ms", "0", sFieldName, False)
+                tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, cdMilliSecondsMaxValue, 0, "The " & sFieldName & " value must not", "ms", csStandardFormatForTimesInMilliSeconds_0_, sFieldName, False)
             End If
         End If
     End Sub
@@ -237,9 +237,9 @@ Partial Public Class uc_MFUPSUData
             ' Burden fields are in Ω, all others here in mΩ. Both use the range 0..20000 and are
             ' shown as whole numbers.
             If tbo.Name.Contains("Burden") Then
-                tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, cdResistorsMaxValue, 0, "The " & sFieldName & " value must not", "Ω", "0", sFieldName, False)
+                tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, cdResistorsMaxValue, 0, "The " & sFieldName & " value must not", "Ω", csStandardFormatForResistors_0_, sFieldName, False)
             Else
-                tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, cdResistorsMaxValue, 0, "The " & sFieldName & " value must not", "mΩ", "0", sFieldName, False)
+                tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, cdResistorsMaxValue, 0, "The " & sFieldName & " value must not", "mΩ", csStandardFormatForResistors_0_, sFieldName, False)
             End If
         End If
     End Sub
@@ -249,7 +249,7 @@ Partial Public Class uc_MFUPSUData
         If bParentFormCompletelyLoaded Then
             Dim tbo As TextBox = CType(sender, TextBox)
             Dim sFieldName As String = mod_Functions_StringRight(tbo.Name, tbo.Name.Length - 4)
-            tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, ciInductanceMaxValue, 0, "The " & sFieldName & " value must not", "mH", "0.0", sFieldName, False)
+            tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, ciInductanceMaxValue, 0, "The " & sFieldName & " value must not", "mH", csStandardFormatForMilliHenry_0_0_, sFieldName, False)
         End If
     End Sub
 
@@ -258,7 +258,7 @@ Partial Public Class uc_MFUPSUData
         If bParentFormCompletelyLoaded Then
             Dim tbo As TextBox = CType(sender, TextBox)
             Dim sFieldName As String = mod_Functions_StringRight(tbo.Name, tbo.Name.Length - 4)
-            tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, ciHertzMaxValue, 0, "The " & sFieldName & " value must not", "Hz", "0.0", sFieldName, False)
+            tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, ciHertzMaxValue, 0, "The " & sFieldName & " value must not", "Hz", csStandardFormatForHertz_0_0_, sFieldName, False)
         End If
     End Sub
 
@@ -287,14 +287,14 @@ Partial Public Class uc_MFUPSUData
                 ProjectWideVariables.sCorrectionFactor_B = tbo_ActualValueBFactor.Text
             End If
             If tbo.Name = "tbo_TransducerRatio" Then
-                tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, 10000, 0, "The current value must not", "", "0", sFieldName, False)
+                tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, 10000, 0, "The current value must not", "", csStandardFormatForTransducorRatio_0_, sFieldName, False)
             ElseIf tbo.Name = "tbo_AccuracyBase" Then
                 ' AccuracyBase range is 0..999.
-                tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, 999, 0, "The " & mod_Functions_StringRight(tbo.Name, tbo.Name.Length - 4) & " value must not", "A", "0", sFieldName, False)
+                tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, 999, 0, "The " & mod_Functions_StringRight(tbo.Name, tbo.Name.Length - 4) & " value must not", "A", csStandardFormatForAccuracy_0_, sFieldName, False)
             ElseIf tbo.Name = "tbo_AccuracyExponent" Then
                 ' AccuracyExponent range is -9..9. The range 0..999 for the base and this range
                 ' together bound the accuracy term used in the deviation below.
-                tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, 9, -9, "The actual value B factor value must not", "", "0", sFieldName, False)
+                tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, 9, -9, "The actual value B factor value must not", "", csStandardFormatForAccuracy_0_, sFieldName, False)
             End If
             ' Recalculated after formatting, so the label matches the stored accuracy values.
             lbl_MaxControllerDeviationValue.Text = (mod_Convert_StringToDouble(tbo_ImaxPositive.Text) * (mod_Convert_StringToDouble(tbo_AccuracyBase.Text) * 10 ^ mod_Convert_StringToDouble(tbo_AccuracyExponent.Text)) * 1000).ToString(csStandardFormatForLiterPerMinute_0_00_) & "mA"
