@@ -2202,7 +2202,7 @@ Partial Class frm_MFU_7_2
         Me.PiControllerControl1.pdMaxVoltValue = 11.0R
         Me.PiControllerControl1.pdMinVoltValue = -11.0R
         Me.PiControllerControl1.pdUoMaxValue = 10.0R
-        Me.PiControllerControl1.pdUoMinValue = cdMinDACOffsetValue
+        Me.PiControllerControl1.pdUoMinValue = -10.0R
         Me.PiControllerControl1.pi_mco_P2EnCompInputSel_SelectedIndex = -1
         Me.PiControllerControl1.ps_mco_P2EnCompInputSel_SelectedItem = Nothing
         Me.PiControllerControl1.psControlName = "PI Controller 1 "
@@ -2233,7 +2233,7 @@ Partial Class frm_MFU_7_2
         Me.PiControllerControl2.pdMaxVoltValue = 11.0R
         Me.PiControllerControl2.pdMinVoltValue = -11.0R
         Me.PiControllerControl2.pdUoMaxValue = 10.0R
-        Me.PiControllerControl2.pdUoMinValue = cdMinDACOffsetValue
+        Me.PiControllerControl2.pdUoMinValue = -10.0R
         Me.PiControllerControl2.pi_mco_P2EnCompInputSel_SelectedIndex = -1
         Me.PiControllerControl2.ps_mco_P2EnCompInputSel_SelectedItem = Nothing
         Me.PiControllerControl2.psControlName = "PI Controller 2"
@@ -2258,7 +2258,7 @@ Partial Class frm_MFU_7_2
         Me.SlopeLimiterControl.pdThreshold_C = 0R
         Me.SlopeLimiterControl.pdThreshold_D = 0R
         Me.SlopeLimiterControl.pdUoMaxValue = 10R
-        Me.SlopeLimiterControl.pdUoMinValue = cdMinDACOffsetValue
+        Me.SlopeLimiterControl.pdUoMinValue = -10R
         Me.SlopeLimiterControl.piRiseTimeUnit_A = 0
         Me.SlopeLimiterControl.piRiseTimeUnit_B = 0
         Me.SlopeLimiterControl.piRiseTimeUnit_C = 0
@@ -2304,7 +2304,7 @@ Partial Class frm_MFU_7_2
         Me.mmc_Adder2.pdMaxVoltValue = 11.0R
         Me.mmc_Adder2.pdMinVoltValue = -11.0R
         Me.mmc_Adder2.pdUoMaxValue = 10.0R
-        Me.mmc_Adder2.pdUoMinValue = cdMinDACOffsetValue
+        Me.mmc_Adder2.pdUoMinValue = -10.0R
         Me.mmc_Adder2.psControlName = "Adder 2 Thresholds"
         Me.mmc_Adder2.psMaxValueLabelText = "Max. value"
         Me.mmc_Adder2.psMinValueLabelText = "Min. value"
@@ -2319,7 +2319,7 @@ Partial Class frm_MFU_7_2
         Me.mmc_Adder.pdMaxVoltValue = 11.0R
         Me.mmc_Adder.pdMinVoltValue = -11.0R
         Me.mmc_Adder.pdUoMaxValue = 10.0R
-        Me.mmc_Adder.pdUoMinValue = cdMinDACOffsetValue
+        Me.mmc_Adder.pdUoMinValue = -10.0R
         Me.mmc_Adder.psControlName = "Adder 1 Thresholds"
         Me.mmc_Adder.psMaxValueLabelText = "Max. value"
         Me.mmc_Adder.psMinValueLabelText = "Min. value"

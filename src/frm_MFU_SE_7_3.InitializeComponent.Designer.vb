@@ -1977,7 +1977,7 @@ Partial Class frm_MFU_SE_7_3
         Me.PiControllerControl1.pdMaxVoltValue = 11R
         Me.PiControllerControl1.pdMinVoltValue = -11R
         Me.PiControllerControl1.pdUoMaxValue = 10R
-        Me.PiControllerControl1.pdUoMinValue = cdMinDACOffsetValue
+        Me.PiControllerControl1.pdUoMinValue = -10R
         Me.PiControllerControl1.pi_mco_P2EnCompInputSel_SelectedIndex = -1
         Me.PiControllerControl1.ps_mco_P2EnCompInputSel_SelectedItem = Nothing
         Me.PiControllerControl1.psControlName = "PI Controller 1 "
@@ -2009,7 +2009,7 @@ Partial Class frm_MFU_SE_7_3
         Me.PiControllerControl2.pdMaxVoltValue = 11R
         Me.PiControllerControl2.pdMinVoltValue = -11R
         Me.PiControllerControl2.pdUoMaxValue = 10R
-        Me.PiControllerControl2.pdUoMinValue = cdMinDACOffsetValue
+        Me.PiControllerControl2.pdUoMinValue = -10R
         Me.PiControllerControl2.pi_mco_P2EnCompInputSel_SelectedIndex = -1
         Me.PiControllerControl2.ps_mco_P2EnCompInputSel_SelectedItem = Nothing
         Me.PiControllerControl2.psControlName = "PI Controller 2"
@@ -2035,7 +2035,7 @@ Partial Class frm_MFU_SE_7_3
         Me.SlopeLimiterControl_C1.pdThreshold_C = 0R
         Me.SlopeLimiterControl_C1.pdThreshold_D = 0R
         Me.SlopeLimiterControl_C1.pdUoMaxValue = 10R
-        Me.SlopeLimiterControl_C1.pdUoMinValue = cdMinDACOffsetValue
+        Me.SlopeLimiterControl_C1.pdUoMinValue = -10R
         Me.SlopeLimiterControl_C1.piRiseTimeUnit_A = 0
         Me.SlopeLimiterControl_C1.piRiseTimeUnit_B = 0
         Me.SlopeLimiterControl_C1.piRiseTimeUnit_C = 0
@@ -2052,7 +2052,7 @@ Partial Class frm_MFU_SE_7_3
         Me.mmc_Adder2.pdMaxVoltValue = 11R
         Me.mmc_Adder2.pdMinVoltValue = -11R
         Me.mmc_Adder2.pdUoMaxValue = 10R
-        Me.mmc_Adder2.pdUoMinValue = cdMinDACOffsetValue
+        Me.mmc_Adder2.pdUoMinValue = -10R
         Me.mmc_Adder2.psControlName = "Adder 2 Thresholds"
         Me.mmc_Adder2.psMaxValueLabelText = "Max. value"
         Me.mmc_Adder2.psMinValueLabelText = "Min. value"
@@ -2078,7 +2078,7 @@ Partial Class frm_MFU_SE_7_3
         Me.SlopeLimiterControl_C2.pdThreshold_C = 0R
         Me.SlopeLimiterControl_C2.pdThreshold_D = 0R
         Me.SlopeLimiterControl_C2.pdUoMaxValue = 10R
-        Me.SlopeLimiterControl_C2.pdUoMinValue = cdMinDACOffsetValue
+        Me.SlopeLimiterControl_C2.pdUoMinValue = -10R
         Me.SlopeLimiterControl_C2.piRiseTimeUnit_A = 0
         Me.SlopeLimiterControl_C2.piRiseTimeUnit_B = 0
         Me.SlopeLimiterControl_C2.piRiseTimeUnit_C = 0
@@ -2095,7 +2095,7 @@ Partial Class frm_MFU_SE_7_3
         Me.mmc_Adder.pdMaxVoltValue = 11R
         Me.mmc_Adder.pdMinVoltValue = -11R
         Me.mmc_Adder.pdUoMaxValue = 10R
-        Me.mmc_Adder.pdUoMinValue = cdMinDACOffsetValue
+        Me.mmc_Adder.pdUoMinValue = -10R
         Me.mmc_Adder.psControlName = "Adder 1 Thresholds"
         Me.mmc_Adder.psMaxValueLabelText = "Max. value"
         Me.mmc_Adder.psMinValueLabelText = "Min. value"
