@@ -271,7 +271,7 @@ Partial Class uc_MFUintScope_4ch
         Me.tba_Delta_I_AverrageValueSlider.Minimum = 1
         Me.tba_Delta_I_AverrageValueSlider.Name = "tba_Delta_I_AverrageValueSlider"
         Me.tba_Delta_I_AverrageValueSlider.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.tba_Delta_I_AverrageValueSlider.Size = New System.Drawing.Size(123, ciBitOffset)
+        Me.tba_Delta_I_AverrageValueSlider.Size = New System.Drawing.Size(123, 20)
         Me.tba_Delta_I_AverrageValueSlider.TabIndex = 8
         Me.tba_Delta_I_AverrageValueSlider.TickFrequency = 10
         Me.tba_Delta_I_AverrageValueSlider.Value = 1
@@ -446,7 +446,7 @@ Partial Class uc_MFUintScope_4ch
         '
         Me.tbo_ScopeDigitalChannel_4_Offset.Location = New System.Drawing.Point(872, 305)
         Me.tbo_ScopeDigitalChannel_4_Offset.Name = "tbo_ScopeDigitalChannel_4_Offset"
-        Me.tbo_ScopeDigitalChannel_4_Offset.Size = New System.Drawing.Size(37, ciBitOffset)
+        Me.tbo_ScopeDigitalChannel_4_Offset.Size = New System.Drawing.Size(37, 20)
         Me.tbo_ScopeDigitalChannel_4_Offset.TabIndex = 379
         Me.tbo_ScopeDigitalChannel_4_Offset.Text = "-14,0"
         Me.tbo_ScopeDigitalChannel_4_Offset.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -455,7 +455,7 @@ Partial Class uc_MFUintScope_4ch
         '
         Me.tbo_ScopeDigitalChannel_3_Offset.Location = New System.Drawing.Point(872, 282)
         Me.tbo_ScopeDigitalChannel_3_Offset.Name = "tbo_ScopeDigitalChannel_3_Offset"
-        Me.tbo_ScopeDigitalChannel_3_Offset.Size = New System.Drawing.Size(37, ciBitOffset)
+        Me.tbo_ScopeDigitalChannel_3_Offset.Size = New System.Drawing.Size(37, 20)
         Me.tbo_ScopeDigitalChannel_3_Offset.TabIndex = 381
         Me.tbo_ScopeDigitalChannel_3_Offset.Text = "-13,0"
         Me.tbo_ScopeDigitalChannel_3_Offset.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -464,7 +464,7 @@ Partial Class uc_MFUintScope_4ch
         '
         Me.tbo_ScopeDigitalChannel_2_Offset.Location = New System.Drawing.Point(872, 259)
         Me.tbo_ScopeDigitalChannel_2_Offset.Name = "tbo_ScopeDigitalChannel_2_Offset"
-        Me.tbo_ScopeDigitalChannel_2_Offset.Size = New System.Drawing.Size(37, ciBitOffset)
+        Me.tbo_ScopeDigitalChannel_2_Offset.Size = New System.Drawing.Size(37, 20)
         Me.tbo_ScopeDigitalChannel_2_Offset.TabIndex = 377
         Me.tbo_ScopeDigitalChannel_2_Offset.Text = "-12,0"
         Me.tbo_ScopeDigitalChannel_2_Offset.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -473,7 +473,7 @@ Partial Class uc_MFUintScope_4ch
         '
         Me.tbo_ScopeAnalogChannel_4_Offset.Location = New System.Drawing.Point(872, 83)
         Me.tbo_ScopeAnalogChannel_4_Offset.Name = "tbo_ScopeAnalogChannel_4_Offset"
-        Me.tbo_ScopeAnalogChannel_4_Offset.Size = New System.Drawing.Size(37, ciBitOffset)
+        Me.tbo_ScopeAnalogChannel_4_Offset.Size = New System.Drawing.Size(37, 20)
         Me.tbo_ScopeAnalogChannel_4_Offset.TabIndex = 7
         Me.tbo_ScopeAnalogChannel_4_Offset.Text = "0,0"
         Me.tbo_ScopeAnalogChannel_4_Offset.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -482,7 +482,7 @@ Partial Class uc_MFUintScope_4ch
         '
         Me.tbo_ScopeAnalogChannel_3_Offset.Location = New System.Drawing.Point(872, 60)
         Me.tbo_ScopeAnalogChannel_3_Offset.Name = "tbo_ScopeAnalogChannel_3_Offset"
-        Me.tbo_ScopeAnalogChannel_3_Offset.Size = New System.Drawing.Size(37, ciBitOffset)
+        Me.tbo_ScopeAnalogChannel_3_Offset.Size = New System.Drawing.Size(37, 20)
         Me.tbo_ScopeAnalogChannel_3_Offset.TabIndex = 5
         Me.tbo_ScopeAnalogChannel_3_Offset.Text = "0,0"
         Me.tbo_ScopeAnalogChannel_3_Offset.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -491,7 +491,7 @@ Partial Class uc_MFUintScope_4ch
         '
         Me.tbo_ScopeAnalogChannel_2_Offset.Location = New System.Drawing.Point(872, 37)
         Me.tbo_ScopeAnalogChannel_2_Offset.Name = "tbo_ScopeAnalogChannel_2_Offset"
-        Me.tbo_ScopeAnalogChannel_2_Offset.Size = New System.Drawing.Size(37, ciBitOffset)
+        Me.tbo_ScopeAnalogChannel_2_Offset.Size = New System.Drawing.Size(37, 20)
         Me.tbo_ScopeAnalogChannel_2_Offset.TabIndex = 3
         Me.tbo_ScopeAnalogChannel_2_Offset.Text = "0,0"
         Me.tbo_ScopeAnalogChannel_2_Offset.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -500,7 +500,7 @@ Partial Class uc_MFUintScope_4ch
         '
         Me.tbo_ScopeDigitalChannel_1_Offset.Location = New System.Drawing.Point(872, 236)
         Me.tbo_ScopeDigitalChannel_1_Offset.Name = "tbo_ScopeDigitalChannel_1_Offset"
-        Me.tbo_ScopeDigitalChannel_1_Offset.Size = New System.Drawing.Size(37, ciBitOffset)
+        Me.tbo_ScopeDigitalChannel_1_Offset.Size = New System.Drawing.Size(37, 20)
         Me.tbo_ScopeDigitalChannel_1_Offset.TabIndex = 382
         Me.tbo_ScopeDigitalChannel_1_Offset.Text = "-11,0"
         Me.tbo_ScopeDigitalChannel_1_Offset.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -509,7 +509,7 @@ Partial Class uc_MFUintScope_4ch
         '
         Me.tbo_ScopeAnalogChannel_1_Offset.Location = New System.Drawing.Point(872, 14)
         Me.tbo_ScopeAnalogChannel_1_Offset.Name = "tbo_ScopeAnalogChannel_1_Offset"
-        Me.tbo_ScopeAnalogChannel_1_Offset.Size = New System.Drawing.Size(37, ciBitOffset)
+        Me.tbo_ScopeAnalogChannel_1_Offset.Size = New System.Drawing.Size(37, 20)
         Me.tbo_ScopeAnalogChannel_1_Offset.TabIndex = 1
         Me.tbo_ScopeAnalogChannel_1_Offset.Text = "0,0"
         Me.tbo_ScopeAnalogChannel_1_Offset.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -531,7 +531,7 @@ Partial Class uc_MFUintScope_4ch
         Me.tba_ScopeTriggerPositionSlider.Maximum = 499
         Me.tba_ScopeTriggerPositionSlider.Name = "tba_ScopeTriggerPositionSlider"
         Me.tba_ScopeTriggerPositionSlider.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.tba_ScopeTriggerPositionSlider.Size = New System.Drawing.Size(179, ciBitOffset)
+        Me.tba_ScopeTriggerPositionSlider.Size = New System.Drawing.Size(179, 20)
         Me.tba_ScopeTriggerPositionSlider.SmallChange = 10
         Me.tba_ScopeTriggerPositionSlider.TabIndex = 14
         Me.tba_ScopeTriggerPositionSlider.TickFrequency = 50
@@ -616,7 +616,7 @@ Partial Class uc_MFUintScope_4ch
         '
         Me.tbo_ScopeTriggerLevel.Location = New System.Drawing.Point(928, 392)
         Me.tbo_ScopeTriggerLevel.Name = "tbo_ScopeTriggerLevel"
-        Me.tbo_ScopeTriggerLevel.Size = New System.Drawing.Size(106, ciBitOffset)
+        Me.tbo_ScopeTriggerLevel.Size = New System.Drawing.Size(106, 20)
         Me.tbo_ScopeTriggerLevel.TabIndex = 12
         Me.tbo_ScopeTriggerLevel.Text = "0,0"
         Me.tbo_ScopeTriggerLevel.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -839,7 +839,7 @@ Partial Class uc_MFUintScope_4ch
         Me.lbl_CH1_Selected.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbl_CH1_Selected.Location = New System.Drawing.Point(927, 14)
         Me.lbl_CH1_Selected.Name = "lbl_CH1_Selected"
-        Me.lbl_CH1_Selected.Size = New System.Drawing.Size(124, ciBitOffset)
+        Me.lbl_CH1_Selected.Size = New System.Drawing.Size(124, 20)
         Me.lbl_CH1_Selected.TabIndex = 424
         Me.lbl_CH1_Selected.Text = "- - -"
         Me.lbl_CH1_Selected.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -851,7 +851,7 @@ Partial Class uc_MFUintScope_4ch
         Me.lbl_CH2_Selected.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbl_CH2_Selected.Location = New System.Drawing.Point(927, 37)
         Me.lbl_CH2_Selected.Name = "lbl_CH2_Selected"
-        Me.lbl_CH2_Selected.Size = New System.Drawing.Size(124, ciBitOffset)
+        Me.lbl_CH2_Selected.Size = New System.Drawing.Size(124, 20)
         Me.lbl_CH2_Selected.TabIndex = 425
         Me.lbl_CH2_Selected.Text = "- - -"
         Me.lbl_CH2_Selected.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -863,7 +863,7 @@ Partial Class uc_MFUintScope_4ch
         Me.lbl_CH4_Selected.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbl_CH4_Selected.Location = New System.Drawing.Point(927, 83)
         Me.lbl_CH4_Selected.Name = "lbl_CH4_Selected"
-        Me.lbl_CH4_Selected.Size = New System.Drawing.Size(124, ciBitOffset)
+        Me.lbl_CH4_Selected.Size = New System.Drawing.Size(124, 20)
         Me.lbl_CH4_Selected.TabIndex = 427
         Me.lbl_CH4_Selected.Text = "- - -"
         Me.lbl_CH4_Selected.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -875,7 +875,7 @@ Partial Class uc_MFUintScope_4ch
         Me.lbl_CH3_Selected.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbl_CH3_Selected.Location = New System.Drawing.Point(927, 60)
         Me.lbl_CH3_Selected.Name = "lbl_CH3_Selected"
-        Me.lbl_CH3_Selected.Size = New System.Drawing.Size(124, ciBitOffset)
+        Me.lbl_CH3_Selected.Size = New System.Drawing.Size(124, 20)
         Me.lbl_CH3_Selected.TabIndex = 426
         Me.lbl_CH3_Selected.Text = "- - -"
         Me.lbl_CH3_Selected.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
