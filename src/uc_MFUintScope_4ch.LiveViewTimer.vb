@@ -92,8 +92,7 @@ Partial Public Class uc_MFUintScope_4ch
                             Select Case iScopeState
                                 Case 0
                                     MyOwnProgressBar.Text = "Scope started"
-                                    ' Progress 20 comes from ciBitOffset.
-                                    iProgressBarValue = ciBitOffset
+                                    iProgressBarValue = 20
 
                                     iScopeState = 1
 
