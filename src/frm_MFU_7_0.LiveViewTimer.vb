@@ -129,10 +129,9 @@ Partial Friend Class frm_MFU_7_0
                             ModulePowerPad2.Text = (Format(FriendClass_dModulePowerPad2, "0.00")) & "V"
 
 
-                            ' There is no minimum constant for the 1.2 V rail; the literal 1 is
-                            ' its lower limit. As in the other calls, the arguments are value,
-                            ' upper limit, lower limit, then the two colors.
-                            lbl_ModuleDigitalPowerPos1_2V.BackColor = mod_Functions_CheckValueSetColor(FriendClass_dModuleDigitalPowerPos1_2V, cdMaxModuleDigitalPowerPos1_2V, 1, _
+                            ' As in the other calls, the arguments are value, upper limit, lower
+                            ' limit, then the two colors.
+                            lbl_ModuleDigitalPowerPos1_2V.BackColor = mod_Functions_CheckValueSetColor(FriendClass_dModuleDigitalPowerPos1_2V, cdMaxModuleDigitalPowerPos1_2V, cdMinModuleDigitalPowerPos1_2V, _
                                                           ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
                             lbl_ModuleDigitalPowerPos2_5V.BackColor = mod_Functions_CheckValueSetColor(FriendClass_dModuleDigitalPowerPos2_5V, cdMaxModuleDigitalPowerPos2_5V, cdMinModuleDigitalPowerPos2_5V, _
                                                           ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)

@@ -87,7 +87,7 @@ Partial Friend Class frm_MFU_SE_7_1
                         ModulePowerPad2.Text = Format(FriendClass_dModulePowerPad2, "0.00") & "V"
 
                         'maximum check
-                        lbl_ModuleDigitalPowerPos1_2V.BackColor = mod_Functions_CheckValueSetColor(FriendClass_dModuleDigitalPowerPos1_2V, cdMaxModuleDigitalPowerPos1_2V, 1, _
+                        lbl_ModuleDigitalPowerPos1_2V.BackColor = mod_Functions_CheckValueSetColor(FriendClass_dModuleDigitalPowerPos1_2V, cdMaxModuleDigitalPowerPos1_2V, cdMinModuleDigitalPowerPos1_2V, _
                                                                                                     mod_Constants.ProjectWideConstants.cColorLightCoral, mod_Constants.ProjectWideConstants.cColorLightGreen)
                         ' Arguments are the value, then the upper limit, then the lower limit,
                         ' then the colour for out of range and the colour for in range, matching
