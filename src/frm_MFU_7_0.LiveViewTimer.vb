@@ -154,13 +154,12 @@ Partial Friend Class frm_MFU_7_0
                             lbl_RegulatorTemperatureValue.Text = Format(FriendClass_dRegulatorTemperatureValue, "00") & "°C"
 
 
-                            ' All three temperatures share the literal limits 50 as upper and 10
-                            ' as lower.
-                            lbl_EnvironmentTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(FriendClass_dEnvirementTemperatureValue, 50, 10, _
+                            ' All three temperatures share the limits 50 as upper and 10 as lower.
+                            lbl_EnvironmentTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(FriendClass_dEnvirementTemperatureValue, cdMaxEnvironmentTemperatureValue, cdMinEnvirementTemperatureValue, _
                                                                                ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
-                            lbl_DCDCConverterTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(FriendClass_dDCDCConverterTemperatureValue, 50, 10, _
+                            lbl_DCDCConverterTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(FriendClass_dDCDCConverterTemperatureValue, cdMaxDCDCConverterTemperatureValue, cdMinDCDCConverterTemperatureValue, _
                                                                               ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
-                            lbl_RegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(FriendClass_dRegulatorTemperatureValue, 50, 10, _
+                            lbl_RegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(FriendClass_dRegulatorTemperatureValue, cdMaxRegulatorTemperatureValue, cdMinRegulatorTemperatureValue, _
                                                                               ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         Else

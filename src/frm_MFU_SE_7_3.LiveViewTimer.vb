@@ -103,9 +103,9 @@ Partial Friend Class frm_MFU_SE_7_3
                             Me.lbl_RegulatorTemperatureValue.Text = Format(Me.FriendClass_dRegulatorTemperatureValue, "00") + "°C"
 
                             ' Error handling: check the range of these values. Assumption: 10 - 50 are in range
-                            Me.lbl_EnvironmentTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(Me.FriendClass_dEnvirementTemperatureValue, 50, 10, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
-                            Me.lbl_DCDCConverterTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(Me.FriendClass_dDCDCConverterTemperatureValue, 50, 10, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
-                            Me.lbl_RegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(Me.FriendClass_dRegulatorTemperatureValue, 50, 10, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                            Me.lbl_EnvironmentTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(Me.FriendClass_dEnvirementTemperatureValue, cdMaxEnvironmentTemperatureValue, cdMinEnvirementTemperatureValue, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                            Me.lbl_DCDCConverterTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(Me.FriendClass_dDCDCConverterTemperatureValue, cdMaxDCDCConverterTemperatureValue, cdMinDCDCConverterTemperatureValue, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                            Me.lbl_RegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(Me.FriendClass_dRegulatorTemperatureValue, cdMaxRegulatorTemperatureValue, cdMinRegulatorTemperatureValue, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         Else
                             ' This placeholder text and the grey background below mark values as

@@ -77,9 +77,9 @@ Partial Friend Class frm_MFU_SE_7_4
 
                                 ' All three temperatures share the same literal band of 10 to 50
                                 ' °C.
-                                .lbl_EnvironmentTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(FriendClass_dEnvirementTemperatureValue, 50, 10, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
-                                .lbl_DCDCConverterTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(FriendClass_dDCDCConverterTemperatureValue, 50, 10, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
-                                .lbl_RegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(FriendClass_dRegulatorTemperatureValue, 50, 10, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                                .lbl_EnvironmentTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(FriendClass_dEnvirementTemperatureValue, cdMaxEnvironmentTemperatureValue, cdMinEnvirementTemperatureValue, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                                .lbl_DCDCConverterTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(FriendClass_dDCDCConverterTemperatureValue, cdMaxDCDCConverterTemperatureValue, cdMinDCDCConverterTemperatureValue, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                                .lbl_RegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(FriendClass_dRegulatorTemperatureValue, cdMaxRegulatorTemperatureValue, cdMinRegulatorTemperatureValue, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
                             Else
                                 ' This branch runs on every polling tick while the device is
                                 ' closed, a file is loading or live view is off. The labels
