@@ -176,7 +176,7 @@ Partial Friend Class frm_MFU_7_0
         If bFormCompletelyLoaded Then
             ' Offsets are limited to cdMinDACOffsetValue through 10, that is -10 to 10, shown with
             ' four decimals.
-            TextboxModule.Text = mod_Strings_CheckAndFormatValue(TextboxModule.Text, 10, cdMinDACOffsetValue, _
+            TextboxModule.Text = mod_Strings_CheckAndFormatValue(TextboxModule.Text, cdMaxDACOffsetValue, cdMinDACOffsetValue, _
                         "The " & sDACOffset & " value must not", "", "0.0000", "DAC " & sDACOffset, False)
         End If
     End Sub

@@ -184,7 +184,7 @@ Partial Friend Class frm_MFU_7_1
 
         ' The offset is limited to the range -10.0 to +10.0. The upper bound is written as a
         ' literal here instead of a constant.
-        If bFormCompletelyLoaded Then tbo_DACx_Offset_Name.Text = mod_Strings_CheckAndFormatValue(tbo_DACx_Offset_Name.Text, 10.0, cdMinDACOffsetValue, _
+        If bFormCompletelyLoaded Then tbo_DACx_Offset_Name.Text = mod_Strings_CheckAndFormatValue(tbo_DACx_Offset_Name.Text, cdMaxDACOffsetValue, cdMinDACOffsetValue, _
                                           "The " & sName & " value must not", "", "0.0000", "DAC " & sName, False)
     End Sub
 

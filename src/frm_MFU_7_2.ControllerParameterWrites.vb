@@ -230,7 +230,7 @@ Partial Class frm_MFU_7_2
         Dim strOffsetName As String = Microsoft.VisualBasic.Right(objTextBox.Name, Len(objTextBox.Name) - 4)
         If bFormCompletelyLoaded = True Then _
             objTextBox.Text = mod_Strings_CheckAndFormatValue(objTextBox.Text, _
-                                                              10.0, cdMinDACOffsetValue, _
+                                                              cdMaxDACOffsetValue, cdMinDACOffsetValue, _
                                                               "The " & strOffsetName & " value must not", _
                                                               "", "0.0000", "DAC " & strOffsetName, _
             False)

@@ -198,7 +198,7 @@ Partial Class frm_MFU_SE_7_0
 
         If bFormCompletelyLoaded Then
             ' Offset is kept between -10 and 10 and shown with four decimals.
-            txtDACOffset.Text = mod_Strings.mod_Strings_CheckAndFormatValue(txtDACOffset.Text, 10.0#, cdMinDACOffsetValue, "The " & sName & " value must not", "", "0.0000", "DAC " & sName, False)
+            txtDACOffset.Text = mod_Strings.mod_Strings_CheckAndFormatValue(txtDACOffset.Text, cdMaxDACOffsetValue, cdMinDACOffsetValue, "The " & sName & " value must not", "", "0.0000", "DAC " & sName, False)
         End If
     End Sub
 

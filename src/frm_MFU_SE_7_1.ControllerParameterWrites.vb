@@ -235,7 +235,7 @@ Partial Friend Class frm_MFU_SE_7_1
 
         If bFormCompletelyLoaded Then
             ' Offset is limited to cdMinDACOffsetValue through 10.0 and shown with four decimals.
-            p_txtOffset.Text = mod_Strings_CheckAndFormatValue(p_txtOffset.Text, 10.0#, cdMinDACOffsetValue, "The " & psNameOfOffsetEntry & " value must not", "", "0.0000", "DAC " & psNameOfOffsetEntry, False)
+            p_txtOffset.Text = mod_Strings_CheckAndFormatValue(p_txtOffset.Text, cdMaxDACOffsetValue, cdMinDACOffsetValue, "The " & psNameOfOffsetEntry & " value must not", "", "0.0000", "DAC " & psNameOfOffsetEntry, False)
         End If
 
     End Sub

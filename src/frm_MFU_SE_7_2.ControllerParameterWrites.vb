@@ -210,7 +210,7 @@ Partial Friend Class frm_MFU_SE_7_2
         Dim txt As String = Microsoft.VisualBasic.Right(lTextBox.Name, Len(lTextBox.Name) - 4)
 
         If bFormCompletelyLoaded Then
-            lTextBox.Text = mod_Strings_CheckAndFormatValue(lTextBox.Text, 10.0, cdMinDACOffsetValue, "The " & txt & " value must not", _
+            lTextBox.Text = mod_Strings_CheckAndFormatValue(lTextBox.Text, cdMaxDACOffsetValue, cdMinDACOffsetValue, "The " & txt & " value must not", _
                                                             "", "0.0000", "DAC " & txt, False)
         End If
     End Sub

@@ -400,7 +400,7 @@ Partial Class frm_MFU_SE_7_3
         'Check the entered value
         If bFormCompletelyLoaded Then
             ' The accepted offset range is -10 to +10, shown with four decimals.
-            tbo_SenderTextBox.Text = mod_Strings_CheckAndFormatValue(tbo_SenderTextBox.Text, cdMinDACOffsetValue * (-1), cdMinDACOffsetValue, "The " & strValueName & " value must not", "", "0.0000", "DAC " & strValueName, False)
+            tbo_SenderTextBox.Text = mod_Strings_CheckAndFormatValue(tbo_SenderTextBox.Text, cdMaxDACOffsetValue, cdMinDACOffsetValue, "The " & strValueName & " value must not", "", "0.0000", "DAC " & strValueName, False)
         End If
     End Sub
 

@@ -265,7 +265,7 @@ Partial Class frm_MFU_SE_7_4
         If (bFormCompletelyLoaded = True) Then
             ' Offsets range from cdMinDACOffsetValue (-10.0) to 10.0, with the upper bound written
             ' inline.
-            t_TBox.Text = mod_Strings_CheckAndFormatValue(t_TBox.Text, 10.0, cdMinDACOffsetValue, "The " & sAnalogChannel & " value must not", "", "0.0000", "DAC " & sAnalogChannel, False)
+            t_TBox.Text = mod_Strings_CheckAndFormatValue(t_TBox.Text, cdMaxDACOffsetValue, cdMinDACOffsetValue, "The " & sAnalogChannel & " value must not", "", "0.0000", "DAC " & sAnalogChannel, False)
         End If
     End Sub
 

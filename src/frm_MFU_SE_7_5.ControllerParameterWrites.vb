@@ -335,7 +335,7 @@ Partial Friend Class frm_MFU_SE_7_5
         If bFormCompletelyLoaded = True Then
             ' Offsets use 10 as the upper limit and cdMinDACOffsetValue as the lower one, shown
             ' with four decimals.
-            txt.Text = mod_Strings_CheckAndFormatValue(txt.Text, 10, cdMinDACOffsetValue, "The " & s & " value must not", "", "0.0000", "DAC " & s, False)
+            txt.Text = mod_Strings_CheckAndFormatValue(txt.Text, cdMaxDACOffsetValue, cdMinDACOffsetValue, "The " & s & " value must not", "", "0.0000", "DAC " & s, False)
         End If
     End Sub
     Private Sub MuxControlDACx_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles MuxControlDAC3.Leave, MuxControlDAC2.Leave, MuxControlDAC4.Leave, MuxControlDAC1.Leave
@@ -583,10 +583,10 @@ Partial Friend Class frm_MFU_SE_7_5
     ''' hold at least eight items, otherwise Item throws.
     ''' </summary>
     Private Sub evtFormConvenientDACSettingValueChanged(sender As Object, e As ConvenientDACSettingArgs) Handles frm_ConvenientDACSetting_evts.evtConvenientDACSettingValueChanged
-        tbo_DACOffset_1.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(0), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACOffset_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(1), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACOffset_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(2), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACOffset_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(3), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACOffset_1.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(0), cdMaxDACOffsetValue, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACOffset_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(1), cdMaxDACOffsetValue, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACOffset_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(2), cdMaxDACOffsetValue, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACOffset_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(3), cdMaxDACOffsetValue, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
         tbo_DACGain_1.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(4), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
         tbo_DACGain_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(5), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
         tbo_DACGain_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(6), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)

@@ -240,7 +240,7 @@ Partial Friend Class frm_MFU_SE_7_6
 
         ' Offsets are limited to cdMinDACOffsetValue up to 10.
         If bFormCompletelyLoaded Then tmp_textBox.Text = mod_Strings_CheckAndFormatValue(tmp_textBox.Text, _
-                                                                                         10, cdMinDACOffsetValue, "The " & tmp_TextBoxText & " value must not", _
+                                                                                         cdMaxDACOffsetValue, cdMinDACOffsetValue, "The " & tmp_TextBoxText & " value must not", _
                                                                                          "", "0.0000", "DAC " & tmp_TextBoxText, False)
     End Sub
 
@@ -449,10 +449,10 @@ Partial Friend Class frm_MFU_SE_7_6
 
         ' Indexes 0 to 3 are the offsets and 4 to 7 the gains, each ordered DAC1 to DAC4, the same
         ' order as the list filled when the form opens. The event list needs all 8 entries.
-        tbo_DACOffset_1.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(0), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACOffset_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(1), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACOffset_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(2), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACOffset_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(3), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACOffset_1.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(0), cdMaxDACOffsetValue, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACOffset_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(1), cdMaxDACOffsetValue, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACOffset_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(2), cdMaxDACOffsetValue, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACOffset_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(3), cdMaxDACOffsetValue, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
         tbo_DACGain_1.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(4), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
         tbo_DACGain_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(5), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
         tbo_DACGain_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(6), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
