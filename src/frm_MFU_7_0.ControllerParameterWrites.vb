@@ -165,7 +165,7 @@ Partial Friend Class frm_MFU_7_0
         Dim sDACGain As String = Microsoft.VisualBasic.Right(TextboxModule.Name, Len(TextboxModule.Name) - 4)
         If bFormCompletelyLoaded Then
             ' Allowed range is 0 to cdMaxDACGainValue, shown with four decimals.
-            TextboxModule.Text = mod_Strings_CheckAndFormatValue(TextboxModule.Text, cdMaxDACGainValue, 0, _
+            TextboxModule.Text = mod_Strings_CheckAndFormatValue(TextboxModule.Text, cdMaxDACGainValue, cdMinDACGainValue, _
                     "The " & sDACGain & " value must not", "", "0.0000", "DAC " & sDACGain, False)
         End If
     End Sub

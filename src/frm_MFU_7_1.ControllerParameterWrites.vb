@@ -170,7 +170,7 @@ Partial Friend Class frm_MFU_7_1
 
         ' The check runs only once the form has finished loading. The gain is limited to the range
         ' 0.0 to 1.9 and reformatted with four decimals.
-        If bFormCompletelyLoaded Then tbo_DACx_Gain_Name.Text = mod_Strings_CheckAndFormatValue(tbo_DACx_Gain_Name.Text, cdMaxDACGainValue, 0.0, _
+        If bFormCompletelyLoaded Then tbo_DACx_Gain_Name.Text = mod_Strings_CheckAndFormatValue(tbo_DACx_Gain_Name.Text, cdMaxDACGainValue, cdMinDACGainValue, _
                                           "The " & sName & " value must not", "", "0.0000", "DAC " & sName, False)
     End Sub
 

@@ -216,7 +216,7 @@ Partial Class frm_MFU_7_2
         ' while the form is being filled.
         If bFormCompletelyLoaded = True Then _
             objTextBox.Text = mod_Strings_CheckAndFormatValue(objTextBox.Text, _
-                                                              cdMaxDACGainValue, 0, _
+                                                              cdMaxDACGainValue, cdMinDACGainValue, _
                                                               "The " & strGainName & " value must not", _
                                                               "", "0.0000", "DAC " & strGainName, _
             False)

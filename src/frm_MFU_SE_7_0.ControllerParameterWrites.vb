@@ -184,7 +184,7 @@ Partial Class frm_MFU_SE_7_0
 
         If bFormCompletelyLoaded Then
             ' Gain is kept between 0 and 1.9 and shown with four decimals.
-            txtDACGain.Text = mod_Strings.mod_Strings_CheckAndFormatValue(txtDACGain.Text, cdMaxDACGainValue, 0, "The " & sName & " value must not", "", "0.0000", "DAC " & sName, False)
+            txtDACGain.Text = mod_Strings.mod_Strings_CheckAndFormatValue(txtDACGain.Text, cdMaxDACGainValue, cdMinDACGainValue, "The " & sName & " value must not", "", "0.0000", "DAC " & sName, False)
         End If
     End Sub
 

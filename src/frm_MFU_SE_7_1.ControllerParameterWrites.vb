@@ -223,7 +223,7 @@ Partial Friend Class frm_MFU_SE_7_1
         ' it is.
         If bFormCompletelyLoaded Then
             ' Gain is limited to 0 through cdMaxDACGainValue and shown with four decimals.
-            p_txtGain.Text = mod_Strings_CheckAndFormatValue(p_txtGain.Text, cdMaxDACGainValue, 0#, "The " & psNameOfGainEntry & " value must not", "", "0.0000", "DAC " & psNameOfGainEntry, False)
+            p_txtGain.Text = mod_Strings_CheckAndFormatValue(p_txtGain.Text, cdMaxDACGainValue, cdMinDACGainValue, "The " & psNameOfGainEntry & " value must not", "", "0.0000", "DAC " & psNameOfGainEntry, False)
         End If
 
     End Sub

@@ -193,7 +193,7 @@ Partial Friend Class frm_MFU_SE_7_2
         ' Skipped while the form loads, so values filled in during loading are not checked or
         ' reformatted.
         If bFormCompletelyLoaded Then
-            lTextBox.Text = mod_Strings_CheckAndFormatValue(lTextBox.Text, cdMaxDACGainValue, 0.0, "The " & txt & " value must not", _
+            lTextBox.Text = mod_Strings_CheckAndFormatValue(lTextBox.Text, cdMaxDACGainValue, cdMinDACGainValue, "The " & txt & " value must not", _
                                                             "", "0.0000", "DAC " & txt, False)
         End If
     End Sub

@@ -372,7 +372,7 @@ Partial Class frm_MFU_SE_7_3
         If bFormCompletelyLoaded Then
             ' The accepted gain range is 0 to 1.9, shown with four decimals. This keeps the
             ' 2^22-scaled FSP111 gain within its six hex digits.
-            tbo_SenderTextBox.Text = mod_Strings_CheckAndFormatValue(tbo_SenderTextBox.Text, cdMaxDACGainValue, 0, "The " & strValueName & " value must not", "", "0.0000", "DAC " & strValueName, False)
+            tbo_SenderTextBox.Text = mod_Strings_CheckAndFormatValue(tbo_SenderTextBox.Text, cdMaxDACGainValue, cdMinDACGainValue, "The " & strValueName & " value must not", "", "0.0000", "DAC " & strValueName, False)
         End If
     End Sub
 

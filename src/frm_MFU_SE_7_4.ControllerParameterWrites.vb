@@ -246,7 +246,7 @@ Partial Class frm_MFU_SE_7_4
         ' Nothing is checked or reformatted until bFormCompletelyLoaded is True.
         If (bFormCompletelyLoaded = True) Then
             ' The accepted range is 0.0 to cdMaxDACGainValue (1.9), shown with four decimals.
-            t_TBox.Text = mod_Strings_CheckAndFormatValue(t_TBox.Text, cdMaxDACGainValue, 0.0, "The " & sAnalogChannel & " value must not", "", "0.0000", "DAC " & sAnalogChannel, False)
+            t_TBox.Text = mod_Strings_CheckAndFormatValue(t_TBox.Text, cdMaxDACGainValue, cdMinDACGainValue, "The " & sAnalogChannel & " value must not", "", "0.0000", "DAC " & sAnalogChannel, False)
         End If
     End Sub
 

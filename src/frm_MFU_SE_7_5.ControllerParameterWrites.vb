@@ -322,7 +322,7 @@ Partial Friend Class frm_MFU_SE_7_5
         s = mod_Functions_StringRight(txt.Name, txt.Name.Length - 4)
         ' Leave events raised before the form has finished loading leave the text as it is.
         If bFormCompletelyLoaded = True Then
-            txt.Text = mod_Strings_CheckAndFormatValue(txt.Text, cdMaxDACGainValue, 0, "The " & s & " value must not", "", "0.0000", "DAC " & s, False)
+            txt.Text = mod_Strings_CheckAndFormatValue(txt.Text, cdMaxDACGainValue, cdMinDACGainValue, "The " & s & " value must not", "", "0.0000", "DAC " & s, False)
         End If
 
     End Sub
@@ -587,10 +587,10 @@ Partial Friend Class frm_MFU_SE_7_5
         tbo_DACOffset_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(1), cdMaxDACOffsetValue, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
         tbo_DACOffset_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(2), cdMaxDACOffsetValue, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
         tbo_DACOffset_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(3), cdMaxDACOffsetValue, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACGain_1.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(4), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
-        tbo_DACGain_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(5), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
-        tbo_DACGain_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(6), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
-        tbo_DACGain_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(7), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
+        tbo_DACGain_1.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(4), cdMaxDACGainValue, cdMinDACGainValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACGain_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(5), cdMaxDACGainValue, cdMinDACGainValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACGain_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(6), cdMaxDACGainValue, cdMinDACGainValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACGain_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains.Item(7), cdMaxDACGainValue, cdMinDACGainValue, "", "", "0.0000", "Value check failed", False)
 
         SendMFUFSP110_DACMuxSelection_And_TFTFSPxxx_DACOffsetAndGAIN(True)
     End Sub
