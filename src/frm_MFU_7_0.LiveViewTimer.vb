@@ -64,7 +64,7 @@ Partial Friend Class frm_MFU_7_0
         '   If the read process on the tabpage is not finished, the timer will restart   
         '
         '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-        If (iTimerExtensionCounter < 10) Then                       'If screen update is not ready then reset timer
+        If (iTimerExtensionCounter < ciTimerExtensionCounterMax) Then                       'If screen update is not ready then reset timer
             ' While the counter is below 10, the tick only counts. Starting from 0, ticks 1 to 10
             ' raise it to 10 and tick 11 runs the body, so the pages refresh on every 11th tick.
             ' Setting the counter to 0 elsewhere postpones the next refresh by a full cycle;

@@ -31,7 +31,7 @@ Partial Friend Class frm_MFU_7_1
 
         ' The counter runs from 0 to 10, and the block below runs only on the tick that finds it
         ' at 10. That is every 11th tick, and the first pass comes on the 11th tick after load.
-        If iTimerExtensionCounter < 10 Then
+        If iTimerExtensionCounter < ciTimerExtensionCounterMax Then
             iTimerExtensionCounter = iTimerExtensionCounter + 1
         Else
             iTimerExtensionCounter = 0

@@ -30,7 +30,7 @@ Partial Friend Class frm_MFU_7_2
             End If
         End If
 
-        If iTimerExtensionCounter < 10 Then
+        If iTimerExtensionCounter < ciTimerExtensionCounterMax Then
             iTimerExtensionCounter = iTimerExtensionCounter + 1
         Else
             ' Reset before the work, so an exception further down does not break the 11-tick

@@ -49,7 +49,7 @@ Partial Class frm_MFU_SE_7_0
         End If
 
         'Refresh Rate Counter
-        If iTimerExtensionCounter < 10 Then '10: 1/10 sec = 100ms * 10 = 1s
+        If iTimerExtensionCounter < ciTimerExtensionCounterMax Then '10: 1/10 sec = 100ms * 10 = 1s
             ' The counter climbs from 0 to 10 over ten ticks, and the else branch runs on the tick
             ' that finds it at 10. Readings are therefore requested once every 11 ticks, the first
             ' time on the 11th tick.

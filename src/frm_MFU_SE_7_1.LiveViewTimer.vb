@@ -48,7 +48,7 @@ Partial Friend Class frm_MFU_SE_7_1
         End If
 
         '-------------------------------------------------------------------------------
-        If iTimerExtensionCounter < 10 Then
+        If iTimerExtensionCounter < ciTimerExtensionCounterMax Then
             ' Ticks with the counter at 0 to 9 return here, and the tick that finds 10 resets it
             ' and carries on. That makes 10 skipped ticks and 1 working tick.
             iTimerExtensionCounter += 1

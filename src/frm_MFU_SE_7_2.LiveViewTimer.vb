@@ -30,7 +30,7 @@ Partial Friend Class frm_MFU_SE_7_2
         End If
 
         'store only each second to the read buffer
-        If iTimerExtensionCounter < 10 Then
+        If iTimerExtensionCounter < ciTimerExtensionCounterMax Then
             ' The counter runs 0 through 10 and the poll runs on the tick that finds it at 10, so
             ' a poll happens every 11 ticks. At 100 ms per tick that is about 1.1 s between polls,
             ' not 1.0 s.

@@ -50,7 +50,7 @@ Partial Friend Class frm_MFU_SE_7_3
 
         ' The counter climbs from 0 to 10 over ten ticks. The eleventh tick resets it and runs the
         ' polling below, so reads are queued on one tick in every 11.
-        If Me.iTimerExtensionCounter < 10 Then
+        If Me.iTimerExtensionCounter < ciTimerExtensionCounterMax Then
             Me.iTimerExtensionCounter += 1
         Else
             Me.iTimerExtensionCounter = 0

@@ -25,7 +25,7 @@ Partial Friend Class frm_MFU_SE_7_4
 
             ' The counter climbs from 0 to 10 over ten ticks, and the eleventh tick resets it and
             ' does the polling. So the block below runs once every eleven ticks.
-            If iTimerExtensionCounter < 10 Then
+            If iTimerExtensionCounter < ciTimerExtensionCounterMax Then
                 iTimerExtensionCounter += 1
             Else
                 iTimerExtensionCounter = 0

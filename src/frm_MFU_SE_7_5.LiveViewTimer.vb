@@ -32,7 +32,7 @@ Partial Friend Class frm_MFU_SE_7_5
         ' This divides the tick rate. Starting from 0, ticks 1 to 10 return here and the 11th
         ' resets the counter and falls through, so polling and blanking run once every 11 ticks.
         ' Returning here also skips every check below.
-        If iTimerExtensionCounter < 10 Then
+        If iTimerExtensionCounter < ciTimerExtensionCounterMax Then
             iTimerExtensionCounter += 1
             Exit Sub
         Else

@@ -34,7 +34,7 @@ Partial Class frm_MFU_SE_7_6
         ' The counter climbs 0..10 and polling happens on the tick that finds it at 10, so the
         ' poll period is 11 ticks. For example, a 100 ms interval gives one poll every 1100 ms.
         ' Changing the limit changes the poll rate for every tab at once.
-        If iTimerExtensionCounter < 10 Then
+        If iTimerExtensionCounter < ciTimerExtensionCounterMax Then
             iTimerExtensionCounter += 1
         Else
             iTimerExtensionCounter = 0
