@@ -323,7 +323,7 @@ Partial Public Class uc_MFUintScope
                                     mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP117_intScopeTriggerReadOut", "")
                                     ' This reads whatever intScope_Decode_FSP117_Reply last
                                     ' stored; the request queued just above is not awaited.
-                                    If iReadBackTriggerStatus = 8 Then
+                                    If iReadBackTriggerStatus = ciTriggerStatus_WaitingForReadOutData Then
                                         MyOwnProgressBar.Text = "Scope was triggered"
                                         iProgressBarValue = 60
                                         iScopeState = 3

@@ -110,7 +110,7 @@ Partial Public Class uc_MFUintScope_4ch
                                     ' A new read request goes out every tick; there is no timeout,
                                     ' so without a readback of 8 the scope stays in this state.
                                     mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP117_intScopeTriggerReadOut", "")
-                                    If iReadBackTriggerStatus = 8 Then
+                                    If iReadBackTriggerStatus = ciTriggerStatus_WaitingForReadOutData Then
                                         MyOwnProgressBar.Text = "Scope was triggered"
                                         iProgressBarValue = 60
                                         iScopeState = 3
