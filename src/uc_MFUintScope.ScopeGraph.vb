@@ -489,12 +489,12 @@ Partial Public Class uc_MFUintScope
                 ' This is because when scope is triggered the Trigger bit will go automatically to 0!!!
                 mod_General_FSP_BitManipulation(0, 0, "FSP116_intScopeSettings", 1, True)
                 ' sFSP116_TriggerConfiguration mirrors the bit: 2 while armed, 0 when off.
-                sFSP116_TriggerConfiguration = 2
+                sFSP116_TriggerConfiguration = ciTriggerStatusConfiguration_WaitingForTriggerEvent
                 ' Trigger OFF
             Else
                 ' This will read only in the control bits = 0 if the trigger deactivated
                 mod_General_FSP_BitManipulation(0, 0, "FSP116_intScopeSettings", 1, False)
-                sFSP116_TriggerConfiguration = 0
+                sFSP116_TriggerConfiguration = ciTriggerStatusConfiguration_TriggerIdle
             End If
         End If
     End Function

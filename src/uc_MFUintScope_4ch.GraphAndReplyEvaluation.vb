@@ -194,10 +194,10 @@ Partial Public Class uc_MFUintScope_4ch
                         ' becomes the last character of the FSP116 write. If the guards fail, the
                         ' previously stored value stays in place.
                         mod_General_FSP_BitManipulation(0, 0, "FSP116_intScopeSettings", 1, True)                      'Set the trigger bit
-                        sFSP116_TriggerConfiguration = 2
+                        sFSP116_TriggerConfiguration = ciTriggerStatusConfiguration_WaitingForTriggerEvent
                     Else
                         mod_General_FSP_BitManipulation(0, 0, "FSP116_intScopeSettings", 1, False)                      'Remove the trigger bit
-                        sFSP116_TriggerConfiguration = 0
+                        sFSP116_TriggerConfiguration = ciTriggerStatusConfiguration_TriggerIdle
                     End If
                 End If
             End If
