@@ -33,15 +33,15 @@ Partial Class uc_MFURemoteControl
             ' Me.Parent must be a TabPage inside a TabControl, and ParentForm must not be Nothing;
             ' otherwise the casts or member access throw, and the catch below reports it every
             ' second. And is used, not AndAlso, so all four operands are evaluated on every tick,
-            ' even when this tab is not selected, including the attribute array lookup. 1 << 16
-            ' binds before And, so the test is iAttributes And 65536. It is true for any value
+            ' even when this tab is not selected, including the attribute array lookup. The test
+            ' is iAttributes And bMIA_ConnectedAndDefinedModuleDoMatch (65536). It is true for any value
             ' with that bit set, such as 65537 or 196608, but not for 131072. GetActiveWindow
             ' returns the active window of the calling thread, so polling stops as soon as another
             ' window becomes active, including a dialog of this program.
             If sParentName = DirectCast(DirectCast(Me.Parent, TabPage).Parent, TabControl).SelectedTab.Name And _
             ParentForm.WindowState <> FormWindowState.Minimized And _
             GetActiveWindow() = ParentForm.Handle And _
-            CBool(FriendGlobal_strctModuleInfo(iParentUSINr, iParentModuleNr).iAttributes And 1 << 16) _
+            CBool(FriendGlobal_strctModuleInfo(iParentUSINr, iParentModuleNr).iAttributes And bMIA_ConnectedAndDefinedModuleDoMatch) _
             Then
                 'Is only executed, when Module is select
                 'Is also executed while databases upload
