@@ -367,7 +367,7 @@ Partial Public Class uc_MFUintScope_4ch
         Dim SampleTimeString As String = CStr(cbo_SampleTime.SelectedItem)
         Dim SampleTime As Integer = Convert.ToInt32(Regex.Replace(SampleTimeString, "[^0-9]+", ""))
         Dim SampleTimeDivisions As Integer = (SampleTime * 10)                                            'To get the results in ns.
-        masterindex = CInt(tba_Delta_I_AverrageValueSlider.Value)
+        masterindex = tba_Delta_I_AverrageValueSlider.Value
 
         ' X step per sample: 1us/DIV gives 10 / 50 = 0.2 and 2us/DIV gives 0.4; every other
         ' setting divides by 500, e.g. 100us/DIV gives 1000 / 500 = 2, so the 500 samples span 0
