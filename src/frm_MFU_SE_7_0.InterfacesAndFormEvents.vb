@@ -18,19 +18,19 @@ Partial Friend Class frm_MFU_SE_7_0
 
     Friend Sub SendModuleParameters(ByVal bSendParametersToFlash As Boolean) Implements ISendModuleConfiguration.SendModuleParameters
 
-        Dim sAdditional As String = ""
+        Dim sParameterInformation As String = ""
 
         ' Each field is trimmed to 50 characters and ends with a carriage return, which separates
         ' the fields in the string.
-        sAdditional = "File Name:" & mod_Strings_CheckLenghtAndTrimString(IO.Path.GetFileName(ProjectWideVariables.sXPC7File_PathAndName), 50, False, False) & Chr(13)
-        sAdditional += "PSU Name:" & mod_Strings_CheckLenghtAndTrimString(UserControl_MFUPSUData.tbo_PSUName.Text, 50, False, False) & Chr(13)
-        sAdditional += "Date:" & Format(Now, "dd.MM.yyyy") & Chr(13)
-        sAdditional += "Time:" & Format(Now, "HH:mm:ss") & Chr(13)
-        sAdditional += "PCA Version:7.9.8 / 04.09.2026" & Chr(13)
+        sParameterInformation = "File Name:" & mod_Strings_CheckLenghtAndTrimString(IO.Path.GetFileName(ProjectWideVariables.sXPC7File_PathAndName), 50, False, False) & Chr(13)
+        sParameterInformation += "PSU Name:" & mod_Strings_CheckLenghtAndTrimString(UserControl_MFUPSUData.tbo_PSUName.Text, 50, False, False) & Chr(13)
+        sParameterInformation += "Date:" & Format(Now, "dd.MM.yyyy") & Chr(13)
+        sParameterInformation += "Time:" & Format(Now, "HH:mm:ss") & Chr(13)
+        sParameterInformation += "PCA Version:7.9.8 / 04.09.2026" & Chr(13)
 
         ' Mutated vowels are replaced before the string goes into the send buffer.
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP254_Parameter_Information_String", _
-                                          mod_Strings_ReplaceMutatedVowels(sAdditional))
+                                          mod_Strings_ReplaceMutatedVowels(sParameterInformation))
 
         ' Everything written from here up to StopAndWrite_BuildChecksumOverAllWRParameterData is
         ' covered by the checksum. The information string above is sent first, so it stays outside

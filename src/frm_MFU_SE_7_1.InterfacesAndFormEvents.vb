@@ -25,21 +25,21 @@ Partial Class frm_MFU_SE_7_1
     Friend Sub SendModuleParameters(ByVal bSendParametersToFlash As Boolean) Implements ISendModuleConfiguration.SendModuleParameters
 
         Dim f_Dummy As Form = Nothing
-        Dim sFileNameAndPath As String = ""
+        Dim sParameterInformation As String = ""
 
 
         '   - File Header -
         '-----------------
-        sFileNameAndPath = "File Name:" & mod_Strings_CheckLenghtAndTrimString(System.IO.Path.GetFileName(ProjectWideVariables.sXPC7File_PathAndName), 50, False, False) & vbCr
+        sParameterInformation = "File Name:" & mod_Strings_CheckLenghtAndTrimString(System.IO.Path.GetFileName(ProjectWideVariables.sXPC7File_PathAndName), 50, False, False) & vbCr
         ' The file name and PSU name are each passed through the 50-character length check, and
         ' the lines are separated by vbCr.
-        sFileNameAndPath = sFileNameAndPath & "PSU Name:" & mod_Strings_CheckLenghtAndTrimString(UserControl_MFUPSUData.tbo_PSUName.Text, 50, False, False) & vbCr
-        sFileNameAndPath = sFileNameAndPath & "Date:" & Format(Now, "dd.MM.yyyy") & vbCr
-        sFileNameAndPath = sFileNameAndPath & "Time:" & Format(Now, "HH:mm:ss") & vbCr
-        sFileNameAndPath = sFileNameAndPath & "PCA Version:7.9.8 / 04.09.2026" & vbCr
+        sParameterInformation = sParameterInformation & "PSU Name:" & mod_Strings_CheckLenghtAndTrimString(UserControl_MFUPSUData.tbo_PSUName.Text, 50, False, False) & vbCr
+        sParameterInformation = sParameterInformation & "Date:" & Format(Now, "dd.MM.yyyy") & vbCr
+        sParameterInformation = sParameterInformation & "Time:" & Format(Now, "HH:mm:ss") & vbCr
+        sParameterInformation = sParameterInformation & "PCA Version:7.9.8 / 04.09.2026" & vbCr
         ' The header is written before Start_BuildChecksumOverAllWRParameterData, so it sits
         ' outside the checksum bracket. Its Date and Time fields change on every send.
-        mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP254_Parameter_Information_String", mod_Strings_ReplaceMutatedVowels(sFileNameAndPath))
+        mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP254_Parameter_Information_String", mod_Strings_ReplaceMutatedVowels(sParameterInformation))
 
         '   - Start of Checksum building -
         '---------------------------------

@@ -20,17 +20,17 @@ Partial Class frm_MFU_SE_7_2
 
     Friend Sub SendModuleParameters(ByVal bSendParametersToFlash As Boolean) Implements ISendModuleConfiguration.SendModuleParameters
         Dim frm As Form = Nothing
-        Dim sString As String = ""
+        Dim sParameterInformation As String = ""
 
         ' Names are limited to 50 characters, and the lines are separated by vbCr.
-        sString = "File Name:" & mod_Strings_CheckLenghtAndTrimString(Path.GetFileName(ProjectWideVariables.sXPC7File_PathAndName), 50, False, False) & vbCr
-        sString = sString & "PSU Name:" & mod_Strings_CheckLenghtAndTrimString(UserControl_MFUPSUData.tbo_PSUName.Text, 50, False, False) & vbCr
-        sString = sString & "Date:" & Format(Now, "dd.MM.yyyy") & vbCr
-        sString = sString & "Time:" & Format(Now, "HH:mm:ss") & vbCr
-        sString = sString & "PCA Version:7.9.8 / 04.09.2026" & vbCr
+        sParameterInformation = "File Name:" & mod_Strings_CheckLenghtAndTrimString(Path.GetFileName(ProjectWideVariables.sXPC7File_PathAndName), 50, False, False) & vbCr
+        sParameterInformation = sParameterInformation & "PSU Name:" & mod_Strings_CheckLenghtAndTrimString(UserControl_MFUPSUData.tbo_PSUName.Text, 50, False, False) & vbCr
+        sParameterInformation = sParameterInformation & "Date:" & Format(Now, "dd.MM.yyyy") & vbCr
+        sParameterInformation = sParameterInformation & "Time:" & Format(Now, "HH:mm:ss") & vbCr
+        sParameterInformation = sParameterInformation & "PCA Version:7.9.8 / 04.09.2026" & vbCr
 
         ' Mutated vowels are replaced before the string goes into the send buffer.
-        mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP254_Parameter_Information_String", mod_Strings_ReplaceMutatedVowels(sString))
+        mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP254_Parameter_Information_String", mod_Strings_ReplaceMutatedVowels(sParameterInformation))
 
         ' Order matters here. The information string above is written before this call and
         ' FSP013/FSP243 after StopAndWrite, so only the writes in between fall inside this

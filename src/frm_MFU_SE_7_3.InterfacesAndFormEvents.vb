@@ -29,17 +29,17 @@ Partial Class frm_MFU_SE_7_3
     ''' </summary>
     Friend Sub SendModuleParameters(ByVal bSendParametersToFlash As Boolean) Implements ISendModuleConfiguration.SendModuleParameters
         Dim Me_ As System.Windows.Forms.Form = Nothing 'Receives a dummy pointer to allow copying and pasting code without adaption
-        Dim sTempToolTip As String
+        Dim sParameterInformation As String
 
-        sTempToolTip = ""
+        sParameterInformation = ""
         ' Header fields are separated by carriage returns. The file name and PSU name are trimmed
         ' to 50 characters each before they are added.
-        sTempToolTip = "File Name:" & mod_Strings_CheckLenghtAndTrimString(System.IO.Path.GetFileName(ProjectWideVariables.sXPC7File_PathAndName), 50, False, False) & ControlChars.Cr
-        sTempToolTip = sTempToolTip & "PSU Name:" & mod_Strings_CheckLenghtAndTrimString(UserControl_MFUPSUData.tbo_PSUName.Text, 50, False, False) & ControlChars.Cr
-        sTempToolTip = sTempToolTip & "Date:" & Format(Now, "dd.MM.yyyy") & ControlChars.Cr
-        sTempToolTip = sTempToolTip & "Time:" & Format(Now, "HH:mm:ss") & ControlChars.Cr
-        sTempToolTip = sTempToolTip & "PCA Version:7.9.8 / 04.09.2026" & ControlChars.Cr
-        mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP254_Parameter_Information_String", mod_Strings_ReplaceMutatedVowels(sTempToolTip))
+        sParameterInformation = "File Name:" & mod_Strings_CheckLenghtAndTrimString(System.IO.Path.GetFileName(ProjectWideVariables.sXPC7File_PathAndName), 50, False, False) & ControlChars.Cr
+        sParameterInformation = sParameterInformation & "PSU Name:" & mod_Strings_CheckLenghtAndTrimString(UserControl_MFUPSUData.tbo_PSUName.Text, 50, False, False) & ControlChars.Cr
+        sParameterInformation = sParameterInformation & "Date:" & Format(Now, "dd.MM.yyyy") & ControlChars.Cr
+        sParameterInformation = sParameterInformation & "Time:" & Format(Now, "HH:mm:ss") & ControlChars.Cr
+        sParameterInformation = sParameterInformation & "PCA Version:7.9.8 / 04.09.2026" & ControlChars.Cr
+        mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP254_Parameter_Information_String", mod_Strings_ReplaceMutatedVowels(sParameterInformation))
 
         ' Every WR parameter written from here until
         ' StopAndWrite_BuildChecksumOverAllWRParameterData is included in the checksum.

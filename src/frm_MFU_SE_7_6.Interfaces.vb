@@ -17,7 +17,7 @@ Partial Friend Class frm_MFU_SE_7_6
     ''' </summary>
     Friend Sub SendModuleParameters(ByVal bSendParametersToFlash As Boolean) Implements ISendModuleConfiguration.SendModuleParameters
 
-        Dim msMeldungOutput As String = ""
+        Dim sParameterInformation As String = ""
 
         ' Check if the function generator is configured and if the MUX at the set value 1 is configured right
         If bSendParametersToFlash And (MuxControlSetValue1.piMuxSelectedIndex = 7) Then 'call "internal function generator"
@@ -27,14 +27,14 @@ Partial Friend Class frm_MFU_SE_7_6
 
         ' Each line ends with vbCr. The file name and PSU name are passed through the length
         ' helper with a limit of 50 so the info string stays bounded.
-        msMeldungOutput = "File Name:" & mod_Strings_CheckLenghtAndTrimString(System.IO.Path.GetFileName(mod_Variables.ProjectWideVariables.sXPC7File_PathAndName), 50, False, False) & vbCr
-        msMeldungOutput = msMeldungOutput & "PSU Name:" & mod_Strings_CheckLenghtAndTrimString(UserControl_MFUPSUData.tbo_PSUName.Text, 50, False, False) & vbCr
-        msMeldungOutput = msMeldungOutput & "Date:" & DateTime.Now.ToString("dd.MM.yyyy") & vbCr
-        msMeldungOutput = msMeldungOutput & "Time:" & DateTime.Now.ToString("HH:mm:ss") & vbCr
-        msMeldungOutput = msMeldungOutput & "PCA Version:7.9.8 / 04.09.2026" & vbCr
+        sParameterInformation = "File Name:" & mod_Strings_CheckLenghtAndTrimString(System.IO.Path.GetFileName(mod_Variables.ProjectWideVariables.sXPC7File_PathAndName), 50, False, False) & vbCr
+        sParameterInformation = sParameterInformation & "PSU Name:" & mod_Strings_CheckLenghtAndTrimString(UserControl_MFUPSUData.tbo_PSUName.Text, 50, False, False) & vbCr
+        sParameterInformation = sParameterInformation & "Date:" & DateTime.Now.ToString("dd.MM.yyyy") & vbCr
+        sParameterInformation = sParameterInformation & "Time:" & DateTime.Now.ToString("HH:mm:ss") & vbCr
+        sParameterInformation = sParameterInformation & "PCA Version:7.9.8 / 04.09.2026" & vbCr
         ' Mutated vowels are replaced before queuing, so names typed with umlauts still go out in
         ' the replaced form.
-        Call mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP254_Parameter_Information_String", mod_Strings_ReplaceMutatedVowels(msMeldungOutput))
+        Call mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP254_Parameter_Information_String", mod_Strings_ReplaceMutatedVowels(sParameterInformation))
 
         ' Writes queued between this call and StopAndWrite_BuildChecksumOverAllWRParameterData
         ' fall inside the span it opens. The info string, which carries the current date and time,
