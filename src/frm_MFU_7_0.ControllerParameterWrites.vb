@@ -292,15 +292,15 @@ Partial Friend Class frm_MFU_7_0
     ''' give "320511". An empty grid gives an empty string.
     ''' </summary>
     Private Function CalcHWConfigVerification() As String
-        Dim sTempWriteCommand As String = ""
+        Dim sHWConfigVerification As String = ""
         For iIndexY As Short = 1 To 11
             For iIndexX As Short = 1 To 8
                 If FriendGlobal_strctModuleInfo(iIndexY, iIndexX).MinRequirementsForPCA.iPCAModuleTypeNumber <> 0 Then
-                    sTempWriteCommand &= mod_Convert_LongToHexString(iIndexY, 1) & mod_Convert_LongToHexString(iIndexX, 1) & mod_Convert_LongToHexString(FriendGlobal_strctModuleInfo(iIndexY, iIndexX).MinRequirementsForPCA.iModuleClass, 2) & mod_Convert_LongToHexString(FriendGlobal_strctModuleInfo(iIndexY, iIndexX).MinRequirementsForPCA.iModuleSubClass, 2)
+                    sHWConfigVerification &= mod_Convert_LongToHexString(iIndexY, 1) & mod_Convert_LongToHexString(iIndexX, 1) & mod_Convert_LongToHexString(FriendGlobal_strctModuleInfo(iIndexY, iIndexX).MinRequirementsForPCA.iModuleClass, 2) & mod_Convert_LongToHexString(FriendGlobal_strctModuleInfo(iIndexY, iIndexX).MinRequirementsForPCA.iModuleSubClass, 2)
                 End If
             Next iIndexX
         Next iIndexY
-        CalcHWConfigVerification = sTempWriteCommand
+        CalcHWConfigVerification = sHWConfigVerification
     End Function
 
     ''' <summary>

@@ -292,9 +292,9 @@ Partial Friend Class frm_MFU_7_1
     End Sub
 
     Private Function CalcHWConfigVerification() As String
-        Dim sSourceSelection As String
+        Dim sHWConfigVerification As String
 
-        sSourceSelection = ""
+        sHWConfigVerification = ""
 
         ' The loops go supply by supply, then module by module, so the string order is fixed by
         ' slot position.
@@ -307,14 +307,14 @@ Partial Friend Class frm_MFU_7_1
                     ' to B), one digit for the module (1 to 8), then two digits for class and two
                     ' for subclass. For example, supply 10, module 3, class 5 and subclass 0x12
                     ' give "A30512".
-                    sSourceSelection = sSourceSelection + mod_Convert_LongToHexString(PowerSupplyNrx, 1) + mod_Convert_LongToHexString(ModuleNrx, 1) + _
+                    sHWConfigVerification = sHWConfigVerification + mod_Convert_LongToHexString(PowerSupplyNrx, 1) + mod_Convert_LongToHexString(ModuleNrx, 1) + _
                                     mod_Convert_LongToHexString(FriendGlobal_strctModuleInfo(PowerSupplyNrx, ModuleNrx).MinRequirementsForPCA.iModuleClass, 2) + _
                                     mod_Convert_LongToHexString(FriendGlobal_strctModuleInfo(PowerSupplyNrx, ModuleNrx).MinRequirementsForPCA.iModuleSubClass, 2)
                 End If
             Next ModuleNrx
         Next PowerSupplyNrx
 
-        CalcHWConfigVerification = sSourceSelection
+        CalcHWConfigVerification = sHWConfigVerification
     End Function
 
     Private Sub TabRemoteContol_SelectIndexChanged(sender As System.Object, e As System.EventArgs) Handles TabControl.SelectedIndexChanged

@@ -305,24 +305,24 @@ Partial Class frm_MFU_SE_7_0
 
     'Testfunktion Hardwarestand in Formularelemente (PC_Formulare)
     Private Function CalcHWConfigVerification() As String
-        ' Builds 6 hex characters for each slot whose PCA module type number is not 0: one for wra
-        ' (1-11, up to "B"), one for sca (1-8), two for class and two for subclass. Slots are
-        ' taken wra first, then sca. For example, wra 10, sca 3, class 5, subclass 18 gives
+        ' Builds 6 hex characters for each slot whose PCA module type number is not 0: one for the USI
+        ' (1-11, up to "B"), one for the module (1-8), two for class and two for subclass. Slots are
+        ' taken USI first, then module. For example, USI 10, module 3, class 5, subclass 18 gives
         ' "A30512". If no slot is populated, the result is an empty string.
         Dim sResult As String = ""
 
-        Dim mod_wraCounter As Short
-        Dim mod_scaCounter As Short
+        Dim iUSINr As Short
+        Dim iModuleNr As Short
 
-        For mod_wraCounter = 1 To 11
-            For mod_scaCounter = 1 To 8
+        For iUSINr = 1 To 11
+            For iModuleNr = 1 To 8
 
                 ' A type number of 0 marks an empty slot, and it adds nothing to the string.
-                If FriendGlobal_strctModuleInfo(mod_wraCounter, mod_scaCounter).MinRequirementsForPCA.iPCAModuleTypeNumber = 0 Then Continue For
+                If FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MinRequirementsForPCA.iPCAModuleTypeNumber = 0 Then Continue For
 
-                sResult = sResult & mod_Convert.mod_Convert_LongToHexString(mod_wraCounter, 1) & mod_Convert.mod_Convert_LongToHexString(mod_scaCounter, 1) & _
-                    mod_Convert.mod_Convert_LongToHexString(FriendGlobal_strctModuleInfo(mod_wraCounter, mod_scaCounter).MinRequirementsForPCA.iModuleClass, 2) & _
-                    mod_Convert.mod_Convert_LongToHexString(FriendGlobal_strctModuleInfo(mod_wraCounter, mod_scaCounter).MinRequirementsForPCA.iModuleSubClass, 2)
+                sResult = sResult & mod_Convert.mod_Convert_LongToHexString(iUSINr, 1) & mod_Convert.mod_Convert_LongToHexString(iModuleNr, 1) & _
+                    mod_Convert.mod_Convert_LongToHexString(FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MinRequirementsForPCA.iModuleClass, 2) & _
+                    mod_Convert.mod_Convert_LongToHexString(FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MinRequirementsForPCA.iModuleSubClass, 2)
             Next
 
         Next

@@ -321,28 +321,28 @@ Partial Class frm_MFU_SE_7_4
 #End Region
 #Region "Check HW Configuration and Checksum Verifivation"
     ''' <summary>
-    ''' Builds one six-hex-digit record per occupied slot of the 11 x 8 module table: stage (1
-    ''' digit), function set (1), class (2), subclass (2). Stage 2, set 3, class 5 and subclass 18
+    ''' Builds one six-hex-digit record per occupied slot of the 11 x 8 module table: USI (1
+    ''' digit), module (1), class (2), subclass (2). USI 2, module 3, class 5 and subclass 18
     ''' give "230512". Slots with module type number 0 are skipped, and an empty table yields "".
     ''' </summary>
     Private Function CalcHWConfigVerification() As String
-        Dim sChecksumAsHex As String = ""
+        Dim sHWConfigVerification As String = ""
 
 
         ' Both loops start at 1, so index 0 of FriendGlobal_strctModuleInfo is never read.
-        For iniOutputstage As Int16 = 1 To 11
-            For inFunctionset As Int16 = 1 To 8
-                If (Not FriendGlobal_strctModuleInfo(iniOutputstage, inFunctionset).MinRequirementsForPCA.iPCAModuleTypeNumber = 0) Then
+        For iUSINr As Int16 = 1 To 11
+            For iModuleNr As Int16 = 1 To 8
+                If (Not FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MinRequirementsForPCA.iPCAModuleTypeNumber = 0) Then
 
-                    sChecksumAsHex = sChecksumAsHex & mod_Convert_LongToHexString(iniOutputstage, 1) & mod_Convert_LongToHexString(inFunctionset, 1) &
-                      mod_Convert_LongToHexString(FriendGlobal_strctModuleInfo(iniOutputstage, inFunctionset).MinRequirementsForPCA.iModuleClass, 2) &
-                      mod_Convert_LongToHexString(FriendGlobal_strctModuleInfo(iniOutputstage, inFunctionset).MinRequirementsForPCA.iModuleSubClass, 2)
+                    sHWConfigVerification = sHWConfigVerification & mod_Convert_LongToHexString(iUSINr, 1) & mod_Convert_LongToHexString(iModuleNr, 1) &
+                      mod_Convert_LongToHexString(FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MinRequirementsForPCA.iModuleClass, 2) &
+                      mod_Convert_LongToHexString(FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MinRequirementsForPCA.iModuleSubClass, 2)
                 End If
             Next
         Next
         ' ############################################################################
 
-        Return sChecksumAsHex
+        Return sHWConfigVerification
     End Function
 #End Region
 
