@@ -176,19 +176,19 @@ Partial Friend Class frm_MFU_SE_7_1
     'DAC SECTION
     '*******************************************************
     Private Sub btn_MFUModuleWriteDACConfiguartionIntoMFURAM_Click() Handles btn_MFUModuleWriteDACConfiguartionIntoMFURAM.Click
-        Dim plSourceComparatorConfig As Long = 0
+        Dim lInvertedOutputBits As Long = 0
 
         '****************************************************
         'Write SD-Card DAC Selection 
         '****************************************************
-        plSourceComparatorConfig = mod_Functions_GenerateBitValue(0, MuxControlDAC1.pbInvertedOutput)
-        plSourceComparatorConfig += mod_Functions_GenerateBitValue(1, MuxControlDAC2.pbInvertedOutput)
-        plSourceComparatorConfig += mod_Functions_GenerateBitValue(2, MuxControlDAC3.pbInvertedOutput)
-        plSourceComparatorConfig += mod_Functions_GenerateBitValue(3, MuxControlDAC4.pbInvertedOutput)
+        lInvertedOutputBits = mod_Functions_GenerateBitValue(0, MuxControlDAC1.pbInvertedOutput)
+        lInvertedOutputBits += mod_Functions_GenerateBitValue(1, MuxControlDAC2.pbInvertedOutput)
+        lInvertedOutputBits += mod_Functions_GenerateBitValue(2, MuxControlDAC3.pbInvertedOutput)
+        lInvertedOutputBits += mod_Functions_GenerateBitValue(3, MuxControlDAC4.pbInvertedOutput)
 
         ' Same layout as the controller mux word: inversion bits 0 to 3 for DAC1 to DAC4, then the
         ' indices with DAC4 first.
-        mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP110_DACxSourceSelectionMultiplexer", mod_Convert_LongToHexString(plSourceComparatorConfig, 2) & MuxControlDAC4.f_sMuxSelectedIndexAsHexValue & MuxControlDAC3.f_sMuxSelectedIndexAsHexValue & MuxControlDAC2.f_sMuxSelectedIndexAsHexValue & MuxControlDAC1.f_sMuxSelectedIndexAsHexValue)
+        mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP110_DACxSourceSelectionMultiplexer", mod_Convert_LongToHexString(lInvertedOutputBits, 2) & MuxControlDAC4.f_sMuxSelectedIndexAsHexValue & MuxControlDAC3.f_sMuxSelectedIndexAsHexValue & MuxControlDAC2.f_sMuxSelectedIndexAsHexValue & MuxControlDAC1.f_sMuxSelectedIndexAsHexValue)
 
 
         ' Each DAC gets six hex digits of gain followed by six of offset, DAC 4 first and DAC 1

@@ -205,14 +205,14 @@ Partial Class frm_MFU_SE_7_4
     ''' invert flags of DAC1 to DAC4, and the indices follow from DAC4 down to DAC1.
     ''' </summary>
     Private Sub btn_MFUModuleWriteDACConfiguartionIntoMFURAM_Click() Handles btn_MFUModuleWriteDACConfiguartionIntoMFURAM.Click
-        Dim lSetValue4 As Long = 0
+        Dim lInvertedOutputBits As Long = 0
 
-        lSetValue4 = mod_Functions_GenerateBitValue(0, MuxControlDAC1.pbInvertedOutput)
-        lSetValue4 = lSetValue4 + mod_Functions_GenerateBitValue(1, MuxControlDAC2.pbInvertedOutput)
-        lSetValue4 = lSetValue4 + mod_Functions_GenerateBitValue(2, MuxControlDAC3.pbInvertedOutput)
-        lSetValue4 = lSetValue4 + mod_Functions_GenerateBitValue(3, MuxControlDAC4.pbInvertedOutput)
+        lInvertedOutputBits = mod_Functions_GenerateBitValue(0, MuxControlDAC1.pbInvertedOutput)
+        lInvertedOutputBits = lInvertedOutputBits + mod_Functions_GenerateBitValue(1, MuxControlDAC2.pbInvertedOutput)
+        lInvertedOutputBits = lInvertedOutputBits + mod_Functions_GenerateBitValue(2, MuxControlDAC3.pbInvertedOutput)
+        lInvertedOutputBits = lInvertedOutputBits + mod_Functions_GenerateBitValue(3, MuxControlDAC4.pbInvertedOutput)
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP110_DACxSourceSelectionMultiplexer",
-                                            mod_Convert_LongToHexString(lSetValue4, 2) & MuxControlDAC4.f_sMuxSelectedIndexAsHexValue() & MuxControlDAC3.f_sMuxSelectedIndexAsHexValue() & MuxControlDAC2.f_sMuxSelectedIndexAsHexValue() & MuxControlDAC1.f_sMuxSelectedIndexAsHexValue())
+                                            mod_Convert_LongToHexString(lInvertedOutputBits, 2) & MuxControlDAC4.f_sMuxSelectedIndexAsHexValue() & MuxControlDAC3.f_sMuxSelectedIndexAsHexValue() & MuxControlDAC2.f_sMuxSelectedIndexAsHexValue() & MuxControlDAC1.f_sMuxSelectedIndexAsHexValue())
 
 
         ' Gains are scaled by 2^22 into six hex digits: 1.0 gives 4194304 (0x400000), and the
