@@ -461,28 +461,28 @@ Partial Friend Class frm_MFU_SE_7_1
     'Read parameters for writing data into an external device
     Private Sub DataLogger_RecordData(ByVal sender As Object, ByVal e As EventArgs)
 
-        Dim plDLChannelCount As Integer
+        Dim iDLChannel As Integer
 
         If ProjectWideVariables.bDataLoggerCapturesData = True Then
             ' Channels are indexed 1 to 20. Every matching channel in use queues its own reads, so
             ' two channels of the same group queue the same RD requests twice per call.
-            For plDLChannelCount = 1 To 20
+            For iDLChannel = 1 To 20
                 ' And evaluates both operands, so the form-name test also runs for channels that
                 ' are not in use.
-                If FriendGlobal_strctDataLogger(plDLChannelCount).bDLChannelInUse = True And Me.Name.Contains(FriendGlobal_strctDataLogger(plDLChannelCount).sDLChannelInUseByThisForm) Then
+                If FriendGlobal_strctDataLogger(iDLChannel).bDLChannelInUse = True And Me.Name.Contains(FriendGlobal_strctDataLogger(iDLChannel).sDLChannelInUseByThisForm) Then
                     ' The first matching word decides the reads, tested in the order Supply,
                     ' Temperature, ActualValue, Controller1, Controller2. "Controller1
                     ' ActualValue" and "Controller2 ActualValue" skip the ActualValue branch and
                     ' queue the controller reads, not FSP020 and FSP021. Changing this order or a
                     ' channel name changes which registers are read.
-                    If InStr(FriendGlobal_strctDataLogger(plDLChannelCount).sDLCurrentChannelName, "Supply") > 0 Then
+                    If InStr(FriendGlobal_strctDataLogger(iDLChannel).sDLCurrentChannelName, "Supply") > 0 Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP050_SupplyMonitoring", "")
-                    ElseIf InStr(FriendGlobal_strctDataLogger(plDLChannelCount).sDLCurrentChannelName, "Temperature") > 0 Then
+                    ElseIf InStr(FriendGlobal_strctDataLogger(iDLChannel).sDLCurrentChannelName, "Temperature") > 0 Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP053_ModuleTemperatures", "")
-                    ElseIf InStr(FriendGlobal_strctDataLogger(plDLChannelCount).sDLCurrentChannelName, "ActualValue") > 0 And InStr(FriendGlobal_strctDataLogger(plDLChannelCount).sDLCurrentChannelName, "Controller") = 0 Then
+                    ElseIf InStr(FriendGlobal_strctDataLogger(iDLChannel).sDLCurrentChannelName, "ActualValue") > 0 And InStr(FriendGlobal_strctDataLogger(iDLChannel).sDLCurrentChannelName, "Controller") = 0 Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP020_ActualValue_A", "")
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP021_ActualValue_B", "")
-                    ElseIf InStr(FriendGlobal_strctDataLogger(plDLChannelCount).sDLCurrentChannelName, "Controller1") > 0 Then
+                    ElseIf InStr(FriendGlobal_strctDataLogger(iDLChannel).sDLCurrentChannelName, "Controller1") > 0 Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP071_Controller1_SetValue", "")
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP072_Controller1_ActualValue", "")
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP077_Controller_Values", "")
@@ -492,7 +492,7 @@ Partial Friend Class frm_MFU_SE_7_1
                         ' name queues no read by itself. Its value only arrives while a
                         ' Controller1 or Controller2 channel is logged.
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP092_AdderSumOut", "")
-                    ElseIf InStr(FriendGlobal_strctDataLogger(plDLChannelCount).sDLCurrentChannelName, "Controller2") > 0 Then
+                    ElseIf InStr(FriendGlobal_strctDataLogger(iDLChannel).sDLCurrentChannelName, "Controller2") > 0 Then
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP081_Controller1_SetValue", "")
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP082_Controller1_ActualValue", "")
                         mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP087_Controller_Values", "")
