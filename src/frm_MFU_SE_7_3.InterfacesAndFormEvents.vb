@@ -374,9 +374,9 @@ Partial Class frm_MFU_SE_7_3
     End Sub
 
     Private Sub btn_SetMFUSystemClock_Click(sender As Object, e As EventArgs) Handles btn_SetMFURealTimeClock.Click
-        Dim sDefaultText As String = "Would you like to set the MFU real-time clock?"
-        Dim sTooltipText As String = ""
-        Dim ToolTipIcon As ShowMessage.ShowMsgImage = ShowMessage.ShowMsgImage.Question
+        Dim sQuestion As String = "Would you like to set the MFU real-time clock?"
+        Dim sMessage2 As String = ""
+        Dim eImage As ShowMessage.ShowMsgImage = ShowMessage.ShowMsgImage.Question
         Dim Buttons As ShowMessage.ShowMsgButtons = ShowMessage.ShowMsgButtons.YesNo
         ' Button2 makes "No" the default, so pressing Enter does not change the clock.
         Dim DefaultButton As ShowMessage.ShowMsgDefaultButton = ShowMessage.ShowMsgDefaultButton.Button2
@@ -384,7 +384,7 @@ Partial Class frm_MFU_SE_7_3
         Dim FontName As String = "Microsoft Sans Serif"
         Dim FontSize As Integer = 8
 
-        If ShowMessage.ShowMessage.ShowMsg(sDefaultText, sTooltipText, ToolTipIcon, Buttons, DefaultButton, Title, FontName, FontSize) = DialogResult.Yes Then
+        If ShowMessage.ShowMessage.ShowMsg(sQuestion, sMessage2, eImage, Buttons, DefaultButton, Title, FontName, FontSize) = DialogResult.Yes Then
             ' Sends the PC's current local time at the moment of confirmation.
             mod_Functions_SetMFURealTimeClock(Now)
         End If
