@@ -394,10 +394,10 @@ Partial Class frm_MFU_7_0
 
         ' Unlike the other panels, the level detector's expand flag is not set here, so it keeps
         ' the control's own value.
-        LevbrilaNixtorControl.psControlName = "Current level detector"
-        LevbrilaNixtorControl.pbLevbrilaNixtorActivated = False
-        LevbrilaNixtorControl.chk_ExpandControl_DoWork()
-        LevbrilaNixtorControl.ChangeAllFieldBackColorsToUnchangedFieldContent()
+        LevelDetectorControl.psControlName = "Current level detector"
+        LevelDetectorControl.pbLevelDetectorActivated = False
+        LevelDetectorControl.chk_ExpandControl_DoWork()
+        LevelDetectorControl.ChangeAllFieldBackColorsToUnchangedFieldContent()
 
         '###########################################################################################
         'Set the button images  ******************************************************************

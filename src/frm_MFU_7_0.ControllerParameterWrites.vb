@@ -84,7 +84,7 @@ Partial Friend Class frm_MFU_7_0
 
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP105_IGBT_AlternateSetValue", UStaticValueControl.f_sFSPxxx_Value())
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP106_EnergyRecoverLimitation_CurrentDriveValue", ERLControl.f_sFSPxxx_ComparatorLimits)
-        mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP108_Current_Compartor_Configword", LevbrilaNixtorControl.f_sFSPxxx_ComparatorLimits)
+        mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP108_Current_Compartor_Configword", LevelDetectorControl.f_sFSPxxx_ComparatorLimits)
 
         ' The DAC routing and gain/offset block is queued last, by the same routine the DAC write
         ' uses.
@@ -223,21 +223,21 @@ Partial Friend Class frm_MFU_7_0
     Private Sub ControllerConfig_ExpertModeCheck()
         If chb_ControllerConfig_ExpertMode.Checked Then
 
-            lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_5.ForeColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_6.BackColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_1.BackColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_2.ForeColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_3.BackColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_4.ForeColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_5.ForeColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_6.BackColor = Color.Black
 
             lbl_SwitchInput2_1.BackColor = Color.Black  '##<=-> in Conrtoller Config der Switches, ob Ctrl1 Output oder Statischer Output.
             lbl_SwitchInput2_2.BackColor = Color.Black
 
-            LevbrilaNixtorControl.Enabled = True
+            LevelDetectorControl.Enabled = True
             lbl_DiffMultiCtrl3_To_CurrCompCtrl.BackColor = Color.Black
             DifferenceMultiplierControl3.Enabled = True
 
-            LevbrilaNixtorControl.Enabled = True
+            LevelDetectorControl.Enabled = True
             Label64.BackColor = Color.Black 'UWRONG HMAX
             Label65.BackColor = Color.Black 'IWRONG Hist
             Label121.BackColor = Color.Black 'Freier RaumIg: Label121
@@ -250,27 +250,27 @@ Partial Friend Class frm_MFU_7_0
 
 
         Else
-            lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_5.ForeColor = Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_6.BackColor = Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_1.BackColor = Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_2.ForeColor = Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_3.BackColor = Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_4.ForeColor = Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_5.ForeColor = Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_6.BackColor = Color.DarkGray
 
             lbl_SwitchInput2_1.BackColor = Color.DarkGray       '##<=-> in Conrtoller Config der Switches, ob Ctrl1 Output oder Statischer Output.
             lbl_SwitchInput2_2.BackColor = Color.DarkGray
 
-            LevbrilaNixtorControl.Enabled = False
+            LevelDetectorControl.Enabled = False
             lbl_DiffMultiCtrl3_To_CurrCompCtrl.BackColor = Color.DarkGray
             DifferenceMultiplierControl3.Enabled = False
             DifferenceMultiplierControl3.pbLiveViewEnabled = False
             DifferenceMultiplierControl3.chk_ExpandControl_DoWork()
 
-            LevbrilaNixtorControl.pbLevbrilaNixtorActivated = False
-            LevbrilaNixtorControl.pbchk_ExpandControl = False
-            LevbrilaNixtorControl.pbLiveViewEnabled = False
-            LevbrilaNixtorControl.chk_ExpandControl_DoWork()
-            LevbrilaNixtorControl.Enabled = False
+            LevelDetectorControl.pbLevelDetectorActivated = False
+            LevelDetectorControl.pbchk_ExpandControl = False
+            LevelDetectorControl.pbLiveViewEnabled = False
+            LevelDetectorControl.chk_ExpandControl_DoWork()
+            LevelDetectorControl.Enabled = False
             lbl_SwitchAdderSummand2.Image = My.Resources.Switch_DU_RightActive_29x25
             Label64.BackColor = Color.DarkGray 'UWRONG HMAX
             Label65.BackColor = Color.DarkGray 'IWRONG Hist

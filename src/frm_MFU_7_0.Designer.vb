@@ -81,16 +81,16 @@ Partial Class frm_MFU_7_0
         Me.lbl_LocalSetValue_1 = New System.Windows.Forms.Label()
         Me.lbl_Controller2_PI_Part = New System.Windows.Forms.Label()
         Me.Label18 = New System.Windows.Forms.Label()
-        Me.lbl_CurrentLevbrilaNixtorOutput_5 = New System.Windows.Forms.Label()
-        Me.lbl_CurrentLevbrilaNixtorOutput_6 = New System.Windows.Forms.Label()
-        Me.lbl_CurrentLevbrilaNixtorOutput_4 = New System.Windows.Forms.Label()
+        Me.lbl_CurrentLevelDetectorOutput_5 = New System.Windows.Forms.Label()
+        Me.lbl_CurrentLevelDetectorOutput_6 = New System.Windows.Forms.Label()
+        Me.lbl_CurrentLevelDetectorOutput_4 = New System.Windows.Forms.Label()
         Me.lbl_SwitchInput2_2 = New System.Windows.Forms.Label()
         Me.lbl_SwitchOutput_1 = New System.Windows.Forms.Label()
-        Me.lbl_CurrentLevbrilaNixtorOutput_3 = New System.Windows.Forms.Label()
+        Me.lbl_CurrentLevelDetectorOutput_3 = New System.Windows.Forms.Label()
         Me.lbl_SwitchInput2_1 = New System.Windows.Forms.Label()
         Me.lbl_Controller1_PI_Part = New System.Windows.Forms.Label()
-        Me.lbl_CurrentLevbrilaNixtorOutput_2 = New System.Windows.Forms.Label()
-        Me.lbl_CurrentLevbrilaNixtorOutput_1 = New System.Windows.Forms.Label()
+        Me.lbl_CurrentLevelDetectorOutput_2 = New System.Windows.Forms.Label()
+        Me.lbl_CurrentLevelDetectorOutput_1 = New System.Windows.Forms.Label()
         Me.Label140 = New System.Windows.Forms.Label()
         Me.Label139 = New System.Windows.Forms.Label()
         Me.Label138 = New System.Windows.Forms.Label()
@@ -186,7 +186,7 @@ Partial Class frm_MFU_7_0
         Me.PiControllerControl2 = New ACU_Controls.PIControllerControl()
         Me.SlopeLimiterControl = New ACU_Controls.SlopeLimiterControl()
         Me.UStaticValueControl = New ACU_Controls.ValueControl()
-        Me.LevbrilaNixtorControl = New ACU_Controls.LevbrilaNixtorControl()
+        Me.LevelDetectorControl = New ACU_Controls.LevelDetectorControl()
         Me.mmc_Adder = New ACU_Controls.MinMaxControl()
         Me.mmc_Adder2 = New ACU_Controls.MinMaxControl()
         Me.TabControl = New System.Windows.Forms.TabControl()
@@ -339,16 +339,16 @@ Partial Class frm_MFU_7_0
         Me.TabControllerConfiguration.Controls.Add(Me.lbl_LocalSetValue_1)
         Me.TabControllerConfiguration.Controls.Add(Me.lbl_Controller2_PI_Part)
         Me.TabControllerConfiguration.Controls.Add(Me.Label18)
-        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_5)
-        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_6)
-        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_4)
+        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_5)
+        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_6)
+        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_4)
         Me.TabControllerConfiguration.Controls.Add(Me.lbl_SwitchInput2_2)
         Me.TabControllerConfiguration.Controls.Add(Me.lbl_SwitchOutput_1)
-        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_3)
+        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_3)
         Me.TabControllerConfiguration.Controls.Add(Me.lbl_SwitchInput2_1)
         Me.TabControllerConfiguration.Controls.Add(Me.lbl_Controller1_PI_Part)
-        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_2)
-        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_1)
+        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_2)
+        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_1)
         Me.TabControllerConfiguration.Controls.Add(Me.Label140)
         Me.TabControllerConfiguration.Controls.Add(Me.Label139)
         Me.TabControllerConfiguration.Controls.Add(Me.Label138)
@@ -444,7 +444,7 @@ Partial Class frm_MFU_7_0
         Me.TabControllerConfiguration.Controls.Add(Me.PiControllerControl2)
         Me.TabControllerConfiguration.Controls.Add(Me.SlopeLimiterControl)
         Me.TabControllerConfiguration.Controls.Add(Me.UStaticValueControl)
-        Me.TabControllerConfiguration.Controls.Add(Me.LevbrilaNixtorControl)
+        Me.TabControllerConfiguration.Controls.Add(Me.LevelDetectorControl)
         Me.TabControllerConfiguration.Controls.Add(Me.mmc_Adder)
         Me.TabControllerConfiguration.Controls.Add(Me.mmc_Adder2)
         Me.TabControllerConfiguration.Location = New System.Drawing.Point(4, 22)
@@ -1144,34 +1144,34 @@ Partial Class frm_MFU_7_0
         Me.Label18.TabIndex = 285
         Me.Label18.Text = "Label35"
         '
-        'lbl_CurrentLevbrilaNixtorOutput_5
+        'lbl_CurrentLevelDetectorOutput_5
         '
-        Me.lbl_CurrentLevbrilaNixtorOutput_5.BackColor = System.Drawing.Color.Black
-        Me.lbl_CurrentLevbrilaNixtorOutput_5.Location = New System.Drawing.Point(262, 30)
-        Me.lbl_CurrentLevbrilaNixtorOutput_5.Name = "lbl_CurrentLevbrilaNixtorOutput_5"
-        Me.lbl_CurrentLevbrilaNixtorOutput_5.Size = New System.Drawing.Size(1, 13)
-        Me.lbl_CurrentLevbrilaNixtorOutput_5.TabIndex = 281
-        Me.lbl_CurrentLevbrilaNixtorOutput_5.Text = "Label142"
+        Me.lbl_CurrentLevelDetectorOutput_5.BackColor = System.Drawing.Color.Black
+        Me.lbl_CurrentLevelDetectorOutput_5.Location = New System.Drawing.Point(262, 30)
+        Me.lbl_CurrentLevelDetectorOutput_5.Name = "lbl_CurrentLevelDetectorOutput_5"
+        Me.lbl_CurrentLevelDetectorOutput_5.Size = New System.Drawing.Size(1, 13)
+        Me.lbl_CurrentLevelDetectorOutput_5.TabIndex = 281
+        Me.lbl_CurrentLevelDetectorOutput_5.Text = "Label142"
         '
-        'lbl_CurrentLevbrilaNixtorOutput_6
+        'lbl_CurrentLevelDetectorOutput_6
         '
-        Me.lbl_CurrentLevbrilaNixtorOutput_6.BackColor = System.Drawing.Color.Black
-        Me.lbl_CurrentLevbrilaNixtorOutput_6.Enabled = False
-        Me.lbl_CurrentLevbrilaNixtorOutput_6.Location = New System.Drawing.Point(683, 215)
-        Me.lbl_CurrentLevbrilaNixtorOutput_6.Name = "lbl_CurrentLevbrilaNixtorOutput_6"
-        Me.lbl_CurrentLevbrilaNixtorOutput_6.Size = New System.Drawing.Size(5, 5)
-        Me.lbl_CurrentLevbrilaNixtorOutput_6.TabIndex = 280
-        Me.lbl_CurrentLevbrilaNixtorOutput_6.Text = "Label176"
+        Me.lbl_CurrentLevelDetectorOutput_6.BackColor = System.Drawing.Color.Black
+        Me.lbl_CurrentLevelDetectorOutput_6.Enabled = False
+        Me.lbl_CurrentLevelDetectorOutput_6.Location = New System.Drawing.Point(683, 215)
+        Me.lbl_CurrentLevelDetectorOutput_6.Name = "lbl_CurrentLevelDetectorOutput_6"
+        Me.lbl_CurrentLevelDetectorOutput_6.Size = New System.Drawing.Size(5, 5)
+        Me.lbl_CurrentLevelDetectorOutput_6.TabIndex = 280
+        Me.lbl_CurrentLevelDetectorOutput_6.Text = "Label176"
         '
-        'lbl_CurrentLevbrilaNixtorOutput_4
+        'lbl_CurrentLevelDetectorOutput_4
         '
-        Me.lbl_CurrentLevbrilaNixtorOutput_4.BackColor = System.Drawing.Color.Black
-        Me.lbl_CurrentLevbrilaNixtorOutput_4.Enabled = False
-        Me.lbl_CurrentLevbrilaNixtorOutput_4.Location = New System.Drawing.Point(263, 30)
-        Me.lbl_CurrentLevbrilaNixtorOutput_4.Name = "lbl_CurrentLevbrilaNixtorOutput_4"
-        Me.lbl_CurrentLevbrilaNixtorOutput_4.Size = New System.Drawing.Size(423, 1)
-        Me.lbl_CurrentLevbrilaNixtorOutput_4.TabIndex = 279
-        Me.lbl_CurrentLevbrilaNixtorOutput_4.Text = "Label10"
+        Me.lbl_CurrentLevelDetectorOutput_4.BackColor = System.Drawing.Color.Black
+        Me.lbl_CurrentLevelDetectorOutput_4.Enabled = False
+        Me.lbl_CurrentLevelDetectorOutput_4.Location = New System.Drawing.Point(263, 30)
+        Me.lbl_CurrentLevelDetectorOutput_4.Name = "lbl_CurrentLevelDetectorOutput_4"
+        Me.lbl_CurrentLevelDetectorOutput_4.Size = New System.Drawing.Size(423, 1)
+        Me.lbl_CurrentLevelDetectorOutput_4.TabIndex = 279
+        Me.lbl_CurrentLevelDetectorOutput_4.Text = "Label10"
         '
         'lbl_SwitchInput2_2
         '
@@ -1193,15 +1193,15 @@ Partial Class frm_MFU_7_0
         Me.lbl_SwitchOutput_1.TabIndex = 277
         Me.lbl_SwitchOutput_1.Text = "Label36"
         '
-        'lbl_CurrentLevbrilaNixtorOutput_3
+        'lbl_CurrentLevelDetectorOutput_3
         '
-        Me.lbl_CurrentLevbrilaNixtorOutput_3.BackColor = System.Drawing.Color.Black
-        Me.lbl_CurrentLevbrilaNixtorOutput_3.Enabled = False
-        Me.lbl_CurrentLevbrilaNixtorOutput_3.Location = New System.Drawing.Point(685, 217)
-        Me.lbl_CurrentLevbrilaNixtorOutput_3.Name = "lbl_CurrentLevbrilaNixtorOutput_3"
-        Me.lbl_CurrentLevbrilaNixtorOutput_3.Size = New System.Drawing.Size(137, 1)
-        Me.lbl_CurrentLevbrilaNixtorOutput_3.TabIndex = 275
-        Me.lbl_CurrentLevbrilaNixtorOutput_3.Text = "Label141"
+        Me.lbl_CurrentLevelDetectorOutput_3.BackColor = System.Drawing.Color.Black
+        Me.lbl_CurrentLevelDetectorOutput_3.Enabled = False
+        Me.lbl_CurrentLevelDetectorOutput_3.Location = New System.Drawing.Point(685, 217)
+        Me.lbl_CurrentLevelDetectorOutput_3.Name = "lbl_CurrentLevelDetectorOutput_3"
+        Me.lbl_CurrentLevelDetectorOutput_3.Size = New System.Drawing.Size(137, 1)
+        Me.lbl_CurrentLevelDetectorOutput_3.TabIndex = 275
+        Me.lbl_CurrentLevelDetectorOutput_3.Text = "Label141"
         '
         'lbl_SwitchInput2_1
         '
@@ -1224,24 +1224,24 @@ Partial Class frm_MFU_7_0
         Me.lbl_Controller1_PI_Part.Text = "Contr. 1 PI Part"
         Me.lbl_Controller1_PI_Part.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'lbl_CurrentLevbrilaNixtorOutput_2
+        'lbl_CurrentLevelDetectorOutput_2
         '
-        Me.lbl_CurrentLevbrilaNixtorOutput_2.BackColor = System.Drawing.Color.Black
-        Me.lbl_CurrentLevbrilaNixtorOutput_2.Location = New System.Drawing.Point(685, 31)
-        Me.lbl_CurrentLevbrilaNixtorOutput_2.Name = "lbl_CurrentLevbrilaNixtorOutput_2"
-        Me.lbl_CurrentLevbrilaNixtorOutput_2.Size = New System.Drawing.Size(1, 364)
-        Me.lbl_CurrentLevbrilaNixtorOutput_2.TabIndex = 272
-        Me.lbl_CurrentLevbrilaNixtorOutput_2.Text = "Label142"
+        Me.lbl_CurrentLevelDetectorOutput_2.BackColor = System.Drawing.Color.Black
+        Me.lbl_CurrentLevelDetectorOutput_2.Location = New System.Drawing.Point(685, 31)
+        Me.lbl_CurrentLevelDetectorOutput_2.Name = "lbl_CurrentLevelDetectorOutput_2"
+        Me.lbl_CurrentLevelDetectorOutput_2.Size = New System.Drawing.Size(1, 364)
+        Me.lbl_CurrentLevelDetectorOutput_2.TabIndex = 272
+        Me.lbl_CurrentLevelDetectorOutput_2.Text = "Label142"
         '
-        'lbl_CurrentLevbrilaNixtorOutput_1
+        'lbl_CurrentLevelDetectorOutput_1
         '
-        Me.lbl_CurrentLevbrilaNixtorOutput_1.BackColor = System.Drawing.Color.Black
-        Me.lbl_CurrentLevbrilaNixtorOutput_1.Enabled = False
-        Me.lbl_CurrentLevbrilaNixtorOutput_1.Location = New System.Drawing.Point(399, 394)
-        Me.lbl_CurrentLevbrilaNixtorOutput_1.Name = "lbl_CurrentLevbrilaNixtorOutput_1"
-        Me.lbl_CurrentLevbrilaNixtorOutput_1.Size = New System.Drawing.Size(287, 1)
-        Me.lbl_CurrentLevbrilaNixtorOutput_1.TabIndex = 271
-        Me.lbl_CurrentLevbrilaNixtorOutput_1.Text = "Label141"
+        Me.lbl_CurrentLevelDetectorOutput_1.BackColor = System.Drawing.Color.Black
+        Me.lbl_CurrentLevelDetectorOutput_1.Enabled = False
+        Me.lbl_CurrentLevelDetectorOutput_1.Location = New System.Drawing.Point(399, 394)
+        Me.lbl_CurrentLevelDetectorOutput_1.Name = "lbl_CurrentLevelDetectorOutput_1"
+        Me.lbl_CurrentLevelDetectorOutput_1.Size = New System.Drawing.Size(287, 1)
+        Me.lbl_CurrentLevelDetectorOutput_1.TabIndex = 271
+        Me.lbl_CurrentLevelDetectorOutput_1.Text = "Label141"
         '
         'Label140
         '
@@ -2262,21 +2262,21 @@ Partial Class frm_MFU_7_0
         Me.UStaticValueControl.Size = New System.Drawing.Size(120, 25)
         Me.UStaticValueControl.TabIndex = 107
         '
-        'LevbrilaNixtorControl
+        'LevelDetectorControl
         '
-        Me.LevbrilaNixtorControl.Location = New System.Drawing.Point(250, 382)
-        Me.LevbrilaNixtorControl.Name = "LevbrilaNixtorControl"
-        Me.LevbrilaNixtorControl.pbLevbrilaNixtorActivated = True
-        Me.LevbrilaNixtorControl.pbUserChangedControlSettings = True
-        Me.LevbrilaNixtorControl.pdMaxVoltValue = 11.0R
-        Me.LevbrilaNixtorControl.pdMinVoltValue = -11.0R
-        Me.LevbrilaNixtorControl.pdtbo_DelayForLDOutput1_in_s = 0R
-        Me.LevbrilaNixtorControl.pdtbo_LevelThreshold = 0R
-        Me.LevbrilaNixtorControl.piControlFrameColorForLiveView = ACU_Controls.ControlsLiveView.eControlFrameColor.Black
-        Me.LevbrilaNixtorControl.psControlName = "Current Level Detector"
-        Me.LevbrilaNixtorControl.pslbl_DelayForLDOutput1_in_s = "Delay"
-        Me.LevbrilaNixtorControl.Size = New System.Drawing.Size(150, 25)
-        Me.LevbrilaNixtorControl.TabIndex = 234
+        Me.LevelDetectorControl.Location = New System.Drawing.Point(250, 382)
+        Me.LevelDetectorControl.Name = "LevelDetectorControl"
+        Me.LevelDetectorControl.pbLevelDetectorActivated = True
+        Me.LevelDetectorControl.pbUserChangedControlSettings = True
+        Me.LevelDetectorControl.pdMaxVoltValue = 11.0R
+        Me.LevelDetectorControl.pdMinVoltValue = -11.0R
+        Me.LevelDetectorControl.pdtbo_DelayForLDOutput1_in_s = 0R
+        Me.LevelDetectorControl.pdtbo_LevelThreshold = 0R
+        Me.LevelDetectorControl.piControlFrameColorForLiveView = ACU_Controls.ControlsLiveView.eControlFrameColor.Black
+        Me.LevelDetectorControl.psControlName = "Current Level Detector"
+        Me.LevelDetectorControl.pslbl_DelayForLDOutput1_in_s = "Delay"
+        Me.LevelDetectorControl.Size = New System.Drawing.Size(150, 25)
+        Me.LevelDetectorControl.TabIndex = 234
         '
         'mmc_Adder
         '

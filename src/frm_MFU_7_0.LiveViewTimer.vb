@@ -241,8 +241,8 @@ Partial Friend Class frm_MFU_7_0
                                 V5V6ComparatorControl.pbLiveViewEnabled = True
                                 V5V6ComparatorControl.chk_ExpandControl_DoWork()
                                 If (chb_ControllerConfig_ExpertMode.Checked = True) Then
-                                    LevbrilaNixtorControl.pbLiveViewEnabled = True
-                                    LevbrilaNixtorControl.chk_ExpandControl_DoWork()
+                                    LevelDetectorControl.pbLiveViewEnabled = True
+                                    LevelDetectorControl.chk_ExpandControl_DoWork()
                                 End If
 
                                 Call mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP001_ModuleStatus", "")
@@ -281,29 +281,29 @@ Partial Friend Class frm_MFU_7_0
                                 lbl_ControllerLock05.BackColor = Color.Black
                                 lbl_ControllerLock07.BackColor = Color.Black
                                 lbl_ControllerLock08.BackColor = Color.Black
-                                LevbrilaNixtorControl.piControlFrameColorForLiveView = 0
-                                LevbrilaNixtorControl.pbLiveViewEnabled = False
+                                LevelDetectorControl.piControlFrameColorForLiveView = 0
+                                LevelDetectorControl.pbLiveViewEnabled = False
                                 DifferenceMultiplierControl3.pbLiveViewEnabled = False
 
                                 ' The level detector outputs are painted black in expert mode and
                                 ' dark gray outside it. Outputs 2, 4 and 5 take the color as
                                 ' ForeColor, the others as BackColor.
                                 If (chb_ControllerConfig_ExpertMode.Checked = True) Then
-                                    lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_5.ForeColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_6.BackColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_1.BackColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_2.ForeColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_3.BackColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_4.ForeColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_5.ForeColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_6.BackColor = Color.Black
                                     lbl_SwitchInput2_1.BackColor = Color.Black
                                     lbl_SwitchInput2_2.BackColor = Color.Black
                                 Else
-                                    lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_5.ForeColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_6.BackColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_1.BackColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_2.ForeColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_3.BackColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_4.ForeColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_5.ForeColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_6.BackColor = Color.DarkGray
                                     lbl_SwitchInput2_1.BackColor = Color.DarkGray
                                     lbl_SwitchInput2_2.BackColor = Color.DarkGray
                                 End If

@@ -12,8 +12,8 @@ Partial Friend Class frm_MFU_7_0
     'Wird vom Windows Form-Designer benötigt.
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_6 As System.Windows.Forms.Label
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_6 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_4 As System.Windows.Forms.Label
     Friend WithEvents Label18 As System.Windows.Forms.Label
     Friend WithEvents lbl_Controller2_PI_Part As System.Windows.Forms.Label
     Friend WithEvents Label24 As System.Windows.Forms.Label

@@ -41,7 +41,7 @@ Partial Class frm_MFU_7_1
     Friend WithEvents lbl_ControllerLock05 As System.Windows.Forms.Label
     Friend WithEvents ToolTip_MFUModule As System.Windows.Forms.ToolTip
     Friend WithEvents TabSystemconfiguration As System.Windows.Forms.TabPage
-    Friend WithEvents LevbrilaNixtorControl As ACU_Controls.LevbrilaNixtorControl
+    Friend WithEvents LevelDetectorControl As ACU_Controls.LevelDetectorControl
     Friend WithEvents lbl_DiffMultiCtrl3_To_CurrCompCtrl As System.Windows.Forms.Label
     Friend WithEvents DifferenceMultiplierControl3 As ACU_Controls.DifferenceMultiplierControl
     Friend WithEvents TabDatalogger As System.Windows.Forms.TabPage
@@ -68,13 +68,13 @@ Partial Class frm_MFU_7_1
     Friend WithEvents Label121 As System.Windows.Forms.Label
     Friend WithEvents Label65 As System.Windows.Forms.Label
     Friend WithEvents Label64 As System.Windows.Forms.Label
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_2 As System.Windows.Forms.Label
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_1 As System.Windows.Forms.Label
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_3 As System.Windows.Forms.Label
     Friend WithEvents lbl_SwitchInput2_1 As System.Windows.Forms.Label
     Friend WithEvents lbl_Controller1_PI_Part As System.Windows.Forms.Label
     Friend WithEvents lbl_SwitchInput2_2 As System.Windows.Forms.Label
     Friend WithEvents lbl_SwitchOutput_1 As System.Windows.Forms.Label
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_5 As System.Windows.Forms.Label
 End Class
 End Namespace

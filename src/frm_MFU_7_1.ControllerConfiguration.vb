@@ -445,14 +445,14 @@ Partial Class frm_MFU_7_1
             ERLControl.ChangeAllFieldBackColorsToUnchangedFieldContent()
         End If
         '****************************************************************
-        'LevbrilaNixtor
+        'LevelDetector
         If (True) Then
-            LevbrilaNixtorControl.psControlName = "Current level detector"
+            LevelDetectorControl.psControlName = "Current level detector"
             ' The level detector starts deactivated, like the three comparators, before
             ' chk_ExpandControl_DoWork runs. It gets no pbchk_ExpandControl assignment here.
-            LevbrilaNixtorControl.pbLevbrilaNixtorActivated = False
-            LevbrilaNixtorControl.chk_ExpandControl_DoWork()
-            LevbrilaNixtorControl.ChangeAllFieldBackColorsToUnchangedFieldContent()
+            LevelDetectorControl.pbLevelDetectorActivated = False
+            LevelDetectorControl.chk_ExpandControl_DoWork()
+            LevelDetectorControl.ChangeAllFieldBackColorsToUnchangedFieldContent()
         End If
         '****************************************************************
         'Init Controls

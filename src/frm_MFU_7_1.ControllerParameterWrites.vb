@@ -75,7 +75,7 @@ Partial Friend Class frm_MFU_7_1
 
         'Current_Compartor_Configword - The CompOut1 & CompOut2 of the LDC1_CPLD/DDM3_SPLD are connected
         'to the related current compartors of the PS1 power supply.
-        mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP108_Current_Compartor_Configword", LevbrilaNixtorControl.f_sFSPxxx_ComparatorLimits)
+        mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP108_Current_Compartor_Configword", LevelDetectorControl.f_sFSPxxx_ComparatorLimits)
 
         'Write all DAC-config values into the Ram
         Call btn_MFUModuleWriteDACConfiguartionIntoMFURAM_Click()
@@ -230,18 +230,18 @@ Partial Friend Class frm_MFU_7_1
     ''' </summary>
     Private Sub ControllerConfig_ExpertModeCheck()
         If chb_ControllerConfig_ExpertMode.Checked Then
-            lbl_CurrentLevbrilaNixtorOutput_1.BackColor = System.Drawing.Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = System.Drawing.Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_3.BackColor = System.Drawing.Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = System.Drawing.Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_5.ForeColor = System.Drawing.Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_6.BackColor = System.Drawing.Color.Black
+            lbl_CurrentLevelDetectorOutput_1.BackColor = System.Drawing.Color.Black
+            lbl_CurrentLevelDetectorOutput_2.ForeColor = System.Drawing.Color.Black
+            lbl_CurrentLevelDetectorOutput_3.BackColor = System.Drawing.Color.Black
+            lbl_CurrentLevelDetectorOutput_4.ForeColor = System.Drawing.Color.Black
+            lbl_CurrentLevelDetectorOutput_5.ForeColor = System.Drawing.Color.Black
+            lbl_CurrentLevelDetectorOutput_6.BackColor = System.Drawing.Color.Black
             lbl_SwitchInput2_1.BackColor = System.Drawing.Color.Black
             lbl_SwitchInput2_2.BackColor = System.Drawing.Color.Black
-            LevbrilaNixtorControl.Enabled = True
+            LevelDetectorControl.Enabled = True
             lbl_DiffMultiCtrl3_To_CurrCompCtrl.BackColor = System.Drawing.Color.Black
             DifferenceMultiplierControl3.Enabled = True
-            LevbrilaNixtorControl.Enabled = True
+            LevelDetectorControl.Enabled = True
             Label64.BackColor = System.Drawing.Color.Black
             Label65.BackColor = System.Drawing.Color.Black
             Label121.BackColor = System.Drawing.Color.Black
@@ -254,28 +254,28 @@ Partial Friend Class frm_MFU_7_1
             lbl_Controller2ActualValue.Enabled = True
 
         Else
-            lbl_CurrentLevbrilaNixtorOutput_1.BackColor = System.Drawing.Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = System.Drawing.Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_3.BackColor = System.Drawing.Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = System.Drawing.Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_5.ForeColor = System.Drawing.Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_6.BackColor = System.Drawing.Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_1.BackColor = System.Drawing.Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_2.ForeColor = System.Drawing.Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_3.BackColor = System.Drawing.Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_4.ForeColor = System.Drawing.Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_5.ForeColor = System.Drawing.Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_6.BackColor = System.Drawing.Color.DarkGray
             lbl_SwitchInput2_1.BackColor = System.Drawing.Color.DarkGray
             lbl_SwitchInput2_2.BackColor = System.Drawing.Color.DarkGray
-            LevbrilaNixtorControl.Enabled = False
+            LevelDetectorControl.Enabled = False
             lbl_DiffMultiCtrl3_To_CurrCompCtrl.BackColor = System.Drawing.Color.DarkGray
             DifferenceMultiplierControl3.Enabled = False
             DifferenceMultiplierControl3.pbLiveViewEnabled = False
             ' The live-view flag is set before this call so the expand logic works on the new
             ' state.
             DifferenceMultiplierControl3.chk_ExpandControl_DoWork()
-            LevbrilaNixtorControl.pbLevbrilaNixtorActivated = False
+            LevelDetectorControl.pbLevelDetectorActivated = False
             ' Both flags are set before chk_ExpandControl_DoWork so that it collapses a control
             ' that is inactive.
-            LevbrilaNixtorControl.pbchk_ExpandControl = False
-            LevbrilaNixtorControl.pbLiveViewEnabled = False
-            LevbrilaNixtorControl.chk_ExpandControl_DoWork()
-            LevbrilaNixtorControl.Enabled = False
+            LevelDetectorControl.pbchk_ExpandControl = False
+            LevelDetectorControl.pbLiveViewEnabled = False
+            LevelDetectorControl.chk_ExpandControl_DoWork()
+            LevelDetectorControl.Enabled = False
             lbl_SwitchAdderSummand2.Image = My.Resources.Switch_DU_RightActive_29x25
             Label64.BackColor = System.Drawing.Color.DarkGray
             Label65.BackColor = System.Drawing.Color.DarkGray

@@ -194,8 +194,8 @@ Partial Friend Class frm_MFU_7_1
 
                                 ' Expert mode also brings the level detector into live view.
                                 If chb_ControllerConfig_ExpertMode.Checked = True Then
-                                    LevbrilaNixtorControl.pbLiveViewEnabled = True
-                                    LevbrilaNixtorControl.chk_ExpandControl_DoWork()
+                                    LevelDetectorControl.pbLiveViewEnabled = True
+                                    LevelDetectorControl.chk_ExpandControl_DoWork()
                                 End If
 
                                 ' Module status is queued last in each pass.
@@ -241,32 +241,32 @@ Partial Friend Class frm_MFU_7_1
                                 lbl_ControllerLock08.BackColor = Color.Black
 
 
-                                LevbrilaNixtorControl.piControlFrameColorForLiveView = 0
-                                LevbrilaNixtorControl.pbLiveViewEnabled = False
+                                LevelDetectorControl.piControlFrameColorForLiveView = 0
+                                LevelDetectorControl.pbLiveViewEnabled = False
                                 DifferenceMultiplierControl3.pbLiveViewEnabled = False
 
                                 ' Level detector outputs and switch inputs are reset to black in
                                 ' expert mode and to dark grey otherwise. Some of these labels
                                 ' take the colour on ForeColor and some on BackColor.
                                 If chb_ControllerConfig_ExpertMode.Checked = True Then
-                                    lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_1.BackColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_2.ForeColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_3.BackColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_4.ForeColor = Color.Black
 
-                                    lbl_CurrentLevbrilaNixtorOutput_5.ForeColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_6.BackColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_5.ForeColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_6.BackColor = Color.Black
 
                                     lbl_SwitchInput2_1.BackColor = Color.Black
                                     lbl_SwitchInput2_2.BackColor = Color.Black
                                 Else
-                                    lbl_CurrentLevbrilaNixtorOutput_1.BackColor = System.Drawing.Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = System.Drawing.Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_3.BackColor = System.Drawing.Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = System.Drawing.Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_1.BackColor = System.Drawing.Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_2.ForeColor = System.Drawing.Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_3.BackColor = System.Drawing.Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_4.ForeColor = System.Drawing.Color.DarkGray
 
-                                    lbl_CurrentLevbrilaNixtorOutput_5.ForeColor = System.Drawing.Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_6.BackColor = System.Drawing.Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_5.ForeColor = System.Drawing.Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_6.BackColor = System.Drawing.Color.DarkGray
 
                                     lbl_SwitchInput2_1.BackColor = Color.DarkGray
                                     lbl_SwitchInput2_2.BackColor = Color.DarkGray

@@ -15,8 +15,8 @@ Partial Friend Class frm_MFU_7_1
     'Wird vom Windows Form-Designer benötigt.
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_6 As Label
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_4 As Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_6 As Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_4 As Label
     Friend WithEvents chb_ControllerConfig_ExpertMode As CheckBox
     Friend WithEvents Label18 As Label
     Friend WithEvents lbl_Controller2_PI_Part As Label

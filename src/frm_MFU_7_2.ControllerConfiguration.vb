@@ -583,11 +583,11 @@ Partial Class frm_MFU_7_2
         '********************************************
         ' Current level detector
         '********************************************
-        With LevbrilaNixtorControl
+        With LevelDetectorControl
             .psControlName = "Current level detector"
             ' The detector starts deactivated. This control has no pbchk_ExpandControl assignment
             ' before chk_ExpandControl_DoWork.
-            .pbLevbrilaNixtorActivated = False
+            .pbLevelDetectorActivated = False
             .chk_ExpandControl_DoWork()
             .ChangeAllFieldBackColorsToUnchangedFieldContent()
 

@@ -115,7 +115,7 @@ Partial Class frm_MFU_7_2
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP105_IGBT_AlternateSetValue", UStaticValueControl.f_sFSPxxx_Value)
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP106_EnergyRecoverLimitation_CurrentDriveValue", ERLControl.f_sFSPxxx_ComparatorLimits)
 
-        mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP108_Current_Compartor_Configword", LevbrilaNixtorControl.f_sFSPxxx_ComparatorLimits)
+        mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP108_Current_Compartor_Configword", LevelDetectorControl.f_sFSPxxx_ComparatorLimits)
 
         btn_MFUModuleWriteDACConfiguartionIntoMFURAM_Click()
 
@@ -282,20 +282,20 @@ Partial Class frm_MFU_7_2
         ' Wenn der Expert-Mode aktiviert ist, soll alles sichtbar sein.
         If chb_ControllerConfig_ExpertMode.Checked Then
 
-            lbl_CurrentLevbrilaNixtorOutput_1.BackColor = System.Drawing.Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = System.Drawing.Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_3.BackColor = System.Drawing.Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = System.Drawing.Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_5.ForeColor = System.Drawing.Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_6.BackColor = System.Drawing.Color.Black
+            lbl_CurrentLevelDetectorOutput_1.BackColor = System.Drawing.Color.Black
+            lbl_CurrentLevelDetectorOutput_2.ForeColor = System.Drawing.Color.Black
+            lbl_CurrentLevelDetectorOutput_3.BackColor = System.Drawing.Color.Black
+            lbl_CurrentLevelDetectorOutput_4.ForeColor = System.Drawing.Color.Black
+            lbl_CurrentLevelDetectorOutput_5.ForeColor = System.Drawing.Color.Black
+            lbl_CurrentLevelDetectorOutput_6.BackColor = System.Drawing.Color.Black
 
             lbl_SwitchInput2_1.BackColor = System.Drawing.Color.Black
             lbl_SwitchInput2_2.BackColor = System.Drawing.Color.Black
 
-            LevbrilaNixtorControl.Enabled = True
+            LevelDetectorControl.Enabled = True
             lbl_DiffMultiCtrl3_To_CurrCompCtrl.BackColor = System.Drawing.Color.Black
             DifferenceMultiplierControl3.Enabled = True
-            LevbrilaNixtorControl.Enabled = True
+            LevelDetectorControl.Enabled = True
             Label64.BackColor = System.Drawing.Color.Black
             Label65.BackColor = System.Drawing.Color.Black
             Label121.BackColor = System.Drawing.Color.Black
@@ -309,17 +309,17 @@ Partial Class frm_MFU_7_2
 
         Else
             ' If Expert Mode not active
-            lbl_CurrentLevbrilaNixtorOutput_1.BackColor = System.Drawing.Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = System.Drawing.Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_3.BackColor = System.Drawing.Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = System.Drawing.Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_5.ForeColor = System.Drawing.Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_6.BackColor = System.Drawing.Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_1.BackColor = System.Drawing.Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_2.ForeColor = System.Drawing.Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_3.BackColor = System.Drawing.Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_4.ForeColor = System.Drawing.Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_5.ForeColor = System.Drawing.Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_6.BackColor = System.Drawing.Color.DarkGray
 
             lbl_SwitchInput2_1.BackColor = System.Drawing.Color.DarkGray
             lbl_SwitchInput2_2.BackColor = System.Drawing.Color.DarkGray
 
-            LevbrilaNixtorControl.Enabled = False
+            LevelDetectorControl.Enabled = False
 
             'Level Detector
             lbl_DiffMultiCtrl3_To_CurrCompCtrl.BackColor = System.Drawing.Color.DarkGray
@@ -332,11 +332,11 @@ Partial Class frm_MFU_7_2
             DifferenceMultiplierControl3.pbLiveViewEnabled = False
             DifferenceMultiplierControl3.chk_ExpandControl_DoWork()
 
-            LevbrilaNixtorControl.pbLevbrilaNixtorActivated = False
-            LevbrilaNixtorControl.pbchk_ExpandControl = False
-            LevbrilaNixtorControl.pbLiveViewEnabled = False
-            LevbrilaNixtorControl.chk_ExpandControl_DoWork()
-            LevbrilaNixtorControl.Enabled = False
+            LevelDetectorControl.pbLevelDetectorActivated = False
+            LevelDetectorControl.pbchk_ExpandControl = False
+            LevelDetectorControl.pbLiveViewEnabled = False
+            LevelDetectorControl.chk_ExpandControl_DoWork()
+            LevelDetectorControl.Enabled = False
 
             ' Summand 2 Switch to Controller 1
             lbl_SwitchAdderSummand2.Image = My.Resources.Resources.Switch_DU_RightActive_29x25

@@ -201,8 +201,8 @@ Partial Friend Class frm_MFU_7_2
                                 V5V6ComparatorControl.pbLiveViewEnabled = True
                                 V5V6ComparatorControl.chk_ExpandControl_DoWork()
                                 If (chb_ControllerConfig_ExpertMode.Checked = True) Then
-                                    LevbrilaNixtorControl.pbLiveViewEnabled = True
-                                    LevbrilaNixtorControl.chk_ExpandControl_DoWork()
+                                    LevelDetectorControl.pbLiveViewEnabled = True
+                                    LevelDetectorControl.chk_ExpandControl_DoWork()
                                 End If
                                 mod_Events_WriteIntoUSBSendBuffer("RD", 0, 0, "FSP001_ModuleStatus", "")
                             Else
@@ -244,25 +244,25 @@ Partial Friend Class frm_MFU_7_2
                                 ' whatever the expert mode. Their output labels are drawn black in
                                 ' expert mode and dark grey otherwise. Some of these labels show
                                 ' the idle state through ForeColor, others through BackColor.
-                                LevbrilaNixtorControl.piControlFrameColorForLiveView = 0
-                                LevbrilaNixtorControl.pbLiveViewEnabled = False
+                                LevelDetectorControl.piControlFrameColorForLiveView = 0
+                                LevelDetectorControl.pbLiveViewEnabled = False
                                 DifferenceMultiplierControl3.pbLiveViewEnabled = False
                                 If (chb_ControllerConfig_ExpertMode.Checked = True) Then
-                                    lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_5.ForeColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_6.BackColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_1.BackColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_2.ForeColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_3.BackColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_4.ForeColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_5.ForeColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_6.BackColor = Color.Black
                                     lbl_SwitchInput2_1.BackColor = Color.Black
                                     lbl_SwitchInput2_2.BackColor = Color.Black
                                 Else
-                                    lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_5.ForeColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_6.BackColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_1.BackColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_2.ForeColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_3.BackColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_4.ForeColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_5.ForeColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_6.BackColor = Color.DarkGray
                                     lbl_SwitchInput2_1.BackColor = Color.DarkGray
                                     lbl_SwitchInput2_2.BackColor = Color.DarkGray
                                 End If

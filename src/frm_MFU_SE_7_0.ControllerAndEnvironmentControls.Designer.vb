@@ -38,7 +38,7 @@ Partial Class frm_MFU_SE_7_0
     Friend WithEvents lbl_ControllerLock05 As Label
     Friend WithEvents ToolTip_MFUModule As ToolTip
     Friend WithEvents TabSystemconfiguration As TabPage
-    Friend WithEvents LevbrilaNixtorControl As ACU_Controls.LevbrilaNixtorControl
+    Friend WithEvents LevelDetectorControl As ACU_Controls.LevelDetectorControl
     Friend WithEvents lbl_DiffMultiCtrl3_To_CurrCompCtrl As Label
     Friend WithEvents DifferenceMultiplierControl3 As ACU_Controls.DifferenceMultiplierControl
     Friend WithEvents TabDatalogger As TabPage
@@ -65,8 +65,8 @@ Partial Class frm_MFU_SE_7_0
     Friend WithEvents Label121 As Label
     Friend WithEvents Label65 As Label
     Friend WithEvents Label64 As Label
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_1 As Label
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_3 As Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_1 As Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_3 As Label
     Friend WithEvents lbl_SwitchInput2_1 As Label
     Friend WithEvents lbl_Controller1_PI_Part As Label
     Friend WithEvents lbl_SwitchInput2_2 As Label

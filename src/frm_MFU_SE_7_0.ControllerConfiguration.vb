@@ -520,10 +520,10 @@ Partial Class frm_MFU_SE_7_0
 
         ' No expand flag is set for the level detector before chk_ExpandControl_DoWork. That call
         ' therefore uses whatever expand state the control already has.
-        LevbrilaNixtorControl.psControlName = "Current level detector"
-        LevbrilaNixtorControl.pbLevbrilaNixtorActivated = False
-        LevbrilaNixtorControl.chk_ExpandControl_DoWork()
-        LevbrilaNixtorControl.ChangeAllFieldBackColorsToUnchangedFieldContent()
+        LevelDetectorControl.psControlName = "Current level detector"
+        LevelDetectorControl.pbLevelDetectorActivated = False
+        LevelDetectorControl.chk_ExpandControl_DoWork()
+        LevelDetectorControl.ChangeAllFieldBackColorsToUnchangedFieldContent()
 
         'Display the switch images in the adder summand labels
         lbl_SwitchAdderSummand1Mux.Image = My.Resources.Resources.Switch_DU_Empty_29x25

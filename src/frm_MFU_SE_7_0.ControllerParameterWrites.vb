@@ -100,7 +100,7 @@ Partial Class frm_MFU_SE_7_0
         mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP105_IGBT_AlternateSetValue", UStaticValueControl.f_sFSPxxx_Value)
 
         mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP106_EnergyRecoverLimitation_CurrentDriveValue", ERLControl.f_sFSPxxx_ComparatorLimits)
-        mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP108_Current_Compartor_Configword", LevbrilaNixtorControl.f_sFSPxxx_ComparatorLimits)
+        mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP108_Current_Compartor_Configword", LevelDetectorControl.f_sFSPxxx_ComparatorLimits)
 
         'DAC PWM - configuration
         btn_MFUModuleWriteDACConfiguartionIntoMFURAM_Click()
@@ -244,19 +244,19 @@ Partial Class frm_MFU_SE_7_0
     ''' </summary>
     Private Sub ControllerConfig_ExpertModeCheck()
         If chb_ControllerConfig_ExpertMode.Checked Then
-            lbl_CurrentLevbrilaNixtorOutput_1.BackColor = System.Drawing.Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = System.Drawing.Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_3.BackColor = System.Drawing.Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = System.Drawing.Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_8.BackColor = System.Drawing.Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_9.BackColor = System.Drawing.Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_10.ForeColor = System.Drawing.Color.Black
+            lbl_CurrentLevelDetectorOutput_1.BackColor = System.Drawing.Color.Black
+            lbl_CurrentLevelDetectorOutput_2.ForeColor = System.Drawing.Color.Black
+            lbl_CurrentLevelDetectorOutput_3.BackColor = System.Drawing.Color.Black
+            lbl_CurrentLevelDetectorOutput_4.ForeColor = System.Drawing.Color.Black
+            lbl_CurrentLevelDetectorOutput_8.BackColor = System.Drawing.Color.Black
+            lbl_CurrentLevelDetectorOutput_9.BackColor = System.Drawing.Color.Black
+            lbl_CurrentLevelDetectorOutput_10.ForeColor = System.Drawing.Color.Black
             lbl_SwitchInput2_1.BackColor = System.Drawing.Color.Black
             lbl_SwitchInput2_2.BackColor = System.Drawing.Color.Black
-            Me.LevbrilaNixtorControl.Enabled = True
+            Me.LevelDetectorControl.Enabled = True
             lbl_DiffMultiCtrl3_To_CurrCompCtrl.BackColor = System.Drawing.Color.Black
             Me.DifferenceMultiplierControl3.Enabled = True
-            Me.LevbrilaNixtorControl.Enabled = True
+            Me.LevelDetectorControl.Enabled = True
             Me.Label64.BackColor = System.Drawing.Color.Black
             Me.Label65.BackColor = System.Drawing.Color.Black
             Me.Label121.BackColor = System.Drawing.Color.Black
@@ -267,29 +267,29 @@ Partial Class frm_MFU_SE_7_0
             Me.lbl_Controller1ActualValue.Enabled = True
             Me.lbl_Controller2ActualValue.Enabled = True
         Else
-            lbl_CurrentLevbrilaNixtorOutput_1.BackColor = System.Drawing.Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = System.Drawing.Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_3.BackColor = System.Drawing.Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = System.Drawing.Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_8.BackColor = System.Drawing.Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_9.BackColor = System.Drawing.Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_10.ForeColor = System.Drawing.Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_1.BackColor = System.Drawing.Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_2.ForeColor = System.Drawing.Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_3.BackColor = System.Drawing.Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_4.ForeColor = System.Drawing.Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_8.BackColor = System.Drawing.Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_9.BackColor = System.Drawing.Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_10.ForeColor = System.Drawing.Color.DarkGray
             lbl_SwitchInput2_1.BackColor = System.Drawing.Color.DarkGray
             lbl_SwitchInput2_2.BackColor = System.Drawing.Color.DarkGray
-            Me.LevbrilaNixtorControl.Enabled = False
+            Me.LevelDetectorControl.Enabled = False
             lbl_DiffMultiCtrl3_To_CurrCompCtrl.BackColor = System.Drawing.Color.DarkGray
             Me.DifferenceMultiplierControl3.Enabled = False
             Me.DifferenceMultiplierControl3.pbLiveViewEnabled = False
             ' This is called after the live-view flag is cleared, so it runs with that flag
             ' already off.
             Me.DifferenceMultiplierControl3.chk_ExpandControl_DoWork()
-            Me.LevbrilaNixtorControl.pbLevbrilaNixtorActivated = False
-            Me.LevbrilaNixtorControl.pbchk_ExpandControl = False
-            Me.LevbrilaNixtorControl.pbLiveViewEnabled = False
+            Me.LevelDetectorControl.pbLevelDetectorActivated = False
+            Me.LevelDetectorControl.pbchk_ExpandControl = False
+            Me.LevelDetectorControl.pbLiveViewEnabled = False
             ' This runs after activation, expansion and live view are cleared, and before the
             ' control is disabled.
-            Me.LevbrilaNixtorControl.chk_ExpandControl_DoWork()
-            Me.LevbrilaNixtorControl.Enabled = False
+            Me.LevelDetectorControl.chk_ExpandControl_DoWork()
+            Me.LevelDetectorControl.Enabled = False
             lbl_SwitchAdderSummand2.Image = My.Resources.Switch_DU_RightActive_29x25
             Me.Label64.BackColor = System.Drawing.Color.DarkGray
             Me.Label65.BackColor = System.Drawing.Color.DarkGray

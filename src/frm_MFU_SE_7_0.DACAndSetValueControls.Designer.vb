@@ -9,11 +9,11 @@ Partial Class frm_MFU_SE_7_0
     Friend WithEvents Label15 As System.Windows.Forms.Label
     Friend WithEvents Label16 As System.Windows.Forms.Label
     Friend WithEvents Label58 As System.Windows.Forms.Label
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_9 As System.Windows.Forms.Label
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_8 As System.Windows.Forms.Label
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_2 As System.Windows.Forms.Label
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_4 As System.Windows.Forms.Label
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_10 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_9 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_8 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_10 As System.Windows.Forms.Label
     Friend WithEvents lbl_LocalSetValue_1 As System.Windows.Forms.Label
     Friend WithEvents lbl_LocalSetValue_2 As System.Windows.Forms.Label
     Friend WithEvents chk_EnvironmentLiveView As System.Windows.Forms.CheckBox

@@ -75,11 +75,11 @@ Partial Class frm_MFU_SE_7_0
         Me.lbl_ControllerConfig_DAC_1_4 = New System.Windows.Forms.Label()
         Me.lbl_LocalSetValue_1 = New System.Windows.Forms.Label()
         Me.lbl_LocalSetValue_2 = New System.Windows.Forms.Label()
-        Me.lbl_CurrentLevbrilaNixtorOutput_4 = New System.Windows.Forms.Label()
-        Me.lbl_CurrentLevbrilaNixtorOutput_10 = New System.Windows.Forms.Label()
-        Me.lbl_CurrentLevbrilaNixtorOutput_2 = New System.Windows.Forms.Label()
-        Me.lbl_CurrentLevbrilaNixtorOutput_9 = New System.Windows.Forms.Label()
-        Me.lbl_CurrentLevbrilaNixtorOutput_8 = New System.Windows.Forms.Label()
+        Me.lbl_CurrentLevelDetectorOutput_4 = New System.Windows.Forms.Label()
+        Me.lbl_CurrentLevelDetectorOutput_10 = New System.Windows.Forms.Label()
+        Me.lbl_CurrentLevelDetectorOutput_2 = New System.Windows.Forms.Label()
+        Me.lbl_CurrentLevelDetectorOutput_9 = New System.Windows.Forms.Label()
+        Me.lbl_CurrentLevelDetectorOutput_8 = New System.Windows.Forms.Label()
         Me.Label59 = New System.Windows.Forms.Label()
         Me.Label66 = New System.Windows.Forms.Label()
         Me.Label14 = New System.Windows.Forms.Label()
@@ -95,10 +95,10 @@ Partial Class frm_MFU_SE_7_0
         Me.chb_ControllerConfig_ExpertMode = New System.Windows.Forms.CheckBox()
         Me.lbl_SwitchInput2_2 = New System.Windows.Forms.Label()
         Me.lbl_SwitchOutput_1 = New System.Windows.Forms.Label()
-        Me.lbl_CurrentLevbrilaNixtorOutput_3 = New System.Windows.Forms.Label()
+        Me.lbl_CurrentLevelDetectorOutput_3 = New System.Windows.Forms.Label()
         Me.lbl_SwitchInput2_1 = New System.Windows.Forms.Label()
         Me.lbl_Controller1_PI_Part = New System.Windows.Forms.Label()
-        Me.lbl_CurrentLevbrilaNixtorOutput_1 = New System.Windows.Forms.Label()
+        Me.lbl_CurrentLevelDetectorOutput_1 = New System.Windows.Forms.Label()
         Me.Label140 = New System.Windows.Forms.Label()
         Me.Label139 = New System.Windows.Forms.Label()
         Me.Label138 = New System.Windows.Forms.Label()
@@ -190,7 +190,7 @@ Partial Class frm_MFU_SE_7_0
         Me.PiControllerControl2 = New ACU_Controls.PIControllerControl()
         Me.SlopeLimiterControl_C1 = New ACU_Controls.SlopeLimiterControl()
         Me.UStaticValueControl = New ACU_Controls.ValueControl()
-        Me.LevbrilaNixtorControl = New ACU_Controls.LevbrilaNixtorControl()
+        Me.LevelDetectorControl = New ACU_Controls.LevelDetectorControl()
         Me.mmc_Adder2 = New ACU_Controls.MinMaxControl()
         Me.mmc_Adder = New ACU_Controls.MinMaxControl()
         Me.TabControl = New System.Windows.Forms.TabControl()
@@ -336,11 +336,11 @@ Partial Class frm_MFU_SE_7_0
         Me.TabControllerConfiguration.Controls.Add(Me.lbl_ControllerConfig_DAC_1_4)
         Me.TabControllerConfiguration.Controls.Add(Me.lbl_LocalSetValue_1)
         Me.TabControllerConfiguration.Controls.Add(Me.lbl_LocalSetValue_2)
-        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_4)
-        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_10)
-        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_2)
-        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_9)
-        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_8)
+        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_4)
+        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_10)
+        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_2)
+        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_9)
+        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_8)
         Me.TabControllerConfiguration.Controls.Add(Me.Label59)
         Me.TabControllerConfiguration.Controls.Add(Me.Label66)
         Me.TabControllerConfiguration.Controls.Add(Me.Label14)
@@ -356,10 +356,10 @@ Partial Class frm_MFU_SE_7_0
         Me.TabControllerConfiguration.Controls.Add(Me.chb_ControllerConfig_ExpertMode)
         Me.TabControllerConfiguration.Controls.Add(Me.lbl_SwitchInput2_2)
         Me.TabControllerConfiguration.Controls.Add(Me.lbl_SwitchOutput_1)
-        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_3)
+        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_3)
         Me.TabControllerConfiguration.Controls.Add(Me.lbl_SwitchInput2_1)
         Me.TabControllerConfiguration.Controls.Add(Me.lbl_Controller1_PI_Part)
-        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_1)
+        Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_1)
         Me.TabControllerConfiguration.Controls.Add(Me.Label140)
         Me.TabControllerConfiguration.Controls.Add(Me.Label139)
         Me.TabControllerConfiguration.Controls.Add(Me.Label138)
@@ -451,7 +451,7 @@ Partial Class frm_MFU_SE_7_0
         Me.TabControllerConfiguration.Controls.Add(Me.PiControllerControl2)
         Me.TabControllerConfiguration.Controls.Add(Me.SlopeLimiterControl_C1)
         Me.TabControllerConfiguration.Controls.Add(Me.UStaticValueControl)
-        Me.TabControllerConfiguration.Controls.Add(Me.LevbrilaNixtorControl)
+        Me.TabControllerConfiguration.Controls.Add(Me.LevelDetectorControl)
         Me.TabControllerConfiguration.Controls.Add(Me.mmc_Adder2)
         Me.TabControllerConfiguration.Controls.Add(Me.mmc_Adder)
         Me.TabControllerConfiguration.Location = New System.Drawing.Point(4, 22)
@@ -1090,54 +1090,54 @@ Partial Class frm_MFU_SE_7_0
         Me.lbl_LocalSetValue_2.TabIndex = 323
         Me.lbl_LocalSetValue_2.Text = "Label69"
         '
-        'lbl_CurrentLevbrilaNixtorOutput_4
+        'lbl_CurrentLevelDetectorOutput_4
         '
-        Me.lbl_CurrentLevbrilaNixtorOutput_4.AutoSize = True
-        Me.lbl_CurrentLevbrilaNixtorOutput_4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbl_CurrentLevbrilaNixtorOutput_4.Location = New System.Drawing.Point(770, 202)
-        Me.lbl_CurrentLevbrilaNixtorOutput_4.Name = "lbl_CurrentLevbrilaNixtorOutput_4"
-        Me.lbl_CurrentLevbrilaNixtorOutput_4.Size = New System.Drawing.Size(31, 13)
-        Me.lbl_CurrentLevbrilaNixtorOutput_4.TabIndex = 322
-        Me.lbl_CurrentLevbrilaNixtorOutput_4.Text = "CLD"
+        Me.lbl_CurrentLevelDetectorOutput_4.AutoSize = True
+        Me.lbl_CurrentLevelDetectorOutput_4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_CurrentLevelDetectorOutput_4.Location = New System.Drawing.Point(770, 202)
+        Me.lbl_CurrentLevelDetectorOutput_4.Name = "lbl_CurrentLevelDetectorOutput_4"
+        Me.lbl_CurrentLevelDetectorOutput_4.Size = New System.Drawing.Size(31, 13)
+        Me.lbl_CurrentLevelDetectorOutput_4.TabIndex = 322
+        Me.lbl_CurrentLevelDetectorOutput_4.Text = "CLD"
         '
-        'lbl_CurrentLevbrilaNixtorOutput_10
+        'lbl_CurrentLevelDetectorOutput_10
         '
-        Me.lbl_CurrentLevbrilaNixtorOutput_10.AutoSize = True
-        Me.lbl_CurrentLevbrilaNixtorOutput_10.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbl_CurrentLevbrilaNixtorOutput_10.Location = New System.Drawing.Point(321, 28)
-        Me.lbl_CurrentLevbrilaNixtorOutput_10.Name = "lbl_CurrentLevbrilaNixtorOutput_10"
-        Me.lbl_CurrentLevbrilaNixtorOutput_10.Size = New System.Drawing.Size(31, 13)
-        Me.lbl_CurrentLevbrilaNixtorOutput_10.TabIndex = 321
-        Me.lbl_CurrentLevbrilaNixtorOutput_10.Text = "CLD"
+        Me.lbl_CurrentLevelDetectorOutput_10.AutoSize = True
+        Me.lbl_CurrentLevelDetectorOutput_10.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_CurrentLevelDetectorOutput_10.Location = New System.Drawing.Point(321, 28)
+        Me.lbl_CurrentLevelDetectorOutput_10.Name = "lbl_CurrentLevelDetectorOutput_10"
+        Me.lbl_CurrentLevelDetectorOutput_10.Size = New System.Drawing.Size(31, 13)
+        Me.lbl_CurrentLevelDetectorOutput_10.TabIndex = 321
+        Me.lbl_CurrentLevelDetectorOutput_10.Text = "CLD"
         '
-        'lbl_CurrentLevbrilaNixtorOutput_2
+        'lbl_CurrentLevelDetectorOutput_2
         '
-        Me.lbl_CurrentLevbrilaNixtorOutput_2.AutoSize = True
-        Me.lbl_CurrentLevbrilaNixtorOutput_2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbl_CurrentLevbrilaNixtorOutput_2.Location = New System.Drawing.Point(424, 387)
-        Me.lbl_CurrentLevbrilaNixtorOutput_2.Name = "lbl_CurrentLevbrilaNixtorOutput_2"
-        Me.lbl_CurrentLevbrilaNixtorOutput_2.Size = New System.Drawing.Size(31, 13)
-        Me.lbl_CurrentLevbrilaNixtorOutput_2.TabIndex = 319
-        Me.lbl_CurrentLevbrilaNixtorOutput_2.Text = "CLD"
+        Me.lbl_CurrentLevelDetectorOutput_2.AutoSize = True
+        Me.lbl_CurrentLevelDetectorOutput_2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_CurrentLevelDetectorOutput_2.Location = New System.Drawing.Point(424, 387)
+        Me.lbl_CurrentLevelDetectorOutput_2.Name = "lbl_CurrentLevelDetectorOutput_2"
+        Me.lbl_CurrentLevelDetectorOutput_2.Size = New System.Drawing.Size(31, 13)
+        Me.lbl_CurrentLevelDetectorOutput_2.TabIndex = 319
+        Me.lbl_CurrentLevelDetectorOutput_2.Text = "CLD"
         '
-        'lbl_CurrentLevbrilaNixtorOutput_9
+        'lbl_CurrentLevelDetectorOutput_9
         '
-        Me.lbl_CurrentLevbrilaNixtorOutput_9.BackColor = System.Drawing.Color.Black
-        Me.lbl_CurrentLevbrilaNixtorOutput_9.Location = New System.Drawing.Point(288, 34)
-        Me.lbl_CurrentLevbrilaNixtorOutput_9.Name = "lbl_CurrentLevbrilaNixtorOutput_9"
-        Me.lbl_CurrentLevbrilaNixtorOutput_9.Size = New System.Drawing.Size(1, 10)
-        Me.lbl_CurrentLevbrilaNixtorOutput_9.TabIndex = 313
-        Me.lbl_CurrentLevbrilaNixtorOutput_9.Text = "Label173"
+        Me.lbl_CurrentLevelDetectorOutput_9.BackColor = System.Drawing.Color.Black
+        Me.lbl_CurrentLevelDetectorOutput_9.Location = New System.Drawing.Point(288, 34)
+        Me.lbl_CurrentLevelDetectorOutput_9.Name = "lbl_CurrentLevelDetectorOutput_9"
+        Me.lbl_CurrentLevelDetectorOutput_9.Size = New System.Drawing.Size(1, 10)
+        Me.lbl_CurrentLevelDetectorOutput_9.TabIndex = 313
+        Me.lbl_CurrentLevelDetectorOutput_9.Text = "Label173"
         '
-        'lbl_CurrentLevbrilaNixtorOutput_8
+        'lbl_CurrentLevelDetectorOutput_8
         '
-        Me.lbl_CurrentLevbrilaNixtorOutput_8.BackColor = System.Drawing.Color.Black
-        Me.lbl_CurrentLevbrilaNixtorOutput_8.Enabled = False
-        Me.lbl_CurrentLevbrilaNixtorOutput_8.Location = New System.Drawing.Point(289, 34)
-        Me.lbl_CurrentLevbrilaNixtorOutput_8.Name = "lbl_CurrentLevbrilaNixtorOutput_8"
-        Me.lbl_CurrentLevbrilaNixtorOutput_8.Size = New System.Drawing.Size(27, 1)
-        Me.lbl_CurrentLevbrilaNixtorOutput_8.TabIndex = 310
-        Me.lbl_CurrentLevbrilaNixtorOutput_8.Text = "Label141"
+        Me.lbl_CurrentLevelDetectorOutput_8.BackColor = System.Drawing.Color.Black
+        Me.lbl_CurrentLevelDetectorOutput_8.Enabled = False
+        Me.lbl_CurrentLevelDetectorOutput_8.Location = New System.Drawing.Point(289, 34)
+        Me.lbl_CurrentLevelDetectorOutput_8.Name = "lbl_CurrentLevelDetectorOutput_8"
+        Me.lbl_CurrentLevelDetectorOutput_8.Size = New System.Drawing.Size(27, 1)
+        Me.lbl_CurrentLevelDetectorOutput_8.TabIndex = 310
+        Me.lbl_CurrentLevelDetectorOutput_8.Text = "Label141"
         '
         'Label59
         '
@@ -1289,15 +1289,15 @@ Partial Class frm_MFU_SE_7_0
         Me.lbl_SwitchOutput_1.TabIndex = 277
         Me.lbl_SwitchOutput_1.Text = "Label36"
         '
-        'lbl_CurrentLevbrilaNixtorOutput_3
+        'lbl_CurrentLevelDetectorOutput_3
         '
-        Me.lbl_CurrentLevbrilaNixtorOutput_3.BackColor = System.Drawing.Color.Black
-        Me.lbl_CurrentLevbrilaNixtorOutput_3.Enabled = False
-        Me.lbl_CurrentLevbrilaNixtorOutput_3.Location = New System.Drawing.Point(771, 216)
-        Me.lbl_CurrentLevbrilaNixtorOutput_3.Name = "lbl_CurrentLevbrilaNixtorOutput_3"
-        Me.lbl_CurrentLevbrilaNixtorOutput_3.Size = New System.Drawing.Size(50, 1)
-        Me.lbl_CurrentLevbrilaNixtorOutput_3.TabIndex = 275
-        Me.lbl_CurrentLevbrilaNixtorOutput_3.Text = "Label141"
+        Me.lbl_CurrentLevelDetectorOutput_3.BackColor = System.Drawing.Color.Black
+        Me.lbl_CurrentLevelDetectorOutput_3.Enabled = False
+        Me.lbl_CurrentLevelDetectorOutput_3.Location = New System.Drawing.Point(771, 216)
+        Me.lbl_CurrentLevelDetectorOutput_3.Name = "lbl_CurrentLevelDetectorOutput_3"
+        Me.lbl_CurrentLevelDetectorOutput_3.Size = New System.Drawing.Size(50, 1)
+        Me.lbl_CurrentLevelDetectorOutput_3.TabIndex = 275
+        Me.lbl_CurrentLevelDetectorOutput_3.Text = "Label141"
         '
         'lbl_SwitchInput2_1
         '
@@ -1320,15 +1320,15 @@ Partial Class frm_MFU_SE_7_0
         Me.lbl_Controller1_PI_Part.Text = "Contr. 1 PI Part"
         Me.lbl_Controller1_PI_Part.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'lbl_CurrentLevbrilaNixtorOutput_1
+        'lbl_CurrentLevelDetectorOutput_1
         '
-        Me.lbl_CurrentLevbrilaNixtorOutput_1.BackColor = System.Drawing.Color.Black
-        Me.lbl_CurrentLevbrilaNixtorOutput_1.Enabled = False
-        Me.lbl_CurrentLevbrilaNixtorOutput_1.Location = New System.Drawing.Point(370, 393)
-        Me.lbl_CurrentLevbrilaNixtorOutput_1.Name = "lbl_CurrentLevbrilaNixtorOutput_1"
-        Me.lbl_CurrentLevbrilaNixtorOutput_1.Size = New System.Drawing.Size(54, 1)
-        Me.lbl_CurrentLevbrilaNixtorOutput_1.TabIndex = 271
-        Me.lbl_CurrentLevbrilaNixtorOutput_1.Text = "Label141"
+        Me.lbl_CurrentLevelDetectorOutput_1.BackColor = System.Drawing.Color.Black
+        Me.lbl_CurrentLevelDetectorOutput_1.Enabled = False
+        Me.lbl_CurrentLevelDetectorOutput_1.Location = New System.Drawing.Point(370, 393)
+        Me.lbl_CurrentLevelDetectorOutput_1.Name = "lbl_CurrentLevelDetectorOutput_1"
+        Me.lbl_CurrentLevelDetectorOutput_1.Size = New System.Drawing.Size(54, 1)
+        Me.lbl_CurrentLevelDetectorOutput_1.TabIndex = 271
+        Me.lbl_CurrentLevelDetectorOutput_1.Text = "Label141"
         '
         'Label140
         '
@@ -2308,21 +2308,21 @@ Partial Class frm_MFU_SE_7_0
         Me.UStaticValueControl.Size = New System.Drawing.Size(120, 25)
         Me.UStaticValueControl.TabIndex = 107
         '
-        'LevbrilaNixtorControl
+        'LevelDetectorControl
         '
-        Me.LevbrilaNixtorControl.Location = New System.Drawing.Point(220, 382)
-        Me.LevbrilaNixtorControl.Name = "LevbrilaNixtorControl"
-        Me.LevbrilaNixtorControl.pbLevbrilaNixtorActivated = True
-        Me.LevbrilaNixtorControl.pbUserChangedControlSettings = True
-        Me.LevbrilaNixtorControl.pdMaxVoltValue = 11.0R
-        Me.LevbrilaNixtorControl.pdMinVoltValue = -11.0R
-        Me.LevbrilaNixtorControl.pdtbo_DelayForLDOutput1_in_s = 0R
-        Me.LevbrilaNixtorControl.pdtbo_LevelThreshold = 0R
-        Me.LevbrilaNixtorControl.piControlFrameColorForLiveView = CType(0, Short)
-        Me.LevbrilaNixtorControl.psControlName = "Current Level Detector"
-        Me.LevbrilaNixtorControl.pslbl_DelayForLDOutput1_in_s = "Delay"
-        Me.LevbrilaNixtorControl.Size = New System.Drawing.Size(150, 25)
-        Me.LevbrilaNixtorControl.TabIndex = 234
+        Me.LevelDetectorControl.Location = New System.Drawing.Point(220, 382)
+        Me.LevelDetectorControl.Name = "LevelDetectorControl"
+        Me.LevelDetectorControl.pbLevelDetectorActivated = True
+        Me.LevelDetectorControl.pbUserChangedControlSettings = True
+        Me.LevelDetectorControl.pdMaxVoltValue = 11.0R
+        Me.LevelDetectorControl.pdMinVoltValue = -11.0R
+        Me.LevelDetectorControl.pdtbo_DelayForLDOutput1_in_s = 0R
+        Me.LevelDetectorControl.pdtbo_LevelThreshold = 0R
+        Me.LevelDetectorControl.piControlFrameColorForLiveView = CType(0, Short)
+        Me.LevelDetectorControl.psControlName = "Current Level Detector"
+        Me.LevelDetectorControl.pslbl_DelayForLDOutput1_in_s = "Delay"
+        Me.LevelDetectorControl.Size = New System.Drawing.Size(150, 25)
+        Me.LevelDetectorControl.TabIndex = 234
         '
         'mmc_Adder2
         '

@@ -31,7 +31,7 @@ Partial Class frm_MFU_SE_7_0
         Dim bGetValue_Controller1 As Boolean = False
 
         Dim blRowExists_ControllerLock As Boolean = False
-        Dim blRowExists_CurrentLevbrilaNixtorOutput As Boolean = False
+        Dim blRowExists_CurrentLevelDetectorOutput As Boolean = False
 
         'Progress Message Timer
         If iMFUCommandNOPTimer > 0 Then ' '3: 1/10 sec = 300ms
@@ -246,8 +246,8 @@ Partial Class frm_MFU_SE_7_0
                                 'Send Command from User Control
                                 'Get Values only in expert mode, otherwise these values not need to be shown (FriendClass-Variables should be set to 0 every time the user leaves the expert mode)
                                 If chb_ControllerConfig_ExpertMode.Checked Then
-                                    LevbrilaNixtorControl.pbLiveViewEnabled = True
-                                    LevbrilaNixtorControl.chk_ExpandControl_DoWork()
+                                    LevelDetectorControl.pbLiveViewEnabled = True
+                                    LevelDetectorControl.chk_ExpandControl_DoWork()
                                 End If
 
                                 'Send Command from User Control
@@ -307,8 +307,8 @@ Partial Class frm_MFU_SE_7_0
                                 lbl_ControllerLock07.BackColor = Color.Black
                                 lbl_ControllerLock08.BackColor = Color.Black
 
-                                LevbrilaNixtorControl.piControlFrameColorForLiveView = 0
-                                LevbrilaNixtorControl.pbLiveViewEnabled = False
+                                LevelDetectorControl.piControlFrameColorForLiveView = 0
+                                LevelDetectorControl.pbLiveViewEnabled = False
 
                                 'Stop Live View of User Control - Add/Part
                                 DifferenceMultiplierControl3.pbLiveViewEnabled = False
@@ -319,13 +319,13 @@ Partial Class frm_MFU_SE_7_0
                                 ' branches must set the same property on each label.
                                 If chb_ControllerConfig_ExpertMode.Checked Then
 
-                                    lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_8.BackColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_9.BackColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_10.ForeColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_1.BackColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_2.ForeColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_3.BackColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_4.ForeColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_8.BackColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_9.BackColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_10.ForeColor = Color.Black
 
                                     lbl_SwitchInput2_1.BackColor = Color.Black
                                     lbl_SwitchInput2_2.BackColor = Color.Black
@@ -333,13 +333,13 @@ Partial Class frm_MFU_SE_7_0
                                 Else
 
                                     'Stop Live View
-                                    lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_8.BackColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_9.BackColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_10.ForeColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_1.BackColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_2.ForeColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_3.BackColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_4.ForeColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_8.BackColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_9.BackColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_10.ForeColor = Color.DarkGray
 
                                     lbl_SwitchInput2_1.BackColor = Color.DarkGray
                                     lbl_SwitchInput2_2.BackColor = Color.DarkGray

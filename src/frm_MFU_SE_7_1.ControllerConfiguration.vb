@@ -535,15 +535,15 @@ Partial Class frm_MFU_SE_7_1
         ERLControl.ChangeAllFieldBackColorsToUnchangedFieldContent()
 
         '****************************************************************************************
-        'Initialization of the LevbrilaNixtorControl
+        'Initialization of the LevelDetectorControl
         '****************************************************************************************
 
-        LevbrilaNixtorControl.psControlName = "Current level detector"
+        LevelDetectorControl.psControlName = "Current level detector"
         ' Set before chk_ExpandControl_DoWork, which takes no arguments and works from the flags
         ' already set.
-        LevbrilaNixtorControl.pbLevbrilaNixtorActivated = False
-        LevbrilaNixtorControl.chk_ExpandControl_DoWork()
-        LevbrilaNixtorControl.ChangeAllFieldBackColorsToUnchangedFieldContent()
+        LevelDetectorControl.pbLevelDetectorActivated = False
+        LevelDetectorControl.chk_ExpandControl_DoWork()
+        LevelDetectorControl.ChangeAllFieldBackColorsToUnchangedFieldContent()
 
         ' Both switch labels start on their empty images; only the images are set here, not any
         ' switch state.

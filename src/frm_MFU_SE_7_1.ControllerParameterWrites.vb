@@ -109,7 +109,7 @@ Partial Friend Class frm_MFU_SE_7_1
         mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP106_EnergyRecoverLimitation_CurrentDriveValue", ERLControl.f_sFSPxxx_ComparatorLimits)
 
         'Output Current Control
-        mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP108_Current_Compartor_Configword", LevbrilaNixtorControl.f_sFSPxxx_ComparatorLimits)
+        mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP108_Current_Compartor_Configword", LevelDetectorControl.f_sFSPxxx_ComparatorLimits)
 
         'Write SD-Card DAC Configuartion 
         btn_MFUModuleWriteDACConfiguartionIntoMFURAM_Click()
@@ -287,31 +287,31 @@ Partial Friend Class frm_MFU_SE_7_1
     ''' <summary>
     ''' Unchecking does more than grey out the labels. It switches off live view on
     ''' DifferenceMultiplierControl3, clears activation, expansion and live view on
-    ''' LevbrilaNixtorControl, and resets the adder summand 2 switch picture. Checking again only
+    ''' LevelDetectorControl, and resets the adder summand 2 switch picture. Checking again only
     ''' re-enables the controls and does not restore those settings.
     ''' </summary>
     Private Sub ControllerConfig_ExpertModeCheck()
 
         If chb_ControllerConfig_ExpertMode.Checked = True Then
-            lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_5.ForeColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_1.BackColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_2.ForeColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_3.BackColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_4.ForeColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_5.ForeColor = Color.Black
 
-            lbl_CurrentLevbrilaNixtorOutput_6.BackColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_7.BackColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_8.BackColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_9.BackColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_6.BackColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_7.BackColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_8.BackColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_9.BackColor = Color.Black
 
-            lbl_CurrentLevbrilaNixtorOutput_10.ForeColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_10.ForeColor = Color.Black
             lbl_SwitchInput2_1.BackColor = Color.Black
             lbl_SwitchInput2_2.BackColor = Color.Black
-            LevbrilaNixtorControl.Enabled = True
+            LevelDetectorControl.Enabled = True
 
             lbl_DiffMultiCtrl3_To_CurrCompCtrl.BackColor = Color.Black
             DifferenceMultiplierControl3.Enabled = True
-            LevbrilaNixtorControl.Enabled = True
+            LevelDetectorControl.Enabled = True
 
             'ControllerConfiguration
             Label64.BackColor = Color.Black
@@ -328,22 +328,22 @@ Partial Friend Class frm_MFU_SE_7_1
             lbl_Controller1ActualValue.Enabled = True
             lbl_Controller2ActualValue.Enabled = True
         Else
-            lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Color.DarkGray 'VB6: &H808080
-            lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = Color.DarkGray 'VB6: &H808080
-            lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Color.DarkGray 'VB6: &H808080
-            lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = Color.DarkGray 'VB6: &H808080
-            lbl_CurrentLevbrilaNixtorOutput_5.ForeColor = Color.DarkGray 'VB6: &H808080
+            lbl_CurrentLevelDetectorOutput_1.BackColor = Color.DarkGray 'VB6: &H808080
+            lbl_CurrentLevelDetectorOutput_2.ForeColor = Color.DarkGray 'VB6: &H808080
+            lbl_CurrentLevelDetectorOutput_3.BackColor = Color.DarkGray 'VB6: &H808080
+            lbl_CurrentLevelDetectorOutput_4.ForeColor = Color.DarkGray 'VB6: &H808080
+            lbl_CurrentLevelDetectorOutput_5.ForeColor = Color.DarkGray 'VB6: &H808080
 
-            lbl_CurrentLevbrilaNixtorOutput_6.BackColor = Color.DarkGray 'VB6: &H808080
-            lbl_CurrentLevbrilaNixtorOutput_7.BackColor = Color.DarkGray 'VB6: &H808080
-            lbl_CurrentLevbrilaNixtorOutput_8.BackColor = Color.DarkGray 'VB6: &H808080
-            lbl_CurrentLevbrilaNixtorOutput_9.BackColor = Color.DarkGray 'VB6: &H808080
+            lbl_CurrentLevelDetectorOutput_6.BackColor = Color.DarkGray 'VB6: &H808080
+            lbl_CurrentLevelDetectorOutput_7.BackColor = Color.DarkGray 'VB6: &H808080
+            lbl_CurrentLevelDetectorOutput_8.BackColor = Color.DarkGray 'VB6: &H808080
+            lbl_CurrentLevelDetectorOutput_9.BackColor = Color.DarkGray 'VB6: &H808080
 
-            lbl_CurrentLevbrilaNixtorOutput_10.ForeColor = Color.DarkGray 'VB6: &H808080
+            lbl_CurrentLevelDetectorOutput_10.ForeColor = Color.DarkGray 'VB6: &H808080
 
             lbl_SwitchInput2_1.BackColor = Color.DarkGray 'VB6: &H808080
             lbl_SwitchInput2_2.BackColor = Color.DarkGray 'VB6: &H808080
-            LevbrilaNixtorControl.Enabled = False
+            LevelDetectorControl.Enabled = False
 
 
             lbl_DiffMultiCtrl3_To_CurrCompCtrl.BackColor = Color.DarkGray 'VB6: &H808080
@@ -354,11 +354,11 @@ Partial Friend Class frm_MFU_SE_7_1
 
             ' chk_ExpandControl_DoWork is called after these properties change, so it sees the
             ' cleared values. Enabled is cleared last.
-            LevbrilaNixtorControl.pbLevbrilaNixtorActivated = False
-            LevbrilaNixtorControl.pbchk_ExpandControl = False
-            LevbrilaNixtorControl.pbLiveViewEnabled = False
-            LevbrilaNixtorControl.chk_ExpandControl_DoWork()
-            LevbrilaNixtorControl.Enabled = False
+            LevelDetectorControl.pbLevelDetectorActivated = False
+            LevelDetectorControl.pbchk_ExpandControl = False
+            LevelDetectorControl.pbLiveViewEnabled = False
+            LevelDetectorControl.chk_ExpandControl_DoWork()
+            LevelDetectorControl.Enabled = False
 
 
             lbl_SwitchAdderSummand2.Image = My.Resources.Switch_DU_RightActive_29x25

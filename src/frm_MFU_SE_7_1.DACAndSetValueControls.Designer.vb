@@ -10,18 +10,18 @@ Partial Class frm_MFU_SE_7_1
     Friend WithEvents Label16 As System.Windows.Forms.Label
     Friend WithEvents Label58 As System.Windows.Forms.Label
     Friend WithEvents SlopeLimiterControl_C2 As ACU_Controls.SlopeLimiterControl
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_7 As System.Windows.Forms.Label
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_9 As System.Windows.Forms.Label
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_6 As System.Windows.Forms.Label
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_8 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_7 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_9 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_6 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_8 As System.Windows.Forms.Label
     Friend WithEvents lbl_ControllerLock06 As System.Windows.Forms.Label
     Friend WithEvents lbl_ControllerLock11 As System.Windows.Forms.Label
     Friend WithEvents lbl_ControllerLock10 As System.Windows.Forms.Label
     Friend WithEvents lbl_ControllerLock09 As System.Windows.Forms.Label
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_2 As System.Windows.Forms.Label
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_4 As System.Windows.Forms.Label
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_10 As System.Windows.Forms.Label
-    Friend WithEvents lbl_CurrentLevbrilaNixtorOutput_5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_10 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CurrentLevelDetectorOutput_5 As System.Windows.Forms.Label
     Friend WithEvents lbl_LocalSetValue_1 As System.Windows.Forms.Label
     Friend WithEvents lbl_LocalSetValue_2 As System.Windows.Forms.Label
     Friend WithEvents chk_EnvironmentLiveView As System.Windows.Forms.CheckBox

@@ -198,8 +198,8 @@ Partial Friend Class frm_MFU_SE_7_1
                             V5V6ComparatorControl.chk_ExpandControl_DoWork()
 
                             If chb_ControllerConfig_ExpertMode.Checked Then
-                                LevbrilaNixtorControl.pbLiveViewEnabled = True
-                                LevbrilaNixtorControl.chk_ExpandControl_DoWork()
+                                LevelDetectorControl.pbLiveViewEnabled = True
+                                LevelDetectorControl.chk_ExpandControl_DoWork()
                             End If
 
                             ' The module status request is queued after all controller reads.
@@ -253,8 +253,8 @@ Partial Friend Class frm_MFU_SE_7_1
 
                             ' The frame colour is cleared before the level detector's live view is
                             ' turned off.
-                            LevbrilaNixtorControl.piControlFrameColorForLiveView = 0
-                            LevbrilaNixtorControl.pbLiveViewEnabled = False
+                            LevelDetectorControl.piControlFrameColorForLiveView = 0
+                            LevelDetectorControl.pbLiveViewEnabled = False
                             DifferenceMultiplierControl3.pbLiveViewEnabled = False
 
                             ' The idle colour depends on expert mode: black in expert mode and
@@ -262,29 +262,29 @@ Partial Friend Class frm_MFU_SE_7_1
                             ' the others change BackColor, so a change of colour scheme has to
                             ' keep that split.
                             If chb_ControllerConfig_ExpertMode.Checked Then
-                                lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Drawing.Color.Black
-                                lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = Drawing.Color.Black
-                                lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Drawing.Color.Black
-                                lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = Drawing.Color.Black
-                                lbl_CurrentLevbrilaNixtorOutput_5.ForeColor = Drawing.Color.Black
-                                lbl_CurrentLevbrilaNixtorOutput_6.BackColor = Drawing.Color.Black
-                                lbl_CurrentLevbrilaNixtorOutput_7.BackColor = Drawing.Color.Black
-                                lbl_CurrentLevbrilaNixtorOutput_8.BackColor = Drawing.Color.Black
-                                lbl_CurrentLevbrilaNixtorOutput_9.BackColor = Drawing.Color.Black
-                                lbl_CurrentLevbrilaNixtorOutput_10.ForeColor = Drawing.Color.Black
+                                lbl_CurrentLevelDetectorOutput_1.BackColor = Drawing.Color.Black
+                                lbl_CurrentLevelDetectorOutput_2.ForeColor = Drawing.Color.Black
+                                lbl_CurrentLevelDetectorOutput_3.BackColor = Drawing.Color.Black
+                                lbl_CurrentLevelDetectorOutput_4.ForeColor = Drawing.Color.Black
+                                lbl_CurrentLevelDetectorOutput_5.ForeColor = Drawing.Color.Black
+                                lbl_CurrentLevelDetectorOutput_6.BackColor = Drawing.Color.Black
+                                lbl_CurrentLevelDetectorOutput_7.BackColor = Drawing.Color.Black
+                                lbl_CurrentLevelDetectorOutput_8.BackColor = Drawing.Color.Black
+                                lbl_CurrentLevelDetectorOutput_9.BackColor = Drawing.Color.Black
+                                lbl_CurrentLevelDetectorOutput_10.ForeColor = Drawing.Color.Black
                                 lbl_SwitchInput2_1.BackColor = Drawing.Color.Black
                                 lbl_SwitchInput2_2.BackColor = Drawing.Color.Black
                             Else
-                                lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Drawing.Color.DarkGray
-                                lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = Drawing.Color.DarkGray
-                                lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Drawing.Color.DarkGray
-                                lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = Drawing.Color.DarkGray
-                                lbl_CurrentLevbrilaNixtorOutput_5.ForeColor = Drawing.Color.DarkGray
-                                lbl_CurrentLevbrilaNixtorOutput_6.BackColor = Drawing.Color.DarkGray
-                                lbl_CurrentLevbrilaNixtorOutput_7.BackColor = Drawing.Color.DarkGray
-                                lbl_CurrentLevbrilaNixtorOutput_8.BackColor = Drawing.Color.DarkGray
-                                lbl_CurrentLevbrilaNixtorOutput_9.BackColor = Drawing.Color.DarkGray
-                                lbl_CurrentLevbrilaNixtorOutput_10.ForeColor = Drawing.Color.DarkGray
+                                lbl_CurrentLevelDetectorOutput_1.BackColor = Drawing.Color.DarkGray
+                                lbl_CurrentLevelDetectorOutput_2.ForeColor = Drawing.Color.DarkGray
+                                lbl_CurrentLevelDetectorOutput_3.BackColor = Drawing.Color.DarkGray
+                                lbl_CurrentLevelDetectorOutput_4.ForeColor = Drawing.Color.DarkGray
+                                lbl_CurrentLevelDetectorOutput_5.ForeColor = Drawing.Color.DarkGray
+                                lbl_CurrentLevelDetectorOutput_6.BackColor = Drawing.Color.DarkGray
+                                lbl_CurrentLevelDetectorOutput_7.BackColor = Drawing.Color.DarkGray
+                                lbl_CurrentLevelDetectorOutput_8.BackColor = Drawing.Color.DarkGray
+                                lbl_CurrentLevelDetectorOutput_9.BackColor = Drawing.Color.DarkGray
+                                lbl_CurrentLevelDetectorOutput_10.ForeColor = Drawing.Color.DarkGray
                                 lbl_SwitchInput2_1.BackColor = Drawing.Color.DarkGray
                                 lbl_SwitchInput2_2.BackColor = Drawing.Color.DarkGray
                             End If

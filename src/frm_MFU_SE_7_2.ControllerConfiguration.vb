@@ -454,11 +454,11 @@ Partial Friend Class frm_MFU_SE_7_2
         ERLControl.ChangeAllFieldBackColorsToUnchangedFieldContent()
 
         '***********************************************'
-        LevbrilaNixtorControl.psControlName = "Current level detector"
+        LevelDetectorControl.psControlName = "Current level detector"
         ' The level detector starts deactivated, like the comparators.
-        LevbrilaNixtorControl.pbLevbrilaNixtorActivated = False
-        LevbrilaNixtorControl.chk_ExpandControl_DoWork()
-        LevbrilaNixtorControl.ChangeAllFieldBackColorsToUnchangedFieldContent()
+        LevelDetectorControl.pbLevelDetectorActivated = False
+        LevelDetectorControl.chk_ExpandControl_DoWork()
+        LevelDetectorControl.ChangeAllFieldBackColorsToUnchangedFieldContent()
 
         ' These switch images are set independently of the summand mux defaults above.
         lbl_SwitchAdderSummand1Mux.Image = My.Resources.Switch_DU_Empty_29x25

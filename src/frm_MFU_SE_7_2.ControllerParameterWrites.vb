@@ -96,7 +96,7 @@ Partial Friend Class frm_MFU_SE_7_2
         'FSP106_EnergyRecoverLimitation_CurrentDriveValue
         mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", LONG_ZERO, LONG_ZERO, "FSP106_EnergyRecoverLimitation_CurrentDriveValue", ERLControl.f_sFSPxxx_ComparatorLimits())
         'FSP108_Current_Compartor_Configword
-        mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", LONG_ZERO, LONG_ZERO, "FSP108_Current_Compartor_Configword", LevbrilaNixtorControl.f_sFSPxxx_ComparatorLimits())
+        mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", LONG_ZERO, LONG_ZERO, "FSP108_Current_Compartor_Configword", LevelDetectorControl.f_sFSPxxx_ComparatorLimits())
         'FSP110_DACxSourceSelectionMultiplexer / FSP111_DACGain_Offset
         btn_MFUModuleWriteDACConfiguartionIntoMFURAM_Click()
     End Sub
@@ -266,22 +266,22 @@ Partial Friend Class frm_MFU_SE_7_2
     ''' </summary>
     Private Sub ControllerConfig_ExpertModeCheck()
         If chb_ControllerConfig_ExpertMode.Checked Then
-            lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_5.ForeColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_6.BackColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_7.BackColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_8.BackColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_9.BackColor = Color.Black
-            lbl_CurrentLevbrilaNixtorOutput_10.ForeColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_1.BackColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_2.ForeColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_3.BackColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_4.ForeColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_5.ForeColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_6.BackColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_7.BackColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_8.BackColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_9.BackColor = Color.Black
+            lbl_CurrentLevelDetectorOutput_10.ForeColor = Color.Black
             lbl_SwitchInput2_1.BackColor = Color.Black
             lbl_SwitchInput2_2.BackColor = Color.Black
-            LevbrilaNixtorControl.Enabled = True
+            LevelDetectorControl.Enabled = True
             lbl_DiffMultiCtrl3_To_CurrCompCtrl.BackColor = Color.Black
             DifferenceMultiplierControl3.Enabled = True
-            LevbrilaNixtorControl.Enabled = True
+            LevelDetectorControl.Enabled = True
 
             Label64.BackColor = Color.Black
             Label65.BackColor = Color.Black
@@ -293,31 +293,31 @@ Partial Friend Class frm_MFU_SE_7_2
             lbl_Controller1ActualValue.Enabled = True
             lbl_Controller2ActualValue.Enabled = True
         Else
-            lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_5.ForeColor = Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_6.BackColor = Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_7.BackColor = Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_8.BackColor = Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_9.BackColor = Color.DarkGray
-            lbl_CurrentLevbrilaNixtorOutput_10.ForeColor = Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_1.BackColor = Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_2.ForeColor = Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_3.BackColor = Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_4.ForeColor = Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_5.ForeColor = Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_6.BackColor = Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_7.BackColor = Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_8.BackColor = Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_9.BackColor = Color.DarkGray
+            lbl_CurrentLevelDetectorOutput_10.ForeColor = Color.DarkGray
             lbl_SwitchInput2_1.BackColor = Color.DarkGray
             lbl_SwitchInput2_2.BackColor = Color.DarkGray
 
-            LevbrilaNixtorControl.Enabled = False
+            LevelDetectorControl.Enabled = False
             lbl_DiffMultiCtrl3_To_CurrCompCtrl.BackColor = Color.DarkGray
             DifferenceMultiplierControl3.Enabled = False
             ' The properties are set before chk_ExpandControl_DoWork so that it applies the
             ' collapsed, live-view-off state.
             DifferenceMultiplierControl3.pbLiveViewEnabled = False
             DifferenceMultiplierControl3.chk_ExpandControl_DoWork()
-            LevbrilaNixtorControl.pbLevbrilaNixtorActivated = False
-            LevbrilaNixtorControl.pbchk_ExpandControl = False
-            LevbrilaNixtorControl.pbLiveViewEnabled = False
-            LevbrilaNixtorControl.chk_ExpandControl_DoWork()
-            LevbrilaNixtorControl.Enabled = False
+            LevelDetectorControl.pbLevelDetectorActivated = False
+            LevelDetectorControl.pbchk_ExpandControl = False
+            LevelDetectorControl.pbLiveViewEnabled = False
+            LevelDetectorControl.chk_ExpandControl_DoWork()
+            LevelDetectorControl.Enabled = False
             ' Set only when leaving expert mode. Entering it leaves the switch image unchanged.
             lbl_SwitchAdderSummand2.Image = My.Resources.Switch_DU_RightActive_29x25
 

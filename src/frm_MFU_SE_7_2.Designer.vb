@@ -75,18 +75,18 @@ Partial Class frm_MFU_SE_7_2
     Me.lbl_ControllerConfig_DAC_1_4 = New System.Windows.Forms.Label()
     Me.lbl_LocalSetValue_1 = New System.Windows.Forms.Label()
     Me.lbl_LocalSetValue_2 = New System.Windows.Forms.Label()
-    Me.lbl_CurrentLevbrilaNixtorOutput_4 = New System.Windows.Forms.Label()
-    Me.lbl_CurrentLevbrilaNixtorOutput_10 = New System.Windows.Forms.Label()
-    Me.lbl_CurrentLevbrilaNixtorOutput_5 = New System.Windows.Forms.Label()
-    Me.lbl_CurrentLevbrilaNixtorOutput_2 = New System.Windows.Forms.Label()
+    Me.lbl_CurrentLevelDetectorOutput_4 = New System.Windows.Forms.Label()
+    Me.lbl_CurrentLevelDetectorOutput_10 = New System.Windows.Forms.Label()
+    Me.lbl_CurrentLevelDetectorOutput_5 = New System.Windows.Forms.Label()
+    Me.lbl_CurrentLevelDetectorOutput_2 = New System.Windows.Forms.Label()
     Me.lbl_ControllerLock06 = New System.Windows.Forms.Label()
     Me.lbl_ControllerLock11 = New System.Windows.Forms.Label()
     Me.lbl_ControllerLock10 = New System.Windows.Forms.Label()
     Me.lbl_ControllerLock09 = New System.Windows.Forms.Label()
-    Me.lbl_CurrentLevbrilaNixtorOutput_7 = New System.Windows.Forms.Label()
-    Me.lbl_CurrentLevbrilaNixtorOutput_9 = New System.Windows.Forms.Label()
-    Me.lbl_CurrentLevbrilaNixtorOutput_6 = New System.Windows.Forms.Label()
-    Me.lbl_CurrentLevbrilaNixtorOutput_8 = New System.Windows.Forms.Label()
+    Me.lbl_CurrentLevelDetectorOutput_7 = New System.Windows.Forms.Label()
+    Me.lbl_CurrentLevelDetectorOutput_9 = New System.Windows.Forms.Label()
+    Me.lbl_CurrentLevelDetectorOutput_6 = New System.Windows.Forms.Label()
+    Me.lbl_CurrentLevelDetectorOutput_8 = New System.Windows.Forms.Label()
     Me.Label59 = New System.Windows.Forms.Label()
     Me.Label66 = New System.Windows.Forms.Label()
     Me.Label14 = New System.Windows.Forms.Label()
@@ -102,10 +102,10 @@ Partial Class frm_MFU_SE_7_2
     Me.chb_ControllerConfig_ExpertMode = New System.Windows.Forms.CheckBox()
     Me.lbl_SwitchInput2_2 = New System.Windows.Forms.Label()
     Me.lbl_SwitchOutput_1 = New System.Windows.Forms.Label()
-    Me.lbl_CurrentLevbrilaNixtorOutput_3 = New System.Windows.Forms.Label()
+    Me.lbl_CurrentLevelDetectorOutput_3 = New System.Windows.Forms.Label()
     Me.lbl_SwitchInput2_1 = New System.Windows.Forms.Label()
     Me.lbl_Controller1_PI_Part = New System.Windows.Forms.Label()
-    Me.lbl_CurrentLevbrilaNixtorOutput_1 = New System.Windows.Forms.Label()
+    Me.lbl_CurrentLevelDetectorOutput_1 = New System.Windows.Forms.Label()
     Me.Label140 = New System.Windows.Forms.Label()
     Me.Label139 = New System.Windows.Forms.Label()
     Me.Label138 = New System.Windows.Forms.Label()
@@ -197,7 +197,7 @@ Partial Class frm_MFU_SE_7_2
     Me.PiControllerControl2 = New ACU_Controls.PIControllerControl()
     Me.SlopeLimiterControl_C1 = New ACU_Controls.SlopeLimiterControl()
     Me.UStaticValueControl = New ACU_Controls.ValueControl()
-    Me.LevbrilaNixtorControl = New ACU_Controls.LevbrilaNixtorControl()
+    Me.LevelDetectorControl = New ACU_Controls.LevelDetectorControl()
     Me.SlopeLimiterControl_C2 = New ACU_Controls.SlopeLimiterControl()
     Me.mmc_Adder = New ACU_Controls.MinMaxControl()
     Me.mmc_Adder2 = New ACU_Controls.MinMaxControl()
@@ -344,18 +344,18 @@ Partial Class frm_MFU_SE_7_2
     Me.TabControllerConfiguration.Controls.Add(Me.lbl_ControllerConfig_DAC_1_4)
     Me.TabControllerConfiguration.Controls.Add(Me.lbl_LocalSetValue_1)
     Me.TabControllerConfiguration.Controls.Add(Me.lbl_LocalSetValue_2)
-    Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_4)
-    Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_10)
-    Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_5)
-    Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_2)
+    Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_4)
+    Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_10)
+    Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_5)
+    Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_2)
     Me.TabControllerConfiguration.Controls.Add(Me.lbl_ControllerLock06)
     Me.TabControllerConfiguration.Controls.Add(Me.lbl_ControllerLock11)
     Me.TabControllerConfiguration.Controls.Add(Me.lbl_ControllerLock10)
     Me.TabControllerConfiguration.Controls.Add(Me.lbl_ControllerLock09)
-    Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_7)
-    Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_9)
-    Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_6)
-    Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_8)
+    Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_7)
+    Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_9)
+    Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_6)
+    Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_8)
     Me.TabControllerConfiguration.Controls.Add(Me.Label59)
     Me.TabControllerConfiguration.Controls.Add(Me.Label66)
     Me.TabControllerConfiguration.Controls.Add(Me.Label14)
@@ -371,10 +371,10 @@ Partial Class frm_MFU_SE_7_2
     Me.TabControllerConfiguration.Controls.Add(Me.chb_ControllerConfig_ExpertMode)
     Me.TabControllerConfiguration.Controls.Add(Me.lbl_SwitchInput2_2)
     Me.TabControllerConfiguration.Controls.Add(Me.lbl_SwitchOutput_1)
-    Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_3)
+    Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_3)
     Me.TabControllerConfiguration.Controls.Add(Me.lbl_SwitchInput2_1)
     Me.TabControllerConfiguration.Controls.Add(Me.lbl_Controller1_PI_Part)
-    Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevbrilaNixtorOutput_1)
+    Me.TabControllerConfiguration.Controls.Add(Me.lbl_CurrentLevelDetectorOutput_1)
     Me.TabControllerConfiguration.Controls.Add(Me.Label140)
     Me.TabControllerConfiguration.Controls.Add(Me.Label139)
     Me.TabControllerConfiguration.Controls.Add(Me.Label138)
@@ -466,7 +466,7 @@ Partial Class frm_MFU_SE_7_2
     Me.TabControllerConfiguration.Controls.Add(Me.PiControllerControl2)
     Me.TabControllerConfiguration.Controls.Add(Me.SlopeLimiterControl_C1)
     Me.TabControllerConfiguration.Controls.Add(Me.UStaticValueControl)
-    Me.TabControllerConfiguration.Controls.Add(Me.LevbrilaNixtorControl)
+    Me.TabControllerConfiguration.Controls.Add(Me.LevelDetectorControl)
     Me.TabControllerConfiguration.Controls.Add(Me.SlopeLimiterControl_C2)
     Me.TabControllerConfiguration.Controls.Add(Me.mmc_Adder)
     Me.TabControllerConfiguration.Controls.Add(Me.mmc_Adder2)
@@ -1106,45 +1106,45 @@ Partial Class frm_MFU_SE_7_2
     Me.lbl_LocalSetValue_2.TabIndex = 323
     Me.lbl_LocalSetValue_2.Text = "Label69"
     '
-    'lbl_CurrentLevbrilaNixtorOutput_4
+    'lbl_CurrentLevelDetectorOutput_4
     '
-    Me.lbl_CurrentLevbrilaNixtorOutput_4.AutoSize = True
-    Me.lbl_CurrentLevbrilaNixtorOutput_4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-    Me.lbl_CurrentLevbrilaNixtorOutput_4.Location = New System.Drawing.Point(770, 202)
-    Me.lbl_CurrentLevbrilaNixtorOutput_4.Name = "lbl_CurrentLevbrilaNixtorOutput_4"
-    Me.lbl_CurrentLevbrilaNixtorOutput_4.Size = New System.Drawing.Size(31, 13)
-    Me.lbl_CurrentLevbrilaNixtorOutput_4.TabIndex = 322
-    Me.lbl_CurrentLevbrilaNixtorOutput_4.Text = "CLD"
+    Me.lbl_CurrentLevelDetectorOutput_4.AutoSize = True
+    Me.lbl_CurrentLevelDetectorOutput_4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.lbl_CurrentLevelDetectorOutput_4.Location = New System.Drawing.Point(770, 202)
+    Me.lbl_CurrentLevelDetectorOutput_4.Name = "lbl_CurrentLevelDetectorOutput_4"
+    Me.lbl_CurrentLevelDetectorOutput_4.Size = New System.Drawing.Size(31, 13)
+    Me.lbl_CurrentLevelDetectorOutput_4.TabIndex = 322
+    Me.lbl_CurrentLevelDetectorOutput_4.Text = "CLD"
     '
-    'lbl_CurrentLevbrilaNixtorOutput_10
+    'lbl_CurrentLevelDetectorOutput_10
     '
-    Me.lbl_CurrentLevbrilaNixtorOutput_10.AutoSize = True
-    Me.lbl_CurrentLevbrilaNixtorOutput_10.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-    Me.lbl_CurrentLevbrilaNixtorOutput_10.Location = New System.Drawing.Point(321, 28)
-    Me.lbl_CurrentLevbrilaNixtorOutput_10.Name = "lbl_CurrentLevbrilaNixtorOutput_10"
-    Me.lbl_CurrentLevbrilaNixtorOutput_10.Size = New System.Drawing.Size(31, 13)
-    Me.lbl_CurrentLevbrilaNixtorOutput_10.TabIndex = 321
-    Me.lbl_CurrentLevbrilaNixtorOutput_10.Text = "CLD"
+    Me.lbl_CurrentLevelDetectorOutput_10.AutoSize = True
+    Me.lbl_CurrentLevelDetectorOutput_10.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.lbl_CurrentLevelDetectorOutput_10.Location = New System.Drawing.Point(321, 28)
+    Me.lbl_CurrentLevelDetectorOutput_10.Name = "lbl_CurrentLevelDetectorOutput_10"
+    Me.lbl_CurrentLevelDetectorOutput_10.Size = New System.Drawing.Size(31, 13)
+    Me.lbl_CurrentLevelDetectorOutput_10.TabIndex = 321
+    Me.lbl_CurrentLevelDetectorOutput_10.Text = "CLD"
     '
-    'lbl_CurrentLevbrilaNixtorOutput_5
+    'lbl_CurrentLevelDetectorOutput_5
     '
-    Me.lbl_CurrentLevbrilaNixtorOutput_5.AutoSize = True
-    Me.lbl_CurrentLevbrilaNixtorOutput_5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-    Me.lbl_CurrentLevbrilaNixtorOutput_5.Location = New System.Drawing.Point(131, 202)
-    Me.lbl_CurrentLevbrilaNixtorOutput_5.Name = "lbl_CurrentLevbrilaNixtorOutput_5"
-    Me.lbl_CurrentLevbrilaNixtorOutput_5.Size = New System.Drawing.Size(31, 13)
-    Me.lbl_CurrentLevbrilaNixtorOutput_5.TabIndex = 320
-    Me.lbl_CurrentLevbrilaNixtorOutput_5.Text = "CLD"
+    Me.lbl_CurrentLevelDetectorOutput_5.AutoSize = True
+    Me.lbl_CurrentLevelDetectorOutput_5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.lbl_CurrentLevelDetectorOutput_5.Location = New System.Drawing.Point(131, 202)
+    Me.lbl_CurrentLevelDetectorOutput_5.Name = "lbl_CurrentLevelDetectorOutput_5"
+    Me.lbl_CurrentLevelDetectorOutput_5.Size = New System.Drawing.Size(31, 13)
+    Me.lbl_CurrentLevelDetectorOutput_5.TabIndex = 320
+    Me.lbl_CurrentLevelDetectorOutput_5.Text = "CLD"
     '
-    'lbl_CurrentLevbrilaNixtorOutput_2
+    'lbl_CurrentLevelDetectorOutput_2
     '
-    Me.lbl_CurrentLevbrilaNixtorOutput_2.AutoSize = True
-    Me.lbl_CurrentLevbrilaNixtorOutput_2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-    Me.lbl_CurrentLevbrilaNixtorOutput_2.Location = New System.Drawing.Point(424, 387)
-    Me.lbl_CurrentLevbrilaNixtorOutput_2.Name = "lbl_CurrentLevbrilaNixtorOutput_2"
-    Me.lbl_CurrentLevbrilaNixtorOutput_2.Size = New System.Drawing.Size(31, 13)
-    Me.lbl_CurrentLevbrilaNixtorOutput_2.TabIndex = 319
-    Me.lbl_CurrentLevbrilaNixtorOutput_2.Text = "CLD"
+    Me.lbl_CurrentLevelDetectorOutput_2.AutoSize = True
+    Me.lbl_CurrentLevelDetectorOutput_2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.lbl_CurrentLevelDetectorOutput_2.Location = New System.Drawing.Point(424, 387)
+    Me.lbl_CurrentLevelDetectorOutput_2.Name = "lbl_CurrentLevelDetectorOutput_2"
+    Me.lbl_CurrentLevelDetectorOutput_2.Size = New System.Drawing.Size(31, 13)
+    Me.lbl_CurrentLevelDetectorOutput_2.TabIndex = 319
+    Me.lbl_CurrentLevelDetectorOutput_2.Text = "CLD"
     '
     'lbl_ControllerLock06
     '
@@ -1184,43 +1184,43 @@ Partial Class frm_MFU_SE_7_2
     Me.lbl_ControllerLock09.TabIndex = 315
     Me.lbl_ControllerLock09.Text = "Label173"
     '
-    'lbl_CurrentLevbrilaNixtorOutput_7
+    'lbl_CurrentLevelDetectorOutput_7
     '
-    Me.lbl_CurrentLevbrilaNixtorOutput_7.BackColor = System.Drawing.Color.Black
-    Me.lbl_CurrentLevbrilaNixtorOutput_7.Location = New System.Drawing.Point(230, 209)
-    Me.lbl_CurrentLevbrilaNixtorOutput_7.Name = "lbl_CurrentLevbrilaNixtorOutput_7"
-    Me.lbl_CurrentLevbrilaNixtorOutput_7.Size = New System.Drawing.Size(1, 18)
-    Me.lbl_CurrentLevbrilaNixtorOutput_7.TabIndex = 314
-    Me.lbl_CurrentLevbrilaNixtorOutput_7.Text = "Label173"
+    Me.lbl_CurrentLevelDetectorOutput_7.BackColor = System.Drawing.Color.Black
+    Me.lbl_CurrentLevelDetectorOutput_7.Location = New System.Drawing.Point(230, 209)
+    Me.lbl_CurrentLevelDetectorOutput_7.Name = "lbl_CurrentLevelDetectorOutput_7"
+    Me.lbl_CurrentLevelDetectorOutput_7.Size = New System.Drawing.Size(1, 18)
+    Me.lbl_CurrentLevelDetectorOutput_7.TabIndex = 314
+    Me.lbl_CurrentLevelDetectorOutput_7.Text = "Label173"
     '
-    'lbl_CurrentLevbrilaNixtorOutput_9
+    'lbl_CurrentLevelDetectorOutput_9
     '
-    Me.lbl_CurrentLevbrilaNixtorOutput_9.BackColor = System.Drawing.Color.Black
-    Me.lbl_CurrentLevbrilaNixtorOutput_9.Location = New System.Drawing.Point(288, 34)
-    Me.lbl_CurrentLevbrilaNixtorOutput_9.Name = "lbl_CurrentLevbrilaNixtorOutput_9"
-    Me.lbl_CurrentLevbrilaNixtorOutput_9.Size = New System.Drawing.Size(1, 10)
-    Me.lbl_CurrentLevbrilaNixtorOutput_9.TabIndex = 313
-    Me.lbl_CurrentLevbrilaNixtorOutput_9.Text = "Label173"
+    Me.lbl_CurrentLevelDetectorOutput_9.BackColor = System.Drawing.Color.Black
+    Me.lbl_CurrentLevelDetectorOutput_9.Location = New System.Drawing.Point(288, 34)
+    Me.lbl_CurrentLevelDetectorOutput_9.Name = "lbl_CurrentLevelDetectorOutput_9"
+    Me.lbl_CurrentLevelDetectorOutput_9.Size = New System.Drawing.Size(1, 10)
+    Me.lbl_CurrentLevelDetectorOutput_9.TabIndex = 313
+    Me.lbl_CurrentLevelDetectorOutput_9.Text = "Label173"
     '
-    'lbl_CurrentLevbrilaNixtorOutput_6
+    'lbl_CurrentLevelDetectorOutput_6
     '
-    Me.lbl_CurrentLevbrilaNixtorOutput_6.BackColor = System.Drawing.Color.Black
-    Me.lbl_CurrentLevbrilaNixtorOutput_6.Enabled = False
-    Me.lbl_CurrentLevbrilaNixtorOutput_6.Location = New System.Drawing.Point(164, 208)
-    Me.lbl_CurrentLevbrilaNixtorOutput_6.Name = "lbl_CurrentLevbrilaNixtorOutput_6"
-    Me.lbl_CurrentLevbrilaNixtorOutput_6.Size = New System.Drawing.Size(67, 1)
-    Me.lbl_CurrentLevbrilaNixtorOutput_6.TabIndex = 311
-    Me.lbl_CurrentLevbrilaNixtorOutput_6.Text = "Label141"
+    Me.lbl_CurrentLevelDetectorOutput_6.BackColor = System.Drawing.Color.Black
+    Me.lbl_CurrentLevelDetectorOutput_6.Enabled = False
+    Me.lbl_CurrentLevelDetectorOutput_6.Location = New System.Drawing.Point(164, 208)
+    Me.lbl_CurrentLevelDetectorOutput_6.Name = "lbl_CurrentLevelDetectorOutput_6"
+    Me.lbl_CurrentLevelDetectorOutput_6.Size = New System.Drawing.Size(67, 1)
+    Me.lbl_CurrentLevelDetectorOutput_6.TabIndex = 311
+    Me.lbl_CurrentLevelDetectorOutput_6.Text = "Label141"
     '
-    'lbl_CurrentLevbrilaNixtorOutput_8
+    'lbl_CurrentLevelDetectorOutput_8
     '
-    Me.lbl_CurrentLevbrilaNixtorOutput_8.BackColor = System.Drawing.Color.Black
-    Me.lbl_CurrentLevbrilaNixtorOutput_8.Enabled = False
-    Me.lbl_CurrentLevbrilaNixtorOutput_8.Location = New System.Drawing.Point(289, 34)
-    Me.lbl_CurrentLevbrilaNixtorOutput_8.Name = "lbl_CurrentLevbrilaNixtorOutput_8"
-    Me.lbl_CurrentLevbrilaNixtorOutput_8.Size = New System.Drawing.Size(27, 1)
-    Me.lbl_CurrentLevbrilaNixtorOutput_8.TabIndex = 310
-    Me.lbl_CurrentLevbrilaNixtorOutput_8.Text = "Label141"
+    Me.lbl_CurrentLevelDetectorOutput_8.BackColor = System.Drawing.Color.Black
+    Me.lbl_CurrentLevelDetectorOutput_8.Enabled = False
+    Me.lbl_CurrentLevelDetectorOutput_8.Location = New System.Drawing.Point(289, 34)
+    Me.lbl_CurrentLevelDetectorOutput_8.Name = "lbl_CurrentLevelDetectorOutput_8"
+    Me.lbl_CurrentLevelDetectorOutput_8.Size = New System.Drawing.Size(27, 1)
+    Me.lbl_CurrentLevelDetectorOutput_8.TabIndex = 310
+    Me.lbl_CurrentLevelDetectorOutput_8.Text = "Label141"
     '
     'Label59
     '
@@ -1373,15 +1373,15 @@ Partial Class frm_MFU_SE_7_2
     Me.lbl_SwitchOutput_1.TabIndex = 277
     Me.lbl_SwitchOutput_1.Text = "Label36"
     '
-    'lbl_CurrentLevbrilaNixtorOutput_3
+    'lbl_CurrentLevelDetectorOutput_3
     '
-    Me.lbl_CurrentLevbrilaNixtorOutput_3.BackColor = System.Drawing.Color.Black
-    Me.lbl_CurrentLevbrilaNixtorOutput_3.Enabled = False
-    Me.lbl_CurrentLevbrilaNixtorOutput_3.Location = New System.Drawing.Point(771, 216)
-    Me.lbl_CurrentLevbrilaNixtorOutput_3.Name = "lbl_CurrentLevbrilaNixtorOutput_3"
-    Me.lbl_CurrentLevbrilaNixtorOutput_3.Size = New System.Drawing.Size(50, 1)
-    Me.lbl_CurrentLevbrilaNixtorOutput_3.TabIndex = 275
-    Me.lbl_CurrentLevbrilaNixtorOutput_3.Text = "Label141"
+    Me.lbl_CurrentLevelDetectorOutput_3.BackColor = System.Drawing.Color.Black
+    Me.lbl_CurrentLevelDetectorOutput_3.Enabled = False
+    Me.lbl_CurrentLevelDetectorOutput_3.Location = New System.Drawing.Point(771, 216)
+    Me.lbl_CurrentLevelDetectorOutput_3.Name = "lbl_CurrentLevelDetectorOutput_3"
+    Me.lbl_CurrentLevelDetectorOutput_3.Size = New System.Drawing.Size(50, 1)
+    Me.lbl_CurrentLevelDetectorOutput_3.TabIndex = 275
+    Me.lbl_CurrentLevelDetectorOutput_3.Text = "Label141"
     '
     'lbl_SwitchInput2_1
     '
@@ -1404,15 +1404,15 @@ Partial Class frm_MFU_SE_7_2
     Me.lbl_Controller1_PI_Part.Text = "Contr. 1 PI Part"
     Me.lbl_Controller1_PI_Part.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
     '
-    'lbl_CurrentLevbrilaNixtorOutput_1
+    'lbl_CurrentLevelDetectorOutput_1
     '
-    Me.lbl_CurrentLevbrilaNixtorOutput_1.BackColor = System.Drawing.Color.Black
-    Me.lbl_CurrentLevbrilaNixtorOutput_1.Enabled = False
-    Me.lbl_CurrentLevbrilaNixtorOutput_1.Location = New System.Drawing.Point(370, 393)
-    Me.lbl_CurrentLevbrilaNixtorOutput_1.Name = "lbl_CurrentLevbrilaNixtorOutput_1"
-    Me.lbl_CurrentLevbrilaNixtorOutput_1.Size = New System.Drawing.Size(54, 1)
-    Me.lbl_CurrentLevbrilaNixtorOutput_1.TabIndex = 271
-    Me.lbl_CurrentLevbrilaNixtorOutput_1.Text = "Label141"
+    Me.lbl_CurrentLevelDetectorOutput_1.BackColor = System.Drawing.Color.Black
+    Me.lbl_CurrentLevelDetectorOutput_1.Enabled = False
+    Me.lbl_CurrentLevelDetectorOutput_1.Location = New System.Drawing.Point(370, 393)
+    Me.lbl_CurrentLevelDetectorOutput_1.Name = "lbl_CurrentLevelDetectorOutput_1"
+    Me.lbl_CurrentLevelDetectorOutput_1.Size = New System.Drawing.Size(54, 1)
+    Me.lbl_CurrentLevelDetectorOutput_1.TabIndex = 271
+    Me.lbl_CurrentLevelDetectorOutput_1.Text = "Label141"
     '
     'Label140
     '
@@ -2394,21 +2394,21 @@ Partial Class frm_MFU_SE_7_2
     Me.UStaticValueControl.Size = New System.Drawing.Size(120, 25)
     Me.UStaticValueControl.TabIndex = 107
     '
-    'LevbrilaNixtorControl
+    'LevelDetectorControl
     '
-    Me.LevbrilaNixtorControl.Location = New System.Drawing.Point(220, 382)
-    Me.LevbrilaNixtorControl.Name = "LevbrilaNixtorControl"
-    Me.LevbrilaNixtorControl.pbLevbrilaNixtorActivated = True
-    Me.LevbrilaNixtorControl.pbUserChangedControlSettings = True
-    Me.LevbrilaNixtorControl.pdMaxVoltValue = 11.0R
-    Me.LevbrilaNixtorControl.pdMinVoltValue = -11.0R
-    Me.LevbrilaNixtorControl.pdtbo_DelayForLDOutput1_in_s = 0R
-    Me.LevbrilaNixtorControl.pdtbo_LevelThreshold = 0R
-    Me.LevbrilaNixtorControl.piControlFrameColorForLiveView = 0
-    Me.LevbrilaNixtorControl.psControlName = "Current Level Detector"
-    Me.LevbrilaNixtorControl.pslbl_DelayForLDOutput1_in_s = "Delay"
-    Me.LevbrilaNixtorControl.Size = New System.Drawing.Size(150, 25)
-    Me.LevbrilaNixtorControl.TabIndex = 234
+    Me.LevelDetectorControl.Location = New System.Drawing.Point(220, 382)
+    Me.LevelDetectorControl.Name = "LevelDetectorControl"
+    Me.LevelDetectorControl.pbLevelDetectorActivated = True
+    Me.LevelDetectorControl.pbUserChangedControlSettings = True
+    Me.LevelDetectorControl.pdMaxVoltValue = 11.0R
+    Me.LevelDetectorControl.pdMinVoltValue = -11.0R
+    Me.LevelDetectorControl.pdtbo_DelayForLDOutput1_in_s = 0R
+    Me.LevelDetectorControl.pdtbo_LevelThreshold = 0R
+    Me.LevelDetectorControl.piControlFrameColorForLiveView = 0
+    Me.LevelDetectorControl.psControlName = "Current Level Detector"
+    Me.LevelDetectorControl.pslbl_DelayForLDOutput1_in_s = "Delay"
+    Me.LevelDetectorControl.Size = New System.Drawing.Size(150, 25)
+    Me.LevelDetectorControl.TabIndex = 234
     '
     'SlopeLimiterControl_C2
     '

@@ -14,7 +14,7 @@ Partial Friend Class frm_MFU_SE_7_2
         Dim bClockLiveView As Boolean = False
         Dim bCurrentSourceControllerOutputLiveView As Boolean = False
         Dim bCurrentSourceControllerOtherLiveView As Boolean = False
-        Dim bLevbrilaNixtorLiveView As Boolean = False
+        Dim bLevelDetectorLiveView As Boolean = False
 
         ' This countdown runs on every 100 ms tick. It does not depend on the once-a-second gate,
         ' on the window state or on whether the device is open.
@@ -199,8 +199,8 @@ Partial Friend Class frm_MFU_SE_7_2
 
                                 If chb_ControllerConfig_ExpertMode.Checked Then
                                     'Only refresh if expert mode is enabled
-                                    LevbrilaNixtorControl.pbLiveViewEnabled = True
-                                    LevbrilaNixtorControl.chk_ExpandControl_DoWork()
+                                    LevelDetectorControl.pbLiveViewEnabled = True
+                                    LevelDetectorControl.chk_ExpandControl_DoWork()
                                 End If
 
                                 ' The module status read is queued after all controller reads of
@@ -265,8 +265,8 @@ Partial Friend Class frm_MFU_SE_7_2
 
                                 ' The frame colour of the level detector is set to 0 before its
                                 ' live view is disabled.
-                                LevbrilaNixtorControl.piControlFrameColorForLiveView = 0
-                                LevbrilaNixtorControl.pbLiveViewEnabled = False
+                                LevelDetectorControl.piControlFrameColorForLiveView = 0
+                                LevelDetectorControl.pbLiveViewEnabled = False
                                 DifferenceMultiplierControl3.pbLiveViewEnabled = False
 
                                 If chb_ControllerConfig_ExpertMode.Checked Then
@@ -274,32 +274,32 @@ Partial Friend Class frm_MFU_SE_7_2
                                     ' the others and the switch inputs use BackColor. Each label
                                     ' uses the same property in the expert and non-expert
                                     ' branches.
-                                    lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_5.ForeColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_6.BackColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_7.BackColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_8.BackColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_9.BackColor = Color.Black
-                                    lbl_CurrentLevbrilaNixtorOutput_10.ForeColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_1.BackColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_2.ForeColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_3.BackColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_4.ForeColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_5.ForeColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_6.BackColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_7.BackColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_8.BackColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_9.BackColor = Color.Black
+                                    lbl_CurrentLevelDetectorOutput_10.ForeColor = Color.Black
 
                                     lbl_SwitchInput2_1.BackColor = Color.Black
                                     lbl_SwitchInput2_2.BackColor = Color.Black
                                 Else
                                     ' Without expert mode, the level detector outputs and switch
                                     ' inputs are shown dark grey instead of black.
-                                    lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_2.ForeColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_4.ForeColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_5.ForeColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_6.BackColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_7.BackColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_8.BackColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_9.BackColor = Color.DarkGray
-                                    lbl_CurrentLevbrilaNixtorOutput_10.ForeColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_1.BackColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_2.ForeColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_3.BackColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_4.ForeColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_5.ForeColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_6.BackColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_7.BackColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_8.BackColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_9.BackColor = Color.DarkGray
+                                    lbl_CurrentLevelDetectorOutput_10.ForeColor = Color.DarkGray
 
                                     lbl_SwitchInput2_1.BackColor = Color.DarkGray
                                     lbl_SwitchInput2_2.BackColor = Color.DarkGray

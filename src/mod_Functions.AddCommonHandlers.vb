@@ -118,8 +118,8 @@ Partial Module mod_Functions
                                         AddHandler DirectCast(subCtrl, ACU_Controls.InterlocklistControlVII).evt_UserChangedControlSettings, AddressOf mod_Functions_SetAsteriskInFormTitelText
                                     Case GetType(ACU_Controls.InterlocklistControlVII_7_1)
                                         AddHandler DirectCast(subCtrl, ACU_Controls.InterlocklistControlVII_7_1).evt_UserChangedControlSettings, AddressOf mod_Functions_SetAsteriskInFormTitelText
-                                    Case GetType(ACU_Controls.LevbrilaNixtorControl)
-                                        AddHandler DirectCast(subCtrl, ACU_Controls.LevbrilaNixtorControl).evt_UserChangedControlSettings, AddressOf mod_Functions_SetAsteriskInFormTitelText
+                                    Case GetType(ACU_Controls.LevelDetectorControl)
+                                        AddHandler DirectCast(subCtrl, ACU_Controls.LevelDetectorControl).evt_UserChangedControlSettings, AddressOf mod_Functions_SetAsteriskInFormTitelText
                                     Case GetType(ACU_Controls.LimitControllerControl)
                                         AddHandler DirectCast(subCtrl, ACU_Controls.LimitControllerControl).evt_UserChangedControlSettings, AddressOf mod_Functions_SetAsteriskInFormTitelText
                                     Case GetType(ACU_Controls.MinMaxControl)

@@ -450,14 +450,14 @@ Namespace Power_Config_Advanced
                         frmMFU.ERLControl.pdComparatorOffThreshold = mod_Convert_IntegerToDouble32BitScale(Val("&H" & Mid$(sDataToBeDecoded, 6, 6) & "00"))
                         frmMFU.ERLControl.pdComparatorOnThreshold = mod_Convert_IntegerToDouble32BitScale(Val("&H" & Mid$(sDataToBeDecoded, 12, 6) & "00"))
 
-                        ' ----------------------------------------- LevbrilaNixtor_Configuartion -----------------------------------------
-                    Case mod_Convert_FSPStringIntoInteger("FSP108_LevbrilaNixtor_Configuartion")
+                        ' ----------------------------------------- LevelDetector_Configuartion -----------------------------------------
+                    Case mod_Convert_FSPStringIntoInteger("FSP108_LevelDetector_Configuartion")
                         ' The delay is a 1-byte count used as is (0 to 255). The threshold is a
                         ' 6-digit analog field at character 8, and the enable flag is bit 0 of
                         ' character 14.
-                        frmMFU.LevbrilaNixtorControl.pdtbo_DelayForLDOutput1_in_s = Val("&H" & Mid$(sDataToBeDecoded, 6, 2))
-                        frmMFU.LevbrilaNixtorControl.pdtbo_LevelThreshold = mod_Convert_IntegerToDouble32BitScale(Val("&H" & Mid$(sDataToBeDecoded, 8, 6) & "00"))
-                        frmMFU.LevbrilaNixtorControl.pbLevbrilaNixtorActivated = mod_Functions_CheckIfSpecificBitIsSet((CULng("&H" & Mid$(sDataToBeDecoded, 14, 1))), 0)
+                        frmMFU.LevelDetectorControl.pdtbo_DelayForLDOutput1_in_s = Val("&H" & Mid$(sDataToBeDecoded, 6, 2))
+                        frmMFU.LevelDetectorControl.pdtbo_LevelThreshold = mod_Convert_IntegerToDouble32BitScale(Val("&H" & Mid$(sDataToBeDecoded, 8, 6) & "00"))
+                        frmMFU.LevelDetectorControl.pbLevelDetectorActivated = mod_Functions_CheckIfSpecificBitIsSet((CULng("&H" & Mid$(sDataToBeDecoded, 14, 1))), 0)
 
                         ' ----------------------------------------- CurrentComparator_MultipliedDeviation -----------------------------------------
                     Case mod_Convert_FSPStringIntoInteger("FSP109_CurrentComparator_MultipliedDeviation")
@@ -543,21 +543,21 @@ Namespace Power_Config_Advanced
                                 If frmMFU.chb_ControllerConfig_ExpertMode.Checked Then
 
                                     If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid$(sDataToBeDecoded, 9, 1)), 0) Then
-                                        frmMFU.LevbrilaNixtorControl.piControlFrameColorForLiveView = 1
-                                        frmMFU.lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Color.LimeGreen
-                                        frmMFU.lbl_CurrentLevbrilaNixtorOutput_2.BackColor = Color.LimeGreen
-                                        frmMFU.lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Color.LimeGreen
-                                        frmMFU.lbl_CurrentLevbrilaNixtorOutput_4.BackColor = Color.LimeGreen
-                                        frmMFU.lbl_CurrentLevbrilaNixtorOutput_5.BackColor = Color.LimeGreen
-                                        frmMFU.lbl_CurrentLevbrilaNixtorOutput_6.BackColor = Color.LimeGreen
+                                        frmMFU.LevelDetectorControl.piControlFrameColorForLiveView = 1
+                                        frmMFU.lbl_CurrentLevelDetectorOutput_1.BackColor = Color.LimeGreen
+                                        frmMFU.lbl_CurrentLevelDetectorOutput_2.BackColor = Color.LimeGreen
+                                        frmMFU.lbl_CurrentLevelDetectorOutput_3.BackColor = Color.LimeGreen
+                                        frmMFU.lbl_CurrentLevelDetectorOutput_4.BackColor = Color.LimeGreen
+                                        frmMFU.lbl_CurrentLevelDetectorOutput_5.BackColor = Color.LimeGreen
+                                        frmMFU.lbl_CurrentLevelDetectorOutput_6.BackColor = Color.LimeGreen
                                     Else
-                                        frmMFU.LevbrilaNixtorControl.piControlFrameColorForLiveView = 2
-                                        frmMFU.lbl_CurrentLevbrilaNixtorOutput_1.BackColor = ProjectWideConstants.cColorLightCoral
-                                        frmMFU.lbl_CurrentLevbrilaNixtorOutput_2.BackColor = ProjectWideConstants.cColorLightCoral
-                                        frmMFU.lbl_CurrentLevbrilaNixtorOutput_3.BackColor = ProjectWideConstants.cColorLightCoral
-                                        frmMFU.lbl_CurrentLevbrilaNixtorOutput_4.BackColor = ProjectWideConstants.cColorLightCoral
-                                        frmMFU.lbl_CurrentLevbrilaNixtorOutput_5.BackColor = ProjectWideConstants.cColorLightCoral
-                                        frmMFU.lbl_CurrentLevbrilaNixtorOutput_6.BackColor = ProjectWideConstants.cColorLightCoral
+                                        frmMFU.LevelDetectorControl.piControlFrameColorForLiveView = 2
+                                        frmMFU.lbl_CurrentLevelDetectorOutput_1.BackColor = ProjectWideConstants.cColorLightCoral
+                                        frmMFU.lbl_CurrentLevelDetectorOutput_2.BackColor = ProjectWideConstants.cColorLightCoral
+                                        frmMFU.lbl_CurrentLevelDetectorOutput_3.BackColor = ProjectWideConstants.cColorLightCoral
+                                        frmMFU.lbl_CurrentLevelDetectorOutput_4.BackColor = ProjectWideConstants.cColorLightCoral
+                                        frmMFU.lbl_CurrentLevelDetectorOutput_5.BackColor = ProjectWideConstants.cColorLightCoral
+                                        frmMFU.lbl_CurrentLevelDetectorOutput_6.BackColor = ProjectWideConstants.cColorLightCoral
                                     End If
                                 End If
 

@@ -507,13 +507,13 @@ Module mod_USIDecoder_MFU_7_1
                     form.ERLControl.pdComparatorOffThreshold = IntegerToDouble32BitScale(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00"))
                     form.ERLControl.pdComparatorOnThreshold = IntegerToDouble32BitScale(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00"))
 
-                Case FSPStringIntoInteger("FSP108_LevbrilaNixtor_Configuartion")
+                Case FSPStringIntoInteger("FSP108_LevelDetector_Configuartion")
 
                     ' The delay is 2 hex digits taken as a whole number, 0 to 255. The threshold
                     ' starts at character 8. The enable flag is bit 0 of character 14.
-                    form.LevbrilaNixtorControl.pdtbo_DelayForLDOutput1_in_s = Val("&H" & Mid(sDataToBeDecoded, 6, 2))
-                    form.LevbrilaNixtorControl.pdtbo_LevelThreshold = IntegerToDouble32BitScale(Val("&H" & Mid(sDataToBeDecoded, 8, 6) & "00"))
-                    form.LevbrilaNixtorControl.pbLevbrilaNixtorActivated = CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 14, 1)), 0)
+                    form.LevelDetectorControl.pdtbo_DelayForLDOutput1_in_s = Val("&H" & Mid(sDataToBeDecoded, 6, 2))
+                    form.LevelDetectorControl.pdtbo_LevelThreshold = IntegerToDouble32BitScale(Val("&H" & Mid(sDataToBeDecoded, 8, 6) & "00"))
+                    form.LevelDetectorControl.pbLevelDetectorActivated = CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 14, 1)), 0)
 
 
                 Case FSPStringIntoInteger("FSP109_CurrentComparator_MultipliedDeviation")
@@ -620,21 +620,21 @@ Module mod_USIDecoder_MFU_7_1
                             If form.chb_ControllerConfig_ExpertMode.Checked = True Then
 
                                 If CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 9, 1)), 0) = True Then
-                                    form.LevbrilaNixtorControl.piControlFrameColorForLiveView = ProjectWideConstants.eFrameColor.cActiveGreen
-                                    form.lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Color.LimeGreen
-                                    form.lbl_CurrentLevbrilaNixtorOutput_2.BackColor = Color.LimeGreen
-                                    form.lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Color.LimeGreen
-                                    form.lbl_CurrentLevbrilaNixtorOutput_4.BackColor = Color.LimeGreen
-                                    form.lbl_CurrentLevbrilaNixtorOutput_5.BackColor = Color.LimeGreen
-                                    form.lbl_CurrentLevbrilaNixtorOutput_6.BackColor = Color.LimeGreen
+                                    form.LevelDetectorControl.piControlFrameColorForLiveView = ProjectWideConstants.eFrameColor.cActiveGreen
+                                    form.lbl_CurrentLevelDetectorOutput_1.BackColor = Color.LimeGreen
+                                    form.lbl_CurrentLevelDetectorOutput_2.BackColor = Color.LimeGreen
+                                    form.lbl_CurrentLevelDetectorOutput_3.BackColor = Color.LimeGreen
+                                    form.lbl_CurrentLevelDetectorOutput_4.BackColor = Color.LimeGreen
+                                    form.lbl_CurrentLevelDetectorOutput_5.BackColor = Color.LimeGreen
+                                    form.lbl_CurrentLevelDetectorOutput_6.BackColor = Color.LimeGreen
                                 Else
-                                    form.LevbrilaNixtorControl.piControlFrameColorForLiveView = ProjectWideConstants.eFrameColor.cInactiveRed
-                                    form.lbl_CurrentLevbrilaNixtorOutput_1.BackColor = ProjectWideConstants.cColorLightCoral
-                                    form.lbl_CurrentLevbrilaNixtorOutput_2.BackColor = ProjectWideConstants.cColorLightCoral
-                                    form.lbl_CurrentLevbrilaNixtorOutput_3.BackColor = ProjectWideConstants.cColorLightCoral
-                                    form.lbl_CurrentLevbrilaNixtorOutput_4.BackColor = ProjectWideConstants.cColorLightCoral
-                                    form.lbl_CurrentLevbrilaNixtorOutput_5.BackColor = ProjectWideConstants.cColorLightCoral
-                                    form.lbl_CurrentLevbrilaNixtorOutput_6.BackColor = ProjectWideConstants.cColorLightCoral
+                                    form.LevelDetectorControl.piControlFrameColorForLiveView = ProjectWideConstants.eFrameColor.cInactiveRed
+                                    form.lbl_CurrentLevelDetectorOutput_1.BackColor = ProjectWideConstants.cColorLightCoral
+                                    form.lbl_CurrentLevelDetectorOutput_2.BackColor = ProjectWideConstants.cColorLightCoral
+                                    form.lbl_CurrentLevelDetectorOutput_3.BackColor = ProjectWideConstants.cColorLightCoral
+                                    form.lbl_CurrentLevelDetectorOutput_4.BackColor = ProjectWideConstants.cColorLightCoral
+                                    form.lbl_CurrentLevelDetectorOutput_5.BackColor = ProjectWideConstants.cColorLightCoral
+                                    form.lbl_CurrentLevelDetectorOutput_6.BackColor = ProjectWideConstants.cColorLightCoral
 
                                 End If
                             End If

@@ -466,13 +466,13 @@ Module mod_USIDecoder_MFU_7_2
                     objX.ERLControl.pdComparatorOffThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
                     objX.ERLControl.pdComparatorOnThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
 
-                Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP108_LevbrilaNixtor_Configuartion"))
+                Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP108_LevelDetector_Configuartion"))
 
                     ' The delay is one raw byte at position 6, the threshold is six digits at 8,
                     ' and the enable flag is bit 0 of the nibble at 14.
-                    objX.LevbrilaNixtorControl.pdtbo_DelayForLDOutput1_in_s = Val("&H" & Mid(sDataToBeDecoded, 6, 2)) 'Byte2, 'ms
-                    objX.LevbrilaNixtorControl.pdtbo_LevelThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 8, 6) & "00"))) 'Byte3, 10^(-10)
-                    objX.LevbrilaNixtorControl.pbLevbrilaNixtorActivated = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 14, 1)), 0) 'Byte 4
+                    objX.LevelDetectorControl.pdtbo_DelayForLDOutput1_in_s = Val("&H" & Mid(sDataToBeDecoded, 6, 2)) 'Byte2, 'ms
+                    objX.LevelDetectorControl.pdtbo_LevelThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 8, 6) & "00"))) 'Byte3, 10^(-10)
+                    objX.LevelDetectorControl.pbLevelDetectorActivated = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 14, 1)), 0) 'Byte 4
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP109_CurrentComparator_MultipliedDeviation"))
 
@@ -546,21 +546,21 @@ Module mod_USIDecoder_MFU_7_2
                             ' mode. Otherwise its frame and labels keep their last colours.
                             If objX.chb_ControllerConfig_ExpertMode.Checked = True Then
                                 If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 9, 1)), 0) = True Then
-                                    objX.LevbrilaNixtorControl.piControlFrameColorForLiveView = 1
-                                    objX.lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Color.LimeGreen
-                                    objX.lbl_CurrentLevbrilaNixtorOutput_2.BackColor = Color.LimeGreen
-                                    objX.lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Color.LimeGreen
-                                    objX.lbl_CurrentLevbrilaNixtorOutput_4.BackColor = Color.LimeGreen
-                                    objX.lbl_CurrentLevbrilaNixtorOutput_5.BackColor = Color.LimeGreen
-                                    objX.lbl_CurrentLevbrilaNixtorOutput_6.BackColor = Color.LimeGreen
+                                    objX.LevelDetectorControl.piControlFrameColorForLiveView = 1
+                                    objX.lbl_CurrentLevelDetectorOutput_1.BackColor = Color.LimeGreen
+                                    objX.lbl_CurrentLevelDetectorOutput_2.BackColor = Color.LimeGreen
+                                    objX.lbl_CurrentLevelDetectorOutput_3.BackColor = Color.LimeGreen
+                                    objX.lbl_CurrentLevelDetectorOutput_4.BackColor = Color.LimeGreen
+                                    objX.lbl_CurrentLevelDetectorOutput_5.BackColor = Color.LimeGreen
+                                    objX.lbl_CurrentLevelDetectorOutput_6.BackColor = Color.LimeGreen
                                 Else
-                                    objX.LevbrilaNixtorControl.piControlFrameColorForLiveView = 2
-                                    objX.lbl_CurrentLevbrilaNixtorOutput_1.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
-                                    objX.lbl_CurrentLevbrilaNixtorOutput_2.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
-                                    objX.lbl_CurrentLevbrilaNixtorOutput_3.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
-                                    objX.lbl_CurrentLevbrilaNixtorOutput_4.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
-                                    objX.lbl_CurrentLevbrilaNixtorOutput_5.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
-                                    objX.lbl_CurrentLevbrilaNixtorOutput_6.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+                                    objX.LevelDetectorControl.piControlFrameColorForLiveView = 2
+                                    objX.lbl_CurrentLevelDetectorOutput_1.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+                                    objX.lbl_CurrentLevelDetectorOutput_2.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+                                    objX.lbl_CurrentLevelDetectorOutput_3.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+                                    objX.lbl_CurrentLevelDetectorOutput_4.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+                                    objX.lbl_CurrentLevelDetectorOutput_5.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+                                    objX.lbl_CurrentLevelDetectorOutput_6.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
                                 End If
                             End If
                             If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 9, 1)), 1) = True Then

@@ -519,13 +519,13 @@ Module mod_USIDecoder_MFU_SE_7_0
                     MFU_SE.ERLControl.pdComparatorOffThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
                     MFU_SE.ERLControl.pdComparatorOnThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
 
-                Case mod_Convert.mod_Convert_FSPStringIntoInteger("FSP108_LevbrilaNixtor_Configuartion")
-                    'FSP108_LevbrilaNixtor_Configuartion(lFSPNr)
-                    MFU_SE.LevbrilaNixtorControl.pdtbo_DelayForLDOutput1_in_s = Val("&H" & Mid(sDataToBeDecoded, 6, 2))
+                Case mod_Convert.mod_Convert_FSPStringIntoInteger("FSP108_LevelDetector_Configuartion")
+                    'FSP108_LevelDetector_Configuartion(lFSPNr)
+                    MFU_SE.LevelDetectorControl.pdtbo_DelayForLDOutput1_in_s = Val("&H" & Mid(sDataToBeDecoded, 6, 2))
                     ' The delay is one byte at characters 6 and 7 (0 to 255). The threshold is a
                     ' six-digit value at 8 to 13, and the enable flag is bit 0 of character 14.
-                    MFU_SE.LevbrilaNixtorControl.pdtbo_LevelThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 8, 6) & "00")))
-                    MFU_SE.LevbrilaNixtorControl.pbLevbrilaNixtorActivated = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 14, 1)), 0)
+                    MFU_SE.LevelDetectorControl.pdtbo_LevelThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 8, 6) & "00")))
+                    MFU_SE.LevelDetectorControl.pbLevelDetectorActivated = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 14, 1)), 0)
 
                 Case mod_Convert.mod_Convert_FSPStringIntoInteger("FSP109_CurrentComparator_MultipliedDeviation")
                     'FSP109_CurrentComparator_MultipliedDeviation(lFSPNr)
@@ -605,18 +605,18 @@ Module mod_USIDecoder_MFU_SE_7_0
                                 ' expert mode checked. Otherwise its frame, labels and switch keep
                                 ' their previous state.
                                 If (mod_Functions_CheckIfSpecificBitIsSet(CULng(("&H" & Mid(sDataToBeDecoded, 9, 1))), 0)) Then
-                                    MFU_SE.LevbrilaNixtorControl.piControlFrameColorForLiveView = 1
-                                    MFU_SE.lbl_CurrentLevbrilaNixtorOutput_1.BackColor = System.Drawing.Color.LimeGreen
-                                    MFU_SE.lbl_CurrentLevbrilaNixtorOutput_2.BackColor = System.Drawing.Color.LimeGreen
-                                    MFU_SE.lbl_CurrentLevbrilaNixtorOutput_3.BackColor = System.Drawing.Color.LimeGreen
-                                    MFU_SE.lbl_CurrentLevbrilaNixtorOutput_4.BackColor = System.Drawing.Color.LimeGreen
+                                    MFU_SE.LevelDetectorControl.piControlFrameColorForLiveView = 1
+                                    MFU_SE.lbl_CurrentLevelDetectorOutput_1.BackColor = System.Drawing.Color.LimeGreen
+                                    MFU_SE.lbl_CurrentLevelDetectorOutput_2.BackColor = System.Drawing.Color.LimeGreen
+                                    MFU_SE.lbl_CurrentLevelDetectorOutput_3.BackColor = System.Drawing.Color.LimeGreen
+                                    MFU_SE.lbl_CurrentLevelDetectorOutput_4.BackColor = System.Drawing.Color.LimeGreen
                                     MFU_SE.lbl_SwitchAdderSummand2.Image = My.Resources.Resources.Switch_DU_LeftActive_29x25
                                 Else
-                                    MFU_SE.LevbrilaNixtorControl.piControlFrameColorForLiveView = 2
-                                    MFU_SE.lbl_CurrentLevbrilaNixtorOutput_1.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
-                                    MFU_SE.lbl_CurrentLevbrilaNixtorOutput_2.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
-                                    MFU_SE.lbl_CurrentLevbrilaNixtorOutput_3.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
-                                    MFU_SE.lbl_CurrentLevbrilaNixtorOutput_4.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+                                    MFU_SE.LevelDetectorControl.piControlFrameColorForLiveView = 2
+                                    MFU_SE.lbl_CurrentLevelDetectorOutput_1.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+                                    MFU_SE.lbl_CurrentLevelDetectorOutput_2.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+                                    MFU_SE.lbl_CurrentLevelDetectorOutput_3.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+                                    MFU_SE.lbl_CurrentLevelDetectorOutput_4.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
                                     MFU_SE.lbl_SwitchAdderSummand2.Image = My.Resources.Resources.Switch_DU_RightActive_29x25
                                 End If
                             End If

@@ -635,11 +635,11 @@ Module mod_USIDecoder_MFU_SE_7_1
 
                 ' The delay is a raw byte at characters 6 and 7, taken as seconds. The threshold
                 ' is the 24-bit field at 8, and the enable flag is character 14 bit 0.
-                Case mod_Convert_FSPStringIntoInteger("FSP108_LevbrilaNixtor_Configuartion")
-                    '⌂'red⌂FSP108_LevbrilaNixtor_Configuartion⌂black⌂
-                    frmMFU.LevbrilaNixtorControl.pdtbo_DelayForLDOutput1_in_s = Val("&H" & Mid(sDataToBeDecoded, 6, 2))
-                    frmMFU.LevbrilaNixtorControl.pdtbo_LevelThreshold = mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 8, 6) & "00")))
-                    frmMFU.LevbrilaNixtorControl.pbLevbrilaNixtorActivated = mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 14, 1)), 0)
+                Case mod_Convert_FSPStringIntoInteger("FSP108_LevelDetector_Configuartion")
+                    '⌂'red⌂FSP108_LevelDetector_Configuartion⌂black⌂
+                    frmMFU.LevelDetectorControl.pdtbo_DelayForLDOutput1_in_s = Val("&H" & Mid(sDataToBeDecoded, 6, 2))
+                    frmMFU.LevelDetectorControl.pdtbo_LevelThreshold = mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 8, 6) & "00")))
+                    frmMFU.LevelDetectorControl.pbLevelDetectorActivated = mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 14, 1)), 0)
 
                 Case mod_Convert_FSPStringIntoInteger("FSP109_CurrentComparator_MultipliedDeviation")
                     '⌂'red⌂FSP109_CurrentComparator_MultipliedDeviation⌂black⌂
@@ -738,22 +738,22 @@ Module mod_USIDecoder_MFU_SE_7_1
                                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 9, 1)), 0) = True Then
                                     '' ACHTUNG different schalter Farben...
 
-                                    frmMFU.LevbrilaNixtorControl.piControlFrameColorForLiveView = 1
-                                    frmMFU.lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Drawing.Color.LimeGreen
-                                    frmMFU.lbl_CurrentLevbrilaNixtorOutput_2.BackColor = Drawing.Color.LimeGreen
-                                    frmMFU.lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Drawing.Color.LimeGreen
-                                    frmMFU.lbl_CurrentLevbrilaNixtorOutput_4.BackColor = Drawing.Color.LimeGreen
-                                    frmMFU.lbl_CurrentLevbrilaNixtorOutput_5.BackColor = Drawing.Color.LimeGreen
-                                    frmMFU.lbl_CurrentLevbrilaNixtorOutput_6.BackColor = Drawing.Color.LimeGreen
+                                    frmMFU.LevelDetectorControl.piControlFrameColorForLiveView = 1
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_1.BackColor = Drawing.Color.LimeGreen
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_2.BackColor = Drawing.Color.LimeGreen
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_3.BackColor = Drawing.Color.LimeGreen
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_4.BackColor = Drawing.Color.LimeGreen
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_5.BackColor = Drawing.Color.LimeGreen
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_6.BackColor = Drawing.Color.LimeGreen
                                     frmMFU.lbl_SwitchAdderSummand2.Image = My.Resources.Switch_DU_LeftActive_29x25
                                 Else
-                                    frmMFU.LevbrilaNixtorControl.piControlFrameColorForLiveView = 2
-                                    frmMFU.lbl_CurrentLevbrilaNixtorOutput_1.BackColor = ProjectWideConstants.cColorLightCoral
-                                    frmMFU.lbl_CurrentLevbrilaNixtorOutput_2.BackColor = ProjectWideConstants.cColorLightCoral
-                                    frmMFU.lbl_CurrentLevbrilaNixtorOutput_3.BackColor = ProjectWideConstants.cColorLightCoral
-                                    frmMFU.lbl_CurrentLevbrilaNixtorOutput_4.BackColor = ProjectWideConstants.cColorLightCoral
-                                    frmMFU.lbl_CurrentLevbrilaNixtorOutput_5.BackColor = ProjectWideConstants.cColorLightCoral
-                                    frmMFU.lbl_CurrentLevbrilaNixtorOutput_6.BackColor = ProjectWideConstants.cColorLightCoral
+                                    frmMFU.LevelDetectorControl.piControlFrameColorForLiveView = 2
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_1.BackColor = ProjectWideConstants.cColorLightCoral
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_2.BackColor = ProjectWideConstants.cColorLightCoral
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_3.BackColor = ProjectWideConstants.cColorLightCoral
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_4.BackColor = ProjectWideConstants.cColorLightCoral
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_5.BackColor = ProjectWideConstants.cColorLightCoral
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_6.BackColor = ProjectWideConstants.cColorLightCoral
                                     frmMFU.lbl_SwitchAdderSummand2.Image = My.Resources.Switch_DU_RightActive_29x25
                                 End If
 

@@ -471,12 +471,12 @@ Module mod_USIDecoder_MFU_SE_7_2
                     Frm_MFU.ERLControl.pdComparatorOnThreshold = mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
 
 '********************************************************************************************************************************************************************************************
-                Case mod_Convert_FSPStringIntoInteger("FSP108_LevbrilaNixtor_Configuartion")
+                Case mod_Convert_FSPStringIntoInteger("FSP108_LevelDetector_Configuartion")
                     ' The delay is a single byte (0–255). The threshold is a widened 6-digit field
                     ' from character 8. The enable flag is bit 0 of character 14.
-                    Frm_MFU.LevbrilaNixtorControl.pdtbo_DelayForLDOutput1_in_s = Val("&H" & Mid(sDataToBeDecoded, 6, 2))
-                    Frm_MFU.LevbrilaNixtorControl.pdtbo_LevelThreshold = mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 8, 6) & "00")))
-                    Frm_MFU.LevbrilaNixtorControl.pbLevbrilaNixtorActivated = mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 14, 1)), 0)
+                    Frm_MFU.LevelDetectorControl.pdtbo_DelayForLDOutput1_in_s = Val("&H" & Mid(sDataToBeDecoded, 6, 2))
+                    Frm_MFU.LevelDetectorControl.pdtbo_LevelThreshold = mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 8, 6) & "00")))
+                    Frm_MFU.LevelDetectorControl.pbLevelDetectorActivated = mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 14, 1)), 0)
 
 '********************************************************************************************************************************************************************************************
                 Case mod_Convert_FSPStringIntoInteger("FSP109_CurrentComparator_MultipliedDeviation")
@@ -559,22 +559,22 @@ Module mod_USIDecoder_MFU_SE_7_2
                             ' showed last.
                             If Frm_MFU.chb_ControllerConfig_ExpertMode.Checked Then
                                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 9, 1)), 0) = True Then
-                                    Frm_MFU.LevbrilaNixtorControl.piControlFrameColorForLiveView = 1
-                                    Frm_MFU.lbl_CurrentLevbrilaNixtorOutput_1.BackColor = Color.LimeGreen
-                                    Frm_MFU.lbl_CurrentLevbrilaNixtorOutput_2.BackColor = Color.LimeGreen
-                                    Frm_MFU.lbl_CurrentLevbrilaNixtorOutput_3.BackColor = Color.LimeGreen
-                                    Frm_MFU.lbl_CurrentLevbrilaNixtorOutput_4.BackColor = Color.LimeGreen
-                                    Frm_MFU.lbl_CurrentLevbrilaNixtorOutput_5.BackColor = Color.LimeGreen
-                                    Frm_MFU.lbl_CurrentLevbrilaNixtorOutput_6.BackColor = Color.LimeGreen
+                                    Frm_MFU.LevelDetectorControl.piControlFrameColorForLiveView = 1
+                                    Frm_MFU.lbl_CurrentLevelDetectorOutput_1.BackColor = Color.LimeGreen
+                                    Frm_MFU.lbl_CurrentLevelDetectorOutput_2.BackColor = Color.LimeGreen
+                                    Frm_MFU.lbl_CurrentLevelDetectorOutput_3.BackColor = Color.LimeGreen
+                                    Frm_MFU.lbl_CurrentLevelDetectorOutput_4.BackColor = Color.LimeGreen
+                                    Frm_MFU.lbl_CurrentLevelDetectorOutput_5.BackColor = Color.LimeGreen
+                                    Frm_MFU.lbl_CurrentLevelDetectorOutput_6.BackColor = Color.LimeGreen
                                     Frm_MFU.lbl_SwitchAdderSummand2.Image = My.Resources.Switch_DU_LeftActive_29x25
                                 Else
-                                    Frm_MFU.LevbrilaNixtorControl.piControlFrameColorForLiveView = 2
-                                    Frm_MFU.lbl_CurrentLevbrilaNixtorOutput_1.BackColor = cColorLightCoral
-                                    Frm_MFU.lbl_CurrentLevbrilaNixtorOutput_2.BackColor = cColorLightCoral
-                                    Frm_MFU.lbl_CurrentLevbrilaNixtorOutput_3.BackColor = cColorLightCoral
-                                    Frm_MFU.lbl_CurrentLevbrilaNixtorOutput_4.BackColor = cColorLightCoral
-                                    Frm_MFU.lbl_CurrentLevbrilaNixtorOutput_5.BackColor = cColorLightCoral
-                                    Frm_MFU.lbl_CurrentLevbrilaNixtorOutput_6.BackColor = cColorLightCoral
+                                    Frm_MFU.LevelDetectorControl.piControlFrameColorForLiveView = 2
+                                    Frm_MFU.lbl_CurrentLevelDetectorOutput_1.BackColor = cColorLightCoral
+                                    Frm_MFU.lbl_CurrentLevelDetectorOutput_2.BackColor = cColorLightCoral
+                                    Frm_MFU.lbl_CurrentLevelDetectorOutput_3.BackColor = cColorLightCoral
+                                    Frm_MFU.lbl_CurrentLevelDetectorOutput_4.BackColor = cColorLightCoral
+                                    Frm_MFU.lbl_CurrentLevelDetectorOutput_5.BackColor = cColorLightCoral
+                                    Frm_MFU.lbl_CurrentLevelDetectorOutput_6.BackColor = cColorLightCoral
                                     Frm_MFU.lbl_SwitchAdderSummand2.Image = My.Resources.Switch_DU_RightActive_29x25
                                 End If
                             End If

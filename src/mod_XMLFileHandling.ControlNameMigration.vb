@@ -182,8 +182,8 @@ Partial Module mod_XMLFileHandling
             Return "piInterlockBitNumberForMainContactor"
         ElseIf sOldControlName = "pCaptureDigitalFilterEnable" Or sOldControlName = "pbCaptureDigitalFilterEnable" Then
             Return "pbInterlockDigitalFilterIsEnabled"
-        ElseIf sOldControlName = "pLevbrilaNixtorActive" Then
-            Return "pbLevbrilaNixtorActivated"
+        ElseIf sOldControlName = "pLevelDetectorActive" Then
+            Return "pbLevelDetectorActivated"
         ElseIf sOldControlName = "ptbo_LevelThreshold" Then
             Return "pdtbo_LevelThreshold"
         ElseIf sOldControlName = "ptbo_DelayForLDOutput1_in_s" Then

@@ -433,20 +433,20 @@ Partial Module mod_XMLFileHandling
                                         CType(myControl, ACU_Controls.InterlocklistControlVII_7_1).pbUserChangedControlSettings = False
                                     End If
 
-                                'LevbrilaNixtorControl
+                                'LevelDetectorControl
                                 '---------------------------------------------------------------
-                                '- pbLevbrilaNixtorActivated
+                                '- pbLevelDetectorActivated
                                 '- pdtbo_LevelThreshold.Value
                                 '- pdtbo_DelayForLDOutput1_in_s.Value
                                 '---------------------------------------------------------------
-                                Case GetType(ACU_Controls.LevbrilaNixtorControl)
+                                Case GetType(ACU_Controls.LevelDetectorControl)
 
                                     .WriteStartElement("Control_" & myControl.Name)
-                                    mod_XMLHandling_Write_BOOL___ValueIntoXMLFile("pbLevbrilaNixtorActivated", CType(myControl, ACU_Controls.LevbrilaNixtorControl).pbLevbrilaNixtorActivated)
-                                    mod_XMLHandling_Write_DBL____ValueIntoXMLFile("pdtbo_LevelThreshold", CType(myControl, ACU_Controls.LevbrilaNixtorControl).pdtbo_LevelThreshold)
-                                    mod_XMLHandling_Write_DBL____ValueIntoXMLFile("pdtbo_DelayForLDOutput1_in_s", CType(myControl, ACU_Controls.LevbrilaNixtorControl).pdtbo_DelayForLDOutput1_in_s)
+                                    mod_XMLHandling_Write_BOOL___ValueIntoXMLFile("pbLevelDetectorActivated", CType(myControl, ACU_Controls.LevelDetectorControl).pbLevelDetectorActivated)
+                                    mod_XMLHandling_Write_DBL____ValueIntoXMLFile("pdtbo_LevelThreshold", CType(myControl, ACU_Controls.LevelDetectorControl).pdtbo_LevelThreshold)
+                                    mod_XMLHandling_Write_DBL____ValueIntoXMLFile("pdtbo_DelayForLDOutput1_in_s", CType(myControl, ACU_Controls.LevelDetectorControl).pdtbo_DelayForLDOutput1_in_s)
                                     .WriteEndElement()
-                                    CType(myControl, ACU_Controls.LevbrilaNixtorControl).ChangeAllFieldBackColorsToUnchangedFieldContent()
+                                    CType(myControl, ACU_Controls.LevelDetectorControl).ChangeAllFieldBackColorsToUnchangedFieldContent()
 
                                 'LimitControllerControl
                                 '---------------------------------------------------------------

@@ -1,4 +1,4 @@
-' Stand-in for LevbrilaNixtorControl of the ACU_Controls library (the maker's control library, not served by any
+' Stand-in for LevelDetectorControl of the ACU_Controls library (the maker's control library, not served by any
 ' registry), written from how src/ uses it: the current level detector of the MFU modules. It holds whether the
 ' detector is on, its level threshold and the delay of its output 1, and gives them in the layout the module
 ' answers FSP108 with (delay as one byte, threshold as 24-bit voltage, enable in bit 0 of the last digit).
@@ -7,11 +7,11 @@ Namespace ACU_Controls
     ''' <summary>
     ''' The current level detector: on/off, level threshold and the delay of output 1.
     ''' </summary>
-    Public Class LevbrilaNixtorControl
+    Public Class LevelDetectorControl
         Inherits ParameterFieldsControl
 
 #Region "Declarations"
-        Private ReadOnly chk_LevbrilaNixtorActivated As CheckBox
+        Private ReadOnly chk_LevelDetectorActivated As CheckBox
         Private ReadOnly tbo_LevelThreshold As TextBox
         Private ReadOnly tbo_DelayForLDOutput1_in_s As TextBox
 
@@ -20,18 +20,18 @@ Namespace ACU_Controls
 #End Region
 
         Public Sub New()
-            chk_LevbrilaNixtorActivated = AddSwitchField("Activated")
+            chk_LevelDetectorActivated = AddSwitchField("Activated")
             tbo_LevelThreshold = AddNumberField("Level threshold", Function() pdMinVoltValue, Function() pdMaxVoltValue)
             tbo_DelayForLDOutput1_in_s = AddNumberField("Delay", Function() 0, Function() 255)
         End Sub
 
 #Region "Properties"
-        Public Property pbLevbrilaNixtorActivated As Boolean
+        Public Property pbLevelDetectorActivated As Boolean
             Get
-                Return chk_LevbrilaNixtorActivated.Checked
+                Return chk_LevelDetectorActivated.Checked
             End Get
             Set(value As Boolean)
-                SetSwitch(chk_LevbrilaNixtorActivated, value)
+                SetSwitch(chk_LevelDetectorActivated, value)
             End Set
         End Property
 
@@ -70,7 +70,7 @@ Namespace ACU_Controls
         Public Function f_sFSPxxx_ComparatorLimits() As String
             Return f_sLongToHex(CLng(Math.Round(pdtbo_DelayForLDOutput1_in_s)), 2) &
                    f_sVoltToHex(pdtbo_LevelThreshold, 6) &
-                   f_sLongToHex(If(pbLevbrilaNixtorActivated, 1, 0), 1)
+                   f_sLongToHex(If(pbLevelDetectorActivated, 1, 0), 1)
         End Function
 
     End Class
