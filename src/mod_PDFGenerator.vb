@@ -1133,27 +1133,27 @@ Friend Module mod_PDFGenerator
                                 ' Each picture gets a page of its own. Image.GetInstance throws
                                 ' for files it cannot read, and the Catch then retries with a BMP
                                 ' copy made through System.Drawing.
-                                Dim dfyjpg As Image = Image.GetInstance(clsAcceptanceTest.lstTestCases(ilstTestCasesCount).TestCaseDetails.sPictureFileNameAndPath)
+                                Dim imgTestCasePicture As Image = Image.GetInstance(clsAcceptanceTest.lstTestCases(ilstTestCasesCount).TestCaseDetails.sPictureFileNameAndPath)
                                 ' After the 90 degree rotation, the unrotated width runs along the
                                 ' page height. A width of at most 714 pt starting at y 62 ends at
                                 ' 776 of 842. A height of at most 490 pt starting at x 60 ends at
                                 ' 550, the right margin.
-                                dfyjpg.RotationDegrees = 90 'rotate 90 degrees
+                                imgTestCasePicture.RotationDegrees = 90 'rotate 90 degrees
 
-                                sglPicHeight = dfyjpg.Height
-                                sglPicWidth = dfyjpg.Width
+                                sglPicHeight = imgTestCasePicture.Height
+                                sglPicWidth = imgTestCasePicture.Width
 
                                 'proportional resize is done by itextsharp, we need to resize only if the pic is too big
                                 If sglPicHeight > 490 Then
-                                    dfyjpg.ScaleAbsoluteHeight(490) '420
+                                    imgTestCasePicture.ScaleAbsoluteHeight(490) '420
                                 Else
-                                    dfyjpg.ScaleAbsoluteHeight(sglPicHeight)
+                                    imgTestCasePicture.ScaleAbsoluteHeight(sglPicHeight)
                                 End If
 
                                 If sglPicWidth > 714 Then
-                                    dfyjpg.ScaleAbsoluteWidth(714) '420
+                                    imgTestCasePicture.ScaleAbsoluteWidth(714) '420
                                 Else
-                                    dfyjpg.ScaleAbsoluteWidth(sglPicWidth)
+                                    imgTestCasePicture.ScaleAbsoluteWidth(sglPicWidth)
                                 End If
 
                                 ' The current page is closed with its footer before the picture
@@ -1167,8 +1167,8 @@ Friend Module mod_PDFGenerator
                                 ' The image position is given in PDF coordinates directly, 60 pt
                                 ' from the left and 62 pt from the bottom, and is not flipped like
                                 ' text.
-                                dfyjpg.SetAbsolutePosition(60, X)
-                                oDoc.Add(dfyjpg)
+                                imgTestCasePicture.SetAbsolutePosition(60, X)
+                                oDoc.Add(imgTestCasePicture)
 
                                 ' After the picture page, another page is started unless this is
                                 ' the last test case. In that case the footer written after the
@@ -1196,25 +1196,25 @@ Friend Module mod_PDFGenerator
                                     ' the "Bmp" extension written by mod_PDFGenerator_ConvertBMP.
                                     sNewFilePath &= ".BMP"
 
-                                    Dim dfyjpg As Image = Image.GetInstance(sNewFilePath)
-                                    dfyjpg.RotationDegrees = 90 'rotate 90 degrees
+                                    Dim imgTestCasePicture As Image = Image.GetInstance(sNewFilePath)
+                                    imgTestCasePicture.RotationDegrees = 90 'rotate 90 degrees
 
-                                    sglPicHeight = dfyjpg.Height
-                                    sglPicWidth = dfyjpg.Width
+                                    sglPicHeight = imgTestCasePicture.Height
+                                    sglPicWidth = imgTestCasePicture.Width
 
                                     'proportional resize is done by itextsharp, we need to resize only if the pic is too big
                                     If sglPicHeight > 490 Then
-                                        dfyjpg.ScaleAbsoluteHeight(490) '420
+                                        imgTestCasePicture.ScaleAbsoluteHeight(490) '420
                                     Else
-                                        dfyjpg.ScaleAbsoluteHeight(sglPicHeight)
+                                        imgTestCasePicture.ScaleAbsoluteHeight(sglPicHeight)
                                     End If
 
                                     ' This branch allows up to 738 pt of unrotated width, which
                                     ' from y 62 reaches 800, the same as ciYPosLastTextLine.
                                     If sglPicWidth > 738 Then
-                                        dfyjpg.ScaleAbsoluteWidth(738) '420
+                                        imgTestCasePicture.ScaleAbsoluteWidth(738) '420
                                     Else
-                                        dfyjpg.ScaleAbsoluteWidth(sglPicWidth)
+                                        imgTestCasePicture.ScaleAbsoluteWidth(sglPicWidth)
                                     End If
 
                                     mod_PDFGenerator_WriteFooter(iPageCounter, sPDFPathAndFileName)
@@ -1223,8 +1223,8 @@ Friend Module mod_PDFGenerator
                                     'Write Image to PDF file
                                     oDoc.NewPage()
                                     X = ciYPosFirstTextLine
-                                    dfyjpg.SetAbsolutePosition(60, X)
-                                    oDoc.Add(dfyjpg)
+                                    imgTestCasePicture.SetAbsolutePosition(60, X)
+                                    oDoc.Add(imgTestCasePicture)
 
                                     If ilstTestCasesCount < (clsAcceptanceTest.lstTestCases.Count - 1) Then
 
@@ -1778,23 +1778,23 @@ Friend Module mod_PDFGenerator
 
                             Try
 
-                                Dim dfyjpg As Image = Image.GetInstance(clsAcceptanceTest.lstTestCases(iIndex).TestCaseDetails.sPictureFileNameAndPath)
-                                dfyjpg.RotationDegrees = 90 'rotate 90 degrees
+                                Dim imgTestCasePicture As Image = Image.GetInstance(clsAcceptanceTest.lstTestCases(iIndex).TestCaseDetails.sPictureFileNameAndPath)
+                                imgTestCasePicture.RotationDegrees = 90 'rotate 90 degrees
 
-                                sglPicHeight = dfyjpg.Height
-                                sglPicWidth = dfyjpg.Width
+                                sglPicHeight = imgTestCasePicture.Height
+                                sglPicWidth = imgTestCasePicture.Width
 
                                 'proportional resize is done by itextsharp, we need to resize only if the pic is too big
                                 If sglPicHeight > 490 Then
-                                    dfyjpg.ScaleAbsoluteHeight(490) '420
+                                    imgTestCasePicture.ScaleAbsoluteHeight(490) '420
                                 Else
-                                    dfyjpg.ScaleAbsoluteHeight(sglPicHeight)
+                                    imgTestCasePicture.ScaleAbsoluteHeight(sglPicHeight)
                                 End If
 
                                 If sglPicWidth > 714 Then
-                                    dfyjpg.ScaleAbsoluteWidth(714) '420
+                                    imgTestCasePicture.ScaleAbsoluteWidth(714) '420
                                 Else
-                                    dfyjpg.ScaleAbsoluteWidth(sglPicWidth)
+                                    imgTestCasePicture.ScaleAbsoluteWidth(sglPicWidth)
                                 End If
 
                                 mod_PDFGenerator_WriteFooter(iPageCounter, sPDFPathAndFileName)
@@ -1803,8 +1803,8 @@ Friend Module mod_PDFGenerator
                                 'Write Image to PDF file
                                 oDoc.NewPage()
                                 X = ciYPosFirstTextLine
-                                dfyjpg.SetAbsolutePosition(60, X)
-                                oDoc.Add(dfyjpg)
+                                imgTestCasePicture.SetAbsolutePosition(60, X)
+                                oDoc.Add(imgTestCasePicture)
 
                                 If iIndex < (clsAcceptanceTest.lstTestCases.Count - 1) Then
 
@@ -1826,24 +1826,24 @@ Friend Module mod_PDFGenerator
                                     sNewFilePath &= "\" & Path.GetFileNameWithoutExtension(clsAcceptanceTest.lstTestCases(iIndex).TestCaseDetails.sPictureFileNameAndPath)
                                     sNewFilePath &= ".BMP"
 
-                                    Dim dfyjpg As Image = Image.GetInstance(sNewFilePath)
-                                    dfyjpg.RotationDegrees = 90 'rotate 90 degrees
+                                    Dim imgTestCasePicture As Image = Image.GetInstance(sNewFilePath)
+                                    imgTestCasePicture.RotationDegrees = 90 'rotate 90 degrees
 
 
-                                    sglPicHeight = dfyjpg.Height
-                                    sglPicWidth = dfyjpg.Width
+                                    sglPicHeight = imgTestCasePicture.Height
+                                    sglPicWidth = imgTestCasePicture.Width
 
                                     'proportional resize is done by itextsharp, we need to resize only if the pic is too big
                                     If sglPicHeight > 490 Then
-                                        dfyjpg.ScaleAbsoluteHeight(490) '420
+                                        imgTestCasePicture.ScaleAbsoluteHeight(490) '420
                                     Else
-                                        dfyjpg.ScaleAbsoluteHeight(sglPicHeight)
+                                        imgTestCasePicture.ScaleAbsoluteHeight(sglPicHeight)
                                     End If
 
                                     If sglPicWidth > 738 Then
-                                        dfyjpg.ScaleAbsoluteWidth(738) '420
+                                        imgTestCasePicture.ScaleAbsoluteWidth(738) '420
                                     Else
-                                        dfyjpg.ScaleAbsoluteWidth(sglPicWidth)
+                                        imgTestCasePicture.ScaleAbsoluteWidth(sglPicWidth)
                                     End If
 
                                     mod_PDFGenerator_WriteFooter(iPageCounter, sPDFPathAndFileName)
@@ -1852,8 +1852,8 @@ Friend Module mod_PDFGenerator
                                     'Write Image to PDF file
                                     oDoc.NewPage()
                                     X = ciYPosFirstTextLine
-                                    dfyjpg.SetAbsolutePosition(60, X)
-                                    oDoc.Add(dfyjpg)
+                                    imgTestCasePicture.SetAbsolutePosition(60, X)
+                                    oDoc.Add(imgTestCasePicture)
 
                                     If iIndex < (clsAcceptanceTest.lstTestCases.Count - 1) Then
 
