@@ -225,24 +225,24 @@ Partial Friend Class frm_AIM_7_0
 
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, _
                                          "FSP070_X1_to_X6_CompThr", _
-                                            mod_Convert_LongToHexString(mod_Functions_GenerateBitValue(0, chk_ComparatorEnableX6.Checked), CInt(2)) & _
-                                            mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorNegThresholdSetValueX6.Text), CInt(4), 11, -11, CInt(32), 5.122274161577754E-09) & _
-                                            mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorPosThresholdSetValueX6.Text), CInt(4), 11, -11, CInt(32), 5.122274161577754E-09) & _
-                                        mod_Convert_LongToHexString(mod_Functions_GenerateBitValue(0, chk_ComparatorEnableX5.Checked), CInt(2)) & _
-                                        mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorNegThresholdSetValueX5.Text), CInt(4), 11, -11, CInt(32), 5.122274161577754E-09) & _
-                                        mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorPosThresholdSetValueX5.Text), CInt(4), 11, -11, CInt(32), 5.122274161577754E-09) & _
-                                        mod_Convert_LongToHexString(mod_Functions_GenerateBitValue(0, chk_ComparatorEnableX4.Checked), CInt(2)) & _
-                                        mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorNegThresholdSetValueX4.Text), CInt(4), 11, -11, CInt(32), 5.122274161577754E-09) & _
-                                        mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorPosThresholdSetValueX4.Text), CInt(4), 11, -11, CInt(32), 5.122274161577754E-09) & _
-                                        mod_Convert_LongToHexString(mod_Functions_GenerateBitValue(0, chk_ComparatorEnableX3.Checked), CInt(2)) & _
-                                        mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorNegThresholdSetValueX3.Text), CInt(4), 11, -11, CInt(32), 5.122274161577754E-09) & _
-                                        mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorPosThresholdSetValueX3.Text), CInt(4), 11, -11, CInt(32), 5.122274161577754E-09) & _
-                                        mod_Convert_LongToHexString(mod_Functions_GenerateBitValue(0, chk_ComparatorEnableX2.Checked), CInt(2)) & _
-                                        mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorNegThresholdSetValueX2.Text), CInt(4), 11, -11, CInt(32), 5.122274161577754E-09) & _
-                                        mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorPosThresholdSetValueX2.Text), CInt(4), 11, -11, CInt(32), 5.122274161577754E-09) & _
-                                        mod_Convert_LongToHexString(mod_Functions_GenerateBitValue(0, chk_ComparatorEnableX1.Checked), CInt(2)) & _
-                                        mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorNegThresholdSetValueX1.Text), CInt(4), 11, -11, CInt(32), 5.122274161577754E-09) & _
-                                        mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorPosThresholdSetValueX1.Text), CInt(4), 11, -11, CInt(32), 5.122274161577754E-09))
+                                            mod_Convert_LongToHexString(mod_Functions_GenerateBitValue(0, chk_ComparatorEnableX6.Checked), 2) & _
+                                            mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorNegThresholdSetValueX6.Text), 4, 11, -11, 32, 5.122274161577754E-09) & _
+                                            mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorPosThresholdSetValueX6.Text), 4, 11, -11, 32, 5.122274161577754E-09) & _
+                                        mod_Convert_LongToHexString(mod_Functions_GenerateBitValue(0, chk_ComparatorEnableX5.Checked), 2) & _
+                                        mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorNegThresholdSetValueX5.Text), 4, 11, -11, 32, 5.122274161577754E-09) & _
+                                        mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorPosThresholdSetValueX5.Text), 4, 11, -11, 32, 5.122274161577754E-09) & _
+                                        mod_Convert_LongToHexString(mod_Functions_GenerateBitValue(0, chk_ComparatorEnableX4.Checked), 2) & _
+                                        mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorNegThresholdSetValueX4.Text), 4, 11, -11, 32, 5.122274161577754E-09) & _
+                                        mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorPosThresholdSetValueX4.Text), 4, 11, -11, 32, 5.122274161577754E-09) & _
+                                        mod_Convert_LongToHexString(mod_Functions_GenerateBitValue(0, chk_ComparatorEnableX3.Checked), 2) & _
+                                        mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorNegThresholdSetValueX3.Text), 4, 11, -11, 32, 5.122274161577754E-09) & _
+                                        mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorPosThresholdSetValueX3.Text), 4, 11, -11, 32, 5.122274161577754E-09) & _
+                                        mod_Convert_LongToHexString(mod_Functions_GenerateBitValue(0, chk_ComparatorEnableX2.Checked), 2) & _
+                                        mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorNegThresholdSetValueX2.Text), 4, 11, -11, 32, 5.122274161577754E-09) & _
+                                        mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorPosThresholdSetValueX2.Text), 4, 11, -11, 32, 5.122274161577754E-09) & _
+                                        mod_Convert_LongToHexString(mod_Functions_GenerateBitValue(0, chk_ComparatorEnableX1.Checked), 2) & _
+                                        mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorNegThresholdSetValueX1.Text), 4, 11, -11, 32, 5.122274161577754E-09) & _
+                                        mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_ComparatorPosThresholdSetValueX1.Text), 4, 11, -11, 32, 5.122274161577754E-09))
 
     End Sub
 #End Region
@@ -411,7 +411,7 @@ Partial Friend Class frm_AIM_7_0
         ' write below keeps the same DAC4-first order for the gain and offset pairs.
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, _
                                      "FSP061_DACxSourceSelectionMultiplexer", _
-                                     mod_Convert_LongToHexString(lTempLong, CInt(2)) & _
+                                     mod_Convert_LongToHexString(lTempLong, 2) & _
                                      MuxControlDAC4.f_sMuxSelectedIndexAsHexValue() & _
                                      MuxControlDAC3.f_sMuxSelectedIndexAsHexValue() & _
                                      MuxControlDAC2.f_sMuxSelectedIndexAsHexValue() & _
@@ -422,14 +422,14 @@ Partial Friend Class frm_AIM_7_0
 
         mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, _
                                     "FSP062_DACGain_Offset", _
-                                    mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain4.Text) * 4194304.0), CInt(6)) & _
-                                             mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset4.Text), CInt(6), 11, -11, CInt(32), 5.122274161577754E-09) & _
-                                            mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain3.Text) * 4194304.0), CInt(6)) & _
-                                             mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset3.Text), CInt(6), 11, -11, CInt(32), 5.122274161577754E-09) & _
-                                            mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain2.Text) * 4194304.0), CInt(6)) & _
-                                             mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset2.Text), CInt(6), 11, -11, CInt(32), 5.122274161577754E-09) & _
-                                            mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain1.Text) * 4194304.0), CInt(6)) & _
-                                             mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset1.Text), CInt(6), 11, -11, CInt(32), 5.122274161577754E-09))
+                                    mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain4.Text) * 4194304.0), 6) & _
+                                             mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset4.Text), 6, 11, -11, 32, 5.122274161577754E-09) & _
+                                            mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain3.Text) * 4194304.0), 6) & _
+                                             mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset3.Text), 6, 11, -11, 32, 5.122274161577754E-09) & _
+                                            mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain2.Text) * 4194304.0), 6) & _
+                                             mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset2.Text), 6, 11, -11, 32, 5.122274161577754E-09) & _
+                                            mod_Convert_LongToHexString(CLng(mod_Convert_StringToDouble(tbo_DACGain1.Text) * 4194304.0), 6) & _
+                                             mod_Convert_DoubleToHexString(mod_Convert_StringToDouble(tbo_DACOffset1.Text), 6, 11, -11, 32, 5.122274161577754E-09))
 
 
     End Sub
