@@ -30,11 +30,11 @@ Partial Class frm_MFU_LWL_7_0
         btn_ControllerConfiguration_SendDifferenceMultiplierSettingsIntoMFURAM_Click()
         mod_Events_WriteIntoUSBSendBuffer(Me, New ACU_Controls.USICommunication("WR", 0, 0, "FSP067_DefinedUSI", mod_Functions_CheckDefinedUSI))
         'FSP070_Controller_InputSourceSelectionMultiplexer
-        lHexByte = mod_Functions_GenerateBitValue(CInt(0), MuxControlSetValue1.pbInvertedOutput)
+        lHexByte = mod_Functions_GenerateBitValue(0, MuxControlSetValue1.pbInvertedOutput)
         ' The bit positions must stay unique because the values are added rather than OR-ed.
-        lHexByte += mod_Functions_GenerateBitValue(CInt(1), MuxControlActualValue1.pbInvertedOutput)
-        lHexByte += mod_Functions_GenerateBitValue(CInt(2), MuxControlSetValue2.pbInvertedOutput)
-        lHexByte += mod_Functions_GenerateBitValue(CInt(3), MuxControlActualValue2.pbInvertedOutput)
+        lHexByte += mod_Functions_GenerateBitValue(1, MuxControlActualValue1.pbInvertedOutput)
+        lHexByte += mod_Functions_GenerateBitValue(2, MuxControlSetValue2.pbInvertedOutput)
+        lHexByte += mod_Functions_GenerateBitValue(3, MuxControlActualValue2.pbInvertedOutput)
         ' The first two hex digits hold the invert bits. The mux indices follow in reverse order,
         ' from ActualValue2 down to SetValue1, so the receiver depends on this exact order.
         mod_Events_WriteIntoUSBSendBuffer(Me, New ACU_Controls.USICommunication("WR", 0, 0, "FSP070_Controller_InputSourceSelectionMultiplexer", mod_Convert_LongToHexString(lHexByte, 2) & _
@@ -58,23 +58,23 @@ Partial Class frm_MFU_LWL_7_0
         'FSP088_Controller2_P2_ComparatorLimits
         mod_Events_WriteIntoUSBSendBuffer(Me, New ACU_Controls.USICommunication("WR", 0, 0, "FSP088_Controller2_P2_ComparatorLimits", PiControllerControl2.f_sP2_EnableComparatorThresholds))
         'FSP090_AdderSourceSelectionMultiplexer
-        lHexByte = mod_Functions_GenerateBitValue(CInt(0), muxc_Adder1Summand1.pbInvertedOutput)
-        lHexByte += mod_Functions_GenerateBitValue(CInt(1), muxc_Adder1Summand2.pbInvertedOutput)
+        lHexByte = mod_Functions_GenerateBitValue(0, muxc_Adder1Summand1.pbInvertedOutput)
+        lHexByte += mod_Functions_GenerateBitValue(1, muxc_Adder1Summand2.pbInvertedOutput)
         ' Same layout as FSP070: the invert bits come first, then Summand2 ahead of Summand1.
         mod_Events_WriteIntoUSBSendBuffer(Me, New ACU_Controls.USICommunication("WR", 0, 0, "FSP090_AdderSourceSelectionMultiplexer", mod_Convert_LongToHexString(lHexByte, 2) & _
                                           muxc_Adder1Summand2.f_sMuxSelectedIndexAsHexValue & muxc_Adder1Summand1.f_sMuxSelectedIndexAsHexValue))
         'FSP091_AdderLimits
         mod_Events_WriteIntoUSBSendBuffer(Me, New ACU_Controls.USICommunication("WR", 0, 0, "FSP091_AdderLimits", mmc_Adder.f_sFSPxxx_MinMaxValue_24Bits))
         'FSP095_ComparatorControl
-        lHexByte = mod_Functions_GenerateBitValue(CInt(0), PiControllerControl1.pbIPartDisableComparatorActive)
-        lHexByte += mod_Functions_GenerateBitValue(CInt(1), PiControllerControl1.pbP2PartComparatorActive)
-        lHexByte += mod_Functions_GenerateBitValue(CInt(3), V5V6ComparatorControl.pbchk_ComparatorActivated)
-        lHexByte += mod_Functions_GenerateBitValue(CInt(5), DegaussTreshholdComparatorControl.pbchk_ComparatorActivated)
-        lHexByte += mod_Functions_GenerateBitValue(CInt(7), PiControllerControl2.pbIPartDisableComparatorActive)
-        lHexByte += mod_Functions_GenerateBitValue(CInt(8), PiControllerControl2.pbP2PartComparatorActive)
-        lHexByte += mod_Functions_GenerateBitValue(CInt(10), ERLControl.pbchk_ComparatorActivated)
-        lHexByte += mod_Functions_GenerateBitValue(CInt(11), PiControllerControl1.pbStaticValueOutActive)
-        lHexByte += mod_Functions_GenerateBitValue(CInt(12), PiControllerControl2.pbStaticValueOutActive)
+        lHexByte = mod_Functions_GenerateBitValue(0, PiControllerControl1.pbIPartDisableComparatorActive)
+        lHexByte += mod_Functions_GenerateBitValue(1, PiControllerControl1.pbP2PartComparatorActive)
+        lHexByte += mod_Functions_GenerateBitValue(3, V5V6ComparatorControl.pbchk_ComparatorActivated)
+        lHexByte += mod_Functions_GenerateBitValue(5, DegaussTreshholdComparatorControl.pbchk_ComparatorActivated)
+        lHexByte += mod_Functions_GenerateBitValue(7, PiControllerControl2.pbIPartDisableComparatorActive)
+        lHexByte += mod_Functions_GenerateBitValue(8, PiControllerControl2.pbP2PartComparatorActive)
+        lHexByte += mod_Functions_GenerateBitValue(10, ERLControl.pbchk_ComparatorActivated)
+        lHexByte += mod_Functions_GenerateBitValue(11, PiControllerControl1.pbStaticValueOutActive)
+        lHexByte += mod_Functions_GenerateBitValue(12, PiControllerControl2.pbStaticValueOutActive)
 
         ' Bits 2, 4, 6 and 9 are never set here and go out as 0. The highest bit used is 12, which
         ' fits in the 4 hex digits.
@@ -140,7 +140,7 @@ Partial Class frm_MFU_LWL_7_0
         ' The accumulator is cleared and FSP013 bit 7 is changed while FriendGlobal_bBuildChecksum
         ' is still False. That keeps this step outside the sum.
         FriendGlobal_lBuildChecksumOverAllWRParameterData = 0
-        Call mod_General_FSP_BitManipulation(CInt(0), CInt(0), "FSP013_PeripheralConfig", CInt(7), False)
+        Call mod_General_FSP_BitManipulation(0, 0, "FSP013_PeripheralConfig", 7, False)
         FriendGlobal_bBuildChecksum = True
     End Sub
 
@@ -154,7 +154,7 @@ Partial Class frm_MFU_LWL_7_0
         ' The flag is cleared before bit 7 is set and before FSP058 is queued. Neither of those
         ' writes can add to the checksum they close.
         FriendGlobal_bBuildChecksum = False
-        Call mod_General_FSP_BitManipulation(CInt(0), CInt(0), "FSP013_PeripheralConfig", CInt(7), True)
+        Call mod_General_FSP_BitManipulation(0, 0, "FSP013_PeripheralConfig", 7, True)
         ' The accumulated checksum is sent as 6 hex digits.
         mod_Events_WriteIntoUSBSendBuffer(Me, New ACU_Controls.USICommunication("WR", 0, 0, "FSP058_ParameterChecksumValue", mod_Convert_LongToHexString(FriendGlobal_lBuildChecksumOverAllWRParameterData, 6)))
     End Sub
@@ -163,10 +163,10 @@ Partial Class frm_MFU_LWL_7_0
 
         Dim lHexByte As Long = 0
         'FSP110_DACxSourceSelectionMultiplexer
-        lHexByte = mod_Functions_GenerateBitValue(CInt(0), MuxControlDAC1.pbInvertedOutput)
-        lHexByte += mod_Functions_GenerateBitValue(CInt(1), MuxControlDAC2.pbInvertedOutput)
-        lHexByte += mod_Functions_GenerateBitValue(CInt(2), MuxControlDAC3.pbInvertedOutput)
-        lHexByte += mod_Functions_GenerateBitValue(CInt(3), MuxControlDAC4.pbInvertedOutput)
+        lHexByte = mod_Functions_GenerateBitValue(0, MuxControlDAC1.pbInvertedOutput)
+        lHexByte += mod_Functions_GenerateBitValue(1, MuxControlDAC2.pbInvertedOutput)
+        lHexByte += mod_Functions_GenerateBitValue(2, MuxControlDAC3.pbInvertedOutput)
+        lHexByte += mod_Functions_GenerateBitValue(3, MuxControlDAC4.pbInvertedOutput)
         ' Same layout as FSP070. The invert bits for DAC1-DAC4 come first, then the mux indices
         ' from DAC4 down to DAC1.
         mod_Events_WriteIntoUSBSendBuffer(Me, New ACU_Controls.USICommunication("WR", 0, 0, "FSP110_DACxSourceSelectionMultiplexer", mod_Convert_LongToHexString(lHexByte, 2) & _

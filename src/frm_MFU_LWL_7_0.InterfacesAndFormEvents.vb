@@ -168,7 +168,7 @@ Partial Class frm_MFU_LWL_7_0
                                     ' ToString("0.00") uses the current culture's decimal
                                     ' separator, so this gives "0.00" or "0,00" depending on
                                     ' regional settings.
-                                    TextBoxInsideTabPage.Text = CStr(CDbl(0).ToString("0.00"))
+                                    TextBoxInsideTabPage.Text = CDbl(0).ToString("0.00")
                                 End If
                             End If
                         Next
