@@ -301,7 +301,7 @@ Friend Class frm_40xDIM_7_0
             InterlocklistControl.psInterlockTFTDisplayedName = InterlocklistControl.psInterlockName
             InterlocklistControl.pbInterlockBitIsInUse = True
             InterlocklistControl.pbHWDisableJumperAvailable = True
-            InterlocklistControl.pbInterlockArmedByHWJumperSetValue = True 'Bug #36: Generic interlocks cannot be masked (disabled) in X233 G2
+            InterlocklistControl.pbInterlockArmedByHWJumperSetValue = True 'Generic interlocks cannot be masked (disabled) in X233 G2
             InterlocklistControl.pbInterlockArmedByHWJumperActualValue = True
             InterlocklistControl.pdInterlockFilterRValue = 0.0
             InterlocklistControl.pdInterlockFilterCValue = 0.0
@@ -333,7 +333,7 @@ Friend Class frm_40xDIM_7_0
             InterlocklistControl.psInterlockTFTDisplayedName = InterlocklistControl.psInterlockName
             InterlocklistControl.pbInterlockBitIsInUse = True
             InterlocklistControl.pbHWDisableJumperAvailable = True
-            InterlocklistControl.pbInterlockArmedByHWJumperSetValue = True 'Bug #36: Generic interlocks cannot be masked (disabled) in X233 G2
+            InterlocklistControl.pbInterlockArmedByHWJumperSetValue = True 'Generic interlocks cannot be masked (disabled) in X233 G2
             InterlocklistControl.pbInterlockArmedByHWJumperActualValue = True
             InterlocklistControl.pdInterlockFilterRValue = 0.0
             InterlocklistControl.pdInterlockFilterCValue = 0.0
