@@ -49,10 +49,10 @@ Partial Class frm_ADCII_7_0
         'Generate Array of values
         For i = 1 To lTemperatureControllerValuesMax
             If strctTemperatureControllerValues(i).dTemperature <> 0 Then
-                zgppl_Temperature.Add(CDbl(i), CDbl(strctTemperatureControllerValues(i).dTemperature))
-                zgppl_ControllerP.Add(CDbl(i), CDbl(strctTemperatureControllerValues(i).dControllerP))
-                zgppl_ControllerI.Add(CDbl(i), CDbl(strctTemperatureControllerValues(i).dControllerI))
-                zgppl_ControllerPI.Add(CDbl(i), CDbl(strctTemperatureControllerValues(i).dControllerPI))
+                zgppl_Temperature.Add(CDbl(i), strctTemperatureControllerValues(i).dTemperature)
+                zgppl_ControllerP.Add(CDbl(i), strctTemperatureControllerValues(i).dControllerP)
+                zgppl_ControllerI.Add(CDbl(i), strctTemperatureControllerValues(i).dControllerI)
+                zgppl_ControllerPI.Add(CDbl(i), strctTemperatureControllerValues(i).dControllerPI)
             End If
         Next
 

@@ -344,10 +344,10 @@ Partial Friend Class frm_ADC_24Bits_Class1_7_0
             ' values. X is the array index, so a skipped entry leaves a jump in X rather than a
             ' zero point. Index 0 is never plotted.
             If strctTemperatureControllerValues(l_Controller).dTemperatur <> 0 Then
-                list_Temp.Add(CDbl(l_Controller), CDbl(strctTemperatureControllerValues(l_Controller).dTemperatur))
-                list_ControllerP.Add(CDbl(l_Controller), CDbl(strctTemperatureControllerValues(l_Controller).dControllerP))
-                list_ControllerI.Add(CDbl(l_Controller), CDbl(strctTemperatureControllerValues(l_Controller).dControllerI))
-                list_ControllerPI.Add(CDbl(l_Controller), CDbl(strctTemperatureControllerValues(l_Controller).dControllerPI))
+                list_Temp.Add(CDbl(l_Controller), strctTemperatureControllerValues(l_Controller).dTemperatur)
+                list_ControllerP.Add(CDbl(l_Controller), strctTemperatureControllerValues(l_Controller).dControllerP)
+                list_ControllerI.Add(CDbl(l_Controller), strctTemperatureControllerValues(l_Controller).dControllerI)
+                list_ControllerPI.Add(CDbl(l_Controller), strctTemperatureControllerValues(l_Controller).dControllerPI)
             End If
         Next
 
