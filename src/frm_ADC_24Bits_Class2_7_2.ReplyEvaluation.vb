@@ -253,7 +253,7 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_2
                     ' The product below is computed in Double, so it cannot overflow Integer. For
                     ' example, 1,000,000 counts gives about 0.005122 V.
                     Dim iADCValue As Integer = mod_Convert_HexStringToIntegerADV(e.sData, 0, 6)
-                    dMainADCValue = CDbl(iADCValue * 5.122274160385132E-09)     'added on 20.12.2016
+                    dMainADCValue = iADCValue * 5.122274160385132E-09     'added on 20.12.2016
 
                     If chk_EnvironmentLiveView.Checked = True Then
                         Call mod_Functions_FormatAndColorLabel(lbl_Environment_ActualValueADC, dMainADCValue, Color.Black, Color.Blue, "00.000000", "V")      'changed from dADCValue  on 20.12.2016
