@@ -84,14 +84,14 @@ Partial Friend Class frm_MFU_LWL_7_0
                     ' The two ±12V rails are additionally multiplied by 11. For example "0E00" =
                     ' 3584 gives 1.09375 and then 12.03, while "F200" gives -12.03. At least 32
                     ' characters are needed, or Substring throws.
-                    dModuleAnalogPowerNeg12_0V = CDbl(Convert.ToInt16(e.sData.Substring(0, 4), 16) * 0.00030517578125) * 11
-                    dModulePowerPad1 = CDbl(Convert.ToInt16(e.sData.Substring(4, 4), 16) * 0.00030517578125)
-                    dModuleAnalogPowerPos12_0V = CDbl(Convert.ToInt16(e.sData.Substring(8, 4), 16) * 0.00030517578125) * 11
-                    dModulePowerPad2 = CDbl(Convert.ToInt16(e.sData.Substring(12, 4), 16) * 0.00030517578125)
-                    dModuleDigitalPowerPos5_0V = CDbl(Convert.ToInt16(e.sData.Substring(16, 4), 16) * 0.00030517578125)
-                    dModuleDigitalPowerPos3_3V = CDbl(Convert.ToInt16(e.sData.Substring(20, 4), 16) * 0.00030517578125)
-                    dModuleDigitalPowerPos2_5V = CDbl(Convert.ToInt16(e.sData.Substring(24, 4), 16) * 0.00030517578125)
-                    dModuleDigitalPowerPos1_2V = CDbl(Convert.ToInt16(e.sData.Substring(28, 4), 16) * 0.00030517578125)
+                    dModuleAnalogPowerNeg12_0V = Convert.ToInt16(e.sData.Substring(0, 4), 16) * 0.00030517578125 * 11
+                    dModulePowerPad1 = Convert.ToInt16(e.sData.Substring(4, 4), 16) * 0.00030517578125
+                    dModuleAnalogPowerPos12_0V = Convert.ToInt16(e.sData.Substring(8, 4), 16) * 0.00030517578125 * 11
+                    dModulePowerPad2 = Convert.ToInt16(e.sData.Substring(12, 4), 16) * 0.00030517578125
+                    dModuleDigitalPowerPos5_0V = Convert.ToInt16(e.sData.Substring(16, 4), 16) * 0.00030517578125
+                    dModuleDigitalPowerPos3_3V = Convert.ToInt16(e.sData.Substring(20, 4), 16) * 0.00030517578125
+                    dModuleDigitalPowerPos2_5V = Convert.ToInt16(e.sData.Substring(24, 4), 16) * 0.00030517578125
+                    dModuleDigitalPowerPos1_2V = Convert.ToInt16(e.sData.Substring(28, 4), 16) * 0.00030517578125
 
                     '--------- Environment ---------
                     If chk_EnvironmentLiveView.Checked = True Then
