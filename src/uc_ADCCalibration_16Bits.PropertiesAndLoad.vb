@@ -375,9 +375,9 @@ Partial Class uc_ADCCalibration_16Bits
 
     Private Sub btn_LoadCalibrationValuesFromModuleFSPs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_LoadOffsetAndGainFromModuleFSPs.Click
         ' Read gain und offset values
-        RaiseEvent evt_WriteIntoUSBSendBuffer(Me, New USICommunication("RD", CInt(iParentUSINr), CInt(iParentModuleNr), sFSPxxx_ADCCalibrationGAIN_OFFSET, ""))
+        RaiseEvent evt_WriteIntoUSBSendBuffer(Me, New USICommunication("RD", iParentUSINr, iParentModuleNr, sFSPxxx_ADCCalibrationGAIN_OFFSET, ""))
         ' Read ADC configuration
-        RaiseEvent evt_WriteIntoUSBSendBuffer(Me, New USICommunication("RD", CInt(iParentUSINr), CInt(iParentModuleNr), sFSPxxx_ADCConfiguration, ""))
+        RaiseEvent evt_WriteIntoUSBSendBuffer(Me, New USICommunication("RD", iParentUSINr, iParentModuleNr, sFSPxxx_ADCConfiguration, ""))
     End Sub
 
     Private Sub btn_ResetOffsetAndGain_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ResetOffsetAndGain.Click
@@ -400,10 +400,10 @@ Partial Class uc_ADCCalibration_16Bits
             ' With the default iGainResolution of &H8000, which stands for a gain of 1, the string
             ' sent is "80000000". X4 only pads to at least four digits, so a resolution above
             ' &HFFFF would make the payload longer.
-            RaiseEvent evt_WriteIntoUSBSendBuffer(Me, New USICommunication("WR", CInt(iParentUSINr), CInt(iParentModuleNr), sFSPxxx_ADCCalibrationGAIN_OFFSET, iGainResolution.ToString("X4") & "0000"))
+            RaiseEvent evt_WriteIntoUSBSendBuffer(Me, New USICommunication("WR", iParentUSINr, iParentModuleNr, sFSPxxx_ADCCalibrationGAIN_OFFSET, iGainResolution.ToString("X4") & "0000"))
             ' The read-back right after the write lets the displayed offset and gain follow
             ' whatever the module now holds.
-            RaiseEvent evt_WriteIntoUSBSendBuffer(Me, New USICommunication("RD", CInt(iParentUSINr), CInt(iParentModuleNr), sFSPxxx_ADCCalibrationGAIN_OFFSET, ""))
+            RaiseEvent evt_WriteIntoUSBSendBuffer(Me, New USICommunication("RD", iParentUSINr, iParentModuleNr, sFSPxxx_ADCCalibrationGAIN_OFFSET, ""))
         End If
     End Sub
 
@@ -441,7 +441,7 @@ Partial Class uc_ADCCalibration_16Bits
     Friend Sub f_SetAverageDetermination(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' This function gets called when the ADC Calibration User Control is active and the button "Average determination" gets either activated or deactivated
         ' the change to the fsp will now occure and also save the current actual firmware_averaging state
-        RaiseEvent evt_WriteIntoUSBSendBuffer(Me, New USICommunication("WR", CInt(iParentUSINr), CInt(iParentModuleNr), sFSPxxx_ADCConfiguration, ADCConfiguration_GetAverageDetermination()))
+        RaiseEvent evt_WriteIntoUSBSendBuffer(Me, New USICommunication("WR", iParentUSINr, iParentModuleNr, sFSPxxx_ADCConfiguration, ADCConfiguration_GetAverageDetermination()))
     End Sub
 
     Private Sub lbl_NumberOfMeasuredValues_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbl_NumberOfMeasuredValues.TextChanged
