@@ -16,7 +16,7 @@ Partial Friend Class frm_MFU_LWL_7_0
         '=====USI entry mux 1====
         'Loop until desired tab is found
         Me.TabControl.SelectedIndex = (From i As Integer In Enumerable.Range(0, Me.TabControl.TabPages.Count) _
-                                       Where CType(Me.TabControl.TabPages.Item(i), TabPage).Name.Equals(Me.TabUSIHighSpeedConfiguraton.Name) _
+                                       Where Me.TabControl.TabPages.Item(i).Name.Equals(Me.TabUSIHighSpeedConfiguraton.Name) _
                                        Select i).FirstOrDefault()
 
         UserControl_MFUUSIHighSpeedConfiguration.piParentUSINr = Me.strctModulePosition.iUSINr
