@@ -168,7 +168,7 @@ Partial Class uc_ADCCalibration_16Bits
 
             For iCounter As Integer = 0 To lst_lMeassuredValuesToSaven.Count - 1
                 streamFileWriter.Write(iCounter.ToString("000000") & ";")
-                streamFileWriter.Write(mod_Convert_LongToHexString(CLng(lst_lMeassuredValuesToSaven.Item(iCounter)), 8) & "H;")
+                streamFileWriter.Write(mod_Convert_LongToHexString(lst_lMeassuredValuesToSaven.Item(iCounter), 8) & "H;")
                 ' Stored counts times LSB. Example: 3277 counts is written as "01.000061".
                 streamFileWriter.Write((lst_lMeassuredValuesToSaven.Item(iCounter) * cdADC_LSB).ToString("00.000000") & vbNewLine)
             Next iCounter
@@ -240,15 +240,15 @@ Partial Class uc_ADCCalibration_16Bits
                 For iCounter As Integer = 0 To iExpectedDataFromDataStorageModul - 1
                     Select Case HistogramType
                         Case CInt(enum_DisplayHistogramIndex.Offset_BEFORE_calibration)
-                            lst_dBinValuesInDouble.Add(CDbl((lst_lADCOffsetBEFORECalibration.Item(iCounter) * cdADC_LSB)))
+                            lst_dBinValuesInDouble.Add(lst_lADCOffsetBEFORECalibration.Item(iCounter) * cdADC_LSB)
                         Case CInt(enum_DisplayHistogramIndex.Gain_BEFORE_calibration)
-                            lst_dBinValuesInDouble.Add(CDbl((lst_lADCGainBEFORECalibration.Item(iCounter) * cdADC_LSB)))
+                            lst_dBinValuesInDouble.Add(lst_lADCGainBEFORECalibration.Item(iCounter) * cdADC_LSB)
                         Case CInt(enum_DisplayHistogramIndex.Offset_AFTER_calibration)
-                            lst_dBinValuesInDouble.Add(CDbl((lst_lADCOffsetAFTERCalibration.Item(iCounter) * cdADC_LSB)))
+                            lst_dBinValuesInDouble.Add(lst_lADCOffsetAFTERCalibration.Item(iCounter) * cdADC_LSB)
                         Case CInt(enum_DisplayHistogramIndex.Gain_AFTER_calibration)
-                            lst_dBinValuesInDouble.Add(CDbl((lst_lADCGainAFTERCalibration.Item(iCounter) * cdADC_LSB)))
+                            lst_dBinValuesInDouble.Add(lst_lADCGainAFTERCalibration.Item(iCounter) * cdADC_LSB)
                         Case CInt(enum_DisplayHistogramIndex.Measured_Values)
-                            lst_dBinValuesInDouble.Add(CDbl((lst_lADCMeassuredValues.Item(iCounter) * cdADC_LSB)))
+                            lst_dBinValuesInDouble.Add(lst_lADCMeassuredValues.Item(iCounter) * cdADC_LSB)
                     End Select
                 Next iCounter
 
@@ -441,14 +441,14 @@ Partial Class uc_ADCCalibration_16Bits
                         sFSP018_DataStorageCfg_Data = e.sData
 
                     Case mod_Convert_FSPStringIntoInteger(sFSPxxx_ADCConfiguration)
-                        chk_Use16TimesFirmwareAveraging.Checked = CBool(mod_Functions_CheckIfSpecificBitIsSet(Convert.ToUInt64(e.sData, 16), 0))
+                        chk_Use16TimesFirmwareAveraging.Checked = mod_Functions_CheckIfSpecificBitIsSet(Convert.ToUInt64(e.sData, 16), 0)
 
                     Case mod_Convert_FSPStringIntoInteger(sFSPxxx_ADCCalibrationGAIN_OFFSET)
                         Dim dTmpGain As Double
 
                         ' Same layout as the write: characters 0-3 hold gain times
                         ' iGainResolution, characters 4-7 the offset in counts.
-                        dTmpGain = CDbl(Convert.ToInt64(e.sData.Substring(0, 4), 16) / iGainResolution)
+                        dTmpGain = Convert.ToInt64(e.sData.Substring(0, 4), 16) / iGainResolution
                         tbo_CurrentGain.Text = dTmpGain.ToString("00.000000")
                         tbo_CurrentGain.BackColor = ProjectWideConstants.cColorBackUnchanged
 
@@ -464,7 +464,7 @@ Partial Class uc_ADCCalibration_16Bits
                         ' gives -1 count, -0.000305 V; "7FFF" gives 32767 counts, 9.999695 V.
                         If chk_ADCCalibrationLiveView.Checked = True Then
                             'Achtung - ADCValue ist in Binär
-                            dMainADCValue = CDbl((Convert.ToInt64(e.sData.Substring(8, 4) + "000000000000", 16) >> 48) * cdADC_LSB)
+                            dMainADCValue = (Convert.ToInt64(e.sData.Substring(8, 4) + "000000000000", 16) >> 48) * cdADC_LSB
 
                             ' Wraps to 0 instead of overflowing. After the wrap, the first four
                             ' readings reset min and max again.
