@@ -174,7 +174,7 @@ Partial Class uc_ADCCalibration_24Bits
         ' The scale is the next power of two divided by the averaging count. For 100 this is 128 /
         ' 100 = 1.28; for a power of two such as 64 it is 1. For any positive count the ratio lies
         ' in [1, 2).
-        Dim dPow As Double = CDbl(2 ^ Math.Ceiling(Math.Log(d, 2)))
+        Dim dPow As Double = 2 ^ Math.Ceiling(Math.Log(d, 2))
         Dim lScale As Long = 0
         ' A count of 0 makes Math.Log return -Infinity and 2 ^ -Infinity equals 0. A negative
         ' count gives NaN. Both fall to the Else branch and return 0.
@@ -311,10 +311,10 @@ Partial Class uc_ADCCalibration_24Bits
                 tbo2.Text = "high"
                 ' X1 goes in bits 0-7 and X2 in bits 8-15, sent as 4 hex digits. The command
                 ' always goes to USI 0, module 0, not to the parent module.
-                lData = CLng(lData Or (ciMFUXnHigh << ((i - 1) * 8)))
+                lData = lData Or (ciMFUXnHigh << ((i - 1) * 8))
             Else
                 tbo2.Text = "low"
-                lData = CLng(lData Or (ciMFUXnLow << ((i - 1) * 8)))
+                lData = lData Or (ciMFUXnLow << ((i - 1) * 8))
             End If
         Next
         RaiseEvent evt_WriteIntoUSBSendBuffer(Me, New USICommunication("WR", 0, 0, "FSP065_MFUFrontLemoMultiplexer", mod_Convert_LongToHexString(lData, 4)))
@@ -331,11 +331,11 @@ Partial Class uc_ADCCalibration_24Bits
             If (bSwitchON = False And tbo1.Checked = False) Or (bSwitchON = True And tbo1.Checked = True) Then
                 tbo2.Text = "low"
                 tbo2.Checked = False
-                lData = CLng(lData Or (ciMFUXnLow << ((i - 1) * 8)))
+                lData = lData Or (ciMFUXnLow << ((i - 1) * 8))
             Else
                 tbo2.Text = "high"
                 tbo2.Checked = True
-                lData = CLng(lData Or (ciMFUXnHigh << ((i - 1) * 8)))
+                lData = lData Or (ciMFUXnHigh << ((i - 1) * 8))
             End If
         Next
         RaiseEvent evt_WriteIntoUSBSendBuffer(Me, New USICommunication("WR", 0, 0, "FSP065_MFUFrontLemoMultiplexer", mod_Convert_LongToHexString(lData, 4)))
