@@ -130,7 +130,7 @@ Partial Friend Class frm_ADCII_7_1
         ' Converts the factor to fixed point with 20 fractional bits, so 1.0 becomes 1048576 (hex
         ' 100000) and 0.5 becomes 524288. CType rounds to the nearest integer rather than
         ' truncating.
-        Return CType(DCCT_Factor * CDbl(2 ^ 20), Int64)
+        Return CType(DCCT_Factor * 2 ^ 20, Int64)
 
     End Function
 
