@@ -153,7 +153,7 @@ Partial Friend Class frm_AIM_7_1
                         Dim dAnalogPowerPos12_0V As Double = Convert.ToDouble(Convert.ToInt16(e.sData.Substring(8, 4), 16) * 0.00030517578125) * 1.524     ' LSB = 0,00030517578125V     AnalogPowerPos12.0V, ADC input = 0,656
                         Dim dDigitalPowerPos5_0V As Double = Convert.ToDouble(Convert.ToInt16(e.sData.Substring(16, 4), 16) * 0.00030517578125)   ' LSB = 0,00030517578125V     DigitalPowerPos5.0V
                         Dim dDigitalPowerPos3_3V As Double = Convert.ToDouble(Convert.ToInt16(e.sData.Substring(20, 4), 16) * 0.00030517578125)   ' LSB = 0,00030517578125V     DigitalPowerPos3.3V
-                        Dim dDigitalPowerPos2_5V As Double = Convert.ToDouble(Convert.ToInt16(e.sData.Substring(ciNumberOfModuleInterlocks, 4), 16) * 0.00030517578125)   ' LSB = 0,00030517578125V     DigitalPowerPos2.5V
+                        Dim dDigitalPowerPos2_5V As Double = Convert.ToDouble(Convert.ToInt16(e.sData.Substring(24, 4), 16) * 0.00030517578125)   ' LSB = 0,00030517578125V     DigitalPowerPos2.5V
                         Dim dDigitalPowerPos1_2V As Double = Convert.ToDouble(Convert.ToInt16(e.sData.Substring(28, 4), 16) * 0.00030517578125)   ' LSB = 0,00030517578125V     DigitalPowerPos1.2V
 
                         lbl_ModuleAnalogPowerPos2_75V.Text = dAnalogPowerPos2_75V.ToString("0.00") & "V"
@@ -210,7 +210,7 @@ Partial Friend Class frm_AIM_7_1
                             ' of comparators 1 to 4 are at 28, 20, 12 and 4. Convert.ToInt16 with
                             ' base 16 takes the top bit as sign, so "8000" to "FFFF" give negative
                             ' voltages.
-                            dvalueComparatorThreshold = Convert.ToDouble(Convert.ToInt16(e.sData.Substring((ciNumberOfModuleInterlocks - (i * 2) * 4), 4), 16) * 0.000335693359375)           ' LSB = 0.000335693359375V  Comparator Analog Input -
+                            dvalueComparatorThreshold = Convert.ToDouble(Convert.ToInt16(e.sData.Substring((24 - (i * 2) * 4), 4), 16) * 0.000335693359375)           ' LSB = 0.000335693359375V  Comparator Analog Input -
                             ' The unrounded value is kept here and passed to the interlock list,
                             ' while the labels show only two decimals.
                             strctComparatorModule(i).dNegAdjustedThresholdValue = dvalueComparatorThreshold
@@ -254,7 +254,7 @@ Partial Friend Class frm_AIM_7_1
                     ' thresholds only after an FSP051 reply has been evaluated.
                     If chk_EnvironmentLiveView.Checked Then
                         For i = 0 To 3
-                            dvalueComparatorModuleInput = Convert.ToDouble(Convert.ToInt16(e.sData.Substring((ciNumberOfModuleInterlocks - (i * 2) * 4), 4), 16) * 0.000335693359375)                ' LSB = 0.000335693359375V  Comparator Analog Input Filtered
+                            dvalueComparatorModuleInput = Convert.ToDouble(Convert.ToInt16(e.sData.Substring((24 - (i * 2) * 4), 4), 16) * 0.000335693359375)                ' LSB = 0.000335693359375V  Comparator Analog Input Filtered
                             CType(tab_EnvironmentData.Controls("lbl_ComparatorFilteredInputValue" & (i + 1).ToString("00")), Label).Text = dvalueComparatorModuleInput.ToString("0.00") & "V"
                             CType(tab_EnvironmentData.Controls("lbl_ComparatorFilteredInputValue" & (i + 1).ToString("00")), Label).BackColor = mod_Functions_CheckValueSetColor(dvalueComparatorModuleInput, mod_Convert_StringToDouble(CType(tab_EnvironmentData.Controls("lbl_ComparatorModuleMeasPosThresholdValue" & (i + 1).ToString("00")), Label).Text), mod_Convert_StringToDouble(CType(tab_EnvironmentData.Controls("lbl_ComparatorModuleMeasNegThresholdValue" & (i + 1).ToString("00")), Label).Text), cColorLightCoral, cColorLightGreen)
                             dvalueComparatorModuleInput = Convert.ToDouble(Convert.ToInt16(e.sData.Substring((28 - (i * 2) * 4), 4), 16) * 0.000335693359375)                ' LSB = 0.000335693359375V  Comparator Analog Input Unfiltered
