@@ -2002,7 +2002,7 @@ Partial Class frm_MFU_LWL_7_0
         Me.PiControllerControl1.pdMaxVoltValue = 11.0R
         Me.PiControllerControl1.pdMinVoltValue = -11.0R
         Me.PiControllerControl1.pdUoMaxValue = 10.0R
-        Me.PiControllerControl1.pdUoMinValue = cdMinDACOffsetValue
+        Me.PiControllerControl1.pdUoMinValue = -10.0R
         Me.PiControllerControl1.pi_mco_P2EnCompInputSel_SelectedIndex = -1
         Me.PiControllerControl1.ps_mco_P2EnCompInputSel_SelectedItem = Nothing
         Me.PiControllerControl1.psControlName = "PI Controller 1 "
@@ -2034,7 +2034,7 @@ Partial Class frm_MFU_LWL_7_0
         Me.PiControllerControl2.pdMaxVoltValue = 11.0R
         Me.PiControllerControl2.pdMinVoltValue = -11.0R
         Me.PiControllerControl2.pdUoMaxValue = 10.0R
-        Me.PiControllerControl2.pdUoMinValue = cdMinDACOffsetValue
+        Me.PiControllerControl2.pdUoMinValue = -10.0R
         Me.PiControllerControl2.pi_mco_P2EnCompInputSel_SelectedIndex = -1
         Me.PiControllerControl2.ps_mco_P2EnCompInputSel_SelectedItem = Nothing
         Me.PiControllerControl2.psControlName = "PI Controller 2"
@@ -2060,7 +2060,7 @@ Partial Class frm_MFU_LWL_7_0
         Me.SlopeLimiterControl_C1.pdThreshold_C = 0.0R
         Me.SlopeLimiterControl_C1.pdThreshold_D = 0.0R
         Me.SlopeLimiterControl_C1.pdUoMaxValue = 10.0R
-        Me.SlopeLimiterControl_C1.pdUoMinValue = cdMinDACOffsetValue
+        Me.SlopeLimiterControl_C1.pdUoMinValue = -10.0R
         Me.SlopeLimiterControl_C1.piRiseTimeUnit_A = 0
         Me.SlopeLimiterControl_C1.piRiseTimeUnit_B = 0
         Me.SlopeLimiterControl_C1.piRiseTimeUnit_C = 0
@@ -2088,7 +2088,7 @@ Partial Class frm_MFU_LWL_7_0
         Me.SlopeLimiterControl_C2.pdThreshold_C = 0.0R
         Me.SlopeLimiterControl_C2.pdThreshold_D = 0.0R
         Me.SlopeLimiterControl_C2.pdUoMaxValue = 10.0R
-        Me.SlopeLimiterControl_C2.pdUoMinValue = cdMinDACOffsetValue
+        Me.SlopeLimiterControl_C2.pdUoMinValue = -10.0R
         Me.SlopeLimiterControl_C2.piRiseTimeUnit_A = 0
         Me.SlopeLimiterControl_C2.piRiseTimeUnit_B = 0
         Me.SlopeLimiterControl_C2.piRiseTimeUnit_C = 0
@@ -2118,7 +2118,7 @@ Partial Class frm_MFU_LWL_7_0
         Me.mmc_Adder.pdMaxVoltValue = 11.0R
         Me.mmc_Adder.pdMinVoltValue = -11.0R
         Me.mmc_Adder.pdUoMaxValue = 10.0R
-        Me.mmc_Adder.pdUoMinValue = cdMinDACOffsetValue
+        Me.mmc_Adder.pdUoMinValue = -10.0R
         Me.mmc_Adder.psControlName = "Adder 1 Thresholds"
         Me.mmc_Adder.psMaxValueLabelText = "Max. value"
         Me.mmc_Adder.psMinValueLabelText = "Min. value"
