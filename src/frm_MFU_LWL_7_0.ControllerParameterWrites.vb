@@ -218,8 +218,8 @@ Partial Class frm_MFU_LWL_7_0
         ' No range check runs while the form is still loading. This avoids checks and messages for
         ' values that are only being filled in.
         If bFormCompletelyLoaded Then
-            ' Gain is limited to 0..cdMaxDACGainValue and shown with four decimals.
-            tboSender.Text = mod_Strings_CheckAndFormatValue(tboSender.Text, cdMaxDACGainValue, 0, "The " & sDACxNumber & " value must not", "", "0.0000", "DAC " & sDACxNumber, False)
+            ' Gain is limited to cdMinDACGainValue..cdMaxDACGainValue and shown with four decimals.
+            tboSender.Text = mod_Strings_CheckAndFormatValue(tboSender.Text, cdMaxDACGainValue, cdMinDACGainValue, "The " & sDACxNumber & " value must not", "", "0.0000", "DAC " & sDACxNumber, False)
         End If
     End Sub
 
@@ -229,8 +229,8 @@ Partial Class frm_MFU_LWL_7_0
         Dim sDACxNumber = mod_Functions_StringRight(tboSender.Name, tboSender.Name.Length - 4) '4 for eliminate '...x_' from name otherwise we have to think also about tbo_Current with value is functioning
 
         If bFormCompletelyLoaded Then
-            ' Offset is limited to cdMinDACOffsetValue..10 and shown with four decimals.
-            tboSender.Text = mod_Strings_CheckAndFormatValue(tboSender.Text, 10, cdMinDACOffsetValue, "The " & sDACxNumber & " value must not", "", "0.0000", "DAC " & sDACxNumber, False)
+            ' Offset is limited to cdMinDACOffsetValue..cdMaxDACOffsetValue and shown with four decimals.
+            tboSender.Text = mod_Strings_CheckAndFormatValue(tboSender.Text, cdMaxDACOffsetValue, cdMinDACOffsetValue, "The " & sDACxNumber & " value must not", "", "0.0000", "DAC " & sDACxNumber, False)
         End If
     End Sub
 
@@ -445,14 +445,14 @@ Partial Class frm_MFU_LWL_7_0
         ' Get the new DAC-Offset and DAC-Gain  values and sets it to the textboxes on 
         ' on the frm_MFU_LWL_(frmMFU) form which are active (enabled)
         ' Set in the frm_ConvenientDACSetting.Numeric_UpDown_DAC_x_Offset_Gain_ValueChanged() if you update the Numeric_UpDown_DAC_x_Offset_Gain values
-        tbo_DACOffset_1.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(0), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACOffset_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(1), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACOffset_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(2), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACOffset_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(3), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACGain_1.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(4), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
-        tbo_DACGain_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(5), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
-        tbo_DACGain_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(6), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
-        tbo_DACGain_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(7), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
+        tbo_DACOffset_1.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(0), cdMaxDACOffsetValue, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACOffset_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(1), cdMaxDACOffsetValue, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACOffset_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(2), cdMaxDACOffsetValue, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACOffset_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(3), cdMaxDACOffsetValue, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACGain_1.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(4), cdMaxDACGainValue, cdMinDACGainValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACGain_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(5), cdMaxDACGainValue, cdMinDACGainValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACGain_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(6), cdMaxDACGainValue, cdMinDACGainValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACGain_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(7), cdMaxDACGainValue, cdMinDACGainValue, "", "", "0.0000", "Value check failed", False)
 
         ' Every value change on the helper form is sent to the unit and to frm_TFT at once.
         SendMFUFSP110_DACMuxSelection_And_TFTFSPxxx_DACOffsetAndGAIN(True)

@@ -206,15 +206,15 @@ Partial Friend Class frm_MFU_LWL_7_1
         ' the messages.
         Dim sTboName As String = mod_Functions_StringRight(tbo.Name, tbo.Name.Length - 4)
         ' Checked and reformatted only after the form has loaded, so values filled in during load
-        ' are left as they are. Gain range is 0 to cdMaxDACGainValue, shown with four decimals.
-        If bFormCompletelyLoaded Then tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, cdMaxDACGainValue, 0, "The " & sTboName & " value must not", "", "0.0000", "DAC " & sTboName, False)
+        ' are left as they are. Gain range is cdMinDACGainValue to cdMaxDACGainValue, shown with four decimals.
+        If bFormCompletelyLoaded Then tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, cdMaxDACGainValue, cdMinDACGainValue, "The " & sTboName & " value must not", "", "0.0000", "DAC " & sTboName, False)
     End Sub
 
     Private Sub tbo_DACOffset_x_Leave(sender As Object, e As EventArgs) Handles tbo_DACOffset_4.Leave, tbo_DACOffset_3.Leave, tbo_DACOffset_1.Leave, tbo_DACOffset_2.Leave
         Dim tbo As TextBox = CType(sender, TextBox)
         Dim sTboName As String = mod_Functions_StringRight(tbo.Name, tbo.Name.Length - 4)
-        ' Offset range is cdMinDACOffsetValue to 10, shown with four decimals.
-        If bFormCompletelyLoaded Then tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, 10, cdMinDACOffsetValue, "The " & sTboName & " value must not", "", "0.0000", "DAC " & sTboName, False)
+        ' Offset range is cdMinDACOffsetValue to cdMaxDACOffsetValue, shown with four decimals.
+        If bFormCompletelyLoaded Then tbo.Text = mod_Strings_CheckAndFormatValue(tbo.Text, cdMaxDACOffsetValue, cdMinDACOffsetValue, "The " & sTboName & " value must not", "", "0.0000", "DAC " & sTboName, False)
     End Sub
 
     Private Sub MuxControlDACx_Leave(sender As Object, e As EventArgs) Handles MuxControlDAC3.Leave, MuxControlDAC2.Leave, MuxControlDAC4.Leave, MuxControlDAC1.Leave
@@ -407,14 +407,14 @@ Partial Friend Class frm_MFU_LWL_7_1
 
     Private Sub evtFormConvenientDACSettingValueChanged(sender As Object, e As ConvenientDACSettingArgs) Handles frm_ConvenientDACSetting_evts.evtConvenientDACSettingValueChanged
         'check and adjust values before writing in tbo
-        tbo_DACOffset_1.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(0), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACOffset_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(1), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACOffset_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(2), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACOffset_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(3), 10, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
-        tbo_DACGain_1.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(4), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
-        tbo_DACGain_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(5), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
-        tbo_DACGain_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(6), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
-        tbo_DACGain_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(7), cdMaxDACGainValue, 0, "", "", "0.0000", "Value check failed", False)
+        tbo_DACOffset_1.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(0), cdMaxDACOffsetValue, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACOffset_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(1), cdMaxDACOffsetValue, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACOffset_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(2), cdMaxDACOffsetValue, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACOffset_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(3), cdMaxDACOffsetValue, cdMinDACOffsetValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACGain_1.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(4), cdMaxDACGainValue, cdMinDACGainValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACGain_2.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(5), cdMaxDACGainValue, cdMinDACGainValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACGain_3.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(6), cdMaxDACGainValue, cdMinDACGainValue, "", "", "0.0000", "Value check failed", False)
+        tbo_DACGain_4.Text = mod_Strings_CheckAndFormatValue(e.lst_DACx_Offsets_Gains(7), cdMaxDACGainValue, cdMinDACGainValue, "", "", "0.0000", "Value check failed", False)
 
         ' Every change in the helper window writes the DAC configuration at once with the flag
         ' True.
