@@ -165,17 +165,15 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_0
                         lbl_ModuleAnalogPowerNeg15_0V_Value.BackColor = mod_Functions_CheckValueSetColor(dModuleAnalogPowerNeg15_0V, cdMaxModuleAnalogPowerNeg15_0V, cdMinModuleAnalogPowerNeg15_0V, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
                         lbl_ModuleAnalogPowerPos15_0V_Value.Text = dModuleAnalogPowerPos15_0V.ToString("0.00") & "V"
                         lbl_ModuleAnalogPowerPos15_0V_Value.BackColor = mod_Functions_CheckValueSetColor(dModuleAnalogPowerPos15_0V, cdMaxModuleAnalogPowerPos15_0V, cdMinModuleAnalogPowerPos15_0V, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
-                        ' The 5 V rail uses the literal limits 5.2 and 4.8, and the 1.2 V rail
-                        ' uses the literal minimum 1.0, so changing the cdMax/cdMin constants does
-                        ' not affect these. Limits are passed maximum first, then minimum.
+                        ' Limits are passed maximum first, then minimum.
                         lbl_ModuleDigitalPowerPos5_0V_Value.Text = dModuleDigitalPowerPos5_0V.ToString("0.00") & "V"
-                        lbl_ModuleDigitalPowerPos5_0V_Value.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos5_0V, 5.2, 4.8, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        lbl_ModuleDigitalPowerPos5_0V_Value.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos5_0V, cdMaxModuleDigitalPowerPos5_0V, cdMinModuleDigitalPowerPos5_0V, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
                         lbl_ModuleDigitalPowerPos3_3V_Value.Text = dModuleDigitalPowerPos3_3V.ToString("0.00") & "V"
                         lbl_ModuleDigitalPowerPos3_3V_Value.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos3_3V, cdMaxModuleDigitalPowerPos3_3V, cdMinModuleDigitalPowerPos3_3V, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
                         lbl_ModuleDigitalPowerPos2_5V_Value.Text = dModuleDigitalPowerPos2_5V.ToString("0.00") & "V"
                         lbl_ModuleDigitalPowerPos2_5V_Value.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos2_5V, cdMaxModuleDigitalPowerPos2_5V, cdMinModuleDigitalPowerPos2_5V, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
                         lbl_ModuleDigitalPowerPos1_2V_Value.Text = dModuleDigitalPowerPos1_2V.ToString("0.00") & "V"
-                        lbl_ModuleDigitalPowerPos1_2V_Value.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos1_2V, cdMaxModuleDigitalPowerPos1_2V, 1.0, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        lbl_ModuleDigitalPowerPos1_2V_Value.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos1_2V, cdMaxModuleDigitalPowerPos1_2V, cdMinModuleDigitalPowerPos1_2V, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
                     End If
 
                 Case mod_Convert.mod_Convert_FSPStringIntoInteger("FSP051_PotiValues")
@@ -231,13 +229,13 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_0
                     'Display temperatures in environment groupbox with color coding
                     If chk_EnvironmentLiveView.Checked Then
                         lbl_EnvironmentTemperatureValue.Text = dEnvironmentTemperatureValue.ToString("00") & "°C"
-                        lbl_EnvironmentTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dEnvironmentTemperatureValue, 50.0, 10.0, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        lbl_EnvironmentTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dEnvironmentTemperatureValue, cdMaxEnvironmentTemperatureValue, cdMinEnvironmentTemperatureValue, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
                         lbl_DigitalRegulatorTemperatureValue.Text = dDigitalRegulatorTemperatureValue.ToString("00") & "°C"
-                        lbl_DigitalRegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dDigitalRegulatorTemperatureValue, 50.0, 10.0, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        lbl_DigitalRegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dDigitalRegulatorTemperatureValue, cdMaxDigitalRegulatorTemperatureValue, cdMinDigitalRegulatorTemperatureValue, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
                         lbl_AnalogRegulatorTemperatureValue.Text = dAnalogRegulatorTemperatureValue.ToString("00") & "°C"
-                        lbl_AnalogRegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dAnalogRegulatorTemperatureValue, 50.0, 10.0, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        lbl_AnalogRegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dAnalogRegulatorTemperatureValue, cdMaxAnalogRegulatorTemperatureValue, cdMinAnalogRegulatorTemperatureValue, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
                         lbl_ADCTemperatureValue.Text = dADCTemperatureValue.ToString("00") & "°C"
-                        lbl_ADCTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dADCTemperatureValue, 50.0, 10.0, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        lbl_ADCTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dADCTemperatureValue, cdMaxADCTemperatureValue, cdMinADCTemperatureValue, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
                     End If
                     If chk_TemperaturesLiveView.Checked Then
                         ' The ADC temperature is stored in volts by dividing by the same factor
