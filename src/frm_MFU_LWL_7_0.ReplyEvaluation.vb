@@ -153,13 +153,13 @@ Partial Friend Class frm_MFU_LWL_7_0
                         ' The "00" format pads to at least two digits, so 5 shows as "05" and 120
                         ' shows as "120".
                         lbl_EnvironmentTemperatureValue.Text = dEnvirementTemperatureValue.ToString("00") & "°C"
-                        ' The temperature limits are the fixed values 50 and 10, passed in the
-                        ' same maximum-then-minimum order as the supply checks.
-                        lbl_EnvironmentTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dEnvirementTemperatureValue, 50, 10, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        ' The temperature limits are passed in the same maximum-then-minimum order
+                        ' as the supply checks.
+                        lbl_EnvironmentTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dEnvirementTemperatureValue, cdMaxEnvironmentTemperatureValue, cdMinEnvirementTemperatureValue, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
                         lbl_DCDCConverterTemperatureValue.Text = dDCDCConverterTemperatureValue.ToString("00") & "°C"
-                        lbl_DCDCConverterTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dDCDCConverterTemperatureValue, 50, 10, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        lbl_DCDCConverterTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dDCDCConverterTemperatureValue, cdMaxDCDCConverterTemperatureValue, cdMinDCDCConverterTemperatureValue, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
                         lbl_RegulatorTemperatureValue.Text = dRegulatorTemperatureValue.ToString("00") & "°C"
-                        lbl_RegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dRegulatorTemperatureValue, 50, 10, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        lbl_RegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dRegulatorTemperatureValue, cdMaxRegulatorTemperatureValue, cdMinRegulatorTemperatureValue, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
                     End If
 
                 Case mod_Convert_FSPStringIntoInteger("FSP071_Controller1_SetValue")

@@ -112,7 +112,7 @@ Partial Friend Class frm_MFU_LWL_7_1
                         lbl_ModuleDigitalPowerPos2_5V.Text = dModuleDigitalPowerPos2_5V.ToString("0.00") & "V"
                         lbl_ModuleDigitalPowerPos2_5V.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos2_5V, cdMaxModuleDigitalPowerPos2_5V, cdMinModuleDigitalPowerPos2_5V, cColorLightCoral, cColorLightGreen)
                         lbl_ModuleDigitalPowerPos1_2V.Text = dModuleDigitalPowerPos1_2V.ToString("0.00") & "V"
-                        lbl_ModuleDigitalPowerPos1_2V.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos1_2V, cdMaxModuleDigitalPowerPos1_2V, 1, cColorLightCoral, cColorLightGreen)
+                        lbl_ModuleDigitalPowerPos1_2V.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos1_2V, cdMaxModuleDigitalPowerPos1_2V, cdMinModuleDigitalPowerPos1_2V, cColorLightCoral, cColorLightGreen)
 
                     End If
 
@@ -130,11 +130,11 @@ Partial Friend Class frm_MFU_LWL_7_1
                         lbl_EnvironmentTemperatureValue.Text = dEnvirementTemperatureValue.ToString("00") & "°C"
                         ' The same limits apply to all three temperatures, maximum 50 and minimum
                         ' 10.
-                        lbl_EnvironmentTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dEnvirementTemperatureValue, 50, 10, cColorLightCoral, cColorLightGreen)
+                        lbl_EnvironmentTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dEnvirementTemperatureValue, cdMaxEnvironmentTemperatureValue, cdMinEnvirementTemperatureValue, cColorLightCoral, cColorLightGreen)
                         lbl_DCDCConverterTemperatureValue.Text = dDCDCConverterTemperatureValue.ToString("00") & "°C"
-                        lbl_DCDCConverterTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dDCDCConverterTemperatureValue, 50, 10, cColorLightCoral, cColorLightGreen)
+                        lbl_DCDCConverterTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dDCDCConverterTemperatureValue, cdMaxDCDCConverterTemperatureValue, cdMinDCDCConverterTemperatureValue, cColorLightCoral, cColorLightGreen)
                         lbl_RegulatorTemperatureValue.Text = dRegulatorTemperatureValue.ToString("00") & "°C"
-                        lbl_RegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dRegulatorTemperatureValue, 50, 10, cColorLightCoral, cColorLightGreen)
+                        lbl_RegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dRegulatorTemperatureValue, cdMaxRegulatorTemperatureValue, cdMinRegulatorTemperatureValue, cColorLightCoral, cColorLightGreen)
                     End If
 
 
