@@ -304,16 +304,16 @@ Partial Class uc_ADCCalibration_24Bits
         For i As Integer = 1 To 2
             ' Me.Controls finds only direct children by name. If either checkbox sits in a
             ' container, CType yields Nothing and the next line throws.
-            Dim tbo1 As CheckBox = CType(Me.Controls("chk_InvertMFUOutputX" & i.ToString("0")), CheckBox)
-            Dim tbo2 As CheckBox = CType(Me.Controls("chk_MFUOutputCurrentStateX" & i.ToString("0")), CheckBox)
-            If tbo1.Checked <> tbo2.Checked Then tbo2.Checked = tbo1.Checked
-            If tbo2.Checked = True Then
-                tbo2.Text = "high"
+            Dim chkInvertOutput As CheckBox = CType(Me.Controls("chk_InvertMFUOutputX" & i.ToString("0")), CheckBox)
+            Dim chkOutputState As CheckBox = CType(Me.Controls("chk_MFUOutputCurrentStateX" & i.ToString("0")), CheckBox)
+            If chkInvertOutput.Checked <> chkOutputState.Checked Then chkOutputState.Checked = chkInvertOutput.Checked
+            If chkOutputState.Checked = True Then
+                chkOutputState.Text = "high"
                 ' X1 goes in bits 0-7 and X2 in bits 8-15, sent as 4 hex digits. The command
                 ' always goes to USI 0, module 0, not to the parent module.
                 lData = lData Or (ciMFUXnHigh << ((i - 1) * 8))
             Else
-                tbo2.Text = "low"
+                chkOutputState.Text = "low"
                 lData = lData Or (ciMFUXnLow << ((i - 1) * 8))
             End If
         Next
@@ -324,17 +324,17 @@ Partial Class uc_ADCCalibration_24Bits
         Dim lData As Long = 0
 
         For i As Integer = 1 To 2
-            Dim tbo1 As CheckBox = CType(Me.Controls("chk_InvertMFUOutputX" & i.ToString("0")), CheckBox)
-            Dim tbo2 As CheckBox = CType(Me.Controls("chk_MFUOutputCurrentStateX" & i.ToString("0")), CheckBox)
+            Dim chkInvertOutput As CheckBox = CType(Me.Controls("chk_InvertMFUOutputX" & i.ToString("0")), CheckBox)
+            Dim chkOutputState As CheckBox = CType(Me.Controls("chk_MFUOutputCurrentStateX" & i.ToString("0")), CheckBox)
             ' The output is low when the switch state equals the invert flag, so checking the
             ' invert box flips the polarity of both the ON and the OFF state.
-            If (bSwitchON = False And tbo1.Checked = False) Or (bSwitchON = True And tbo1.Checked = True) Then
-                tbo2.Text = "low"
-                tbo2.Checked = False
+            If (bSwitchON = False And chkInvertOutput.Checked = False) Or (bSwitchON = True And chkInvertOutput.Checked = True) Then
+                chkOutputState.Text = "low"
+                chkOutputState.Checked = False
                 lData = lData Or (ciMFUXnLow << ((i - 1) * 8))
             Else
-                tbo2.Text = "high"
-                tbo2.Checked = True
+                chkOutputState.Text = "high"
+                chkOutputState.Checked = True
                 lData = lData Or (ciMFUXnHigh << ((i - 1) * 8))
             End If
         Next
