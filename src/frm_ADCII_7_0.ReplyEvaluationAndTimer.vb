@@ -41,13 +41,13 @@ Partial Friend Class frm_ADCII_7_0
                     ' Unlike the other replies, the status word is not parsed or stored at all
                     ' while environment live view is off.
                     If chk_EnvironmentLiveView.Checked Then
-                        Dim USI001 As ULong
-                        USI001 = System.Convert.ToUInt64(e.sData, 16)
+                        Dim ulModuleStatus As ULong
+                        ulModuleStatus = System.Convert.ToUInt64(e.sData, 16)
 
                         ' Every status bit is active high for the good state, so a reply of 0
                         ' shows every label in coral. For example "13F" sets bits 0 to 5 and bit
                         ' 8, which turns all labels green. Bits 6 and 7 are not shown.
-                        If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(USI001, 8) = True Then
+                        If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulModuleStatus, 8) = True Then
                             lbl_USIInHighspeed.BackColor = ProjectWideConstants.cColorLightGreen
                             lbl_USIInHighspeed.Text = "USI in Highspeed mode"
                         Else
@@ -55,7 +55,7 @@ Partial Friend Class frm_ADCII_7_0
                             lbl_USIInHighspeed.Text = "USI in Standard mode"
                         End If
 
-                        If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(USI001, 5) = True Then
+                        If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulModuleStatus, 5) = True Then
                             lbl_Interlocks.BackColor = ProjectWideConstants.cColorLightGreen
                             lbl_Interlocks.Text = "Tripline OK"
                         Else
@@ -63,7 +63,7 @@ Partial Friend Class frm_ADCII_7_0
                             lbl_Interlocks.Text = "Tripline tripped"
                         End If
 
-                        If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(USI001, 4) = True Then
+                        If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulModuleStatus, 4) = True Then
                             lbl_Errors.BackColor = ProjectWideConstants.cColorLightGreen
                             lbl_Errors.Text = "No Errors"
                         Else
@@ -71,7 +71,7 @@ Partial Friend Class frm_ADCII_7_0
                             lbl_Errors.Text = "Errors"
                         End If
 
-                        If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(USI001, 3) = True Then
+                        If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulModuleStatus, 3) = True Then
                             lbl_Warnings.BackColor = ProjectWideConstants.cColorLightGreen
                             lbl_Warnings.Text = "No Warnings"
                         Else
@@ -79,7 +79,7 @@ Partial Friend Class frm_ADCII_7_0
                             lbl_Warnings.Text = "warnings"
                         End If
 
-                        If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(USI001, 2) = True Then
+                        If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulModuleStatus, 2) = True Then
                             lbl_ModuleReady.BackColor = ProjectWideConstants.cColorLightGreen
                             lbl_ModuleReady.Text = "Module Ready"
                         Else
@@ -87,7 +87,7 @@ Partial Friend Class frm_ADCII_7_0
                             lbl_ModuleReady.Text = "Module not Ready"
                         End If
 
-                        If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(USI001, 1) = True Then
+                        If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulModuleStatus, 1) = True Then
                             lbl_CheckSum.BackColor = ProjectWideConstants.cColorLightGreen
                             lbl_CheckSum.Text = "Checksum OK"
                         Else
@@ -95,7 +95,7 @@ Partial Friend Class frm_ADCII_7_0
                             lbl_CheckSum.Text = "Checksum failed"
                         End If
 
-                        If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(USI001, 0) = True Then
+                        If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulModuleStatus, 0) = True Then
                             lbl_Parameters.BackColor = ProjectWideConstants.cColorLightGreen
                             lbl_Parameters.Text = "Parameters loaded"
                         Else
