@@ -41,7 +41,7 @@ Partial Class uc_ADCCalibration_24Bits
             Dim PointPairList As New PointPairList
             Dim iIndexOfDataFound As Integer
             Dim MyDataToCount As Double
-            Dim dDummy As Double = 0
+            Dim dAverageValue As Double = 0
 
             lst_dDataToShowInDisagram.Clear()
             lst_TmyCount.Clear()
@@ -157,14 +157,14 @@ Partial Class uc_ADCCalibration_24Bits
                 'Created labels with statistical information and add it to me ZedGraph 
                 'Calc average value
                 For iCountValuesFound As Integer = 0 To lst_dDataToShowInDisagram.Count - 1 Step 1
-                    dDummy = dDummy + lst_dDataToShowInDisagram(iCountValuesFound)
+                    dAverageValue = dAverageValue + lst_dDataToShowInDisagram(iCountValuesFound)
                 Next iCountValuesFound
                 ' The sum is divided by the expected sample count, which equals the list length
                 ' when HistogramType is 0 to 4.
-                dDummy = dDummy / Convert.ToDouble(iExpectedDataFromDataStorageModul)
+                dAverageValue = dAverageValue / Convert.ToDouble(iExpectedDataFromDataStorageModul)
 
                 'Statistic in Histogram
-                Dim RepTypeTextObj As New TextObj("Average value: " + dDummy.ToString("00.000000") + "V", 0.01, 0.05, CoordType.ChartFraction)
+                Dim RepTypeTextObj As New TextObj("Average value: " + dAverageValue.ToString("00.000000") + "V", 0.01, 0.05, CoordType.ChartFraction)
 
                 RepTypeTextObj.Location.AlignH = AlignH.Left  'left justify the text
                 RepTypeTextObj.Location.AlignV = AlignV.Bottom     'bottom align the text
@@ -242,9 +242,9 @@ Partial Class uc_ADCCalibration_24Bits
     ''' </summary>
     ''' <returns>Return = String with FSP233 content</returns>
     Private Function ADCConfiguration_SetGet_TimeBaseANDAverageDetermination() As String
-        Dim lDummy1 As Long
-        Dim lDummy2 As Long
-        Dim lDummy3 As Long
+        Dim lExtTimeBasePeriod As Long
+        Dim lChipAveragingDetermination As Long
+        Dim lConfigurationFlags As Long
         Dim sReturn As String = ""
 
         ' The handlers run first so the text boxes hold what they leave there. Convert.ToInt64
@@ -253,15 +253,15 @@ Partial Class uc_ADCCalibration_24Bits
         Me.tbo_ExtTimeBasePeriod_Leave(Me, System.EventArgs.Empty)
         Me.tbo_ChipAveragingDetermination_Leave(Me, System.EventArgs.Empty)
 
-        lDummy1 = Convert.ToInt64(Me.tbo_ExtTimeBasePeriod.Text)
-        lDummy2 = Convert.ToInt64(Me.tbo_ChipAveragingDetermination.Text)
-        lDummy3 = 0
+        lExtTimeBasePeriod = Convert.ToInt64(Me.tbo_ExtTimeBasePeriod.Text)
+        lChipAveragingDetermination = Convert.ToInt64(Me.tbo_ChipAveragingDetermination.Text)
+        lConfigurationFlags = 0
         ' For the flag byte, &H20 means external time base and 1 means 16x averaging. Both checked
         ' gives &H21.
-        If Me.chk_UseExtTimeBaseEnabled.Checked = True Then lDummy3 = lDummy3 + &H20
-        If Me.chk_Use16TimesFirmwareAveraging.Checked = True Then lDummy3 = lDummy3 + 1
+        If Me.chk_UseExtTimeBaseEnabled.Checked = True Then lConfigurationFlags = lConfigurationFlags + &H20
+        If Me.chk_Use16TimesFirmwareAveraging.Checked = True Then lConfigurationFlags = lConfigurationFlags + 1
 
-        sReturn = mod_Convert_LongToHexString(lDummy1, 4) + mod_Convert_LongToHexString(lDummy2, 4) + mod_Convert_LongToHexString(lDummy3, 2)
+        sReturn = mod_Convert_LongToHexString(lExtTimeBasePeriod, 4) + mod_Convert_LongToHexString(lChipAveragingDetermination, 4) + mod_Convert_LongToHexString(lConfigurationFlags, 2)
         Return sReturn
 
 
