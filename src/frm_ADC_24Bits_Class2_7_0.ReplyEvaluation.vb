@@ -90,17 +90,17 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_0
                     End If
                 Case mod_Convert.mod_Convert_FSPStringIntoInteger("FSP004_ModuleInterlocks")
                     ' RexswitchNegativeFB() & RexswitchPositiveFB() & PrechargeStateFB() & CollectorStateFB() 
-                    Dim strInterlockActuallySet As ULong
-                    Dim strInterlockMemorized As ULong
-                    Dim TempVariable As Integer
+                    Dim ulInterlockActuallySet As ULong
+                    Dim ulInterlockMemorized As ULong
+                    Dim iInterlockBit As Integer
 
                     ' Characters 0 to 1 hold the actually-set bits and characters 2 to 3 the
                     ' memorized bits. Only bits 0 to 4 are passed on. The call takes the memorized
                     ' bit before the actually-set bit.
-                    strInterlockActuallySet = Convert.ToUInt64(e.sData.Substring(0, 2), 16)
-                    strInterlockMemorized = Convert.ToUInt64(e.sData.Substring(2, 2), 16)
-                    For TempVariable = 0 To 4
-                        InterlocklistControlVII_7_1.f_WriteInterlockNotPendingNotMemorizedIntoInterlockList(TempVariable, System.Convert.ToBoolean(mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(strInterlockMemorized, TempVariable)), System.Convert.ToBoolean(mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(strInterlockActuallySet, TempVariable)))
+                    ulInterlockActuallySet = Convert.ToUInt64(e.sData.Substring(0, 2), 16)
+                    ulInterlockMemorized = Convert.ToUInt64(e.sData.Substring(2, 2), 16)
+                    For iInterlockBit = 0 To 4
+                        InterlocklistControlVII_7_1.f_WriteInterlockNotPendingNotMemorizedIntoInterlockList(iInterlockBit, System.Convert.ToBoolean(mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulInterlockMemorized, iInterlockBit)), System.Convert.ToBoolean(mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulInterlockActuallySet, iInterlockBit)))
                     Next
                 Case mod_Convert.mod_Convert_FSPStringIntoInteger("FSP009_ModuleSerialNumber")
                     'Display serial number
