@@ -369,13 +369,13 @@ Partial Friend Class frm_MFU_LWL_7_0
                     ' HH gives a 24-hour clock.
                     MFULocalTime.Text = dateMFURealtimeClock.ToString("dd.MM.yyyy - HH:mm:ss ")
                 Case mod_Convert_FSPStringIntoInteger("FSP248_SW_ReadExtRAMData")
-                    Dim Testdata As String = e.sData
+                    Dim sRemainingData As String = e.sData
                     ' Data is consumed in 8-hex-digit words. A trailing remainder shorter than 8
                     ' characters is dropped without error, and data shorter than 8 characters
                     ' stores nothing.
-                    While Testdata.Length >= 8
-                        Dim WordInString As String = Testdata.Substring(0, 8)
-                        Testdata = Testdata.Substring(8)
+                    While sRemainingData.Length >= 8
+                        Dim WordInString As String = sRemainingData.Substring(0, 8)
+                        sRemainingData = sRemainingData.Substring(8)
                         ' Each 8-digit word is parsed as a signed 32-bit value, so words from
                         ' "80000000" up are negative. The counter is only advanced here and never
                         ' reset, so successive replies append to the array rather than overwrite
