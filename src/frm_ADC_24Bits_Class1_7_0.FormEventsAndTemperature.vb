@@ -218,14 +218,14 @@ Partial Friend Class frm_ADC_24Bits_Class1_7_0
     ''' </summary>
     Private Sub chk_LiveView_CheckedChanged(sender As Object, e As System.EventArgs) Handles chk_EnvironmentLiveView.CheckedChanged
         '-----------------------------------------------------------------------
-        Dim chk_leiveView As CheckBox = CType(sender, CheckBox)
+        Dim chkLiveView As CheckBox = CType(sender, CheckBox)
 
-        If chk_leiveView.Checked Then
-            chk_leiveView.BackColor = cColorLightGreen
-            chk_leiveView.Text = "Live View Enabled"
+        If chkLiveView.Checked Then
+            chkLiveView.BackColor = cColorLightGreen
+            chkLiveView.Text = "Live View Enabled"
         Else
-            chk_leiveView.BackColor = cColorLightCoral
-            chk_leiveView.Text = "Live View Disabled"
+            chkLiveView.BackColor = cColorLightCoral
+            chkLiveView.Text = "Live View Disabled"
         End If
     End Sub
 
