@@ -245,7 +245,6 @@ Partial Class uc_ADCCalibration_24Bits
         Dim lExtTimeBasePeriod As Long
         Dim lChipAveragingDetermination As Long
         Dim lConfigurationFlags As Long
-        Dim sReturn As String = ""
 
         ' The handlers run first so the text boxes hold what they leave there. Convert.ToInt64
         ' throws on empty or non-numeric text, and there is no catch in this function.
@@ -261,8 +260,7 @@ Partial Class uc_ADCCalibration_24Bits
         If Me.chk_UseExtTimeBaseEnabled.Checked = True Then lConfigurationFlags = lConfigurationFlags + &H20
         If Me.chk_Use16TimesFirmwareAveraging.Checked = True Then lConfigurationFlags = lConfigurationFlags + 1
 
-        sReturn = mod_Convert_LongToHexString(lExtTimeBasePeriod, 4) + mod_Convert_LongToHexString(lChipAveragingDetermination, 4) + mod_Convert_LongToHexString(lConfigurationFlags, 2)
-        Return sReturn
+        Return mod_Convert_LongToHexString(lExtTimeBasePeriod, 4) + mod_Convert_LongToHexString(lChipAveragingDetermination, 4) + mod_Convert_LongToHexString(lConfigurationFlags, 2)
 
 
     End Function
@@ -286,8 +284,7 @@ Partial Class uc_ADCCalibration_24Bits
         Next
         ' This divides by N, not N-1, so it is the population deviation. For {1, 3} the result is
         ' 1.
-        Dim res As Double = Math.Sqrt(sigma / data.Count)
-        Return res
+        Return Math.Sqrt(sigma / data.Count)
     End Function
 
     Private Sub EvaluateResponseOfReadFSPxx_Event(ByVal sender As Object, ByVal e As MyUSIDataEventArgs)
