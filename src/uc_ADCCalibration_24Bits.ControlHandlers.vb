@@ -206,8 +206,7 @@ Partial Class uc_ADCCalibration_24Bits
     End Sub
 
     Friend Sub f_SetTimeBaseANDAverageDetermination(sender As Object, e As EventArgs)
-        Dim sTemp As String = ADCConfiguration_SetGet_TimeBaseANDAverageDetermination()
-        RaiseEvent evt_WriteIntoUSBSendBuffer(Me, New USICommunication("WR", iParentUSINr, iParentModuleNr, sFSPxxx_ADCConfiguration, sTemp))
+        RaiseEvent evt_WriteIntoUSBSendBuffer(Me, New USICommunication("WR", iParentUSINr, iParentModuleNr, sFSPxxx_ADCConfiguration, ADCConfiguration_SetGet_TimeBaseANDAverageDetermination()))
         RaiseEvent evt_WriteIntoUSBSendBuffer(Me, New USICommunication("WR", iParentUSINr, iParentModuleNr, sFSPxxx_OnChipADCScale, mod_Convert_LongToHexString(FSPxxx_OnChipADCScale_Calc(), 6)))
     End Sub
 
