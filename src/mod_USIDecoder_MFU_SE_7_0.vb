@@ -21,7 +21,6 @@ Module mod_USIDecoder_MFU_SE_7_0
     '               
     'Returns:       None        This function does not return a value
     '
-    '  Jira/SAD:     AT-Enhancement, AT_488, AT_489
     '==================================================================================================
     Friend Sub MFU_SE_USIDecoder_7_0(ByVal iUSINr As Int32, _
                                 ByVal iModuleNr As integer, _

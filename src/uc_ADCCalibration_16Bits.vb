@@ -194,14 +194,14 @@ Partial Friend Class uc_ADCCalibration_16Bits
 
 
 
-    ' 01.08.2015 ticket #8453 : Values will be read, but not BEFORE Calibration
+    ' 01.08.2015: Values will be read, but not BEFORE Calibration
     Dim bJustReadSettings As Boolean = False
-    ' 01.08.2015 ticket #8453 : Values will be read, but not BEFORE Calibration
+    ' 01.08.2015: Values will be read, but not BEFORE Calibration
 
 
-    ' #8620: disable Controls of cal window during Cal time
+    ' disable Controls of cal window during Cal time
     Dim lstOfEnabledControlsWhenCalibrationStarts As New List(Of Control)
-    ' #8620: disable Controls of cal window during Cal time
+    ' disable Controls of cal window during Cal time
 
 
 
