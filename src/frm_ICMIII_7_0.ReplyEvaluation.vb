@@ -322,8 +322,7 @@ Partial Class frm_ICMIII_7_0
                         lbl_ModuleAnalogPowerPos12_0V.BackColor = mod_Functions_CheckValueSetColor(dModuleAnalogPowerPos12_0V, cdMaxModuleAnalogPowerPos12_0V, cdMinModuleAnalogPowerPos12_0V, cColorLightCoral, cColorLightGreen)
 
                         lbl_ModuleDigitalPowerPos5_0V.Text = dModuleDigitalPowerPos5_0V.ToString("0.00") & "V"
-                        ' The 5 V rail uses literal limits of 5.2 V and 4.8 V, which is ±4 %.
-                        lbl_ModuleDigitalPowerPos5_0V.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos5_0V, 5.2, 4.8, cColorLightCoral, cColorLightGreen)
+                        lbl_ModuleDigitalPowerPos5_0V.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos5_0V, cdMaxModuleDigitalPowerPos5_0V, cdMinModuleDigitalPowerPos5_0V, cColorLightCoral, cColorLightGreen)
 
                         lbl_ModuleDigitalPowerPos3_3V.Text = dModuleDigitalPowerPos3_3V.ToString("0.00") & "V"
                         lbl_ModuleDigitalPowerPos3_3V.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos3_3V, cdMaxModuleDigitalPowerPos3_3V, cdMinModuleDigitalPowerPos3_3V, cColorLightCoral, cColorLightGreen)
@@ -332,8 +331,7 @@ Partial Class frm_ICMIII_7_0
                         lbl_ModuleDigitalPowerPos2_5V.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos2_5V, cdMaxModuleDigitalPowerPos2_5V, cdMinModuleDigitalPowerPos2_5V, cColorLightCoral, cColorLightGreen)
 
                         lbl_ModuleDigitalPowerPos1_2V.Text = dModuleDigitalPowerPos1_2V.ToString("0.00") & "V"
-                        ' The lower limit for the 1.2 V rail is the literal 1 V.
-                        lbl_ModuleDigitalPowerPos1_2V.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos1_2V, cdMaxModuleDigitalPowerPos1_2V, 1, cColorLightCoral, cColorLightGreen)
+                        lbl_ModuleDigitalPowerPos1_2V.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos1_2V, cdMaxModuleDigitalPowerPos1_2V, cdMinModuleDigitalPowerPos1_2V, cColorLightCoral, cColorLightGreen)
 
                     End If
 
@@ -511,22 +509,22 @@ Partial Class frm_ICMIII_7_0
                         ' shows as "05".
                         lbl_EnvironmentTemperatureValue.Text = dEnvironmentTemperature.ToString("00") & "°C"
                         lbl_EnvironmentTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dEnvironmentTemperature, _
-                                                                                                          50, _
-                                                                                                          10, _
+                                                                                                          cdMaxEnvironmentTemperatureValue, _
+                                                                                                          cdMinEnvironmentTemperatureValue, _
                                                                                                           cColorLightCoral, _
                                                                                                           cColorLightGreen)
 
                         lbl_FPGATemperatureValue.Text = dFPGATemperature.ToString("00") & "°C"
                         lbl_FPGATemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dFPGATemperature, _
-                                                                                                          50, _
-                                                                                                          10, _
+                                                                                                          cdMaxFPGATemperatureValue, _
+                                                                                                          cdMinFPGATemperatureValue, _
                                                                                                           cColorLightCoral, _
                                                                                                           cColorLightGreen)
 
                         lbl_RegulatorTemperatureValue.Text = dRegulatorTemperature.ToString("00") & "°C"
                         lbl_RegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dRegulatorTemperature, _
-                                                                                                           50, _
-                                                                                                           10, _
+                                                                                                           cdMaxRegulatorTemperatureValue, _
+                                                                                                           cdMinRegulatorTemperatureValue, _
                                                                                                            cColorLightCoral, _
                                                                                                            cColorLightGreen)
                     End If

@@ -312,10 +312,9 @@ Partial Class frm_ICMIII_7_2
                         Me.lbl_ModuleAnalogPowerPos12_0V.BackColor = mod_Functions_CheckValueSetColor(dModuleAnalogPowerPos12_0V, cdMaxModuleAnalogPowerPos12_0V, cdMinModuleAnalogPowerPos12_0V, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         Me.lbl_ModuleDigitalPowerPos5_0V.Text = dModuleDigitalPowerPos5_0V.ToString("0.00") + "V"
-                        ' The 5 V rail uses fixed limits of 4.8 to 5.2 V, and the 1.2 V rail below
-                        ' has a fixed lower limit of 1.0 V. The arguments are the value, the upper
-                        ' limit, the lower limit, then the two colours.
-                        Me.lbl_ModuleDigitalPowerPos5_0V.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos5_0V, 5.2, 4.8, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        ' The arguments are the value, the upper limit, the lower limit, then the
+                        ' two colours.
+                        Me.lbl_ModuleDigitalPowerPos5_0V.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos5_0V, cdMaxModuleDigitalPowerPos5_0V, cdMinModuleDigitalPowerPos5_0V, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         Me.lbl_ModuleDigitalPowerPos3_3V.Text = dModuleDigitalPowerPos3_3V.ToString("0.00") + "V"
                         Me.lbl_ModuleDigitalPowerPos3_3V.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos3_3V, cdMaxModuleDigitalPowerPos3_3V, cdMinModuleDigitalPowerPos3_3V, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
@@ -324,7 +323,7 @@ Partial Class frm_ICMIII_7_2
                         Me.lbl_ModuleDigitalPowerPos2_5V.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos2_5V, cdMaxModuleDigitalPowerPos2_5V, cdMinModuleDigitalPowerPos2_5V, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         Me.lbl_ModuleDigitalPowerPos1_2V.Text = dModuleDigitalPowerPos1_2V.ToString("0.00") + "V"
-                        Me.lbl_ModuleDigitalPowerPos1_2V.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos1_2V, cdMaxModuleDigitalPowerPos1_2V, 1.0, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        Me.lbl_ModuleDigitalPowerPos1_2V.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos1_2V, cdMaxModuleDigitalPowerPos1_2V, cdMinModuleDigitalPowerPos1_2V, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                     End If
 
@@ -480,13 +479,13 @@ Partial Class frm_ICMIII_7_2
 
                     If Me.chk_EnvironmentLiveView.Checked Then
                         Me.lbl_EnvironmentTemperatureValue.Text = dEnvironmentTemp.ToString("00") + ("°C")
-                        Me.lbl_EnvironmentTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dEnvironmentTemp, 50.0, +10.0, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        Me.lbl_EnvironmentTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dEnvironmentTemp, cdMaxEnvironmentTemperatureValue, cdMinEnvironmentTemperatureValue, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         Me.lbl_FPGATemperatureValue.Text = dFPGATemp.ToString("00") + ("°C")
-                        Me.lbl_FPGATemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dFPGATemp, 50.0, +10.0, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        Me.lbl_FPGATemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dFPGATemp, cdMaxFPGATemperatureValue, cdMinFPGATemperatureValue, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         Me.lbl_RegulatorTemperatureValue.Text = dRegulatorTemp.ToString("00") + ("°C")
-                        Me.lbl_RegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dRegulatorTemp, 50.0, +10.0, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        Me.lbl_RegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dRegulatorTemp, cdMaxRegulatorTemperatureValue, cdMinRegulatorTemperatureValue, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
                     End If
 
                 ' Four 4-character words start at offset 2 and are stored in reverse: offset 2

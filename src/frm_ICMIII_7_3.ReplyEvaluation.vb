@@ -287,13 +287,12 @@ Partial Friend Class frm_ICMIII_7_3
                             cColorLightCoral, _
                             cColorLightGreen)
                         lbl_ModuleDigitalPowerPos5_0V.Text = dModuleDigitalPowerPos5_0V.ToString("0.00") + "V"
-                        ' The 5 V rail uses the fixed limits 5.2 and 4.8. As in every call here,
-                        ' the upper limit comes before the lower one.
+                        ' As in every call here, the upper limit comes before the lower one.
                         lbl_ModuleDigitalPowerPos5_0V.BackColor = _
                             mod_Functions_CheckValueSetColor( _
                             dModuleDigitalPowerPos5_0V, _
-                            5.2, _
-                            4.8, _
+                            cdMaxModuleDigitalPowerPos5_0V, _
+                            cdMinModuleDigitalPowerPos5_0V, _
                             cColorLightCoral, _
                             cColorLightGreen)
                         lbl_ModuleDigitalPowerPos3_3V.Text = dModuleDigitalPowerPos3_3V.ToString("0.00") + "V"
@@ -313,12 +312,11 @@ Partial Friend Class frm_ICMIII_7_3
                             cColorLightCoral, _
                             cColorLightGreen)
                         lbl_ModuleDigitalPowerPos1_2V.Text = dModuleDigitalPowerPos1_2V.ToString("0.00") + "V"
-                        ' The lower limit for the 1.2 V rail is a fixed 1 V.
                         lbl_ModuleDigitalPowerPos1_2V.BackColor = _
                             mod_Functions_CheckValueSetColor( _
                             dModuleDigitalPowerPos1_2V, _
                             cdMaxModuleDigitalPowerPos1_2V, _
-                            1, _
+                            cdMinModuleDigitalPowerPos1_2V, _
                             cColorLightCoral, _
                             cColorLightGreen)
                     End If
@@ -468,24 +466,24 @@ Partial Friend Class frm_ICMIII_7_3
                         lbl_EnvironmentTemperatureValue.BackColor = _
                             mod_Functions_CheckValueSetColor( _
                             dEnvironmentTemperature, _
-                            50, _
-                            10, _
+                            cdMaxEnvironmentTemperatureValue, _
+                            cdMinEnvironmentTemperatureValue, _
                             cColorLightCoral, _
                             cColorLightGreen)
                         lbl_FPGATemperatureValue.Text = dFPGATemperature.ToString("00") + "°C"
                         lbl_FPGATemperatureValue.BackColor = _
                             mod_Functions_CheckValueSetColor( _
                             dFPGATemperature, _
-                            50, _
-                            10, _
+                            cdMaxFPGATemperatureValue, _
+                            cdMinFPGATemperatureValue, _
                             cColorLightCoral, _
                             cColorLightGreen)
                         lbl_RegulatorTemperatureValue.Text = dRegulatorTemperature.ToString("00") + "°C"
                         lbl_RegulatorTemperatureValue.BackColor = _
                             mod_Functions_CheckValueSetColor( _
                             dRegulatorTemperature, _
-                            50, _
-                            10, _
+                            cdMaxRegulatorTemperatureValue, _
+                            cdMinRegulatorTemperatureValue, _
                             cColorLightCoral, _
                             cColorLightGreen)
                     End If

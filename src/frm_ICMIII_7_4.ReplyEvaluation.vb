@@ -288,13 +288,12 @@ Partial Friend Class frm_ICMIII_7_4
                             cColorLightCoral, _
                             cColorLightGreen)
                         lbl_ModuleDigitalPowerPos5_0V.Text = dModuleDigitalPowerPos5_0V.ToString("0.00") + "V"
-                        ' The 5 V rail uses the fixed limits 5.2 and 4.8. As in every call here,
-                        ' the upper limit comes before the lower one.
+                        ' As in every call here, the upper limit comes before the lower one.
                         lbl_ModuleDigitalPowerPos5_0V.BackColor = _
                             mod_Functions_CheckValueSetColor( _
                             dModuleDigitalPowerPos5_0V, _
-                            5.2, _
-                            4.8, _
+                            cdMaxModuleDigitalPowerPos5_0V, _
+                            cdMinModuleDigitalPowerPos5_0V, _
                             cColorLightCoral, _
                             cColorLightGreen)
                         lbl_ModuleDigitalPowerPos3_3V.Text = dModuleDigitalPowerPos3_3V.ToString("0.00") + "V"
@@ -314,12 +313,11 @@ Partial Friend Class frm_ICMIII_7_4
                             cColorLightCoral, _
                             cColorLightGreen)
                         lbl_ModuleDigitalPowerPos1_2V.Text = dModuleDigitalPowerPos1_2V.ToString("0.00") + "V"
-                        ' The lower limit for the 1.2 V rail is a fixed 1 V.
                         lbl_ModuleDigitalPowerPos1_2V.BackColor = _
                             mod_Functions_CheckValueSetColor( _
                             dModuleDigitalPowerPos1_2V, _
                             cdMaxModuleDigitalPowerPos1_2V, _
-                            1, _
+                            cdMinModuleDigitalPowerPos1_2V, _
                             cColorLightCoral, _
                             cColorLightGreen)
                     End If
@@ -469,7 +467,7 @@ Partial Friend Class frm_ICMIII_7_4
                         lbl_EnvironmentTemperatureValue.BackColor = _
                             mod_Functions_CheckValueSetColor( _
                             dEnvironmentTemperature, _
-                            50, _
+                            cdMaxEnvironmentTemperatureValue, _
                             10, _
                             cColorLightCoral, _
                             cColorLightGreen)
@@ -477,7 +475,7 @@ Partial Friend Class frm_ICMIII_7_4
                         lbl_FPGATemperatureValue.BackColor = _
                             mod_Functions_CheckValueSetColor( _
                             dFPGATemperature, _
-                            50, _
+                            cdMaxFPGATemperatureValue, _
                             10, _
                             cColorLightCoral, _
                             cColorLightGreen)
@@ -485,7 +483,7 @@ Partial Friend Class frm_ICMIII_7_4
                         lbl_RegulatorTemperatureValue.BackColor = _
                             mod_Functions_CheckValueSetColor( _
                             dRegulatorTemperature, _
-                            50, _
+                            cdMaxRegulatorTemperatureValue, _
                             10, _
                             cColorLightCoral, _
                             cColorLightGreen)

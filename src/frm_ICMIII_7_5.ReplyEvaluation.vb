@@ -319,9 +319,8 @@ Partial Friend Class frm_ICMIII_7_5
                                                              ProjectWideConstants.cColorLightGreen)
 
                         lbl_ModuleDigitalPowerPos5_0V.Text = dModuleDigitalPowerPos5_0V.ToString("0.00") & "V"
-                        ' The limits here are given inline, 5.2 as maximum and 4.8 as minimum.
                         lbl_ModuleDigitalPowerPos5_0V.BackColor =
-                            mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos5_0V, 5.2, 4.8,
+                            mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos5_0V, cdMaxModuleDigitalPowerPos5_0V, cdMinModuleDigitalPowerPos5_0V,
                                                              ProjectWideConstants.cColorLightCoral,
                                                              ProjectWideConstants.cColorLightGreen)
 
@@ -342,11 +341,9 @@ Partial Friend Class frm_ICMIII_7_5
                                                              ProjectWideConstants.cColorLightGreen)
 
                         lbl_ModuleDigitalPowerPos1_2V.Text = dModuleDigitalPowerPos1_2V.ToString("0.00") & "V"
-                        ' The minimum is the literal 1, while the maximum comes from
-                        ' cdMaxModuleDigitalPowerPos1_2V.
                         lbl_ModuleDigitalPowerPos1_2V.BackColor = _
                             mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos1_2V, _
-                                                             cdMaxModuleDigitalPowerPos1_2V, 1, _
+                                                             cdMaxModuleDigitalPowerPos1_2V, cdMinModuleDigitalPowerPos1_2V, _
                                                              ProjectWideConstants.cColorLightCoral, _
                                                              ProjectWideConstants.cColorLightGreen)
                     End If
