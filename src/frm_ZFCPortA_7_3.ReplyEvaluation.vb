@@ -228,23 +228,19 @@ Partial Class frm_ZFCPortA_7_3
                         lbl_ModuleAnalogPowerPos15_0V_Value.BackColor = mod_Functions_CheckValueSetColor(dModuleAnalogPowerPos15_0V, cdMaxModuleAnalogPowerPos15_0V, cdMinModuleAnalogPowerPos15_0V, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         lbl_ModuleAnalogPowerPos5_0V_Value.Text = dModuleAnalogPowerPos5_0V.ToString("0.00") + "V"      'In KeithleyDmm-Dig oder Port H nachsehen ->Leistungselektronik
-                        ' The upper limit here is the literal 5.2 V rather than a constant; only
-                        ' the lower limit comes from cdMin.
                         lbl_ModuleAnalogPowerPos5_0V_Value.BackColor =
-                            mod_Functions_CheckValueSetColor(dModuleAnalogPowerPos5_0V, 5.2, cdMinModuleAnalogPowerPos5_0V, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                            mod_Functions_CheckValueSetColor(dModuleAnalogPowerPos5_0V, cdMaxModuleAnalogPowerPos5_0V, cdMinModuleAnalogPowerPos5_0V, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         lbl_ModuleDigitalPowerPos5_0V_Value.Text = dModuleDigitalPowerPos5_0V.ToString("0.00") + "V"    'In KeithleyDmm-Dig oder Port H nachsehen->Leistungselektronik
-                        ' Same literal 5.2 V upper limit as the analog 5 V rail.
                         lbl_ModuleDigitalPowerPos5_0V_Value.BackColor =
-                            mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos5_0V, 5.2, cdMinModuleDigitalPowerPos5_0V, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                            mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos5_0V, cdMaxModuleDigitalPowerPos5_0V, cdMinModuleDigitalPowerPos5_0V, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         lbl_ModuleDigitalPowerPos3_3V_Value.Text = dModuleDigitalPowerPos3_3V.ToString("0.00") + "V"
                         lbl_ModuleDigitalPowerPos3_3V_Value.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos3_3V, cdMaxModuleDigitalPowerPos3_3V, cdMinModuleDigitalPowerPos3_3V, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
                         lbl_ModuleDigitalPowerPos2_5V_Value.Text = dModuleDigitalPowerPos2_5V.ToString("0.00") + "V"
                         lbl_ModuleDigitalPowerPos2_5V_Value.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos2_5V, cdMaxModuleDigitalPowerPos2_5V, cdMinModuleDigitalPowerPos2_5V, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
                         lbl_ModuleDigitalPowerPos1_2V_Value.Text = dModuleDigitalPowerPos1_2V.ToString("0.00") + "V"
-                        ' The lower limit here is the literal 1 V rather than a constant.
-                        lbl_ModuleDigitalPowerPos1_2V_Value.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos1_2V, cdMaxModuleDigitalPowerPos1_2V, 1, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        lbl_ModuleDigitalPowerPos1_2V_Value.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos1_2V, cdMaxModuleDigitalPowerPos1_2V, cdMinModuleDigitalPowerPos1_2V, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
                     End If
                 ' The scale 0.000335693359375 is 11/32768 V per count, so "1000" (4096) reads
                 ' 1.375 V and "7FFF" about 11.0 V. The thresholds are stored even with live view
@@ -288,13 +284,13 @@ Partial Class frm_ZFCPortA_7_3
                         'Temperature Value Text
                         lbl_EnvironmentTemperatureValue.Text = dEnvironmentTemperatureValue.ToString("00") + "°C"
                         ' All three temperatures share the same 10 to 55 °C range.
-                        lbl_EnvironmentTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dEnvironmentTemperatureValue, 55, 10, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        lbl_EnvironmentTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dEnvironmentTemperatureValue, cdMaxEnvironmentTemperatureValue, cdMinEnvironmentTemperatureValue, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         lbl_DigitalRegulatorTemperatureValue.Text = dDigitalRegulatorTemperatureValue.ToString("00") + "°C"
-                        lbl_DigitalRegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dDigitalRegulatorTemperatureValue, 55, 10, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        lbl_DigitalRegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dDigitalRegulatorTemperatureValue, cdMaxDigitalRegulatorTemperatureValue, cdMinDigitalRegulatorTemperatureValue, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         lbl_AnalogRegulatorTemperatureValue.Text = dAnalogRegulatorTemperatureValue.ToString("00") + "°C"
-                        lbl_AnalogRegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dAnalogRegulatorTemperatureValue, 55, 10, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
+                        lbl_AnalogRegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dAnalogRegulatorTemperatureValue, cdMaxAnalogRegulatorTemperatureValue, cdMinAnalogRegulatorTemperatureValue, ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
                     End If
                 Case mod_Convert_FSPStringIntoInteger("FSP063_MainADC_AverageValue")     'coil current as digitised value of main ADC
                     If chk_EnvironmentLiveView.Checked = True Then

@@ -215,19 +215,16 @@ Partial Class frm_ZFCPortA_7_4
                                                                cColorLightCoral, cColorLightGreen)
 
                             lbl_ModuleAnalogPowerPos5_0V_Value.Text = dModuleAnalogPowerPos5_0V.ToString("0.00") + "V"
-                            ' The upper limit for both 5 V rails is the fixed value 5.2 rather
-                            ' than a constant. Changing a project-wide maximum does not affect
-                            ' these two labels.
                             lbl_ModuleAnalogPowerPos5_0V_Value.BackColor = _
                                           mod_Functions_CheckValueSetColor(dModuleAnalogPowerPos5_0V, _
-                                                                           5.2, _
+                                                                           cdMaxModuleAnalogPowerPos5_0V, _
                                                                            cdMinModuleAnalogPowerPos5_0V, _
                                                                            cColorLightCoral, cColorLightGreen)
 
                             lbl_ModuleDigitalPowerPos5_0V_Value.Text = dModuleDigitalPowerPos5_0V.ToString("0.00") + "V"
                             lbl_ModuleDigitalPowerPos5_0V_Value.BackColor = _
                                           mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos5_0V, _
-                                                                           5.2, _
+                                                                           cdMaxModuleDigitalPowerPos5_0V, _
                                                                            cdMinModuleDigitalPowerPos5_0V, _
                                                                            cColorLightCoral, cColorLightGreen)
 
@@ -246,12 +243,10 @@ Partial Class frm_ZFCPortA_7_4
                                                                cColorLightCoral, cColorLightGreen)
 
                             lbl_ModuleDigitalPowerPos1_2V_Value.Text = dModuleDigitalPowerPos1_2V.ToString("0.00") + "V"
-                            ' The lower limit for the 1.2 V rail is the fixed value 1.0. Only its
-                            ' upper limit comes from a constant.
                             lbl_ModuleDigitalPowerPos1_2V_Value.BackColor = _
                               mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos1_2V, _
                                                                cdMaxModuleDigitalPowerPos1_2V, _
-                                                               1.0, _
+                                                               cdMinModuleDigitalPowerPos1_2V, _
                                                                cColorLightCoral, cColorLightGreen)
                         End If
                     Catch ex As Exception
@@ -310,26 +305,25 @@ Partial Class frm_ZFCPortA_7_4
                             dAnalogRegulatorTemperatureValue = Convert.ToDouble(Convert.ToInt16(e.sData.Substring(6, 2), 16))
 
                             lbl_EnvironmentTemperatureValue.Text = dEnvironmentTemperatureValue.ToString("00") + "°C"
-                            ' The temperature limits are the fixed values 10 and 55, not
-                            ' project-wide constants, and all three sensors share them.
+                            ' All three sensors share the same temperature limits.
                             lbl_EnvironmentTemperatureValue.BackColor = _
                               mod_Functions_CheckValueSetColor(dEnvironmentTemperatureValue, _
-                                                               55, _
-                                                               10, _
+                                                               cdMaxEnvironmentTemperatureValue, _
+                                                               cdMinEnvironmentTemperatureValue, _
                                                                cColorLightCoral, cColorLightGreen)
 
                             lbl_DigitalRegulatorTemperatureValue.Text = dDigitalRegulatorTemperatureValue.ToString("00") + "°C"
                             lbl_DigitalRegulatorTemperatureValue.BackColor = _
                               mod_Functions_CheckValueSetColor(dDigitalRegulatorTemperatureValue, _
-                                                               55, _
-                                                               10, _
+                                                               cdMaxDigitalRegulatorTemperatureValue, _
+                                                               cdMinDigitalRegulatorTemperatureValue, _
                                                                cColorLightCoral, cColorLightGreen)
 
                             lbl_AnalogRegulatorTemperatureValue.Text = dAnalogRegulatorTemperatureValue.ToString("00") + "°C"
                             lbl_AnalogRegulatorTemperatureValue.BackColor = _
                               mod_Functions_CheckValueSetColor(dAnalogRegulatorTemperatureValue, _
-                                                               55, _
-                                                               10, _
+                                                               cdMaxAnalogRegulatorTemperatureValue, _
+                                                               cdMinAnalogRegulatorTemperatureValue, _
                                                                cColorLightCoral, cColorLightGreen)
                         End If
                     Catch ex As Exception
