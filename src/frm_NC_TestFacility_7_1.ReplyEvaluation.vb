@@ -330,10 +330,8 @@ Partial Friend Class frm_NC_TestFacility_7_1
 
                         'Refresh digital supply values within its label controls
                         lbl_ModuleDigitalPowerPos5_0V.Text = dModuleDigitalPowerPos5_0V.ToString("0.00") & "V"
-                        ' The 5 V rail is judged against fixed limits of 4.8 V to 5.2 V, not
-                        ' against stored constants.
                         lbl_ModuleDigitalPowerPos5_0V.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos5_0V, _
-                                                        5.2, 4.8, _
+                                                        cdMaxModuleDigitalPowerPos5_0V, cdMinModuleDigitalPowerPos5_0V, _
                                                         ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         lbl_ModuleDigitalPowerPos3_3V.Text = dModuleDigitalPowerPos3_3V.ToString("0.00") & "V"
@@ -347,9 +345,8 @@ Partial Friend Class frm_NC_TestFacility_7_1
                                                         ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                         lbl_ModuleDigitalPowerPos1_2V.Text = dModuleDigitalPowerPos1_2V.ToString("0.00") & "V"
-                        ' The 1.2 V rail uses a fixed lower limit of 1.0 V.
                         lbl_ModuleDigitalPowerPos1_2V.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos1_2V, _
-                                                        cdMaxModuleDigitalPowerPos1_2V, 1.0, _
+                                                        cdMaxModuleDigitalPowerPos1_2V, cdMinModuleDigitalPowerPos1_2V, _
                                                         ProjectWideConstants.cColorLightCoral, ProjectWideConstants.cColorLightGreen)
 
                     End If
