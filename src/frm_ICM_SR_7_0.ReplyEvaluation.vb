@@ -267,9 +267,7 @@ Partial Class frm_ICM_SR_7_0
                     dModuleDigitalPowerPos1_2V = System.Convert.ToInt16(e.sData.Substring(28, 4), 16) * 0.00030517578125
 
                     ' The stored values above are updated on every reply; only the labels depend
-                    ' on the live-view box. Limits are passed as maximum, then minimum. The 5 V
-                    ' rail uses fixed limits of 4.8 to 5.2 V, and the 1.2 V rail a fixed 1.0 V
-                    ' minimum.
+                    ' on the live-view box. Limits are passed as maximum, then minimum.
                     If chk_EnvironmentLiveView.Checked Then
                         lbl_ModuleAnalogPowerPos2_75V.Text = dModuleAnalogPowerPos2_75V.ToString("0.00") & "V"
                         lbl_ModuleAnalogPowerPos2_75V.BackColor = mod_Functions_CheckValueSetColor(dModuleAnalogPowerPos2_75V, cdMaxModuleAnalogPowerPos2_75V, cdMinModuleAnalogPowerPos2_75V, cColorLightCoral, cColorLightGreen)

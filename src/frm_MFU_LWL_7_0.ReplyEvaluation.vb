@@ -132,11 +132,9 @@ Partial Friend Class frm_MFU_LWL_7_0
                                                                                                    ProjectWideConstants.cColorLightCoral, _
                                                                                                    ProjectWideConstants.cColorLightGreen)
                         lbl_ModuleDigitalPowerPos1_2V.Text = dModuleDigitalPowerPos1_2V.ToString("0.00") & "V"
-                        ' The lower limit for the 1.2V rail is the fixed value 1 rather than a
-                        ' named minimum.
                         lbl_ModuleDigitalPowerPos1_2V.BackColor = mod_Functions_CheckValueSetColor(dModuleDigitalPowerPos1_2V, _
                                                                                                    cdMaxModuleDigitalPowerPos1_2V, _
-                                                                                                   1, _
+                                                                                                   cdMinModuleDigitalPowerPos1_2V, _
                                                                                                    ProjectWideConstants.cColorLightCoral, _
                                                                                                    ProjectWideConstants.cColorLightGreen)
                     End If
