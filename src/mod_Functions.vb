@@ -226,10 +226,10 @@ Partial Module mod_Functions
 
             ' The description holds the control of one form; its counterpart is searched by name in the other one
             If ctlDescription.frmForm Is tabMaster Then
-                ctlOld = ctlDescription.tControlType
+                ctlOld = ctlDescription.ctlControl
                 ctlNew = mod_Functions_SearchInsideActiveFormForControl("", ctlDescription.sControlName, "", tabSlave, sReturnMsg, sTabPage)
             Else
-                ctlNew = ctlDescription.tControlType
+                ctlNew = ctlDescription.ctlControl
                 ctlOld = mod_Functions_SearchInsideActiveFormForControl("", ctlDescription.sControlName, "", tabMaster, sReturnMsg, sTabPage)
             End If
 

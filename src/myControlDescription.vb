@@ -1,17 +1,14 @@
 Namespace Power_Config_Advanced
 Friend Class myControlDescription
     Public sControlName As String
-    ''' <summary>
-    ''' Holds a Control instance, not a System.Type.
-    ''' </summary>
-    Public tControlType As Control
+    Public ctlControl As Control
     Public sTabPageName As String
     Public frmForm As Form
     Public ctlRef As Control
 
-    Public Sub New(ByVal scControlName As String, ByVal tcControlType As Control, ByVal scTabPageName As String, ByVal frmcForm As Form, Optional ByRef ctlcRef As Control = Nothing)
+    Public Sub New(ByVal scControlName As String, ByVal ctlcControl As Control, ByVal scTabPageName As String, ByVal frmcForm As Form, Optional ByRef ctlcRef As Control = Nothing)
         Me.sControlName = scControlName
-        Me.tControlType = tcControlType
+        Me.ctlControl = ctlcControl
         Me.sTabPageName = scTabPageName
         Me.frmForm = frmcForm
         ' Stores the reference once; reassigning the caller's ByRef variable later won't update
