@@ -40,7 +40,7 @@ Module mod_USIDecoder_ACM_7_0
                 myFormHandler.tboSerialNumber.Text = Mid(sDataToBeDecoded, 6, 12)
 
             Case mod_Convert_FSPStringIntoInteger("FSP011_InterlocksEnable")
-                ShowMsg(CType(Mid(sDataToBeDecoded, 6, 4), String))
+                ShowMsg(Mid(sDataToBeDecoded, 6, 4))
 
             Case mod_Convert_FSPStringIntoInteger("FSP053_ModuleTemperatures")
 

@@ -216,15 +216,15 @@ Module mod_USIDecoder_ADC24BitClass1_7_0
                 FormDataToBeDisplayed.PiControllerControl.pbP2PartComparatorActive = mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 2)
                 FormDataToBeDisplayed.PiControllerControl.pbIPartDisableComparatorActive = mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 1)
                 FormDataToBeDisplayed.PiControllerControl.pbIControllerSlowActive = mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 0)
-                dSetValueConverted = 100000.0 * (Val("&H" & Mid(sDataToBeDecoded, 8, 8)) / CDbl(2 ^ 20))
+                dSetValueConverted = 100000.0 * (Val("&H" & Mid(sDataToBeDecoded, 8, 8)) / 2 ^ 20)
                 If (dSetValueConverted < 0.0) Then
                     dSetValueConverted = 0.0
                 End If
                 FormDataToBeDisplayed.PiControllerControl.pdIValue = dSetValueConverted
 
-                FormDataToBeDisplayed.PiControllerControl.pdP2Value = Val("&H" & Mid(sDataToBeDecoded, 16, 8)) / CDbl(2 ^ 20)
+                FormDataToBeDisplayed.PiControllerControl.pdP2Value = Val("&H" & Mid(sDataToBeDecoded, 16, 8)) / 2 ^ 20
 
-                FormDataToBeDisplayed.PiControllerControl.pdP1Value = Val("&H" & Mid(sDataToBeDecoded, 24, 8)) / CDbl(2 ^ 20)
+                FormDataToBeDisplayed.PiControllerControl.pdP1Value = Val("&H" & Mid(sDataToBeDecoded, 24, 8)) / 2 ^ 20
 
             ' Off threshold from chars 6-11, on threshold from chars 12-17, both widened with "00"
             ' as for FSP030.

@@ -12,7 +12,7 @@ Module mod_USIDecoder_FPGAQuD_7_0
         ByVal iFSPNr As Integer, _
         ByVal sDataToBeDecoded As String)
 
-        Dim IncomingCallTypeForm As frm_FPGA_QuD_7_0
+        Dim frmActiveForm As frm_FPGA_QuD_7_0
 
         ' One variable is reused for every channel. Each value is formatted before the next
         ' assignment, so no reading carries over.
@@ -21,12 +21,12 @@ Module mod_USIDecoder_FPGAQuD_7_0
         Dim lblSubString As Label
 
 
-        ' Select instance of IncomingCallTypeForm
-        IncomingCallTypeForm = mod_Functions_FormSelect(iUSINr, iModuleNr)
+        ' Select instance of frmActiveForm
+        frmActiveForm = mod_Functions_FormSelect(iUSINr, iModuleNr)
 
         ' Messages for a window that is not open are dropped, so nothing is decoded or stored when
         ' no form is found.
-        If IsNothing(IncomingCallTypeForm) Then
+        If IsNothing(frmActiveForm) Then
             'Exit if form not found
             Exit Sub
         End If
@@ -53,13 +53,13 @@ Module mod_USIDecoder_FPGAQuD_7_0
 
             Case mod_Convert_FSPStringIntoInteger("FSP044_FSP_Image_Status")
                 ' Bit 0 (image ready) lets the form's EEPROM programming go on with its next step.
-                IncomingCallTypeForm.FriendClass_bFSP044_FSPImgReady = mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 0)
+                frmActiveForm.FriendClass_bFSP044_FSPImgReady = mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 0)
 
             Case mod_Convert_FSPStringIntoInteger("FSP050_SupplyMonitoring")
                 'Do nothing
 
             Case mod_Convert_FSPStringIntoInteger("FSP060_Diagnosis")
-                With IncomingCallTypeForm
+                With frmActiveForm
                     ' Four hex digits give a value from 0 to &HFFFF. CULng throws if the field is
                     ' empty or holds non-hex characters.
                     .FriendClass_ulFSP060_ModuleStatus = CULng("&H" & Mid(sDataToBeDecoded, 6, 4))
@@ -70,7 +70,7 @@ Module mod_USIDecoder_FPGAQuD_7_0
 
             Case mod_Convert_FSPStringIntoInteger("FSP061_Dt2DAC_OnExternalBoard_Sel")
 
-                With IncomingCallTypeForm
+                With frmActiveForm
                     ' Characters 8 to 11 map in reverse, so the first digit belongs to DAC4 and
                     ' the last to DAC1. Each selection is one hex digit, 0 to 15. CInt throws if
                     ' the character is missing.
@@ -90,38 +90,38 @@ Module mod_USIDecoder_FPGAQuD_7_0
                 dSubString_Value = (CLng(Val("&H" & Mid(sDataToBeDecoded, 6, 4))) And &HFFFFL) * (20 / (2 ^ 16 - 1))
                 ' The first field holds the highest channel, so CH4 is filled first and CH1 last.
                 ' FSP063 uses the same order for CH8 down to CH5.
-                IncomingCallTypeForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH4.Text = Format(dSubString_Value, "0.000") & "V"
+                frmActiveForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH4.Text = Format(dSubString_Value, "0.000") & "V"
                 dSubString_Value = (CLng(Val("&H" & Mid(sDataToBeDecoded, 10, 4))) And &HFFFFL) * (20 / (2 ^ 16 - 1))
-                IncomingCallTypeForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH3.Text = Format(dSubString_Value, "0.000") & "V"
+                frmActiveForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH3.Text = Format(dSubString_Value, "0.000") & "V"
                 dSubString_Value = (CLng(Val("&H" & Mid(sDataToBeDecoded, 14, 4))) And &HFFFFL) * (20 / (2 ^ 16 - 1))
-                IncomingCallTypeForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH2.Text = Format(dSubString_Value, "0.000") & "V"
+                frmActiveForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH2.Text = Format(dSubString_Value, "0.000") & "V"
                 dSubString_Value = (CLng(Val("&H" & Mid(sDataToBeDecoded, 18, 4))) And &HFFFFL) * (20 / (2 ^ 16 - 1))
-                IncomingCallTypeForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH1.Text = Format(dSubString_Value, "0.000") & "V"
+                frmActiveForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH1.Text = Format(dSubString_Value, "0.000") & "V"
 
 
             Case mod_Convert_FSPStringIntoInteger("FSP063_OnBoard_ADC7606_CH5_CH8")
 
                 dSubString_Value = (CLng(Val("&H" & Mid(sDataToBeDecoded, 6, 4))) And &HFFFFL) * (20 / (2 ^ 16 - 1))
-                IncomingCallTypeForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH8.Text = Format(dSubString_Value, "0.000") & "V"
+                frmActiveForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH8.Text = Format(dSubString_Value, "0.000") & "V"
                 dSubString_Value = (CLng(Val("&H" & Mid(sDataToBeDecoded, 10, 4))) And &HFFFFL) * (20 / (2 ^ 16 - 1))
-                IncomingCallTypeForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH7.Text = Format(dSubString_Value, "0.000") & "V"
+                frmActiveForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH7.Text = Format(dSubString_Value, "0.000") & "V"
                 dSubString_Value = (CLng(Val("&H" & Mid(sDataToBeDecoded, 14, 4))) And &HFFFFL) * (20 / (2 ^ 16 - 1))
-                IncomingCallTypeForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH6.Text = Format(dSubString_Value, "0.000") & "V"
+                frmActiveForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH6.Text = Format(dSubString_Value, "0.000") & "V"
                 dSubString_Value = (CLng(Val("&H" & Mid(sDataToBeDecoded, 18, 4))) And &HFFFFL) * (20 / (2 ^ 16 - 1))
-                IncomingCallTypeForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH5.Text = Format(dSubString_Value, "0.000") & "V"
+                frmActiveForm.lbl_OnCarrierBoard_ADC7606_ActualValue_CH5.Text = Format(dSubString_Value, "0.000") & "V"
 
             Case mod_Convert_FSPStringIntoInteger("FSP064_ADC128S022_CH0_CH3")
                 '12 bit ADC readings
                 dSubString_Value = Val("&H" & Mid(sDataToBeDecoded, 6, 3)) * (3.3 / 2 ^ 12) * 2       '*2 two voltage dividers
                 ' Format uses the current culture, so the decimal separator shown follows the
                 ' Windows regional settings.
-                IncomingCallTypeForm.lbl_ADC128S002_ActualValue_CH0.Text = Format(dSubString_Value, "0.000") & "V"
+                frmActiveForm.lbl_ADC128S002_ActualValue_CH0.Text = Format(dSubString_Value, "0.000") & "V"
                 dSubString_Value = Val("&H" & Mid(sDataToBeDecoded, 10, 3)) * (3.3 / 2 ^ 12) * 2       '*2 two voltage dividers
-                IncomingCallTypeForm.lbl_ADC128S002_ActualValue_CH1.Text = Format(dSubString_Value, "0.000") & "V"
+                frmActiveForm.lbl_ADC128S002_ActualValue_CH1.Text = Format(dSubString_Value, "0.000") & "V"
                 dSubString_Value = Val("&H" & Mid(sDataToBeDecoded, 14, 3)) * (3.3 / 2 ^ 12) * 2       '*2 two voltage dividers
-                IncomingCallTypeForm.lbl_ADC128S002_ActualValue_CH2.Text = Format(dSubString_Value, "0.000") & "V"
+                frmActiveForm.lbl_ADC128S002_ActualValue_CH2.Text = Format(dSubString_Value, "0.000") & "V"
                 dSubString_Value = Val("&H" & Mid(sDataToBeDecoded, 18, 3)) * (3.3 / 2 ^ 12) * 2       '*2 two voltage dividers
-                IncomingCallTypeForm.lbl_ADC128S002_ActualValue_CH3.Text = Format(dSubString_Value, "0.000") & "V"
+                frmActiveForm.lbl_ADC128S002_ActualValue_CH3.Text = Format(dSubString_Value, "0.000") & "V"
 
             Case mod_Convert_FSPStringIntoInteger("FSP065_ADC128S022_CH4_CH7")
                 ' This equals 3.3 / 2 ^ 12 * 2 written as a literal, so CH4 to CH7 scale exactly
@@ -129,13 +129,13 @@ Module mod_USIDecoder_FPGAQuD_7_0
                 ' halves of the same ADC disagree.
                 Dim dConversionFactor As Double = 0.0016113281249999997
                 dSubString_Value = Val("&H" & Mid(sDataToBeDecoded, 6, 3)) * dConversionFactor
-                IncomingCallTypeForm.lbl_ADC128S002_ActualValue_CH4.Text = Format(dSubString_Value, "0.000") & "V"
+                frmActiveForm.lbl_ADC128S002_ActualValue_CH4.Text = Format(dSubString_Value, "0.000") & "V"
                 dSubString_Value = Val("&H" & Mid(sDataToBeDecoded, 10, 3)) * dConversionFactor
-                IncomingCallTypeForm.lbl_ADC128S002_ActualValue_CH5.Text = Format(dSubString_Value, "0.000") & "V"
+                frmActiveForm.lbl_ADC128S002_ActualValue_CH5.Text = Format(dSubString_Value, "0.000") & "V"
                 dSubString_Value = Val("&H" & Mid(sDataToBeDecoded, 14, 3)) * dConversionFactor
-                IncomingCallTypeForm.lbl_ADC128S002_ActualValue_CH6.Text = Format(dSubString_Value, "0.000") & "V"
+                frmActiveForm.lbl_ADC128S002_ActualValue_CH6.Text = Format(dSubString_Value, "0.000") & "V"
                 dSubString_Value = Val("&H" & Mid(sDataToBeDecoded, 18, 3)) * dConversionFactor
-                IncomingCallTypeForm.lbl_ADC128S002_ActualValue_CH7.Text = Format(dSubString_Value, "0.000") & "V"
+                frmActiveForm.lbl_ADC128S002_ActualValue_CH7.Text = Format(dSubString_Value, "0.000") & "V"
 
             Case mod_Convert_FSPStringIntoInteger("FSP067_DataAcquisition_Status")
 
@@ -146,19 +146,19 @@ Module mod_USIDecoder_FPGAQuD_7_0
                 ' screen follows the bit order.
                 sStatus = CStr(mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 5))
                 sStatus = sStatus & mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 4)
-                IncomingCallTypeForm.lbl_FSP067_FIFO_Status.Text = sStatus
+                frmActiveForm.lbl_FSP067_FIFO_Status.Text = sStatus
 
                 sStatus = CStr(mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 3))
                 sStatus = sStatus & mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 2)
                 sStatus = sStatus & mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 1)
                 sStatus = sStatus & mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 0)
-                IncomingCallTypeForm.lbl_FSP067_SDRAM_Status.Text = sStatus
+                frmActiveForm.lbl_FSP067_SDRAM_Status.Text = sStatus
 
                 'Set variables in form
-                IncomingCallTypeForm.FriendClass_sFSP067_DataAcquisition_Status = "&H" & Mid(sDataToBeDecoded, 6, 2)
+                frmActiveForm.FriendClass_sFSP067_DataAcquisition_Status = "&H" & Mid(sDataToBeDecoded, 6, 2)
                 ' The flag is set only after the status string is written, so code waiting on the
                 ' flag reads the new value and not the previous one.
-                IncomingCallTypeForm.FriendClass_bFSP067WaitUntil_DataAcquisition_StatusRead = True
+                frmActiveForm.FriendClass_bFSP067WaitUntil_DataAcquisition_StatusRead = True
 
 
             Case mod_Convert_FSPStringIntoInteger("FSP068_RingBufferData")
@@ -166,30 +166,30 @@ Module mod_USIDecoder_FPGAQuD_7_0
                 ' Up to 4096 characters after the header are taken. A shorter message gives a
                 ' shorter string rather than an error, so the receiver must not assume the full
                 ' length.
-                IncomingCallTypeForm.FriendClass_sFSP068_RingBufferData = Mid(sDataToBeDecoded, 6, 4096)
+                frmActiveForm.FriendClass_sFSP068_RingBufferData = Mid(sDataToBeDecoded, 6, 4096)
                 ' Set after the data string so a waiting reader never sees the flag without the
                 ' matching buffer.
-                IncomingCallTypeForm.FriendClass_bFSP068_RingBufferDataReceived = True
+                frmActiveForm.FriendClass_bFSP068_RingBufferDataReceived = True
 
             Case mod_Convert_FSPStringIntoInteger("FSP070_OnCarrierBoard_DAC1ThrsVal")
                 ' This is a 20-bit code in 5 hex digits, scaled so that &HFFFFF is 5.000 V.
                 ' Example: &H80000 = 524288 gives 2.500 V. FSP071 to FSP073 use the same factor
                 ' and position.
                 dSubString_Value = Val("&H" & Mid(sDataToBeDecoded, 6, 5)) * (5 / (2 ^ 20 - 1))
-                IncomingCallTypeForm.tbo_FSP070_OnCarriereBoard_DAC1ThrsVal.Text = Format(dSubString_Value, "0.000") & "V"
+                frmActiveForm.tbo_FSP070_OnCarriereBoard_DAC1ThrsVal.Text = Format(dSubString_Value, "0.000") & "V"
 
 
             Case mod_Convert_FSPStringIntoInteger("FSP071_OnCarrierBoard_DAC2ThrsVal")
                 dSubString_Value = Val("&H" & Mid(sDataToBeDecoded, 6, 5)) * (5 / (2 ^ 20 - 1))
-                IncomingCallTypeForm.tbo_FSP071__OnCarriereBoard_DAC2ThrsVal.Text = Format(dSubString_Value, "0.000") & "V"
+                frmActiveForm.tbo_FSP071__OnCarriereBoard_DAC2ThrsVal.Text = Format(dSubString_Value, "0.000") & "V"
 
             Case mod_Convert_FSPStringIntoInteger("FSP072_OnCarrierBoard_DAC3ThrsVal")
                 dSubString_Value = Val("&H" & Mid(sDataToBeDecoded, 6, 5)) * (5 / (2 ^ 20 - 1))
-                IncomingCallTypeForm.tbo_FSP072__OnCarriereBoard_DAC3ThrsVal.Text = Format(dSubString_Value, "0.000") & "V"
+                frmActiveForm.tbo_FSP072__OnCarriereBoard_DAC3ThrsVal.Text = Format(dSubString_Value, "0.000") & "V"
 
             Case mod_Convert_FSPStringIntoInteger("FSP073_OnCarrierBoard_DAC4ThrsVal")
                 dSubString_Value = Val("&H" & Mid(sDataToBeDecoded, 6, 5)) * (5 / (2 ^ 20 - 1))
-                IncomingCallTypeForm.tbo_FSP073__OnCarriereBoard_DAC4ThrsVal.Text = Format(dSubString_Value, "0.000") & "V"
+                frmActiveForm.tbo_FSP073__OnCarriereBoard_DAC4ThrsVal.Text = Format(dSubString_Value, "0.000") & "V"
 
             Case mod_Convert_FSPStringIntoInteger("FSP083_Bit0_OnBoardDACThrsConfig")
                 'Do nothing
@@ -199,45 +199,45 @@ Module mod_USIDecoder_FPGAQuD_7_0
                 ' Bits 4 down to 0 drive Pin4 down to Pin0. Each box gets both a colour and a
                 ' Checked state, so the display and the checkbox value always agree.
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 4) = False Then
-                    IncomingCallTypeForm.chk_FSP084_QuD_2_QuA_Pin4.BackColor = Color.LightCoral
+                    frmActiveForm.chk_FSP084_QuD_2_QuA_Pin4.BackColor = Color.LightCoral
                     ' Assigning Checked from code raises CheckedChanged just as a click would, so
                     ' any handler on these boxes also runs when a status message arrives.
-                    IncomingCallTypeForm.chk_FSP084_QuD_2_QuA_Pin4.Checked = False
+                    frmActiveForm.chk_FSP084_QuD_2_QuA_Pin4.Checked = False
                 Else
-                    IncomingCallTypeForm.chk_FSP084_QuD_2_QuA_Pin4.BackColor = Color.LightGreen
-                    IncomingCallTypeForm.chk_FSP084_QuD_2_QuA_Pin4.Checked = True
+                    frmActiveForm.chk_FSP084_QuD_2_QuA_Pin4.BackColor = Color.LightGreen
+                    frmActiveForm.chk_FSP084_QuD_2_QuA_Pin4.Checked = True
                 End If
 
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 3) = False Then
-                    IncomingCallTypeForm.chk_FSP084_QuD_2_QuA_Pin3.BackColor = Color.LightCoral
-                    IncomingCallTypeForm.chk_FSP084_QuD_2_QuA_Pin3.Checked = False
+                    frmActiveForm.chk_FSP084_QuD_2_QuA_Pin3.BackColor = Color.LightCoral
+                    frmActiveForm.chk_FSP084_QuD_2_QuA_Pin3.Checked = False
                 Else
-                    IncomingCallTypeForm.chk_FSP084_QuD_2_QuA_Pin3.BackColor = Color.LightGreen
-                    IncomingCallTypeForm.chk_FSP084_QuD_2_QuA_Pin3.Checked = True
+                    frmActiveForm.chk_FSP084_QuD_2_QuA_Pin3.BackColor = Color.LightGreen
+                    frmActiveForm.chk_FSP084_QuD_2_QuA_Pin3.Checked = True
                 End If
 
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 2) = False Then
-                    IncomingCallTypeForm.chk_FSP084_QuD_2_QuA_Pin2.BackColor = Color.LightCoral
-                    IncomingCallTypeForm.chk_FSP084_QuD_2_QuA_Pin2.Checked = False
+                    frmActiveForm.chk_FSP084_QuD_2_QuA_Pin2.BackColor = Color.LightCoral
+                    frmActiveForm.chk_FSP084_QuD_2_QuA_Pin2.Checked = False
                 Else
-                    IncomingCallTypeForm.chk_FSP084_QuD_2_QuA_Pin2.BackColor = Color.LightGreen
-                    IncomingCallTypeForm.chk_FSP084_QuD_2_QuA_Pin2.Checked = True
+                    frmActiveForm.chk_FSP084_QuD_2_QuA_Pin2.BackColor = Color.LightGreen
+                    frmActiveForm.chk_FSP084_QuD_2_QuA_Pin2.Checked = True
                 End If
 
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 1) = False Then
-                    IncomingCallTypeForm.chk_FSP084_QuD_2_QuA_Pin1.BackColor = Color.LightCoral
-                    IncomingCallTypeForm.chk_FSP084_QuD_2_QuA_Pin1.Checked = False
+                    frmActiveForm.chk_FSP084_QuD_2_QuA_Pin1.BackColor = Color.LightCoral
+                    frmActiveForm.chk_FSP084_QuD_2_QuA_Pin1.Checked = False
                 Else
-                    IncomingCallTypeForm.chk_FSP084_QuD_2_QuA_Pin1.BackColor = Color.LightGreen
-                    IncomingCallTypeForm.chk_FSP084_QuD_2_QuA_Pin1.Checked = True
+                    frmActiveForm.chk_FSP084_QuD_2_QuA_Pin1.BackColor = Color.LightGreen
+                    frmActiveForm.chk_FSP084_QuD_2_QuA_Pin1.Checked = True
                 End If
 
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 0) = False Then
-                    IncomingCallTypeForm.chk_FSP084_QuD_2_QuA_Pin0.BackColor = Color.LightCoral
-                    IncomingCallTypeForm.chk_FSP084_QuD_2_QuA_Pin0.Checked = False
+                    frmActiveForm.chk_FSP084_QuD_2_QuA_Pin0.BackColor = Color.LightCoral
+                    frmActiveForm.chk_FSP084_QuD_2_QuA_Pin0.Checked = False
                 Else
-                    IncomingCallTypeForm.chk_FSP084_QuD_2_QuA_Pin0.BackColor = Color.LightGreen
-                    IncomingCallTypeForm.chk_FSP084_QuD_2_QuA_Pin0.Checked = True
+                    frmActiveForm.chk_FSP084_QuD_2_QuA_Pin0.BackColor = Color.LightGreen
+                    frmActiveForm.chk_FSP084_QuD_2_QuA_Pin0.Checked = True
                 End If
 
             Case mod_Convert_FSPStringIntoInteger("FSP085_QuA_2_QuD_Pins")
@@ -245,143 +245,143 @@ Module mod_USIDecoder_FPGAQuD_7_0
                 ' These are labels, so only the colour shows the state; bits 7 down to 0 map to
                 ' Pin7 down to Pin0.
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 7) = False Then
-                    IncomingCallTypeForm.lbl_FSP085_QuA_2_QuD_Pin7.BackColor = Color.LightCoral
+                    frmActiveForm.lbl_FSP085_QuA_2_QuD_Pin7.BackColor = Color.LightCoral
                 Else
-                    IncomingCallTypeForm.lbl_FSP085_QuA_2_QuD_Pin7.BackColor = Color.LightGreen
+                    frmActiveForm.lbl_FSP085_QuA_2_QuD_Pin7.BackColor = Color.LightGreen
                 End If
 
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 6) = False Then
-                    IncomingCallTypeForm.lbl_FSP085_QuA_2_QuD_Pin6.BackColor = Color.LightCoral
+                    frmActiveForm.lbl_FSP085_QuA_2_QuD_Pin6.BackColor = Color.LightCoral
                 Else
-                    IncomingCallTypeForm.lbl_FSP085_QuA_2_QuD_Pin6.BackColor = Color.LightGreen
+                    frmActiveForm.lbl_FSP085_QuA_2_QuD_Pin6.BackColor = Color.LightGreen
                 End If
 
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 5) = False Then
-                    IncomingCallTypeForm.lbl_FSP085_QuA_2_QuD_Pin5.BackColor = Color.LightCoral
+                    frmActiveForm.lbl_FSP085_QuA_2_QuD_Pin5.BackColor = Color.LightCoral
                 Else
-                    IncomingCallTypeForm.lbl_FSP085_QuA_2_QuD_Pin5.BackColor = Color.LightGreen
+                    frmActiveForm.lbl_FSP085_QuA_2_QuD_Pin5.BackColor = Color.LightGreen
                 End If
 
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 4) = False Then
-                    IncomingCallTypeForm.lbl_FSP085_QuA_2_QuD_Pin4.BackColor = Color.LightCoral
+                    frmActiveForm.lbl_FSP085_QuA_2_QuD_Pin4.BackColor = Color.LightCoral
                 Else
-                    IncomingCallTypeForm.lbl_FSP085_QuA_2_QuD_Pin4.BackColor = Color.LightGreen
+                    frmActiveForm.lbl_FSP085_QuA_2_QuD_Pin4.BackColor = Color.LightGreen
                 End If
 
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 3) = False Then
-                    IncomingCallTypeForm.lbl_FSP085_QuA_2_QuD_Pin3.BackColor = Color.LightCoral
+                    frmActiveForm.lbl_FSP085_QuA_2_QuD_Pin3.BackColor = Color.LightCoral
                 Else
-                    IncomingCallTypeForm.lbl_FSP085_QuA_2_QuD_Pin3.BackColor = Color.LightGreen
+                    frmActiveForm.lbl_FSP085_QuA_2_QuD_Pin3.BackColor = Color.LightGreen
                 End If
 
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 2) = False Then
-                    IncomingCallTypeForm.lbl_FSP085_QuA_2_QuD_Pin2.BackColor = Color.LightCoral
+                    frmActiveForm.lbl_FSP085_QuA_2_QuD_Pin2.BackColor = Color.LightCoral
                 Else
-                    IncomingCallTypeForm.lbl_FSP085_QuA_2_QuD_Pin2.BackColor = Color.LightGreen
+                    frmActiveForm.lbl_FSP085_QuA_2_QuD_Pin2.BackColor = Color.LightGreen
                 End If
 
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 1) = False Then
-                    IncomingCallTypeForm.lbl_FSP085_QuA_2_QuD_Pin1.BackColor = Color.LightCoral
+                    frmActiveForm.lbl_FSP085_QuA_2_QuD_Pin1.BackColor = Color.LightCoral
                 Else
-                    IncomingCallTypeForm.lbl_FSP085_QuA_2_QuD_Pin1.BackColor = Color.LightGreen
+                    frmActiveForm.lbl_FSP085_QuA_2_QuD_Pin1.BackColor = Color.LightGreen
                 End If
 
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 0) = False Then
-                    IncomingCallTypeForm.lbl_FSP085_QuA_2_QuD_Pin0.BackColor = Color.LightCoral
+                    frmActiveForm.lbl_FSP085_QuA_2_QuD_Pin0.BackColor = Color.LightCoral
                 Else
-                    IncomingCallTypeForm.lbl_FSP085_QuA_2_QuD_Pin0.BackColor = Color.LightGreen
+                    frmActiveForm.lbl_FSP085_QuA_2_QuD_Pin0.BackColor = Color.LightGreen
                 End If
 
             Case mod_Convert_FSPStringIntoInteger("FSP087_OnExternalBoard_DAC_Switches")
 
                 ' Bit n maps to Switch n+1, so bit 0 drives Switch1. Bits above 2 are not read.
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 2) = False Then
-                    IncomingCallTypeForm.lbl_FSP087_OnExternalBoard_DAC_Switch3.BackColor = Color.LightCoral
+                    frmActiveForm.lbl_FSP087_OnExternalBoard_DAC_Switch3.BackColor = Color.LightCoral
                 Else
-                    IncomingCallTypeForm.lbl_FSP087_OnExternalBoard_DAC_Switch3.BackColor = Color.LightGreen
+                    frmActiveForm.lbl_FSP087_OnExternalBoard_DAC_Switch3.BackColor = Color.LightGreen
                 End If
 
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 1) = False Then
-                    IncomingCallTypeForm.lbl_FSP087_OnExternalBoard_DAC_Switch2.BackColor = Color.LightCoral
+                    frmActiveForm.lbl_FSP087_OnExternalBoard_DAC_Switch2.BackColor = Color.LightCoral
                 Else
-                    IncomingCallTypeForm.lbl_FSP087_OnExternalBoard_DAC_Switch2.BackColor = Color.LightGreen
+                    frmActiveForm.lbl_FSP087_OnExternalBoard_DAC_Switch2.BackColor = Color.LightGreen
                 End If
 
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 0) = False Then
-                    IncomingCallTypeForm.lbl_FSP087_OnExternalBoard_DAC_Switch1.BackColor = Color.LightCoral
+                    frmActiveForm.lbl_FSP087_OnExternalBoard_DAC_Switch1.BackColor = Color.LightCoral
                 Else
-                    IncomingCallTypeForm.lbl_FSP087_OnExternalBoard_DAC_Switch1.BackColor = Color.LightGreen
+                    frmActiveForm.lbl_FSP087_OnExternalBoard_DAC_Switch1.BackColor = Color.LightGreen
                 End If
 
             Case mod_Convert_FSPStringIntoInteger("FSP088_OnExternalBoard_DAC_Outputs")
 
                 ' Bit n maps to output channel n+1, so bit 7 drives CH8 and bit 0 drives CH1.
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 7) = False Then
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH8.BackColor = Color.LightCoral
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH8.Checked = False
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH8.BackColor = Color.LightCoral
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH8.Checked = False
                 Else
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH8.BackColor = Color.LightGreen
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH8.Checked = True
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH8.BackColor = Color.LightGreen
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH8.Checked = True
                 End If
 
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 6) = False Then
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH7.BackColor = Color.LightCoral
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH7.Checked = False
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH7.BackColor = Color.LightCoral
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH7.Checked = False
                 Else
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH7.BackColor = Color.LightGreen
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH7.Checked = True
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH7.BackColor = Color.LightGreen
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH7.Checked = True
                 End If
 
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 5) = False Then
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH6.BackColor = Color.LightCoral
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH6.Checked = False
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH6.BackColor = Color.LightCoral
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH6.Checked = False
                 Else
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH6.BackColor = Color.LightGreen
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH6.Checked = True
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH6.BackColor = Color.LightGreen
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH6.Checked = True
                 End If
 
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 4) = False Then
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH5.BackColor = Color.LightCoral
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH5.Checked = False
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH5.BackColor = Color.LightCoral
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH5.Checked = False
                 Else
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH5.BackColor = Color.LightGreen
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH5.Checked = True
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH5.BackColor = Color.LightGreen
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH5.Checked = True
                 End If
 
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 3) = False Then
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH4.BackColor = Color.LightCoral
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH4.Checked = False
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH4.BackColor = Color.LightCoral
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH4.Checked = False
                 Else
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH4.BackColor = Color.LightGreen
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH4.Checked = True
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH4.BackColor = Color.LightGreen
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH4.Checked = True
                 End If
 
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 2) = False Then
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH3.BackColor = Color.LightCoral
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH3.Checked = False
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH3.BackColor = Color.LightCoral
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH3.Checked = False
                 Else
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH3.BackColor = Color.LightGreen
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH3.Checked = True
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH3.BackColor = Color.LightGreen
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH3.Checked = True
                 End If
 
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 1) = False Then
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH2.BackColor = Color.LightCoral
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH2.Checked = False
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH2.BackColor = Color.LightCoral
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH2.Checked = False
                 Else
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH2.BackColor = Color.LightGreen
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH2.Checked = True
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH2.BackColor = Color.LightGreen
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH2.Checked = True
                 End If
 
                 If mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 2)), 0) = False Then
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH1.BackColor = Color.LightCoral
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH1.Checked = False
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH1.BackColor = Color.LightCoral
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH1.Checked = False
                 Else
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH1.BackColor = Color.LightGreen
-                    IncomingCallTypeForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH1.Checked = True
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH1.BackColor = Color.LightGreen
+                    frmActiveForm.chk_FSP088_OnExternalBoard_DAC_Outputs_CH1.Checked = True
                 End If
 
                 ' Initializing done
-                IncomingCallTypeForm.FriendClass_bImStillInitializing = False
+                frmActiveForm.FriendClass_bImStillInitializing = False
 
         End Select
     End Sub

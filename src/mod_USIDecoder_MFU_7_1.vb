@@ -558,7 +558,7 @@ Module mod_USIDecoder_MFU_7_1
                 Case FSPStringIntoInteger("FSP121_Controller_Status_Bits")
                     ' Status flags sit in characters 8, 9 and 10, one nibble each. The bit numbers
                     ' below refer to the bit inside that nibble.
-                    Dim CurrentControllerFriendGlobals As Color
+                    Dim cControllerLockColor As Color
                     '      7                               External Reset                       out of old Bit3
                     'lbl_ControllerLockSpecial01
                     ' 6                                     OverCurrent 4 Load 0                 out of old Bit3 
@@ -595,17 +595,17 @@ Module mod_USIDecoder_MFU_7_1
                         Case form.TabControllerConfiguration.Name
                             ' One bit (character 10, bit 3) colours the lock label and all the
                             ' listed lock labels together.
-                            CurrentControllerFriendGlobals = ChooseColorDependantOnBooleanValue(CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 10, 1)), 3), Color.LimeGreen, ProjectWideConstants.cColorLightCoral)
+                            cControllerLockColor = ChooseColorDependantOnBooleanValue(CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 10, 1)), 3), Color.LimeGreen, ProjectWideConstants.cColorLightCoral)
 
-                            form.lbl_ControllerLock01.BackColor = CurrentControllerFriendGlobals
-                            form.lbl_ControllerLock02.BackColor = CurrentControllerFriendGlobals
-                            form.lbl_ControllerLock03.BackColor = CurrentControllerFriendGlobals
-                            form.lbl_ControllerLock04.BackColor = CurrentControllerFriendGlobals
-                            form.lbl_ControllerLock05.BackColor = CurrentControllerFriendGlobals
-                            form.lbl_ControllerLock07.BackColor = CurrentControllerFriendGlobals
-                            form.lbl_ControllerLock08.BackColor = CurrentControllerFriendGlobals
+                            form.lbl_ControllerLock01.BackColor = cControllerLockColor
+                            form.lbl_ControllerLock02.BackColor = cControllerLockColor
+                            form.lbl_ControllerLock03.BackColor = cControllerLockColor
+                            form.lbl_ControllerLock04.BackColor = cControllerLockColor
+                            form.lbl_ControllerLock05.BackColor = cControllerLockColor
+                            form.lbl_ControllerLock07.BackColor = cControllerLockColor
+                            form.lbl_ControllerLock08.BackColor = cControllerLockColor
 
-                            form.lbl_ControllerConfiguration_ControllerLock.BackColor = CurrentControllerFriendGlobals
+                            form.lbl_ControllerConfiguration_ControllerLock.BackColor = cControllerLockColor
 
                             If CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 8, 1)), 3) = True Then
                                 form.DegaussTreshholdComparatorControl.piControlFrameColorForLiveView = ProjectWideConstants.eFrameColor.cActiveGreen

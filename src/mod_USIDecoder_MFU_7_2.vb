@@ -35,10 +35,10 @@ Module mod_USIDecoder_MFU_7_2
 #End Region 'Variables
         ' CType throws InvalidCastException if the selected form is of another type. Nothing
         ' passes through and is handled below.
-        Dim objX As frm_MFU_7_2 = CType(mod_Functions.mod_Functions_FormSelect(iUSINr, iModuleNr), frm_MFU_7_2)
+        Dim frmMFU As frm_MFU_7_2 = CType(mod_Functions.mod_Functions_FormSelect(iUSINr, iModuleNr), frm_MFU_7_2)
 
         ' With no form, nothing is decoded and the data-logger channels are not refreshed.
-        If IsNothing(objX) = False Then
+        If IsNothing(frmMFU) = False Then
             ' The Case expressions are evaluated in order until one matches, so a later FSP costs
             ' more name lookups. If two names resolved to the same number, only the first Case
             ' would run.
@@ -54,24 +54,24 @@ Module mod_USIDecoder_MFU_7_2
                     ' from it.
                     ulTemp01 = CULng("&H" & Mid(sDataToBeDecoded, 6, 6))
                     If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulTemp01, 20) = True Then
-                        objX.lbl_ControllerConfiguration_ControllerLock.Text = "Controller enabled"
+                        frmMFU.lbl_ControllerConfiguration_ControllerLock.Text = "Controller enabled"
                     Else
-                        objX.lbl_ControllerConfiguration_ControllerLock.Text = "Controller locked"
+                        frmMFU.lbl_ControllerConfiguration_ControllerLock.Text = "Controller locked"
                     End If
                     ' Remote operation shows the remote set-value label and hides the two local
                     ' ones. Local operation does the reverse, so exactly one group is visible.
                     If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulTemp01, 21) = True Then
-                        objX.lbl_ControllerConfigurationRemoteLocalPSUStatus.BackColor = mod_Constants.ProjectWideConstants.cColorLightGreen
-                        objX.lbl_ControllerConfigurationRemoteLocalPSUStatus.Text = "Remote operation"
-                        objX.lbl_LocalSetValue_1.Visible = False
-                        objX.lbl_LocalSetValue_2.Visible = False
-                        objX.lbl_RemoteSetValue.Visible = True
+                        frmMFU.lbl_ControllerConfigurationRemoteLocalPSUStatus.BackColor = mod_Constants.ProjectWideConstants.cColorLightGreen
+                        frmMFU.lbl_ControllerConfigurationRemoteLocalPSUStatus.Text = "Remote operation"
+                        frmMFU.lbl_LocalSetValue_1.Visible = False
+                        frmMFU.lbl_LocalSetValue_2.Visible = False
+                        frmMFU.lbl_RemoteSetValue.Visible = True
                     Else
-                        objX.lbl_ControllerConfigurationRemoteLocalPSUStatus.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
-                        objX.lbl_ControllerConfigurationRemoteLocalPSUStatus.Text = "Local operation"
-                        objX.lbl_LocalSetValue_1.Visible = True
-                        objX.lbl_LocalSetValue_2.Visible = True
-                        objX.lbl_RemoteSetValue.Visible = False
+                        frmMFU.lbl_ControllerConfigurationRemoteLocalPSUStatus.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+                        frmMFU.lbl_ControllerConfigurationRemoteLocalPSUStatus.Text = "Local operation"
+                        frmMFU.lbl_LocalSetValue_1.Visible = True
+                        frmMFU.lbl_LocalSetValue_2.Visible = True
+                        frmMFU.lbl_RemoteSetValue.Visible = False
                     End If
 
                 ' The actual values go only to global variables. No form control is touched here.
@@ -90,19 +90,19 @@ Module mod_USIDecoder_MFU_7_2
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP030_SetValue_A"))
 
                     ' The set values are shown with two decimals.
-                    objX.tbo_ControllerSetValueA.Text = Format(mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00"))), "0.00")
+                    frmMFU.tbo_ControllerSetValueA.Text = Format(mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00"))), "0.00")
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP031_SetValue_B"))
 
-                    objX.tbo_ControllerSetValueB.Text = Format(mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00"))), "0.00")
+                    frmMFU.tbo_ControllerSetValueB.Text = Format(mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00"))), "0.00")
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP032_SetValue_C"))
 
-                    objX.tbo_ControllerSetValueC.Text = Format(mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00"))), "0.00")
+                    frmMFU.tbo_ControllerSetValueC.Text = Format(mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00"))), "0.00")
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP033_SetValue_D"))
 
-                    objX.tbo_ControllerSetValueD.Text = Format(mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00"))), "0.00")
+                    frmMFU.tbo_ControllerSetValueD.Text = Format(mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00"))), "0.00")
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP050_SupplyMonitoring"))
 
@@ -111,125 +111,125 @@ Module mod_USIDecoder_MFU_7_2
                     ' 1.091 V, and times 11 that is about 12.0 V. From position 6 the fields are
                     ' -12 V, PAD1, +12 V, PAD2, 5.0 V, 3.3 V, 2.5 V and 1.2 V, each 4 characters
                     ' long.
-                    objX.FriendClass_dModuleAnalogPowerNeg12_0V = Val("&H" & Mid(sDataToBeDecoded, 6, 4)) * (1.25 / CDbl(2 ^ 12)) * CDbl(11)
-                    objX.FriendClass_dModulePowerPad1 = Val("&H" & Mid(sDataToBeDecoded, 10, 4)) * (1.25 / CDbl(2 ^ 12))
-                    objX.FriendClass_dModuleAnalogPowerPos12_0V = Val("&H" & Mid(sDataToBeDecoded, 14, 4)) * (1.25 / CDbl(2 ^ 12)) * CDbl(11)
-                    objX.FriendClass_dModulePowerPad2 = Val("&H" & Mid(sDataToBeDecoded, 18, 4)) * (1.25 / CDbl(2 ^ 12))
-                    objX.FriendClass_dModuleDigitalPowerPos5_0V = Val("&H" & Mid(sDataToBeDecoded, 22, 4)) * (1.25 / CDbl(2 ^ 12))
-                    objX.FriendClass_dModuleDigitalPowerPos3_3V = Val("&H" & Mid(sDataToBeDecoded, 26, 4)) * (1.25 / CDbl(2 ^ 12))
-                    objX.FriendClass_dModuleDigitalPowerPos2_5V = Val("&H" & Mid(sDataToBeDecoded, 30, 4)) * (1.25 / CDbl(2 ^ 12))
-                    objX.FriendClass_dModuleDigitalPowerPos1_2V = Val("&H" & Mid(sDataToBeDecoded, 34, 4)) * (1.25 / CDbl(2 ^ 12))
+                    frmMFU.FriendClass_dModuleAnalogPowerNeg12_0V = Val("&H" & Mid(sDataToBeDecoded, 6, 4)) * (1.25 / 2 ^ 12) * CDbl(11)
+                    frmMFU.FriendClass_dModulePowerPad1 = Val("&H" & Mid(sDataToBeDecoded, 10, 4)) * (1.25 / 2 ^ 12)
+                    frmMFU.FriendClass_dModuleAnalogPowerPos12_0V = Val("&H" & Mid(sDataToBeDecoded, 14, 4)) * (1.25 / 2 ^ 12) * CDbl(11)
+                    frmMFU.FriendClass_dModulePowerPad2 = Val("&H" & Mid(sDataToBeDecoded, 18, 4)) * (1.25 / 2 ^ 12)
+                    frmMFU.FriendClass_dModuleDigitalPowerPos5_0V = Val("&H" & Mid(sDataToBeDecoded, 22, 4)) * (1.25 / 2 ^ 12)
+                    frmMFU.FriendClass_dModuleDigitalPowerPos3_3V = Val("&H" & Mid(sDataToBeDecoded, 26, 4)) * (1.25 / 2 ^ 12)
+                    frmMFU.FriendClass_dModuleDigitalPowerPos2_5V = Val("&H" & Mid(sDataToBeDecoded, 30, 4)) * (1.25 / 2 ^ 12)
+                    frmMFU.FriendClass_dModuleDigitalPowerPos1_2V = Val("&H" & Mid(sDataToBeDecoded, 34, 4)) * (1.25 / 2 ^ 12)
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP053_ModuleTemperatures"))
 
                     ' Each temperature is one raw byte, at positions 8, 10 and 12, stored without
                     ' scaling. Positions 6 and 7 are skipped.
-                    objX.FriendClass_dEnvirementTemperatureValue = Val("&H" & Mid(sDataToBeDecoded, 8, 2))
-                    objX.FriendClass_dDCDCConverterTemperatureValue = Val("&H" & Mid(sDataToBeDecoded, 10, 2))
-                    objX.FriendClass_dRegulatorTemperatureValue = Val("&H" & Mid(sDataToBeDecoded, 12, 2))
+                    frmMFU.FriendClass_dEnvirementTemperatureValue = Val("&H" & Mid(sDataToBeDecoded, 8, 2))
+                    frmMFU.FriendClass_dDCDCConverterTemperatureValue = Val("&H" & Mid(sDataToBeDecoded, 10, 2))
+                    frmMFU.FriendClass_dRegulatorTemperatureValue = Val("&H" & Mid(sDataToBeDecoded, 12, 2))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP060_SlopeLimiter"))
 
                     ' The nibble at position 7 holds bit 0 lock, bit 1 current-equal inactive, bit
                     ' 2 expert mode and bit 3 the unit of ramp A.
-                    objX.SlopeLimiterControl.pbCurrentEqualSignalInactive = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 1)
-                    objX.SlopeLimiterControl.pbLockValue = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 0)
+                    frmMFU.SlopeLimiterControl.pbCurrentEqualSignalInactive = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 1)
+                    frmMFU.SlopeLimiterControl.pbLockValue = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 0)
                     ' The threshold fields are 4 hex digits padded with "0000", so their 16 bits
                     ' fill the upper half of the 32-bit value. Example: "1234" becomes &H12340000.
                     ' They appear in the reply in the order D, C, B, A.
-                    objX.SlopeLimiterControl.pdThreshold_D = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 8, 4) & "0000")))
-                    objX.SlopeLimiterControl.pdThreshold_C = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 4) & "0000")))
-                    objX.SlopeLimiterControl.pdThreshold_B = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 16, 4) & "0000")))
-                    objX.SlopeLimiterControl.pdThreshold_A = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 20, 4) & "0000")))
+                    frmMFU.SlopeLimiterControl.pdThreshold_D = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 8, 4) & "0000")))
+                    frmMFU.SlopeLimiterControl.pdThreshold_C = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 4) & "0000")))
+                    frmMFU.SlopeLimiterControl.pdThreshold_B = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 16, 4) & "0000")))
+                    frmMFU.SlopeLimiterControl.pdThreshold_A = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 20, 4) & "0000")))
 
                     Dim ulHelp As Integer = CInt(CULng("&H" & Mid(sDataToBeDecoded, 6, 4)))
 
-                    objX.SlopeLimiterControl.pbchk_ExpertMode = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 2)
+                    frmMFU.SlopeLimiterControl.pbchk_ExpertMode = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 2)
 
                     ' Bit 2 of the nibble at position 7 selects the layout. When it is clear, only
                     ' ramp A is read (positions 48 to 53). E then copies A, and B to D are forced
                     ' to 0 together with their units.
                     If (mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 2) = False) Then
-                        objX.SlopeLimiterControl.pdRampRiseTime_D = 0
-                        objX.SlopeLimiterControl.piRiseTimeUnit_D = 0
-                        objX.SlopeLimiterControl.pdRampRiseTime_C = 0
-                        objX.SlopeLimiterControl.piRiseTimeUnit_C = 0
-                        objX.SlopeLimiterControl.pdRampRiseTime_B = 0
-                        objX.SlopeLimiterControl.piRiseTimeUnit_B = 0
+                        frmMFU.SlopeLimiterControl.pdRampRiseTime_D = 0
+                        frmMFU.SlopeLimiterControl.piRiseTimeUnit_D = 0
+                        frmMFU.SlopeLimiterControl.pdRampRiseTime_C = 0
+                        frmMFU.SlopeLimiterControl.piRiseTimeUnit_C = 0
+                        frmMFU.SlopeLimiterControl.pdRampRiseTime_B = 0
+                        frmMFU.SlopeLimiterControl.piRiseTimeUnit_B = 0
 
-                        objX.SlopeLimiterControl.pdRampRiseTime_A = CalcRampTimeParameters(CInt("&H" & Mid(sDataToBeDecoded, 48, 6)), mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 3))
+                        frmMFU.SlopeLimiterControl.pdRampRiseTime_A = CalcRampTimeParameters(CInt("&H" & Mid(sDataToBeDecoded, 48, 6)), mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 3))
 
-                        objX.SlopeLimiterControl.pdRampRiseTime_E = objX.SlopeLimiterControl.pdRampRiseTime_A
+                        frmMFU.SlopeLimiterControl.pdRampRiseTime_E = frmMFU.SlopeLimiterControl.pdRampRiseTime_A
 
 
                         If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 3) = True Then
-                            objX.SlopeLimiterControl.piRiseTimeUnit_A = 1
+                            frmMFU.SlopeLimiterControl.piRiseTimeUnit_A = 1
                         Else
-                            objX.SlopeLimiterControl.piRiseTimeUnit_A = 0
+                            frmMFU.SlopeLimiterControl.piRiseTimeUnit_A = 0
                         End If
-                        objX.SlopeLimiterControl.piRiseTimeUnit_E = objX.SlopeLimiterControl.piRiseTimeUnit_A
+                        frmMFU.SlopeLimiterControl.piRiseTimeUnit_E = frmMFU.SlopeLimiterControl.piRiseTimeUnit_A
 
                     Else
                         ' In expert mode each ramp is six hex digits: E at 24, D at 30, C at 36, B
                         ' at 42 and A at 48. The unit bits for E, D, C and B are bits 3, 2, 1 and
                         ' 0 of the nibble at position 6. A's unit is bit 3 of the nibble at
                         ' position 7 in both layouts.
-                        objX.SlopeLimiterControl.pdRampRiseTime_E = CalcRampTimeParameters(CInt("&H" & Mid(sDataToBeDecoded, 24, 6)), mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 1)), 3))
+                        frmMFU.SlopeLimiterControl.pdRampRiseTime_E = CalcRampTimeParameters(CInt("&H" & Mid(sDataToBeDecoded, 24, 6)), mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 1)), 3))
 
                         If (mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 1)), 3) = True) Then
-                            objX.SlopeLimiterControl.piRiseTimeUnit_E = 1
+                            frmMFU.SlopeLimiterControl.piRiseTimeUnit_E = 1
                         Else
-                            objX.SlopeLimiterControl.piRiseTimeUnit_E = 0
+                            frmMFU.SlopeLimiterControl.piRiseTimeUnit_E = 0
                         End If
 
 
                         ' The extra leading zero in "&H0" leaves the value unchanged.
-                        objX.SlopeLimiterControl.pdRampRiseTime_D = CalcRampTimeParameters(CInt("&H0" & Mid(sDataToBeDecoded, 30, 6)), mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 1)), 2))
+                        frmMFU.SlopeLimiterControl.pdRampRiseTime_D = CalcRampTimeParameters(CInt("&H0" & Mid(sDataToBeDecoded, 30, 6)), mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 1)), 2))
 
 
                         If (mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 1)), 2) = True) Then
-                            objX.SlopeLimiterControl.piRiseTimeUnit_D = 1
+                            frmMFU.SlopeLimiterControl.piRiseTimeUnit_D = 1
                         Else
-                            objX.SlopeLimiterControl.piRiseTimeUnit_D = 0
+                            frmMFU.SlopeLimiterControl.piRiseTimeUnit_D = 0
                         End If
-                        objX.SlopeLimiterControl.pdRampRiseTime_C = CalcRampTimeParameters(CInt("&H" & Mid(sDataToBeDecoded, 36, 6)), mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 1)), 1))
+                        frmMFU.SlopeLimiterControl.pdRampRiseTime_C = CalcRampTimeParameters(CInt("&H" & Mid(sDataToBeDecoded, 36, 6)), mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 1)), 1))
 
 
                         If (mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 1)), 1) = True) Then
-                            objX.SlopeLimiterControl.piRiseTimeUnit_C = 1
+                            frmMFU.SlopeLimiterControl.piRiseTimeUnit_C = 1
                         Else
-                            objX.SlopeLimiterControl.piRiseTimeUnit_C = 0
+                            frmMFU.SlopeLimiterControl.piRiseTimeUnit_C = 0
                         End If
-                        objX.SlopeLimiterControl.pdRampRiseTime_B = CalcRampTimeParameters(CInt("&H" & Mid(sDataToBeDecoded, 42, 6)), mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 1)), 0))
+                        frmMFU.SlopeLimiterControl.pdRampRiseTime_B = CalcRampTimeParameters(CInt("&H" & Mid(sDataToBeDecoded, 42, 6)), mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 1)), 0))
 
 
                         ' CInt(True) is -1 in Visual Basic, so the negation gives 1 and this test
                         ' is true exactly when the bit is set.
                         If (-CInt(mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 6, 1)), 0)) <> 0) Then
-                            objX.SlopeLimiterControl.piRiseTimeUnit_B = 1
+                            frmMFU.SlopeLimiterControl.piRiseTimeUnit_B = 1
                         Else
-                            objX.SlopeLimiterControl.piRiseTimeUnit_B = 0
+                            frmMFU.SlopeLimiterControl.piRiseTimeUnit_B = 0
                         End If
-                        objX.SlopeLimiterControl.pdRampRiseTime_A = CalcRampTimeParameters(CInt("&H" & Mid(sDataToBeDecoded, 48, 6)), mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 3))
+                        frmMFU.SlopeLimiterControl.pdRampRiseTime_A = CalcRampTimeParameters(CInt("&H" & Mid(sDataToBeDecoded, 48, 6)), mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 3))
 
                         If (-CInt(mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 3)) <> 0) Then
-                            objX.SlopeLimiterControl.piRiseTimeUnit_A = 1
+                            frmMFU.SlopeLimiterControl.piRiseTimeUnit_A = 1
                         Else
-                            objX.SlopeLimiterControl.piRiseTimeUnit_A = 0
+                            frmMFU.SlopeLimiterControl.piRiseTimeUnit_A = 0
                         End If
                     End If
                     ' These limits are read after both branches, so positions 54 to 65 are decoded
                     ' in either layout.
-                    objX.SlopeLimiterControl.pdUoMaxValue = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 54, 6) & "00")))
-                    objX.SlopeLimiterControl.pdUoMinValue = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 60, 6) & "00")))
+                    frmMFU.SlopeLimiterControl.pdUoMaxValue = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 54, 6) & "00")))
+                    frmMFU.SlopeLimiterControl.pdUoMinValue = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 60, 6) & "00")))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP061_DifferenceCalculatorMultiplier"))
 
                     ' The multiplier fields run in reverse order: control 3 at position 6, control
                     ' 2 at 10 and control 1 at 14, four hex digits each.
-                    objX.DifferenceMultiplierControl1.piMultiplierSelectedValue = CInt(Val("&H" & Mid(sDataToBeDecoded, 14, 4)))
-                    objX.DifferenceMultiplierControl2.piMultiplierSelectedValue = CInt(Val("&H" & Mid(sDataToBeDecoded, 10, 4)))
-                    objX.DifferenceMultiplierControl3.piMultiplierSelectedValue = CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 4)))
+                    frmMFU.DifferenceMultiplierControl1.piMultiplierSelectedValue = CInt(Val("&H" & Mid(sDataToBeDecoded, 14, 4)))
+                    frmMFU.DifferenceMultiplierControl2.piMultiplierSelectedValue = CInt(Val("&H" & Mid(sDataToBeDecoded, 10, 4)))
+                    frmMFU.DifferenceMultiplierControl3.piMultiplierSelectedValue = CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 4)))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP063_MSP"))
 
@@ -238,346 +238,346 @@ Module mod_USIDecoder_MFU_7_2
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP064_USIxHS_Multiplexer"))
 
                     '53Bit code
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.USIWordSelectorMuxControl6.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 6, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.USIWordSelectorMuxControl6.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 6, 1))
                     ' The word-selector muxes run from 6 at position 6 down to 1 at position 11.
                     ' Each index is one hex digit, so it ranges from 0 to 15.
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.USIWordSelectorMuxControl5.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 7, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.USIWordSelectorMuxControl4.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 8, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.USIWordSelectorMuxControl3.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 9, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.USIWordSelectorMuxControl2.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 10, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.USIWordSelectorMuxControl1.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 11, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.USIWordSelectorMuxControl5.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 7, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.USIWordSelectorMuxControl4.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 8, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.USIWordSelectorMuxControl3.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 9, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.USIWordSelectorMuxControl2.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 10, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.USIWordSelectorMuxControl1.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 11, 1))
 
                     ' The system muxes run from 10 down to 1 at positions 12 to 21.
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.USIToSystemMuxControl10.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 12, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.USIToSystemMuxControl09.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 13, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.USIToSystemMuxControl08.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 14, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.USIToSystemMuxControl07.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 15, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.USIToSystemMuxControl06.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 16, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.USIToSystemMuxControl05.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 17, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.USIToSystemMuxControl04.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 18, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.USIToSystemMuxControl03.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 19, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.USIToSystemMuxControl02.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 20, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.USIToSystemMuxControl01.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 21, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.USIToSystemMuxControl10.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 12, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.USIToSystemMuxControl09.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 13, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.USIToSystemMuxControl08.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 14, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.USIToSystemMuxControl07.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 15, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.USIToSystemMuxControl06.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 16, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.USIToSystemMuxControl05.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 17, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.USIToSystemMuxControl04.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 18, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.USIToSystemMuxControl03.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 19, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.USIToSystemMuxControl02.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 20, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.USIToSystemMuxControl01.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 21, 1))
 
                     ' The data muxes run from 10 down to 1 at positions 22 to 31, which are the
                     ' last characters this reply uses.
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.DataToUSIMuxControl10.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 22, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.DataToUSIMuxControl09.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 23, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.DataToUSIMuxControl08.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 24, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.DataToUSIMuxControl07.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 25, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.DataToUSIMuxControl06.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 26, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.DataToUSIMuxControl05.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 27, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.DataToUSIMuxControl04.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 28, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.DataToUSIMuxControl03.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 29, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.DataToUSIMuxControl02.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 30, 1))
-                    objX.UserControl_MFUUSIHighSpeedConfiguration.DataToUSIMuxControl01.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 31, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.DataToUSIMuxControl10.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 22, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.DataToUSIMuxControl09.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 23, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.DataToUSIMuxControl08.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 24, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.DataToUSIMuxControl07.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 25, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.DataToUSIMuxControl06.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 26, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.DataToUSIMuxControl05.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 27, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.DataToUSIMuxControl04.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 28, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.DataToUSIMuxControl03.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 29, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.DataToUSIMuxControl02.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 30, 1))
+                    frmMFU.UserControl_MFUUSIHighSpeedConfiguration.DataToUSIMuxControl01.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 31, 1))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP065_FrontLemoMultiplexer"))
 
                     ' Only the nibbles at positions 7 and 9 are read. Positions 6 and 8 are
                     ' skipped.
-                    objX.UserControl_MFUConfigurationDiagnosis.MuxControlTriggerOUT2.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 7, 1))
-                    objX.UserControl_MFUConfigurationDiagnosis.MuxControlTriggerOUT1.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 9, 1))
+                    frmMFU.UserControl_MFUConfigurationDiagnosis.MuxControlTriggerOUT2.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 7, 1))
+                    frmMFU.UserControl_MFUConfigurationDiagnosis.MuxControlTriggerOUT1.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 9, 1))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP070_Controller_InputSourceSelectionMultiplexer"))
 
                     ' Bits 0 to 3 of the nibble at position 7 are the invert flags. The mux
                     ' indexes follow in a different order, from ActualValue2 at 8 to SetValue1 at
                     ' 11.
-                    objX.MuxControlSetValue1.pbInvertedOutput = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 0)
-                    objX.MuxControlActualValue1.pbInvertedOutput = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 1)
-                    objX.MuxControlSetValue2.pbInvertedOutput = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 2)
-                    objX.MuxControlActualValue2.pbInvertedOutput = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 3)
+                    frmMFU.MuxControlSetValue1.pbInvertedOutput = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 0)
+                    frmMFU.MuxControlActualValue1.pbInvertedOutput = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 1)
+                    frmMFU.MuxControlSetValue2.pbInvertedOutput = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 2)
+                    frmMFU.MuxControlActualValue2.pbInvertedOutput = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 3)
 
-                    objX.MuxControlActualValue2.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 8, 1))
-                    objX.MuxControlSetValue2.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 9, 1))
-                    objX.MuxControlActualValue1.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 10, 1))
-                    objX.MuxControlSetValue1.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 11, 1))
+                    frmMFU.MuxControlActualValue2.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 8, 1))
+                    frmMFU.MuxControlSetValue2.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 9, 1))
+                    frmMFU.MuxControlActualValue1.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 10, 1))
+                    frmMFU.MuxControlSetValue1.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 11, 1))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP071_Controller1_SetValue"))
 
-                    objX.MuxControlSetValue1.pdValueToBeShownInLiveView = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.MuxControlSetValue1.chk_ExpandControl_DoWork()
+                    frmMFU.MuxControlSetValue1.pdValueToBeShownInLiveView = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.MuxControlSetValue1.chk_ExpandControl_DoWork()
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP072_Controller1_ActualValue"))
 
-                    objX.MuxControlActualValue1.pdValueToBeShownInLiveView = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.MuxControlActualValue1.chk_ExpandControl_DoWork()
+                    frmMFU.MuxControlActualValue1.pdValueToBeShownInLiveView = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.MuxControlActualValue1.chk_ExpandControl_DoWork()
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP073_Controller1_Limits"))
 
-                    objX.PiControllerControl1.pdUoMaxValue = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.PiControllerControl1.pdUoMinValue = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
+                    frmMFU.PiControllerControl1.pdUoMaxValue = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.PiControllerControl1.pdUoMinValue = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP074_Controller1_PI_Settings"))
 
                     ' Only bit 0 of the nibble at position 7 is read here. Position 6 is skipped.
-                    objX.PiControllerControl1.pbIControllerSlowActive = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 0)
+                    frmMFU.PiControllerControl1.pbIControllerSlowActive = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 0)
 
-                    Dim dTempValue As Double = 100000 * (Val("&H" & Mid(sDataToBeDecoded, 8, 8)) / CDbl(2 ^ 20)) 'KP
+                    Dim dTempValue As Double = 100000 * (Val("&H" & Mid(sDataToBeDecoded, 8, 8)) / 2 ^ 20) 'KP
 
                     If (dTempValue < 0) Then
                         dTempValue = 0
                     End If
-                    objX.PiControllerControl1.pdIValue = dTempValue
-                    objX.PiControllerControl1.pdP2Value = CUInt("&H" & Mid(sDataToBeDecoded, 16, 8)) / CDbl(2 ^ 20)
-                    objX.PiControllerControl1.pdP1Value = CUInt("&H" & Mid(sDataToBeDecoded, 24, 8)) / CDbl(2 ^ 20)
+                    frmMFU.PiControllerControl1.pdIValue = dTempValue
+                    frmMFU.PiControllerControl1.pdP2Value = CUInt("&H" & Mid(sDataToBeDecoded, 16, 8)) / 2 ^ 20
+                    frmMFU.PiControllerControl1.pdP1Value = CUInt("&H" & Mid(sDataToBeDecoded, 24, 8)) / 2 ^ 20
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP075_Controller1_I_Part_ComparatorLimits"))
 
-                    objX.PiControllerControl1.pdIPartDisableComparatorOffThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.PiControllerControl1.pdIPartDisableComparatorOnThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
+                    frmMFU.PiControllerControl1.pdIPartDisableComparatorOffThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.PiControllerControl1.pdIPartDisableComparatorOnThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP076_Controller1_SetValueDeviation"))
 
-                    objX.DifferenceMultiplierControl1.pdValueToBeShownInLiveView = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.DifferenceMultiplierControl1.chk_ExpandControl_DoWork()
+                    frmMFU.DifferenceMultiplierControl1.pdValueToBeShownInLiveView = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.DifferenceMultiplierControl1.chk_ExpandControl_DoWork()
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP077_Controller1_PI_Output"))
 
-                    objX.PiControllerControl1.pdPI_Out_P_Value = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.PiControllerControl1.pdPI_Out_I_Value = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
-                    objX.PiControllerControl1.pdPI_Out_PI_Value = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 18, 6) & "00")))
-                    objX.PiControllerControl1.chk_ExpandControl_DoWork()
+                    frmMFU.PiControllerControl1.pdPI_Out_P_Value = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.PiControllerControl1.pdPI_Out_I_Value = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
+                    frmMFU.PiControllerControl1.pdPI_Out_PI_Value = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 18, 6) & "00")))
+                    frmMFU.PiControllerControl1.chk_ExpandControl_DoWork()
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP078_Controller1_P2_Part_ComparatorLimit"))
 
-                    objX.PiControllerControl1.pdP2PartComparatorOffThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.PiControllerControl1.pdP2PartComparatorOnThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
+                    frmMFU.PiControllerControl1.pdP2PartComparatorOffThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.PiControllerControl1.pdP2PartComparatorOnThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP079_SlopeLimiterValues"))
 
-                    objX.SlopeLimiterControl.pdValueToBeShownInLiveView = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.SlopeLimiterControl.chk_ExpandControl_DoWork()
+                    frmMFU.SlopeLimiterControl.pdValueToBeShownInLiveView = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.SlopeLimiterControl.chk_ExpandControl_DoWork()
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP081_Controller2_SetValue"))
 
-                    objX.MuxControlSetValue2.pdValueToBeShownInLiveView = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.MuxControlSetValue2.chk_ExpandControl_DoWork()
+                    frmMFU.MuxControlSetValue2.pdValueToBeShownInLiveView = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.MuxControlSetValue2.chk_ExpandControl_DoWork()
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP082_Controller2_ActualValue"))
 
-                    objX.MuxControlActualValue2.pdValueToBeShownInLiveView = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.MuxControlActualValue2.chk_ExpandControl_DoWork()
+                    frmMFU.MuxControlActualValue2.pdValueToBeShownInLiveView = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.MuxControlActualValue2.chk_ExpandControl_DoWork()
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP083_Controller2_Limits"))
 
-                    objX.PiControllerControl2.pdUoMaxValue = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.PiControllerControl2.pdUoMinValue = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
+                    frmMFU.PiControllerControl2.pdUoMaxValue = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.PiControllerControl2.pdUoMinValue = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP084_Controller2_PI_Settings"))
 
-                    objX.PiControllerControl2.pbIControllerSlowActive = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 0)
+                    frmMFU.PiControllerControl2.pbIControllerSlowActive = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 0)
                     ' This uses the same field layout and the same clamp at zero as Controller 1.
-                    Dim dTempValue As Double = 100000 * (Val("&H" & Mid(sDataToBeDecoded, 8, 8)) / CDbl(2 ^ 20)) 'KP
+                    Dim dTempValue As Double = 100000 * (Val("&H" & Mid(sDataToBeDecoded, 8, 8)) / 2 ^ 20) 'KP
 
                     If (dTempValue < 0) Then
                         dTempValue = 0
                     End If
-                    objX.PiControllerControl2.pdIValue = dTempValue
-                    objX.PiControllerControl2.pdP2Value = CUInt("&H" & Mid(sDataToBeDecoded, 16, 8)) / CDbl(2 ^ 20)
-                    objX.PiControllerControl2.pdP1Value = CUInt("&H" & Mid(sDataToBeDecoded, 24, 8)) / CDbl(2 ^ 20)
+                    frmMFU.PiControllerControl2.pdIValue = dTempValue
+                    frmMFU.PiControllerControl2.pdP2Value = CUInt("&H" & Mid(sDataToBeDecoded, 16, 8)) / 2 ^ 20
+                    frmMFU.PiControllerControl2.pdP1Value = CUInt("&H" & Mid(sDataToBeDecoded, 24, 8)) / 2 ^ 20
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP085_Controller2_I_Part_ComparatorLimits"))
 
-                    objX.PiControllerControl2.pdIPartDisableComparatorOffThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.PiControllerControl2.pdIPartDisableComparatorOnThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
+                    frmMFU.PiControllerControl2.pdIPartDisableComparatorOffThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.PiControllerControl2.pdIPartDisableComparatorOnThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP086_Controller2_SetValueDeviation"))
 
-                    objX.DifferenceMultiplierControl2.pdValueToBeShownInLiveView = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.DifferenceMultiplierControl2.chk_ExpandControl_DoWork()
+                    frmMFU.DifferenceMultiplierControl2.pdValueToBeShownInLiveView = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.DifferenceMultiplierControl2.chk_ExpandControl_DoWork()
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP087_Controller2_PI_Output"))
 
-                    objX.PiControllerControl2.pdPI_Out_P_Value = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.PiControllerControl2.pdPI_Out_I_Value = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
-                    objX.PiControllerControl2.pdPI_Out_PI_Value = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 18, 6) & "00")))
-                    objX.PiControllerControl2.chk_ExpandControl_DoWork()
+                    frmMFU.PiControllerControl2.pdPI_Out_P_Value = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.PiControllerControl2.pdPI_Out_I_Value = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
+                    frmMFU.PiControllerControl2.pdPI_Out_PI_Value = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 18, 6) & "00")))
+                    frmMFU.PiControllerControl2.chk_ExpandControl_DoWork()
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP088_Controller2_P2_Part_ComparatorLimit"))
 
-                    objX.PiControllerControl2.pdP2PartComparatorOffThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.PiControllerControl2.pdP2PartComparatorOnThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
+                    frmMFU.PiControllerControl2.pdP2PartComparatorOffThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.PiControllerControl2.pdP2PartComparatorOnThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP090_AdderSourceSelectionMultiplexer"))
 
                     ' Bits 0 and 1 at position 7 invert summands 1 and 2. Their indexes follow at
                     ' positions 8 and 9.
-                    objX.muxc_Adder1Summand1.pbInvertedOutput = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 0)
-                    objX.muxc_Adder1Summand2.pbInvertedOutput = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 1)
-                    objX.muxc_Adder1Summand1.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 8, 1))
-                    objX.muxc_Adder1Summand2.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 9, 1))
+                    frmMFU.muxc_Adder1Summand1.pbInvertedOutput = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 0)
+                    frmMFU.muxc_Adder1Summand2.pbInvertedOutput = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 1)
+                    frmMFU.muxc_Adder1Summand1.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 8, 1))
+                    frmMFU.muxc_Adder1Summand2.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 9, 1))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP091_AdderLimits"))
 
-                    objX.mmc_Adder.pdUoMaxValue = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.mmc_Adder.pdUoMinValue = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
+                    frmMFU.mmc_Adder.pdUoMaxValue = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.mmc_Adder.pdUoMinValue = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP092_AdderSumOut"))
 
-                    objX.mmc_Adder.pdValueToBeShownInLiveView = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.mmc_Adder.chk_ExpandControl_DoWork()
+                    frmMFU.mmc_Adder.pdValueToBeShownInLiveView = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.mmc_Adder.chk_ExpandControl_DoWork()
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP095_ComparatorControl"))
 
                     ' This is a 16-bit flag word. Bits 2, 4, 6, 9 and 13 to 15 are not read here.
                     Dim ulTemp As ULong = CULng("&H" & Mid(sDataToBeDecoded, 6, 4))
-                    objX.PiControllerControl2.pbStaticValueOutActive = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulTemp, 12)
-                    objX.PiControllerControl1.pbStaticValueOutActive = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulTemp, 11)
-                    objX.ERLControl.pbchk_ComparatorActivated = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulTemp, 10)
-                    objX.PiControllerControl2.pbP2PartComparatorActive = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulTemp, 8)
-                    objX.PiControllerControl2.pbIPartDisableComparatorActive = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulTemp, 7)
-                    objX.DegaussTreshholdComparatorControl.pbchk_ComparatorActivated = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulTemp, 5)
-                    objX.V5V6ComparatorControl.pbchk_ComparatorActivated = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulTemp, 3)
-                    objX.PiControllerControl1.pbP2PartComparatorActive = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulTemp, 1)
-                    objX.PiControllerControl1.pbIPartDisableComparatorActive = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulTemp, 0)
+                    frmMFU.PiControllerControl2.pbStaticValueOutActive = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulTemp, 12)
+                    frmMFU.PiControllerControl1.pbStaticValueOutActive = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulTemp, 11)
+                    frmMFU.ERLControl.pbchk_ComparatorActivated = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulTemp, 10)
+                    frmMFU.PiControllerControl2.pbP2PartComparatorActive = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulTemp, 8)
+                    frmMFU.PiControllerControl2.pbIPartDisableComparatorActive = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulTemp, 7)
+                    frmMFU.DegaussTreshholdComparatorControl.pbchk_ComparatorActivated = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulTemp, 5)
+                    frmMFU.V5V6ComparatorControl.pbchk_ComparatorActivated = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulTemp, 3)
+                    frmMFU.PiControllerControl1.pbP2PartComparatorActive = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulTemp, 1)
+                    frmMFU.PiControllerControl1.pbIPartDisableComparatorActive = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(ulTemp, 0)
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP097_SelValue2CompP2Comp"))
 
                     ' Controller 2 comes first, at position 6, and controller 1 second.
-                    objX.PiControllerControl2.pi_mco_P2EnCompInputSel_SelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 6, 1))
-                    objX.PiControllerControl1.pi_mco_P2EnCompInputSel_SelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 7, 1))
+                    frmMFU.PiControllerControl2.pi_mco_P2EnCompInputSel_SelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 6, 1))
+                    frmMFU.PiControllerControl1.pi_mco_P2EnCompInputSel_SelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 7, 1))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP100_V5_ComparatorLimits"))
 
-                    objX.V5V6ComparatorControl.pdComparatorOffThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.V5V6ComparatorControl.pdComparatorOnThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
+                    frmMFU.V5V6ComparatorControl.pdComparatorOffThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.V5V6ComparatorControl.pdComparatorOnThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP101_Degauss_ComparatorLimit"))
 
-                    objX.DegaussTreshholdComparatorControl.pdComparatorOffThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.DegaussTreshholdComparatorControl.pdComparatorOnThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
+                    frmMFU.DegaussTreshholdComparatorControl.pdComparatorOffThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.DegaussTreshholdComparatorControl.pdComparatorOnThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP102_PWM_FDrive_ComparatorLimits"))
-                    objX.PiControllerControl1.pdStaticValueOutComparatorOffThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.PiControllerControl1.pdStaticValueOutComparatorOnThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
+                    frmMFU.PiControllerControl1.pdStaticValueOutComparatorOffThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.PiControllerControl1.pdStaticValueOutComparatorOnThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP103_PWM_FDrive2_ComparatorLimits"))
-                    objX.PiControllerControl2.pdStaticValueOutComparatorOffThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.PiControllerControl2.pdStaticValueOutComparatorOnThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
+                    frmMFU.PiControllerControl2.pdStaticValueOutComparatorOffThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.PiControllerControl2.pdStaticValueOutComparatorOnThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP105_IGBT_AlternateSetValue"))
 
-                    objX.UStaticValueControl.pdExternalValue = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.UStaticValueControl.pdExternalValue = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP106_EnergyRecoverLimitation_CurrentDriveValue"))
 
-                    objX.ERLControl.pdComparatorOffThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.ERLControl.pdComparatorOnThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
+                    frmMFU.ERLControl.pdComparatorOffThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.ERLControl.pdComparatorOnThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP108_LevelDetector_Configuartion"))
 
                     ' The delay is one raw byte at position 6, the threshold is six digits at 8,
                     ' and the enable flag is bit 0 of the nibble at 14.
-                    objX.LevelDetectorControl.pdtbo_DelayForLDOutput1_in_s = Val("&H" & Mid(sDataToBeDecoded, 6, 2)) 'Byte2, 'ms
-                    objX.LevelDetectorControl.pdtbo_LevelThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 8, 6) & "00"))) 'Byte3, 10^(-10)
-                    objX.LevelDetectorControl.pbLevelDetectorActivated = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 14, 1)), 0) 'Byte 4
+                    frmMFU.LevelDetectorControl.pdtbo_DelayForLDOutput1_in_s = Val("&H" & Mid(sDataToBeDecoded, 6, 2)) 'Byte2, 'ms
+                    frmMFU.LevelDetectorControl.pdtbo_LevelThreshold = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 8, 6) & "00"))) 'Byte3, 10^(-10)
+                    frmMFU.LevelDetectorControl.pbLevelDetectorActivated = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 14, 1)), 0) 'Byte 4
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP109_CurrentComparator_MultipliedDeviation"))
 
-                    objX.DifferenceMultiplierControl3.pdValueToBeShownInLiveView = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
-                    objX.DifferenceMultiplierControl3.chk_ExpandControl_DoWork()
+                    frmMFU.DifferenceMultiplierControl3.pdValueToBeShownInLiveView = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 6) & "00")))
+                    frmMFU.DifferenceMultiplierControl3.chk_ExpandControl_DoWork()
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP110_DACxSourceSelectionMultiplexer"))
 
                     ' The invert bits 0 to 3 go to DAC4 down to DAC1, and the indexes at 8 to 11
                     ' also start with DAC4.
-                    objX.MuxControlDAC4.pbInvertedOutput = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 0)
-                    objX.MuxControlDAC3.pbInvertedOutput = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 1)
-                    objX.MuxControlDAC2.pbInvertedOutput = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 2)
-                    objX.MuxControlDAC1.pbInvertedOutput = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 3)
+                    frmMFU.MuxControlDAC4.pbInvertedOutput = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 0)
+                    frmMFU.MuxControlDAC3.pbInvertedOutput = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 1)
+                    frmMFU.MuxControlDAC2.pbInvertedOutput = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 2)
+                    frmMFU.MuxControlDAC1.pbInvertedOutput = mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 3)
 
-                    objX.MuxControlDAC4.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 8, 1))
-                    objX.MuxControlDAC3.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 9, 1))
-                    objX.MuxControlDAC2.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 10, 1))
-                    objX.MuxControlDAC1.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 11, 1))
+                    frmMFU.MuxControlDAC4.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 8, 1))
+                    frmMFU.MuxControlDAC3.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 9, 1))
+                    frmMFU.MuxControlDAC2.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 10, 1))
+                    frmMFU.MuxControlDAC1.piMuxSelectedIndex = CInt("&H" & Mid(sDataToBeDecoded, 11, 1))
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP111_DACGain_Offset"))
 
                     ' The gains are 24-bit values with 22 fraction bits. Example: &H400000 shows
                     ' as 1.0000 and &H200000 as 0.5000. Each DAC has a gain and offset pair of 12
                     ' characters, running from DAC4 at position 6 to DAC1 at 42.
-                    objX.tbo_DACGain_4.Text = (Val("&H" & Mid(sDataToBeDecoded, 6, 6)) / CDbl(2 ^ 22)).ToString("0.0000")
-                    objX.tbo_DACOffset_4.Text = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00"))).ToString("0.0000")
-                    objX.tbo_DACGain_3.Text = (Val("&H" & Mid(sDataToBeDecoded, 18, 6)) / CDbl(2 ^ 22)).ToString("0.0000")
-                    objX.tbo_DACOffset_3.Text = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 24, 6) & "00"))).ToString("0.0000")
-                    objX.tbo_DACGain_2.Text = (Val("&H" & Mid(sDataToBeDecoded, 30, 6)) / CDbl(2 ^ 22)).ToString("0.0000")
-                    objX.tbo_DACOffset_2.Text = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 36, 6) & "00"))).ToString("0.0000")
-                    objX.tbo_DACGain_1.Text = (Val("&H" & Mid(sDataToBeDecoded, 42, 6)) / CDbl(2 ^ 22)).ToString("0.0000")
-                    objX.tbo_DACOffset_1.Text = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 48, 6) & "00"))).ToString("0.0000")
+                    frmMFU.tbo_DACGain_4.Text = (Val("&H" & Mid(sDataToBeDecoded, 6, 6)) / 2 ^ 22).ToString("0.0000")
+                    frmMFU.tbo_DACOffset_4.Text = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00"))).ToString("0.0000")
+                    frmMFU.tbo_DACGain_3.Text = (Val("&H" & Mid(sDataToBeDecoded, 18, 6)) / 2 ^ 22).ToString("0.0000")
+                    frmMFU.tbo_DACOffset_3.Text = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 24, 6) & "00"))).ToString("0.0000")
+                    frmMFU.tbo_DACGain_2.Text = (Val("&H" & Mid(sDataToBeDecoded, 30, 6)) / 2 ^ 22).ToString("0.0000")
+                    frmMFU.tbo_DACOffset_2.Text = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 36, 6) & "00"))).ToString("0.0000")
+                    frmMFU.tbo_DACGain_1.Text = (Val("&H" & Mid(sDataToBeDecoded, 42, 6)) / 2 ^ 22).ToString("0.0000")
+                    frmMFU.tbo_DACOffset_1.Text = mod_Convert.mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 48, 6) & "00"))).ToString("0.0000")
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP117_intScopeTriggerReadOut"))
 
-                    objX.UserControl_MFUintScope.intScope_Decode_FSP117_Reply(sDataToBeDecoded)
+                    frmMFU.UserControl_MFUintScope.intScope_Decode_FSP117_Reply(sDataToBeDecoded)
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP121_Controller_Status_Bits"))
 
                     ' The status colours update only while the controller configuration tab is
                     ' selected. On any other tab this reply changes nothing.
-                    Select Case objX.TabControl.SelectedTab.Name
+                    Select Case frmMFU.TabControl.SelectedTab.Name
 
-                        Case objX.TabControllerConfiguration.Name
+                        Case frmMFU.TabControllerConfiguration.Name
 
                             ' Bit 3 of the nibble at position 10 sets one shared colour for all
                             ' the controller lock labels.
-                            Dim co As Color = mod_Functions.mod_Functions_ChooseColorDependantOnBooleanValue(mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 10, 1)), 3), Color.LimeGreen, mod_Constants.ProjectWideConstants.cColorLightCoral)
+                            Dim cControllerLockColor As Color = mod_Functions.mod_Functions_ChooseColorDependantOnBooleanValue(mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 10, 1)), 3), Color.LimeGreen, mod_Constants.ProjectWideConstants.cColorLightCoral)
 
-                            objX.lbl_ControllerLock01.BackColor = co
-                            objX.lbl_ControllerLock02.BackColor = co
-                            objX.lbl_ControllerLock03.BackColor = co
-                            objX.lbl_ControllerLock04.BackColor = co
-                            objX.lbl_ControllerLock05.BackColor = co
-                            objX.lbl_ControllerLock07.BackColor = co
-                            objX.lbl_ControllerLock08.BackColor = co
-                            objX.lbl_ControllerConfiguration_ControllerLock.BackColor = co
+                            frmMFU.lbl_ControllerLock01.BackColor = cControllerLockColor
+                            frmMFU.lbl_ControllerLock02.BackColor = cControllerLockColor
+                            frmMFU.lbl_ControllerLock03.BackColor = cControllerLockColor
+                            frmMFU.lbl_ControllerLock04.BackColor = cControllerLockColor
+                            frmMFU.lbl_ControllerLock05.BackColor = cControllerLockColor
+                            frmMFU.lbl_ControllerLock07.BackColor = cControllerLockColor
+                            frmMFU.lbl_ControllerLock08.BackColor = cControllerLockColor
+                            frmMFU.lbl_ControllerConfiguration_ControllerLock.BackColor = cControllerLockColor
 
                             ' Frame colour 1 goes with green (bit set) and 2 with coral (bit
                             ' clear). The level detector, V5/V6 comparator and slope limiter
                             ' frames use the same codes.
                             If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 8, 1)), 3) = True Then
-                                objX.DegaussTreshholdComparatorControl.piControlFrameColorForLiveView = 1
-                                objX.lbl_DegaussingComparatorOutput.BackColor = Color.LimeGreen
+                                frmMFU.DegaussTreshholdComparatorControl.piControlFrameColorForLiveView = 1
+                                frmMFU.lbl_DegaussingComparatorOutput.BackColor = Color.LimeGreen
                             Else
-                                objX.DegaussTreshholdComparatorControl.piControlFrameColorForLiveView = 2
-                                objX.lbl_DegaussingComparatorOutput.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+                                frmMFU.DegaussTreshholdComparatorControl.piControlFrameColorForLiveView = 2
+                                frmMFU.lbl_DegaussingComparatorOutput.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
                             End If
                             ' The level-detector bit (bit 0 at position 9) is shown only in expert
                             ' mode. Otherwise its frame and labels keep their last colours.
-                            If objX.chb_ControllerConfig_ExpertMode.Checked = True Then
+                            If frmMFU.chb_ControllerConfig_ExpertMode.Checked = True Then
                                 If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 9, 1)), 0) = True Then
-                                    objX.LevelDetectorControl.piControlFrameColorForLiveView = 1
-                                    objX.lbl_CurrentLevelDetectorOutput_1.BackColor = Color.LimeGreen
-                                    objX.lbl_CurrentLevelDetectorOutput_2.BackColor = Color.LimeGreen
-                                    objX.lbl_CurrentLevelDetectorOutput_3.BackColor = Color.LimeGreen
-                                    objX.lbl_CurrentLevelDetectorOutput_4.BackColor = Color.LimeGreen
-                                    objX.lbl_CurrentLevelDetectorOutput_5.BackColor = Color.LimeGreen
-                                    objX.lbl_CurrentLevelDetectorOutput_6.BackColor = Color.LimeGreen
+                                    frmMFU.LevelDetectorControl.piControlFrameColorForLiveView = 1
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_1.BackColor = Color.LimeGreen
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_2.BackColor = Color.LimeGreen
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_3.BackColor = Color.LimeGreen
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_4.BackColor = Color.LimeGreen
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_5.BackColor = Color.LimeGreen
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_6.BackColor = Color.LimeGreen
                                 Else
-                                    objX.LevelDetectorControl.piControlFrameColorForLiveView = 2
-                                    objX.lbl_CurrentLevelDetectorOutput_1.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
-                                    objX.lbl_CurrentLevelDetectorOutput_2.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
-                                    objX.lbl_CurrentLevelDetectorOutput_3.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
-                                    objX.lbl_CurrentLevelDetectorOutput_4.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
-                                    objX.lbl_CurrentLevelDetectorOutput_5.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
-                                    objX.lbl_CurrentLevelDetectorOutput_6.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+                                    frmMFU.LevelDetectorControl.piControlFrameColorForLiveView = 2
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_1.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_2.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_3.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_4.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_5.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
+                                    frmMFU.lbl_CurrentLevelDetectorOutput_6.BackColor = mod_Constants.ProjectWideConstants.cColorLightCoral
                                 End If
                             End If
                             If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 9, 1)), 1) = True Then
-                                objX.V5V6ComparatorControl.piControlFrameColorForLiveView = 1
+                                frmMFU.V5V6ComparatorControl.piControlFrameColorForLiveView = 1
                             Else
-                                objX.V5V6ComparatorControl.piControlFrameColorForLiveView = 2
+                                frmMFU.V5V6ComparatorControl.piControlFrameColorForLiveView = 2
                             End If
                             If mod_Functions.mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 10, 1)), 2) = True Then
-                                objX.SlopeLimiterControl.piControlFrameColorForLiveView = 1
+                                frmMFU.SlopeLimiterControl.piControlFrameColorForLiveView = 1
                             Else
-                                objX.SlopeLimiterControl.piControlFrameColorForLiveView = 2
+                                frmMFU.SlopeLimiterControl.piControlFrameColorForLiveView = 2
                             End If
                     End Select
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP230_SW_intScopeHeaderReadOut"))
 
-                    objX.UserControl_MFUintScope.intScope_Decode_FSP230_Reply(sDataToBeDecoded)
+                    frmMFU.UserControl_MFUintScope.intScope_Decode_FSP230_Reply(sDataToBeDecoded)
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP234_SW_MDS"))
 
@@ -604,14 +604,14 @@ Module mod_USIDecoder_MFU_7_2
                     ' The Date constructor throws ArgumentOutOfRangeException for an impossible
                     ' date. A zero day or month in the reply therefore aborts the rest of this
                     ' call, including the data-logger fill.
-                    objX.FriendClass_dateMFURealtimeClock = New Date(nStdCal_TM_Year, nStdCal_TM_Mon, nStdCal_TM_Mday, nStdCal_TM_Hour, nStdCal_TM_Min, nStdCal_TM_Sec)
+                    frmMFU.FriendClass_dateMFURealtimeClock = New Date(nStdCal_TM_Year, nStdCal_TM_Mon, nStdCal_TM_Mday, nStdCal_TM_Hour, nStdCal_TM_Min, nStdCal_TM_Sec)
                     ' The data logger is notified before the clock label is updated.
                     mod_Events.mod_Events_Send_ucDataLoggerMuxControlSelectionChanged_To_frmDataLogger(Nothing, EventArgs.Empty)
-                    objX.MFULocalTime.Text = Format(objX.FriendClass_dateMFURealtimeClock, "HH:mm:ss d.M.yyyy")
+                    frmMFU.MFULocalTime.Text = Format(frmMFU.FriendClass_dateMFURealtimeClock, "HH:mm:ss d.M.yyyy")
 
                 Case (mod_Convert.mod_Convert_FSPStringIntoInteger("FSP245_SW_intScopeDataStreamReadOut"))
 
-                    objX.UserControl_MFUintScope.intScope_Decode_FSP245_Reply(sDataToBeDecoded)
+                    frmMFU.UserControl_MFUintScope.intScope_Decode_FSP245_Reply(sDataToBeDecoded)
 
                 Case mod_Convert.mod_Convert_FSPStringIntoInteger("FSP248_SW_ReadExtRAMData")
 
@@ -642,7 +642,7 @@ Module mod_USIDecoder_MFU_7_2
                     iLocalSetvalueScalingFactor = CInt(Val("&H" & Mid(sDataToBeDecoded, 6, 2)))
                     ' The two hex digits are used directly as the combo index. A value outside the
                     ' item list makes SelectedIndex throw ArgumentOutOfRangeException.
-                    objX.UserControl_MFUConfigurationDiagnosis.cbo_LocalSetvalueScalingFactor.SelectedIndex = iLocalSetvalueScalingFactor
+                    frmMFU.UserControl_MFUConfigurationDiagnosis.cbo_LocalSetvalueScalingFactor.SelectedIndex = iLocalSetvalueScalingFactor
 
             End Select
 #End Region 'Address Size Data
@@ -653,118 +653,118 @@ Module mod_USIDecoder_MFU_7_2
                 ' This loop runs after every reply, whatever its FSP, so a channel receives the
                 ' last stored value even if this reply did not change it. And evaluates both
                 ' operands, so the form-name test also runs for unused channels.
-                If mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).bDLChannelInUse = True And objX.Name.Contains(mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelInUseByThisForm) = True Then
+                If mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).bDLChannelInUse = True And frmMFU.Name.Contains(mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelInUseByThisForm) = True Then
 
                     ' Channel names must match exactly. A name not listed here leaves that
                     ' channel's value, unit and format unchanged.
                     Select Case mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLCurrentChannelName
 
                         Case "+1,2V supply"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dModuleDigitalPowerPos1_2V
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.FriendClass_dModuleDigitalPowerPos1_2V
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.00"
                         Case "+2,5V supply"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dModuleDigitalPowerPos2_5V
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.FriendClass_dModuleDigitalPowerPos2_5V
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.00"
                         Case "+3,3V supply"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dModuleDigitalPowerPos3_3V
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.FriendClass_dModuleDigitalPowerPos3_3V
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.00"
                         Case "+5,0V supply"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dModuleDigitalPowerPos5_0V
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.FriendClass_dModuleDigitalPowerPos5_0V
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.00"
                         Case "+12,0V supply"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dModuleAnalogPowerPos12_0V
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.FriendClass_dModuleAnalogPowerPos12_0V
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.00"
                         Case "-12,0V supply"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dModuleAnalogPowerNeg12_0V
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.FriendClass_dModuleAnalogPowerNeg12_0V
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.00"
                         Case "PAD1 supply"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dModulePowerPad1
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.FriendClass_dModulePowerPad1
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.00"
                         Case "PAD2 supply"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dModulePowerPad2
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.FriendClass_dModulePowerPad2
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.00"
                         ' The temperatures are logged as raw byte values with the format "00".
                         Case "Temperature environment"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dEnvirementTemperatureValue
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.FriendClass_dEnvirementTemperatureValue
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "°C"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "00"
                         Case "Temperature DCDC conv."
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dDCDCConverterTemperatureValue
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.FriendClass_dDCDCConverterTemperatureValue
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "°C"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "00"
                         Case "Temperature regulator"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.FriendClass_dRegulatorTemperatureValue
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.FriendClass_dRegulatorTemperatureValue
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "°C"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "00"
                         ' ActualValue A and B come from the remote-control user control, not from
                         ' the globals set by FSP020 and FSP021.
                         Case "ActualValue A"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.UserControl_MFURemoteControl.pdPSUActualValueA
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.UserControl_MFURemoteControl.pdPSUActualValueA
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.0000"
                         Case "ActualValue B "
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.UserControl_MFURemoteControl.pdPSUActualValueB
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.UserControl_MFURemoteControl.pdPSUActualValueB
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.0000"
 
                         Case "Controller1 SetValue"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.MuxControlSetValue1.pdValueToBeShownInLiveView
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.MuxControlSetValue1.pdValueToBeShownInLiveView
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.0000"
                         Case "Controller1 ActualValue "
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.MuxControlActualValue1.pdValueToBeShownInLiveView
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.MuxControlActualValue1.pdValueToBeShownInLiveView
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.0000"
                         Case "Controller1 SetValueDeviation"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.DifferenceMultiplierControl1.pdValueToBeShownInLiveView
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.DifferenceMultiplierControl1.pdValueToBeShownInLiveView
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.0000"
                         Case "Controller1 P_Output"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.PiControllerControl1.pdPI_Out_P_Value
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.PiControllerControl1.pdPI_Out_P_Value
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.0000"
                         Case "Controller1 I_Output"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.PiControllerControl1.pdPI_Out_I_Value
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.PiControllerControl1.pdPI_Out_I_Value
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.0000"
                         Case "Controller1 PI_Output"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.PiControllerControl1.pdPI_Out_PI_Value
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.PiControllerControl1.pdPI_Out_PI_Value
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.0000"
                         Case "Controller2 SetValue"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.MuxControlSetValue2.pdValueToBeShownInLiveView
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.MuxControlSetValue2.pdValueToBeShownInLiveView
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.0000"
                         Case "Controller2 ActualValue"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.MuxControlActualValue2.pdValueToBeShownInLiveView
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.MuxControlActualValue2.pdValueToBeShownInLiveView
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.0000"
                         Case "Controller2 SetValueDeviation"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.DifferenceMultiplierControl2.pdValueToBeShownInLiveView
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.DifferenceMultiplierControl2.pdValueToBeShownInLiveView
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.0000"
                         Case "Controller2 P_Output"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.PiControllerControl2.pdPI_Out_P_Value
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.PiControllerControl2.pdPI_Out_P_Value
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.0000"
                         Case "Controller2 I_Output"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.PiControllerControl2.pdPI_Out_I_Value
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.PiControllerControl2.pdPI_Out_I_Value
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.0000"
                         Case "Controller2 PI_Output"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.PiControllerControl2.pdPI_Out_PI_Value
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.PiControllerControl2.pdPI_Out_PI_Value
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.0000"
                         Case "AdderSumOut"
-                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = objX.mmc_Adder.pdValueToBeShownInLiveView
+                            mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).dDLCurrentChannelValue = frmMFU.mmc_Adder.pdValueToBeShownInLiveView
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelUnit = "V"
                             mod_Variables.FriendGlobal_strctDataLogger(lDataLoggerLoopCounter).sDLChannelValueFormat = "0.0000"
                     End Select

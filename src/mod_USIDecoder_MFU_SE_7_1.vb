@@ -159,10 +159,10 @@ Module mod_USIDecoder_MFU_SE_7_1
                     ' Four hex digits followed by "0000" put the 16-bit threshold in the top half
                     ' of the 32-bit word, which is the same scale as the 24-bit fields. Example:
                     ' "4000" becomes &H40000000. The thresholds arrive in the order D, C, B, A.
-                    frmMFU.SlopeLimiterControl_C1.pdThreshold_D = CDbl(mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 8, 4) & "0000"))))
-                    frmMFU.SlopeLimiterControl_C1.pdThreshold_C = CDbl(mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 4) & "0000"))))
-                    frmMFU.SlopeLimiterControl_C1.pdThreshold_B = CDbl(mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 16, 4) & "0000"))))
-                    frmMFU.SlopeLimiterControl_C1.pdThreshold_A = CDbl(mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 20, 4) & "0000"))))
+                    frmMFU.SlopeLimiterControl_C1.pdThreshold_D = mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 8, 4) & "0000")))
+                    frmMFU.SlopeLimiterControl_C1.pdThreshold_C = mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 4) & "0000")))
+                    frmMFU.SlopeLimiterControl_C1.pdThreshold_B = mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 16, 4) & "0000")))
+                    frmMFU.SlopeLimiterControl_C1.pdThreshold_A = mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 20, 4) & "0000")))
 
                     Dim CheckIfExpertModeIsActive As Integer = CInt(CULng("&H" & Mid(sDataToBeDecoded, 6, 4)))
                     ' The expert flag is character 7 bit 2. The same bit picks the branch below,
@@ -403,10 +403,10 @@ Module mod_USIDecoder_MFU_SE_7_1
                     frmMFU.SlopeLimiterControl_C2.pbLockValue = mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 0)
 
 
-                    frmMFU.SlopeLimiterControl_C2.pdThreshold_D = CDbl(mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 8, 4) & "0000"))))
-                    frmMFU.SlopeLimiterControl_C2.pdThreshold_C = CDbl(mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 4) & "0000"))))
-                    frmMFU.SlopeLimiterControl_C2.pdThreshold_B = CDbl(mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 16, 4) & "0000"))))
-                    frmMFU.SlopeLimiterControl_C2.pdThreshold_A = CDbl(mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 20, 4) & "0000"))))
+                    frmMFU.SlopeLimiterControl_C2.pdThreshold_D = mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 8, 4) & "0000")))
+                    frmMFU.SlopeLimiterControl_C2.pdThreshold_C = mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 4) & "0000")))
+                    frmMFU.SlopeLimiterControl_C2.pdThreshold_B = mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 16, 4) & "0000")))
+                    frmMFU.SlopeLimiterControl_C2.pdThreshold_A = mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 20, 4) & "0000")))
 
 
                     Dim CheckIfExpertModeIsActive As Integer = CInt(CULng("&H" & Mid(sDataToBeDecoded, 6, 4)))

@@ -503,13 +503,13 @@ Module mod_USIDecoder_MFU_SE_7_2
                     ' the other values. The pairs come in channel order 4, 3, 2, 1.
                     Frm_MFU.tbo_DACGain_4.Text = (Val("&H" & Mid(sDataToBeDecoded, 6, 6)) / 4194304).ToString("0.0000")
                     ' Passed through CDbl before ToString, so "0.0000" gives four decimals.
-                    Frm_MFU.tbo_DACOffset_4.Text = CDbl(mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00")))).ToString("0.0000")
+                    Frm_MFU.tbo_DACOffset_4.Text = mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 12, 6) & "00"))).ToString("0.0000")
                     Frm_MFU.tbo_DACGain_3.Text = (Val("&H" & Mid(sDataToBeDecoded, 18, 6)) / 4194304).ToString("0.0000")
-                    Frm_MFU.tbo_DACOffset_3.Text = CDbl(mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 24, 6) & "00")))).ToString("0.0000")
+                    Frm_MFU.tbo_DACOffset_3.Text = mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 24, 6) & "00"))).ToString("0.0000")
                     Frm_MFU.tbo_DACGain_2.Text = (Val("&H" & Mid(sDataToBeDecoded, 30, 6)) / 4194304).ToString("0.0000")
-                    Frm_MFU.tbo_DACOffset_2.Text = CDbl(mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 36, 6) & "00")))).ToString("0.0000")
+                    Frm_MFU.tbo_DACOffset_2.Text = mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 36, 6) & "00"))).ToString("0.0000")
                     Frm_MFU.tbo_DACGain_1.Text = (Val("&H" & Mid(sDataToBeDecoded, 42, 6)) / 4194304).ToString("0.0000")
-                    Frm_MFU.tbo_DACOffset_1.Text = CDbl(mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 48, 6) & "00")))).ToString("0.0000")
+                    Frm_MFU.tbo_DACOffset_1.Text = mod_Convert_IntegerToDouble32BitScale(CInt(Val("&H" & Mid(sDataToBeDecoded, 48, 6) & "00"))).ToString("0.0000")
 
 '********************************************************************************************************************************************************************************************
                 Case mod_Convert_FSPStringIntoInteger("FSP117_intScopeTriggerReadOut")

@@ -18,8 +18,8 @@ Module mod_USIDecoder_TS1MU1_7_1
 
         DecodedFormPort = mod_Functions_FormSelect(iUSINr, iModuleNr)
 
-        ' s32 is reused for every reading; each Case overwrites it before use.
-        Dim s32 As Double
+        ' dTempDataValue is reused for every reading; each Case overwrites it before use.
+        Dim dTempDataValue As Double
         Dim uiStatusRegisterValue As UInt64
         Dim lblSetPosThreshold As Label
 
@@ -303,43 +303,43 @@ Module mod_USIDecoder_TS1MU1_7_1
                     '"1D0F0003 0000 0000 00C3,0001 E310 FF18 0000 D100,0000 0000 0701 0000 0088 0000 0000 A98C" 1FA4
                     '"1D0F0003 0000 0000 00C3,0001 E310	FF18	0000	2031,0000 0000 0000	0000 0000 0000 8F7B 223C
 
-                    s32 = Val("&H" + Mid(sDataToBeDecoded, 6, 4)) * 0.000305175781250
+                    dTempDataValue = Val("&H" + Mid(sDataToBeDecoded, 6, 4)) * 0.000305175781250
                     ' The scale 0.00030517578125 is 10/32768 V per count, so 2400 hex (9216) gives
                     ' 2.8125 V, shown as 2.81V. Limits go to CheckValueSetColor as maximum first,
                     ' then minimum.
-                    DecodedFormPort.lbl_ModuleAnalogPowerPos2_75V.Text = Format(s32, "0.00") + "V"
-                    DecodedFormPort.lbl_ModuleAnalogPowerPos2_75V.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleAnalogPowerPos2_75V, DecodedFormPort.FriendClass_dMinModuleAnalogPowerPos2_75V, cColorLightCoral, cColorLightGreen)
+                    DecodedFormPort.lbl_ModuleAnalogPowerPos2_75V.Text = Format(dTempDataValue, "0.00") + "V"
+                    DecodedFormPort.lbl_ModuleAnalogPowerPos2_75V.BackColor = mod_Functions_CheckValueSetColor(dTempDataValue, DecodedFormPort.FriendClass_dMaxModuleAnalogPowerPos2_75V, DecodedFormPort.FriendClass_dMinModuleAnalogPowerPos2_75V, cColorLightCoral, cColorLightGreen)
 
                     ' The 12 V rails carry an extra factor of 1.524: 6000 hex (24576) gives 7.5 V,
                     ' times 1.524 is 11.43 V. Fields are 4 hex digits each, stepping from
                     ' character 6 to 34.
-                    s32 = Val("&H" + Mid(sDataToBeDecoded, 10, 4)) * 0.000305175781250 * 1.524
-                    DecodedFormPort.lbl_ModuleAnalogPowerNeg12_0V.Text = Format(s32, "0.00") + "V"
-                    DecodedFormPort.lbl_ModuleAnalogPowerNeg12_0V.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleAnalogPowerNeg12_0V, DecodedFormPort.FriendClass_dMinModuleAnalogPowerNeg12_0V, cColorLightCoral, cColorLightGreen)
+                    dTempDataValue = Val("&H" + Mid(sDataToBeDecoded, 10, 4)) * 0.000305175781250 * 1.524
+                    DecodedFormPort.lbl_ModuleAnalogPowerNeg12_0V.Text = Format(dTempDataValue, "0.00") + "V"
+                    DecodedFormPort.lbl_ModuleAnalogPowerNeg12_0V.BackColor = mod_Functions_CheckValueSetColor(dTempDataValue, DecodedFormPort.FriendClass_dMaxModuleAnalogPowerNeg12_0V, DecodedFormPort.FriendClass_dMinModuleAnalogPowerNeg12_0V, cColorLightCoral, cColorLightGreen)
 
-                    s32 = Val("&H" + Mid(sDataToBeDecoded, 14, 4)) * 0.000305175781250 * 1.524
-                    DecodedFormPort.lbl_ModuleAnalogPowerPos12_0V.Text = Format(s32, "0.00") + "V"
-                    DecodedFormPort.lbl_ModuleAnalogPowerPos12_0V.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleAnalogPowerPos12_0V, DecodedFormPort.FriendClass_dMinModuleAnalogPowerPos12_0V, cColorLightCoral, cColorLightGreen)
+                    dTempDataValue = Val("&H" + Mid(sDataToBeDecoded, 14, 4)) * 0.000305175781250 * 1.524
+                    DecodedFormPort.lbl_ModuleAnalogPowerPos12_0V.Text = Format(dTempDataValue, "0.00") + "V"
+                    DecodedFormPort.lbl_ModuleAnalogPowerPos12_0V.BackColor = mod_Functions_CheckValueSetColor(dTempDataValue, DecodedFormPort.FriendClass_dMaxModuleAnalogPowerPos12_0V, DecodedFormPort.FriendClass_dMinModuleAnalogPowerPos12_0V, cColorLightCoral, cColorLightGreen)
 
-                    s32 = Val("&H" + Mid(sDataToBeDecoded, 18, 4)) * 0.000305175781250 * 1.524
-                    DecodedFormPort.lbl_ModuleDigitalPowerPos12_0V.Text = Format(s32, "0.00") + "V"
-                    DecodedFormPort.lbl_ModuleDigitalPowerPos12_0V.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendGlobal_dMaxModuleDigitalPowerPos12_0V, DecodedFormPort.FriendGlobal_dMinModuleDigitalPowerPos12_0V, cColorLightCoral, cColorLightGreen)
+                    dTempDataValue = Val("&H" + Mid(sDataToBeDecoded, 18, 4)) * 0.000305175781250 * 1.524
+                    DecodedFormPort.lbl_ModuleDigitalPowerPos12_0V.Text = Format(dTempDataValue, "0.00") + "V"
+                    DecodedFormPort.lbl_ModuleDigitalPowerPos12_0V.BackColor = mod_Functions_CheckValueSetColor(dTempDataValue, DecodedFormPort.FriendGlobal_dMaxModuleDigitalPowerPos12_0V, DecodedFormPort.FriendGlobal_dMinModuleDigitalPowerPos12_0V, cColorLightCoral, cColorLightGreen)
 
-                    s32 = Val("&H" + Mid(sDataToBeDecoded, 22, 4)) * 0.000305175781250
-                    DecodedFormPort.lbl_ModuleDigitalPowerPos5_0V.Text = Format(s32, "0.00") + "V"
-                    DecodedFormPort.lbl_ModuleDigitalPowerPos5_0V.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleDigitalPowerPos5_0V, DecodedFormPort.FriendClass_dMinModuleDigitalPowerPos5_0V, cColorLightCoral, cColorLightGreen)
+                    dTempDataValue = Val("&H" + Mid(sDataToBeDecoded, 22, 4)) * 0.000305175781250
+                    DecodedFormPort.lbl_ModuleDigitalPowerPos5_0V.Text = Format(dTempDataValue, "0.00") + "V"
+                    DecodedFormPort.lbl_ModuleDigitalPowerPos5_0V.BackColor = mod_Functions_CheckValueSetColor(dTempDataValue, DecodedFormPort.FriendClass_dMaxModuleDigitalPowerPos5_0V, DecodedFormPort.FriendClass_dMinModuleDigitalPowerPos5_0V, cColorLightCoral, cColorLightGreen)
 
-                    s32 = Val("&H" + Mid(sDataToBeDecoded, 26, 4)) * 0.000305175781250
-                    DecodedFormPort.lbl_ModuleDigitalPowerPos3_3V.Text = Format(s32, "0.00") + "V"
-                    DecodedFormPort.lbl_ModuleDigitalPowerPos3_3V.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleDigitalPowerPos3_3V, DecodedFormPort.FriendClass_dMinModuleDigitalPowerPos3_3V, cColorLightCoral, cColorLightGreen)
+                    dTempDataValue = Val("&H" + Mid(sDataToBeDecoded, 26, 4)) * 0.000305175781250
+                    DecodedFormPort.lbl_ModuleDigitalPowerPos3_3V.Text = Format(dTempDataValue, "0.00") + "V"
+                    DecodedFormPort.lbl_ModuleDigitalPowerPos3_3V.BackColor = mod_Functions_CheckValueSetColor(dTempDataValue, DecodedFormPort.FriendClass_dMaxModuleDigitalPowerPos3_3V, DecodedFormPort.FriendClass_dMinModuleDigitalPowerPos3_3V, cColorLightCoral, cColorLightGreen)
 
-                    s32 = Val("&H" + Mid(sDataToBeDecoded, 30, 4)) * 0.000305175781250
-                    DecodedFormPort.lbl_ModuleDigitalPowerPos2_5V.Text = Format(s32, "0.00") + "V"
-                    DecodedFormPort.lbl_ModuleDigitalPowerPos2_5V.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleDigitalPowerPos2_5V, DecodedFormPort.FriendClass_dMinModuleDigitalPowerPos2_5V, cColorLightCoral, cColorLightGreen)
+                    dTempDataValue = Val("&H" + Mid(sDataToBeDecoded, 30, 4)) * 0.000305175781250
+                    DecodedFormPort.lbl_ModuleDigitalPowerPos2_5V.Text = Format(dTempDataValue, "0.00") + "V"
+                    DecodedFormPort.lbl_ModuleDigitalPowerPos2_5V.BackColor = mod_Functions_CheckValueSetColor(dTempDataValue, DecodedFormPort.FriendClass_dMaxModuleDigitalPowerPos2_5V, DecodedFormPort.FriendClass_dMinModuleDigitalPowerPos2_5V, cColorLightCoral, cColorLightGreen)
 
-                    s32 = Val("&H" + Mid(sDataToBeDecoded, 34, 4)) * 0.000305175781250
-                    DecodedFormPort.lbl_ModuleDigitalPowerPos1_2V.Text = Format(s32, "0.00") + "V"
-                    DecodedFormPort.lbl_ModuleDigitalPowerPos1_2V.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxModuleDigitalPowerPos1_2V, DecodedFormPort.FriendClass_dMinModuleDigitalPowerPos1_2V, cColorLightCoral, cColorLightGreen)
+                    dTempDataValue = Val("&H" + Mid(sDataToBeDecoded, 34, 4)) * 0.000305175781250
+                    DecodedFormPort.lbl_ModuleDigitalPowerPos1_2V.Text = Format(dTempDataValue, "0.00") + "V"
+                    DecodedFormPort.lbl_ModuleDigitalPowerPos1_2V.BackColor = mod_Functions_CheckValueSetColor(dTempDataValue, DecodedFormPort.FriendClass_dMaxModuleDigitalPowerPos1_2V, DecodedFormPort.FriendClass_dMinModuleDigitalPowerPos1_2V, cColorLightCoral, cColorLightGreen)
 
                     ''''''''' Begin FSP 051'''''''''                
                 Case mod_Convert_FSPStringIntoInteger("FSP051_PotiValues_USI_Slave_1")
@@ -378,21 +378,21 @@ Module mod_USIDecoder_TS1MU1_7_1
                             ' 4 hex digits, the positive one in the next 4. The scale
                             ' 0.000335693359375 is 11/32768 V per count, so 2000 hex (8192) gives
                             ' 2.75 V.
-                            s32 = Val("&H" + Mid(sDataToBeDecoded, siLoopCounter * 8 + 6, 4)) * 0.000335693359375
-                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text = Format(s32, "0.00") + "V"
-                            DecodedFormPort.FriendClass_strctComparatorModule(siLoopCounter).dNegAdjustedThresholdValue = s32
+                            dTempDataValue = Val("&H" + Mid(sDataToBeDecoded, siLoopCounter * 8 + 6, 4)) * 0.000335693359375
+                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text = Format(dTempDataValue, "0.00") + "V"
+                            DecodedFormPort.FriendClass_strctComparatorModule(siLoopCounter).dNegAdjustedThresholdValue = dTempDataValue
                             ' The band is the set value taken from its label text, plus or minus
                             ' tbo_FieldToleranceBand in mV. With a set value of 2.50V and a band
                             ' of 50, the window is 2.45 V to 2.55 V. CheckValueSetColor takes the
                             ' upper limit before the lower one.
-                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = mod_Functions_CheckValueSetColor(s32, CalcToleranceBandOfAccuracy(mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleSetNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), mod_Convert_StringToDouble(DecodedFormPort.tbo_FieldToleranceBand.Text), False), CalcToleranceBandOfAccuracy(mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleSetNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), mod_Convert_StringToDouble(DecodedFormPort.tbo_FieldToleranceBand.Text), True), cColorLightCoral, cColorLightGreen)
+                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = mod_Functions_CheckValueSetColor(dTempDataValue, CalcToleranceBandOfAccuracy(mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleSetNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), mod_Convert_StringToDouble(DecodedFormPort.tbo_FieldToleranceBand.Text), False), CalcToleranceBandOfAccuracy(mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleSetNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), mod_Convert_StringToDouble(DecodedFormPort.tbo_FieldToleranceBand.Text), True), cColorLightCoral, cColorLightGreen)
 
                         End If
 
-                        s32 = Val("&H" + Mid(sDataToBeDecoded, siLoopCounter * 8 + 10, 4)) * 0.000335693359375
-                        DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text = Format(s32, "0.00") + "V"
-                        DecodedFormPort.FriendClass_strctComparatorModule(siLoopCounter).dPosAdjustedThresholdValue = s32
-                        DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = mod_Functions_CheckValueSetColor(s32, CalcToleranceBandOfAccuracy(mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleSetPosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), mod_Convert_StringToDouble(DecodedFormPort.tbo_FieldToleranceBand.Text), False), CalcToleranceBandOfAccuracy(mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleSetPosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), mod_Convert_StringToDouble(DecodedFormPort.tbo_FieldToleranceBand.Text), True), cColorLightCoral, cColorLightGreen)
+                        dTempDataValue = Val("&H" + Mid(sDataToBeDecoded, siLoopCounter * 8 + 10, 4)) * 0.000335693359375
+                        DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text = Format(dTempDataValue, "0.00") + "V"
+                        DecodedFormPort.FriendClass_strctComparatorModule(siLoopCounter).dPosAdjustedThresholdValue = dTempDataValue
+                        DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = mod_Functions_CheckValueSetColor(dTempDataValue, CalcToleranceBandOfAccuracy(mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleSetPosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), mod_Convert_StringToDouble(DecodedFormPort.tbo_FieldToleranceBand.Text), False), CalcToleranceBandOfAccuracy(mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleSetPosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), mod_Convert_StringToDouble(DecodedFormPort.tbo_FieldToleranceBand.Text), True), cColorLightCoral, cColorLightGreen)
                     Next siLoopCounter
 
                     ''''''''' End FSP 051'''''''''  
@@ -405,32 +405,32 @@ Module mod_USIDecoder_TS1MU1_7_1
                         ' Same layout as FSP051: the filtered value sits in the first 4 hex digits
                         ' of each 8-character group, the direct value in the next 4, both at
                         ' 11/32768 V per count.
-                        s32 = Val("&H" + Mid(sDataToBeDecoded, siLoopCounter * 8 + 6, 4)) * 0.000335693359375
-                        DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleFilterValue" + Format(siLoopCounter + 1, "0")), Label).Text = Format(s32, "0.00") + "V"
-                        DecodedFormPort.FriendClass_strctComparatorModule(siLoopCounter).dFilteredMeasuredValue = s32
+                        dTempDataValue = Val("&H" + Mid(sDataToBeDecoded, siLoopCounter * 8 + 6, 4)) * 0.000335693359375
+                        DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleFilterValue" + Format(siLoopCounter + 1, "0")), Label).Text = Format(dTempDataValue, "0.00") + "V"
+                        DecodedFormPort.FriendClass_strctComparatorModule(siLoopCounter).dFilteredMeasuredValue = dTempDataValue
                         ' Module 7 has no negative threshold label, so its lower limit is fixed at
                         ' -11 V instead.
                         If siLoopCounter < 6 Then
                             ' The window is the adjusted thresholds shown on the FSP051 labels,
                             ' positive as upper and negative as lower limit, so these colours
                             ' follow whatever FSP051 frame was decoded last.
-                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleFilterValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = mod_Functions_CheckValueSetColor(s32, mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), cColorLightCoral, cColorLightGreen)
+                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleFilterValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = mod_Functions_CheckValueSetColor(dTempDataValue, mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), cColorLightCoral, cColorLightGreen)
 
                         Else
                             'For bit indexes 7 & 8
-                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleFilterValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = mod_Functions_CheckValueSetColor(s32, mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), CDbl(-11), cColorLightCoral, cColorLightGreen)
+                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleFilterValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = mod_Functions_CheckValueSetColor(dTempDataValue, mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), CDbl(-11), cColorLightCoral, cColorLightGreen)
 
                         End If
 
-                        s32 = Val("&H" + Mid(sDataToBeDecoded, siLoopCounter * 8 + 10, 4)) * 0.000335693359375
-                        DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleDirectValue" + Format(siLoopCounter + 1, "0")), Label).Text = Format(s32, "0.00") + "V"
-                        DecodedFormPort.FriendClass_strctComparatorModule(siLoopCounter).dDirectMeasuredValue = s32
+                        dTempDataValue = Val("&H" + Mid(sDataToBeDecoded, siLoopCounter * 8 + 10, 4)) * 0.000335693359375
+                        DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleDirectValue" + Format(siLoopCounter + 1, "0")), Label).Text = Format(dTempDataValue, "0.00") + "V"
+                        DecodedFormPort.FriendClass_strctComparatorModule(siLoopCounter).dDirectMeasuredValue = dTempDataValue
                         If siLoopCounter < 6 Then
-                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleDirectValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = mod_Functions_CheckValueSetColor(s32, mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), cColorLightCoral, cColorLightGreen)
+                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleDirectValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = mod_Functions_CheckValueSetColor(dTempDataValue, mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleNegThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), cColorLightCoral, cColorLightGreen)
 
                         Else
                             'For bit indexes 7 & 8
-                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleDirectValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = mod_Functions_CheckValueSetColor(s32, mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), CDbl(-11), cColorLightCoral, cColorLightGreen)
+                            DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModuleDirectValue" + Format(siLoopCounter + 1, "0")), Label).BackColor = mod_Functions_CheckValueSetColor(dTempDataValue, mod_Convert_StringToDouble(DirectCast(DecodedFormPort.TabEnvironmentData.Controls("lbl_ComparatorModulePosThresholdValue" + Format(siLoopCounter + 1, "0")), Label).Text), CDbl(-11), cColorLightCoral, cColorLightGreen)
 
                         End If
 
@@ -443,23 +443,23 @@ Module mod_USIDecoder_TS1MU1_7_1
 
                     'Temperature values are not scaled and are in data word in hex coded and must be read before the full hit of the data vector is used.
 
-                    s32 = Val("&H" + Mid(sDataToBeDecoded, 8, 2))
+                    dTempDataValue = Val("&H" + Mid(sDataToBeDecoded, 8, 2))
                     ' Each temperature is one hex byte in whole degrees, at characters 8 to 9, 10
                     ' to 11 and 12 to 13; 2D gives 45°C. Format "00" pads to two digits, and
                     ' values above 99 show three.
-                    DecodedFormPort.FriendClass_dEnvironmentTemperatureValue = s32
-                    DecodedFormPort.lbl_EnvirementTemperatureValue.Text = Format(s32, "00") + "°C"
-                    DecodedFormPort.lbl_EnvirementTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxEnvironmentTemperatureValue, DecodedFormPort.FriendClass_dMinEnvironmentTemperatureValue, cColorLightCoral, cColorLightGreen)
+                    DecodedFormPort.FriendClass_dEnvironmentTemperatureValue = dTempDataValue
+                    DecodedFormPort.lbl_EnvirementTemperatureValue.Text = Format(dTempDataValue, "00") + "°C"
+                    DecodedFormPort.lbl_EnvirementTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dTempDataValue, DecodedFormPort.FriendClass_dMaxEnvironmentTemperatureValue, DecodedFormPort.FriendClass_dMinEnvironmentTemperatureValue, cColorLightCoral, cColorLightGreen)
 
-                    s32 = Val("&H" + Mid(sDataToBeDecoded, 10, 2))
-                    DecodedFormPort.FriendClass_dFPGATemperatureValue = s32
-                    DecodedFormPort.lbl_FPGATemperatureValue.Text = Format(s32, "00") + "°C"
-                    DecodedFormPort.lbl_FPGATemperatureValue.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxFPGATemperatureValue, DecodedFormPort.FriendClass_dMinFPGATemperatureValue, cColorLightCoral, cColorLightGreen)
+                    dTempDataValue = Val("&H" + Mid(sDataToBeDecoded, 10, 2))
+                    DecodedFormPort.FriendClass_dFPGATemperatureValue = dTempDataValue
+                    DecodedFormPort.lbl_FPGATemperatureValue.Text = Format(dTempDataValue, "00") + "°C"
+                    DecodedFormPort.lbl_FPGATemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dTempDataValue, DecodedFormPort.FriendClass_dMaxFPGATemperatureValue, DecodedFormPort.FriendClass_dMinFPGATemperatureValue, cColorLightCoral, cColorLightGreen)
 
-                    s32 = Val("&H" + Mid(sDataToBeDecoded, 12, 2))
-                    DecodedFormPort.FriendClass_dRegulatorTemperatureValue = s32
-                    DecodedFormPort.lbl_RegulatorTemperatureValue.Text = Format(s32, "00") + "°C"
-                    DecodedFormPort.lbl_RegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(s32, DecodedFormPort.FriendClass_dMaxRegulatorTemperatureValue, DecodedFormPort.FriendClass_dMinRegulatorTemperatureValue, cColorLightCoral, cColorLightGreen)
+                    dTempDataValue = Val("&H" + Mid(sDataToBeDecoded, 12, 2))
+                    DecodedFormPort.FriendClass_dRegulatorTemperatureValue = dTempDataValue
+                    DecodedFormPort.lbl_RegulatorTemperatureValue.Text = Format(dTempDataValue, "00") + "°C"
+                    DecodedFormPort.lbl_RegulatorTemperatureValue.BackColor = mod_Functions_CheckValueSetColor(dTempDataValue, DecodedFormPort.FriendClass_dMaxRegulatorTemperatureValue, DecodedFormPort.FriendClass_dMinRegulatorTemperatureValue, cColorLightCoral, cColorLightGreen)
 
 
                     ''''''''' End FSP 053'''''''''
