@@ -603,9 +603,9 @@ Friend Module mod_PDFGenerator
             'Group of local strings
             Dim X As Integer = 42   'This is the cursor variable
             Dim Y As Integer
-            ' LineLine is a second top-based cursor for blocks with fixed start rows, while X
+            ' iBlockCursor is a second top-based cursor for blocks with fixed start rows, while X
             ' follows the header and the test case flow.
-            Dim LineLine As Integer = 132
+            Dim iBlockCursor As Integer = 132
 
             'Create first page with header data to client + additional info
             mod_PDFGenerator_DrawIXTADORLogo(ciLeftMargin, X, True)
@@ -624,60 +624,60 @@ Friend Module mod_PDFGenerator
             Y = 102
             mod_PDFGenerator_DrawLine(ciLeftMargin, Y, ciRightMargin, Y)
 
-            LineLine = 132
-            mod_PDFGenerator_WriteSingleTextLine("Manufacturer representative/s:", ciLeftMargin, LineLine, ciCRLFTextSize10, 10, True, False)
+            iBlockCursor = 132
+            mod_PDFGenerator_WriteSingleTextLine("Manufacturer representative/s:", ciLeftMargin, iBlockCursor, ciCRLFTextSize10, 10, True, False)
             ' Representatives are stored as one backslash-separated string. Split always returns
             ' at least one element, so index 0, used for the signature lines, exists.
             bInstrumentsRepresentativeArray = clsAcceptanceTest.sManufacturerRepresentatives.Split("\")
 
             'Write Manufacturer representatives into PDF-file
             For iIndex = 0 To bInstrumentsRepresentativeArray.Count - 1
-                mod_PDFGenerator_WriteSingleTextLine(bInstrumentsRepresentativeArray(iIndex), ciLeftMargin, LineLine, ciCRLFTextSize10, 10, False, False)
+                mod_PDFGenerator_WriteSingleTextLine(bInstrumentsRepresentativeArray(iIndex), ciLeftMargin, iBlockCursor, ciCRLFTextSize10, 10, False, False)
             Next 'iIndex
 
             ' Reset to 132 so the customer column starts on the same row as the manufacturer
             ' column.
-            LineLine = 132
+            iBlockCursor = 132
             bClientRepresentativeArray = clsAcceptanceTest.sCustomerRepresentatives.Split("\")
-            mod_PDFGenerator_WriteSingleTextLine("Customer representative/s:", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Customer representative/s:", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, True, False)
 
             For iIndex = 0 To bClientRepresentativeArray.Count - 1
-                mod_PDFGenerator_WriteSingleTextLine(bClientRepresentativeArray(iIndex), ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+                mod_PDFGenerator_WriteSingleTextLine(bClientRepresentativeArray(iIndex), ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
             Next 'iIndex
 
-            mod_PDFGenerator_DrawLine(ciLeftMargin, LineLine, ciRightMargin, LineLine)
+            mod_PDFGenerator_DrawLine(ciLeftMargin, iBlockCursor, ciRightMargin, iBlockCursor)
 
             ' Draw the lines for additional info
-            LineLine += ciCRLFTextSize10
+            iBlockCursor += ciCRLFTextSize10
 
-            mod_PDFGenerator_WriteSingleTextLine("Test site:", ciLeftMargin, LineLine, 0, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Test date/time:", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Test site:", ciLeftMargin, iBlockCursor, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Test date/time:", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, True, False)
             '--
-            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.XTIDFileData.sLocation, ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sFileDate, ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.XTIDFileData.sLocation, ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sFileDate, ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.XTIDFileData.sStreet, ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sFileTime, ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.XTIDFileData.sStreet, ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sFileTime, ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
             ' Offset 5 puts the divider just below the city row.
-            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.XTIDFileData.sZIPCode & " " & clsAcceptanceTest.XTIDFileData.sCity, ciLeftMargin, LineLine, 5, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.XTIDFileData.sZIPCode & " " & clsAcceptanceTest.XTIDFileData.sCity, ciLeftMargin, iBlockCursor, 5, 10, False, False)
 
-            mod_PDFGenerator_DrawLine(ciLeftMargin, LineLine, ciRightMargin, LineLine)
+            mod_PDFGenerator_DrawLine(ciLeftMargin, iBlockCursor, ciRightMargin, iBlockCursor)
 
             'Note: prepare for expansion along PCB
-            LineLine = 282
+            iBlockCursor = 282
 
-            mod_PDFGenerator_WriteSingleTextLine("Test instrument/s:", ciLeftMargin, LineLine, 0, 10, True, False)
-            LineLine = 302
+            mod_PDFGenerator_WriteSingleTextLine("Test instrument/s:", ciLeftMargin, iBlockCursor, 0, 10, True, False)
+            iBlockCursor = 302
 
-            mod_PDFGenerator_WriteSingleTextLine("No", ciLeftMargin, LineLine, 0, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Name:", 100, LineLine, 0, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("ID:", 200, LineLine, 0, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Calibrated on:", 300, LineLine, 0, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Calibrated until:", 400, LineLine, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("No", ciLeftMargin, iBlockCursor, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Name:", 100, iBlockCursor, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("ID:", 200, iBlockCursor, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Calibrated on:", 300, iBlockCursor, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Calibrated until:", 400, iBlockCursor, 0, 10, True, False)
 
-            LineLine = 322
+            iBlockCursor = 322
             ' Each instrument is one backslash-separated entry, and its first four space-separated
             ' words fill the Name, ID, Calibrated on and Calibrated until columns.
             bMeasuredValueArray = clsAcceptanceTest.XTIDFileData.sInstruments.Split("\")
@@ -690,20 +690,20 @@ Friend Module mod_PDFGenerator
                 ' shows the original index.
                 If bInstrumentInfo.Count > 1 Then
                     ' Rows are 10 pt apart: entry 0 at 322, entry 3 at 352.
-                    LineLine = 322 + (10 * iIndex)
+                    iBlockCursor = 322 + (10 * iIndex)
 
-                    mod_PDFGenerator_WriteSingleTextLine(iIndex.ToString, ciLeftMargin, LineLine, 0, 10, False, False)
-                    mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(0), 100, LineLine, 0, 10, False, False)
-                    mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(1), 200, LineLine, 0, 10, False, False)
-                    mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(2), 300, LineLine, 0, 10, False, False)
-                    mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(3), 400, LineLine, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(iIndex.ToString, ciLeftMargin, iBlockCursor, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(0), 100, iBlockCursor, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(1), 200, iBlockCursor, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(2), 300, iBlockCursor, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(3), 400, iBlockCursor, 0, 10, False, False)
 
                 End If
 
             Next 'iIndex
 
-            LineLine += ciCRLFTextSize10
-            mod_PDFGenerator_DrawLine(ciLeftMargin, LineLine, ciRightMargin, LineLine)
+            iBlockCursor += ciCRLFTextSize10
+            mod_PDFGenerator_DrawLine(ciLeftMargin, iBlockCursor, ciRightMargin, iBlockCursor)
 
             ' Each page gets its footer before NewPage, and then the counter moves to the next
             ' page.
@@ -717,68 +717,68 @@ Friend Module mod_PDFGenerator
             mod_PDFGenerator_DrawLine(ciLeftMargin, X, ciRightMargin, X)
 
             ' 20 pt below the top separator at 62.
-            LineLine = 82
+            iBlockCursor = 82
 
-            mod_PDFGenerator_WriteSingleTextLine("General information:", ciLeftMargin, LineLine, ciCRLFTextSize10, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("General information:", ciLeftMargin, iBlockCursor, ciCRLFTextSize10, 10, True, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("Manufacturer number:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sManufacturerNumber & " ", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("Manufacturer number:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sManufacturerNumber & " ", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("Drawing number:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sDrawingNumber & " ", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("Drawing number:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sDrawingNumber & " ", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("Serial number:", ciLeftMargin, LineLine, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("Serial number:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
             ' Offsets of 17 instead of 12 add a 5 pt gap between groups of values.
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sSerialNumber & " ", ciXPosMiddleOfPage, LineLine, 17, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sSerialNumber & " ", ciXPosMiddleOfPage, iBlockCursor, 17, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("PSP Code:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.sPSPCode & " ", ciXPosMiddleOfPage, LineLine, 17, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("PSP Code:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.sPSPCode & " ", ciXPosMiddleOfPage, iBlockCursor, 17, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("AID:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sAID & " ", ciXPosMiddleOfPage, LineLine, 17, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("AID:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sAID & " ", ciXPosMiddleOfPage, iBlockCursor, 17, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("CID:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.sCID & " ", ciXPosMiddleOfPage, LineLine, 17, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("CID:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.sCID & " ", ciXPosMiddleOfPage, iBlockCursor, 17, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("Test load name:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.sLoadName & " ", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("Test load name:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.sLoadName & " ", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("Test load inductance:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.sLoadInductance & " mH", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("Test load inductance:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.sLoadInductance & " mH", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("Test load resistance:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.sLoadResistance & " mΩ", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("Test load resistance:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.sLoadResistance & " mΩ", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            LineLine += 17
-            mod_PDFGenerator_WriteSingleTextLine("DCCT nominal current:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sDCCT10Volts & " A = 10V", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            iBlockCursor += 17
+            mod_PDFGenerator_WriteSingleTextLine("DCCT nominal current:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sDCCT10Volts & " A = 10V", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("min. pos. load current (Imin positive):", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sIminPositive & " A", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("min. pos. load current (Imin positive):", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sIminPositive & " A", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("pos. nominal load current (Inom positive):", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sInomPositive & " A", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("pos. nominal load current (Inom positive):", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sInomPositive & " A", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("max. pos. load current (Imax positive):", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sImaxPositive & " A", ciXPosMiddleOfPage, LineLine, 17, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("max. pos. load current (Imax positive):", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sImaxPositive & " A", ciXPosMiddleOfPage, iBlockCursor, 17, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("min. neg. load current (Imin negative):", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sIminNegative & " A", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("min. neg. load current (Imin negative):", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sIminNegative & " A", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("neg. nominal load current (Inom negative):", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sInomNegative & " A", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("neg. nominal load current (Inom negative):", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sInomNegative & " A", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("max. neg. load current (Imax negative):", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sImaxNegative & " A", ciXPosMiddleOfPage, LineLine, 17, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("max. neg. load current (Imax negative):", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sImaxNegative & " A", ciXPosMiddleOfPage, iBlockCursor, 17, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("max allowed current tolerance band:", ciLeftMargin, LineLine, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("max allowed current tolerance band:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
             ' Advances by 0 so that the exponent and the tolerance text share this row.
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sAccuracyBase & " x 10", ciXPosMiddleOfPage, LineLine, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sAccuracyBase & " x 10", ciXPosMiddleOfPage, iBlockCursor, 0, 10, False, False)
             ' This moves 5 pt up so the exponent written next sits like a superscript after "x
             ' 10". Its offset of 5 brings the cursor back to the row, and the tolerance text
             ' follows at x 338.
-            LineLine -= 5
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sAccuracyExponent & " ", 325, LineLine, 5, 10, False, False)
+            iBlockCursor -= 5
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sAccuracyExponent & " ", 325, iBlockCursor, 5, 10, False, False)
 
             ' Tolerance Calculation: 
             Dim dXREPAbsRelCurrentTolerance As Double = 0
@@ -796,54 +796,54 @@ Friend Module mod_PDFGenerator
                 mod_PDFGenerator_WriteSingleTextLine("Relativ = " & _
                                              (mod_Convert_StringToDouble(XREPAdditonalInfoData.sIminPositive) * dXREPAbsRelCurrentTolerance).ToString("00.0mA") & _
                                              " - " & (mod_Convert_StringToDouble(XREPAdditonalInfoData.sImaxPositive) * dXREPAbsRelCurrentTolerance).ToString("00.0mA"), _
-                                             338, LineLine, 17, 10, False, False)
+                                             338, iBlockCursor, 17, 10, False, False)
             Else
                 ' The absolute form uses Imax positive only. With the factor 0.05 and Imax 100 A
                 ' it prints "05.000 mA".
                 mod_PDFGenerator_WriteSingleTextLine("Absolute = " & _
                                                  (mod_Convert_StringToDouble(XREPAdditonalInfoData.sImaxPositive) * dXREPAbsRelCurrentTolerance).ToString("00.000 mA"), _
-                                                 338, LineLine, 17, 10, False, False)
+                                                 338, iBlockCursor, 17, 10, False, False)
             End If
 
-            mod_PDFGenerator_WriteSingleTextLine("max. ramp up time in the tolerance band:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sMaxRampUp & " ms", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("max. ramp up time in the tolerance band:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sMaxRampUp & " ms", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("max. ramp down in the tolerance band:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sMaxRampDown & " ms", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("max. ramp down in the tolerance band:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sMaxRampDown & " ms", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("max. flat top length:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sMaxFlattop & " ms", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("max. flat top length:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sMaxFlattop & " ms", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("max. repetition rate (reduced current deviation):", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sMaxRepetitionRate & " Hz", ciXPosMiddleOfPage, LineLine, 17, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("max. repetition rate (reduced current deviation):", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sMaxRepetitionRate & " Hz", ciXPosMiddleOfPage, iBlockCursor, 17, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("DC link voltage detection (Ud erf.):", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sUd10VValue & " V = 10V", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("DC link voltage detection (Ud erf.):", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sUd10VValue & " V = 10V", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("Open circuit DC link voltage (Udi):", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sUdOpenCircuit & " V", ciXPosMiddleOfPage, LineLine, 17, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("Open circuit DC link voltage (Udi):", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sUdOpenCircuit & " V", ciXPosMiddleOfPage, iBlockCursor, 17, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("Cooling water flow rate:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sH2OFlow & " l/min", ciXPosMiddleOfPage, LineLine, 17, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("Cooling water flow rate:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sH2OFlow & " l/min", ciXPosMiddleOfPage, iBlockCursor, 17, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("Nominal transformer primary current:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sIp10VValue & " A", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("Nominal transformer primary current:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sIp10VValue & " A", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("Transducer ratio:", ciLeftMargin, LineLine, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("Transducer ratio:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
             ' The ratio string is divided by 10 through implicit conversion, e.g. "1000" prints
             ' "1000 (respectively 100:0,1)". An empty or non-numeric ratio throws, and the Catch
             ' then ends the report.
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sTransducerRatio & " (respectively " & (XREPAdditonalInfoData.sTransducerRatio / 10).ToString & ":0,1)", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sTransducerRatio & " (respectively " & (XREPAdditonalInfoData.sTransducerRatio / 10).ToString & ":0,1)", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("Burden of primary current detection:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sIPBurden & " Ω", ciXPosMiddleOfPage, LineLine, 17, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("Burden of primary current detection:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sIPBurden & " Ω", ciXPosMiddleOfPage, iBlockCursor, 17, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("Burden of earth fault detection:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sIEarthBurden & " Ω", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("Burden of earth fault detection:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sIEarthBurden & " Ω", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_DrawLine(ciLeftMargin, LineLine, ciRightMargin, LineLine)
+            mod_PDFGenerator_DrawLine(ciLeftMargin, iBlockCursor, ciRightMargin, iBlockCursor)
 
-            LineLine += ciCRLFTextSize10
+            iBlockCursor += ciCRLFTextSize10
 
             mod_PDFGenerator_WriteFooter(iPageCounter, sPDFPathAndFileName)
             iPageCounter += 1 'add 1 to PageCounter
@@ -854,37 +854,37 @@ Friend Module mod_PDFGenerator
 
             mod_PDFGenerator_DrawLine(ciLeftMargin, X, ciRightMargin, X)
 
-            LineLine = 82 '62
+            iBlockCursor = 82 '62
 
-            mod_PDFGenerator_WriteSingleTextLine("Software information:", ciLeftMargin, LineLine, ciCRLFTextSize10, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Software information:", ciLeftMargin, iBlockCursor, ciCRLFTextSize10, 10, True, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("PCA Version:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine("7.9.8 / 04.09.2026", ciTabStopSoftwareInformation, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("PCA Version:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("7.9.8 / 04.09.2026", ciTabStopSoftwareInformation, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine(".xrep/.xpc7 - configuration file name:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(Path.GetFileName(ProjectWideVariables.sXPC7File_PathAndName), ciTabStopSoftwareInformation, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(".xrep/.xpc7 - configuration file name:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(Path.GetFileName(ProjectWideVariables.sXPC7File_PathAndName), ciTabStopSoftwareInformation, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine(".xtst - test cases file name:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.sTestCasesFile, ciTabStopSoftwareInformation, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(".xtst - test cases file name:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.sTestCasesFile, ciTabStopSoftwareInformation, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("NiosII SW Version:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(ProjectWideVariables.sNiosII_SW_Version, ciTabStopSoftwareInformation, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("NiosII SW Version:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(ProjectWideVariables.sNiosII_SW_Version, ciTabStopSoftwareInformation, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            LineLine += 20
+            iBlockCursor += 20
 
-            mod_PDFGenerator_WriteSingleTextLine("Firmware information:", ciLeftMargin, LineLine, ciCRLFTextSize10, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Firmware information:", ciLeftMargin, iBlockCursor, ciCRLFTextSize10, 10, True, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("Module", ciLeftMargin, LineLine, 0, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Version", 200, LineLine, 0, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("USI no.", 280, LineLine, 0, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Module no.", 340, LineLine, 0, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Serial no. (MDS)", 420, LineLine, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Module", ciLeftMargin, iBlockCursor, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Version", 200, iBlockCursor, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("USI no.", 280, iBlockCursor, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Module no.", 340, iBlockCursor, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Serial no. (MDS)", 420, iBlockCursor, 0, 10, True, False)
 
             ' If the XREP reader above left the list as Nothing, For Each throws and the report
             ' ends in the Catch.
             For Each sLine As String In sXREPFileTypeNameList
 
-                LineLine += 20
+                iBlockCursor += 20
                 iDriverIndex = -1
                 iFrmIndex = -1
 
@@ -894,7 +894,7 @@ Friend Module mod_PDFGenerator
                 iDriverIndex = sLine.IndexOf("_TypeN")
 
                 If iFrmIndex > -1 And iDriverIndex > -1 Then
-                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(iFrmIndex + 5, (iDriverIndex - 5 - iFrmIndex)), ciLeftMargin, LineLine, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(iFrmIndex + 5, (iDriverIndex - 5 - iFrmIndex)), ciLeftMargin, iBlockCursor, 0, 10, False, False)
                 End If
 
                 iDriverIndex = -1
@@ -904,7 +904,7 @@ Friend Module mod_PDFGenerator
                 iDriverIndex = sLine.IndexOf("ModuleType")
 
                 If iDriverIndex > -1 Then
-                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(0, iDriverIndex), 200, LineLine, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(0, iDriverIndex), 200, iBlockCursor, 0, 10, False, False)
                 End If
 
                 iDriverIndex = -1
@@ -916,7 +916,7 @@ Friend Module mod_PDFGenerator
                 iFrmIndex = sLine.IndexOf("USINo")
 
                 If iFrmIndex > -1 Then
-                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(iFrmIndex + 5, 2), 280, LineLine, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(iFrmIndex + 5, 2), 280, iBlockCursor, 0, 10, False, False)
                 End If
 
                 iDriverIndex = -1
@@ -925,7 +925,7 @@ Friend Module mod_PDFGenerator
                 iFrmIndex = sLine.IndexOf("ModuleNo")
 
                 If iFrmIndex > -1 Then
-                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(iFrmIndex + 8, 2), 340, LineLine, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(iFrmIndex + 8, 2), 340, iBlockCursor, 0, 10, False, False)
                 End If
 
                 iDriverIndex = -1
@@ -936,15 +936,15 @@ Friend Module mod_PDFGenerator
                 ' A serial number is written only when characters follow "SerialNo"; otherwise "-"
                 ' fills the column.
                 If iFrmIndex > -1 And sLine.Length > iFrmIndex + "SerialNo".Length Then
-                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(iFrmIndex + 8), 420, LineLine, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(iFrmIndex + 8), 420, iBlockCursor, 0, 10, False, False)
                 Else
-                    mod_PDFGenerator_WriteSingleTextLine("-", 420, LineLine, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine("-", 420, iBlockCursor, 0, 10, False, False)
                 End If 'If iFrmIndex > -1 And sLine.Length > iFrmIndex + "SerialNo".Length Then
 
             Next 'sLine
 
-            LineLine += 20
-            mod_PDFGenerator_DrawLine(ciLeftMargin, LineLine, ciRightMargin, LineLine)
+            iBlockCursor += 20
+            mod_PDFGenerator_DrawLine(ciLeftMargin, iBlockCursor, ciRightMargin, iBlockCursor)
 
             mod_PDFGenerator_WriteFooter(iPageCounter, sPDFPathAndFileName)
             iPageCounter += 1
@@ -1290,49 +1290,49 @@ Friend Module mod_PDFGenerator
             mod_PDFGenerator_DrawLine(ciLeftMargin, X, ciRightMargin, X)
 
             ' Fixed rows below the "Overall results" heading at 62.
-            LineLine = 92
+            iBlockCursor = 92
 
             ' The totals come from counters kept by clsAcceptanceTest and are not recounted from
             ' the status bits printed above.
-            mod_PDFGenerator_WriteSingleTextLine("Sum of TestCase(s): " & clsAcceptanceTest.lstTestCases.Count.ToString, ciLeftMargin, LineLine, ciCRLFTextSize10, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Successfully tested TestCase(s): " & clsAcceptanceTest.iNumberOfSuccessfulTestCases.ToString, ciLeftMargin, LineLine, ciCRLFTextSize10, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Skipped TestCase(s): " & clsAcceptanceTest.iNumberOfSkippedTestCases.ToString, ciLeftMargin, LineLine, ciCRLFTextSize10, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Failed TestCase(s): " & clsAcceptanceTest.iNumberOfFailedTestCases.ToString, ciLeftMargin, LineLine, ciCRLFTextSize10, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Sum of TestCase(s): " & clsAcceptanceTest.lstTestCases.Count.ToString, ciLeftMargin, iBlockCursor, ciCRLFTextSize10, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Successfully tested TestCase(s): " & clsAcceptanceTest.iNumberOfSuccessfulTestCases.ToString, ciLeftMargin, iBlockCursor, ciCRLFTextSize10, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Skipped TestCase(s): " & clsAcceptanceTest.iNumberOfSkippedTestCases.ToString, ciLeftMargin, iBlockCursor, ciCRLFTextSize10, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Failed TestCase(s): " & clsAcceptanceTest.iNumberOfFailedTestCases.ToString, ciLeftMargin, iBlockCursor, ciCRLFTextSize10, 10, True, False)
 
             'Accepted circle
-            LineLine = 232
+            iBlockCursor = 232
             ' Each choice gets an empty circle of radius 5 as a tick box, centred 3 pt above the
             ' text baseline. For row 232 the centre is at 842 - 229 = 613 pt and the baseline at
             ' 610.
-            mod_PDFGenerator_DrawCircle(63, LineLine - 3, 5)
-            mod_PDFGenerator_WriteSingleTextLine("Accepted", 80, LineLine, 0, 10, True, False)
+            mod_PDFGenerator_DrawCircle(63, iBlockCursor - 3, 5)
+            mod_PDFGenerator_WriteSingleTextLine("Accepted", 80, iBlockCursor, 0, 10, True, False)
 
             'Accepted with conditions circle
-            LineLine = 252
-            mod_PDFGenerator_DrawCircle(63, LineLine - 3, 5)
-            mod_PDFGenerator_WriteSingleTextLine("Conditionally accepted", 80, LineLine, ciCRLFTextSize10, 10, True, False)
+            iBlockCursor = 252
+            mod_PDFGenerator_DrawCircle(63, iBlockCursor - 3, 5)
+            mod_PDFGenerator_WriteSingleTextLine("Conditionally accepted", 80, iBlockCursor, ciCRLFTextSize10, 10, True, False)
 
             'Not Accepted Circle
-            LineLine = 272 '292 '312 ' 332 '340
-            mod_PDFGenerator_DrawCircle(63, LineLine - 3, 5)
-            mod_PDFGenerator_WriteSingleTextLine("Rejected", 80, LineLine, ciCRLFTextSize10, 10, True, False)
+            iBlockCursor = 272 '292 '312 ' 332 '340
+            mod_PDFGenerator_DrawCircle(63, iBlockCursor - 3, 5)
+            mod_PDFGenerator_WriteSingleTextLine("Rejected", 80, iBlockCursor, ciCRLFTextSize10, 10, True, False)
 
             'Signatures
-            LineLine = 362
+            iBlockCursor = 362
 
             ' The labels advance by 0 and 40, which leaves 40 pt of space to sign above the
             ' underscore lines.
-            mod_PDFGenerator_WriteSingleTextLine("Manufacturer responsible:", 100, LineLine, 0, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Customer responsible:", 300, LineLine, 40, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("__________________________________", 100, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine("__________________________________", 300, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("Manufacturer responsible:", 100, iBlockCursor, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Customer responsible:", 300, iBlockCursor, 40, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("__________________________________", 100, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("__________________________________", 300, iBlockCursor, ciCRLFTextSize10, 10, False, False)
             '--
-            mod_PDFGenerator_WriteSingleTextLine(bInstrumentsRepresentativeArray(0), 100, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(bClientRepresentativeArray(0), 300, LineLine, 20, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(bInstrumentsRepresentativeArray(0), 100, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(bClientRepresentativeArray(0), 300, iBlockCursor, 20, 10, False, False)
 
             ' Place and date are taken at generation time, not from the test run.
             mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.XTIDFileData.sZIPCode & " " & clsAcceptanceTest.XTIDFileData.sCity & " the " & DateTime.Now.ToString("dd.MM.yyyy HH:mm:ss"), _
-                                                 100, LineLine, 0, 10, False, False)
+                                                 100, iBlockCursor, 0, 10, False, False)
 
             ' There is no counter increment after the last footer, so iPageCounter ends equal to
             ' the number of the last page. That number becomes the total below.
@@ -1454,7 +1454,7 @@ Friend Module mod_PDFGenerator
 
             'Group of local strings
             Dim X As Integer = 42 'This is the cursor variable
-            Dim LineLine As Integer = 132
+            Dim iBlockCursor As Integer = 132
 
             'Create first page with header data to client + additional info
             mod_PDFGenerator_DrawIXTADORLogo(ciLeftMargin, X, True)
@@ -1474,40 +1474,40 @@ Friend Module mod_PDFGenerator
 
             mod_PDFGenerator_DrawLine(ciLeftMargin, X, ciRightMargin, X)
 
-            LineLine = 132
-            mod_PDFGenerator_WriteSingleTextLine("Tester name:", ciLeftMargin, LineLine, 0, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Company name:", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.XTIDFileData.sResponsiblePerson & " ", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.XTIDFileData.sCompany, ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            iBlockCursor = 132
+            mod_PDFGenerator_WriteSingleTextLine("Tester name:", ciLeftMargin, iBlockCursor, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Company name:", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.XTIDFileData.sResponsiblePerson & " ", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.XTIDFileData.sCompany, ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_DrawLine(ciLeftMargin, LineLine, ciRightMargin, LineLine)
+            mod_PDFGenerator_DrawLine(ciLeftMargin, iBlockCursor, ciRightMargin, iBlockCursor)
 
             ' Draw the lines for additional info
-            LineLine += ciCRLFTextSize10
+            iBlockCursor += ciCRLFTextSize10
 
-            mod_PDFGenerator_WriteSingleTextLine("Test site:", ciLeftMargin, LineLine, 0, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Test date/time:", ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Test site:", ciLeftMargin, iBlockCursor, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Test date/time:", ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, True, False)
             '--
-            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.XTIDFileData.sLocation, ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sFileDate, ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.XTIDFileData.sLocation, ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sFileDate, ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.XTIDFileData.sStreet, ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sFileTime, ciXPosMiddleOfPage, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.XTIDFileData.sStreet, ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(XREPAdditonalInfoData.sFileTime, ciXPosMiddleOfPage, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.XTIDFileData.sZIPCode & " " & clsAcceptanceTest.XTIDFileData.sCity, ciLeftMargin, LineLine, 5, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.XTIDFileData.sZIPCode & " " & clsAcceptanceTest.XTIDFileData.sCity, ciLeftMargin, iBlockCursor, 5, 10, False, False)
 
-            mod_PDFGenerator_DrawLine(ciLeftMargin, LineLine, ciRightMargin, LineLine)
+            mod_PDFGenerator_DrawLine(ciLeftMargin, iBlockCursor, ciRightMargin, iBlockCursor)
 
             'Note: prepare for expansion along PCB
-            LineLine = 282
+            iBlockCursor = 282
 
-            mod_PDFGenerator_WriteSingleTextLine("Test Instrument/s:", ciLeftMargin, LineLine, 0, 10, True, False)
-            LineLine = 302
-            mod_PDFGenerator_WriteSingleTextLine("No", ciLeftMargin, LineLine, 0, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Name:", 100, LineLine, 0, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("ID:", 200, LineLine, 0, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Calibrated on:", 300, LineLine, 0, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Calibrated until:", 400, LineLine, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Test Instrument/s:", ciLeftMargin, iBlockCursor, 0, 10, True, False)
+            iBlockCursor = 302
+            mod_PDFGenerator_WriteSingleTextLine("No", ciLeftMargin, iBlockCursor, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Name:", 100, iBlockCursor, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("ID:", 200, iBlockCursor, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Calibrated on:", 300, iBlockCursor, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Calibrated until:", 400, iBlockCursor, 0, 10, True, False)
 
             Dim iIndex As Integer
             Dim bInstrumentInfo As String()
@@ -1523,20 +1523,20 @@ Friend Module mod_PDFGenerator
 
                 If bInstrumentInfo.Count > 1 Then
 
-                    LineLine = 322 + (10 * iIndex)
+                    iBlockCursor = 322 + (10 * iIndex)
 
-                    mod_PDFGenerator_WriteSingleTextLine(iIndex.ToString, ciLeftMargin, LineLine, 0, 10, False, False)
-                    mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(0), 100, LineLine, 0, 10, False, False)
-                    mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(1), 200, LineLine, 0, 10, False, False)
-                    mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(2), 300, LineLine, 0, 10, False, False)
-                    mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(3), 400, LineLine, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(iIndex.ToString, ciLeftMargin, iBlockCursor, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(0), 100, iBlockCursor, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(1), 200, iBlockCursor, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(2), 300, iBlockCursor, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(3), 400, iBlockCursor, 0, 10, False, False)
 
                 End If 'If bInstrumentInfo.Count > 1 Then
 
             Next 'iIndex
 
-            LineLine += ciCRLFTextSize10
-            mod_PDFGenerator_DrawLine(ciLeftMargin, LineLine, ciRightMargin, LineLine)
+            iBlockCursor += ciCRLFTextSize10
+            mod_PDFGenerator_DrawLine(ciLeftMargin, iBlockCursor, ciRightMargin, iBlockCursor)
 
             mod_PDFGenerator_WriteFooter(iPageCounter, sPDFPathAndFileName)
             iPageCounter += 1
@@ -1548,35 +1548,35 @@ Friend Module mod_PDFGenerator
 
             mod_PDFGenerator_DrawLine(ciLeftMargin, X, ciRightMargin, X)
 
-            LineLine = 82 '62
+            iBlockCursor = 82 '62
 
-            mod_PDFGenerator_WriteSingleTextLine("Software information:", ciLeftMargin, LineLine, ciCRLFTextSize10, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Software information:", ciLeftMargin, iBlockCursor, ciCRLFTextSize10, 10, True, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("PCA Version:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine("7.9.8 / 04.09.2026", ciTabStopSoftwareInformation, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("PCA Version:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("7.9.8 / 04.09.2026", ciTabStopSoftwareInformation, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine(".xrep/.xpc7 - configuration file name:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(Path.GetFileName(ProjectWideVariables.sXPC7File_PathAndName), ciTabStopSoftwareInformation, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(".xrep/.xpc7 - configuration file name:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(Path.GetFileName(ProjectWideVariables.sXPC7File_PathAndName), ciTabStopSoftwareInformation, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine(".xtst - test cases file name:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.sTestCasesFile, ciTabStopSoftwareInformation, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(".xtst - test cases file name:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(clsAcceptanceTest.sTestCasesFile, ciTabStopSoftwareInformation, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("NiosII SW Version:", ciLeftMargin, LineLine, 0, 10, False, False)
-            mod_PDFGenerator_WriteSingleTextLine(ProjectWideVariables.sNiosII_SW_Version, ciTabStopSoftwareInformation, LineLine, ciCRLFTextSize10, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine("NiosII SW Version:", ciLeftMargin, iBlockCursor, 0, 10, False, False)
+            mod_PDFGenerator_WriteSingleTextLine(ProjectWideVariables.sNiosII_SW_Version, ciTabStopSoftwareInformation, iBlockCursor, ciCRLFTextSize10, 10, False, False)
 
-            LineLine += 20
+            iBlockCursor += 20
 
-            mod_PDFGenerator_WriteSingleTextLine("Firmware information:", ciLeftMargin, LineLine, ciCRLFTextSize10, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Firmware information:", ciLeftMargin, iBlockCursor, ciCRLFTextSize10, 10, True, False)
 
-            mod_PDFGenerator_WriteSingleTextLine("Module", ciLeftMargin, LineLine, 0, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Version", 200, LineLine, 0, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("USI no.", 280, LineLine, 0, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Module no.", 340, LineLine, 0, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Serial no. (MDS)", 420, LineLine, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Module", ciLeftMargin, iBlockCursor, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Version", 200, iBlockCursor, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("USI no.", 280, iBlockCursor, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Module no.", 340, iBlockCursor, 0, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Serial no. (MDS)", 420, iBlockCursor, 0, 10, True, False)
 
             For Each sLine As String In sXREPFileTypeNameList
 
-                LineLine += 20
+                iBlockCursor += 20
                 iDriverIndex = -1
                 iFrmIndex = -1
 
@@ -1584,7 +1584,7 @@ Friend Module mod_PDFGenerator
                 iDriverIndex = sLine.IndexOf("_TypeN")
 
                 If iFrmIndex > -1 And iDriverIndex > -1 Then
-                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(iFrmIndex + 5, (iDriverIndex - 5 - iFrmIndex)), ciLeftMargin, LineLine, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(iFrmIndex + 5, (iDriverIndex - 5 - iFrmIndex)), ciLeftMargin, iBlockCursor, 0, 10, False, False)
                 End If
 
                 iDriverIndex = -1
@@ -1593,7 +1593,7 @@ Friend Module mod_PDFGenerator
                 iDriverIndex = sLine.IndexOf("ModuleType")
 
                 If iDriverIndex > -1 Then
-                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(0, iDriverIndex), 200, LineLine, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(0, iDriverIndex), 200, iBlockCursor, 0, 10, False, False)
                 End If
 
                 iDriverIndex = -1
@@ -1602,7 +1602,7 @@ Friend Module mod_PDFGenerator
                 iFrmIndex = sLine.IndexOf("USINo")
 
                 If iFrmIndex > -1 Then
-                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(iFrmIndex + 5, 2), 280, LineLine, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(iFrmIndex + 5, 2), 280, iBlockCursor, 0, 10, False, False)
                 End If
 
                 iDriverIndex = -1
@@ -1611,7 +1611,7 @@ Friend Module mod_PDFGenerator
                 iFrmIndex = sLine.IndexOf("ModuleNo")
 
                 If iFrmIndex > -1 Then
-                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(iFrmIndex + 8, 2), 340, LineLine, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(iFrmIndex + 8, 2), 340, iBlockCursor, 0, 10, False, False)
                 End If
 
                 iDriverIndex = -1
@@ -1620,15 +1620,15 @@ Friend Module mod_PDFGenerator
                 iFrmIndex = sLine.IndexOf("SerialNo")
 
                 If iFrmIndex > -1 And sLine.Length > iFrmIndex + "SerialNo".Length Then
-                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(iFrmIndex + 8), 420, LineLine, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(sLine.Substring(iFrmIndex + 8), 420, iBlockCursor, 0, 10, False, False)
                 Else
-                    mod_PDFGenerator_WriteSingleTextLine("-", 420, LineLine, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine("-", 420, iBlockCursor, 0, 10, False, False)
                 End If 'If iFrmIndex > -1 And sLine.Length > iFrmIndex + "SerialNo".Length Then
 
             Next 'sLine
 
-            LineLine += 20
-            mod_PDFGenerator_DrawLine(ciLeftMargin, LineLine, ciRightMargin, LineLine)
+            iBlockCursor += 20
+            mod_PDFGenerator_DrawLine(ciLeftMargin, iBlockCursor, ciRightMargin, iBlockCursor)
 
             mod_PDFGenerator_WriteFooter(iPageCounter, sPDFPathAndFileName)
             iPageCounter += 1
@@ -1902,12 +1902,12 @@ Friend Module mod_PDFGenerator
             mod_PDFGenerator_WriteSingleTextLine("Overall results:", ciLeftMargin, X, 5, 14, True, False)
             mod_PDFGenerator_DrawLine(ciLeftMargin, X, ciRightMargin, X)
 
-            LineLine = 92 '602
+            iBlockCursor = 92 '602
 
-            mod_PDFGenerator_WriteSingleTextLine("Sum of TestCase(s): " & clsAcceptanceTest.lstTestCases.Count.ToString, ciLeftMargin, LineLine, ciCRLFTextSize10, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Successfully tested TestCase(s): " & clsAcceptanceTest.iNumberOfSuccessfulTestCases.ToString, ciLeftMargin, LineLine, ciCRLFTextSize10, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Skipped TestCase(s): " & clsAcceptanceTest.iNumberOfSkippedTestCases.ToString, ciLeftMargin, LineLine, ciCRLFTextSize10, 10, True, False)
-            mod_PDFGenerator_WriteSingleTextLine("Failed TestCase(s): " & clsAcceptanceTest.iNumberOfFailedTestCases.ToString, ciLeftMargin, LineLine, ciCRLFTextSize10, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Sum of TestCase(s): " & clsAcceptanceTest.lstTestCases.Count.ToString, ciLeftMargin, iBlockCursor, ciCRLFTextSize10, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Successfully tested TestCase(s): " & clsAcceptanceTest.iNumberOfSuccessfulTestCases.ToString, ciLeftMargin, iBlockCursor, ciCRLFTextSize10, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Skipped TestCase(s): " & clsAcceptanceTest.iNumberOfSkippedTestCases.ToString, ciLeftMargin, iBlockCursor, ciCRLFTextSize10, 10, True, False)
+            mod_PDFGenerator_WriteSingleTextLine("Failed TestCase(s): " & clsAcceptanceTest.iNumberOfFailedTestCases.ToString, ciLeftMargin, iBlockCursor, ciCRLFTextSize10, 10, True, False)
 
 
             'FOOTER ON LAST PAGE
