@@ -524,7 +524,7 @@ Friend Class frm_GPIBInterface
     Private Sub DataLogger_RecordData(ByVal sender As Object, ByVal e As EventArgs)
         If ProjectWideVariables.bDataLoggerCapturesData Then
             Dim iNumberOfDigits As Integer
-            Dim sDummy As String
+            Dim sDecimalZeros As String
 
             For iCnt As Integer = 1 To 20
                 If FriendGlobal_strctDataLogger(iCnt).bDLChannelInUse And Me.Name.Contains(FriendGlobal_strctDataLogger(iCnt).sDLChannelInUseByThisForm) Then
@@ -536,58 +536,58 @@ Friend Class frm_GPIBInterface
                             ' raises an exception on empty text. Example: 3 digits give the format
                             ' "0.000".
                             iNumberOfDigits = Convert.ToInt32(tbo_NumberOfDecimalPositions_1.Text)
-                            sDummy = String.Empty
-                            sDummy = sDummy.PadLeft(iNumberOfDigits, "0"c)
-                            FriendGlobal_strctDataLogger(iCnt).sDLChannelValueFormat = "0." + sDummy
+                            sDecimalZeros = String.Empty
+                            sDecimalZeros = sDecimalZeros.PadLeft(iNumberOfDigits, "0"c)
+                            FriendGlobal_strctDataLogger(iCnt).sDLChannelValueFormat = "0." + sDecimalZeros
                         Case tbo_ChannelName_2.Text
                             FriendGlobal_strctDataLogger(iCnt).dDLCurrentChannelValue = mod_Convert_StringToDouble(lbl_DeviceResult_2.Text)
                             FriendGlobal_strctDataLogger(iCnt).sDLChannelUnit = tbo_Unit_2.Text
                             iNumberOfDigits = Convert.ToInt32(tbo_NumberOfDecimalPositions_2.Text)
-                            sDummy = String.Empty
-                            sDummy = sDummy.PadLeft(iNumberOfDigits, "0"c)
-                            FriendGlobal_strctDataLogger(iCnt).sDLChannelValueFormat = "0." + sDummy
+                            sDecimalZeros = String.Empty
+                            sDecimalZeros = sDecimalZeros.PadLeft(iNumberOfDigits, "0"c)
+                            FriendGlobal_strctDataLogger(iCnt).sDLChannelValueFormat = "0." + sDecimalZeros
                         Case tbo_ChannelName_3.Text
                             FriendGlobal_strctDataLogger(iCnt).dDLCurrentChannelValue = mod_Convert_StringToDouble(lbl_DeviceResult_3.Text)
                             FriendGlobal_strctDataLogger(iCnt).sDLChannelUnit = tbo_Unit_3.Text
                             iNumberOfDigits = Convert.ToInt32(tbo_NumberOfDecimalPositions_3.Text)
-                            sDummy = String.Empty
-                            sDummy = sDummy.PadLeft(iNumberOfDigits, "0"c)
-                            FriendGlobal_strctDataLogger(iCnt).sDLChannelValueFormat = "0." + sDummy
+                            sDecimalZeros = String.Empty
+                            sDecimalZeros = sDecimalZeros.PadLeft(iNumberOfDigits, "0"c)
+                            FriendGlobal_strctDataLogger(iCnt).sDLChannelValueFormat = "0." + sDecimalZeros
                         Case tbo_ChannelName_4.Text
                             FriendGlobal_strctDataLogger(iCnt).dDLCurrentChannelValue = mod_Convert_StringToDouble(lbl_DeviceResult_4.Text)
                             FriendGlobal_strctDataLogger(iCnt).sDLChannelUnit = tbo_Unit_4.Text
                             iNumberOfDigits = Convert.ToInt32(tbo_NumberOfDecimalPositions_4.Text)
-                            sDummy = String.Empty
-                            sDummy = sDummy.PadLeft(iNumberOfDigits, "0"c)
-                            FriendGlobal_strctDataLogger(iCnt).sDLChannelValueFormat = "0." + sDummy
+                            sDecimalZeros = String.Empty
+                            sDecimalZeros = sDecimalZeros.PadLeft(iNumberOfDigits, "0"c)
+                            FriendGlobal_strctDataLogger(iCnt).sDLChannelValueFormat = "0." + sDecimalZeros
                         Case tbo_ChannelName_5.Text
                             FriendGlobal_strctDataLogger(iCnt).dDLCurrentChannelValue = mod_Convert_StringToDouble(lbl_DeviceResult_5.Text)
                             FriendGlobal_strctDataLogger(iCnt).sDLChannelUnit = tbo_Unit_5.Text
                             iNumberOfDigits = Convert.ToInt32(tbo_NumberOfDecimalPositions_5.Text)
-                            sDummy = String.Empty
-                            sDummy = sDummy.PadLeft(iNumberOfDigits, "0"c)
-                            FriendGlobal_strctDataLogger(iCnt).sDLChannelValueFormat = "0." + sDummy
+                            sDecimalZeros = String.Empty
+                            sDecimalZeros = sDecimalZeros.PadLeft(iNumberOfDigits, "0"c)
+                            FriendGlobal_strctDataLogger(iCnt).sDLChannelValueFormat = "0." + sDecimalZeros
                         Case tbo_ChannelName_6.Text
                             FriendGlobal_strctDataLogger(iCnt).dDLCurrentChannelValue = mod_Convert_StringToDouble(lbl_DeviceResult_6.Text)
                             FriendGlobal_strctDataLogger(iCnt).sDLChannelUnit = tbo_Unit_6.Text
                             iNumberOfDigits = Convert.ToInt32(tbo_NumberOfDecimalPositions_6.Text)
-                            sDummy = String.Empty
-                            sDummy = sDummy.PadLeft(iNumberOfDigits, "0"c)
-                            FriendGlobal_strctDataLogger(iCnt).sDLChannelValueFormat = "0." + sDummy
+                            sDecimalZeros = String.Empty
+                            sDecimalZeros = sDecimalZeros.PadLeft(iNumberOfDigits, "0"c)
+                            FriendGlobal_strctDataLogger(iCnt).sDLChannelValueFormat = "0." + sDecimalZeros
                         Case tbo_ChannelName_7.Text
                             FriendGlobal_strctDataLogger(iCnt).dDLCurrentChannelValue = mod_Convert_StringToDouble(lbl_DeviceResult_7.Text)
                             FriendGlobal_strctDataLogger(iCnt).sDLChannelUnit = tbo_Unit_7.Text
                             iNumberOfDigits = Convert.ToInt32(tbo_NumberOfDecimalPositions_7.Text)
-                            sDummy = String.Empty
-                            sDummy = sDummy.PadLeft(iNumberOfDigits, "0"c)
-                            FriendGlobal_strctDataLogger(iCnt).sDLChannelValueFormat = "0." + sDummy
+                            sDecimalZeros = String.Empty
+                            sDecimalZeros = sDecimalZeros.PadLeft(iNumberOfDigits, "0"c)
+                            FriendGlobal_strctDataLogger(iCnt).sDLChannelValueFormat = "0." + sDecimalZeros
                         Case tbo_ChannelName_8.Text
                             FriendGlobal_strctDataLogger(iCnt).dDLCurrentChannelValue = mod_Convert_StringToDouble(lbl_DeviceResult_8.Text)
                             FriendGlobal_strctDataLogger(iCnt).sDLChannelUnit = tbo_Unit_8.Text
                             iNumberOfDigits = Convert.ToInt32(tbo_NumberOfDecimalPositions_8.Text)
-                            sDummy = String.Empty
-                            sDummy = sDummy.PadLeft(iNumberOfDigits, "0"c)
-                            FriendGlobal_strctDataLogger(iCnt).sDLChannelValueFormat = "0." + sDummy
+                            sDecimalZeros = String.Empty
+                            sDecimalZeros = sDecimalZeros.PadLeft(iNumberOfDigits, "0"c)
+                            FriendGlobal_strctDataLogger(iCnt).sDLChannelValueFormat = "0." + sDecimalZeros
                     End Select
                 End If
             Next iCnt
