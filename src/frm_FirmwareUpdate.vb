@@ -381,8 +381,7 @@ Public Class frm_FirmwareUpdate
 
     Private Sub cms_TreeViewNodes_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles cms_TreeViewNodes.MouseClick
         ' SelectedNode is the node right-clicked last; the menu is attached only to file nodes.
-        Dim tn As TreeNode = tv_ConectedModules.SelectedNode
-        Call RemoveTreeNode(tn)
+        Call RemoveTreeNode(tv_ConectedModules.SelectedNode)
 
     End Sub
 
@@ -390,8 +389,7 @@ Public Class frm_FirmwareUpdate
         Dim ofdOpenFile As New OpenFileDialog
         Dim sSelectedFilePathAndName As String = String.Empty
         Dim sSelectedFileNameAndExtension As String = String.Empty
-        Dim MyRecentTreeNode As New TreeNode
-        MyRecentTreeNode = tv_ConectedModules.SelectedNode
+        Dim MyRecentTreeNode As TreeNode = tv_ConectedModules.SelectedNode
 
         'Firstly if this node MyRecentTreeNode's node has no parent exit this sub
         If MyRecentTreeNode Is Nothing Then
@@ -1113,7 +1111,7 @@ Public Class frm_FirmwareUpdate
 
         Dim bLoadSuccessful As Boolean = True
         Dim resReason As DialogResult
-        Dim bOverWriteIdeTV As Boolean = False
+        Dim bReplaceTreeView As Boolean = False
         Dim xmlDataFileReader As XmlReader
         Dim dlgResultAdvice As DialogResult
 
@@ -1132,7 +1130,7 @@ Public Class frm_FirmwareUpdate
             If dlgResultAdvice = DialogResult.Cancel Then
                 Return False
             ElseIf dlgResultAdvice = DialogResult.No Then
-                bOverWriteIdeTV = True
+                bReplaceTreeView = True
             Else
                 newTreeview = tv_ConectedModules
             End If
@@ -1252,7 +1250,7 @@ Public Class frm_FirmwareUpdate
                 End If
 
                 ' This runs only after a No; clones of the loaded tree replace the live nodes.
-                If bOverWriteIdeTV Then Call CopyTreeView(newTreeview, tv_ConectedModules)
+                If bReplaceTreeView Then Call CopyTreeView(newTreeview, tv_ConectedModules)
 
                 tv_ConectedModules.Refresh()
                 tv_ConectedModules.ExpandAll()
@@ -1417,8 +1415,7 @@ Public Class frm_FirmwareUpdate
     Private Sub CopyTreeView(ByVal TreeView_Source As TreeView, ByVal TreeView_Target As TreeView)
         TreeView_Target.Nodes.Clear()
         For Each tn As TreeNode In TreeView_Source.Nodes
-            Dim cln_tn As New TreeNode
-            cln_tn = tn.Clone
+            Dim cln_tn As TreeNode = tn.Clone
             TreeView_Target.Nodes.Add(cln_tn)
         Next
     End Sub
@@ -1427,8 +1424,8 @@ Public Class frm_FirmwareUpdate
 
     Private Sub USIRescanDone_GoForward(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Any rescan-done event moves a running slave update on to FindOutModuleImageType; only
-        ' state 0 is ignored.
-        If iSlaveFW_UpdateState <> 0 Then
+        ' Idle is ignored.
+        If iSlaveFW_UpdateState <> enum_SlaveFW_UpdateStates.Idle Then
             iSlaveFW_UpdateState = enum_SlaveFW_UpdateStates.FindOutModuleImageType
         End If
     End Sub
@@ -1578,9 +1575,9 @@ Public Class frm_FirmwareUpdate
 
 
         Try
-            ' 1 is CheckFileConformity. The loop runs until Done or ErrorOccured, or until the
+            ' The loop runs until Done or ErrorOccured, or until the
             ' user has closed the slave progress bar.
-            iSlaveFW_UpdateState = 1
+            iSlaveFW_UpdateState = enum_SlaveFW_UpdateStates.CheckFileConformity
             Do While iSlaveFW_UpdateState <> enum_SlaveFW_UpdateStates.Done And iSlaveFW_UpdateState <> enum_SlaveFW_UpdateStates.ErrorOccured
                 If bProgressBarSlaveClosedManually Then
                     Exit Do
@@ -2052,16 +2049,16 @@ Public Class frm_FirmwareUpdate
                         ' the file checks and programming. The empty file name selects the
                         ' "Rebooting MFU" title.
                         If iUSINr = 11 Then
-                            Dim sR As String = String.Empty
-                            Dim sMR As String = String.Empty
+                            Dim sRebootReturnState As String = String.Empty
+                            Dim sRebootReturnString As String = String.Empty
 
                             'Reboot the MFU as well
-                            If MasterFW_SW_Update(String.Empty, sR, sMR, enum_MasterFW_SW_UpdateStates.OpenProgressBar, 9) Then
+                            If MasterFW_SW_Update(String.Empty, sRebootReturnState, sRebootReturnString, enum_MasterFW_SW_UpdateStates.OpenProgressBar, enum_MasterFW_SW_UpdateStates.FindOutModuleImageType) Then
                                 'If MFU rebooting was successful
                                 iSlaveFW_UpdateState = enum_SlaveFW_UpdateStates.Done
                             Else
-                                sReturnState = sR
-                                sReturnString = sMR & " - while rebooting MFU."
+                                sReturnState = sRebootReturnState
+                                sReturnString = sRebootReturnString & " - while rebooting MFU."
                                 iReturnState = iSlaveFW_UpdateState
 
                                 iSlaveFW_UpdateState = enum_SlaveFW_UpdateStates.ErrorOccured
@@ -2459,9 +2456,7 @@ Public Class frm_FirmwareUpdate
             Loop
 
         Catch ex As Exception
-            Dim sText As String
-            sText = ex.Message
-            Dim UIResult As DialogResult = ShowMsg(sText,
+            Dim UIResult As DialogResult = ShowMsg(ex.Message,
                                                    "",
                                                    ShowMsgImage.Information,
                                                    sFontName:="Microsoft Sans Serif",
@@ -2565,7 +2560,7 @@ Public Class frm_FirmwareUpdate
     ''' 0 module 1, is listed as "USI: i Mod.j".
     ''' </summary>
     Private Function ShowUpdateList() As Boolean
-        Dim sRebboot As String = String.Empty
+        Dim sUpdateListMessage As String = String.Empty
 
         'Click yes on cases also when dialog is ignoring and just the message appears on the screen
         Dim bReturn As Boolean = True
@@ -2575,18 +2570,18 @@ Public Class frm_FirmwareUpdate
         For Each tmpstrct_UpdateListMember As strct_UpdateListMember In lst_Modules2Update
             If tmpstrct_UpdateListMember.iUSINr = 0 And tmpstrct_UpdateListMember.iModuleNr = 0 Then
                 If Path.GetExtension(tmpstrct_UpdateListMember.sFile_PathAndName).ToLower = ".rbf" Then
-                    sRebboot &= "MFU: " & Path.GetFileNameWithoutExtension(tmpstrct_UpdateListMember.sFile_PathAndName) & vbNewLine
+                    sUpdateListMessage &= "MFU: " & Path.GetFileNameWithoutExtension(tmpstrct_UpdateListMember.sFile_PathAndName) & vbNewLine
                 ElseIf Path.GetExtension(tmpstrct_UpdateListMember.sFile_PathAndName).ToLower = ".s19" Then
-                    sRebboot &= "NIOS: " & Path.GetFileNameWithoutExtension(tmpstrct_UpdateListMember.sFile_PathAndName) & vbNewLine
+                    sUpdateListMessage &= "NIOS: " & Path.GetFileNameWithoutExtension(tmpstrct_UpdateListMember.sFile_PathAndName) & vbNewLine
                 End If
             Else
-                sRebboot &= "USI: " & tmpstrct_UpdateListMember.iUSINr.ToString & " Mod." & tmpstrct_UpdateListMember.iModuleNr.ToString & " " & Path.GetFileNameWithoutExtension(tmpstrct_UpdateListMember.sFile_PathAndName) & vbNewLine
+                sUpdateListMessage &= "USI: " & tmpstrct_UpdateListMember.iUSINr.ToString & " Mod." & tmpstrct_UpdateListMember.iModuleNr.ToString & " " & Path.GetFileNameWithoutExtension(tmpstrct_UpdateListMember.sFile_PathAndName) & vbNewLine
             End If
         Next
         '-------------------------------------------------------------------------------
 
         Timer_500ms.Enabled = False
-        If ShowMsg(sRebboot, "", ShowMsgImage.Question, ButtonSet2:=ShowMsgButtons.YesNo, DefaultButton:=ShowMsgDefaultButton.Button2, sButton1Text:="Do you want to proceed?") <> DialogResult.Yes Then
+        If ShowMsg(sUpdateListMessage, "", ShowMsgImage.Question, ButtonSet2:=ShowMsgButtons.YesNo, DefaultButton:=ShowMsgDefaultButton.Button2, sButton1Text:="Do you want to proceed?") <> DialogResult.Yes Then
             bReturn = False
         End If
         ' At this point iTimerState is Done, so the restarted timer steps through ReturnToIdle to
