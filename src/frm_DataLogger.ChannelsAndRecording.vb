@@ -108,7 +108,7 @@ Partial Class frm_DataLogger
     ''' Runs on Leave, not on every keystroke. Before the form is loaded the text is converted
     ''' without the range check, so it must already hold an integer.
     ''' </summary>
-    Private Sub tbo_TimeSpanBetweenSavedRecordsInSeconds_TextChanged(sender As System.Object, e As System.EventArgs) Handles tbo_TimeSpanBetweenSavedRecordsInSeconds.Leave
+    Private Sub tbo_TimeSpanBetweenSavedRecordsInSeconds_Leave(sender As System.Object, e As System.EventArgs) Handles tbo_TimeSpanBetweenSavedRecordsInSeconds.Leave
 
         Dim tbo_sender As TextBox
         Dim sMinMaxValue As String

@@ -534,7 +534,7 @@ Partial Class frm_Main
             End If
         End If
     End Sub
-    Private Sub mnu_cboUSBFoundDevicesList_Click(sender As Object, e As EventArgs) Handles mnuUSBcbo_USBFoundDevicesList.SelectedIndexChanged
+    Private Sub mnu_cboUSBFoundDevicesList_SelectedIndexChanged(sender As Object, e As EventArgs) Handles mnuUSBcbo_USBFoundDevicesList.SelectedIndexChanged
         ' The placeholder text must match exactly the text added when no device is found, or it
         ' would be parsed as a device.
         If Not mnuUSBcbo_USBFoundDevicesList.Text = "" And Not mnuUSBcbo_USBFoundDevicesList.Text = "No USB devices available" Then

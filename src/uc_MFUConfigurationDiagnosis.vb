@@ -479,13 +479,13 @@ Public Class uc_MFUConfigurationDiagnosis
 
     '------------------------------------------------------------------------------------------------------------------------
     '
-    ' Procedure: cbo_ FSPDiagnosticsFSPDataWriteFormat_SelectedIndexChanged
+    ' Procedure: cbo_ FSPDiagnosticsFSPDataWriteFormat_Leave
     '
     '------------------------------------------------------------------------------------------------------------------------
     '
     ' ======================================================================================================================
     ' change control values of write data length in byte
-    Private Sub cbo_FSPDiagnosticsFSPDataWriteFormat_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbo_FSPDiagnosticsFSPDataWriteFormat.Leave
+    Private Sub cbo_FSPDiagnosticsFSPDataWriteFormat_Leave(sender As Object, e As EventArgs) Handles cbo_FSPDiagnosticsFSPDataWriteFormat.Leave
 
         ' Wired to Leave, not to SelectedIndexChanged, so the write data is checked against the
         ' new format only when focus leaves the format box.

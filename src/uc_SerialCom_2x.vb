@@ -332,20 +332,20 @@ Public Class uc_SerialCom_2x
     End Sub
 
     ' enable or disable the dubug message mode
-    Private Sub chkDebugEnable_CheckedChanged(sender As Object, e As System.EventArgs) Handles chk_DebugDisable.CheckedChanged
+    Private Sub chk_DebugDisable_CheckedChanged(sender As Object, e As System.EventArgs) Handles chk_DebugDisable.CheckedChanged
         ' ----- Local variables -----
-        Dim dLabelNewHeight As Integer
+        Dim iNewRectangleSizeHeight As Integer
         Dim iControlCounter As Integer
 
         ' ----- set new label size -----
-        dLabelNewHeight = lbl_SerialCom_Rect_1.Size.Height
+        iNewRectangleSizeHeight = lbl_SerialCom_Rect_1.Size.Height
         ' The height changes relative to its current value, so it relies on the checked state
         ' strictly alternating. From the designer's 250 it becomes 82 when checked and 250 again
         ' when cleared.
         If chk_DebugDisable.Checked = False Then
-            dLabelNewHeight = dLabelNewHeight + 168
+            iNewRectangleSizeHeight = iNewRectangleSizeHeight + 168
         Else
-            dLabelNewHeight = dLabelNewHeight - 168
+            iNewRectangleSizeHeight = iNewRectangleSizeHeight - 168
         End If
 
         ' ----- adapt visibility of the different lables (left&right) -----
@@ -354,7 +354,7 @@ Public Class uc_SerialCom_2x
             ' designer makes Controls(...) return Nothing and this line throw.
             DirectCast(Me.Controls("sc_SerialCom" & iControlCounter.ToString), ACU_Controls.SerialCom).pbchk_Status_Visible = Not chk_DebugDisable.Checked
             DirectCast(Me.Controls("sc_SerialCom" & iControlCounter.ToString), ACU_Controls.SerialCom).pbchk_ErrGenCfg_Visible = Not chk_DebugDisable.Checked
-            DirectCast(Me.Controls("lbl_SerialCom_Rect_" & iControlCounter.ToString), Label).Size = New Size(412, dLabelNewHeight)
+            DirectCast(Me.Controls("lbl_SerialCom_Rect_" & iControlCounter.ToString), Label).Size = New Size(412, iNewRectangleSizeHeight)
             ' set all text fields to data for debugging!
             If chk_DebugDisable.Checked = True Then
                 ' Checking the box also clears both the status and error-generation boxes.

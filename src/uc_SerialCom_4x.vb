@@ -460,7 +460,7 @@ Public Class uc_SerialCom_4x
 
     End Sub
 
-    Private Sub chkDebugEnable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_DebugDisable.CheckedChanged
+    Private Sub chk_DebugDisable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_DebugDisable.CheckedChanged
         Dim iNewHeadlineLocationY As Integer
         Dim iNewRectangleSizeHeight As Integer
 

@@ -20,7 +20,7 @@ Partial Friend Class uc_intFunctionGenerator
     ''' from the value, so the reader can recover the value with "And 65535". The largest field sent
     ''' is 30000 + 65536 = 95536, which still fits in 6 hex digits.
     ''' </summary>
-    Private Const csMaximumValueForTimes As Integer = 30000
+    Private Const ciMaximumValueForTimes As Integer = 30000
 
 #End Region
 #Region " uc_intFunctionGenerator - Variables, Properites ... "
@@ -568,21 +568,21 @@ Private Sub EvaluateResponseOfReadFSPxx_Event(ByVal sender As Object, ByVal e As
     ''' Limited to 0..30000 with no decimals, so the unit flag added at bit 16 cannot overlap the
     ''' value.
     ''' </summary>
-    Private Sub tbo_FGPTopValueDurationTime_Leave() Handles tbo_FGTopValueDurationTime.Leave
+    Private Sub tbo_FGTopValueDurationTime_Leave() Handles tbo_FGTopValueDurationTime.Leave
 
-        tbo_FGTopValueDurationTime.Text = mod_Strings.mod_Strings_CheckAndFormatValue(tbo_FGTopValueDurationTime.Text, csMaximumValueForTimes, 0, "The ""Top value duration"" may not", "", "0", mod_Functions.mod_Functions_StringRight((tbo_FGTopValueDurationTime.Name), tbo_FGTopValueDurationTime.Name.Length - 6), False)
+        tbo_FGTopValueDurationTime.Text = mod_Strings.mod_Strings_CheckAndFormatValue(tbo_FGTopValueDurationTime.Text, ciMaximumValueForTimes, 0, "The ""Top value duration"" may not", "", "0", mod_Functions.mod_Functions_StringRight((tbo_FGTopValueDurationTime.Name), tbo_FGTopValueDurationTime.Name.Length - 6), False)
 
     End Sub
 
     Private Sub tbo_FGLowermostValueDurationTime_Leave() Handles tbo_FGLowermostValueDurationTime.Leave
 
-        tbo_FGLowermostValueDurationTime.Text = mod_Strings.mod_Strings_CheckAndFormatValue(tbo_FGLowermostValueDurationTime.Text, csMaximumValueForTimes, 0, "The ""Lowermost duration"" may not", "", "0", mod_Functions.mod_Functions_StringRight((tbo_FGLowermostValueDurationTime.Name), tbo_FGLowermostValueDurationTime.Name.Length - 6), False)
+        tbo_FGLowermostValueDurationTime.Text = mod_Strings.mod_Strings_CheckAndFormatValue(tbo_FGLowermostValueDurationTime.Text, ciMaximumValueForTimes, 0, "The ""Lowermost duration"" may not", "", "0", mod_Functions.mod_Functions_StringRight((tbo_FGLowermostValueDurationTime.Name), tbo_FGLowermostValueDurationTime.Name.Length - 6), False)
 
     End Sub
 
     Private Sub tbo_FGRampRiseTime_Leave() Handles tbo_FGRampRiseTime.Leave
 
-        tbo_FGRampRiseTime.Text = mod_Strings.mod_Strings_CheckAndFormatValue(tbo_FGRampRiseTime.Text, csMaximumValueForTimes, 0, "The ""Ramp rise time"" may not", "", "0", mod_Functions.mod_Functions_StringRight((tbo_FGRampRiseTime.Name), tbo_FGRampRiseTime.Name.Length - 6), False)
+        tbo_FGRampRiseTime.Text = mod_Strings.mod_Strings_CheckAndFormatValue(tbo_FGRampRiseTime.Text, ciMaximumValueForTimes, 0, "The ""Ramp rise time"" may not", "", "0", mod_Functions.mod_Functions_StringRight((tbo_FGRampRiseTime.Name), tbo_FGRampRiseTime.Name.Length - 6), False)
 
     End Sub
 
