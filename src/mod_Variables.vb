@@ -56,15 +56,15 @@ Module mod_Variables
 
             Friend Sub New(ByVal bconstructorDLChannelInUse As Boolean, _
                            ByVal sconstructorDLChannelInUseByThisForm As String, _
-                           ByVal dconstructorSPIChNrdDLCurrentChannelValue As Double, _
+                           ByVal dconstructorDLCurrentChannelValue As Double, _
                            ByVal sconstructorDLCurrentChannelName As String, _
-                           ByVal sconstructorSPIChNrDLChannelUnit As String, _
+                           ByVal sconstructorDLChannelUnit As String, _
                            ByVal sconstructorDLChannelValueFormat As String)
                 bDLChannelInUse = bconstructorDLChannelInUse
                 sDLChannelInUseByThisForm = sconstructorDLChannelInUseByThisForm
-                dDLCurrentChannelValue = dconstructorSPIChNrdDLCurrentChannelValue
+                dDLCurrentChannelValue = dconstructorDLCurrentChannelValue
                 sDLCurrentChannelName = sconstructorDLCurrentChannelName
-                sDLChannelUnit = sconstructorSPIChNrDLChannelUnit
+                sDLChannelUnit = sconstructorDLChannelUnit
                 sDLChannelValueFormat = sconstructorDLChannelValueFormat
             End Sub
         End Structure
@@ -407,19 +407,19 @@ Module mod_Variables
                 ' The checks are independent Ifs, so one case can count in several tallies. For
                 ' example, iStatus 3 adds one to passed and one to successful, so the tallies can
                 ' sum to more than lstTestCases.Count.
-                If (lstTestCases(i).iStatus And 1) <> 0 Then
+                If (lstTestCases(i).iStatus And TestCaseStates.cPassed) <> 0 Then
                     iNumberOfPassedTestCases += 1
                 End If
-                If (lstTestCases(i).iStatus And 2) <> 0 Then
+                If (lstTestCases(i).iStatus And TestCaseStates.cSuccessful) <> 0 Then
                     iNumberOfSuccessfulTestCases += 1
                 End If
-                If (lstTestCases(i).iStatus And 4) <> 0 Then
+                If (lstTestCases(i).iStatus And TestCaseStates.cPostponed) <> 0 Then
                     iNumberOfPostponedTestCases += 1
                 End If
-                If (lstTestCases(i).iStatus And 8) <> 0 Then
+                If (lstTestCases(i).iStatus And TestCaseStates.cSkipped) <> 0 Then
                     iNumberOfSkippedTestCases += 1
                 End If
-                If (lstTestCases(i).iStatus And 16) <> 0 Then
+                If (lstTestCases(i).iStatus And TestCaseStates.cFailed) <> 0 Then
                     iNumberOfFailedTestCases += 1
                 End If
             Next

@@ -234,8 +234,8 @@ Friend Class uc_MFUUSIHighSpeedConfiguration
         ' If the user has already changed the selection, its field colours are left as they are so
         ' the pending edit stays marked.
         Dim bSomehowSelectionChanged As Boolean
-        Dim iUSI10Index As Integer
-        Dim iAD24Index As Integer
+        Dim iADCModuleCount As Integer
+        Dim iICMIIIOrADIOMModuleCount As Integer
         ' This flag is set once a default has been chosen for the current mux. It blocks later
         ' slots from overriding that choice and keeps the old selection from being restored
         ' afterwards.
@@ -259,8 +259,8 @@ Friend Class uc_MFUUSIHighSpeedConfiguration
             ' The counters are reset for each mux and count matching modules only up to the
             ' current slot. Mux 03 therefore takes the second "18BitADCII"/"ADC24" module, mux 02
             ' the first such module, and mux 01 the first "ICM III"/"ADIOM" module.
-            iUSI10Index = 0 'ADC18-Bit
-            iAD24Index = 0
+            iADCModuleCount = 0 'ADC18-Bit
+            iICMIIIOrADIOMModuleCount = 0
             ' The selection and the changed flag are read before Clear, because clearing the items
             ' discards them.
             iActualUSIMuxSelected = DirectCast(Controls.Item("USIToSystemMuxControl" & iUSIToSystemMuxIndex.ToString("00")), MuxControl).piMuxSelectedIndex
@@ -300,16 +300,16 @@ Friend Class uc_MFUUSIHighSpeedConfiguration
                 If FriendGlobal_strctModuleInfo(iLoopIndex, 1).MinRequirementsForPCA.sPCADescriptionShort IsNot Nothing Then
                     'Nur wenn <><? vergleichen, da sonst Debug-Exit in VBA-Emulator (Test).
                     If (FriendGlobal_strctModuleInfo(iLoopIndex, 1).MinRequirementsForPCA.sPCADescriptionShort.Contains("18BitADCII") Or
-                        FriendGlobal_strctModuleInfo(iLoopIndex, 1).MinRequirementsForPCA.sPCADescriptionShort.Contains("ADC24")) Then iUSI10Index += 1 'ADC18 oder ADC24
+                        FriendGlobal_strctModuleInfo(iLoopIndex, 1).MinRequirementsForPCA.sPCADescriptionShort.Contains("ADC24")) Then iADCModuleCount += 1 'ADC18 oder ADC24
                     If (FriendGlobal_strctModuleInfo(iLoopIndex, 1).MinRequirementsForPCA.sPCADescriptionShort.Contains("ICM III") Or
-                        FriendGlobal_strctModuleInfo(iLoopIndex, 1).MinRequirementsForPCA.sPCADescriptionShort.Contains("ADIOM")) Then iAD24Index += 1
+                        FriendGlobal_strctModuleInfo(iLoopIndex, 1).MinRequirementsForPCA.sPCADescriptionShort.Contains("ADIOM")) Then iICMIIIOrADIOMModuleCount += 1
                 End If
 
                 'Nur wenn bInit=True kann folgendes geändert werden. Wurde definitiv ADCType gefunden > bADCTypeDetected = True
                 If bInit AndAlso Not (bADCTypeDetected) Then
 
                     'Default-ADCType "USIToSystemMuxControl01" = LWL-Modul suchen
-                    If iUSIToSystemMuxIndex = 3 AndAlso iUSI10Index = 2 AndAlso
+                    If iUSIToSystemMuxIndex = 3 AndAlso iADCModuleCount = 2 AndAlso
                         (FriendGlobal_strctModuleInfo(iLoopIndex, 1).MinRequirementsForPCA.sPCADescriptionShort IsNot Nothing) AndAlso
                         (FriendGlobal_strctModuleInfo(iLoopIndex, 1).MinRequirementsForPCA.sPCADescriptionShort.Contains("18BitADCII") Or
                          FriendGlobal_strctModuleInfo(iLoopIndex, 1).MinRequirementsForPCA.sPCADescriptionShort.Contains("ADC24")) Then
@@ -321,7 +321,7 @@ Friend Class uc_MFUUSIHighSpeedConfiguration
                     End If
 
                     'Falls das erste mal kein ADC18 gefunden wurde, dann ein zweites mal suchen! Genau diese Stelle ist wichtig.
-                    If iUSIToSystemMuxIndex = 2 AndAlso iUSI10Index = 1 AndAlso
+                    If iUSIToSystemMuxIndex = 2 AndAlso iADCModuleCount = 1 AndAlso
                         (FriendGlobal_strctModuleInfo(iLoopIndex, 1).MinRequirementsForPCA.sPCADescriptionShort IsNot Nothing) AndAlso
                         (FriendGlobal_strctModuleInfo(iLoopIndex, 1).MinRequirementsForPCA.sPCADescriptionShort.Contains("18BitADCII") Or
                          FriendGlobal_strctModuleInfo(iLoopIndex, 1).MinRequirementsForPCA.sPCADescriptionShort.Contains("ADC24")) Then
@@ -331,7 +331,7 @@ Friend Class uc_MFUUSIHighSpeedConfiguration
 
 
                     'iUSIToSystemMuxIndex Default automatisch generieren
-                    If iUSIToSystemMuxIndex = 1 AndAlso iAD24Index = 1 AndAlso
+                    If iUSIToSystemMuxIndex = 1 AndAlso iICMIIIOrADIOMModuleCount = 1 AndAlso
                         (FriendGlobal_strctModuleInfo(iLoopIndex, 1).MinRequirementsForPCA.sPCADescriptionShort IsNot Nothing) AndAlso
                         (FriendGlobal_strctModuleInfo(iLoopIndex, 1).MinRequirementsForPCA.sPCADescriptionShort.Contains("ICM III") Or
                          FriendGlobal_strctModuleInfo(iLoopIndex, 1).MinRequirementsForPCA.sPCADescriptionShort.Contains("ADIOM")) Then
