@@ -614,11 +614,9 @@ PrepareTestCase:
         TestCase.sExecutionDate = Date.Now.ToString("dd.MM.yyyy")
         TestCase.sExecutionTime = Date.Now.ToString("HH:mm:ss")
         TestCase.TestCaseDetails.sMeasuredValue = tbo_MeasuredValue.Text
-        Dim tempTestCase As New clsTestCase
-        tempTestCase = TestCase
         ' iCurrentTestCase must still point at the shown case; in this form only
         ' CopyTestCaseToTemp changes it.
-        clsAcceptanceTest.lstTestCases.Item(clsAcceptanceTest.iCurrentTestCase) = tempTestCase
+        clsAcceptanceTest.lstTestCases.Item(clsAcceptanceTest.iCurrentTestCase) = TestCase
         ' The file is saved after every result, so the .xrep on disk is current whenever the form
         ' closes.
         GenerateOrUpdateXREPFIle(False)

@@ -30,7 +30,6 @@ Public Class frm_DecryptXREPFile
     '********************************************************************************************************
 
     Private Sub btnBrowseDecrypt_Click(sender As System.Object, e As System.EventArgs) Handles btn_BrowseDecrypt.Click
-        Dim temp As String = String.Empty
         ' On first use, default to Documents\PowerConfigAdvanced\DeviceTests, creating it if
         ' absent. The path is kept project-wide so later browses start there.
         If ProjectWideVariables.sDecryptedXREPFiles_Path = string.empty

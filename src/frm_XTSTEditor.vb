@@ -739,11 +739,11 @@ Friend Class frm_XTSTEditor
             lbo_TestCaseNr.SelectedIndex = lbo_TestCase.SelectedIndex
             'Load the Testcase details
             If lbo_TestCase.SelectedIndex > -1 Then
-                cbo_Group.SelectedItem = CStr(lstTestCases(lbo_TestCase.SelectedIndex).TestCaseDetails.sGroup)
+                cbo_Group.SelectedItem = lstTestCases(lbo_TestCase.SelectedIndex).TestCaseDetails.sGroup
                 tbo_Title.Text = lstTestCases(lbo_TestCase.SelectedIndex).TestCaseDetails.sTitle
                 tbo_Description.Text = lstTestCases(lbo_TestCase.SelectedIndex).TestCaseDetails.sDescription
-                cbo_Mode.SelectedItem = CStr(lstTestCases(lbo_TestCase.SelectedIndex).TestCaseDetails.sMode)
-                cbo_Requirement.SelectedItem = CStr(lstTestCases(lbo_TestCase.SelectedIndex).TestCaseDetails.sRequirement)
+                cbo_Mode.SelectedItem = lstTestCases(lbo_TestCase.SelectedIndex).TestCaseDetails.sMode
+                cbo_Requirement.SelectedItem = lstTestCases(lbo_TestCase.SelectedIndex).TestCaseDetails.sRequirement
                 ' FindString is a prefix match. "1" finds item 1 before "10" only because the
                 ' items are in ascending order.
                 cbo_USINumber.SelectedIndex = cbo_USINumber.FindString(lstTestCases(lbo_TestCase.SelectedIndex).TestCaseDetails.sUSINr)

@@ -109,18 +109,14 @@ Module mod_Convert
     ' outside the Int32 range. The same step constant appears in
     ' mod_Convert_IntegerToDouble32BitScale and as the default of mod_Convert_DoubleToHexString,
     ' so all three must change together.
-    Dim iRetVal As Integer = Convert.ToInt32(dInput / 5.122274161577754E-09)
-
-    Return iRetVal
+    Return Convert.ToInt32(dInput / 5.122274161577754E-09)
   End Function
 #End Region
 
 #Region "Function mod_Convert_IntegerToDouble32BitScale(ByVal iInput As Integer) As Double"
   Friend Function mod_Convert_IntegerToDouble32BitScale(ByVal iInput As Integer) As Double
     ' A value converted to integer and back comes out rounded to a whole number of steps.
-    Dim dRetVal As Double = Convert.ToDouble(iInput * 5.122274161577754E-09)
-
-    Return dRetVal
+    Return iInput * 5.122274161577754E-09
   End Function
 #End Region
 
@@ -337,7 +333,7 @@ Module mod_Convert
 
       'then we want to convert that to binary value
       'divide and place remainder in remainder
-      decimalRemainder = CDec(specialDecimal) Mod 2D
+      decimalRemainder = specialDecimal Mod 2D
 
       'insert value into string as 0 or 1
       sb.Insert(0, decimalRemainder)

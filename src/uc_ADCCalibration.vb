@@ -315,7 +315,7 @@ Friend Class uc_ADCCalibration
     Private sFSPNumberForImageGenerator As String = String.Empty
     Private bFSPxxx_FSPImageStatus_Bit0_FSPImgReady As Boolean
     Private iNumberOfMeasurements As Integer = 0
-    Private Const cdMaxNumberOfMeasurements As Integer = 65535
+    Private Const ciMaxNumberOfMeasurements As Integer = 65535
     Private bFSPxxx_FSPImageStatus_Bit0 As Boolean
 
     ''' <summary>
@@ -581,7 +581,7 @@ Friend Class uc_ADCCalibration
             ' The range is 1 to 65535, the largest count the four-hex-digit field of the FSP237
             ' request can hold.
             Me.tbo_NumberOfMeasurements.Text = mod_Strings.mod_Strings_CheckAndFormatValue(Me.tbo_NumberOfMeasurements.Text, _
-                                                                                           65535, _
+                                                                                           ciMaxNumberOfMeasurements, _
                                                                                            1, _
                                                                                            "The ""Number of measurements"" value must not", _
                                                                                            "", _
@@ -767,7 +767,7 @@ Friend Class uc_ADCCalibration
         Dim mylst_dADCValue_HighestValue As Double = -11        'Highest ADC value
         Dim mylst_dADCValue_LowestValue As Double = 11          'Lowest ADC value
         Dim mylst_dADCValue As New List(Of Double)
-        Dim dNumOfMeasurements As Integer
+        Dim iMeasurementIndex As Integer
         Dim mylstADCCAlibValues As New List(Of TmyCount)
         Dim mylst_oPPL_RangeValues As New ZedGraph.PointPairList
         Dim i As Integer
@@ -783,19 +783,19 @@ Friend Class uc_ADCCalibration
             ' many entries as the text box now says. If the selected list holds fewer, Item
             ' throws, and the catch reports that no measurement exists for the selection.
             If iNumberOfMeasurements > 1 Then
-                For dNumOfMeasurements = 0 To Convert.ToInt32(Me.tbo_NumberOfMeasurements.Text) - 1
+                For iMeasurementIndex = 0 To Convert.ToInt32(Me.tbo_NumberOfMeasurements.Text) - 1
 
                     Select Case HistogramType
                         Case enum_DisplayHistogramIndex.OffsetBEFORECalibration
-                            mylst_dADCValue.Add(Convert.ToDouble(lst_lADCOffsetBEFORECalibration.Item(dNumOfMeasurements) * cdAD7634LSB_24Bits22V))
+                            mylst_dADCValue.Add(Convert.ToDouble(lst_lADCOffsetBEFORECalibration.Item(iMeasurementIndex) * cdAD7634LSB_24Bits22V))
                         Case enum_DisplayHistogramIndex.GainBEFORECalibration
-                            mylst_dADCValue.Add(Convert.ToDouble(lst_lADCGainBEFORECalibration.Item(dNumOfMeasurements) * cdAD7634LSB_24Bits22V))
+                            mylst_dADCValue.Add(Convert.ToDouble(lst_lADCGainBEFORECalibration.Item(iMeasurementIndex) * cdAD7634LSB_24Bits22V))
                         Case enum_DisplayHistogramIndex.OffsetAFTERCalibration
-                            mylst_dADCValue.Add(Convert.ToDouble(lst_lADCOffsetAFTERCalibration.Item(dNumOfMeasurements) * cdAD7634LSB_24Bits22V))
+                            mylst_dADCValue.Add(Convert.ToDouble(lst_lADCOffsetAFTERCalibration.Item(iMeasurementIndex) * cdAD7634LSB_24Bits22V))
                         Case enum_DisplayHistogramIndex.GainAFTERCalibration
-                            mylst_dADCValue.Add(Convert.ToDouble(lst_lADCGainAFTERCalibration.Item(dNumOfMeasurements) * cdAD7634LSB_24Bits22V))
+                            mylst_dADCValue.Add(Convert.ToDouble(lst_lADCGainAFTERCalibration.Item(iMeasurementIndex) * cdAD7634LSB_24Bits22V))
                         Case enum_DisplayHistogramIndex.MeasuredValues
-                            mylst_dADCValue.Add(Convert.ToDouble(lst_lADCMeassuredValues.Item(dNumOfMeasurements) * cdAD7634LSB_24Bits22V))
+                            mylst_dADCValue.Add(Convert.ToDouble(lst_lADCMeassuredValues.Item(iMeasurementIndex) * cdAD7634LSB_24Bits22V))
                     End Select
                 Next
 
@@ -811,9 +811,9 @@ Friend Class uc_ADCCalibration
                         tx.iNmbOfItems = 1
                         mylstADCCAlibValues.Add(tx)
                     Else
-                        Dim tx As TmyCount = CType(mylstADCCAlibValues(CInt(index)), TmyCount)
+                        Dim tx As TmyCount = mylstADCCAlibValues(index)
                         tx.iNmbOfItems = tx.iNmbOfItems + 1
-                        mylstADCCAlibValues.Item(CInt(index)) = tx
+                        mylstADCCAlibValues.Item(index) = tx
                     End If
 
                     ' Comparing with the last distinct entry is enough, because each distinct
@@ -984,8 +984,8 @@ Friend Class uc_ADCCalibration
                         ' whenever its value changes. By that point the other two fields already
                         ' hold the received values.
                         cbo_ADCAverageDetermination.SelectedIndex = Convert.ToInt32(e.sData.Substring(1, 1), 16)
-                        chk_RemoveOutliers.Checked = Convert.ToBoolean(mod_Functions_CheckIfSpecificBitIsSet(Convert.ToUInt64(e.sData.Substring(0, 1), 16), 0))
-                        chk_USISyncMode.Checked = Convert.ToBoolean(mod_Functions_CheckIfSpecificBitIsSet(Convert.ToUInt64(e.sData.Substring(0, 1), 16), 1))
+                        chk_RemoveOutliers.Checked = mod_Functions_CheckIfSpecificBitIsSet(Convert.ToUInt64(e.sData.Substring(0, 1), 16), 0)
+                        chk_USISyncMode.Checked = mod_Functions_CheckIfSpecificBitIsSet(Convert.ToUInt64(e.sData.Substring(0, 1), 16), 1)
 
                     Case mod_Convert_FSPStringIntoInteger(Me.sFSPxxx_ADCCalibrationGAIN)
                         ' The gain register is 6 hex digits scaled by &H400000: "400000" reads as
@@ -1624,7 +1624,7 @@ Friend Class uc_ADCCalibration
 
                             Case enum_ADCCalibrationState.ShowADCGain
                                 'show the measured value for the gain
-                                mod_Functions_FormatAndColorLabel(Me.lbl_ADCCalibrationGain, Convert.ToDouble(dADCGain), Color.Black, Color.Blue, "00.000000", "")
+                                mod_Functions_FormatAndColorLabel(Me.lbl_ADCCalibrationGain, dADCGain, Color.Black, Color.Blue, "00.000000", "")
                                 iADCCalibrationState = enum_ADCCalibrationState.WriteCalculateGainValueIntoModule
 
                             Case enum_ADCCalibrationState.WriteCalculateGainValueIntoModule

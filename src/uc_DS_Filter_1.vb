@@ -330,7 +330,7 @@ Partial Public Class uc_DS_Filter_1
             End If
 
             sfd.InitialDirectory = mod_Variables.ProjectWideVariables.sDataStorageValuesFile_Path
-            sfd.FileName = "DataStorage_" & mod_Functions_SuggestionForFileName() & "_" & CStr(Now.ToString("dd-MM-yyyy_HH-mm-ss")) & ".csv"
+            sfd.FileName = "DataStorage_" & mod_Functions_SuggestionForFileName() & "_" & Now.ToString("dd-MM-yyyy_HH-mm-ss") & ".csv"
             sfd.Filter = "csv files (*.csv)|*.csv|All files (*.*)|*.*"
 
             If sfd.ShowDialog(Me) = DialogResult.OK Then
@@ -340,7 +340,7 @@ Partial Public Class uc_DS_Filter_1
                     ' An existing file is kept as a timestamped .xbak copy before being replaced.
                     ' The last four characters are always cut, on the assumption of an extension
                     ' like ".csv".
-                    System.IO.File.Copy(sfd.FileName, sfd.FileName.Substring(0, sfd.FileName.Length - 4) & "_" & CStr(Now.ToString("dd-MM-yyyy_HH-mm-ss")) & ".xbak")
+                    System.IO.File.Copy(sfd.FileName, sfd.FileName.Substring(0, sfd.FileName.Length - 4) & "_" & Now.ToString("dd-MM-yyyy_HH-mm-ss") & ".xbak")
                     System.IO.File.Delete(sfd.FileName)
                 End If
                 sw = System.IO.File.CreateText(sfd.FileName)

@@ -374,8 +374,7 @@ Partial Friend Class uc_DS_Filter_2
         Next
 
         'Calculate standard deviation
-        Dim dr As Double = Math.Sqrt(sumOfSquares / data.Count)
-        Return dr
+        Return Math.Sqrt(sumOfSquares / data.Count)
 
     End Function
 

@@ -173,13 +173,13 @@ Class uc_DS_Filter_4
                 lValue = Convert.ToInt64(sLine.Substring(0, 4) & "000000000000", 16) >> 48
                 lst_lMeassuredValuesCH(2).Add(lValue)
                 ' Volts are count times LSB; with the default LSB, 32767 gives about 9.9997 V.
-                lst_dMeassuredValuesCH(2).Add(CDbl(lValue * dLSBSignificance))
+                lst_dMeassuredValuesCH(2).Add(lValue * dLSBSignificance)
 
                 ' read ch2
                 lValue = Convert.ToInt64(sLine.Substring(4, 4) & "000000000000", 16) >> 48
                 lst_lMeassuredValuesCH(3).Add(lValue)
 
-                lst_dMeassuredValuesCH(3).Add(CDbl(lValue * dLSBSignificance))
+                lst_dMeassuredValuesCH(3).Add(lValue * dLSBSignificance)
 
             End If
         Next
