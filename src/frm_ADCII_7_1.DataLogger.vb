@@ -148,7 +148,7 @@ Partial Friend Class frm_ADCII_7_1
         ' Both calibration events and both data-measurement events arrive here, and bBooleanArg
         ' alone picks the branch. When it is True, only the DCCT correction factor goes to the
         ' module, as a "WR" request addressed by USI and module number. The factor is calculated
-        ' from the input 1, converted to Long and sent as an 8-character hex string. When it is
+        ' from the unity factor, converted to Long and sent as an 8-character hex string. When it is
         ' False, the configured factor is written to the parameters instead.
         If e.bBooleanArg = True Then
 
@@ -156,7 +156,7 @@ Partial Friend Class frm_ADCII_7_1
             mod_Events.mod_Events_WriteIntoUSBSendBuffer("WR", strctModulePosition.iUSINr, strctModulePosition.iModuleNr, _
                                                          "FSP064_DCCT_CorrectionFactor", _
                                                          mod_Convert.mod_Convert_LongToHexString _
-                                                         (CalculateDCCTCorrectionFactorForParameters(mod_Convert.mod_Convert_StringToDouble("1")), 8))
+                                                         (CalculateDCCTCorrectionFactorForParameters(mod_Convert.mod_Convert_StringToDouble(csUnityCorrectionFactor)), 8))
 
         Else
 

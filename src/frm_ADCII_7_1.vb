@@ -75,7 +75,7 @@ Partial Friend Class frm_ADCII_7_1
     Friend WithEvents TabUSI2RAM As System.Windows.Forms.TabPage
     Friend WithEvents UserControl_USI2RAM_Bridge As ACU_Controls.USI2RAM_Bridge
 
-    Private Const csUnitarxCorrectionFactor As String = "1"
+    Private Const csUnityCorrectionFactor As String = "1"
 
     Private Const ciNumberOfModuleInterlocks As Integer = 5
 

@@ -76,7 +76,7 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_0
     ''' <summary>
     ''' Kept as the text "1", so it compares and assigns as a string, not as a number.
     ''' </summary>
-    Private Const csUnitarxCorrectionFactor As String = "1"
+    Private Const csUnityCorrectionFactor As String = "1"
     Private Const ciNumberOfModuleInterlocks As Integer = 5
 
     Private iTemperatureGraphCounter As Integer

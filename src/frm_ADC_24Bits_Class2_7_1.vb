@@ -12,7 +12,7 @@ Partial Friend Class frm_ADC_24Bits_Class2_7_1
 
     Private components As System.ComponentModel.IContainer
 
-    Private Const csUnitarxCorrectionFactor As String = "1"
+    Private Const csUnityCorrectionFactor As String = "1"
     ''' <summary>
     ''' Anything sized or looped from this count must change with it when interlocks are added or
     ''' removed.

@@ -23,7 +23,7 @@ Partial Class frm_ADC_24Bits_Class2_7_2
     ''' <summary>
     ''' The value is kept as text. A factor of one leaves the corrected value unchanged.
     ''' </summary>
-    Private Const csUnitarxCorrectionFactor As String = "1"
+    Private Const csUnityCorrectionFactor As String = "1"
 
     ''' <summary> Number of module interlocks. </summary>
     Private Const ciNumberOfModuleInterlocks As Integer = 5
