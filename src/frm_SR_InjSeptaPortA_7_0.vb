@@ -180,7 +180,7 @@ Partial Friend Class frm_SR_InjSeptaPortA_7_0
     Friend WithEvents lbl_ComparatorModuleSN6 As System.Windows.Forms.Label
     Friend WithEvents tbo_SetSR_InjSeptaID As System.Windows.Forms.TextBox
     Friend WithEvents lbl_boardID As System.Windows.Forms.Label
-    Friend WithEvents lbl_SR_InjSeptarsd As System.Windows.Forms.Label
+    Friend WithEvents lbl_SR_InjSeptaReadSN As System.Windows.Forms.Label
     Friend WithEvents lbl_X28 As System.Windows.Forms.Label
     Friend WithEvents lbl_X25 As System.Windows.Forms.Label
     Friend WithEvents lbl_noInterlock As System.Windows.Forms.Label

@@ -26,7 +26,7 @@ Partial Class frm_SR_InjSeptaPortA_7_1
         Me.lbl_ComparatorModuleSN6 = New System.Windows.Forms.Label()
         Me.tbo_SetSR_InjSeptaID = New System.Windows.Forms.TextBox()
         Me.lbl_boardID = New System.Windows.Forms.Label()
-        Me.lbl_SR_InjSeptarsd = New System.Windows.Forms.Label()
+        Me.lbl_SR_InjSeptaReadSN = New System.Windows.Forms.Label()
         Me.lbl_X28 = New System.Windows.Forms.Label()
         Me.lbl_X25 = New System.Windows.Forms.Label()
         Me.lbl_ComparatorModuleFilterValue7 = New System.Windows.Forms.Label()
@@ -413,7 +413,7 @@ Partial Class frm_SR_InjSeptaPortA_7_1
         Me.TabEnvironmentData.Controls.Add(Me.lbl_ComparatorModuleSN6)
         Me.TabEnvironmentData.Controls.Add(Me.tbo_SetSR_InjSeptaID)
         Me.TabEnvironmentData.Controls.Add(Me.lbl_boardID)
-        Me.TabEnvironmentData.Controls.Add(Me.lbl_SR_InjSeptarsd)
+        Me.TabEnvironmentData.Controls.Add(Me.lbl_SR_InjSeptaReadSN)
         Me.TabEnvironmentData.Controls.Add(Me.lbl_X28)
         Me.TabEnvironmentData.Controls.Add(Me.lbl_X25)
         Me.TabEnvironmentData.Controls.Add(Me.lbl_ComparatorModuleFilterValue7)
@@ -751,17 +751,17 @@ Partial Class frm_SR_InjSeptaPortA_7_1
         Me.lbl_boardID.Text = "SRIngSepta ID"
         Me.lbl_boardID.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'lbl_SR_InjSeptarsd
+        'lbl_SR_InjSeptaReadSN
         '
-        Me.lbl_SR_InjSeptarsd.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
-        Me.lbl_SR_InjSeptarsd.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lbl_SR_InjSeptarsd.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbl_SR_InjSeptarsd.Location = New System.Drawing.Point(863, 529)
-        Me.lbl_SR_InjSeptarsd.Name = "lbl_SR_InjSeptarsd"
-        Me.lbl_SR_InjSeptarsd.Size = New System.Drawing.Size(65, 20)
-        Me.lbl_SR_InjSeptarsd.TabIndex = 390
-        Me.lbl_SR_InjSeptarsd.Text = " - - - "
-        Me.lbl_SR_InjSeptarsd.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbl_SR_InjSeptaReadSN.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.lbl_SR_InjSeptaReadSN.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl_SR_InjSeptaReadSN.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_SR_InjSeptaReadSN.Location = New System.Drawing.Point(863, 529)
+        Me.lbl_SR_InjSeptaReadSN.Name = "lbl_SR_InjSeptaReadSN"
+        Me.lbl_SR_InjSeptaReadSN.Size = New System.Drawing.Size(65, 20)
+        Me.lbl_SR_InjSeptaReadSN.TabIndex = 390
+        Me.lbl_SR_InjSeptaReadSN.Text = " - - - "
+        Me.lbl_SR_InjSeptaReadSN.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'lbl_X28
         '

@@ -25,7 +25,7 @@ Partial Friend Class frm_SR_InjSeptaPortA_7_1
     ''' </summary>
     Private Sub btn_CopySerialNumbersAndModuleMDSToClipboard_Click() Handles btn_CopySerialNumbersAndModuleMDSToClipboard.Click
         Dim sClipboardText As String = ""
-        sClipboardText = "SR_InjSepta Module S/N: " & lbl_SR_InjSeptarsd.Text & vbNewLine
+        sClipboardText = "SR_InjSepta Module S/N: " & lbl_SR_InjSeptaReadSN.Text & vbNewLine
 
         '##################################
         'Save Comparator Module S/N

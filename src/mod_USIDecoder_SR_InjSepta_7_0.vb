@@ -249,7 +249,7 @@ Module mod_USIDecoder_SR_InjSepta_7_0
                     SR_InjSeptaFormInstance.lbl_ComparatorModuleSN3.Text = VB.Mid(sDataToBeDecoded, 82, 8)
                     SR_InjSeptaFormInstance.lbl_ComparatorModuleSN2.Text = VB.Mid(sDataToBeDecoded, 94, 8)
                     SR_InjSeptaFormInstance.lbl_ComparatorModuleSN1.Text = VB.Mid(sDataToBeDecoded, 106, 8)
-                    SR_InjSeptaFormInstance.lbl_SR_InjSeptarsd.Text = VB.Mid(sDataToBeDecoded, 118, 8)
+                    SR_InjSeptaFormInstance.lbl_SR_InjSeptaReadSN.Text = VB.Mid(sDataToBeDecoded, 118, 8)
 
 
                     '*** Check Comparator Module and LED colours
@@ -282,10 +282,10 @@ Module mod_USIDecoder_SR_InjSepta_7_0
                         SR_InjSeptaFormInstance.lbl_ExtesionModuleID_X25.BackColor = ProjectWideConstants.cColorLightCoral
                     End If
 
-                    If (SR_InjSeptaFormInstance.lbl_SR_InjSeptarsd.Text = SR_InjSeptaFormInstance.tbo_SetSR_InjSeptaID.Text) Then
-                        SR_InjSeptaFormInstance.lbl_SR_InjSeptarsd.BackColor = ProjectWideConstants.cColorLightGreen
+                    If (SR_InjSeptaFormInstance.lbl_SR_InjSeptaReadSN.Text = SR_InjSeptaFormInstance.tbo_SetSR_InjSeptaID.Text) Then
+                        SR_InjSeptaFormInstance.lbl_SR_InjSeptaReadSN.BackColor = ProjectWideConstants.cColorLightGreen
                     Else
-                        SR_InjSeptaFormInstance.lbl_SR_InjSeptarsd.BackColor = ProjectWideConstants.cColorLightCoral
+                        SR_InjSeptaFormInstance.lbl_SR_InjSeptaReadSN.BackColor = ProjectWideConstants.cColorLightCoral
                     End If
 
                 Case mod_Convert_FSPStringIntoInteger("FSP011_ModuleInterlocksMask_n_USI_Slave_1")

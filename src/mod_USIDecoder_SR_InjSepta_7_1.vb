@@ -185,7 +185,7 @@ Module mod_USIDecoder_SR_InjSepta_7_1
                     frmActiveForm.lbl_ComparatorModuleSN3.Text = Mid(sDataToBeDecoded, 82, 8)
                     frmActiveForm.lbl_ComparatorModuleSN2.Text = Mid(sDataToBeDecoded, 94, 8)
                     frmActiveForm.lbl_ComparatorModuleSN1.Text = Mid(sDataToBeDecoded, 106, 8)
-                    frmActiveForm.lbl_SR_InjSeptarsd.Text = Mid(sDataToBeDecoded, 118, 8)
+                    frmActiveForm.lbl_SR_InjSeptaReadSN.Text = Mid(sDataToBeDecoded, 118, 8)
 
                     ' Controls.Item finds controls by name among the direct children of
                     ' TabEnvironmentData. tbo_ComparatorSetModuleID1 to 7 and
@@ -211,10 +211,10 @@ Module mod_USIDecoder_SR_InjSepta_7_1
                         frmActiveForm.lbl_ExtesionModuleID_X25.BackColor = ProjectWideConstants.cColorLightCoral
                     End If
 
-                    If frmActiveForm.lbl_SR_InjSeptarsd.Text = frmActiveForm.tbo_SetSR_InjSeptaID.Text Then
-                        frmActiveForm.lbl_SR_InjSeptarsd.BackColor = ProjectWideConstants.cColorLightGreen
+                    If frmActiveForm.lbl_SR_InjSeptaReadSN.Text = frmActiveForm.tbo_SetSR_InjSeptaID.Text Then
+                        frmActiveForm.lbl_SR_InjSeptaReadSN.BackColor = ProjectWideConstants.cColorLightGreen
                     Else
-                        frmActiveForm.lbl_SR_InjSeptarsd.BackColor = ProjectWideConstants.cColorLightCoral
+                        frmActiveForm.lbl_SR_InjSeptaReadSN.BackColor = ProjectWideConstants.cColorLightCoral
                     End If
 
                 Case mod_Convert.mod_Convert_FSPStringIntoInteger("FSP011_ModuleInterlocksMask_n_USI_Slave_1")
