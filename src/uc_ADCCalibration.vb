@@ -787,15 +787,15 @@ Friend Class uc_ADCCalibration
 
                     Select Case HistogramType
                         Case enum_DisplayHistogramIndex.OffsetBEFORECalibration
-                            mylst_dADCValue.Add(Convert.ToDouble(lst_lADCOffsetBEFORECalibration.Item(iMeasurementIndex) * cdAD7634LSB_24Bits22V))
+                            mylst_dADCValue.Add(lst_lADCOffsetBEFORECalibration.Item(iMeasurementIndex) * cdAD7634LSB_24Bits22V)
                         Case enum_DisplayHistogramIndex.GainBEFORECalibration
-                            mylst_dADCValue.Add(Convert.ToDouble(lst_lADCGainBEFORECalibration.Item(iMeasurementIndex) * cdAD7634LSB_24Bits22V))
+                            mylst_dADCValue.Add(lst_lADCGainBEFORECalibration.Item(iMeasurementIndex) * cdAD7634LSB_24Bits22V)
                         Case enum_DisplayHistogramIndex.OffsetAFTERCalibration
-                            mylst_dADCValue.Add(Convert.ToDouble(lst_lADCOffsetAFTERCalibration.Item(iMeasurementIndex) * cdAD7634LSB_24Bits22V))
+                            mylst_dADCValue.Add(lst_lADCOffsetAFTERCalibration.Item(iMeasurementIndex) * cdAD7634LSB_24Bits22V)
                         Case enum_DisplayHistogramIndex.GainAFTERCalibration
-                            mylst_dADCValue.Add(Convert.ToDouble(lst_lADCGainAFTERCalibration.Item(iMeasurementIndex) * cdAD7634LSB_24Bits22V))
+                            mylst_dADCValue.Add(lst_lADCGainAFTERCalibration.Item(iMeasurementIndex) * cdAD7634LSB_24Bits22V)
                         Case enum_DisplayHistogramIndex.MeasuredValues
-                            mylst_dADCValue.Add(Convert.ToDouble(lst_lADCMeassuredValues.Item(iMeasurementIndex) * cdAD7634LSB_24Bits22V))
+                            mylst_dADCValue.Add(lst_lADCMeassuredValues.Item(iMeasurementIndex) * cdAD7634LSB_24Bits22V)
                     End Select
                 Next
 
