@@ -55,6 +55,10 @@ Friend Module TestProgram
             tmCloseMessages.Dispose()
             tmCloseMessages = Nothing
         End If
+        ' The closed forms' fonts are finalized now, while this thread waits: under Mono, libgdiplus can corrupt its heap
+        ' when the finalizer thread frees font families while the UI thread creates fonts for the next test's forms.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
     End Sub
 
     Private Sub CloseMessages()
