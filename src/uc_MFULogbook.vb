@@ -628,11 +628,9 @@ Friend Class uc_MFULogbook
                     Case "LOGBOOK_ENTRY_TIME"
                         ' CDate parses "time date" using the current culture settings.
                         lstTempLogBookData.dateLBD_EntryTime = CDate(.ReadElementString() & " " & sDate)
-                        Dim lstAddThisData As New strct_LogBookData
-                        lstAddThisData = lstTempLogBookData
 
                         ' ----- Add the data -----
-                        lstLogBookData.Add(lstAddThisData)
+                        lstLogBookData.Add(lstTempLogBookData)
                 End Select
             End While
             .Close()
