@@ -11,8 +11,6 @@ Partial Friend Class frm_ADIOMII_7_1
     ''' </summary>
     Private Sub InitAllControls()
         Dim cHighSpeedReturnChannelPreMuxOut                        As String
-        Dim i                                                       As Integer
-        Dim j                                                       As Integer
         Dim idx                                                     As Integer
         'cHighSpeedReturnChannelPreMuxOut
         'preparation of all "All highspeed return channels pre" multiplexers

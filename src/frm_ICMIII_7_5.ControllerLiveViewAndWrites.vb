@@ -149,7 +149,6 @@ Partial Friend Class frm_ICMIII_7_5
     ''' on a reply, and nothing stops the sequence part way.
     ''' </summary>
     Friend Sub SendControllerConfigTabParameters()
-        Dim i As Integer
         Dim llngBuffer As Long = 0
         Dim lstrBuffer As String = String.Empty
 

@@ -137,7 +137,6 @@ Partial Friend Class frm_ICM_SR_7_0
         ''' position decoded from the form name.
         ''' </summary>
         Friend Sub SendModuleParameters(ByVal bSendParametersToFlash As Boolean) Implements ISendModuleConfiguration.SendModuleParameters
-            Dim lMessageBoxAnswer As Long
             Dim sMessageBoxAnswer As String = String.Empty
 
             WriteFSP011_InterlockMasksConfiguration()
@@ -193,7 +192,6 @@ Partial Friend Class frm_ICM_SR_7_0
     ''' </summary>
     Private Sub LoadThisForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim piModuleNr As Integer
         Dim piSPIHub As Integer
         Dim i_tabpg_index As Integer
 

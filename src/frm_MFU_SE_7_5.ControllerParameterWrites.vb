@@ -225,7 +225,6 @@ Partial Friend Class frm_MFU_SE_7_5
     ''' total must stay below 16^6 = 16,777,216 to fit.
     ''' </summary>
     Private Sub StopAndWrite_BuildChecksumOverAllWRParameterData()
-        Dim bResult As Boolean
 
         ' Set FriendGlobal_bBuildChecksum to false. The value of all parameters, received from the module, will now be ignored, but not added to the checksum value
         FriendGlobal_bBuildChecksum = False

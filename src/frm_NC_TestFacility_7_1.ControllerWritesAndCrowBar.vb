@@ -391,7 +391,6 @@ Partial Class frm_NC_TestFacility_7_1
         '* Get the current Ton Value and calc it to the current Pulse Period Time Unit 
         '* to enable the user to directly change the Ton Value after changing of the Pulse Period Value
 
-        Dim iLocalTonValueInCurrentPulsePeriodUnit As Integer
         ' Stays 0 when no Ton unit is selected, because no Case matches. Then any positive period
         ' passes the check below.
         Dim iLocalTonValueIn10ns As Integer

@@ -18,7 +18,6 @@ Module mod_USIDecoder_FPGAQuD_7_0
         ' assignment, so no reading carries over.
         Dim dSubString_Value As Double
 
-        Dim lblSubString As Label
 
 
         ' Select instance of frmActiveForm

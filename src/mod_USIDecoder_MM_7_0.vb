@@ -4,9 +4,6 @@ Module mod_USIDecoder_MM_7_0
         Dim frmActiveForm As frm_MonitoringModule_7_0
         Dim ulTempByteVar As ULong
         Dim dTempVariable As Double
-        Dim iChannelNr As Integer
-        Dim lblLabelVar_Measured As Label
-        Dim TextBoxQuantName As TextBox
 
 
 
