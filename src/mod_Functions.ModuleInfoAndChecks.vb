@@ -12,8 +12,7 @@ Partial Module mod_Functions
     ''' <returns></returns>
     ''' <remarks>29.08.2012 Sub created</remarks>
     Friend Function mod_Functions_ConvertMDSStringsAndFillModuleInfoConnected(ByVal iUSINr As Integer, ByVal iModuleNr As Integer) As Boolean
-        Const csDaySeparator As String = "/"
-        Const csYearSeparator As String = "20"
+        Const csCenturyPrefix As String = "20"
 
         Dim sModuleDayStringXX As String
         Dim sModuleMonthStringXX As String
@@ -186,7 +185,7 @@ Partial Module mod_Functions
                 End If
                 ' Only the last two characters are kept and prefixed with "20", so the year is
                 ' always 2000 to 2099. For example "15031999" gives 2099.
-                sModuleYearStringXX = csYearSeparator & mod_Functions_StringRight(FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.sHWDate, 2)
+                sModuleYearStringXX = csCenturyPrefix & mod_Functions_StringRight(FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.sHWDate, 2)
                 ' The date is built from the numeric day, month and year, so "15032012" gives
                 ' 15 March 2012 whatever the current culture's date order.
                 FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).Connected.dtHWReleaseDate = New DateTime(Convert.ToInt32(sModuleYearStringXX), Convert.ToInt32(sModuleMonthStringXX), Convert.ToInt32(sModuleDayStringXX))
@@ -207,7 +206,7 @@ Partial Module mod_Functions
                 If (Convert.ToInt32(sModuleMonthStringXX) = 0) Or (Convert.ToInt32(sModuleMonthStringXX) > 12) Then
                     sModuleMonthStringXX = "01"
                 End If
-                sModuleYearStringXX = csYearSeparator & mod_Functions_StringRight(FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.sFWDate, 2)
+                sModuleYearStringXX = csCenturyPrefix & mod_Functions_StringRight(FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).MDS.sFWDate, 2)
                 FriendGlobal_strctModuleInfo(iUSINr, iModuleNr).Connected.dtFWReleaseDate = New DateTime(Convert.ToInt32(sModuleYearStringXX), Convert.ToInt32(sModuleMonthStringXX), Convert.ToInt32(sModuleDayStringXX))
                 ' True means class, subclass and hardware matched some entry, even if the firmware
                 ' did not. Only the first such entry i drives this block; later entries are
