@@ -296,7 +296,7 @@ Partial Class uc_ADCCalibration_24Bits
             If (((Not Me.Parent Is Nothing) And (e.iUSINr = Me.iParentUSINr) And (e.iModuleNr = Me.iParentModuleNr)) Or
                 ((Not Me.Parent Is Nothing) And (e.iUSINr = 0) And (e.iModuleNr = 0) And (e.iFSP = 1)) Or
                 ((Not Me.Parent Is Nothing) And (e.iUSINr = 0) And (e.iModuleNr = 0) And (e.iFSP = 225))) Then
-                Dim dDummy1 As Double
+                Dim dReceivedValue As Double
 
                 ' Case expressions are tested in order and the first match wins. An FSP string
                 ' that resolves to 1, 17 or 18 is therefore taken by those earlier cases.
@@ -329,15 +329,15 @@ Partial Class uc_ADCCalibration_24Bits
                         ' The six hex digits are read unsigned (0 to 16777215) and divided by
                         ' iGainResolution. A zero divisor gives infinity or NaN here rather than
                         ' an exception.
-                        dDummy1 = Convert.ToDouble(CDbl(Convert.ToInt64(e.sData.Substring(0, 6), 16)) / CDbl(iGainResolution))
-                        Me.lbl_ADCCalibrationGain.Text = dDummy1.ToString("00.000000")
+                        dReceivedValue = CDbl(Convert.ToInt64(e.sData.Substring(0, 6), 16)) / CDbl(iGainResolution)
+                        Me.lbl_ADCCalibrationGain.Text = dReceivedValue.ToString("00.000000")
                         Me.lbl_ADCCalibrationGain.BackColor = ProjectWideConstants.cColorBackUnchanged
 
                     Case mod_Convert_FSPStringIntoInteger(Me.sFSPxxx_ADCCalibrationOFFSET)
                         ' Two zero digits are appended so the 24-bit field fills an Int32 and its
                         ' top bit becomes the Int32 sign bit.
-                        dDummy1 = mod_Convert_IntegerToDouble32BitScale(Convert.ToInt32(e.sData.Substring(0, 6) + "00", 16))
-                        Me.lbl_ADCCalibrationOffset.Text = dDummy1.ToString("00.000000") + "V"
+                        dReceivedValue = mod_Convert_IntegerToDouble32BitScale(Convert.ToInt32(e.sData.Substring(0, 6) + "00", 16))
+                        Me.lbl_ADCCalibrationOffset.Text = dReceivedValue.ToString("00.000000") + "V"
                         Me.lbl_ADCCalibrationOffset.BackColor = ProjectWideConstants.cColorBackUnchanged
 
                     Case mod_Convert_FSPStringIntoInteger(Me.sFSPxxx_ADCFAVResult)

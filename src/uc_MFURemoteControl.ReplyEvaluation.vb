@@ -20,7 +20,7 @@ Partial Friend Class uc_MFURemoteControl
 	''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
 
 	Private Sub btn_PrepareModuleForReset_Click(sender As Object, e As EventArgs) Handles btn_PrepareModuleForReset.Click
-		Dim frmDummy As Form = Nothing
+		Dim frmModule As Form = Nothing
 		Dim i As Integer
 		Dim k As Integer
 		Dim sMsg As String = "Are you sure that you want to prepare the module for reset?"
@@ -36,18 +36,18 @@ Partial Friend Class uc_MFURemoteControl
 					' Closed slots are skipped, so mod_Functions_FormSelect is called only for
 					' forms that are open.
 					If mod_Functions_FormIsOpened(i, k) Then
-						frmDummy = mod_Functions_FormSelect(i, k)
+						frmModule = mod_Functions_FormSelect(i, k)
 						'----------------------		PS MII FORMS	  ----------------------
-						If frmDummy.GetType = GetType(frm_PSMIIPortA_7_0) Then
-							CType(frmDummy, frm_PSMIIPortA_7_0).frm_PSMIIPortA_7_0_ExecutePrepareForReset()
-						ElseIf frmDummy.GetType = GetType(frm_PSMIIPortA_7_1) Then
-							CType(frmDummy, frm_PSMIIPortA_7_1).frm_PSMIIPortA_7_1_ExecutePrepareForReset()
-						ElseIf frmDummy.GetType = GetType(frm_SCMIIIPortA_7_0) Then		 '----------------------		SC MIII FORMS	 ----------------------
-							CType(frmDummy, frm_SCMIIIPortA_7_0).frm_SCMIIIPortA_7_0_ExecutePrepareForReset()
-						ElseIf frmDummy.GetType = GetType(frm_SCMIIIPortA_7_1) Then
-							CType(frmDummy, frm_SCMIIIPortA_7_1).frm_SCMIIIPortA_7_1_ExecutePrepareForReset()
-						ElseIf frmDummy.GetType = GetType(frm_SCMIIIPortA_7_2) Then
-							CType(frmDummy, frm_SCMIIIPortA_7_2).frm_SCMIIIPortA_7_2_ExecutePrepareForReset()
+						If frmModule.GetType = GetType(frm_PSMIIPortA_7_0) Then
+							CType(frmModule, frm_PSMIIPortA_7_0).frm_PSMIIPortA_7_0_ExecutePrepareForReset()
+						ElseIf frmModule.GetType = GetType(frm_PSMIIPortA_7_1) Then
+							CType(frmModule, frm_PSMIIPortA_7_1).frm_PSMIIPortA_7_1_ExecutePrepareForReset()
+						ElseIf frmModule.GetType = GetType(frm_SCMIIIPortA_7_0) Then		 '----------------------		SC MIII FORMS	 ----------------------
+							CType(frmModule, frm_SCMIIIPortA_7_0).frm_SCMIIIPortA_7_0_ExecutePrepareForReset()
+						ElseIf frmModule.GetType = GetType(frm_SCMIIIPortA_7_1) Then
+							CType(frmModule, frm_SCMIIIPortA_7_1).frm_SCMIIIPortA_7_1_ExecutePrepareForReset()
+						ElseIf frmModule.GetType = GetType(frm_SCMIIIPortA_7_2) Then
+							CType(frmModule, frm_SCMIIIPortA_7_2).frm_SCMIIIPortA_7_2_ExecutePrepareForReset()
 						End If
 					End If
 				Next
