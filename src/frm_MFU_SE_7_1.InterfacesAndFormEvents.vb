@@ -24,7 +24,6 @@ Partial Class frm_MFU_SE_7_1
     ''' </summary>
     Friend Sub SendModuleParameters(ByVal bSendParametersToFlash As Boolean) Implements ISendModuleConfiguration.SendModuleParameters
 
-        Dim f_Dummy As Form = Nothing
         Dim sParameterInformation As String = ""
 
 
