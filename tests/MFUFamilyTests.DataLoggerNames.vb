@@ -93,13 +93,15 @@ Partial Public Class MFUFamilyTests
     End Sub
 
     ' An external temperature sensor channel of the NC test facility reads the sensors (FSP066), not the module
-    ' temperatures that the broader "Temperature" names read.
-    <Fact>
-    Public Sub NCTestFacilityExternalSensorChannelReadsTheSensors()
+    ' temperatures that the broader "Temperature" names read; an interlock channel reads the potentiometers (FSP051).
+    <Theory>
+    <InlineData("Temperature ext. sensor 1", "FSP066_ADT7410Temperatures")>
+    <InlineData("Interl. CH1 direct value", "FSP051_PotiValues")>
+    Public Sub NCTestFacilityExternalSensorChannelReadsTheSensors(ByVal sChannel As String, ByVal sFSP As String)
         Dim frm As Form = OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_NC_TestFacility_7_1, 5, 5)
-        ChooseAndFetch(frm, 3, "Temperature ext. sensor 1")
+        ChooseAndFetch(frm, 3, sChannel)
 
-        Request("RD", "FSP066_ADT7410Temperatures")
+        Request("RD", sFSP)
         Assert.DoesNotContain(lstRequests, Function(r) r.sFSPNr = "FSP053_ModuleTemperatures")
     End Sub
 #End Region
