@@ -720,6 +720,16 @@ Namespace Power_Config_Advanced
                                 FriendGlobal_strctDataLogger(i).sDLChannelUnit = "°C"
                                 FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "00"
 
+                            Case "ActualValue A"
+                                FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = frmMFU.UserControl_MFURemoteControl.pdPSUActualValueA
+                                FriendGlobal_strctDataLogger(i).sDLChannelUnit = "V"
+                                FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "0.0000"
+
+                            Case "ActualValue B "
+                                FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = frmMFU.UserControl_MFURemoteControl.pdPSUActualValueB
+                                FriendGlobal_strctDataLogger(i).sDLChannelUnit = "V"
+                                FriendGlobal_strctDataLogger(i).sDLChannelValueFormat = "0.0000"
+
                             Case "Controller1 SetValue"
                                 FriendGlobal_strctDataLogger(i).dDLCurrentChannelValue = frmMFU.MuxControlSetValue1.pdValueToBeShownInLiveView
                                 FriendGlobal_strctDataLogger(i).sDLChannelUnit = "V"

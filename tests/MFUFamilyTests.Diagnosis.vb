@@ -365,10 +365,12 @@ Partial Public Class MFUFamilyTests
     End Sub
 
     ' The actual value A reply (FSP020, 24 bits) is shown scaled by Imax / 10 V: half scale (5.5 V) of 200 A is 110 A;
-    ' the data logger's "ActualValue A" channel of this form records the same value.
-    <Fact>
-    Public Sub RemoteControlActualValueReplyIsScaledByImax()
-        Dim frm As Form = OpenMFUForm(enum_PCAModuleTypeNumber.cPCAModuleType_MFU_7_2)
+    ' the data logger's "ActualValue A" channel of this form records the same value (MFU 7.0 has its own decoder).
+    <Theory>
+    <InlineData("cPCAModuleType_MFU_7_0")>
+    <InlineData("cPCAModuleType_MFU_7_2")>
+    Public Sub RemoteControlActualValueReplyIsScaledByImax(ByVal sType As String)
+        Dim frm As Form = OpenMFUForm(sType)
         Dim uc As Control = UserControlOnItsTab(frm, "UserControl_MFURemoteControl")
         Find(Of TextBox)(Find(Of Control)(frm, "UserControl_MFUPSUData"), "tbo_ImaxPositive").Text = "200"
         mod_Variables.FriendGlobal_strctDataLogger(1).bDLChannelInUse = True
