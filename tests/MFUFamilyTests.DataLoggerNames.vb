@@ -97,7 +97,7 @@ Partial Public Class MFUFamilyTests
     <Theory>
     <InlineData("Temperature ext. sensor 1", "FSP066_ADT7410Temperatures")>
     <InlineData("Interl. CH1 direct value", "FSP051_PotiValues")>
-    Public Sub NCTestFacilityExternalSensorChannelReadsTheSensors(ByVal sChannel As String, ByVal sFSP As String)
+    Public Sub NCTestFacilitySensorAndInterlockChannelsReadTheirRegisters(ByVal sChannel As String, ByVal sFSP As String)
         Dim frm As Form = OpenModuleForm(enum_PCAModuleTypeNumber.cPCAModuleType_NC_TestFacility_7_1, 5, 5)
         ChooseAndFetch(frm, 3, sChannel)
 
