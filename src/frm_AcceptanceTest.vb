@@ -1213,20 +1213,21 @@ Again:
                         End Select
                     Case enum_InterlockTestStates.cSendCommandFirstNOP '5
                         ' A zero flag word means no command is in flight, so one is sent and
-                        ' marked. Each send counts as one attempt.
+                        ' marked. Each send counts as one attempt. Then the state waits for the
+                        ' MFU's answer, which the decoder marks with 32 (ACK) or 64 (NAK).
                         If ProjectWideVariables.iSendingCommmandToMFU = 0 Then
                             mod_Events_WriteIntoUSBSendBuffer("WR", 0, 0, "FSP010_ModuleCommands", mod_Convert_LongToHexString(0, 2))
                             iNumberOfCommandCommands += 1
                             ProjectWideVariables.iSendingCommmandToMFU = ProjectWideVariables.iSendingCommmandToMFU Or 1
                             ProjectWideVariables.iSendingCommmandToMFU = ProjectWideVariables.iSendingCommmandToMFU Or 16
                         Else
-                            If Convert.ToBoolean(ProjectWideVariables.iSendingCommmandToMFU And 33) Then
+                            If Convert.ToBoolean(ProjectWideVariables.iSendingCommmandToMFU And 32) Then
                                 ProjectWideVariables.iSendingCommmandToMFU = 0
                                 ' The attempt counter restarts at 0, so the next command state
                                 ' counts only its own sends.
                                 iNumberOfCommandCommands = 0
                                 iInterlockTestState = enum_InterlockTestStates.cSendCommandRESET
-                            ElseIf Convert.ToBoolean(ProjectWideVariables.iSendingCommmandToMFU And 65) Then
+                            ElseIf Convert.ToBoolean(ProjectWideVariables.iSendingCommmandToMFU And 64) Then
                                 ' A failure clears the flags, so the next tick sends again. The
                                 ' fourth failed send (count 4 > 3) aborts the test.
                                 ProjectWideVariables.iSendingCommmandToMFU = 0
@@ -1250,11 +1251,11 @@ Again:
                             ProjectWideVariables.iSendingCommmandToMFU = ProjectWideVariables.iSendingCommmandToMFU Or 8
                             ProjectWideVariables.iSendingCommmandToMFU = ProjectWideVariables.iSendingCommmandToMFU Or 16
                         Else
-                            If Convert.ToBoolean(ProjectWideVariables.iSendingCommmandToMFU And 40) Then
+                            If Convert.ToBoolean(ProjectWideVariables.iSendingCommmandToMFU And 32) Then
                                 ProjectWideVariables.iSendingCommmandToMFU = 0
                                 iNumberOfCommandCommands = 0
                                 iInterlockTestState = enum_InterlockTestStates.cSendCommandSecondNOP
-                            ElseIf Convert.ToBoolean(ProjectWideVariables.iSendingCommmandToMFU And 72) Then
+                            ElseIf Convert.ToBoolean(ProjectWideVariables.iSendingCommmandToMFU And 64) Then
                                 ProjectWideVariables.iSendingCommmandToMFU = 0
                                 If iNumberOfCommandCommands > 3 Then
                                     Timer300ms.Enabled = False
@@ -1273,13 +1274,13 @@ Again:
                             ProjectWideVariables.iSendingCommmandToMFU = ProjectWideVariables.iSendingCommmandToMFU Or 1
                             ProjectWideVariables.iSendingCommmandToMFU = ProjectWideVariables.iSendingCommmandToMFU Or 16
                         Else
-                            If Convert.ToBoolean(ProjectWideVariables.iSendingCommmandToMFU And 33) Then
+                            If Convert.ToBoolean(ProjectWideVariables.iSendingCommmandToMFU And 32) Then
                                 ProjectWideVariables.iSendingCommmandToMFU = 0
                                 iNumberOfCommandCommands = 0
                                 ' Returns to the state that started the reset sequence: cStartTest
                                 ' or cInterlockDetected.
                                 iInterlockTestState = iInterlockTestNextState
-                            ElseIf Convert.ToBoolean(ProjectWideVariables.iSendingCommmandToMFU And 65) Then
+                            ElseIf Convert.ToBoolean(ProjectWideVariables.iSendingCommmandToMFU And 64) Then
                                 ProjectWideVariables.iSendingCommmandToMFU = 0
                                 If iNumberOfCommandCommands > 3 Then
                                     Timer300ms.Enabled = False

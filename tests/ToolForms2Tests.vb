@@ -66,23 +66,7 @@ Public Class ToolForms2Tests
     Public Sub AcceptanceTestWritesTheResultsGivenIntoTheXrep()
         Dim sXrepFile As String = Path.Combine(sFolder, "fat.xrep")
         WriteXrep(sXrepFile, NewTestCase(0, "Fan runs", "Must") & NewTestCase(1, "Door closes", "Must") & NewTestCase(2, "Lamp lights", "Optional"))
-        ' File>Open of the report (No to saving the configuration first) loads its configuration, the MFU's form among
-        ' it, and opens the start of the power converter test filled from the report; no MFU is connected while it
-        ' loads, so the report's modules are not compared with the connected ones.
-        ProjectWideVariables.bFT_DeviceOpen = False
-        MFUFamilyTests.Answering(DialogResult.No, Sub() OpenedForm(Of frm_Main)().mnuFile_Load.PerformClick(), sXrepFile)
-        Dim frmStart As frm_StartPowerConverterTest = OpenedForm(Of frm_StartPowerConverterTest)()
-        ' The PSU's data typed on the MFU's PSU data tab, and the start form's labels refreshed from it.
-        For Each sTextBox As String In {"tbo_LoadName", "tbo_PSUName", "tbo_PSUManufacturerNumber", "tbo_PSUDrawingNumber", "tbo_PSUSerialNumber", "tbo_PSU_AID"}
-            mod_Functions.mod_Functions_FormSelect(0, 0).Controls.Find(sTextBox, True).First().Text = "PSU 1"
-        Next
-        frmStart.btn_RefreshLablesWithPSUDataInfo.PerformClick()
-        ' Start the test with the MFU connected, and Yes to go on in the open report, where the results are written.
-        ProjectWideVariables.bFT_DeviceOpen = True
-        MFUFamilyTests.Answering(DialogResult.Yes, Sub() frmStart.btn_StartContinueTest_GenerateReportPDF.PerformClick())
-        ProjectWideVariables.bFT_DeviceOpen = False
-
-        Dim frmTest As frm_AcceptanceTest = OpenedForm(Of frm_AcceptanceTest)()
+        Dim frmTest As frm_AcceptanceTest = StartTestOfTheReport(sXrepFile)
         ' The report is saved after each result, and the one before kept as a backup named by the second: the results
         ' come a second apart, as an operator gives them.
         frmTest.rdo_OK_Check.Checked = True
@@ -100,6 +84,47 @@ Public Class ToolForms2Tests
                                     mod_Constants.TestCaseStates.cPassed Or mod_Constants.TestCaseStates.cSkipped},
                      clsAcceptanceTest.lstTestCases.Select(Function(tc) tc.iStatus).ToArray())
         Assert.Equal("Door sticks", clsAcceptanceTest.lstTestCases(1).TestCaseDetails.sComments)
+    End Sub
+
+    ' An interlock found memorized only is reset with NOP, RESET, NOP (FSP010), each sent once the MFU acknowledged the
+    ' one before: without its answer the next command waits.
+    <Fact>
+    Public Sub InterlockResetSendsEachCommandOnceTheMFUAcknowledgedTheOneBefore()
+        Dim sXrepFile As String = Path.Combine(sFolder, "interlock.xrep")
+        WriteXrep(sXrepFile, "<TestCase_000><Group>Site</Group><Title>Door</Title><Description>Open the door.</Description><Requirement>Must</Requirement>" &
+                             "<Mode>Interlock</Mode><USINumber>1</USINumber><ModuleNumber>1</ModuleNumber><InterlockBit>0</InterlockBit><Status>0</Status></TestCase_000>")
+        Dim frmTest As frm_AcceptanceTest = StartTestOfTheReport(sXrepFile)
+        Dim lstCommands As New List(Of String)
+        Dim RecordCommand As mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBufferEventHandler =
+            Sub(sender As Object, e As ACU_Controls.USICommunication)
+                If e.sFSPNr = "FSP010_ModuleCommands" Then lstCommands.Add(e.sOptFSPData)
+            End Sub
+        AddHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, RecordCommand
+        Try
+            ' The MFU is connected, the converter remote controlled, the user starts the test and the ICM III reports
+            ' interlock 0 memorized.
+            ProjectWideVariables.bFT_DeviceOpen = True
+            ProjectWideVariables.bMFU_Remote_nLocal_Control = True
+            frmTest.rdo_OK_Check.Checked = True
+            WaitUntil(Function() ProjectWideVariables.iReadingInterlocksFSP004 <> 0)
+            MFUFamilyTests.HandReplyOf(1, 1, 4, "0000000000" & "0000000001")
+            WaitUntil(Function() lstCommands.Count = 1)
+            For Each asSent As String() In {New String() {"00", "03"}, New String() {"00", "03", "00"}}
+                WaitUntil(Function() lstCommands.Count = asSent.Length, 1000)
+                Assert.Equal(asSent.Take(asSent.Length - 1), lstCommands)
+                ' The MFU acknowledges the command (ACK of USI 0, module 0, FSP010).
+                mod_USIDecoder.DecodeUSIString(ChrW(2) & "00" & ChrW(6) & "0A" & ChrW(3))
+                WaitUntil(Function() lstCommands.Count = asSent.Length)
+                Assert.Equal(asSent, lstCommands)
+            Next
+            ' The user postpones the case, its last, and the test closes itself.
+            frmTest.rdo_Postponed.Checked = True
+            WaitUntil(Function() frmTest.IsDisposed)
+        Finally
+            RemoveHandler mod_Events.evt_modEvents_To_frmMain_WriteIntoUSBSendBuffer, RecordCommand
+            ProjectWideVariables.bMFU_Remote_nLocal_Control = False
+            ProjectWideVariables.bFT_DeviceOpen = False
+        End Try
     End Sub
 
     <Fact>
@@ -192,6 +217,25 @@ Public Class ToolForms2Tests
         frmEditor.btn_AddTestCase.PerformClick()
     End Sub
 
+    ''' <summary>File>Open of the report (No to saving the configuration first) loads its configuration, the MFU's form
+    ''' among it, and opens the start of the power converter test filled from the report; no MFU is connected while it
+    ''' loads, so the report's modules are not compared with the connected ones. The PSU's data typed on the MFU's PSU
+    ''' data tab, the start form's labels refreshed from it, the test is started with the MFU connected, and Yes goes
+    ''' on in the open report, where the results are written.</summary>
+    Private Shared Function StartTestOfTheReport(ByVal sXrepFile As String) As frm_AcceptanceTest
+        ProjectWideVariables.bFT_DeviceOpen = False
+        MFUFamilyTests.Answering(DialogResult.No, Sub() OpenedForm(Of frm_Main)().mnuFile_Load.PerformClick(), sXrepFile)
+        Dim frmStart As frm_StartPowerConverterTest = OpenedForm(Of frm_StartPowerConverterTest)()
+        For Each sTextBox As String In {"tbo_LoadName", "tbo_PSUName", "tbo_PSUManufacturerNumber", "tbo_PSUDrawingNumber", "tbo_PSUSerialNumber", "tbo_PSU_AID"}
+            mod_Functions.mod_Functions_FormSelect(0, 0).Controls.Find(sTextBox, True).First().Text = "PSU 1"
+        Next
+        frmStart.btn_RefreshLablesWithPSUDataInfo.PerformClick()
+        ProjectWideVariables.bFT_DeviceOpen = True
+        MFUFamilyTests.Answering(DialogResult.Yes, Sub() frmStart.btn_StartContinueTest_GenerateReportPDF.PerformClick())
+        ProjectWideVariables.bFT_DeviceOpen = False
+        Return OpenedForm(Of frm_AcceptanceTest)()
+    End Function
+
     ''' <summary>A test case of a report, not tested yet.</summary>
     Private Shared Function NewTestCase(ByVal iNumber As Integer, ByVal sTitle As String, ByVal sRequirement As String) As String
         Return String.Format("<TestCase_{0:000}><Group>Site</Group><Title>{1}</Title><Description>{1}</Description><Requirement>{2}</Requirement>" &
@@ -233,10 +277,10 @@ Public Class ToolForms2Tests
         Return DirectCast(mod_Functions.mod_Functions_FormSelect(GetType(T).Name), T)
     End Function
 
-    ''' <summary>Pumps the message loop until the condition holds, 10 s at most.</summary>
-    Private Shared Sub WaitUntil(ByVal fnCondition As Func(Of Boolean))
+    ''' <summary>Pumps the message loop until the condition holds, 10 s (or the time given) at most.</summary>
+    Private Shared Sub WaitUntil(ByVal fnCondition As Func(Of Boolean), Optional ByVal iMaxMilliseconds As Integer = 10000)
         Dim swWaited As System.Diagnostics.Stopwatch = System.Diagnostics.Stopwatch.StartNew()
-        While Not fnCondition() And swWaited.ElapsedMilliseconds < 10000
+        While Not fnCondition() And swWaited.ElapsedMilliseconds < iMaxMilliseconds
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         End While
