@@ -1357,10 +1357,10 @@ Friend Module mod_PDFGenerator
 
         End If 'If bCalculateTotalNumberOfPages = True Then
 
-        'Close the used iText object
+        'Close the used iText object (writer and file are Nothing when the file could not be created on a first run)
         oDoc.Close()
-        Writer.Close()
-        fsPDFFile.Close()
+        If Writer IsNot Nothing Then Writer.Close()
+        If fsPDFFile IsNot Nothing Then fsPDFFile.Close()
 
         Return bAllTestCasesPassed
 

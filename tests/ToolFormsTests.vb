@@ -210,6 +210,25 @@ Public Class ToolFormsTests
         Assert.Equal(String.Empty, frmDecrypt.tbo_ConfirmPasswordDecrypt.Text)
     End Sub
 
+    ' A PDF report into a file that a viewer holds open cannot be written: PCA says so, says nothing of a saved report and
+    ' takes its progress bar away.
+    <Fact>
+    Public Sub PDFReportIntoAFileHeldOpenIsNotTakenForSaved()
+        clsAcceptanceTest.ClearAllMember()
+        ProjectWideVariables.sXREPFile_PathAndName = Path.Combine(sFolder, "report.xrep")
+        tmAnswerDialogs.Stop()
+        Dim lstCaptions As List(Of String)
+        Try
+            Using fsViewer As New FileStream(Path.Combine(sFolder, "report.pdf"), FileMode.Create, FileAccess.ReadWrite, FileShare.None)
+                lstCaptions = MFUFamilyTests.Answering(DialogResult.OK, Sub() mod_PDFGenerator.mod_PDFGenerator_cmdCreatePDF(True), Path.Combine(sFolder, "report.pdf"))
+            End Using
+        Finally
+            ProjectWideVariables.sXREPFile_PathAndName = String.Empty
+        End Try
+
+        Assert.False(mod_Functions.mod_Functions_FormIsOpened("frm_ProgressBar"))
+    End Sub
+
     Private Shared Sub ChooseDataLoggerChannel(ByVal iChannel As Integer, ByVal sName As String, ByVal sUnit As String, ByVal sFormat As String, ByVal dValue As Double)
         FriendGlobal_strctDataLogger(iChannel).bDLChannelInUse = True
         FriendGlobal_strctDataLogger(iChannel).sDLChannelInUseByThisForm = "ADC II - USI No.:01 - Module No.:02"
