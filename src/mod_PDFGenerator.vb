@@ -326,13 +326,15 @@ Friend Module mod_PDFGenerator
 
             End If 'If bProgressBarClosedManually = True Then
 
-            'Open PDF file (after the progress bar is gone, as there may be no viewer to start)
-            Try
-                Process.Start(dlgSaveFileDialog.FileName)
-            Catch exc As System.ComponentModel.Win32Exception
-                ' No viewer could be started (always so under Mono): say where the PDF was saved.
-                ShowMsg("The PDF report was saved as " & dlgSaveFileDialog.FileName & "." & vbCrLf & "No PDF viewer could be started (" & exc.Message & ").", ShowMsgImage.Information, "PDF report saved")
-            End Try
+            'Open PDF file (after the progress bar is gone, as there may be no viewer to start), only if it was written
+            If bReadyWithPDFGeneration Then
+                Try
+                    Process.Start(dlgSaveFileDialog.FileName)
+                Catch exc As System.ComponentModel.Win32Exception
+                    ' No viewer could be started (always so under Mono): say where the PDF was saved.
+                    ShowMsg("The PDF report was saved as " & dlgSaveFileDialog.FileName & "." & vbCrLf & "No PDF viewer could be started (" & exc.Message & ").", ShowMsgImage.Information, "PDF report saved")
+                End Try
+            End If
 
         End If 'if dialog ok
 

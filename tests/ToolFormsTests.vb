@@ -226,6 +226,7 @@ Public Class ToolFormsTests
             ProjectWideVariables.sXREPFile_PathAndName = String.Empty
         End Try
 
+        Assert.DoesNotContain("PDF report saved", lstCaptions)
         Assert.False(mod_Functions.mod_Functions_FormIsOpened("frm_ProgressBar"))
     End Sub
 
