@@ -120,11 +120,18 @@ Partial Module mod_Functions
 
     End Function
 
+    ''' <summary>
+    ''' The reset handler of a text box: takes back the change mark of the text box's form. Added with AddressOf, it is
+    ''' the same delegate that mod_Functions_RemoveTextBoxHandler removes (a lambda built anew there would remove nothing).
+    ''' </summary>
+    Friend Sub mod_Functions_ResetChangeOnTextBoxChange(ByVal sender As Object, ByVal e As EventArgs)
+        mod_TextBoxes_ResetChangeOnTextBoxChange(DirectCast(sender, Control).FindForm())
+    End Sub
+
     Friend Function mod_Functions_RemoveTextBoxHandler(ByVal frmActiveForm As Form,
                                                        ByVal tbo As TextBox) As Boolean
 
-        RemoveHandler tbo.TextChanged, New EventHandler(Sub(sender As Object, e As EventArgs) _
-            mod_TextBoxes_ResetChangeOnTextBoxChange(frmActiveForm))
+        RemoveHandler tbo.TextChanged, AddressOf mod_Functions_ResetChangeOnTextBoxChange
 
     End Function
 

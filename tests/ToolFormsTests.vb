@@ -230,6 +230,23 @@ Public Class ToolFormsTests
         Assert.False(mod_Functions.mod_Functions_FormIsOpened("frm_ProgressBar"))
     End Sub
 
+    ' A text box's reset handler, once removed, no longer takes back the change mark of the module form it sits on.
+    <Fact>
+    Public Sub TextBoxResetHandlerRemovedLeavesTheChangeMark()
+        FriendGlobal_strctModuleInfo(1, 2).MinRequirementsForPCA.iPCAModuleTypeNumber = enum_PCAModuleTypeNumber.cPCAModuleType_ADCII_7_0
+        mod_Functions.mod_Functions_OpenSlaveModuleForm(1, 2, False)
+        Dim frmModule As Form = mod_Functions.mod_Functions_FormSelect(1, 2)
+        Dim tbo As New TextBox
+        frmModule.Controls.Add(tbo)
+        AddHandler tbo.TextChanged, AddressOf mod_Functions.mod_Functions_ResetChangeOnTextBoxChange
+        frmModule.Text = "*" & frmModule.Text
+
+        mod_Functions.mod_Functions_RemoveTextBoxHandler(frmModule, tbo)
+        tbo.Text = "changed"
+
+        Assert.StartsWith("*", frmModule.Text)
+    End Sub
+
     Private Shared Sub ChooseDataLoggerChannel(ByVal iChannel As Integer, ByVal sName As String, ByVal sUnit As String, ByVal sFormat As String, ByVal dValue As Double)
         FriendGlobal_strctDataLogger(iChannel).bDLChannelInUse = True
         FriendGlobal_strctDataLogger(iChannel).sDLChannelInUseByThisForm = "ADC II - USI No.:01 - Module No.:02"
