@@ -396,8 +396,8 @@ Module mod_USIDecoder_MFU_SE_7_1
 
                 ' Same layout and branches as the C1 reply above, written to
                 ' SlopeLimiterControl_C2.
-                Case mod_Convert_FSPStringIntoInteger("FSP060_SlopeLimiter_C2")
-                    '⌂'red⌂FSP060_SlopeLimiter_C2⌂black⌂
+                Case mod_Convert_FSPStringIntoInteger("FSP080_SlopeLimiter_C2")
+                    '⌂'red⌂FSP080_SlopeLimiter_C2⌂black⌂
 
                     frmMFU.SlopeLimiterControl_C2.pbCurrentEqualSignalInactive = mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 1)
                     frmMFU.SlopeLimiterControl_C2.pbLockValue = mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 0)

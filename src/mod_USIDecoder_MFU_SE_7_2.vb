@@ -301,7 +301,7 @@ Module mod_USIDecoder_MFU_SE_7_2
                     Frm_MFU.SlopeLimiterControl_C1.chk_ExpandControl_DoWork()
 
 '********************************************************************************************************************************************************************************************
-                Case mod_Convert_FSPStringIntoInteger("FSP060_SlopeLimiter_C2")
+                Case mod_Convert_FSPStringIntoInteger("FSP080_SlopeLimiter_C2")
                     ' Same layout and the same expert-mode rules as the C1 block above, written
                     ' into the C2 control.
                     Frm_MFU.SlopeLimiterControl_C2.pbCurrentEqualSignalInactive = mod_Functions_CheckIfSpecificBitIsSet(CULng("&H" & Mid(sDataToBeDecoded, 7, 1)), 1)

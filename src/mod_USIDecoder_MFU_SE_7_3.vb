@@ -306,7 +306,7 @@ Module mod_USIDecoder_MFU_SE_7_3
                 ' The layout matches the C1 frame above field for field. Because Select Case stops
                 ' at the first match, this branch is reached only when the C2 name converts to a
                 ' number no earlier Case yields.
-                Case = mod_Convert_FSPStringIntoInteger("FSP060_SlopeLimiter_C2")
+                Case = mod_Convert_FSPStringIntoInteger("FSP080_SlopeLimiter_C2")
                     frmModule.SlopeLimiterControl_C2.pdThreshold_D = (mod_Convert_IntegerToDouble32BitScale(Val("&H" & Mid(sDataToBeDecoded, 8, 4) & "0000")))
                     frmModule.SlopeLimiterControl_C2.pdThreshold_C = (mod_Convert_IntegerToDouble32BitScale(Val("&H" & Mid(sDataToBeDecoded, 12, 4) & "0000")))
                     frmModule.SlopeLimiterControl_C2.pdThreshold_B = (mod_Convert_IntegerToDouble32BitScale(Val("&H" & Mid(sDataToBeDecoded, 16, 4) & "0000")))

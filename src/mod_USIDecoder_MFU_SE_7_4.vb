@@ -411,7 +411,7 @@ Module mod_USIDecoder_MFU_SE_7_4
                     frm_MFUSelectAFR_actual.SlopeLimiterControl_C1.chk_ExpandControl_DoWork()
                 ' The C2 slope limiter reply uses exactly the same positions and bit assignments
                 ' as the C1 branch, so any layout change has to be made in both.
-                Case mod_Convert_FSPStringIntoInteger("FSP060_SlopeLimiter_C2")  'FSP60: Slope Limiter C2
+                Case mod_Convert_FSPStringIntoInteger("FSP080_SlopeLimiter_C2")  'FSP80: Slope Limiter C2
                     frm_MFUSelectAFR_actual.SlopeLimiterControl_C2.pdThreshold_D = mod_Convert.mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid$(sDataToBeDecoded, 8, 4) + "0000"))
                     frm_MFUSelectAFR_actual.SlopeLimiterControl_C2.pdThreshold_C = mod_Convert.mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid$(sDataToBeDecoded, 12, 4) + "0000"))
                     frm_MFUSelectAFR_actual.SlopeLimiterControl_C2.pdThreshold_B = mod_Convert.mod_Convert_IntegerToDouble32BitScale(Val("&H" + Mid$(sDataToBeDecoded, 16, 4) + "0000"))

@@ -72,6 +72,24 @@ Partial Public Class MFUFamilyTests
         Assert.Equal("1/1600", Find(Of ComboBox)(uc, "cbo_LocalSetvalueScalingFactor").Text)
     End Sub
 
+    ' The second slope limiter's settings reply (FSP080, as the form writes them) ends in the C2 control, not in C1:
+    ' threshold D is 1000 hex, 1.375 V.
+    <Theory>
+    <InlineData("cPCAModuleType_MFU_SE_7_1")>
+    <InlineData("cPCAModuleType_MFU_SE_7_2")>
+    <InlineData("cPCAModuleType_MFU_SE_7_3")>
+    <InlineData("cPCAModuleType_MFU_SE_7_4")>
+    Public Sub SecondSlopeLimiterReplyEndsInTheC2Control(ByVal sType As String)
+        Dim frm As Form = OpenMFUForm(sType)
+
+        HandReply(&H50, "00" & "1000" & New String("0"c, 54))
+
+        Dim oC1 As Object = Find(Of Control)(frm, "SlopeLimiterControl_C1")
+        Dim oC2 As Object = Find(Of Control)(frm, "SlopeLimiterControl_C2")
+        Assert.Equal(1.375, CDbl(oC2.pdThreshold_D), 3)
+        Assert.Equal(0.0, CDbl(oC1.pdThreshold_D), 3)
+    End Sub
+
     ' "Write front lemo outputs": trigger out 2 in the high byte, trigger out 1 in the low byte (HIGH OUT is entry 22).
     <Fact>
     Public Sub FrontLemoOutputsAreWrittenAsFSP065()
