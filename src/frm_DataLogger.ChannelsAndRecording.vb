@@ -386,6 +386,12 @@ Partial Class frm_DataLogger
 
                         End If
 
+                    Else
+
+                        bIgnoreChkRecordDataIntoLogFileCheckedChanged = True
+                        chk_RecordDataIntoFile.Checked = False
+                        bIgnoreChkRecordDataIntoLogFileCheckedChanged = False
+
                     End If
 
                 End With

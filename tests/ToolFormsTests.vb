@@ -12,6 +12,7 @@ Public Class ToolFormsTests
     Private ReadOnly sFolder As String = Path.Combine(Path.GetTempPath(), "PCA_ToolFormsTests_" & Guid.NewGuid().ToString("N"))
     Private ReadOnly frmMain As frm_Main
     Private ReadOnly tmAnswerDialogs As New System.Windows.Forms.Timer With {.Interval = 200}
+    Private Shared asFileDialogButtons() As String = {"&Save", "Save", "&Open", "Open"}
 
     Public Sub New()
         Directory.CreateDirectory(sFolder)
@@ -68,6 +69,14 @@ Public Class ToolFormsTests
 
         frmMain.mnuTools_DataLogger.PerformClick()
         Dim frmDataLogger As frm_DataLogger = CType(OpenForm("frm_DataLogger"), frm_DataLogger)
+        ' A cancelled save dialog unchecks the box again, so live view alone sets the capture flag.
+        asFileDialogButtons = {"&Cancel", "Cancel"}
+        frmDataLogger.chk_RecordDataIntoFile.Checked = True
+        asFileDialogButtons = {"&Save", "Save", "&Open", "Open"}
+        Assert.False(frmDataLogger.chk_RecordDataIntoFile.Checked)
+        frmDataLogger.chk_LiveView.Checked = True
+        Assert.True(ProjectWideVariables.bDataLoggerCapturesData)
+        frmDataLogger.chk_LiveView.Checked = False
         frmDataLogger.chk_RecordDataIntoFile.Checked = True
         WaitUntil(Function() Directory.GetFiles(sFolder, "DataLoggerRecord_*.csv").Length = 1)
         ' One tick of the acquisition timer stores one record.
@@ -266,7 +275,7 @@ Public Class ToolFormsTests
     End Function
 
     ''' <summary>
-    ''' A file dialog gets the file name the program suggested (its Save/Open button); any other modal form (a message) is closed.
+    ''' A file dialog gets the file name the program suggested (its Save/Open button, or Cancel where a test sets so); any other modal form (a message) is closed.
     ''' </summary>
     Private Shared Sub AnswerModalForms()
         Dim lstOpenForms As New List(Of Form)
@@ -275,7 +284,7 @@ Public Class ToolFormsTests
         Next
         For Each frmOpen As Form In lstOpenForms
             If frmOpen.Modal Then
-                Dim btnAccept As Button = FindButton(frmOpen, New String() {"&Save", "Save", "&Open", "Open"})
+                Dim btnAccept As Button = FindButton(frmOpen, asFileDialogButtons)
                 If btnAccept IsNot Nothing Then
                     btnAccept.PerformClick()
                 Else
