@@ -100,6 +100,7 @@ Partial Class frm_DataLogger
         zgc_DataLogger.IsZoomOnMouseCenter = chk_IsZoomOnMouseCenter.Checked
         zgc_DataLogger.IsEnableHPan = chk_IsEnableHPan.Checked
         zgc_DataLogger.IsEnableVPan = chk_IsEnableVPan.Checked
+        zgc_DataLogger.IsEnableVZoom = chk_IsEnableVZoom.Checked
         zgc_DataLogger.Invalidate()
 
     End Sub

@@ -179,6 +179,7 @@ Partial Class frm_DataLogger
         tbo_Yaxis2Formatting.Text = "#0.00;-#0.00"
         chk_IsEnableHPan.Checked = True
         chk_IsEnableVPan.Checked = True
+        chk_IsEnableVZoom.Checked = True
 
         ' Always 20 point lists, while AddCurvesToGraph indexes them and its 20 colours by
         ' iCounter - 1 up to iNmbOfDataLoggerChannels. That count must therefore stay at 20 or

@@ -69,6 +69,11 @@ Public Class ToolFormsTests
 
         frmMain.mnuTools_DataLogger.PerformClick()
         Dim frmDataLogger As frm_DataLogger = CType(OpenForm("frm_DataLogger"), frm_DataLogger)
+        ' The vertical zoom box and the graph agree at the start and after each toggle.
+        For iToggle As Integer = 0 To 2
+            Assert.Equal(frmDataLogger.chk_IsEnableVZoom.Checked, frmDataLogger.zgc_DataLogger.IsEnableVZoom)
+            frmDataLogger.chk_IsEnableVZoom.Checked = Not frmDataLogger.chk_IsEnableVZoom.Checked
+        Next
         ' A cancelled save dialog unchecks the box again, so live view alone sets the capture flag.
         asFileDialogButtons = {"&Cancel", "Cancel"}
         frmDataLogger.chk_RecordDataIntoFile.Checked = True
