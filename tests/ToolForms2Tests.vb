@@ -117,6 +117,12 @@ Public Class ToolForms2Tests
                 WaitUntil(Function() lstCommands.Count = asSent.Length)
                 Assert.Equal(asSent, lstCommands)
             Next
+            ' The interlock is read again (FSP004) only once the MFU acknowledged the second NOP, which ends the reset.
+            WaitUntil(Function() ProjectWideVariables.iReadingInterlocksFSP004 <> 0, 1000)
+            Assert.Equal(0, ProjectWideVariables.iReadingInterlocksFSP004)
+            mod_USIDecoder.DecodeUSIString(ChrW(2) & "00" & ChrW(6) & "0A" & ChrW(3))
+            WaitUntil(Function() ProjectWideVariables.iReadingInterlocksFSP004 <> 0)
+            Assert.Equal(3, ProjectWideVariables.iReadingInterlocksFSP004)
             ' The user postpones the case, its last, and the test closes itself.
             frmTest.rdo_Postponed.Checked = True
             WaitUntil(Function() frmTest.IsDisposed)
