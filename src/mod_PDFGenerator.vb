@@ -681,7 +681,8 @@ Friend Module mod_PDFGenerator
 
             iBlockCursor = 322
             ' Each instrument is one backslash-separated entry, and its first four space-separated
-            ' words fill the Name, ID, Calibrated on and Calibrated until columns.
+            ' words fill the Name, ID, Calibrated on and Calibrated until columns; an entry of two or
+            ' three words leaves the columns it lacks empty.
             bMeasuredValueArray = clsAcceptanceTest.XTIDFileData.sInstruments.Split("\")
 
             For iIndex = 0 To bMeasuredValueArray.Count - 1
@@ -697,8 +698,8 @@ Friend Module mod_PDFGenerator
                     mod_PDFGenerator_WriteSingleTextLine(iIndex.ToString, ciLeftMargin, iBlockCursor, 0, 10, False, False)
                     mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(0), 100, iBlockCursor, 0, 10, False, False)
                     mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(1), 200, iBlockCursor, 0, 10, False, False)
-                    mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(2), 300, iBlockCursor, 0, 10, False, False)
-                    mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(3), 400, iBlockCursor, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(If(bInstrumentInfo.Count > 2, bInstrumentInfo(2), String.Empty), 300, iBlockCursor, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(If(bInstrumentInfo.Count > 3, bInstrumentInfo(3), String.Empty), 400, iBlockCursor, 0, 10, False, False)
 
                 End If
 
@@ -1530,8 +1531,8 @@ Friend Module mod_PDFGenerator
                     mod_PDFGenerator_WriteSingleTextLine(iIndex.ToString, ciLeftMargin, iBlockCursor, 0, 10, False, False)
                     mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(0), 100, iBlockCursor, 0, 10, False, False)
                     mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(1), 200, iBlockCursor, 0, 10, False, False)
-                    mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(2), 300, iBlockCursor, 0, 10, False, False)
-                    mod_PDFGenerator_WriteSingleTextLine(bInstrumentInfo(3), 400, iBlockCursor, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(If(bInstrumentInfo.Count > 2, bInstrumentInfo(2), String.Empty), 300, iBlockCursor, 0, 10, False, False)
+                    mod_PDFGenerator_WriteSingleTextLine(If(bInstrumentInfo.Count > 3, bInstrumentInfo(3), String.Empty), 400, iBlockCursor, 0, 10, False, False)
 
                 End If 'If bInstrumentInfo.Count > 1 Then
 

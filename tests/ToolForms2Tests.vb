@@ -150,9 +150,11 @@ Public Class ToolForms2Tests
     Public Sub PDFReportOfALoadedXrepHoldsItsSerialNumber()
         Dim sXrepFile As String = Path.Combine(sFolder, "report.xrep")
         Dim sPdfFile As String = Path.Combine(sFolder, "report.pdf")
+        ' Instruments of two and three words follow the first.
         WriteXrep(sXrepFile, "<TestCase_000><Group>Cooling</Group><Title>Fan runs</Title><Description>Look at the fan.</Description>" &
                              "<Requirement>Must</Requirement><Mode>Manual</Mode><Status>3</Status><ExecutionDate>14.12.2026</ExecutionDate>" &
-                             "<ExecutionTime>10:00:00</ExecutionTime></TestCase_000>")
+                             "<ExecutionTime>10:00:00</ExecutionTime></TestCase_000>",
+                  sInstruments:="DMM 1 01.01.2026 01.01.2027\Scope 2\Clamp 3 01.01.2026")
 
         ' No MFU connected, so the report's modules are not compared with the connected ones.
         ProjectWideVariables.bFT_DeviceOpen = False
@@ -174,20 +176,38 @@ Public Class ToolForms2Tests
         Assert.Contains("(SN-4711", sbContent.ToString())
         ' The module's serial number from its descriptor (FSP000), in the firmware table.
         Assert.Contains("(0815", sbContent.ToString())
+        AssertInstrumentsWritten(sbContent.ToString())
     End Sub
 
     <Fact>
     Public Sub ModuleTestPDFReportWithoutDescriptionOfTheFirstCaseIsWritten()
-        ' The .xtst editor leaves an empty description out of the file, so the first case is loaded without one.
+        ' The .xtst editor leaves an empty description out of the file, so the first case is loaded without one. The
+        ' instruments of two and three words are those of the power converter report above.
         Dim sXrepFile As String = Path.Combine(sFolder, "module.xrep")
         Dim sPdfFile As String = Path.Combine(sFolder, "module.pdf")
-        WriteXrep(sXrepFile, "<TestCase_000><Title>Fan runs</Title><Requirement>Must</Requirement><Mode>Manual</Mode><Status>3</Status></TestCase_000>", "Module")
+        WriteXrep(sXrepFile, "<TestCase_000><Title>Fan runs</Title><Requirement>Must</Requirement><Mode>Manual</Mode><Status>3</Status></TestCase_000>", "Module",
+                  "DMM 1 01.01.2026 01.01.2027\Scope 2\Clamp 3 01.01.2026")
 
         ProjectWideVariables.bFT_DeviceOpen = False
         Assert.True(mod_XMLFileHandling.mod_XMLHandling_LoadXREPFile(sXrepFile))
         MFUFamilyTests.Answering(DialogResult.OK, Sub() mod_PDFGenerator.mod_PDFGenerator_cmdCreatePDF(True), sPdfFile)
 
         Assert.True(New FileInfo(sPdfFile).Length > 0)
+        Dim pdfReader As New iTextSharp.text.pdf.PdfReader(sPdfFile)
+        Dim sbContent As New StringBuilder
+        For iPage As Integer = 1 To pdfReader.NumberOfPages
+            sbContent.Append(Encoding.GetEncoding(1252).GetString(pdfReader.GetPageContent(iPage)))
+        Next
+        pdfReader.Close()
+        AssertInstrumentsWritten(sbContent.ToString())
+    End Sub
+
+    ''' <summary>The PDF content's instrument table holds the instruments of two and three words after the first, their
+    ''' missing columns written as nothing.</summary>
+    Private Shared Sub AssertInstrumentsWritten(ByVal sContent As String)
+        Dim asRows As String() = sContent.Split(ControlChars.Lf).Where(Function(l) l.EndsWith("Tj")).ToArray()
+        Dim iFirst As Integer = Array.IndexOf(asRows, "(DMM)Tj")
+        Assert.Equal({"(DMM)Tj", "(1)Tj", "(01.01.2026)Tj", "(01.01.2027)Tj", "(1)Tj", "(Scope)Tj", "(2)Tj", "(2)Tj", "(Clamp)Tj", "(3)Tj", "(01.01.2026)Tj"}, asRows.Skip(iFirst).Take(11))
     End Sub
 
     <Fact>
@@ -248,9 +268,10 @@ Public Class ToolForms2Tests
                              "<Mode>Manual</Mode><Status>0</Status></TestCase_{0:000}>", iNumber, sTitle, sRequirement)
     End Function
 
-    ''' <summary>A power converter test's report (.xrep) with the test cases given, one element a line as the program writes
+    ''' <summary>A power converter test's report (.xrep) with the test cases and instruments given, one element a line as the program writes
     ''' its reports: an MFU and an ICM III with their descriptors' serial numbers, and the PSU data of the MFU's form.</summary>
-    Private Shared Sub WriteXrep(ByVal sFile As String, ByVal sTestCases As String, Optional ByVal sProcedure As String = "FAT")
+    Private Shared Sub WriteXrep(ByVal sFile As String, ByVal sTestCases As String, Optional ByVal sProcedure As String = "FAT",
+                                 Optional ByVal sInstruments As String = "DMM 1 01.01.2026 01.01.2027")
         File.WriteAllText(sFile, (
             "<?xml version=""1.0"" encoding=""utf-8""?>" & vbCrLf &
             "<PowerConfigAdvanced_ReportFile_XREP>" &
@@ -258,7 +279,7 @@ Public Class ToolForms2Tests
             "<TypeOfProcedure><Procedure>" & sProcedure & "</Procedure></TypeOfProcedure><PSU><PSPCode>P-1</PSPCode><CID>C-1</CID></PSU>" &
             "<Site><Company>Example Lab</Company><Location>Hall 1</Location><Street>Main Street 1</Street><ZIPCode>12345</ZIPCode><City>Example City</City></Site>" &
             "<People><CustomerRepresentatives>C. Roe\</CustomerRepresentatives><ManufacturerRepresentatives>J. Doe\</ManufacturerRepresentatives></People>" &
-            "<InstrumentsList><Instruments>DMM 1 01.01.2026 01.01.2027</Instruments></InstrumentsList>" &
+            "<InstrumentsList><Instruments>" & sInstruments & "</Instruments></InstrumentsList>" &
             "<Load><LoadName>Magnet</LoadName><LoadInductance>10</LoadInductance><LoadResistor>1</LoadResistor></Load>" &
             "<FilesAndDirectories><TestCasesFile>fat.xtst</TestCasesFile></FilesAndDirectories>" &
             "<TestCases>" & sTestCases & "</TestCases>" &
