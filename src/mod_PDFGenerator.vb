@@ -2021,9 +2021,10 @@ Friend Module mod_PDFGenerator
         For Each sLine As String In strTab1part5
 
             bLine = sLine
-            ' The loop runs once per iMaxNumberOfCharPerLine characters of the source line, e.g.
-            ' twice for a 130-character line with a limit of 110. An empty source line gives no
-            ' pass at all, so blank lines in the text are not printed.
+            ' The loop runs at most once per iMaxNumberOfCharPerLine characters of the source line,
+            ' e.g. twice for a 130-character line with a limit of 110, and ends once the rest was
+            ' written whole. An empty source line gives no pass at all, so blank lines in the text
+            ' are not printed.
             For iIndex = 0 To (sLine.Length - 1) Step iMaxNumberOfCharPerLine
 
                 If bLine.Length > iMaxNumberOfCharPerLine Then
@@ -2031,7 +2032,8 @@ Friend Module mod_PDFGenerator
                     ' The cut goes at the first space at or after the limit, so a row can run past
                     ' iMaxNumberOfCharPerLine to the end of that word. For example, with a space
                     ' at 115 the first row holds 115 characters, and that space is dropped from
-                    ' the rest.
+                    ' the rest. Without a space there, the row is cut at the limit and no character
+                    ' is dropped.
                     iSubX = bLine.IndexOf(" ", iMaxNumberOfCharPerLine)
 
                     If iSubX = -1 Then
@@ -2049,7 +2051,7 @@ Friend Module mod_PDFGenerator
 
                     ' Wrapped rows are indented to x 70 like the other test case content.
                     mod_PDFGenerator_WriteSingleTextLine(bLine.Substring(0, iSubX), ciYPosTestCasesContent, _iYpos, ciCRLFTextSize10, 10, False, False)
-                    bLine = mod_Functions_StringRight(bLine, (bLine.Length - iSubX - 1))
+                    bLine = mod_Functions_StringRight(bLine, (bLine.Length - iSubX - If(bLine(iSubX) = " "c, 1, 0)))
 
                 Else
 
@@ -2061,6 +2063,7 @@ Friend Module mod_PDFGenerator
                     End If
 
                     mod_PDFGenerator_WriteSingleTextLine(bLine, ciYPosTestCasesContent, _iYpos, ciCRLFTextSize10, 10, False, False)
+                    Exit For
 
                 End If
 

@@ -150,10 +150,14 @@ Public Class ToolForms2Tests
     Public Sub PDFReportOfALoadedXrepHoldsItsSerialNumber()
         Dim sXrepFile As String = Path.Combine(sFolder, "report.xrep")
         Dim sPdfFile As String = Path.Combine(sFolder, "report.pdf")
-        ' Instruments of two and three words follow the first.
+        ' The second case's description is a line longer than a row (110 characters) that is cut past the limit, its
+        ' comment one that ends in a word running over the limit; instruments of two and three words follow the first.
         WriteXrep(sXrepFile, "<TestCase_000><Group>Cooling</Group><Title>Fan runs</Title><Description>Look at the fan.</Description>" &
                              "<Requirement>Must</Requirement><Mode>Manual</Mode><Status>3</Status><ExecutionDate>14.12.2026</ExecutionDate>" &
-                             "<ExecutionTime>10:00:00</ExecutionTime></TestCase_000>",
+                             "<ExecutionTime>10:00:00</ExecutionTime></TestCase_000>" &
+                             "<TestCase_001><Group>Cooling</Group><Title>Fan speed</Title><Description>" & csLineCutPastTheLimit & "</Description>" &
+                             "<Comments>" & csLineEndingInALongWord & "</Comments><Requirement>Must</Requirement><Mode>Manual</Mode><Status>3</Status>" &
+                             "<ExecutionDate>14.12.2026</ExecutionDate><ExecutionTime>10:00:00</ExecutionTime></TestCase_001>",
                   sInstruments:="DMM 1 01.01.2026 01.01.2027\Scope 2\Clamp 3 01.01.2026")
 
         ' No MFU connected, so the report's modules are not compared with the connected ones.
@@ -177,15 +181,18 @@ Public Class ToolForms2Tests
         ' The module's serial number from its descriptor (FSP000), in the firmware table.
         Assert.Contains("(0815", sbContent.ToString())
         AssertInstrumentsWritten(sbContent.ToString())
+        AssertLongLinesWritten(sbContent.ToString())
     End Sub
 
     <Fact>
     Public Sub ModuleTestPDFReportWithoutDescriptionOfTheFirstCaseIsWritten()
-        ' The .xtst editor leaves an empty description out of the file, so the first case is loaded without one. The
-        ' instruments of two and three words are those of the power converter report above.
+        ' The .xtst editor leaves an empty description out of the file, so the first case is loaded without one. The second
+        ' case's long lines and the instruments of two and three words are those of the power converter report above.
         Dim sXrepFile As String = Path.Combine(sFolder, "module.xrep")
         Dim sPdfFile As String = Path.Combine(sFolder, "module.pdf")
-        WriteXrep(sXrepFile, "<TestCase_000><Title>Fan runs</Title><Requirement>Must</Requirement><Mode>Manual</Mode><Status>3</Status></TestCase_000>", "Module",
+        WriteXrep(sXrepFile, "<TestCase_000><Title>Fan runs</Title><Requirement>Must</Requirement><Mode>Manual</Mode><Status>3</Status></TestCase_000>" &
+                             "<TestCase_001><Title>Fan speed</Title><Description>" & csLineCutPastTheLimit & "</Description><Comments>" & csLineEndingInALongWord &
+                             "</Comments><Requirement>Must</Requirement><Mode>Manual</Mode><Status>3</Status></TestCase_001>", "Module",
                   "DMM 1 01.01.2026 01.01.2027\Scope 2\Clamp 3 01.01.2026")
 
         ProjectWideVariables.bFT_DeviceOpen = False
@@ -200,7 +207,15 @@ Public Class ToolForms2Tests
         Next
         pdfReader.Close()
         AssertInstrumentsWritten(sbContent.ToString())
+        AssertLongLinesWritten(sbContent.ToString())
     End Sub
+
+    ''' <summary>221 characters, the first space at or after 110 at 150: rows of 150 and 70 characters.</summary>
+    Private Const csLineCutPastTheLimit As String = "Check that the fans of the cabinet run after the converter is switched on and note the air flow in the file " &
+                                                    "measurements/cabinet_air_flow_20261214.csv of the test, together with the name of the anemometer that was in use."
+    ''' <summary>130 characters, no space after 110: rows of 110 and 20 characters.</summary>
+    Private Const csLineEndingInALongWord As String = "Fan speed measured with the hand tachometer at the front of the rack, the values are in the file " &
+                                                      "fan_speed_measurements_rack_A.csv"
 
     ''' <summary>The PDF content's instrument table holds the instruments of two and three words after the first, their
     ''' missing columns written as nothing.</summary>
@@ -208,6 +223,15 @@ Public Class ToolForms2Tests
         Dim asRows As String() = sContent.Split(ControlChars.Lf).Where(Function(l) l.EndsWith("Tj")).ToArray()
         Dim iFirst As Integer = Array.IndexOf(asRows, "(DMM)Tj")
         Assert.Equal({"(DMM)Tj", "(1)Tj", "(01.01.2026)Tj", "(01.01.2027)Tj", "(1)Tj", "(Scope)Tj", "(2)Tj", "(2)Tj", "(Clamp)Tj", "(3)Tj", "(01.01.2026)Tj"}, asRows.Skip(iFirst).Take(11))
+    End Sub
+
+    ''' <summary>The PDF content holds the rows of the two long lines, each once and whole.</summary>
+    Private Shared Sub AssertLongLinesWritten(ByVal sContent As String)
+        Dim asRows As String() = sContent.Split(ControlChars.Lf).Where(Function(l) l.EndsWith("Tj")).ToArray()
+        For Each sRow As String In {csLineCutPastTheLimit.Substring(0, 150), csLineCutPastTheLimit.Substring(151),
+                                    csLineEndingInALongWord.Substring(0, 110), csLineEndingInALongWord.Substring(110)}
+            Assert.Equal(1, asRows.Count(Function(l) l = "(" & sRow & ")Tj"))
+        Next
     End Sub
 
     <Fact>
