@@ -171,17 +171,12 @@ Public Class ToolForms2Tests
             Assert.False(mod_Functions.mod_Functions_FormIsOpened("frm_ProgressBar"))
         Next
 
-        Dim pdfReader As New iTextSharp.text.pdf.PdfReader(sPdfFile)
-        Dim sbContent As New StringBuilder
-        For iPage As Integer = 1 To pdfReader.NumberOfPages
-            sbContent.Append(Encoding.GetEncoding(1252).GetString(pdfReader.GetPageContent(iPage)))
-        Next
-        pdfReader.Close()
-        Assert.Contains("(SN-4711", sbContent.ToString())
+        Dim sContent As String = PdfContent(sPdfFile)
+        Assert.Contains("(SN-4711", sContent)
         ' The module's serial number from its descriptor (FSP000), in the firmware table.
-        Assert.Contains("(0815", sbContent.ToString())
-        AssertInstrumentsWritten(sbContent.ToString())
-        AssertLongLinesWritten(sbContent.ToString())
+        Assert.Contains("(0815", sContent)
+        AssertInstrumentsWritten(sContent)
+        AssertLongLinesWritten(sContent)
     End Sub
 
     <Fact>
@@ -200,15 +195,21 @@ Public Class ToolForms2Tests
         MFUFamilyTests.Answering(DialogResult.OK, Sub() mod_PDFGenerator.mod_PDFGenerator_cmdCreatePDF(True), sPdfFile)
 
         Assert.True(New FileInfo(sPdfFile).Length > 0)
+        Dim sContent As String = PdfContent(sPdfFile)
+        AssertInstrumentsWritten(sContent)
+        AssertLongLinesWritten(sContent)
+    End Sub
+
+    ''' <summary>The content streams of all pages of a PDF, as text.</summary>
+    Private Shared Function PdfContent(ByVal sPdfFile As String) As String
         Dim pdfReader As New iTextSharp.text.pdf.PdfReader(sPdfFile)
         Dim sbContent As New StringBuilder
         For iPage As Integer = 1 To pdfReader.NumberOfPages
             sbContent.Append(Encoding.GetEncoding(1252).GetString(pdfReader.GetPageContent(iPage)))
         Next
         pdfReader.Close()
-        AssertInstrumentsWritten(sbContent.ToString())
-        AssertLongLinesWritten(sbContent.ToString())
-    End Sub
+        Return sbContent.ToString()
+    End Function
 
     ''' <summary>221 characters, the first space at or after 110 at 150: rows of 150 and 70 characters.</summary>
     Private Const csLineCutPastTheLimit As String = "Check that the fans of the cabinet run after the converter is switched on and note the air flow in the file " &
